@@ -1,0 +1,8 @@
+Friend Interface IAEDataExternal(Of T)
+
+    ''' <summary>
+    ''' The contact type defaults to the enum's zero value when omitted.
+    ''' </summary>
+    Function GetList(strFileName As String, Optional intContactType As mgrGXStatic.genmContactType = CType(0, mgrGXStatic.genmContactType)) As List(Of T)
+
+End Interface

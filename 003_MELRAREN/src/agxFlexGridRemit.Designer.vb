@@ -1,0 +1,16 @@
+Partial Class agxFlexGridRemit
+	Inherits C1.Win.C1FlexGrid.C1FlexGrid
+
+	Protected Overrides Sub Dispose(disposing As Boolean)
+		If disposing AndAlso (components IsNot Nothing) Then
+			components.Dispose()
+		End If
+		MyBase.Dispose(disposing)
+	End Sub
+	Private components As System.ComponentModel.IContainer
+	<System.Diagnostics.DebuggerStepThrough>
+	Private Sub InitializeComponent()
+		components = New System.ComponentModel.Container()
+	End Sub
+
+End Class

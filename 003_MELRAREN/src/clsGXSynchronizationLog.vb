@@ -1,0 +1,308 @@
+Option Explicit On
+Imports System.Data.SqlClient
+
+''' <summary>
+''' One synchronization result for a logged row: the table and transaction it concerns, the outcome
+''' and a readable report line.
+''' </summary>
+Friend Class clsGXSynchronizationLog
+
+#Region "  Class-level declarations (CODE-01J)  "
+    Protected mintSequenceID As Integer
+    Protected mstrBatchID As String = String.Empty
+    Protected mstrRowID As String = String.Empty
+    Protected mintDBTableID As Integer
+    Protected mintTransactionType As Integer
+    Private mintSyncResult As mgrGXStatic.genmSyncResult
+    ''' <summary>
+    ''' No initializer, so it starts as Nothing. ReportLine treats that the same as an empty string.
+    ''' </summary>
+    Private mstrReportLine As String
+    Private mstrErrorMessage As String = String.Empty
+    Private mstrObjectString As String = String.Empty
+#End Region
+
+#Region "  Field-size constants (CODE-02A)  "
+#End Region
+
+#Region "  Property procedures (CODE-03A)  "
+    Public Property SequenceID() As Integer
+        Get
+            SequenceID = mintSequenceID
+        End Get
+        Set(ByVal Value As Integer)
+            mintSequenceID = Value
+        End Set
+    End Property
+    Public Property BatchID() As String
+        Get
+            BatchID = mstrBatchID
+        End Get
+        Set(ByVal Value As String)
+            If Value Is Nothing Then
+                Value = String.Empty
+            End If
+            mstrBatchID = Value.Trim
+        End Set
+    End Property
+    Public Property RowID() As String
+        Get
+            RowID = mstrRowID
+        End Get
+        Set(ByVal Value As String)
+            If Value Is Nothing Then
+                Value = String.Empty
+            End If
+            mstrRowID = Value.Trim
+        End Set
+    End Property
+    Public Property DBTableID() As Integer
+        Get
+            DBTableID = mintDBTableID
+        End Get
+        Set(ByVal Value As Integer)
+            mintDBTableID = Value
+        End Set
+    End Property
+    Public Property TransactionType() As Integer
+        Get
+            TransactionType = mintTransactionType
+        End Get
+        Set(ByVal Value As Integer)
+            mintTransactionType = Value
+        End Set
+    End Property
+#End Region
+
+#Region "  Field names as enums (CODE-02C)  "
+    ''' <summary>
+    ''' Numbering continues after clsGXRL1Settings.menmFields and carries on in
+    ''' clsGXSynchronizationReports at 669. Only the five fields above have identifiers.
+    ''' </summary>
+    Friend Enum menmFields
+        SequenceID = 664
+        BatchID = 665
+        RowID = 666
+        DBTableID = 667
+        TransactionType = 668
+    End Enum
+#End Region
+
+#Region "  IsValidForInsertUpdate (CODE-05B)  "
+    Public Function IsValidForInsertUpdateGen() As Boolean
+        ' This code validates each property against the database field.
+        ' Verify BatchID
+        If Len(mstrBatchID) <> 0 And Len(mstrBatchID) <> 36 Then
+            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationLog.menmFields.BatchID,
+             "BatchID", "", "")
+            Return False
+        End If
+        ' Verify RowID
+        If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
+            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationLog.menmFields.RowID,
+             "RowID", "", "")
+            Return False
+        End If
+        ' Verify DBTableID
+        If Not [Enum].IsDefined(GetType(mgrDbCommon.genmTable), mintDBTableID) Then
+            glbError.SetError(mgrDbCommon.menmErrors.RelatedItemExists, clsGXSynchronizationLog.menmFields.DBTableID,
+             "DBTableID", "", "")
+
+            Return False
+        End If
+        ' Verify TransactionType
+        If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.SyncTransactionType, mintTransactionType) Then
+            glbError.SetError(mgrDbCommon.menmErrors.RelatedItemExists, clsGXSynchronizationLog.menmFields.TransactionType,
+             "TransactionType", "", "")
+
+            Return False
+        End If
+        Return True
+    End Function
+#End Region
+
+#Region "  IsValidForDelete (CODE-05D)  "
+    Protected Function IsValidForDeleteGen() As Boolean
+        ' Verify that the row exists
+        If Not prvGXSynchronizationLog.Exists(mintSequenceID) Then
+            glbError.SetError(mgrDbCommon.menmErrors.ItemDoesNotExist, "", "", "")
+            Return False
+        End If
+        Return True
+    End Function
+#End Region
+
+#Region "  GetListKey (CODE-07A)  "
+    Public Function GetListKey() As String
+        ' Return the primary key as the list key.
+        GetListKey = CStr(mintSequenceID)
+    End Function
+#End Region
+
+#Region "  Clone (CODE-07C)  "
+    Public Function Clone() As clsGXSynchronizationLog
+        Return MemberwiseClone()
+    End Function
+#End Region
+
+#Region "  Constructors (CODE-07D)  "
+    ''' <summary>
+    ''' SequenceID, BatchID and RowID stay at their defaults.
+    ''' </summary>
+    Public Sub New(ByVal intDBTableID As Integer, ByVal intTransactionType As Integer)
+        mintDBTableID = intDBTableID
+        mintTransactionType = intTransactionType
+    End Sub
+    Public Sub New()
+        MyBase.New()
+    End Sub
+#End Region
+
+    Public Property SyncResult() As mgrGXStatic.genmSyncResult
+        Get
+            SyncResult = mintSyncResult
+        End Get
+        Set(ByVal Value As mgrGXStatic.genmSyncResult)
+            mintSyncResult = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' No Trim or Nothing handling here. In VB a Nothing message compares equal to String.Empty, so
+    ''' ReportLine adds no error line for it.
+    ''' </summary>
+    Public Property ErrorMessage() As String
+        Get
+            ErrorMessage = mstrErrorMessage
+        End Get
+        Set(ByVal Value As String)
+            mstrErrorMessage = Value
+        End Set
+    End Property
+
+    Public Property ObjectString() As String
+        Get
+            ObjectString = mstrObjectString
+        End Get
+        Set(ByVal Value As String)
+            mstrObjectString = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' A line set through the setter is returned as is. Otherwise the line is rebuilt on every read
+    ''' and is not stored.
+    ''' </summary>
+    Public Property ReportLine() As String
+        Get
+            ' In VB, Nothing <> String.Empty is False, so an unset line falls through to building
+            ' one.
+            If mstrReportLine <> String.Empty Then
+                Return mstrReportLine
+            End If
+            Dim strTable As String = String.Empty
+            ' A table not listed below leaves the label empty, so the line starts with a space
+            ' before the object string.
+            Select Case DBTableID
+                ' All four of these tables are labelled as Farms.
+                Case mgrDbCommon.genmTable.AgriStabilityAcresPlanted, mgrDbCommon.genmTable.AgriStabilityAcresUnharvested,
+               mgrDbCommon.genmTable.AgriStabilityPEIResaleAccounts, mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales
+                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Farms, "", "", "")
+                Case mgrDbCommon.genmTable.Accounts
+                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Accounts, "", "", "")
+                Case mgrDbCommon.genmTable.AgriStabilityCommodities
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryDeleted, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.CapitalAssets
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetDeleted, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.CCASchedule
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
+                    End If
+                ' Shares the CCA schedule labels with CCASchedule.
+                Case mgrDbCommon.genmTable.CCAScheduleYears
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.Contacts
+                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Contacts, "", "", "")
+                Case mgrDbCommon.genmTable.MemorizedTransactions
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsDeleted, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsDeleted, "", "", "")
+                    End If
+                ' For these last three tables any non-Add type is labelled as modified; the
+                ' earlier tables label it as deleted.
+                Case mgrDbCommon.genmTable.Transactions
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionModified, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.T1163Codes
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesModified, "", "", "")
+                    End If
+                Case mgrDbCommon.genmTable.T2042Codes
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesAdded, "", "", "")
+                    Else
+                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesModified, "", "", "")
+                    End If
+            End Select
+            strTable = strTable & " " & mstrObjectString
+            ' The error goes on its own line after CRLF. The result is the label, a space and the
+            ' object string, then the Error2 label and the message.
+            If mstrErrorMessage <> String.Empty Then
+                strTable = strTable & vbCrLf & utlMsg.GetString(clsCommonCodes.menmCommonLabels.Error2, "", "", "") & " " &
+             mstrErrorMessage
+            End If
+            Return strTable
+        End Get
+        Set(ByVal Value As String)
+            mstrReportLine = Value
+        End Set
+    End Property
+
+    Public Function IsValidForInsert() As Boolean
+        If Not IsValidForInsertUpdateGen() Then
+            Return False
+        End If
+        Return True
+    End Function
+
+    Public Function IsValidForUpdate() As Boolean
+        If Not IsValidForInsertUpdateGen() Then
+            Return False
+        End If
+        Return True
+    End Function
+
+    Public Function IsValidForDelete() As Boolean
+        If Not IsValidForDeleteGen() Then
+            Return False
+        End If
+        Return True
+    End Function
+
+End Class

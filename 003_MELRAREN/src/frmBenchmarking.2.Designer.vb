@@ -1,0 +1,54 @@
+Partial Class frmBenchmarking
+	Inherits frmBase
+	
+	Friend WithEvents lnkCurrentLiabilitiesFR As System.Windows.Forms.LinkLabel
+	Friend WithEvents lnkCurrentAssetsFR As System.Windows.Forms.LinkLabel
+	Friend WithEvents lnkCashEquivalentsFR As System.Windows.Forms.LinkLabel
+	Friend WithEvents lblAccountsFR As System.Windows.Forms.Label
+	Friend WithEvents lblAccountingMethodFR As System.Windows.Forms.Label
+	Friend WithEvents optMethodCashFR As System.Windows.Forms.RadioButton
+	Friend WithEvents optMethodAccrualFR As System.Windows.Forms.RadioButton
+	Friend WithEvents Panel4 As System.Windows.Forms.Panel
+	Friend WithEvents lblAsAtDateFR As System.Windows.Forms.Label
+	Friend WithEvents lblValuesFR As System.Windows.Forms.Label
+	Friend WithEvents optFairMarketValueFR As System.Windows.Forms.RadioButton
+	Friend WithEvents optBookValueFR As System.Windows.Forms.RadioButton
+	Friend WithEvents Panel5 As System.Windows.Forms.Panel
+	Friend WithEvents lblNumeratorLabelFR As System.Windows.Forms.Label
+	Friend WithEvents lblDenominatorLabelFR As System.Windows.Forms.Label
+	Friend WithEvents lblNumeratorFR As System.Windows.Forms.Label
+	Friend WithEvents lblDenominatorFR As System.Windows.Forms.Label
+	Friend WithEvents lblRatioFR As System.Windows.Forms.Label
+	Friend WithEvents lblEquals1FR As System.Windows.Forms.Label
+	Friend WithEvents lblEquals2FR As System.Windows.Forms.Label
+	Friend WithEvents lblMenuFR As System.Windows.Forms.Label
+	Friend WithEvents tbpFR As System.Windows.Forms.TabPage
+	Friend WithEvents Panel3 As System.Windows.Forms.Panel
+	Friend WithEvents lblExpenseAccountsEM As System.Windows.Forms.Label
+	Friend WithEvents lblEnterprisesEM As System.Windows.Forms.Label
+	Friend WithEvents lnkEnterprisesEM As System.Windows.Forms.LinkLabel
+	Friend WithEvents lnkEnterprisesPUC As System.Windows.Forms.LinkLabel
+	Friend WithEvents lblTypeOfReportPUC As System.Windows.Forms.Label
+	Friend WithEvents lblAccountMethodPUC As System.Windows.Forms.Label
+	Friend WithEvents lblAccountsPUC As System.Windows.Forms.Label
+	Friend WithEvents lblProductionUnitsPUC As System.Windows.Forms.Label
+	Friend WithEvents pnlBorder As System.Windows.Forms.Panel
+	Friend WithEvents lnkIncomeAccountsASP As System.Windows.Forms.LinkLabel
+	Friend WithEvents lblAccountsASP As System.Windows.Forms.Label
+	Friend WithEvents lnkDateRangeASP As System.Windows.Forms.LinkLabel
+	Friend WithEvents chkShowZeroBalancesASP As GARDENIA.AECheckEdit
+	Friend WithEvents lblOptionsASP As System.Windows.Forms.Label
+	Friend WithEvents lblDateRengeASP As System.Windows.Forms.Label
+	Friend WithEvents lnkExpensesEM As System.Windows.Forms.LinkLabel
+	Friend WithEvents lnkExpenseAccountsPUC As System.Windows.Forms.LinkLabel
+	Friend WithEvents lnkIncomeAccountsPUC As System.Windows.Forms.LinkLabel
+	Friend WithEvents optTypeAccountPUC As System.Windows.Forms.RadioButton
+	Friend WithEvents optTypeSummaryPUC As System.Windows.Forms.RadioButton
+	Friend WithEvents optTypeEnterprisePUC As System.Windows.Forms.RadioButton
+	Friend WithEvents optMethodAccrualPUC As System.Windows.Forms.RadioButton
+	Friend WithEvents optMethodCashPUC As System.Windows.Forms.RadioButton
+	Friend WithEvents cboQuantityLabelPUC As GARDENIA.AEMemorized
+	Friend WithEvents ctxtQuantityPUC As C1.Win.C1Input.C1NumericEdit
+	Friend WithEvents lblBackColour As System.Windows.Forms.Label
+	Friend WithEvents lblFocusOffColor As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmNewDatabase
+    Inherits MELRAREN.frmBase
+
+    Friend WithEvents lnkStarterCategory17 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory5 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory21 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory4 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory18 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory3 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory20 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory2 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory19 As agxLinkLabel
+    Friend WithEvents lnkStarterCategory1 As agxLinkLabel
+    Friend WithEvents chkStarterCategory1 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory24 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory16 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory13 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory4 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory6 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory22 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory10 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory15 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory3 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory19 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory7 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory12 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory2 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory8 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory20 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory9 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory5 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory11 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory23 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory18 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory17 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory14 As GARDENIA.AECheckEdit
+    Friend WithEvents chkStarterCategory21 As GARDENIA.AECheckEdit
+    Friend WithEvents pnlCustomFeatures As Panel
+    Friend WithEvents optAllFeatures As RadioButton
+    Friend WithEvents optBasic As RadioButton
+    Friend WithEvents optCustom As RadioButton
+    Friend WithEvents lblTo As Label
+    Friend WithEvents optStartWithNew As RadioButton
+    Friend WithEvents optStartWithImport As RadioButton
+    Friend WithEvents lblTypeOfBusiness As Label
+    Friend WithEvents cboBusType As GARDENIA.AEDropDownString
+    Friend WithEvents ctxtName As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblBusinessName As Label
+    Friend WithEvents lblFiscalYear As Label
+    Friend WithEvents cboProvince As GARDENIA.AEDropDownString
+    Friend WithEvents lblBusinessProvince As Label
+End Class

@@ -1,0 +1,165 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmT1163RptDlg
+    Inherits agxReportForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents cboYear As MELRAREN.AEDropDownFiscal
+    Friend WithEvents grpDepreciation As System.Windows.Forms.GroupBox
+    Friend WithEvents lblYear As System.Windows.Forms.Label
+    Friend WithEvents grpYear As System.Windows.Forms.GroupBox
+    Friend WithEvents grpAcctMethod As System.Windows.Forms.GroupBox
+    Friend WithEvents optAccrual As System.Windows.Forms.RadioButton
+    Friend WithEvents optCash As System.Windows.Forms.RadioButton
+    Friend WithEvents optNone As System.Windows.Forms.RadioButton
+    Friend WithEvents optMax As System.Windows.Forms.RadioButton
+    Friend WithEvents optUser As System.Windows.Forms.RadioButton
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmT1163RptDlg))
+        Me.grpDepreciation = New System.Windows.Forms.GroupBox()
+        Me.optUser = New System.Windows.Forms.RadioButton()
+        Me.optMax = New System.Windows.Forms.RadioButton()
+        Me.optNone = New System.Windows.Forms.RadioButton()
+        Me.grpAcctMethod = New System.Windows.Forms.GroupBox()
+        Me.optCash = New System.Windows.Forms.RadioButton()
+        Me.optAccrual = New System.Windows.Forms.RadioButton()
+        Me.grpYear = New System.Windows.Forms.GroupBox()
+        Me.cboYear = New MELRAREN.AEDropDownFiscal()
+        Me.lblYear = New System.Windows.Forms.Label()
+        Me.grpDepreciation.SuspendLayout()
+        Me.grpAcctMethod.SuspendLayout()
+        Me.grpYear.SuspendLayout()
+        CType(Me.cboYear.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'grpDepreciation
+        '
+        Me.grpDepreciation.Controls.Add(Me.optUser)
+        Me.grpDepreciation.Controls.Add(Me.optMax)
+        Me.grpDepreciation.Controls.Add(Me.optNone)
+        Me.grpDepreciation.Location = New System.Drawing.Point(184, 12)
+        Me.grpDepreciation.Name = "grpDepreciation"
+        Me.grpDepreciation.Size = New System.Drawing.Size(208, 96)
+        Me.grpDepreciation.TabIndex = 0
+        Me.grpDepreciation.TabStop = False
+        Me.grpDepreciation.Text = "Depreciation"
+        '
+        'optUser
+        '
+        Me.optUser.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.optUser.Location = New System.Drawing.Point(16, 61)
+        Me.optUser.Name = "optUser"
+        Me.optUser.Size = New System.Drawing.Size(184, 15)
+        Me.optUser.TabIndex = 3
+        Me.optUser.Text = "User"
+        '
+        'optMax
+        '
+        Me.optMax.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.optMax.Location = New System.Drawing.Point(16, 40)
+        Me.optMax.Name = "optMax"
+        Me.optMax.Size = New System.Drawing.Size(184, 15)
+        Me.optMax.TabIndex = 2
+        Me.optMax.Text = "Maximum"
+        '
+        'optNone
+        '
+        Me.optNone.Checked = True
+        Me.optNone.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.optNone.Location = New System.Drawing.Point(16, 19)
+        Me.optNone.Name = "optNone"
+        Me.optNone.Size = New System.Drawing.Size(184, 15)
+        Me.optNone.TabIndex = 1
+        Me.optNone.TabStop = True
+        Me.optNone.Text = "None"
+        '
+        'grpAcctMethod
+        '
+        Me.grpAcctMethod.Controls.Add(Me.optCash)
+        Me.grpAcctMethod.Controls.Add(Me.optAccrual)
+        Me.grpAcctMethod.Location = New System.Drawing.Point(10, 12)
+        Me.grpAcctMethod.Name = "grpAcctMethod"
+        Me.grpAcctMethod.Size = New System.Drawing.Size(168, 96)
+        Me.grpAcctMethod.TabIndex = 4
+        Me.grpAcctMethod.TabStop = False
+        Me.grpAcctMethod.Text = "Method"
+        '
+        'optCash
+        '
+        Me.optCash.Checked = True
+        Me.optCash.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.optCash.Location = New System.Drawing.Point(10, 42)
+        Me.optCash.Name = "optCash"
+        Me.optCash.Size = New System.Drawing.Size(146, 17)
+        Me.optCash.TabIndex = 6
+        Me.optCash.TabStop = True
+        Me.optCash.Text = "Cash"
+        '
+        'optAccrual
+        '
+        Me.optAccrual.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.optAccrual.Location = New System.Drawing.Point(10, 19)
+        Me.optAccrual.Name = "optAccrual"
+        Me.optAccrual.Size = New System.Drawing.Size(146, 17)
+        Me.optAccrual.TabIndex = 5
+        Me.optAccrual.Text = "Accrual"
+        '
+        'grpYear
+        '
+        Me.grpYear.Controls.Add(Me.cboYear)
+        Me.grpYear.Controls.Add(Me.lblYear)
+        Me.grpYear.Location = New System.Drawing.Point(9, 110)
+        Me.grpYear.Name = "grpYear"
+        Me.grpYear.Size = New System.Drawing.Size(304, 56)
+        Me.grpYear.TabIndex = 9
+        Me.grpYear.TabStop = False
+        '
+        'cboYear
+        '
+        Me.cboYear.Location = New System.Drawing.Point(118, 19)
+        Me.cboYear.Name = "cboYear"
+        Me.cboYear.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboYear.Size = New System.Drawing.Size(121, 20)
+        Me.cboYear.TabIndex = 18
+        '
+        'lblYear
+        '
+        Me.lblYear.Location = New System.Drawing.Point(8, 23)
+        Me.lblYear.Name = "lblYear"
+        Me.lblYear.Size = New System.Drawing.Size(81, 17)
+        Me.lblYear.TabIndex = 17
+        Me.lblYear.Text = "Year:"
+        '
+        'frmT1163RptDlg
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(402, 177)
+        Me.Controls.Add(Me.grpYear)
+        Me.Controls.Add(Me.grpAcctMethod)
+        Me.Controls.Add(Me.grpDepreciation)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmT1163RptDlg"
+        Me.Text = "AS/T1163 Report Setup"
+        Me.grpDepreciation.ResumeLayout(False)
+        Me.grpAcctMethod.ResumeLayout(False)
+        Me.grpYear.ResumeLayout(False)
+        CType(Me.cboYear.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

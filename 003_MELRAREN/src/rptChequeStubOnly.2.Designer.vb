@@ -1,0 +1,4 @@
+Partial Class rptChequeStubOnly
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+End Class

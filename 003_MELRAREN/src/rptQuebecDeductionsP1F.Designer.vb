@@ -1,0 +1,914 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class rptQuebecDeductionsP1F
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    Protected Overrides Overloads Sub Dispose(disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rptQuebecDeductionsP1F))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.pic1 = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.pic3 = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.pic2 = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.PageBreak1 = New GrapeCity.ActiveReports.SectionReportModel.PageBreak()
+        Me.Label1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox90 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox91 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox92 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox95 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox93 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblBox94 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.srptBox1 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox2 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox3 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox7 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox8 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox9 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox10 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox12 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox25 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox26 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox27 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox28 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox30 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox36 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox37 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox38 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox39 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox70 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox71 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox72 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.rptSub = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.PageBreak2 = New GrapeCity.ActiveReports.SectionReportModel.PageBreak()
+        Me.srptBox34 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.lblNumberSlips = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label4 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtDate = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblPhoneNumber = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label5 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label6 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtBox2 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtBox1 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtBox7 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtBox8 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtBox10 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtBox28 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblAddress2_3 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblAddress2_2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblAddress2_1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblCompanyName2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblCompanyName1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblAddress1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblPostalCode = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblQuebecEnterpriseNumber1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblAccountNumberFirst101 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblAccountNumberLast41 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.srptQuebecEnterpriseNumber2 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptAccountNumberFirst102 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptAccountNumberLast42 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.srptBox29 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        CType(Me.pic1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pic3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pic2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox90, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox91, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox92, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox95, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox93, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBox94, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblNumberSlips, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPhoneNumber, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBox28, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAddress2_3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAddress2_2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAddress2_1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblCompanyName2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblCompanyName1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAddress1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPostalCode, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblQuebecEnterpriseNumber1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAccountNumberFirst101, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAccountNumberLast41, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.ColumnDirection = GrapeCity.ActiveReports.SectionReportModel.ColumnDirection.AcrossDown
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.pic1, Me.pic3, Me.pic2, Me.PageBreak1, Me.Label1, Me.lblBox90, Me.lblBox91, Me.lblBox92, Me.lblBox95, Me.lblBox93, Me.lblBox94, Me.srptBox1, Me.srptBox2, Me.srptBox3, Me.srptBox7, Me.srptBox8, Me.srptBox9, Me.srptBox10, Me.srptBox12, Me.srptBox25, Me.srptBox26, Me.srptBox27, Me.srptBox28, Me.srptBox30, Me.srptBox36, Me.srptBox37, Me.srptBox38, Me.srptBox39, Me.srptBox70, Me.srptBox71, Me.srptBox72, Me.rptSub, Me.PageBreak2, Me.srptBox34, Me.lblNumberSlips, Me.Label2, Me.Label4, Me.txtDate, Me.lblPhoneNumber, Me.Label5, Me.Label6, Me.txtBox2, Me.txtBox1, Me.txtBox7, Me.txtBox8, Me.txtBox10, Me.txtBox28, Me.lblAddress2_3, Me.lblAddress2_2, Me.lblAddress2_1, Me.lblCompanyName2, Me.lblCompanyName1, Me.lblAddress1, Me.lblPostalCode, Me.lblQuebecEnterpriseNumber1, Me.lblAccountNumberFirst101, Me.lblAccountNumberLast41, Me.srptQuebecEnterpriseNumber2, Me.srptAccountNumberFirst102, Me.srptAccountNumberLast42, Me.srptBox29})
+        Me.Detail1.Height = 30.0!
+        Me.Detail1.Name = "Detail1"
+        '
+        'pic1
+        '
+        Me.pic1.Height = 10.0!
+        Me.pic1.ImageData = CType(resources.GetObject("pic1.ImageData"), System.IO.Stream)
+        Me.pic1.Left = 0.0!
+        Me.pic1.LineColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.pic1.Name = "pic1"
+        Me.pic1.PictureAlignment = GrapeCity.ActiveReports.SectionReportModel.PictureAlignment.TopLeft
+        Me.pic1.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.pic1.Top = 0.0!
+        Me.pic1.Width = 7.9!
+        '
+        'pic3
+        '
+        Me.pic3.Height = 10.0!
+        Me.pic3.ImageData = CType(resources.GetObject("pic3.ImageData"), System.IO.Stream)
+        Me.pic3.Left = 0.0!
+        Me.pic3.LineColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.pic3.Name = "pic3"
+        Me.pic3.PictureAlignment = GrapeCity.ActiveReports.SectionReportModel.PictureAlignment.TopLeft
+        Me.pic3.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.pic3.Top = 20.01!
+        Me.pic3.Width = 7.9!
+        '
+        'pic2
+        '
+        Me.pic2.Height = 10.0!
+        Me.pic2.ImageData = CType(resources.GetObject("pic2.ImageData"), System.IO.Stream)
+        Me.pic2.Left = 0.0000002384186!
+        Me.pic2.LineColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.pic2.Name = "pic2"
+        Me.pic2.PictureAlignment = GrapeCity.ActiveReports.SectionReportModel.PictureAlignment.TopLeft
+        Me.pic2.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.pic2.Top = 10.01!
+        Me.pic2.Width = 7.9!
+        '
+        'PageBreak1
+        '
+        Me.PageBreak1.Height = 0.05555556!
+        Me.PageBreak1.Left = 0.0!
+        Me.PageBreak1.Name = "PageBreak1"
+        Me.PageBreak1.Size = New System.Drawing.SizeF(6.5!, 0.05555556!)
+        Me.PageBreak1.Top = 10.0!
+        Me.PageBreak1.Width = 6.5!
+        '
+        'Label1
+        '
+        Me.Label1.DataField = "Authorization"
+        Me.Label1.Height = 0.198!
+        Me.Label1.HyperLink = Nothing
+        Me.Label1.Left = 2.664!
+        Me.Label1.Name = "Label1"
+        Me.Label1.Style = "font-size: 9pt; text-align: center; ddo-char-set: 1"
+        Me.Label1.Text = "No. d' authorization : FS-10-01-015"
+        Me.Label1.Top = 0.794!
+        Me.Label1.Width = 2.313!
+        '
+        'lblBox90
+        '
+        Me.lblBox90.Height = 0.188!
+        Me.lblBox90.HyperLink = Nothing
+        Me.lblBox90.Left = 3.721!
+        Me.lblBox90.Name = "lblBox90"
+        Me.lblBox90.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox90.Text = "123456   34"
+        Me.lblBox90.Top = 28.188!
+        Me.lblBox90.Width = 1.0!
+        '
+        'lblBox91
+        '
+        Me.lblBox91.Height = 0.188!
+        Me.lblBox91.HyperLink = Nothing
+        Me.lblBox91.Left = 5.007!
+        Me.lblBox91.Name = "lblBox91"
+        Me.lblBox91.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox91.Text = "123456   34"
+        Me.lblBox91.Top = 28.188!
+        Me.lblBox91.Width = 1.0!
+        '
+        'lblBox92
+        '
+        Me.lblBox92.Height = 0.188!
+        Me.lblBox92.HyperLink = Nothing
+        Me.lblBox92.Left = 6.291!
+        Me.lblBox92.Name = "lblBox92"
+        Me.lblBox92.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox92.Text = "123456   34"
+        Me.lblBox92.Top = 28.188!
+        Me.lblBox92.Width = 1.0!
+        '
+        'lblBox95
+        '
+        Me.lblBox95.Height = 0.188!
+        Me.lblBox95.HyperLink = Nothing
+        Me.lblBox95.Left = 6.291!
+        Me.lblBox95.Name = "lblBox95"
+        Me.lblBox95.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox95.Text = "123456   34"
+        Me.lblBox95.Top = 28.802!
+        Me.lblBox95.Width = 1.0!
+        '
+        'lblBox93
+        '
+        Me.lblBox93.Height = 0.188!
+        Me.lblBox93.HyperLink = Nothing
+        Me.lblBox93.Left = 3.721!
+        Me.lblBox93.Name = "lblBox93"
+        Me.lblBox93.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox93.Text = "00"
+        Me.lblBox93.Top = 28.802!
+        Me.lblBox93.Width = 1.0!
+        '
+        'lblBox94
+        '
+        Me.lblBox94.Height = 0.188!
+        Me.lblBox94.HyperLink = Nothing
+        Me.lblBox94.Left = 5.007!
+        Me.lblBox94.Name = "lblBox94"
+        Me.lblBox94.Style = "font-size: 9pt; text-align: right"
+        Me.lblBox94.Text = "00"
+        Me.lblBox94.Top = 28.802!
+        Me.lblBox94.Width = 1.0!
+        '
+        'srptBox1
+        '
+        Me.srptBox1.CloseBorder = False
+        Me.srptBox1.Height = 0.15!
+        Me.srptBox1.Left = 3.889!
+        Me.srptBox1.Name = "srptBox1"
+        Me.srptBox1.Report = Nothing
+        Me.srptBox1.ReportName = ""
+        Me.srptBox1.Top = 6.194!
+        Me.srptBox1.Width = 1.7!
+        '
+        'srptBox2
+        '
+        Me.srptBox2.CloseBorder = False
+        Me.srptBox2.Height = 0.15!
+        Me.srptBox2.Left = 3.889!
+        Me.srptBox2.Name = "srptBox2"
+        Me.srptBox2.Report = Nothing
+        Me.srptBox2.ReportName = ""
+        Me.srptBox2.Top = 6.352!
+        Me.srptBox2.Width = 1.7!
+        '
+        'srptBox3
+        '
+        Me.srptBox3.CloseBorder = False
+        Me.srptBox3.Height = 0.15!
+        Me.srptBox3.Left = 5.727!
+        Me.srptBox3.Name = "srptBox3"
+        Me.srptBox3.Report = Nothing
+        Me.srptBox3.ReportName = "QuebecDeductionsSubReport"
+        Me.srptBox3.Top = 6.352!
+        Me.srptBox3.Width = 1.7!
+        '
+        'srptBox7
+        '
+        Me.srptBox7.CloseBorder = False
+        Me.srptBox7.Height = 0.15!
+        Me.srptBox7.Left = 3.889!
+        Me.srptBox7.Name = "srptBox7"
+        Me.srptBox7.Report = Nothing
+        Me.srptBox7.ReportName = ""
+        Me.srptBox7.Top = 6.803!
+        Me.srptBox7.Width = 1.7!
+        '
+        'srptBox8
+        '
+        Me.srptBox8.CloseBorder = False
+        Me.srptBox8.Height = 0.15!
+        Me.srptBox8.Left = 3.889!
+        Me.srptBox8.Name = "srptBox8"
+        Me.srptBox8.Report = Nothing
+        Me.srptBox8.ReportName = ""
+        Me.srptBox8.Top = 6.961!
+        Me.srptBox8.Width = 1.7!
+        '
+        'srptBox9
+        '
+        Me.srptBox9.CloseBorder = False
+        Me.srptBox9.Height = 0.15!
+        Me.srptBox9.Left = 5.727002!
+        Me.srptBox9.Name = "srptBox9"
+        Me.srptBox9.Report = Nothing
+        Me.srptBox9.ReportName = "QuebecDeductionsSubReport"
+        Me.srptBox9.Top = 6.961!
+        Me.srptBox9.Width = 1.7!
+        '
+        'srptBox10
+        '
+        Me.srptBox10.CloseBorder = False
+        Me.srptBox10.Height = 0.15!
+        Me.srptBox10.Left = 3.888999!
+        Me.srptBox10.Name = "srptBox10"
+        Me.srptBox10.Report = Nothing
+        Me.srptBox10.ReportName = ""
+        Me.srptBox10.Top = 7.409!
+        Me.srptBox10.Width = 1.7!
+        '
+        'srptBox12
+        '
+        Me.srptBox12.CloseBorder = False
+        Me.srptBox12.Height = 0.15!
+        Me.srptBox12.Left = 5.727!
+        Me.srptBox12.Name = "srptBox12"
+        Me.srptBox12.Report = Nothing
+        Me.srptBox12.ReportName = ""
+        Me.srptBox12.Top = 7.564!
+        Me.srptBox12.Width = 1.7!
+        '
+        'srptBox25
+        '
+        Me.srptBox25.CloseBorder = False
+        Me.srptBox25.Height = 0.15!
+        Me.srptBox25.Left = 5.727!
+        Me.srptBox25.Name = "srptBox25"
+        Me.srptBox25.Report = Nothing
+        Me.srptBox25.ReportName = ""
+        Me.srptBox25.Top = 7.836!
+        Me.srptBox25.Width = 1.7!
+        '
+        'srptBox26
+        '
+        Me.srptBox26.CloseBorder = False
+        Me.srptBox26.Height = 0.15!
+        Me.srptBox26.Left = 5.727!
+        Me.srptBox26.Name = "srptBox26"
+        Me.srptBox26.Report = Nothing
+        Me.srptBox26.ReportName = ""
+        Me.srptBox26.Top = 8.134001!
+        Me.srptBox26.Width = 1.7!
+        '
+        'srptBox27
+        '
+        Me.srptBox27.CloseBorder = False
+        Me.srptBox27.Height = 0.15!
+        Me.srptBox27.Left = 5.727!
+        Me.srptBox27.Name = "srptBox27"
+        Me.srptBox27.Report = Nothing
+        Me.srptBox27.ReportName = ""
+        Me.srptBox27.Top = 8.596001!
+        Me.srptBox27.Width = 1.7!
+        '
+        'srptBox28
+        '
+        Me.srptBox28.CloseBorder = False
+        Me.srptBox28.Height = 0.15!
+        Me.srptBox28.Left = 4.261!
+        Me.srptBox28.Name = "srptBox28"
+        Me.srptBox28.Report = Nothing
+        Me.srptBox28.ReportName = ""
+        Me.srptBox28.Top = 10.6!
+        Me.srptBox28.Width = 1.835001!
+        '
+        'srptBox30
+        '
+        Me.srptBox30.CloseBorder = False
+        Me.srptBox30.Height = 0.15!
+        Me.srptBox30.Left = 2.71!
+        Me.srptBox30.Name = "srptBox30"
+        Me.srptBox30.Report = Nothing
+        Me.srptBox30.ReportName = ""
+        Me.srptBox30.Top = 11.23!
+        Me.srptBox30.Width = 1.7!
+        '
+        'srptBox36
+        '
+        Me.srptBox36.CloseBorder = False
+        Me.srptBox36.Height = 0.15!
+        Me.srptBox36.Left = 2.748!
+        Me.srptBox36.Name = "srptBox36"
+        Me.srptBox36.Report = Nothing
+        Me.srptBox36.ReportName = ""
+        Me.srptBox36.Top = 11.989!
+        Me.srptBox36.Width = 0.585!
+        '
+        'srptBox37
+        '
+        Me.srptBox37.CloseBorder = False
+        Me.srptBox37.Height = 0.15!
+        Me.srptBox37.Left = 5.739!
+        Me.srptBox37.Name = "srptBox37"
+        Me.srptBox37.Report = Nothing
+        Me.srptBox37.ReportName = ""
+        Me.srptBox37.Top = 12.201!
+        Me.srptBox37.Width = 1.7!
+        '
+        'srptBox38
+        '
+        Me.srptBox38.CloseBorder = False
+        Me.srptBox38.Height = 0.15!
+        Me.srptBox38.Left = 5.729!
+        Me.srptBox38.Name = "srptBox38"
+        Me.srptBox38.Report = Nothing
+        Me.srptBox38.ReportName = ""
+        Me.srptBox38.Top = 12.54!
+        Me.srptBox38.Width = 1.7!
+        '
+        'srptBox39
+        '
+        Me.srptBox39.CloseBorder = False
+        Me.srptBox39.Height = 0.15!
+        Me.srptBox39.Left = 5.729!
+        Me.srptBox39.Name = "srptBox39"
+        Me.srptBox39.Report = Nothing
+        Me.srptBox39.ReportName = ""
+        Me.srptBox39.Top = 12.826!
+        Me.srptBox39.Width = 1.7!
+        '
+        'srptBox70
+        '
+        Me.srptBox70.CloseBorder = False
+        Me.srptBox70.Height = 0.1499996!
+        Me.srptBox70.Left = 6.044!
+        Me.srptBox70.Name = "srptBox70"
+        Me.srptBox70.Report = Nothing
+        Me.srptBox70.ReportName = ""
+        Me.srptBox70.Top = 16.468!
+        Me.srptBox70.Width = 1.373415!
+        '
+        'srptBox71
+        '
+        Me.srptBox71.CloseBorder = False
+        Me.srptBox71.Height = 0.1499996!
+        Me.srptBox71.Left = 1.718!
+        Me.srptBox71.Name = "srptBox71"
+        Me.srptBox71.Report = Nothing
+        Me.srptBox71.ReportName = ""
+        Me.srptBox71.Top = 16.708!
+        Me.srptBox71.Width = 1.636415!
+        '
+        'srptBox72
+        '
+        Me.srptBox72.CloseBorder = False
+        Me.srptBox72.Height = 0.1499996!
+        Me.srptBox72.Left = 4.828!
+        Me.srptBox72.Name = "srptBox72"
+        Me.srptBox72.Report = Nothing
+        Me.srptBox72.ReportName = ""
+        Me.srptBox72.Top = 16.708!
+        Me.srptBox72.Width = 1.636415!
+        '
+        'rptSub
+        '
+        Me.rptSub.CanShrink = False
+        Me.rptSub.CloseBorder = False
+        Me.rptSub.Height = 2.1!
+        Me.rptSub.Left = 5.221!
+        Me.rptSub.Name = "rptSub"
+        Me.rptSub.Report = Nothing
+        Me.rptSub.ReportName = ""
+        Me.rptSub.Top = 3.299!
+        Me.rptSub.Width = 2.2!
+        '
+        'PageBreak2
+        '
+        Me.PageBreak2.Height = 0.05555556!
+        Me.PageBreak2.Left = 0.0!
+        Me.PageBreak2.Name = "PageBreak2"
+        Me.PageBreak2.Size = New System.Drawing.SizeF(6.5!, 0.05555556!)
+        Me.PageBreak2.Top = 20.0!
+        Me.PageBreak2.Width = 6.5!
+        '
+        'srptBox34
+        '
+        Me.srptBox34.CloseBorder = False
+        Me.srptBox34.Height = 0.15!
+        Me.srptBox34.Left = 2.71!
+        Me.srptBox34.Name = "srptBox34"
+        Me.srptBox34.Report = Nothing
+        Me.srptBox34.ReportName = ""
+        Me.srptBox34.Top = 11.818!
+        Me.srptBox34.Width = 1.7!
+        '
+        'lblNumberSlips
+        '
+        Me.lblNumberSlips.DataField = "NumberRL1SlipsPaper"
+        Me.lblNumberSlips.Height = 0.15!
+        Me.lblNumberSlips.HyperLink = Nothing
+        Me.lblNumberSlips.Left = 2.349!
+        Me.lblNumberSlips.Name = "lblNumberSlips"
+        Me.lblNumberSlips.Style = "font-family: Arial; font-size: 9pt; text-align: center; vertical-align: middle"
+        Me.lblNumberSlips.Text = ""
+        Me.lblNumberSlips.Top = 2.741!
+        Me.lblNumberSlips.Width = 0.757!
+        '
+        'Label2
+        '
+        Me.Label2.DataField = "NumberRL1SlipsOnLine"
+        Me.Label2.Height = 0.15!
+        Me.Label2.HyperLink = Nothing
+        Me.Label2.Left = 4.051!
+        Me.Label2.Name = "Label2"
+        Me.Label2.Style = "font-family: Arial; font-size: 9pt; text-align: center; vertical-align: middle"
+        Me.Label2.Text = ""
+        Me.Label2.Top = 2.741!
+        Me.Label2.Width = 0.757!
+        '
+        'Label4
+        '
+        Me.Label4.DataField = "TransmitterNo"
+        Me.Label4.Height = 0.15!
+        Me.Label4.HyperLink = Nothing
+        Me.Label4.Left = 5.631!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "background-color: White; font-family: Arial; font-size: 9pt; font-weight: normal;" &
+    " text-align: center; vertical-align: middle; ddo-char-set: 1"
+        Me.Label4.Text = ""
+        Me.Label4.Top = 2.741!
+        Me.Label4.Width = 1.78!
+        '
+        'txtDate
+        '
+        Me.txtDate.DataField = "RL1Date"
+        Me.txtDate.Height = 0.1968504!
+        Me.txtDate.Left = 3.472!
+        Me.txtDate.Name = "txtDate"
+        Me.txtDate.OutputFormat = resources.GetString("txtDate.OutputFormat")
+        Me.txtDate.Style = "font-size: 9pt; text-align: center; vertical-align: middle; ddo-char-set: 0"
+        Me.txtDate.Text = Nothing
+        Me.txtDate.Top = 17.594!
+        Me.txtDate.Width = 1.223!
+        '
+        'lblPhoneNumber
+        '
+        Me.lblPhoneNumber.DataField = "ContactAreaCode"
+        Me.lblPhoneNumber.Height = 0.2000004!
+        Me.lblPhoneNumber.HyperLink = Nothing
+        Me.lblPhoneNumber.Left = 5.048!
+        Me.lblPhoneNumber.Name = "lblPhoneNumber"
+        Me.lblPhoneNumber.Style = "font-family: Arial; font-size: 9pt; font-weight: normal; text-align: center; ver" &
+    "tical-align: middle; ddo-char-set: 0"
+        Me.lblPhoneNumber.Tag = ""
+        Me.lblPhoneNumber.Text = ""
+        Me.lblPhoneNumber.Top = 17.591!
+        Me.lblPhoneNumber.Width = 0.3500001!
+        '
+        'Label5
+        '
+        Me.Label5.DataField = "ContactTelephoneNumber"
+        Me.Label5.Height = 0.2000004!
+        Me.Label5.HyperLink = Nothing
+        Me.Label5.Left = 5.638!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "font-family: Arial; font-size: 9pt; font-weight: normal; text-align: center; ver" &
+    "tical-align: middle; ddo-char-set: 0"
+        Me.Label5.Tag = ""
+        Me.Label5.Text = ""
+        Me.Label5.Top = 17.591!
+        Me.Label5.Width = 1.15!
+        '
+        'Label6
+        '
+        Me.Label6.DataField = "ContactExtensionNumber"
+        Me.Label6.Height = 0.2000004!
+        Me.Label6.HyperLink = Nothing
+        Me.Label6.Left = 6.998!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "font-family: Arial; font-size: 9pt; font-weight: normal; text-align: center; ver" &
+    "tical-align: middle; ddo-char-set: 0"
+        Me.Label6.Tag = ""
+        Me.Label6.Text = ""
+        Me.Label6.Top = 17.594!
+        Me.Label6.Width = 0.4000002!
+        '
+        'txtBox2
+        '
+        Me.txtBox2.Height = 0.15!
+        Me.txtBox2.Left = 4.11!
+        Me.txtBox2.Name = "txtBox2"
+        Me.txtBox2.Text = Nothing
+        Me.txtBox2.Top = 6.342!
+        Me.txtBox2.Width = 1.439!
+        '
+        'txtBox1
+        '
+        Me.txtBox1.Height = 0.15!
+        Me.txtBox1.Left = 4.099998!
+        Me.txtBox1.Name = "txtBox1"
+        Me.txtBox1.Text = Nothing
+        Me.txtBox1.Top = 6.204999!
+        Me.txtBox1.Width = 1.449!
+        '
+        'txtBox7
+        '
+        Me.txtBox7.Height = 0.15!
+        Me.txtBox7.Left = 4.120002!
+        Me.txtBox7.Name = "txtBox7"
+        Me.txtBox7.Text = Nothing
+        Me.txtBox7.Top = 6.803999!
+        Me.txtBox7.Width = 1.419!
+        '
+        'txtBox8
+        '
+        Me.txtBox8.Height = 0.15!
+        Me.txtBox8.Left = 4.120002!
+        Me.txtBox8.Name = "txtBox8"
+        Me.txtBox8.Text = Nothing
+        Me.txtBox8.Top = 6.961!
+        Me.txtBox8.Width = 1.419!
+        '
+        'txtBox10
+        '
+        Me.txtBox10.Height = 0.15!
+        Me.txtBox10.Left = 4.12!
+        Me.txtBox10.Name = "txtBox10"
+        Me.txtBox10.Text = Nothing
+        Me.txtBox10.Top = 7.411!
+        Me.txtBox10.Width = 1.419!
+        '
+        'txtBox28
+        '
+        Me.txtBox28.Height = 0.15!
+        Me.txtBox28.Left = 4.438!
+        Me.txtBox28.Name = "txtBox28"
+        Me.txtBox28.Text = Nothing
+        Me.txtBox28.Top = 10.6!
+        Me.txtBox28.Width = 1.658!
+        '
+        'lblAddress2_3
+        '
+        Me.lblAddress2_3.Height = 0.2!
+        Me.lblAddress2_3.HyperLink = Nothing
+        Me.lblAddress2_3.Left = 0.352!
+        Me.lblAddress2_3.Name = "lblAddress2_3"
+        Me.lblAddress2_3.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAddress2_3.Text = "Label11"
+        Me.lblAddress2_3.Top = 28.795!
+        Me.lblAddress2_3.Width = 2.445!
+        '
+        'lblAddress2_2
+        '
+        Me.lblAddress2_2.Height = 0.2!
+        Me.lblAddress2_2.HyperLink = Nothing
+        Me.lblAddress2_2.Left = 0.352!
+        Me.lblAddress2_2.Name = "lblAddress2_2"
+        Me.lblAddress2_2.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAddress2_2.Text = "Label10"
+        Me.lblAddress2_2.Top = 28.635!
+        Me.lblAddress2_2.Width = 2.445!
+        '
+        'lblAddress2_1
+        '
+        Me.lblAddress2_1.Height = 0.2!
+        Me.lblAddress2_1.HyperLink = Nothing
+        Me.lblAddress2_1.Left = 0.359!
+        Me.lblAddress2_1.Name = "lblAddress2_1"
+        Me.lblAddress2_1.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAddress2_1.Text = "Label9"
+        Me.lblAddress2_1.Top = 28.475!
+        Me.lblAddress2_1.Width = 2.445!
+        '
+        'lblCompanyName2
+        '
+        Me.lblCompanyName2.Height = 0.2829983!
+        Me.lblCompanyName2.HyperLink = Nothing
+        Me.lblCompanyName2.Left = 0.352!
+        Me.lblCompanyName2.Name = "lblCompanyName2"
+        Me.lblCompanyName2.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblCompanyName2.Text = ""
+        Me.lblCompanyName2.Top = 27.992!
+        Me.lblCompanyName2.Width = 2.894!
+        '
+        'lblCompanyName1
+        '
+        Me.lblCompanyName1.Height = 0.429!
+        Me.lblCompanyName1.HyperLink = Nothing
+        Me.lblCompanyName1.Left = 0.359!
+        Me.lblCompanyName1.Name = "lblCompanyName1"
+        Me.lblCompanyName1.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblCompanyName1.Text = ""
+        Me.lblCompanyName1.Top = 1.195!
+        Me.lblCompanyName1.Width = 4.699!
+        '
+        'lblAddress1
+        '
+        Me.lblAddress1.Height = 0.2!
+        Me.lblAddress1.HyperLink = Nothing
+        Me.lblAddress1.Left = 0.352!
+        Me.lblAddress1.Name = "lblAddress1"
+        Me.lblAddress1.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAddress1.Text = "Label9"
+        Me.lblAddress1.Top = 1.847!
+        Me.lblAddress1.Width = 3.324!
+        '
+        'lblPostalCode
+        '
+        Me.lblPostalCode.Height = 0.2!
+        Me.lblPostalCode.HyperLink = Nothing
+        Me.lblPostalCode.Left = 3.835!
+        Me.lblPostalCode.Name = "lblPostalCode"
+        Me.lblPostalCode.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblPostalCode.Text = "Label9"
+        Me.lblPostalCode.Top = 1.847!
+        Me.lblPostalCode.Width = 1.357001!
+        '
+        'lblQuebecEnterpriseNumber1
+        '
+        Me.lblQuebecEnterpriseNumber1.Height = 0.2!
+        Me.lblQuebecEnterpriseNumber1.HyperLink = Nothing
+        Me.lblQuebecEnterpriseNumber1.Left = 5.342!
+        Me.lblQuebecEnterpriseNumber1.Name = "lblQuebecEnterpriseNumber1"
+        Me.lblQuebecEnterpriseNumber1.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblQuebecEnterpriseNumber1.Text = "Label3"
+        Me.lblQuebecEnterpriseNumber1.Top = 1.514!
+        Me.lblQuebecEnterpriseNumber1.Width = 1.969!
+        '
+        'lblAccountNumberFirst101
+        '
+        Me.lblAccountNumberFirst101.Height = 0.169!
+        Me.lblAccountNumberFirst101.HyperLink = Nothing
+        Me.lblAccountNumberFirst101.Left = 6.261!
+        Me.lblAccountNumberFirst101.Name = "lblAccountNumberFirst101"
+        Me.lblAccountNumberFirst101.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAccountNumberFirst101.Text = "Label3"
+        Me.lblAccountNumberFirst101.Top = 1.704!
+        Me.lblAccountNumberFirst101.Width = 1.1!
+        '
+        'lblAccountNumberLast41
+        '
+        Me.lblAccountNumberLast41.Height = 0.2!
+        Me.lblAccountNumberLast41.HyperLink = Nothing
+        Me.lblAccountNumberLast41.Left = 5.834!
+        Me.lblAccountNumberLast41.Name = "lblAccountNumberLast41"
+        Me.lblAccountNumberLast41.Style = "font-size: 9pt; ddo-char-set: 1"
+        Me.lblAccountNumberLast41.Text = "Label3"
+        Me.lblAccountNumberLast41.Top = 1.847!
+        Me.lblAccountNumberLast41.Width = 0.6200003!
+        '
+        'srptQuebecEnterpriseNumber2
+        '
+        Me.srptQuebecEnterpriseNumber2.CloseBorder = False
+        Me.srptQuebecEnterpriseNumber2.Height = 0.177!
+        Me.srptQuebecEnterpriseNumber2.Left = 3.347!
+        Me.srptQuebecEnterpriseNumber2.Name = "srptQuebecEnterpriseNumber2"
+        Me.srptQuebecEnterpriseNumber2.Report = Nothing
+        Me.srptQuebecEnterpriseNumber2.ReportName = ""
+        Me.srptQuebecEnterpriseNumber2.Top = 27.489!
+        Me.srptQuebecEnterpriseNumber2.Width = 1.573!
+        '
+        'srptAccountNumberFirst102
+        '
+        Me.srptAccountNumberFirst102.CloseBorder = False
+        Me.srptAccountNumberFirst102.Height = 0.177!
+        Me.srptAccountNumberFirst102.Left = 5.011!
+        Me.srptAccountNumberFirst102.Name = "srptAccountNumberFirst102"
+        Me.srptAccountNumberFirst102.Report = Nothing
+        Me.srptAccountNumberFirst102.ReportName = ""
+        Me.srptAccountNumberFirst102.Top = 27.489!
+        Me.srptAccountNumberFirst102.Width = 1.593!
+        '
+        'srptAccountNumberLast42
+        '
+        Me.srptAccountNumberLast42.CloseBorder = False
+        Me.srptAccountNumberLast42.Height = 0.177!
+        Me.srptAccountNumberLast42.Left = 6.821!
+        Me.srptAccountNumberLast42.Name = "srptAccountNumberLast42"
+        Me.srptAccountNumberLast42.Report = Nothing
+        Me.srptAccountNumberLast42.ReportName = ""
+        Me.srptAccountNumberLast42.Top = 27.489!
+        Me.srptAccountNumberLast42.Width = 0.63!
+        '
+        'srptBox29
+        '
+        Me.srptBox29.CloseBorder = False
+        Me.srptBox29.Height = 0.15!
+        Me.srptBox29.Left = 4.358!
+        Me.srptBox29.Name = "srptBox29"
+        Me.srptBox29.Report = Nothing
+        Me.srptBox29.ReportName = ""
+        Me.srptBox29.Top = 10.89!
+        Me.srptBox29.Width = 0.2999997!
+        '
+        'rptQuebecDeductionsP1F
+        '
+        Me.PageSettings.DefaultPaperSize = False
+        Me.MasterReport = False
+        Me.PageSettings.Margins.Bottom = 0.0!
+        Me.PageSettings.Margins.Left = CType(0.3!, Single)
+        Me.PageSettings.Margins.Right = CType(0.3!, Single)
+        Me.PageSettings.Margins.Top = 0.5!
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.9!
+        Me.Sections.Add(Me.Detail1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule(resources.GetString("$this.StyleSheet"), "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: b" &
+            "old; font-size: 16pt; font-size-adjust: inherit; font-stretch: inherit", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: italic; font-variant: inherit; font-weight: bold;" &
+            " font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: b" &
+            "old; font-size: 13pt; font-size-adjust: inherit; font-stretch: inherit", "Heading3", "Normal"))
+        CType(Me.pic1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pic3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pic2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox90, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox91, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox92, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox95, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox93, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBox94, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblNumberSlips, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPhoneNumber, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBox28, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAddress2_3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAddress2_2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAddress2_1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblCompanyName2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblCompanyName1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAddress1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPostalCode, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblQuebecEnterpriseNumber1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAccountNumberFirst101, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAccountNumberLast41, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents SubReport1 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Friend WithEvents pic1 As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Friend WithEvents pic3 As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Friend WithEvents pic2 As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Friend WithEvents PageBreak1 As GrapeCity.ActiveReports.SectionReportModel.PageBreak
+    Friend WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox90 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox91 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox92 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox95 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox93 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents lblBox94 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents srptBox1 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox2 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox3 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox7 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox8 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox9 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox10 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox12 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox25 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox26 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox27 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox28 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox30 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox36 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox37 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox38 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox39 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox70 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox71 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents srptBox72 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents rptSub As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Friend WithEvents PageBreak2 As GrapeCity.ActiveReports.SectionReportModel.PageBreak
+    Friend WithEvents srptBox34 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private WithEvents lblNumberSlips As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents txtDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lblPhoneNumber As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label5 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label6 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents txtBox2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtBox1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtBox7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtBox8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtBox10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtBox28 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lblAddress2_3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblAddress2_2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblAddress2_1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblCompanyName2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblCompanyName1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblAddress1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblPostalCode As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblQuebecEnterpriseNumber1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblAccountNumberFirst101 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblAccountNumberLast41 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents srptQuebecEnterpriseNumber2 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private WithEvents srptAccountNumberFirst102 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private WithEvents srptAccountNumberLast42 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private WithEvents srptBox29 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+
+
+End Class

@@ -1,0 +1,22 @@
+Namespace AEDB
+Partial Friend Class prvGXAgriStabilityCommodities
+
+    ''' <summary>
+    ''' Appends to the caller's list without clearing it, so a second call adds every entry again.
+    ''' Every entry here passes the same first argument.
+    ''' </summary>
+    Public Shared Sub LoadAlbertaInputs(ByVal lst As List(Of clsGXAgriStabilityCommodities))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Twine and Fencing Supplies, N/A", "La ficelle et Fencing Fournissent, S/O"), "9661"))        'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Fertilizer and Lime, N/A", "Engrais et chaux, S/O"), "9662"))                             'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Chemicals, N/A", "Produits chimiques, S/O"), "9663"))                'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Veterinary Supplies, N/A", "Provisions vétérinaires, S/O"), "9713"))                                                                'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Minerals and Salts, N/A", "Minéraux et sel, S/O"), "9714"))                                                                    'N/A
+        ' Diesel, gasoline and oil all carry code 9764, so that code alone does not single out one
+        ' of these three entries.
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Diesel, N/A", "Diesel, S/O"), "9764"))      'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Gasoline, N/A", "Essence, S/O"), "9764"))    'N/A
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Oil and Lubricants, N/A", "Huiler de le et les Lubrifiants, S/O"), "9764"))                                                    'N/A
+    End Sub
+
+End Class
+End Namespace

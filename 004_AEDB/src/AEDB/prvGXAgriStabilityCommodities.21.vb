@@ -1,0 +1,29 @@
+Namespace AEDB
+Partial Class prvGXAgriStabilityCommodities
+
+    ''' <summary>
+    ''' Appends to the caller's list without clearing it, so calling twice adds every entry again;
+    ''' entries keep the order added here.
+    ''' </summary>
+    Public Shared Sub LoadNovaScotiaInputs(ByVal lst As List(Of clsGXAgriStabilityCommodities))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Twine and Fencing Supplies, N/A", "La ficelle et Fencing Fournissent, S/O"), "9661"))
+
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Fertilizer and Lime, N/A", "Engrais et chaux, S/O"), "9662"))
+
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Chemicals, N/A", "Produits chimiques, S/O"), "9663"))
+
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Veterinary Supplies, N/A", "Provisions vétérinaires, S/O"), "9713"))
+
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Minerals and Salts, N/A", "Minéraux et sel, S/O"), "9714"))
+
+        ' Diesel, gasoline and oil all carry program code 9764, so the code alone does not tell
+        ' these three entries apart.
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Diesel, N/A", "Diesel, S/O"), "9764"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Gasoline, N/A", "Essence, S/O"), "9764"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Oil and Lubricants, N/A", "Huiler de le et les Lubrifiants, S/O"), "9764"))
+
+
+    End Sub
+
+End Class
+End Namespace

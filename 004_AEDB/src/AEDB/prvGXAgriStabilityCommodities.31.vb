@@ -1,0 +1,22 @@
+Namespace AEDB
+Partial Friend Class prvGXAgriStabilityCommodities
+
+    ''' <summary>
+    ''' Appends eight entries to lst without clearing it, so a second call adds them all again.
+    ''' </summary>
+    Public Shared Sub LoadNorthInputs(lst As List(Of clsGXAgriStabilityCommodities))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Twine and Fencing Supplies, N/A", "La ficelle et Fencing Fournissent, S/O"), "9661"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Fertilizer and Lime, N/A", "Engrais et chaux, S/O"), "9662"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Chemicals, N/A", "Produits chimiques, S/O"), "9663"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Veterinary Supplies, N/A", "Provisions vétérinaires, S/O"), "9713"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Minerals and Salts, N/A", "Minéraux et sel, S/O"), "9714"))
+        ' Diesel, gasoline and oil and lubricants all use code 9764, so the code alone cannot tell
+        ' these three entries apart.
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Diesel, N/A", "Diesel, S/O"), "9764"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Gasoline, N/A", "Essence, S/O"), "9764"))
+        lst.Add(New clsGXAgriStabilityCommodities(2, utlCmn.Translate("Oil and Lubricants, N/A", "Huiler de le et les Lubrifiants, S/O"), "9764"))
+
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,7 @@
+Namespace PRISANO
+''' <summary>
+''' This class has no members. It only declares the type.
+''' </summary>
+Friend Class prvGXReportFilterAccountExpenseCategories
+End Class
+End Namespace
