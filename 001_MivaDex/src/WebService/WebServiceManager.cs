@@ -83,7 +83,9 @@ namespace MivaDex.WebService
         private static HttpWebRequest GetWebRequest(string strXMLInput)
         {
             #region Setup the WebRequest object
-            HttpWebRequest httpWebRequest = WebRequest.Create(_endpoint) as HttpWebRequest;
+            // The environment variable MIVADEX_WEBSERVICE_ENDPOINT, when set, points the request at
+            // another server (e.g. the local stand-in stubs/HelpService); otherwise the fixed endpoint.
+            HttpWebRequest httpWebRequest = WebRequest.Create(Environment.GetEnvironmentVariable("MIVADEX_WEBSERVICE_ENDPOINT") ?? _endpoint) as HttpWebRequest;
             httpWebRequest.Method = "POST";
             httpWebRequest.ContentType = "text/xml";
 

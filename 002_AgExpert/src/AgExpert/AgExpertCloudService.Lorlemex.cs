@@ -23,7 +23,9 @@ namespace AgExpert {
     }
 
     static class LorlemexCloudServices {
-        static internal string webservice_url = "https://services.example:8444/cloudas/rplus";
+        // The environment variable AGEXPERT_CLOUDSERVICE_URL, when set, points the templates below at
+        // another server (e.g. the local stand-in stubs/CloudService).
+        static internal string webservice_url = Environment.GetEnvironmentVariable("AGEXPERT_CLOUDSERVICE_URL") ?? "https://services.example:8444/cloudas/rplus";
         static internal string webservice_lg = webservice_url + "?a=lg&u={0}&p={1}&nb=100&pg=1";
         static internal string webservice_d =  webservice_url + "?a=m&u={0}&p={1}&pr={2}&v=1&pg=1";
         static internal string webservice_up = webservice_url + "?a=um&u={0}&p={1}&pr={2}&n=0&v=1&pg=1";
