@@ -1,0 +1,732 @@
+// Replacement of SQL Server Compact (System.Data.SqlServerCe) over SQLite: the translation layer.
+// It carries the pieces of SQL Server Compact's dialect that the project's SQL and LINQ to SQL send
+// over to SQLite, token by token, without parsing whole statements:
+//   SELECT TOP(n) / TOP n        -> LIMIT n at the end of that SELECT
+//   CONVERT(type, x), DATEPART(part, x), YEAR/MONTH/DAY(x), ISNULL, LEN, SUBSTRING, CHARINDEX,
+//   GETDATE, DATEADD, DATEDIFF   -> SQLite expressions
+//   'yyyy/MM/dd 00:00:00'        -> 'yyyy/MM/dd' (the stored form of a date at midnight)
+//   quoted GUIDs                 -> lowercase text (the stored form of a GUID); N'..' -> '..'
+//   ? and @name parameters       -> named SQLite parameters
+//   DDL: NVARCHAR/NCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server
+//   Compact; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT (FOREIGN KEY, CHECK, UNIQUE,
+//   PRIMARY KEY) and DROP CONSTRAINT; DROP INDEX table.index.
+// Declared column types are kept as written, so SqlCeDataReader maps each column back to its type.
+using System.Collections.Generic;
+using System.Globalization;
+using System.Text;
+using System.Text.RegularExpressions;
+using Mono.Data.Sqlite;
+
+namespace System.Data.SqlServerCe
+{
+    internal static class SqlCeDialect
+    {
+        internal sealed class Placeholder
+        {
+            public string Name;
+            public string BoundName;
+            public bool Positional;
+        }
+
+        internal sealed class Statement
+        {
+            public string Sql;
+            public readonly List<Placeholder> Placeholders = new List<Placeholder>();
+            /// <summary>Work done in place of running Sql, for DDL SQLite has no statement for.</summary>
+            public Action<SqlCeCommand> Special;
+            public bool ChangesNoRows;
+        }
+
+        private enum Kind { Space, Word, Quoted, String, Number, Parameter, Positional, Punct, Raw }
+
+        private struct Token
+        {
+            public Kind Kind;
+            public string Text;
+            public Token(Kind kind, string text) { Kind = kind; Text = text; }
+            public bool Is(string punct) => Kind == Kind.Punct && Text == punct;
+            public bool IsWord(string word) => Kind == Kind.Word && string.Equals(Text, word, StringComparison.OrdinalIgnoreCase);
+            public override string ToString() => Text;
+        }
+
+        /// <summary>Connection settings SQL Server Compact behaves by: foreign keys enforced, waits on a locked file.</summary>
+        internal static void Prepare(SqliteConnection connection)
+        {
+            using (var cmd = new SqliteCommand("PRAGMA foreign_keys = ON; PRAGMA busy_timeout = 10000;", connection))
+                cmd.ExecuteNonQuery();
+        }
+
+        internal static Statement Translate(string sql)
+        {
+            List<Token> tokens = Tokenize(sql);
+            var statement = new Statement();
+            List<Token> words = tokens.FindAll(t => t.Kind != Kind.Space);
+            string strFirst = words.Count > 0 ? words[0].Text.ToUpperInvariant() : string.Empty;
+            string strSecond = words.Count > 1 ? words[1].Text.ToUpperInvariant() : string.Empty;
+            bool blnDdl = strFirst == "CREATE" || strFirst == "ALTER" || strFirst == "DROP";
+            statement.ChangesNoRows = blnDdl;
+
+            if (strFirst == "ALTER" && strSecond == "TABLE" && words.Count > 5)
+            {
+                if (TranslateAlterConstraint(tokens, words, statement)) return statement;
+            }
+            if (strFirst == "DROP" && strSecond == "INDEX" && words.Count >= 5 && words[3].Is("."))
+            {
+                // SQL Server's DROP INDEX table.index; index names are database-wide in SQLite.
+                statement.Sql = "DROP INDEX " + words[4].Text;
+                return statement;
+            }
+
+            bool blnColumnDefinitions = blnDdl && (strSecond == "TABLE");
+            var translator = new Translator(tokens, statement, blnColumnDefinitions);
+            statement.Sql = Join(translator.Rewrite(0, tokens.Count));
+            return statement;
+        }
+
+        #region ALTER TABLE ... ADD CONSTRAINT / DROP CONSTRAINT
+
+        private static bool TranslateAlterConstraint(List<Token> tokens, List<Token> words, Statement statement)
+        {
+            string strTable = words[2].Text;
+            if (words[3].IsWord("ADD") && words[4].IsWord("CONSTRAINT") && words.Count > 6)
+            {
+                string strName = words[5].Text;
+                int intStart = tokens.IndexOf(words[4]);
+                string strClause = Join(tokens.GetRange(intStart, tokens.Count - intStart)).Trim().TrimEnd(';').Trim();
+                if (words[6].IsWord("UNIQUE") || words[6].IsWord("PRIMARY"))
+                {
+                    int intOpen = words.FindIndex(6, t => t.Is("("));
+                    int intClose = words.FindIndex(6, t => t.Is(")"));
+                    if (intOpen < 0 || intClose < intOpen) return false;
+                    statement.Sql = "CREATE UNIQUE INDEX " + strName + " ON " + strTable + " " +
+                        Join(words.GetRange(intOpen, intClose - intOpen + 1));
+                    return true;
+                }
+                if (words[6].IsWord("FOREIGN") || words[6].IsWord("CHECK"))
+                {
+                    statement.Special = cmd => EditTable(cmd, strTable, sqlTable =>
+                    {
+                        int intEnd = sqlTable.LastIndexOf(')');
+                        return sqlTable.Substring(0, intEnd).TrimEnd() + ", " + strClause + ")";
+                    }, true);
+                    return true;
+                }
+                return false;
+            }
+            if (words[3].IsWord("DROP") && words[4].IsWord("CONSTRAINT"))
+            {
+                string strName = Unquote(words[5].Text);
+                statement.Special = cmd =>
+                {
+                    object index = cmd.InnerScalar("SELECT name FROM sqlite_master WHERE type = 'index' AND name = @n COLLATE NOCASE", strName);
+                    if (index is string strIndex)
+                        cmd.InnerNonQuery("DROP INDEX [" + strIndex + "]");
+                    else
+                        EditTable(cmd, strTable, sqlTable => RemoveConstraint(sqlTable, strName), false);
+                };
+                return true;
+            }
+            return false;
+        }
+
+        /// <summary>
+        /// Changes a table's stored definition in place, as SQLite's documentation describes for
+        /// constraint changes that leave the stored rows as they are. Existing rows must satisfy an
+        /// added foreign key, or the change is undone and refused.
+        /// </summary>
+        private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit, bool checkForeignKeys)
+        {
+            string strTable = Unquote(table);
+            object[] row = cmd.InnerRow("SELECT name, sql FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", strTable);
+            if (row == null)
+                throw new SqlCeException("The specified table does not exist. [ " + strTable + " ]");
+            string strName = (string)row[0];
+            string strOld = (string)row[1];
+            string strNew = edit(strOld);
+            WriteTableSql(cmd, strName, strNew);
+            if (checkForeignKeys && cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
+            {
+                WriteTableSql(cmd, strName, strOld);
+                throw new SqlCeException("The constraint cannot be added: rows of " + strName + " do not satisfy it.");
+            }
+            // The new definition must parse; if it does not, the old one is put back.
+            try { cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0"); }
+            catch (SqliteException)
+            {
+                WriteTableSql(cmd, strName, strOld);
+                throw;
+            }
+        }
+
+        private static void WriteTableSql(SqlCeCommand cmd, string name, string sql)
+        {
+            long lngVersion = Convert.ToInt64(cmd.InnerScalar("PRAGMA schema_version"), CultureInfo.InvariantCulture);
+            cmd.InnerNonQuery("PRAGMA writable_schema = ON");
+            try
+            {
+                cmd.InnerNonQuery("UPDATE sqlite_master SET sql = @s WHERE type = 'table' AND name = @n", sql, name);
+                cmd.InnerNonQuery("PRAGMA schema_version = " + (lngVersion + 1).ToString(CultureInfo.InvariantCulture));
+            }
+            finally
+            {
+                cmd.InnerNonQuery("PRAGMA writable_schema = OFF");
+            }
+        }
+
+        /// <summary>Removes "CONSTRAINT name ..." up to the next comma at the same depth from a CREATE TABLE text.</summary>
+        private static string RemoveConstraint(string sqlTable, string name)
+        {
+            List<Token> tokens = Tokenize(sqlTable);
+            int intDepth = 0;
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (tokens[i].Is("(")) intDepth++;
+                else if (tokens[i].Is(")")) intDepth--;
+                else if (intDepth == 1 && tokens[i].IsWord("CONSTRAINT"))
+                {
+                    int j = NextSignificant(tokens, i + 1);
+                    if (j < 0 || !string.Equals(Unquote(tokens[j].Text), name, StringComparison.OrdinalIgnoreCase)) continue;
+                    // The clause ends before the next comma or the closing parenthesis at depth 1.
+                    int intEnd = j, intInner = 0;
+                    while (intEnd < tokens.Count)
+                    {
+                        if (tokens[intEnd].Is("(")) intInner++;
+                        else if (tokens[intEnd].Is(")")) { if (intInner == 0) break; intInner--; }
+                        else if (tokens[intEnd].Is(",") && intInner == 0) break;
+                        intEnd++;
+                    }
+                    // Drop the comma before the clause (or the one after it, for a first clause).
+                    int intStart = i;
+                    int k = i - 1;
+                    while (k >= 0 && tokens[k].Kind == Kind.Space) k--;
+                    if (k >= 0 && tokens[k].Is(",")) intStart = k;
+                    else if (intEnd < tokens.Count && tokens[intEnd].Is(",")) intEnd++;
+                    tokens.RemoveRange(intStart, intEnd - intStart);
+                    return Join(tokens);
+                }
+            }
+            throw new SqlCeException("The constraint does not exist. [ " + name + " ]");
+        }
+
+        #endregion
+
+        #region Rewriting
+
+        private static readonly Regex mrgxDate = new Regex(@"^\d{4}/\d{2}/\d{2}( \d{2}:\d{2}:\d{2}(\.\d{1,7})?)?$", RegexOptions.CultureInvariant);
+        private static readonly Regex mrgxGuid = new Regex(@"^\{?[0-9a-fA-F]{8}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{12}\}?$", RegexOptions.CultureInvariant);
+        private static readonly HashSet<string> mhstTextTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+            { "NVARCHAR", "NCHAR", "NTEXT", "VARCHAR", "CHAR", "TEXT", "UNIQUEIDENTIFIER" };
+        private static readonly HashSet<string> mhstIntegerTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+            { "INT", "INTEGER", "BIGINT", "SMALLINT", "TINYINT" };
+
+        private sealed class Translator
+        {
+            private readonly List<Token> mlstTokens;
+            private readonly Statement mobjStatement;
+            private readonly bool mblnColumnDefinitions;
+            private int mintPositional;
+
+            public Translator(List<Token> tokens, Statement statement, bool columnDefinitions)
+            {
+                mlstTokens = tokens;
+                mobjStatement = statement;
+                mblnColumnDefinitions = columnDefinitions;
+            }
+
+            /// <summary>Rewrites tokens [start, end), one level of parentheses; inner levels recurse.</summary>
+            public List<Token> Rewrite(int start, int end)
+            {
+                var output = new List<Token>();
+                string strLimit = null;
+                int i = start;
+                while (i < end)
+                {
+                    Token token = mlstTokens[i];
+                    if (token.Is("("))
+                    {
+                        int intClose = Match(mlstTokens, i, end);
+                        output.Add(token);
+                        output.AddRange(Rewrite(i + 1, intClose));
+                        if (intClose < end) output.Add(mlstTokens[intClose]);
+                        i = intClose + 1;
+                        continue;
+                    }
+                    if (token.Is(";"))
+                    {
+                        AddLimit(output, ref strLimit);
+                        output.Add(token);
+                        i++;
+                        continue;
+                    }
+                    if (token.Kind == Kind.Word)
+                    {
+                        int intNext = NextSignificant(mlstTokens, i + 1, end);
+                        string strWord = token.Text.ToUpperInvariant();
+                        if (strWord == "SELECT")
+                        {
+                            i = TranslateSelect(i, end, output, ref strLimit);
+                            continue;
+                        }
+                        if (intNext >= 0 && mlstTokens[intNext].Is("("))
+                        {
+                            int intClose = Match(mlstTokens, intNext, end);
+                            string strReplaced = TranslateFunction(strWord, intNext, intClose);
+                            if (strReplaced != null)
+                            {
+                                output.Add(new Token(Kind.Raw, strReplaced));
+                                i = intClose + 1;
+                                continue;
+                            }
+                        }
+                        if (strWord == "N" && i + 1 < end && mlstTokens[i + 1].Kind == Kind.String)
+                        {
+                            i++;
+                            continue;
+                        }
+                        if (mblnColumnDefinitions && IsColumnType(i))
+                        {
+                            i = TranslateColumnType(i, end, output);
+                            continue;
+                        }
+                    }
+                    else if (token.Kind == Kind.String)
+                    {
+                        output.Add(new Token(Kind.String, TranslateLiteral(token.Text)));
+                        i++;
+                        continue;
+                    }
+                    else if (token.Kind == Kind.Positional || token.Kind == Kind.Parameter)
+                    {
+                        output.Add(new Token(Kind.Raw, AddPlaceholder(token)));
+                        i++;
+                        continue;
+                    }
+                    output.Add(token);
+                    i++;
+                }
+                AddLimit(output, ref strLimit);
+                return output;
+            }
+
+            private static void AddLimit(List<Token> output, ref string limit)
+            {
+                if (limit == null) return;
+                int intLast = output.Count - 1;
+                while (intLast >= 0 && output[intLast].Kind == Kind.Space) intLast--;
+                output.Insert(intLast + 1, new Token(Kind.Raw, " LIMIT " + limit));
+                limit = null;
+            }
+
+            /// <summary>SELECT [DISTINCT|ALL] TOP (n) or TOP n: the TOP is taken out and becomes a LIMIT.</summary>
+            private int TranslateSelect(int i, int end, List<Token> output, ref string limit)
+            {
+                output.Add(mlstTokens[i]);
+                int j = NextSignificant(mlstTokens, i + 1, end);
+                if (j >= 0 && (mlstTokens[j].IsWord("DISTINCT") || mlstTokens[j].IsWord("ALL")))
+                {
+                    output.AddRange(mlstTokens.GetRange(i + 1, j - i));
+                    i = j;
+                    j = NextSignificant(mlstTokens, i + 1, end);
+                }
+                if (j < 0 || !mlstTokens[j].IsWord("TOP")) return i + 1;
+                int k = NextSignificant(mlstTokens, j + 1, end);
+                if (k < 0) return i + 1;
+                int intAfter;
+                if (mlstTokens[k].Is("("))
+                {
+                    int intClose = Match(mlstTokens, k, end);
+                    limit = Join(Rewrite(k + 1, intClose)).Trim();
+                    intAfter = intClose + 1;
+                }
+                else
+                {
+                    limit = Join(Rewrite(k, k + 1)).Trim();
+                    intAfter = k + 1;
+                }
+                output.Add(new Token(Kind.Space, " "));
+                int m = NextSignificant(mlstTokens, intAfter, end);
+                return m < 0 ? end : m;
+            }
+
+            /// <summary>The arguments of a call between the parentheses at open and close, each rewritten.</summary>
+            private List<string> Arguments(int open, int close)
+            {
+                var args = new List<string>();
+                int intDepth = 0, intStart = open + 1;
+                for (int i = open + 1; i < close; i++)
+                {
+                    if (mlstTokens[i].Is("(")) intDepth++;
+                    else if (mlstTokens[i].Is(")")) intDepth--;
+                    else if (mlstTokens[i].Is(",") && intDepth == 0)
+                    {
+                        args.Add(Join(Rewrite(intStart, i)).Trim());
+                        intStart = i + 1;
+                    }
+                }
+                string strLast = Join(Rewrite(intStart, close)).Trim();
+                if (strLast.Length > 0 || args.Count > 0) args.Add(strLast);
+                return args;
+            }
+
+            private string TranslateFunction(string name, int open, int close)
+            {
+                List<string> args;
+                switch (name)
+                {
+                    case "CONVERT":
+                    {
+                        // The type is a word, maybe with a length: CONVERT(nvarchar(36), x).
+                        int intComma = FindTopLevelComma(open, close);
+                        if (intComma < 0) return null;
+                        string strType = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
+                        int intSecond = FindTopLevelComma(intComma, close);
+                        string strValue = Join(Rewrite(intComma + 1, intSecond < 0 ? close : intSecond)).Trim();
+                        return ConvertTo(strType, strValue);
+                    }
+                    case "DATEPART":
+                    {
+                        int intComma = FindTopLevelComma(open, close);
+                        if (intComma < 0) return null;
+                        string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
+                        return DatePart(strPart, Join(Rewrite(intComma + 1, close)).Trim());
+                    }
+                    case "YEAR": case "MONTH": case "DAY":
+                        args = Arguments(open, close);
+                        return args.Count == 1 ? DatePart(name, args[0]) : null;
+                    case "ISNULL":
+                        return "IFNULL(" + string.Join(", ", Arguments(open, close)) + ")";
+                    case "LEN":
+                        args = Arguments(open, close);
+                        return args.Count == 1 ? "LENGTH(RTRIM(" + args[0] + "))" : null;
+                    case "DATALENGTH":
+                        return "LENGTH(" + string.Join(", ", Arguments(open, close)) + ")";
+                    case "SUBSTRING":
+                        return "SUBSTR(" + string.Join(", ", Arguments(open, close)) + ")";
+                    case "CHARINDEX":
+                        args = Arguments(open, close);
+                        if (args.Count == 2) return "INSTR(" + args[1] + ", " + args[0] + ")";
+                        if (args.Count == 3)
+                            return "(CASE WHEN INSTR(SUBSTR(" + args[1] + ", " + args[2] + "), " + args[0] + ") = 0 THEN 0 ELSE INSTR(SUBSTR(" +
+                                args[1] + ", " + args[2] + "), " + args[0] + ") + (" + args[2] + ") - 1 END)";
+                        return null;
+                    case "GETDATE":
+                        return "strftime('%Y/%m/%d %H:%M:%S', 'now', 'localtime')";
+                    case "DATEADD":
+                    {
+                        int intComma = FindTopLevelComma(open, close);
+                        if (intComma < 0) return null;
+                        string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
+                        int intSecond = FindTopLevelComma(intComma, close);
+                        if (intSecond < 0) return null;
+                        string strNumber = Join(Rewrite(intComma + 1, intSecond)).Trim();
+                        string strDate = Join(Rewrite(intSecond + 1, close)).Trim();
+                        return DateAdd(strPart, strNumber, strDate);
+                    }
+                    case "DATEDIFF":
+                    {
+                        int intComma = FindTopLevelComma(open, close);
+                        if (intComma < 0) return null;
+                        string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
+                        int intSecond = FindTopLevelComma(intComma, close);
+                        if (intSecond < 0) return null;
+                        return DateDiff(strPart, Join(Rewrite(intComma + 1, intSecond)).Trim(), Join(Rewrite(intSecond + 1, close)).Trim());
+                    }
+                    default:
+                        return null;
+                }
+            }
+
+            private int FindTopLevelComma(int after, int close)
+            {
+                int intDepth = 0;
+                for (int i = after + 1; i < close; i++)
+                {
+                    if (mlstTokens[i].Is("(")) intDepth++;
+                    else if (mlstTokens[i].Is(")")) intDepth--;
+                    else if (mlstTokens[i].Is(",") && intDepth == 0) return i;
+                }
+                return -1;
+            }
+
+            private string AddPlaceholder(Token token)
+            {
+                var placeholder = new Placeholder();
+                if (token.Kind == Kind.Positional)
+                {
+                    placeholder.Positional = true;
+                    placeholder.Name = "?";
+                    placeholder.BoundName = "@__p" + (mintPositional++).ToString(CultureInfo.InvariantCulture);
+                }
+                else
+                {
+                    placeholder.Name = token.Text;
+                    placeholder.BoundName = "@" + SqlCeParameterCollection.Bare(token.Text);
+                }
+                mobjStatement.Placeholders.Add(placeholder);
+                return placeholder.BoundName;
+            }
+
+            /// <summary>A type name in a column definition: the word follows the column's name.</summary>
+            private bool IsColumnType(int i)
+            {
+                string strWord = mlstTokens[i].Text;
+                if (!mhstTextTypes.Contains(strWord) && !mhstIntegerTypes.Contains(strWord) && !mlstTokens[i].IsWord("ROWGUIDCOL")) return false;
+                if (mlstTokens[i].IsWord("ROWGUIDCOL")) return true;
+                int k = i - 1;
+                while (k >= 0 && mlstTokens[k].Kind == Kind.Space) k--;
+                return k >= 0 && (mlstTokens[k].Kind == Kind.Quoted || mlstTokens[k].Kind == Kind.Word);
+            }
+
+            private int TranslateColumnType(int i, int end, List<Token> output)
+            {
+                Token token = mlstTokens[i];
+                if (token.IsWord("ROWGUIDCOL")) return i + 1;
+                int j = NextSignificant(mlstTokens, i + 1, end);
+                if (mhstIntegerTypes.Contains(token.Text))
+                {
+                    if (j < 0 || !mlstTokens[j].IsWord("IDENTITY"))
+                    {
+                        output.Add(token);
+                        return i + 1;
+                    }
+                    // INT IDENTITY(seed, step): an INTEGER primary key is SQLite's row id and numbers itself.
+                    int intAfter = j + 1;
+                    int k = NextSignificant(mlstTokens, intAfter, end);
+                    if (k >= 0 && mlstTokens[k].Is("(")) intAfter = Match(mlstTokens, k, end) + 1;
+                    bool blnTableKey = mlstTokens.Exists(t => t.IsWord("PRIMARY"));
+                    output.Add(new Token(Kind.Raw, blnTableKey ? "INTEGER" : "INTEGER PRIMARY KEY AUTOINCREMENT"));
+                    return intAfter;
+                }
+                // Text and GUID columns compare ignoring case, as SQL Server Compact's default collation does.
+                int intEnd = i + 1;
+                if (j >= 0 && mlstTokens[j].Is("(")) intEnd = Match(mlstTokens, j, end) + 1;
+                output.AddRange(mlstTokens.GetRange(i, intEnd - i));
+                output.Add(new Token(Kind.Raw, " COLLATE NOCASE"));
+                return intEnd;
+            }
+        }
+
+        /// <summary>Date literals at midnight lose their time, the form dates are stored in; GUIDs become lowercase.</summary>
+        private static string TranslateLiteral(string literal)
+        {
+            string strValue = literal.Substring(1, literal.Length - 2);
+            if (strValue.Length >= 10 && strValue.Length <= 27 && mrgxDate.IsMatch(strValue))
+            {
+                if (SqlCeValues.TryParseDate(strValue, out DateTime date))
+                    return "'" + SqlCeValues.FormatDate(date) + "'";
+            }
+            else if (strValue.Length >= 36 && strValue.Length <= 38 && mrgxGuid.IsMatch(strValue))
+            {
+                return "'" + strValue.Trim('{', '}').ToLowerInvariant() + "'";
+            }
+            return literal;
+        }
+
+        private static string ConvertTo(string type, string value)
+        {
+            string strType = type;
+            int intParen = strType.IndexOf('(');
+            if (intParen >= 0) strType = strType.Substring(0, intParen);
+            switch (strType.Trim().Trim('[', ']').ToUpperInvariant())
+            {
+                case "FLOAT": case "REAL": case "MONEY": case "SMALLMONEY": case "DECIMAL": case "NUMERIC":
+                    return "CAST(" + value + " AS REAL)";
+                case "INT": case "INTEGER": case "BIGINT": case "SMALLINT": case "TINYINT": case "BIT":
+                    return "CAST(" + value + " AS INTEGER)";
+                case "NVARCHAR": case "NCHAR": case "VARCHAR": case "CHAR": case "NTEXT": case "TEXT":
+                    return "CAST(" + value + " AS TEXT)";
+                case "UNIQUEIDENTIFIER":
+                    return "LOWER(" + value + ")";
+                case "DATETIME": case "DATE": case "SMALLDATETIME":
+                    return "(" + value + ")";
+                default:
+                    return "CAST(" + value + " AS " + type + ")";
+            }
+        }
+
+        /// <summary>Dates are stored as "yyyy/MM/dd[ HH:mm:ss]"; strftime reads them once the slashes are dashes.</summary>
+        private static string IsoDate(string value) => "REPLACE(" + value + ", '/', '-')";
+
+        private static string DatePart(string part, string value)
+        {
+            string strFormat;
+            switch (part.Trim().ToLowerInvariant())
+            {
+                case "year": case "yy": case "yyyy": strFormat = "%Y"; break;
+                case "month": case "mm": case "m": strFormat = "%m"; break;
+                case "day": case "dd": case "d": strFormat = "%d"; break;
+                case "dayofyear": case "dy": case "y": strFormat = "%j"; break;
+                case "hour": case "hh": strFormat = "%H"; break;
+                case "minute": case "mi": case "n": strFormat = "%M"; break;
+                case "second": case "ss": case "s": strFormat = "%S"; break;
+                case "weekday": case "dw":
+                    return "(CAST(strftime('%w', " + IsoDate(value) + ") AS INTEGER) + 1)";
+                case "quarter": case "qq": case "q":
+                    return "((CAST(strftime('%m', " + IsoDate(value) + ") AS INTEGER) + 2) / 3)";
+                default:
+                    throw new SqlCeException("DATEPART does not support the part " + part + ".");
+            }
+            return "CAST(strftime('" + strFormat + "', " + IsoDate(value) + ") AS INTEGER)";
+        }
+
+        private static string DateUnit(string part)
+        {
+            switch (part.Trim().ToLowerInvariant())
+            {
+                case "year": case "yy": case "yyyy": return "years";
+                case "month": case "mm": case "m": return "months";
+                case "day": case "dd": case "d": case "dayofyear": case "dy": case "y": case "weekday": case "dw": return "days";
+                case "hour": case "hh": return "hours";
+                case "minute": case "mi": case "n": return "minutes";
+                case "second": case "ss": case "s": return "seconds";
+                default: throw new SqlCeException("The date part " + part + " is not supported.");
+            }
+        }
+
+        /// <summary>The result keeps the stored date form: no time at midnight.</summary>
+        private static string DateAdd(string part, string number, string value)
+        {
+            string strIso = "datetime(" + IsoDate(value) + ", (" + number + ") || ' " + DateUnit(part) + "')";
+            return "REPLACE(CASE WHEN time(" + strIso + ") = '00:00:00' THEN date(" + strIso + ") ELSE " + strIso + " END, '-', '/')";
+        }
+
+        private static string DateDiff(string part, string start, string finish)
+        {
+            string strStart = IsoDate(start), strFinish = IsoDate(finish);
+            switch (DateUnit(part))
+            {
+                case "years":
+                    return "(CAST(strftime('%Y', " + strFinish + ") AS INTEGER) - CAST(strftime('%Y', " + strStart + ") AS INTEGER))";
+                case "months":
+                    return "((CAST(strftime('%Y', " + strFinish + ") AS INTEGER) - CAST(strftime('%Y', " + strStart + ") AS INTEGER)) * 12 + " +
+                        "CAST(strftime('%m', " + strFinish + ") AS INTEGER) - CAST(strftime('%m', " + strStart + ") AS INTEGER))";
+                case "days":
+                    return "CAST(julianday(date(" + strFinish + ")) - julianday(date(" + strStart + ")) AS INTEGER)";
+                case "hours":
+                    return "CAST(round((julianday(strftime('%Y-%m-%d %H:00:00', " + strFinish + ")) - julianday(strftime('%Y-%m-%d %H:00:00', " + strStart + "))) * 24) AS INTEGER)";
+                case "minutes":
+                    return "CAST(round((julianday(strftime('%Y-%m-%d %H:%M:00', " + strFinish + ")) - julianday(strftime('%Y-%m-%d %H:%M:00', " + strStart + "))) * 1440) AS INTEGER)";
+                default:
+                    return "CAST(round((julianday(" + strFinish + ") - julianday(" + strStart + ")) * 86400) AS INTEGER)";
+            }
+        }
+
+        #endregion
+
+        #region Tokens
+
+        private static List<Token> Tokenize(string sql)
+        {
+            var tokens = new List<Token>();
+            int i = 0, n = sql.Length;
+            while (i < n)
+            {
+                char c = sql[i];
+                int intStart = i;
+                if (char.IsWhiteSpace(c))
+                {
+                    while (i < n && char.IsWhiteSpace(sql[i])) i++;
+                    tokens.Add(new Token(Kind.Space, sql.Substring(intStart, i - intStart)));
+                }
+                else if (c == '-' && i + 1 < n && sql[i + 1] == '-')
+                {
+                    while (i < n && sql[i] != '\n') i++;
+                    tokens.Add(new Token(Kind.Space, " "));
+                }
+                else if (c == '/' && i + 1 < n && sql[i + 1] == '*')
+                {
+                    int intEnd = sql.IndexOf("*/", i + 2, StringComparison.Ordinal);
+                    i = intEnd < 0 ? n : intEnd + 2;
+                    tokens.Add(new Token(Kind.Space, " "));
+                }
+                else if (c == '\'')
+                {
+                    i++;
+                    while (i < n)
+                    {
+                        if (sql[i] == '\'')
+                        {
+                            if (i + 1 < n && sql[i + 1] == '\'') { i += 2; continue; }
+                            break;
+                        }
+                        i++;
+                    }
+                    i = Math.Min(i + 1, n);
+                    tokens.Add(new Token(Kind.String, sql.Substring(intStart, i - intStart)));
+                }
+                else if (c == '[' || c == '"')
+                {
+                    char chrClose = c == '[' ? ']' : '"';
+                    int intEnd = sql.IndexOf(chrClose, i + 1);
+                    i = intEnd < 0 ? n : intEnd + 1;
+                    tokens.Add(new Token(Kind.Quoted, sql.Substring(intStart, i - intStart)));
+                }
+                else if (c == '@')
+                {
+                    i++;
+                    while (i < n && (IsWordChar(sql[i]) || sql[i] == '@')) i++;
+                    tokens.Add(new Token(Kind.Parameter, sql.Substring(intStart, i - intStart)));
+                }
+                else if (c == '?')
+                {
+                    i++;
+                    tokens.Add(new Token(Kind.Positional, "?"));
+                }
+                else if (char.IsDigit(c) || c == '.' && i + 1 < n && char.IsDigit(sql[i + 1]))
+                {
+                    while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '.' ||
+                        (sql[i] == '+' || sql[i] == '-') && (sql[i - 1] == 'e' || sql[i - 1] == 'E'))) i++;
+                    tokens.Add(new Token(Kind.Number, sql.Substring(intStart, i - intStart)));
+                }
+                else if (IsWordChar(c))
+                {
+                    while (i < n && (IsWordChar(sql[i]) || sql[i] == '$')) i++;
+                    tokens.Add(new Token(Kind.Word, sql.Substring(intStart, i - intStart)));
+                }
+                else
+                {
+                    i++;
+                    tokens.Add(new Token(Kind.Punct, c.ToString()));
+                }
+            }
+            return tokens;
+        }
+
+        private static bool IsWordChar(char c) => char.IsLetterOrDigit(c) || c == '_' || c == '#';
+
+        private static string Join(IEnumerable<Token> tokens)
+        {
+            var sb = new StringBuilder();
+            foreach (Token token in tokens) sb.Append(token.Text);
+            return sb.ToString();
+        }
+
+        private static int NextSignificant(List<Token> tokens, int from, int end = -1)
+        {
+            if (end < 0) end = tokens.Count;
+            for (int i = from; i < end; i++)
+                if (tokens[i].Kind != Kind.Space) return i;
+            return -1;
+        }
+
+        /// <summary>The index of the parenthesis closing the one at open, or end when it is missing.</summary>
+        private static int Match(List<Token> tokens, int open, int end)
+        {
+            int intDepth = 0;
+            for (int i = open; i < end; i++)
+            {
+                if (tokens[i].Is("(")) intDepth++;
+                else if (tokens[i].Is(")") && --intDepth == 0) return i;
+            }
+            return end;
+        }
+
+        private static string Unquote(string name)
+        {
+            if (name.Length >= 2 && (name[0] == '[' || name[0] == '"')) return name.Substring(1, name.Length - 2);
+            return name;
+        }
+
+        #endregion
+    }
+}

@@ -1,0 +1,183 @@
+// Replacement of SQL Server Compact (System.Data.SqlServerCe) over SQLite: how values are stored
+// in the SQLite file and given back. GUIDs are stored as lowercase text, dates as text
+// "yyyy/MM/dd" (midnight) or "yyyy/MM/dd HH:mm:ss[.fff]", which sorts and compares in time order
+// and matches the date strings the project's SQL writes; booleans as 1/0.
+using System.Globalization;
+
+namespace System.Data.SqlServerCe
+{
+    internal static class SqlCeValues
+    {
+        internal const string DateFormat = "yyyy/MM/dd";
+        internal const string DateTimeFormat = "yyyy/MM/dd HH:mm:ss";
+        internal const string DateTimeMillisecondsFormat = "yyyy/MM/dd HH:mm:ss.fff";
+
+        private static readonly string[] mastrDateFormats =
+        {
+            "yyyy/MM/dd", "yyyy/MM/dd HH:mm:ss", "yyyy/MM/dd HH:mm:ss.FFFFFFF", "yyyy/MM/dd HH:mm",
+            "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss.FFFFFFF",
+            "yyyy-MM-dd HH:mm", "yyyyMMdd", "yyyy/M/d", "yyyy/M/d H:mm:ss"
+        };
+
+        /// <summary>The stored text of a date: the time is left out at midnight, milliseconds only when there are some.</summary>
+        internal static string FormatDate(DateTime value)
+        {
+            if (value.TimeOfDay == TimeSpan.Zero) return value.ToString(DateFormat, CultureInfo.InvariantCulture);
+            if (value.Millisecond == 0) return value.ToString(DateTimeFormat, CultureInfo.InvariantCulture);
+            return value.ToString(DateTimeMillisecondsFormat, CultureInfo.InvariantCulture);
+        }
+
+        internal static bool TryParseDate(string text, out DateTime value)
+        {
+            return DateTime.TryParseExact(text.Trim(), mastrDateFormats, CultureInfo.InvariantCulture, DateTimeStyles.None, out value);
+        }
+
+        /// <summary>The stored text of a GUID.</summary>
+        internal static string FormatGuid(Guid value) => value.ToString("D");
+
+        /// <summary>The .NET type a declared column type stands for, or Nothing for a computed column.</summary>
+        internal static Type TypeOfDeclared(string declared)
+        {
+            if (string.IsNullOrEmpty(declared)) return null;
+            string strName = declared;
+            int intParen = strName.IndexOf('(');
+            if (intParen >= 0) strName = strName.Substring(0, intParen);
+            switch (strName.Trim().ToLowerInvariant())
+            {
+                case "uniqueidentifier": return typeof(Guid);
+                case "datetime": case "date": case "smalldatetime": case "datetime2": return typeof(DateTime);
+                case "bit": return typeof(bool);
+                case "money": case "smallmoney": case "numeric": case "decimal": return typeof(decimal);
+                case "int": case "integer": return typeof(int);
+                case "smallint": return typeof(short);
+                case "tinyint": return typeof(byte);
+                case "bigint": return typeof(long);
+                case "float": case "double": return typeof(double);
+                case "real": return typeof(float);
+                case "nvarchar": case "nchar": case "ntext": case "varchar": case "char": case "text": return typeof(string);
+                case "image": case "varbinary": case "binary": case "rowversion": case "timestamp": case "blob": return typeof(byte[]);
+                default: return null;
+            }
+        }
+
+        /// <summary>A stored value given back as the declared type's .NET type.</summary>
+        internal static object FromStored(object raw, Type type)
+        {
+            if (raw == null || raw == DBNull.Value) return DBNull.Value;
+            return ChangeType(raw, type);
+        }
+
+        /// <summary>A computed column's value: whole numbers that fit come back as Int32, as SQL Server Compact's COUNT does.</summary>
+        internal static object Computed(object raw)
+        {
+            if (raw is long lng && lng >= int.MinValue && lng <= int.MaxValue) return (int)lng;
+            return raw;
+        }
+
+        /// <summary>Converts a value read or computed to the type a typed getter asks for.</summary>
+        internal static object ChangeType(object value, Type type)
+        {
+            if (type.IsInstanceOfType(value)) return value;
+            if (type == typeof(Guid))
+            {
+                if (value is string s) return new Guid(s);
+                if (value is byte[] b && b.Length == 16) return new Guid(b);
+            }
+            else if (type == typeof(DateTime))
+            {
+                if (value is string s)
+                {
+                    if (TryParseDate(s, out DateTime d)) return d;
+                    return DateTime.Parse(s, CultureInfo.InvariantCulture);
+                }
+            }
+            else if (type == typeof(string))
+            {
+                if (value is Guid g) return FormatGuid(g);
+                if (value is DateTime d) return FormatDate(d);
+                if (value is byte[]) throw new InvalidCastException("A binary value cannot be read as a string.");
+                return Convert.ToString(value, CultureInfo.InvariantCulture);
+            }
+            else if (type == typeof(bool))
+            {
+                if (value is string s) return s == "1" || string.Equals(s, "true", StringComparison.OrdinalIgnoreCase);
+            }
+            else if (type == typeof(byte[]))
+            {
+                if (value is string s) return System.Text.Encoding.UTF8.GetBytes(s);
+            }
+            else if (type == typeof(decimal) && value is double dbl)
+            {
+                return Convert.ToDecimal(dbl);
+            }
+            return Convert.ChangeType(value, type, CultureInfo.InvariantCulture);
+        }
+
+        /// <summary>A parameter's value as it is bound to SQLite.</summary>
+        internal static object ToStored(object value, SqlDbType type, bool typeSet)
+        {
+            if (value == null || value == DBNull.Value) return DBNull.Value;
+            switch (value)
+            {
+                case Guid g: return FormatGuid(g);
+                case DateTime d: return FormatDate(d);
+                case DateTimeOffset o: return FormatDate(o.DateTime);
+                case bool b: return b ? 1L : 0L;
+                case decimal m: return (double)m;
+                case char c: return c.ToString();
+                case Enum e: return Convert.ToInt64(e, CultureInfo.InvariantCulture);
+                case TimeSpan t: return t.ToString();
+                case System.Data.Linq.Binary bin: return bin.ToArray();
+            }
+            if (typeSet && value is string str)
+            {
+                if (type == SqlDbType.UniqueIdentifier && Guid.TryParse(str, out Guid g2)) return FormatGuid(g2);
+                if ((type == SqlDbType.DateTime || type == SqlDbType.Date || type == SqlDbType.SmallDateTime) && TryParseDate(str, out DateTime d2)) return FormatDate(d2);
+            }
+            return value;
+        }
+
+        internal static DbType ToDbType(SqlDbType type)
+        {
+            switch (type)
+            {
+                case SqlDbType.BigInt: return DbType.Int64;
+                case SqlDbType.Binary: case SqlDbType.Image: case SqlDbType.VarBinary: case SqlDbType.Timestamp: return DbType.Binary;
+                case SqlDbType.Bit: return DbType.Boolean;
+                case SqlDbType.Char: case SqlDbType.NChar: return DbType.StringFixedLength;
+                case SqlDbType.DateTime: case SqlDbType.SmallDateTime: return DbType.DateTime;
+                case SqlDbType.Date: return DbType.Date;
+                case SqlDbType.Decimal: return DbType.Decimal;
+                case SqlDbType.Float: return DbType.Double;
+                case SqlDbType.Int: return DbType.Int32;
+                case SqlDbType.Money: case SqlDbType.SmallMoney: return DbType.Currency;
+                case SqlDbType.Real: return DbType.Single;
+                case SqlDbType.SmallInt: return DbType.Int16;
+                case SqlDbType.TinyInt: return DbType.Byte;
+                case SqlDbType.UniqueIdentifier: return DbType.Guid;
+                default: return DbType.String;
+            }
+        }
+
+        internal static SqlDbType ToSqlDbType(DbType type)
+        {
+            switch (type)
+            {
+                case DbType.Int64: return SqlDbType.BigInt;
+                case DbType.Binary: return SqlDbType.VarBinary;
+                case DbType.Boolean: return SqlDbType.Bit;
+                case DbType.AnsiStringFixedLength: case DbType.StringFixedLength: return SqlDbType.NChar;
+                case DbType.Date: case DbType.DateTime: case DbType.DateTime2: return SqlDbType.DateTime;
+                case DbType.Decimal: case DbType.VarNumeric: return SqlDbType.Decimal;
+                case DbType.Double: return SqlDbType.Float;
+                case DbType.Int32: case DbType.UInt16: return SqlDbType.Int;
+                case DbType.Currency: return SqlDbType.Money;
+                case DbType.Single: return SqlDbType.Real;
+                case DbType.Int16: case DbType.SByte: return SqlDbType.SmallInt;
+                case DbType.Byte: return SqlDbType.TinyInt;
+                case DbType.Guid: return SqlDbType.UniqueIdentifier;
+                default: return SqlDbType.NVarChar;
+            }
+        }
+    }
+}
