@@ -1,7 +1,8 @@
 // Stand-in for the NuMediaSoft.NMSDVDNet CD/DVD burning engine (not the vendor's code). A disc
 // burner is a device, so this is not rebuilt: the engine starts, finds no drive, and the backup
 // forms (frmCDMain, frmCDErase) report that no writer is there. The data image keeps its settings
-// and the files added to it, but writes nothing. Only what those forms call is here. The I-names
+// and the files added to it, but writes nothing. Initialize always refuses: the engine's licence
+// check stays in force and no valid code is held. Only what those forms call is here. The I-names
 // are abstract classes because frmCDMain imports some of them (VB imports no interface).
 using System;
 using System.Collections.Generic;
@@ -14,14 +15,15 @@ namespace NuMediaSoft.NMSDVDNet
     {
         private readonly List<IDevice> mDevices = new List<IDevice>();
 
-        /// <summary>Kept as given; the stand-in has nothing to unlock with it.</summary>
+        /// <summary>The engine's licence code. The stand-in holds no valid code, so none is accepted.</summary>
         public string LicenseCode { get; set; }
 
-        /// <summary>Starts the engine. No drive is found on this machine, so the list stays empty.</summary>
+        /// <summary>Starts the engine. The licence check stays in force and the stand-in knows no
+        /// valid code, so it always refuses; there is no drive on this machine either.</summary>
         public bool Initialize(bool reserved)
         {
             mDevices.Clear();
-            return true;
+            return false;
         }
 
         public short GetDeviceCount()
