@@ -64,6 +64,7 @@ namespace System.Data.SqlServerCe
             string strPath = DataSource;
             if (string.IsNullOrEmpty(strPath) || !File.Exists(strPath))
                 throw new SqlCeException("The database file cannot be found. Check the path to the database. [ Data Source = " + strPath + " ]");
+            SqlCeFunctions.Register();
             var conn = new SqliteConnection(InnerConnectionString(strPath));
             try
             {

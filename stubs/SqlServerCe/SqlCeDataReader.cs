@@ -84,7 +84,9 @@ namespace System.Data.SqlServerCe
             if (strDeclared.Length > 0)
             {
                 int intParen = strDeclared.IndexOf('(');
-                return (intParen > 0 ? strDeclared.Substring(0, intParen) : strDeclared).Trim().ToLowerInvariant();
+                string strName = (intParen > 0 ? strDeclared.Substring(0, intParen) : strDeclared).Trim();
+                int intSpace = strName.IndexOf(' ');
+                return (intSpace > 0 ? strName.Substring(0, intSpace) : strName).ToLowerInvariant();
             }
             return GetFieldType(ordinal).Name;
         }
@@ -108,41 +110,20 @@ namespace System.Data.SqlServerCe
             if (mobjInner.IsDBNull(ordinal)) return DBNull.Value;
             Type type = SqlCeValues.TypeOfDeclared(mastrDeclared[ordinal]);
             object raw;
-            if (type == typeof(DateTime) || type == typeof(Guid) || type == typeof(int) || type == typeof(short) || type == typeof(byte) || type == typeof(long))
+            if (type == typeof(DateTime))
             {
-                // Read through the raw storage so the conversion to the declared type is ours.
-                raw = RawValue(ordinal);
-                return SqlCeValues.FromStored(raw, type);
+                // Dates are stored as text in this layer's own form, which it reads itself.
+                raw = mobjInner.GetString(ordinal);
             }
-            try { raw = mobjInner.GetValue(ordinal); }
-            catch (Exception ex) when (ex is FormatException || ex is InvalidCastException || ex is OverflowException)
+            else
             {
-                raw = RawValue(ordinal);
+                try { raw = mobjInner.GetValue(ordinal); }
+                catch (Exception ex) when (ex is FormatException || ex is InvalidCastException || ex is OverflowException)
+                {
+                    raw = mobjInner.GetString(ordinal);
+                }
             }
             return type == null ? SqlCeValues.Computed(raw) : SqlCeValues.FromStored(raw, type);
-        }
-
-        /// <summary>The value as SQLite stores it: Int64, Double, String or Byte().</summary>
-        private object RawValue(int ordinal)
-        {
-            Type storage = mobjInner.GetFieldType(ordinal);
-            try
-            {
-                if (storage == typeof(byte[])) return GetInnerBytes(ordinal);
-                return mobjInner.GetString(ordinal);
-            }
-            catch (Exception ex) when (ex is FormatException || ex is InvalidCastException)
-            {
-                return mobjInner.GetDouble(ordinal);
-            }
-        }
-
-        private byte[] GetInnerBytes(int ordinal)
-        {
-            long lngLength = mobjInner.GetBytes(ordinal, 0, null, 0, 0);
-            var buffer = new byte[lngLength];
-            if (lngLength > 0) mobjInner.GetBytes(ordinal, 0, buffer, 0, (int)lngLength);
-            return buffer;
         }
 
         public override int GetValues(object[] values)

@@ -2,13 +2,14 @@
 // It carries the pieces of SQL Server Compact's dialect that the project's SQL and LINQ to SQL send
 // over to SQLite, token by token, without parsing whole statements:
 //   SELECT TOP(n) / TOP n        -> LIMIT n at the end of that SELECT
-//   CONVERT(type, x), DATEPART(part, x), YEAR/MONTH/DAY(x), ISNULL, LEN, SUBSTRING, CHARINDEX,
-//   GETDATE, DATEADD, DATEDIFF   -> SQLite expressions
+//   CONVERT(type, x), ISNULL, LEN, SUBSTRING, CHARINDEX, GETDATE -> SQLite expressions
+//   DATEPART(part, x), YEAR/MONTH/DAY(x), DATEADD, DATEDIFF -> the sqlce_ functions of SqlCeFunctions
 //   'yyyy/MM/dd 00:00:00'        -> 'yyyy/MM/dd' (the stored form of a date at midnight)
 //   quoted GUIDs                 -> lowercase text (the stored form of a GUID); N'..' -> '..'
 //   ? and @name parameters       -> named SQLite parameters
 //   DDL: NVARCHAR/NCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server
-//   Compact; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT (FOREIGN KEY, CHECK, UNIQUE,
+//   Compact; MONEY/NUMERIC/DECIMAL columns store real numbers ("MONEY REAL"), so whole amounts
+//   do not turn into integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT (FOREIGN KEY, CHECK, UNIQUE,
 //   PRIMARY KEY) and DROP CONSTRAINT; DROP INDEX table.index.
 // Declared column types are kept as written, so SqlCeDataReader maps each column back to its type.
 using System.Collections.Generic;
@@ -144,17 +145,19 @@ namespace System.Data.SqlServerCe
             string strOld = (string)row[1];
             string strNew = edit(strOld);
             WriteTableSql(cmd, strName, strNew);
-            if (checkForeignKeys && cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
-            {
-                WriteTableSql(cmd, strName, strOld);
-                throw new SqlCeException("The constraint cannot be added: rows of " + strName + " do not satisfy it.");
-            }
-            // The new definition must parse; if it does not, the old one is put back.
+            // Reading the table loads the new definition, which must parse; if it does not, the old
+            // one is put back.
             try { cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0"); }
             catch (SqliteException)
             {
                 WriteTableSql(cmd, strName, strOld);
                 throw;
+            }
+            if (checkForeignKeys && cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
+            {
+                WriteTableSql(cmd, strName, strOld);
+                cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0");
+                throw new SqlCeException("The constraint cannot be added: rows of " + strName + " do not satisfy it.");
             }
         }
 
@@ -216,6 +219,8 @@ namespace System.Data.SqlServerCe
         private static readonly Regex mrgxGuid = new Regex(@"^\{?[0-9a-fA-F]{8}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{12}\}?$", RegexOptions.CultureInvariant);
         private static readonly HashSet<string> mhstTextTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
             { "NVARCHAR", "NCHAR", "NTEXT", "VARCHAR", "CHAR", "TEXT", "UNIQUEIDENTIFIER" };
+        private static readonly HashSet<string> mhstDecimalTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+            { "MONEY", "SMALLMONEY", "NUMERIC", "DECIMAL" };
         private static readonly HashSet<string> mhstIntegerTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
             { "INT", "INTEGER", "BIGINT", "SMALLINT", "TINYINT" };
 
@@ -388,11 +393,11 @@ namespace System.Data.SqlServerCe
                         int intComma = FindTopLevelComma(open, close);
                         if (intComma < 0) return null;
                         string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
-                        return DatePart(strPart, Join(Rewrite(intComma + 1, close)).Trim());
+                        return "sqlce_datepart(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, close)).Trim() + ")";
                     }
                     case "YEAR": case "MONTH": case "DAY":
                         args = Arguments(open, close);
-                        return args.Count == 1 ? DatePart(name, args[0]) : null;
+                        return args.Count == 1 ? "sqlce_datepart(" + PartName(name) + ", " + args[0] + ")" : null;
                     case "ISNULL":
                         return "IFNULL(" + string.Join(", ", Arguments(open, close)) + ")";
                     case "LEN":
@@ -420,7 +425,7 @@ namespace System.Data.SqlServerCe
                         if (intSecond < 0) return null;
                         string strNumber = Join(Rewrite(intComma + 1, intSecond)).Trim();
                         string strDate = Join(Rewrite(intSecond + 1, close)).Trim();
-                        return DateAdd(strPart, strNumber, strDate);
+                        return "sqlce_dateadd(" + PartName(strPart) + ", " + strNumber + ", " + strDate + ")";
                     }
                     case "DATEDIFF":
                     {
@@ -429,7 +434,8 @@ namespace System.Data.SqlServerCe
                         string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
                         int intSecond = FindTopLevelComma(intComma, close);
                         if (intSecond < 0) return null;
-                        return DateDiff(strPart, Join(Rewrite(intComma + 1, intSecond)).Trim(), Join(Rewrite(intSecond + 1, close)).Trim());
+                        return "sqlce_datediff(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, intSecond)).Trim() + ", " +
+                            Join(Rewrite(intSecond + 1, close)).Trim() + ")";
                     }
                     default:
                         return null;
@@ -470,7 +476,8 @@ namespace System.Data.SqlServerCe
             private bool IsColumnType(int i)
             {
                 string strWord = mlstTokens[i].Text;
-                if (!mhstTextTypes.Contains(strWord) && !mhstIntegerTypes.Contains(strWord) && !mlstTokens[i].IsWord("ROWGUIDCOL")) return false;
+                if (!mhstTextTypes.Contains(strWord) && !mhstIntegerTypes.Contains(strWord) && !mhstDecimalTypes.Contains(strWord) &&
+                    !mlstTokens[i].IsWord("ROWGUIDCOL")) return false;
                 if (mlstTokens[i].IsWord("ROWGUIDCOL")) return true;
                 int k = i - 1;
                 while (k >= 0 && mlstTokens[k].Kind == Kind.Space) k--;
@@ -496,6 +503,14 @@ namespace System.Data.SqlServerCe
                     bool blnTableKey = mlstTokens.Exists(t => t.IsWord("PRIMARY"));
                     output.Add(new Token(Kind.Raw, blnTableKey ? "INTEGER" : "INTEGER PRIMARY KEY AUTOINCREMENT"));
                     return intAfter;
+                }
+                if (mhstDecimalTypes.Contains(token.Text))
+                {
+                    // MONEY REAL, NUMERIC REAL(p,s): the added word gives SQLite's REAL storage, so whole
+                    // amounts stay real numbers and money divided by money does not divide as integers.
+                    output.Add(token);
+                    output.Add(new Token(Kind.Raw, " REAL"));
+                    return i + 1;
                 }
                 // Text and GUID columns compare ignoring case, as SQL Server Compact's default collation does.
                 int intEnd = i + 1;
@@ -544,72 +559,8 @@ namespace System.Data.SqlServerCe
             }
         }
 
-        /// <summary>Dates are stored as "yyyy/MM/dd[ HH:mm:ss]"; strftime reads them once the slashes are dashes.</summary>
-        private static string IsoDate(string value) => "REPLACE(" + value + ", '/', '-')";
-
-        private static string DatePart(string part, string value)
-        {
-            string strFormat;
-            switch (part.Trim().ToLowerInvariant())
-            {
-                case "year": case "yy": case "yyyy": strFormat = "%Y"; break;
-                case "month": case "mm": case "m": strFormat = "%m"; break;
-                case "day": case "dd": case "d": strFormat = "%d"; break;
-                case "dayofyear": case "dy": case "y": strFormat = "%j"; break;
-                case "hour": case "hh": strFormat = "%H"; break;
-                case "minute": case "mi": case "n": strFormat = "%M"; break;
-                case "second": case "ss": case "s": strFormat = "%S"; break;
-                case "weekday": case "dw":
-                    return "(CAST(strftime('%w', " + IsoDate(value) + ") AS INTEGER) + 1)";
-                case "quarter": case "qq": case "q":
-                    return "((CAST(strftime('%m', " + IsoDate(value) + ") AS INTEGER) + 2) / 3)";
-                default:
-                    throw new SqlCeException("DATEPART does not support the part " + part + ".");
-            }
-            return "CAST(strftime('" + strFormat + "', " + IsoDate(value) + ") AS INTEGER)";
-        }
-
-        private static string DateUnit(string part)
-        {
-            switch (part.Trim().ToLowerInvariant())
-            {
-                case "year": case "yy": case "yyyy": return "years";
-                case "month": case "mm": case "m": return "months";
-                case "day": case "dd": case "d": case "dayofyear": case "dy": case "y": case "weekday": case "dw": return "days";
-                case "hour": case "hh": return "hours";
-                case "minute": case "mi": case "n": return "minutes";
-                case "second": case "ss": case "s": return "seconds";
-                default: throw new SqlCeException("The date part " + part + " is not supported.");
-            }
-        }
-
-        /// <summary>The result keeps the stored date form: no time at midnight.</summary>
-        private static string DateAdd(string part, string number, string value)
-        {
-            string strIso = "datetime(" + IsoDate(value) + ", (" + number + ") || ' " + DateUnit(part) + "')";
-            return "REPLACE(CASE WHEN time(" + strIso + ") = '00:00:00' THEN date(" + strIso + ") ELSE " + strIso + " END, '-', '/')";
-        }
-
-        private static string DateDiff(string part, string start, string finish)
-        {
-            string strStart = IsoDate(start), strFinish = IsoDate(finish);
-            switch (DateUnit(part))
-            {
-                case "years":
-                    return "(CAST(strftime('%Y', " + strFinish + ") AS INTEGER) - CAST(strftime('%Y', " + strStart + ") AS INTEGER))";
-                case "months":
-                    return "((CAST(strftime('%Y', " + strFinish + ") AS INTEGER) - CAST(strftime('%Y', " + strStart + ") AS INTEGER)) * 12 + " +
-                        "CAST(strftime('%m', " + strFinish + ") AS INTEGER) - CAST(strftime('%m', " + strStart + ") AS INTEGER))";
-                case "days":
-                    return "CAST(julianday(date(" + strFinish + ")) - julianday(date(" + strStart + ")) AS INTEGER)";
-                case "hours":
-                    return "CAST(round((julianday(strftime('%Y-%m-%d %H:00:00', " + strFinish + ")) - julianday(strftime('%Y-%m-%d %H:00:00', " + strStart + "))) * 24) AS INTEGER)";
-                case "minutes":
-                    return "CAST(round((julianday(strftime('%Y-%m-%d %H:%M:00', " + strFinish + ")) - julianday(strftime('%Y-%m-%d %H:%M:00', " + strStart + "))) * 1440) AS INTEGER)";
-                default:
-                    return "CAST(round((julianday(" + strFinish + ") - julianday(" + strStart + ")) * 86400) AS INTEGER)";
-            }
-        }
+        /// <summary>A date part name (year, m, MILLISECOND...) as the text argument of the sqlce_ date functions.</summary>
+        private static string PartName(string part) => "'" + part.Trim().Trim('[', ']').Replace("'", "") + "'";
 
         #endregion
 

@@ -42,7 +42,11 @@ namespace System.Data.SqlServerCe
             string strName = declared;
             int intParen = strName.IndexOf('(');
             if (intParen >= 0) strName = strName.Substring(0, intParen);
-            switch (strName.Trim().ToLowerInvariant())
+            // The first word is the SQL Server Compact type ("MONEY REAL" is MONEY with REAL storage).
+            strName = strName.Trim();
+            int intSpace = strName.IndexOf(' ');
+            if (intSpace > 0) strName = strName.Substring(0, intSpace);
+            switch (strName.ToLowerInvariant())
             {
                 case "uniqueidentifier": return typeof(Guid);
                 case "datetime": case "date": case "smalldatetime": case "datetime2": return typeof(DateTime);
