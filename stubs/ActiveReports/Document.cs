@@ -148,58 +148,60 @@ namespace GrapeCity.ActiveReports.Document.Section
             base.OnPrintPage(e);
             if (mintNext >= mdoc.Pages.Count) { e.HasMorePages = false; return; }
             var g = e.Graphics;
-            g.PageUnit = GraphicsUnit.Inch;
-            g.TranslateTransform(-e.PageSettings.HardMarginX / 100f, -e.PageSettings.HardMarginY / 100f);
+            g.PageUnit = GraphicsUnit.Pixel;
+            g.TranslateTransform(-e.PageSettings.HardMarginX / 100f * g.DpiX, -e.PageSettings.HardMarginY / 100f * g.DpiY);
             PageDrawing.Draw(g, mdoc.Pages[mintNext]);
             mintNext++;
             e.HasMorePages = mintNext < mdoc.Pages.Count;
         }
     }
 
-    /// <summary>Draws laid-out pages on a Graphics whose unit is the inch.</summary>
+    /// <summary>Draws laid-out pages on a Graphics in pixels (inches times the device's dpi;
+    /// the Graphics' transform places the page).</summary>
     internal static class PageDrawing
     {
         internal static void Draw(Graphics g, Page page)
         {
+            g.PageUnit = GraphicsUnit.Pixel;
             g.SmoothingMode = SmoothingMode.AntiAlias;
             g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias;
+            float kx = g.DpiX, ky = g.DpiY;
+            RectangleF R(float x, float y, float w, float h) => new RectangleF(x * kx, y * ky, w * kx, h * ky);
             if (page.Watermark != null)
-                DrawImage(g, page.Watermark, new RectangleF(0, 0, page.Width, page.Height), SizeModes.Zoom, page.WatermarkAlign);
-            foreach (var it in page.Items) DrawItem(g, it);
-        }
-
-        private static Pen NewPen(Color c, float weight) => new Pen(c, Math.Max(weight, 1f) / 96f);
-
-        private static void DrawItem(Graphics g, PageItem it)
-        {
-            var rc = new RectangleF(it.X, it.Y, it.W, it.H);
-            switch (it.Kind)
+                DrawImage(g, page.Watermark, R(0, 0, page.Width, page.Height), SizeModes.Zoom, page.WatermarkAlign, kx, ky);
+            foreach (var it in page.Items)
             {
-                case PageItem.Kinds.Line:
-                    using (var p = NewPen(it.LineColor, it.LineWeight)) g.DrawLine(p, it.X, it.Y, it.X2, it.Y2);
-                    return;
-                case PageItem.Kinds.Box:
-                    if (it.BackColor.A > 0) using (var b = new SolidBrush(it.BackColor)) g.FillRectangle(b, rc);
-                    if (it.LineColor.A > 0) using (var p = NewPen(it.LineColor, it.LineWeight)) g.DrawRectangle(p, rc.X, rc.Y, rc.Width, rc.Height);
-                    return;
-                case PageItem.Kinds.Image:
-                    if (it.BackColor.A > 0) using (var b = new SolidBrush(it.BackColor)) g.FillRectangle(b, rc);
-                    if (it.Image != null) DrawImage(g, it.Image, rc, it.SizeMode, it.ImageAlign);
-                    break;
-                case PageItem.Kinds.Text:
-                    if (it.BackColor.A > 0) using (var b = new SolidBrush(it.BackColor)) g.FillRectangle(b, rc);
-                    if (!string.IsNullOrEmpty(it.Text))
-                    {
-                        var inner = new RectangleF(rc.X + it.PadLeft, rc.Y + it.PadTop,
-                            Math.Max(rc.Width - it.PadLeft - it.PadRight, 0.01f), Math.Max(rc.Height - it.PadTop - it.PadBottom, 0.01f));
-                        using (var sf = NewFormat(it))
-                        using (var b = new SolidBrush(it.ForeColor))
-                            g.DrawString(it.Text, it.Font, b, inner, sf);
-                    }
-                    break;
+                var rc = R(it.X, it.Y, it.W, it.H);
+                switch (it.Kind)
+                {
+                    case PageItem.Kinds.Line:
+                        using (var p = NewPen(it.LineColor, it.LineWeight, kx)) g.DrawLine(p, it.X * kx, it.Y * ky, it.X2 * kx, it.Y2 * ky);
+                        continue;
+                    case PageItem.Kinds.Box:
+                        if (it.BackColor.A > 0) using (var br = new SolidBrush(it.BackColor)) g.FillRectangle(br, rc);
+                        if (it.LineColor.A > 0) using (var p = NewPen(it.LineColor, it.LineWeight, kx)) g.DrawRectangle(p, rc.X, rc.Y, rc.Width, rc.Height);
+                        continue;
+                    case PageItem.Kinds.Image:
+                        if (it.BackColor.A > 0) using (var br = new SolidBrush(it.BackColor)) g.FillRectangle(br, rc);
+                        if (it.Image != null) DrawImage(g, it.Image, rc, it.SizeMode, it.ImageAlign, kx, ky);
+                        break;
+                    case PageItem.Kinds.Text:
+                        if (it.BackColor.A > 0) using (var br = new SolidBrush(it.BackColor)) g.FillRectangle(br, rc);
+                        if (!string.IsNullOrEmpty(it.Text))
+                        {
+                            var inner = R(it.X + it.PadLeft, it.Y + it.PadTop,
+                                Math.Max(it.W - it.PadLeft - it.PadRight, 0.01f), Math.Max(it.H - it.PadTop - it.PadBottom, 0.01f));
+                            using (var sf = NewFormat(it))
+                            using (var br = new SolidBrush(it.ForeColor))
+                                g.DrawString(it.Text, it.Font, br, inner, sf);
+                        }
+                        break;
+                }
+                DrawBorder(g, it, rc, kx);
             }
-            DrawBorder(g, it, rc);
         }
+
+        private static Pen NewPen(Color c, float weight, float dpi) => new Pen(c, Math.Max(weight, 1f) * dpi / 96f);
 
         internal static StringFormat NewFormat(PageItem it)
         {
@@ -212,17 +214,17 @@ namespace GrapeCity.ActiveReports.Document.Section
             return sf;
         }
 
-        private static void DrawBorder(Graphics g, PageItem it, RectangleF rc)
+        private static void DrawBorder(Graphics g, PageItem it, RectangleF rc, float dpi)
         {
             void Side(BorderLineStyle s, Color c, float x1, float y1, float x2, float y2)
             {
                 if (s == BorderLineStyle.None) return;
                 float w = s == BorderLineStyle.ExtraThickSolid ? 3f : 1f;
-                using (var p = NewPen(c, w)) g.DrawLine(p, x1, y1, x2, y2);
+                using (var p = NewPen(c, w, dpi)) g.DrawLine(p, x1, y1, x2, y2);
                 if (s == BorderLineStyle.Double)
                 {
-                    float d = 2f / 96f, dx = y1 == y2 ? 0 : d, dy = y1 == y2 ? d : 0;
-                    using (var p = NewPen(c, 1f)) g.DrawLine(p, x1 + dx, y1 + dy, x2 + dx, y2 + dy);
+                    float d = 2f * dpi / 96f, dx = y1 == y2 ? 0 : d, dy = y1 == y2 ? d : 0;
+                    using (var p = NewPen(c, 1f, dpi)) g.DrawLine(p, x1 + dx, y1 + dy, x2 + dx, y2 + dy);
                 }
             }
             Side(it.BTop, it.CTop, rc.Left, rc.Top, rc.Right, rc.Top);
@@ -254,11 +256,12 @@ namespace GrapeCity.ActiveReports.Document.Section
             return new SizeF(img.Width / dx, img.Height / dy);
         }
 
-        private static void DrawImage(Graphics g, Image img, RectangleF box, SizeModes mode, PictureAlignment align)
+        private static void DrawImage(Graphics g, Image img, RectangleF box, SizeModes mode, PictureAlignment align, float kx, float ky)
         {
+            var sz = ImageSizeInches(img);
             var state = g.Save();
-            g.SetClip(box);
-            g.DrawImage(img, ImageRect(ImageSizeInches(img), box, mode, align));
+            g.SetClip(box, CombineMode.Intersect);
+            g.DrawImage(img, ImageRect(new SizeF(sz.Width * kx, sz.Height * ky), box, mode, align));
             g.Restore(state);
         }
     }

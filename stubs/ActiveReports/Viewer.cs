@@ -82,9 +82,8 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                     {
                         g.FillRectangle(Brushes.White, rc);
                         var state = g.Save();
-                        g.PageUnit = GraphicsUnit.Inch;
-                        g.TranslateTransform(Gap, y);
-                        g.SetClip(new RectangleF(0, 0, p.Width, p.Height));
+                        g.TranslateTransform(rc.X, rc.Y);
+                        g.SetClip(new RectangleF(0, 0, rc.Width, rc.Height), System.Drawing.Drawing2D.CombineMode.Intersect);
                         PageDrawing.Draw(g, p);
                         g.Restore(state);
                         g.DrawRectangle(Pens.Black, rc.X, rc.Y, rc.Width, rc.Height);
