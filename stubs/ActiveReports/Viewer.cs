@@ -33,6 +33,12 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             set { mdoc = value; mcvs.Relayout(); }
         }
 
+        protected override void OnVisibleChanged(EventArgs e)
+        {
+            base.OnVisibleChanged(e);
+            if (Visible) mcvs.Relayout();
+        }
+
         /// <summary>Prints the document shown; False when there is none or the user cancels.</summary>
         public bool Print(bool showPrintDialog, bool showPrintProgressDialog)
             => mdoc != null && mdoc.PrintPages(showPrintDialog);
@@ -58,8 +64,11 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                 }
             }
 
+            private int mintShown = -1;
+
             internal void Relayout()
             {
+                mintShown = mvwr.mdoc?.Pages.Count ?? -1;
                 float w = 0, h = Gap;
                 var doc = mvwr.mdoc;
                 if (doc != null)
@@ -73,6 +82,8 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                 base.OnPaint(e);
                 var doc = mvwr.mdoc;
                 if (doc == null) return;
+                // Pages may be added to the document after it was given to the viewer.
+                if (doc.Pages.Count != mintShown) { Relayout(); return; }
                 var g = e.Graphics;
                 float y = Gap;
                 foreach (var p in doc.Pages)
