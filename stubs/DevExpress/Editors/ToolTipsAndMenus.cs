@@ -52,20 +52,25 @@ namespace DevExpress.Utils
         public bool AllowHtmlText { get; set; }
         public int AutoPopDelay { get => mTip.AutoPopDelay; set => mTip.AutoPopDelay = value; }
 
-        /// <summary>Starts asking for tips over a control.</summary>
+        /// <summary>Starts asking for tips over a control (and the controls inside it, reported as it).</summary>
         internal void AddClientControl(Control control)
         {
             if (control == null || mClients.Contains(control)) return;
             mClients.Add(control);
-            control.MouseMove += Client_MouseMove;
-            control.MouseLeave += Client_MouseLeave;
+            Hook(control, control);
         }
         internal void RemoveClientControl(Control control)
         {
             if (control == null || !mClients.Remove(control)) return;
-            control.MouseMove -= Client_MouseMove;
-            control.MouseLeave -= Client_MouseLeave;
             if (mShownOn == control) HideHint();
+        }
+
+        void Hook(Control root, Control c)
+        {
+            c.MouseMove += (s, e) => { if (mClients.Contains(root)) OnClientMouseMove(root); };
+            c.MouseLeave += (s, e) => { if (mClients.Contains(root)) HideHint(); };
+            c.ControlAdded += (s, e) => Hook(root, e.Control);
+            foreach (Control child in c.Controls) Hook(root, child);
         }
 
         /// <summary>Shows a tip for a control at the mouse position.</summary>
@@ -87,9 +92,8 @@ namespace DevExpress.Utils
 
         string StripHtml(string s) => AllowHtmlText ? System.Text.RegularExpressions.Regex.Replace(s, "<[^>]+>", "") : s;
 
-        void Client_MouseMove(object sender, MouseEventArgs e)
+        void OnClientMouseMove(Control c)
         {
-            var c = (Control)sender;
             var args = new ToolTipControllerGetActiveObjectInfoEventArgs(c, null, null);
             GetActiveObjectInfo?.Invoke(this, args);
             var info = args.Info;
@@ -98,13 +102,11 @@ namespace DevExpress.Utils
             ShowHint(info, c);
         }
 
-        void Client_MouseLeave(object sender, EventArgs e) => HideHint();
-
         protected override void Dispose(bool disposing)
         {
             if (disposing)
             {
-                foreach (var c in mClients.ToArray()) RemoveClientControl(c);
+                mClients.Clear();
                 mTip.Dispose();
             }
             base.Dispose(disposing);

@@ -1,10 +1,9 @@
 // Replacement of the DevExpress WinForms suite over System.Windows.Forms (not the vendor's code):
-// DevExpress.Utils - appearances, text options, formats and shared enums.
+// DevExpress.Utils - appearances, text options, formats, shared enums and drawing helpers.
 using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
-using DevExpress.Utils.Drawing;
 
 namespace DevExpress.Utils
 {
@@ -205,8 +204,12 @@ namespace DevExpress.Utils
     public delegate void HyperlinkClickEventHandler(object sender, HyperlinkClickEventArgs e);
 }
 
-namespace DevExpress.Utils.Drawing
+namespace DevExpress.Utils
 {
+    // GraphicsCache, ObjectInfoArgs and ObjectPainter stand in DevExpress.Utils, not in a
+    // DevExpress.Utils.Drawing namespace: the code writes Drawing.Color / Drawing.FontStyle
+    // (meaning System.Drawing) in files importing DevExpress.Utils, and no code names these types.
+
     /// <summary>Wraps a Graphics with a cache of solid brushes.</summary>
     public class GraphicsCache : IDisposable
     {
