@@ -536,7 +536,7 @@ Partial Public Class AEImport
             Return GetArrayList("", "")
         End Function
 
-        Public Shared Function GetArrayList(sWhere As String, sOrderBy As String) As ArrayList
+        Public Shared Function GetArrayList(sWhere As String, Optional sOrderBy As String = "") As ArrayList
             Dim rdr As OleDbDataReader
             Dim ent As iclsBankRecHistoryDetail
             Dim list As ArrayList

@@ -120,7 +120,7 @@ Partial Public Class AEImport
         ''' Returns the matching rows in the order the query delivers them, so sOrderBy is honoured.
         ''' An empty result gives an empty list, not Nothing.
         ''' </summary>
-        Public Shared Function GetArrayList(ByVal sWhere As String, ByVal sOrderBy As String) As ArrayList
+        Public Shared Function GetArrayList(ByVal sWhere As String, Optional ByVal sOrderBy As String = "") As ArrayList
 
             Const sNAME As String = "GetArrayList"
             Dim rdr As OleDbDataReader

@@ -375,7 +375,7 @@ Partial Public Class AEImport
             Return GetArrayList("", "")
         End Function
 
-        Public Shared Function GetArrayList(ByVal sWhere As String, ByVal sOrderBy As String) As ArrayList
+        Public Shared Function GetArrayList(ByVal sWhere As String, Optional ByVal sOrderBy As String = "") As ArrayList
 
             Dim rdr As OleDbDataReader
             Dim colObjects As ArrayList

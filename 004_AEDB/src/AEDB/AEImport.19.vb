@@ -33,7 +33,7 @@ Partial Public Class AEImport
             strReturn = strReturn & "        [SourceDeduction] IN ("
 
             Select Case intRemitType
-                Case genmPayrollRemittanceType.rtStatutoryDeductions
+                Case genmPayrollRemittanceType.CRA
                     ' Each branch supplies the SourceDeduction codes for its remittance type and
                     ' then the closing brackets. Here "))" ends both the IN list and the
                     ' Deductions subquery.
@@ -43,14 +43,14 @@ Partial Public Class AEImport
                     strReturn = strReturn & DbString("P") & ", "
                     strReturn = strReturn & DbString("A")
                     strReturn = strReturn & "))"
-                Case genmPayrollRemittanceType.rtSUTA
-                Case genmPayrollRemittanceType.rtBenefitLiabilities
+                Case genmPayrollRemittanceType.WCB
+                Case genmPayrollRemittanceType.Quebec
                     strReturn = strReturn & DbString("D") & ", "
                     strReturn = strReturn & DbString("G") & ", "
                     strReturn = strReturn & DbString("Q") & ", "
                     strReturn = strReturn & DbString("B")
                     strReturn = strReturn & "))"
-                Case genmPayrollRemittanceType.rtUnion
+                Case genmPayrollRemittanceType.Custom
                     ' For union remittances the Tag test sits inside the Deductions subquery, so
                     ' only deductions whose Tag equals strTag are included.
                     strReturn = strReturn & DbString("N") & ") AND "
@@ -492,21 +492,21 @@ Partial Public Class AEImport
             strReturn = strReturn & "        [SourceDeduction] IN ("
 
             Select Case intRemitType
-                Case cneRemitType.rtt_StatutoryDeductions
+                Case cneRemitType.iCRA
                     strReturn = strReturn & DbString("C") & ", "
                     strReturn = strReturn & DbString("E") & ", "
                     strReturn = strReturn & DbString("F") & ", "
                     strReturn = strReturn & DbString("P") & ", "
                     strReturn = strReturn & DbString("A")
                     strReturn = strReturn & "))"
-                Case cneRemitType.rtt_SUTA
-                Case cneRemitType.rtt_BenefitLiabilities
+                Case cneRemitType.iWCB
+                Case cneRemitType.iQuebec
                     strReturn = strReturn & DbString("D") & ", "
                     strReturn = strReturn & DbString("G") & ", "
                     strReturn = strReturn & DbString("Q") & ", "
                     strReturn = strReturn & DbString("B")
                     strReturn = strReturn & "))"
-                Case cneRemitType.rtt_Union
+                Case cneRemitType.iTag
                     strReturn = strReturn & DbString("N") & ") AND "
                     strReturn = strReturn & "[Tag] = " & DbString(strTag)
                     strReturn = strReturn & ")"

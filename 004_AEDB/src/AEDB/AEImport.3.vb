@@ -667,10 +667,10 @@ Partial Public Class AEImport
         Dim objAccDep As iclsAccounts
 
         'Validate Book value Account No.
-        objBookValAcct = iprvAccounts.GetByKey(objCCA.BookValAcctNo())
+        objBookValAcct = iprvAccounts.GetByKey(objCCA.BookValAcctNo)
 
         'Validate Accumulated Depreciation Account No.
-        objAccDep = iprvAccounts.GetByKey(objCCA.AccDepAcctNo())
+        objAccDep = iprvAccounts.GetByKey(objCCA.AccDepAcctNo)
 
         If Not (objBookValAcct.TypeCode = "C") Then
             AddConversionError(utlMsg.GetString(5252, objCCA.ClassNo.ToString, objCCA.BookValAcctNo.ToString, String.Empty), _

@@ -454,7 +454,7 @@ Partial Public Class AEImport
     ''' Any recorded error sets mblnIssue. The message is tagged with whatever module name is
     ''' current, so mstrCurrentModule must be set before each conversion step.
     ''' </summary>
-    Private Sub AddConversionError(ByVal strErrorMsg As String, ByVal strID As String, ByVal intErrType As menmErrType)
+    Private Sub AddConversionError(ByVal strErrorMsg As String, Optional ByVal strID As String = "", Optional ByVal intErrType As menmErrType = menmErrType.intInfoOnly)
         Dim objError As New iclsConversionError
         mblnIssue = True
         objError.ID = strID

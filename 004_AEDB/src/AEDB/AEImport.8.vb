@@ -287,7 +287,7 @@ Partial Public Class AEImport
         objNew.InvoiceMessage1 = objOld.InvoiceMessage1
         objNew.InvoiceMessage2 = objOld.InvoiceMessage2
         objNew.InvoiceMessage3 = objOld.InvoiceMessage3
-        objNew.CompanyLogoScale = Convert.ToInt32(objOld.CompanyLogoScale)
+        objNew.CompanyLogoScale = System.Convert.ToInt32(objOld.CompanyLogoScale)
         objNew.CompanyLogo = objOld.CompanyLogo
         Return objNew
     End Function

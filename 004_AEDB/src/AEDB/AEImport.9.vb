@@ -70,7 +70,7 @@ Partial Public Class AEImport
         objNew.ShowDocumentNumberUsedWarning = ConvertStringToBoolean(objOld.EnableDocUsedWarning)
         'Was set based on country so no longer a preference value.
 
-        objNew.DefaultDate = enmDateTodayOrLastEntered.intLastEntered
+        objNew.DefaultDate = genmDefaultDate.UseLastEnteredDate
         'We'll take the business info province as the default if the code is missing.
         If objOld.CAISProvince = String.Empty Then
             objNew.AgriStabilityProvince = mstrBusinessInfoProvince

@@ -250,7 +250,7 @@ Friend Class clsGXAccountBalance
             If Me.AccountNumberSub = 0 Then
                 Return Me.AccountNumberBase
             Else
-                Return Me.AccountNumberBase & "-" & Format(Me.AccountNumberSub, "00")
+                Return Me.AccountNumberBase & "-" & Strings.Format(Me.AccountNumberSub, "00")
             End If
         End Get
     End Property

@@ -103,63 +103,63 @@ Class clsGXAgriStabilityAcresPlanted
 	''' </summary>
 	Public Function IsValidForInsertUpdateGen() As Boolean
 		If ((Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.RowID,"RowID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.RowID,"RowID","","")
 			Return False
 		End If
 		If ((Len(mstrAgriStabilityAcresPlantedID) <> 0) And (Len(mstrAgriStabilityAcresPlantedID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.AgriStabilityAcresPlantedID,"AgriStabilityAcresPlantedID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.AgriStabilityAcresPlantedID,"AgriStabilityAcresPlantedID","","")
 			Return False
 		End If
 		If ((Len(mstrAgriStabilityCommodityID) <> 0) And (Len(mstrAgriStabilityCommodityID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 			Return False
 		End If
 		' Runs only after the length rule, so the lookup only sees keys of a valid length. An
 		' empty commodity skips the lookup.
 		If (mstrAgriStabilityCommodityID <> String.Empty) Then
 			If (GetAgriStabilityCommodity() Is Nothing) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 				Return False
 			End If
 		End If
 		If ((Len(mstrAccountID) <> 0) And (Len(mstrAccountID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.AccountID,"AccountID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.AccountID,"AccountID","","")
 			Return False
 		End If
 		If (mstrAccountID <> String.Empty) Then
 			Dim lclsAccount As clsGXAccounts = GetAccount()
 			If (lclsAccount Is Nothing) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.AccountID,"AccountID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.AccountID,"AccountID","","")
 				Return False
 			End If
 			' Passes only when TypeCode occurs within "V". So "V" is accepted and any other
 			' non-empty code is rejected.
 			If (InStr("V",lclsAccount.TypeCode) = 0) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_AccountTypeInvalid,menmFields.AccountID,"AccountID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode,menmFields.AccountID,"AccountID","","")
 				Return False
 			End If
 			If (lclsAccount.IsPostable = False) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_AccountNotPostable,menmFields.AccountID,"AccountID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode,menmFields.AccountID,"AccountID","","")
 				Return False
 			End If
 		End If
 		If ((Len(mstrFiscalYearID) <> 0) And (Len(mstrFiscalYearID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' Tested before the lookup because GetFiscalYear returns Nothing for an empty key. Without
 		' this, a missing year would be reported as an invalid reference.
 		If (mstrFiscalYearID = String.Empty) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyZero,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		If (GetFiscalYear() Is Nothing) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' Both bounds are inclusive: 0 and 100000 pass, while -0.001 and 100000.001 fail.
 		If ((mdecAcres < mcdecAcresMinValue) Or (mdecAcres > mcdecAcresMaxValue)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ValueOutOfRange,menmFields.Acres,"Acres",mcdecAcresMinValue.ToString,mcdecAcresMaxValue.ToString)
+			Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid,menmFields.Acres,"Acres",mcdecAcresMinValue.ToString,mcdecAcresMaxValue.ToString)
 			Return False
 		End If
 		Return True
@@ -168,7 +168,7 @@ Class clsGXAgriStabilityAcresPlanted
 	Protected Function IsValidForDeleteGen() As Boolean
 		' Deletion is keyed by AgriStabilityAcresPlantedID, not RowID.
 		If Not (prvGXAgriStabilityAcresPlanted.Exists(mstrAgriStabilityAcresPlantedID)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyInvalid,"","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist,"","","")
 			Return False
 		End If
 		Return True
@@ -278,14 +278,14 @@ Class clsGXAgriStabilityAcresPlanted
 			lclsAcresPlanted = prvGXAgriStabilityAcresPlanted.GetByAccountIDFiscalYearID(mstrAccountID,mstrFiscalYearID)
 			' A match with this record's own RowID is the row being updated, not a duplicate.
 			If ((lclsAcresPlanted Is Nothing = False) AndAlso (lclsAcresPlanted.RowID <> mstrRowID)) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyMustBeUnique,menmFields.AccountID,"AccountID, FiscalYearID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord,menmFields.AccountID,"AccountID, FiscalYearID","","")
 				Return False
 			End If
 		End If
 		If (mstrAgriStabilityCommodityID <> String.Empty) Then
 			lclsAcresPlanted = prvGXAgriStabilityAcresPlanted.GetByAgriStabilityCommodityIDFiscalYearID(mstrAgriStabilityCommodityID,mstrFiscalYearID)
 			If ((lclsAcresPlanted Is Nothing = False) AndAlso (lclsAcresPlanted.RowID <> mstrRowID)) Then
-				Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyMustBeUnique,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID, FiscalYearID","","")
+				Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID, FiscalYearID","","")
 				Return False
 			End If
 		End If

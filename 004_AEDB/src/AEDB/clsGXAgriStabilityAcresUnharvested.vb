@@ -68,39 +68,39 @@ Class clsGXAgriStabilityAcresUnharvested
 	''' </summary>
 	Public Function IsValidForInsertUpdateGen() As Boolean
 		If ((Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.RowID,"RowID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.RowID,"RowID","","")
 			Return False
 		End If
 		If ((Len(mstrAgriStabilityCommodityID) <> 0) And (Len(mstrAgriStabilityCommodityID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 			Return False
 		End If
 		' Empty is reported as missing before the lookup. GetAgriStabilityCommodity returns
 		' Nothing for an empty key, which would otherwise be reported as invalid.
 		If (mstrAgriStabilityCommodityID = String.Empty) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyZero,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 			Return False
 		End If
 		If (GetAgriStabilityCommodity() Is Nothing) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 			Return False
 		End If
 		If ((Len(mstrFiscalYearID) <> 0) And (Len(mstrFiscalYearID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' Same ordering as the commodity: missing is reported before invalid.
 		If (mstrFiscalYearID = String.Empty) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyZero,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		If (GetFiscalYear() Is Nothing) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' Inclusive range, 0 to 100000.
 		If ((mdecAcres < mcdecAcresMinValue) Or (mdecAcres > mcdecAcresMaxValue)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ValueOutOfRange,menmFields.Acres,"Acres",mcdecAcresMinValue.ToString,mcdecAcresMaxValue.ToString)
+			Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid,menmFields.Acres,"Acres",mcdecAcresMinValue.ToString,mcdecAcresMaxValue.ToString)
 			Return False
 		End If
 		Return True
@@ -109,7 +109,7 @@ Class clsGXAgriStabilityAcresUnharvested
 	Protected Function IsValidForDeleteGen() As Boolean
 		' Deleted by the commodity and fiscal year pair rather than RowID.
 		If Not (prvGXAgriStabilityAcresUnharvested.Exists(mstrAgriStabilityCommodityID,mstrFiscalYearID)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyInvalid,"","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist,"","","")
 			Return False
 		End If
 		Return True

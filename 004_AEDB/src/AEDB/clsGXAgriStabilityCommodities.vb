@@ -87,40 +87,40 @@ Class clsGXAgriStabilityCommodities
 	Public Function IsValidForInsertUpdateGen() As Boolean
 		Dim lclsSameDescriptionAndCode As clsGXAgriStabilityCommodities = Nothing
 		If ((Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.RowID,"RowID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.RowID,"RowID","","")
 			Return False
 		End If
 		If ((Len(mstrAgriStabilityCommodityID) <> 0) And (Len(mstrAgriStabilityCommodityID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.AgriStabilityCommodityID,"AgriStabilityCommodityID","","")
 			Return False
 		End If
 		' CommodityType must be one of the values listed under AgriStabilityCommodityType in
 		' mgrGXStatic. Zero passes only if it is listed there.
 		If (mgrGXStatic.StExists(mgrGXStatic.genmIStatic.AgriStabilityCommodityType,mintCommodityType) = False) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_InvalidStaticValue,menmFields.CommodityType,"CommodityType","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits,menmFields.CommodityType,"CommodityType","","")
 			Return False
 		End If
 		If (Len(mstrDescription) > mcintDescriptionMaxLength) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_MaxLength,menmFields.Description,"Description","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField,menmFields.Description,"Description","","")
 			Return False
 		End If
 		If (Len(mstrDescription) < mcintDescriptionMinLength) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_MinLength,menmFields.Description,"Description","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField,menmFields.Description,"Description","","")
 			Return False
 		End If
 		If (Len(mstrAgriStabilityCode) > mcintAgriStabilityCodeMaxLength) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_MaxLength,menmFields.AgriStabilityCode,"AgriStabilityCode","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField,menmFields.AgriStabilityCode,"AgriStabilityCode","","")
 			Return False
 		End If
 		If (Len(mstrAgriStabilityCode) < mcintAgriStabilityCodeMinLength) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_MinLength,menmFields.AgriStabilityCode,"AgriStabilityCode","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField,menmFields.AgriStabilityCode,"AgriStabilityCode","","")
 			Return False
 		End If
 		' Runs after every field rule passes. Type, description and code together must be unique;
 		' a match with this record's RowID is the record itself.
 		lclsSameDescriptionAndCode = prvGXAgriStabilityCommodities.GetByCommodityTypeDescriptionAgriStabilityCode(mintCommodityType,mstrDescription,mstrAgriStabilityCode)
 		If ((lclsSameDescriptionAndCode Is Nothing = False) AndAlso (lclsSameDescriptionAndCode.RowID <> mstrRowID)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyMustBeUnique,menmFields.CommodityType,"CommodityType, Description, AgriStabilityCode","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord,menmFields.CommodityType,"CommodityType, Description, AgriStabilityCode","","")
 			Return False
 		End If
 		Return True
@@ -128,21 +128,21 @@ Class clsGXAgriStabilityCommodities
 
 	Protected Function IsValidForDeleteGen() As Boolean
 		If (prvGXAgriStabilityCommodities.Exists(mstrAgriStabilityCommodityID) = False) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyInvalid,"","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist,"","","")
 			Return False
 		End If
 		' Order only decides which table the error names: transaction details first, then acres
 		' planted, then acres unharvested.
 		If (prvGXTransactionDetails.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyReferenceExists,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails),"","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails),"","")
 			Return False
 		End If
 		If (prvGXAgriStabilityAcresPlanted.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyReferenceExists,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted),"","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted),"","")
 			Return False
 		End If
 		If (prvGXAgriStabilityAcresUnharvested.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyReferenceExists,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested),"","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable,menmFields.AgriStabilityCommodityID,mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested),"","")
 			Return False
 		End If
 		Return True
@@ -169,6 +169,11 @@ Class clsGXAgriStabilityCommodities
 		mintCommodityType = intCommodityType
 		mstrDescription = strDescription
 		mstrAgriStabilityCode = strAgriStabilityCode
+	End Sub
+
+	''' <summary>A commodity with no AgriStability code (the Ontario perishables list).</summary>
+	Public Sub New(ByVal intCommodityType As Integer, ByVal strDescription As String)
+		Me.New(intCommodityType, strDescription, "")
 	End Sub
 
 	Public Sub New()
@@ -230,7 +235,7 @@ Class clsGXAgriStabilityCommodities
 			lintNum = prvGXAgriStabilityCommodities.GetCountByTypeDescriptionAndCodeExcludeID(CommodityType,Description,AgriStabilityCode,AgriStabilityCommodityID)
 		End If
 		If (lintNum > 0) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_CommodityTypeDescriptionIsNotUnique,menmFields.Description,"","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord,menmFields.Description,"","","")
 			Return False
 		End If
 		Return True

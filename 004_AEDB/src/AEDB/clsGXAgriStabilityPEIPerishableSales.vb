@@ -61,41 +61,41 @@ Class clsGXAgriStabilityPEIPerishableSales
 
 	Public Function IsValidForInsertUpdateGen() As Boolean
 		If ((Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.RowID,"RowID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.RowID,"RowID","","")
 			Return False
 		End If
 		If ((Len(mstrTransactionDetailID) <> 0) And (Len(mstrTransactionDetailID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.TransactionDetailID,"TransactionDetailID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.TransactionDetailID,"TransactionDetailID","","")
 			Return False
 		End If
 		' Required. Empty is reported as missing before the lookup, which would return Nothing and
 		' be reported as invalid.
 		If (mstrTransactionDetailID = String.Empty) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyZero,menmFields.TransactionDetailID,"TransactionDetailID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired,menmFields.TransactionDetailID,"TransactionDetailID","","")
 			Return False
 		End If
 		If (GetTransactionDetail() Is Nothing) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.TransactionDetailID,"TransactionDetailID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.TransactionDetailID,"TransactionDetailID","","")
 			Return False
 		End If
 		If ((Len(mstrFiscalYearID) <> 0) And (Len(mstrFiscalYearID) <> 36)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_SpecificLength,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' Same ordering as the transaction detail: missing is reported before invalid.
 		If (mstrFiscalYearID = String.Empty) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyZero,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		If (GetFiscalYear() Is Nothing) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_ForeignKeyInvalid,menmFields.FiscalYearID,"FiscalYearID","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing,menmFields.FiscalYearID,"FiscalYearID","","")
 			Return False
 		End If
 		' A Date left unset is Date.MinValue, which fails this check, so PaymentDate must be
 		' assigned before insert or update. Only a lower bound is enforced, and the time of day is
 		' kept as given.
 		If (mdtmPaymentDate < New Date(1900, 1, 1)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_DateOutOfRange,menmFields.PaymentDate,"PaymentDate","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow,menmFields.PaymentDate,"PaymentDate","","")
 			Return False
 		End If
 		Return True
@@ -104,7 +104,7 @@ Class clsGXAgriStabilityPEIPerishableSales
 	Protected Function IsValidForDeleteGen() As Boolean
 		' Looked up by TransactionDetailID, not RowID.
 		If Not (prvGXAgriStabilityPEIPerishableSales.Exists(mstrTransactionDetailID)) Then
-			Call glbError.SetError(glbErrorEnum.gc_eenmError_KeyInvalid,"","","")
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist,"","","")
 			Return False
 		End If
 		Return True

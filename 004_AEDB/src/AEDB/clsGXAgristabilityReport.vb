@@ -16,7 +16,7 @@ Friend Class clsGXAgristabilityReport
         Get
             ' Capital assets always group by commodity ID, even when it is empty. Other rows fall
             ' back to AccountID when the commodity ID is Nothing or empty.
-            If CommodityType = ListCommodityType.ilctCapitalAsset Then
+            If CommodityType = 2 Then
                 Return AgristabilityCommodityID
             ElseIf AgristabilityCommodityID Is Nothing OrElse AgristabilityCommodityID = "" Then
                 Return AccountID

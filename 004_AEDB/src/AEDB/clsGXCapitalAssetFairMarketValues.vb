@@ -90,19 +90,19 @@ Friend Class clsGXCapitalAssetFairMarketValues
 
         'validate rowid
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         'validate year
         If (mintYear < mcintYearMinValue) Or (mintYear > mcintYearMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.Year, "Year", mcintYearMinValue.ToString, mcintYearMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Year, "Year", mcintYearMinValue.ToString, mcintYearMaxValue.ToString)
             Return False
         End If
 
         'validate month
         If (mintMonth < mcintMonthMinValue) Or (mintMonth > mcintMonthMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.Month, "Month", mcintMonthMinValue.ToString, mcintMonthMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Month, "Month", mcintMonthMinValue.ToString, mcintMonthMaxValue.ToString)
             Return False
         End If
 
@@ -110,19 +110,19 @@ Friend Class clsGXCapitalAssetFairMarketValues
         If (Len(mstrCapitalAssetID) <> 0) And (Len(mstrCapitalAssetID) <> 36) Then
             ' The length test runs first, so only an empty or 36-character ID reaches the empty
             ' test and the lookup. An empty ID gets XX3033, not the not-found XX3018.
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         ElseIf mstrCapitalAssetID = String.Empty Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3033, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         ElseIf GetCapitalAsset() Is Nothing Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3018, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         End If
 
         'validate totalvalue
         If (mdecTotalValue < mcdecTotalValueMinValue) Or (mdecTotalValue > mcdecTotalValueMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
             Return False
         End If
 
@@ -134,7 +134,7 @@ Friend Class clsGXCapitalAssetFairMarketValues
 
         ' Exists is keyed on the same year, month and asset ID that GetListKey joins.
         If prvGXCapitalAssetFairMarketValues.Exists(mintYear, mintMonth, mstrCapitalAssetID) = False Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3017, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

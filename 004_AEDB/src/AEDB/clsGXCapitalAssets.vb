@@ -294,14 +294,14 @@ Friend Class clsGXCapitalAssets
 
         'validate rowid
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         'validate capitalassetid
         If (Len(mstrCapitalAssetID) <> 0) And (Len(mstrCapitalAssetID) <> 36) Then
             ' An empty asset ID passes here; the ID need only be empty or exactly 36 characters.
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         End If
 
@@ -309,104 +309,104 @@ Friend Class clsGXCapitalAssets
         If (Len(mstrCCAScheduleID) <> 0) And (Len(mstrCCAScheduleID) <> 36) Then
             ' The length test runs first, so only an empty or 36-character ID reaches the empty
             ' test and the lookup. An empty schedule ID gets XX3033, not the not-found XX3018.
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
             Return False
         ElseIf mstrCCAScheduleID = String.Empty Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3033, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
             Return False
         ElseIf GetCCASchedule() Is Nothing Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3018, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
             Return False
         End If
 
         'validate description
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3014, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
         ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4751, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         'validate serialnumber
         If Len(mstrSerialNumber) > mcintSerialNumberMaxLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3014, menmFields.SerialNumber, "SerialNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.SerialNumber, "SerialNumber", "", "")
             Return False
         ElseIf Len(mstrSerialNumber) < mcintSerialNumberMinLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4751, menmFields.SerialNumber, "SerialNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.SerialNumber, "SerialNumber", "", "")
             Return False
         End If
 
         'validate purchasedate
         If mdtmPurchaseDate < #1/1/1900# Then
             ' The bound itself passes, and any earlier date fails, including the unset default.
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3362, menmFields.PurchaseDate, "PurchaseDate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.PurchaseDate, "PurchaseDate", "", "")
             Return False
         End If
 
         'validate originalcost
         If (mdecOriginalCost < mcdecOriginalCostMinValue) Or (mdecOriginalCost > mcdecOriginalCostMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.OriginalCost, "OriginalCost", mcdecOriginalCostMinValue.ToString, mcdecOriginalCostMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.OriginalCost, "OriginalCost", mcdecOriginalCostMinValue.ToString, mcdecOriginalCostMaxValue.ToString)
             Return False
         End If
 
         'validate adjustedcost
         If (mdecAdjustedCost < mcdecAdjustedCostMinValue) Or (mdecAdjustedCost > mcdecAdjustedCostMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.AdjustedCost, "AdjustedCost", mcdecAdjustedCostMinValue.ToString, mcdecAdjustedCostMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.AdjustedCost, "AdjustedCost", mcdecAdjustedCostMinValue.ToString, mcdecAdjustedCostMaxValue.ToString)
             Return False
         End If
 
         'validate gstpaid
         If (mdecGSTPaid < mcdecGSTPaidMinValue) Or (mdecGSTPaid > mcdecGSTPaidMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.GSTPaid, "GSTPaid", mcdecGSTPaidMinValue.ToString, mcdecGSTPaidMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.GSTPaid, "GSTPaid", mcdecGSTPaidMinValue.ToString, mcdecGSTPaidMaxValue.ToString)
             Return False
         End If
 
         'validate screenpst
         If (mdecScreenPSTAmount < mcdecScreenPSTAmountMinValue) Or (mdecScreenPSTAmount > mcdecScreenPSTAmountMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
             Return False
         End If
 
         'validate pstpaid
         If (mdecPSTPaid < mcdecPSTPaidMinValue) Or (mdecPSTPaid > mcdecPSTPaidMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.PSTPaid, "PSTPaid", mcdecPSTPaidMinValue.ToString, mcdecPSTPaidMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.PSTPaid, "PSTPaid", mcdecPSTPaidMinValue.ToString, mcdecPSTPaidMaxValue.ToString)
             Return False
         End If
 
         'validate assetlife
         If (mintAssetLife < mcintAssetLifeMinValue) Or (mintAssetLife > mcintAssetLifeMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.AssetLife, "AssetLife", mcintAssetLifeMinValue.ToString, mcintAssetLifeMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.AssetLife, "AssetLife", mcintAssetLifeMinValue.ToString, mcintAssetLifeMaxValue.ToString)
             Return False
         End If
 
         'validate salvagevalue
         If (mdecSalvageValue < mcdecSalvageValueMinValue) Or (mdecSalvageValue > mcdecSalvageValueMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.SalvageValue, "SalvageValue", mcdecSalvageValueMinValue.ToString, mcdecSalvageValueMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.SalvageValue, "SalvageValue", mcdecSalvageValueMinValue.ToString, mcdecSalvageValueMaxValue.ToString)
             Return False
         End If
 
         'validate managementdeprrate
         If (mdecManagementDepreciationRate < mcdecManagementDepreciationRateMinValue) Or (mdecManagementDepreciationRate > mcdecManagementDepreciationRateMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.ManagementDepreciationRate, "ManagementDepreciationRate", mcdecManagementDepreciationRateMinValue.ToString, mcdecManagementDepreciationRateMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.ManagementDepreciationRate, "ManagementDepreciationRate", mcdecManagementDepreciationRateMinValue.ToString, mcdecManagementDepreciationRateMaxValue.ToString)
             Return False
         End If
 
         'validate netbookvalue
         If (mdecNetBookValue < mcdecNetBookValueMinValue) Or (mdecNetBookValue > mcdecNetBookValueMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.NetBookValue, "NetBookValue", mcdecNetBookValueMinValue.ToString, mcdecNetBookValueMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.NetBookValue, "NetBookValue", mcdecNetBookValueMinValue.ToString, mcdecNetBookValueMaxValue.ToString)
             Return False
         End If
 
         'validate businesspercent
         If (mdecBusinessPercent < mcdecBusinessPercentMinValue) Or (mdecBusinessPercent > mcdecBusinessPercentMaxValue) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4752, menmFields.BusinessPercent, "BusinessPercent", mcdecBusinessPercentMinValue.ToString, mcdecBusinessPercentMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.BusinessPercent, "BusinessPercent", mcdecBusinessPercentMinValue.ToString, mcdecBusinessPercentMaxValue.ToString)
             Return False
         End If
 
         'validate personaldrawingaccount
         If (Len(mstrPersonalDrawingAccountID) <> 0) And (Len(mstrPersonalDrawingAccountID) <> 36) Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4754, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
             Return False
         ElseIf mstrPersonalDrawingAccountID <> String.Empty Then
             ' The drawing account is optional, and an empty ID skips the lookup. A set ID must
@@ -414,23 +414,23 @@ Friend Class clsGXCapitalAssets
             ' be postable, checked in that order.
             Dim l_GXAccount As clsGXAccounts = GetPersonalDrawingAccount()
             If l_GXAccount Is Nothing Then
-                glbError.SetError(AEDB.EnumAEDBErrors.XX3018, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
                 Return False
             ElseIf (InStr("D", l_GXAccount.TypeCode) = 0) Then
-                glbError.SetError(AEDB.EnumAEDBErrors.XX4765, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
                 Return False
             ElseIf l_GXAccount.IsPostable = False Then
-                glbError.SetError(AEDB.EnumAEDBErrors.XX4764, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.PersonalDrawingAccountID, "PersonalDrawingAccountID", "", "")
                 Return False
             End If
         End If
 
         'validate tag
         If Len(mstrTag) > mcintTagMaxLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3014, menmFields.Tag, "Tag", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Tag, "Tag", "", "")
             Return False
         ElseIf Len(mstrTag) < mcintTagMinLength Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX4751, menmFields.Tag, "Tag", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Tag, "Tag", "", "")
             Return False
         End If
 
@@ -443,20 +443,20 @@ Friend Class clsGXCapitalAssets
         ' Existence is checked first, so a missing asset reports XX3017 rather than a reference
         ' count.
         If prvGXCapitalAssets.Exists(mstrCapitalAssetID) = False Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3017, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         ' Deletion is refused while any transaction detail still references this asset. The error
         ' names the blocking table through GetTableNameDescription.
         If prvGXTransactionDetails.CountByCapitalAssetID(mstrCapitalAssetID) > 0 Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3016, menmFields.CapitalAssetID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CapitalAssetID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
 
         ' Fair market value rows also block deletion, so they must be removed before the asset.
         If prvGXCapitalAssetFairMarketValues.CountByCapitalAssetID(mstrCapitalAssetID) > 0 Then
-            glbError.SetError(AEDB.EnumAEDBErrors.XX3016, menmFields.CapitalAssetID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CapitalAssetFairMarketValues), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CapitalAssetID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CapitalAssetFairMarketValues), "", "")
             Return False
         End If
 
@@ -565,13 +565,13 @@ Friend Class clsGXCapitalAssets
         ' uses the stored two-place value.
         If Me.mdecBusinessPercent < 100 AndAlso Me.mstrPersonalDrawingAccountID.Length = 0 Then
 
-            glbError.SetError(AEDB.EnumAEDBErrors.XX5426, menmFields.BusinessPercent, "", "", "") ' When BusinessPercent is less than 100%, you MUST include a Personal Drawing Account.
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaBusPercentPersDraw, menmFields.BusinessPercent, "", "", "") ' When BusinessPercent is less than 100%, you MUST include a Personal Drawing Account.
 
             Return False
 
         ElseIf Me.mdecBusinessPercent = 0 Then
 
-            glbError.SetError(AEDB.EnumAEDBErrors.XX2993, menmFields.BusinessPercent, "", "", "")  'BusinessPercent cannot be 0.  Change this to 100
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaBusPercent, menmFields.BusinessPercent, "", "", "")  'BusinessPercent cannot be 0.  Change this to 100
 
             Return False
 

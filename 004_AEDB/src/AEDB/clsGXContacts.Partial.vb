@@ -159,167 +159,167 @@ Partial Friend Class clsGXContacts
         '' Perform verifications for NULL data or empty values based on the field type and field 
         '' constraints (nullable/not-nullable).
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(MsgEnum.IncorrectStringLength, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If Len(mstrContactID) <> 0 And Len(mstrContactID) <> 36 Then
-            glbError.SetError(MsgEnum.IncorrectStringLength, menmFields.ContactID, "ContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ContactID, "ContactID", "", "")
             Return False
         End If
 
         If Len(mstrFirstName) > mcintFirstNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.FirstName, "FirstName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.FirstName, "FirstName", "", "")
             Return False
         End If
         ' Each minimum is checked after its maximum, so an over-long value always reports
         ' FieldTooLong. A minimum of 0 never triggers.
         If Len(mstrFirstName) < mcintFirstNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.FirstName, "FirstName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.FirstName, "FirstName", "", "")
             Return False
         End If
 
         If Len(mstrLastName) > mcintLastNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.LastName, "LastName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.LastName, "LastName", "", "")
             Return False
         End If
         If Len(mstrLastName) < mcintLastNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.LastName, "LastName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.LastName, "LastName", "", "")
             Return False
         End If
 
         If Len(mstrCompanyName) > mcintCompanyNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.CompanyName, "CompanyName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.CompanyName, "CompanyName", "", "")
             Return False
         End If
         If Len(mstrCompanyName) < mcintCompanyNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.CompanyName, "CompanyName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.CompanyName, "CompanyName", "", "")
             Return False
         End If
 
         If Len(mstrGeneralDisplayName) > mcintGeneralDisplayNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
             Return False
         End If
         ' The minimum of 1 rejects an empty display name here too. Through IsValidForInsert,
         ' CheckRequired has already rejected it with its own message before this point.
         If Len(mstrGeneralDisplayName) < mcintGeneralDisplayNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
             Return False
         End If
 
         If Len(mstrChequeDisplayName) > mcintChequeDisplayNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.ChequeDisplayName, "ChequeDisplayName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ChequeDisplayName, "ChequeDisplayName", "", "")
             Return False
         End If
         If Len(mstrChequeDisplayName) < mcintChequeDisplayNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.ChequeDisplayName, "ChequeDisplayName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ChequeDisplayName, "ChequeDisplayName", "", "")
             Return False
         End If
 
         If Len(mstrAddress1) > mcintAddress1MaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.Address1, "Address1", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Address1, "Address1", "", "")
             Return False
         End If
         If Len(mstrAddress1) < mcintAddress1MinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.Address1, "Address1", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Address1, "Address1", "", "")
             Return False
         End If
 
         If Len(mstrAddress2) > mcintAddress2MaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.Address2, "Address2", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Address2, "Address2", "", "")
             Return False
         End If
         If Len(mstrAddress2) < mcintAddress2MinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.Address2, "Address2", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Address2, "Address2", "", "")
             Return False
         End If
 
         If Len(mstrCity) > mcintCityMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.City, "City", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.City, "City", "", "")
             Return False
         End If
         If Len(mstrCity) < mcintCityMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.City, "City", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.City, "City", "", "")
             Return False
         End If
 
         If Len(mstrProvince) > mcintProvinceMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.Province, "Province", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Province, "Province", "", "")
             Return False
         End If
         If Len(mstrProvince) < mcintProvinceMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.Province, "Province", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Province, "Province", "", "")
             Return False
         End If
 
         If Len(mstrPostalCode) > mcintPostalCodeMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.PostalCode, "PostalCode", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.PostalCode, "PostalCode", "", "")
             Return False
         End If
         If Len(mstrPostalCode) < mcintPostalCodeMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.PostalCode, "PostalCode", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.PostalCode, "PostalCode", "", "")
             Return False
         End If
 
         If Len(mstrPhoneNumber) > mcintPhoneNumberMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.PhoneNumber, "PhoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.PhoneNumber, "PhoneNumber", "", "")
             Return False
         End If
         If Len(mstrPhoneNumber) < mcintPhoneNumberMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.PhoneNumber, "PhoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.PhoneNumber, "PhoneNumber", "", "")
             Return False
         End If
 
         If Len(mstrCellPhoneNumber) > mcintCellPhoneNumberMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.CellPhoneNumber, "CellPhoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.CellPhoneNumber, "CellPhoneNumber", "", "")
             Return False
         End If
         If Len(mstrCellPhoneNumber) < mcintCellPhoneNumberMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.CellPhoneNumber, "CellPhoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.CellPhoneNumber, "CellPhoneNumber", "", "")
             Return False
         End If
 
         If Len(mstrFaxNumber) > mcintFaxNumberMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.FaxNumber, "FaxNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.FaxNumber, "FaxNumber", "", "")
             Return False
         End If
         If Len(mstrFaxNumber) < mcintFaxNumberMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.FaxNumber, "FaxNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.FaxNumber, "FaxNumber", "", "")
             Return False
         End If
 
         If Len(mstrEMail) > mcintEMailMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.EMail, "EMail", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.EMail, "EMail", "", "")
             Return False
         End If
         If Len(mstrEMail) < mcintEMailMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.EMail, "EMail", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.EMail, "EMail", "", "")
             Return False
         End If
 
         If Len(mstrContactName) > mcintContactNameMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.ContactName, "ContactName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactName, "ContactName", "", "")
             Return False
         End If
         If Len(mstrContactName) < mcintContactNameMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.ContactName, "ContactName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactName, "ContactName", "", "")
             Return False
         End If
 
         If Len(mstrNotes) > mcintNotesMaxLength Then
-            glbError.SetError(MsgEnum.FieldTooLong, menmFields.Notes, "Notes", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Notes, "Notes", "", "")
             Return False
         End If
         If Len(mstrNotes) < mcintNotesMinLength Then
-            glbError.SetError(MsgEnum.FieldTooShort, menmFields.Notes, "Notes", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Notes, "Notes", "", "")
             Return False
         End If
 
         ' Bounds are inclusive: 0 and 99,999,999.99 pass, while -0.01 and 100,000,000 fail.
         ' Decimal.ToString formats the bounds for the message in the current culture.
         If mdecCreditLimit < mcdecCreditLimitMinValue Or mdecCreditLimit > mcdecCreditLimitMaxValue Then
-            Call glbError.SetError(MsgEnum.InvalidValueRange, menmFields.CreditLimit, "CreditLimit", _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.CreditLimit, "CreditLimit", _
                            mcdecCreditLimitMinValue.ToString, mcdecCreditLimitMaxValue.ToString)
             Return False
         End If
@@ -330,7 +330,7 @@ Partial Friend Class clsGXContacts
             ' VB date literals are always month/day/year, so this is 1 January 1900 in every
             ' culture. A date equal to the empty constant skips this test entirely.
             If mdtmLastReceivablesStatementDate < #1/1/1900# Then
-                glbError.SetError(MsgEnum.InvalidDateValueMinimum, menmFields.LastReceivablesStatementDate, "LastReceivablesStatementDate", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.LastReceivablesStatementDate, "LastReceivablesStatementDate", "", "")
                 Return False
             End If
 
@@ -347,7 +347,7 @@ Partial Friend Class clsGXContacts
         ' The RowID comparison lets a record match itself. A new object has an empty RowID, so any
         ' existing record with the same display name counts as a duplicate.
         If Not objContact Is Nothing AndAlso objContact.RowID <> mstrRowID Then
-            glbError.SetError(MsgEnum.DuplicateKeys, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.GeneralDisplayName, "GeneralDisplayName", "", "")
             Return False
         End If
 
@@ -358,7 +358,7 @@ Partial Friend Class clsGXContacts
         ' name is allowed. The error is raised against CompanyName with the combined list as its
         ' label, and IsValidForInsert passes DuplicateMultipleKeys through unchanged.
         If Not objContact Is Nothing AndAlso objContact.RowID <> mstrRowID Then
-            glbError.SetError(MsgEnum.DuplicateMultipleKeys, menmFields.CompanyName, "CompanyName, FirstName, LastName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti, menmFields.CompanyName, "CompanyName, FirstName, LastName", "", "")
             Return False
         End If
 
@@ -376,7 +376,7 @@ Partial Friend Class clsGXContacts
 
         '' Validate if the record do not exists in the database.
         If Not prvGXContacts.Exists(Me.mstrContactID) Then
-            glbError.SetError(MsgEnum.RecordNotFound, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
@@ -385,7 +385,7 @@ Partial Friend Class clsGXContacts
         If prvGXTransactionDetails.CountByContactID(mstrContactID) > 0 Then
             ' Any count above zero blocks deletion. Every lookup in this method uses ContactID,
             ' never RowID.
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
@@ -393,21 +393,21 @@ Partial Friend Class clsGXContacts
         '' Validate this record in PayrollSettings table.
         '' Is this record currently used as WCB Remittance Payable?
         If prvGXPayrollSettings.CountByWCBRemittanceContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayrollSettings), "", "")
             Return False
         End If
 
         '' Is this record currently used as Quebec Remittance Payable?
         If prvGXPayrollSettings.CountByQuebecRemittanceContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayrollSettings), "", "")
             Return False
         End If
 
         '' Is this record currently used as CRA Remittance Payable?
         If prvGXPayrollSettings.CountByCRARemittanceContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayrollSettings), "", "")
             Return False
         End If
@@ -415,7 +415,7 @@ Partial Friend Class clsGXContacts
         '' Validate this record in Transactions table.
         '' Is this record currently used as PSA Remittance Payable?
         If prvGXTransactions.CountByPSAContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Transactions), "", "")
             Return False
         End If
@@ -423,35 +423,35 @@ Partial Friend Class clsGXContacts
         '' Validate this record in Preferences table.
         '' Is this record currently used as POS Cash Contact?
         If prvGXPreferences.CountByPOSCashContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Preferences), "", "")
             Return False
         End If
 
         '' Is this record currently used as Tax PST Payable Contact?
         If prvGXPreferences.CountByPSTPayableContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Preferences), "", "")
             Return False
         End If
 
         '' Is this record currently used as Tax PST Receivable Contact?
         If prvGXPreferences.CountByPSTReceivableContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Preferences), "", "")
             Return False
         End If
 
         '' Is this record currently used as Tax GST Payable Contact?
         If prvGXPreferences.CountByGSTPayableContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Preferences), "", "")
             Return False
         End If
 
         '' Is this record currently used as Tax GST Receivable Contact?
         If prvGXPreferences.CountByGSTReceivableContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Preferences), "", "")
             Return False
         End If
@@ -459,7 +459,7 @@ Partial Friend Class clsGXContacts
         '' Validate this record in FMPROImportSaleSettings
         '' Is this record currently used as Contact?
         If prvGXFMPROImportSaleSettings.CountByContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.FMPROImportSaleSettings), "", "")
             Return False
         End If
@@ -467,14 +467,14 @@ Partial Friend Class clsGXContacts
         '' Validate this record in MemorizedTransactions table.
         '' Is this record currently used as PSA Remittance Payable?
         If prvGXMemorizedTransactions.CountByPSAContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.MemorizedTransactions), "", "")
             Return False
         End If
 
         '' Is this record currently used as Contact in Memorized Transactions?
         If prvGXMemorizedTransactions.CountByContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.MemorizedTransactions), "", "")
             Return False
         End If
@@ -482,7 +482,7 @@ Partial Friend Class clsGXContacts
         '' Validate this record in MemorizedTransactionDetails table.
         '' Is this record currently used as Contact in Memorized Transaction Details?
         If prvGXMemorizedTransactionDetails.CountByContactID(mstrContactID) > 0 Then
-            glbError.SetError(MsgEnum.DeleteRecordNotAllowed, clsGXContacts.menmFields.ContactID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXContacts.menmFields.ContactID, _
                               mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.MemorizedTransactionDetails), "", "")
             Return False
         End If
@@ -522,17 +522,17 @@ Partial Friend Class clsGXContacts
         ' with no LastName and no CompanyName fails, while a CompanyName alone passes.
         If (Me.FirstName = String.Empty Or Me.LastName = String.Empty) And _
            (Me.CompanyName = String.Empty) Then
-            glbError.SetError(MsgEnum.NameRequired, menmFields.FirstName, "", "", "")
+            glbError.SetError(utlMsgBase.Contacts.NameRequired, menmFields.FirstName, "", "", "")
             Return False
         End If
 
         If Me.GeneralDisplayName = String.Empty Then
-            glbError.SetError(MsgEnum.GeneralDisplayNameRequired, menmFields.GeneralDisplayName, "", "", "")
+            glbError.SetError(utlMsgBase.Contacts.GeneralDisplayNameRequired, menmFields.GeneralDisplayName, "", "", "")
             Return False
         End If
 
         If Me.ChequeDisplayName = String.Empty Then
-            glbError.SetError(MsgEnum.ChequeDisplayNameRequired, menmFields.ChequeDisplayName, "", "", "")
+            glbError.SetError(utlMsgBase.Contacts.ChequeDisplayNameRequired, menmFields.ChequeDisplayName, "", "", "")
             Return False
         End If
 
@@ -548,7 +548,7 @@ Partial Friend Class clsGXContacts
         ' Only the lower bound is checked here. A value above 99,999,999.99 is caught later by
         ' IsValidForInsertUpdateGen with InvalidValueRange.
         If Me.CreditLimit < 0 Then
-            glbError.SetError(MsgEnum.CreditLimitValueInvalid, menmFields.LastName, "", "", "")
+            glbError.SetError(utlMsgBase.Accounts.ErCdNegativeCreditLimit, menmFields.LastName, "", "", "")
             Return False
         End If
 

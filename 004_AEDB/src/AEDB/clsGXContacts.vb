@@ -528,11 +528,11 @@ Partial Friend Class clsGXContacts
             ' set.
             Select Case glbError.ErrorCode
                 'Duplicate Keys
-                Case MsgEnum.DuplicateKeys
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                     If glbError.ErrorField = clsGXContacts.menmFields.CompanyName Then
-                        glbError.SetError(MsgEnum.DupCompanyName, "", "", "")
+                        glbError.SetError(utlMsgBase.Contacts.DuplicateName, "", "", "")
                     ElseIf glbError.ErrorField = clsGXContacts.menmFields.GeneralDisplayName Then
-                        glbError.SetError(MsgEnum.DupGeneralDisplayName, "", "", "")
+                        glbError.SetError(utlMsgBase.Contacts.DuplicateGeneralDisplayName, "", "", "")
                     End If
             End Select
             Return False
@@ -579,9 +579,9 @@ Partial Friend Class clsGXContacts
     Public Function GeneralDisplayNameARAP(ByVal strType As String) As String
         Select Case strType
             Case "G", "H"
-                Return utlMsg.GetString(ResEnum.msg_GENDSP_AR, "", "", "") & " " & GeneralDisplayName
+                Return utlMsg.GetString(utlMsgBase.Contacts.AR, "", "", "") & " " & GeneralDisplayName
             Case "X", "Y"
-                Return utlMsg.GetString(ResEnum.msg_GENDSP_AP, "", "", "") & " " & GeneralDisplayName
+                Return utlMsg.GetString(utlMsgBase.Contacts.AP, "", "", "") & " " & GeneralDisplayName
             Case Else
                 Return GeneralDisplayName
         End Select

@@ -175,170 +175,170 @@ Friend Class clsGXDeductions
 		Dim objGXAccounts As clsGXAccounts
 		'Check for a null reference value
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.RowID, "RowID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
 			Return False
 		End If
 		'Check for a null reference value
 		If (Len(mstrDeductionID) <> 0) And (Len(mstrDeductionID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.DeductionID, "DeductionID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.DeductionID, "DeductionID")
 			Return False
 		End If
 		If Len(mstrDescription) > mcintDescriptionMaxLength Then
 			'Length is greater than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooLong, menmFields.Description, "Description")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description")
 			Return False
 		End If
 		' Validate normally rejects a blank description first with its own error code, so this
 		' check is reached only when this method is called directly.
 		If Len(mstrDescription) < 1 Then
 			'Length is less than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooShort, menmFields.Description, "Description")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description")
 			Return False
 		End If
 		If Len(mstrT4Box) > mcintT4BoxMaxLength Then
 			'Length is greater than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooLong, menmFields.T4Box, "T4Box")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.T4Box, "T4Box")
 			Return False
 		End If
 		If Len(mstrT4Box) < mcintT4BoxMinLength Then
 			'Length is less than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooShort, menmFields.T4Box, "T4Box")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.T4Box, "T4Box")
 			Return False
 		End If
 		If Len(mstrRL1Box) > mcintRL1BoxMaxLength Then
 			'Length is greater than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooLong, menmFields.RL1Box, "RL1Box")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.RL1Box, "RL1Box")
 			Return False
 		End If
 		If Len(mstrRL1Box) < mcintRL1BoxMinLength Then
 			'Length is less than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooShort, menmFields.RL1Box, "RL1Box")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.RL1Box, "RL1Box")
 			Return False
 		End If
 		' DeductionType must be one of the CRASource static values.
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.CRASource, mstrDeductionType) = False Then
 			'Not in static type enumeration
-			glbError.SetError(glbErrNum.errNotInStaticTypes, menmFields.DeductionType, "DeductionType")
+			glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.DeductionType, "DeductionType")
 			Return False
 		End If
 		If Len(mstrTag) > mcintTagMaxLength Then
 			'Length is greater than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooLong, menmFields.Tag, "Tag")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Tag, "Tag")
 			Return False
 		End If
 		If Len(mstrTag) < mcintTagMinLength Then
 			'Length is less than the field length
-			glbError.SetError(glbErrNum.errFieldLengthTooShort, menmFields.Tag, "Tag")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Tag, "Tag")
 			Return False
 		End If
 		' The range is inclusive at both ends. 0 and 99999999.99 are accepted, but a stored
 		' 99999999.9950 fails.
 		If (mdecMaxAnnualContribution < mcdecMaxAnnualContributionMinValue) Or (mdecMaxAnnualContribution > mcdecMaxAnnualContributionMaxValue) Then
 			'Value out of range
-			glbError.SetError(glbErrNum.errFieldOutOfRange, menmFields.MaxAnnualContribution, "MaxAnnualContribution", CStr(mcdecMaxAnnualContributionMinValue), CStr(mcdecMaxAnnualContributionMaxValue))
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.MaxAnnualContribution, "MaxAnnualContribution", CStr(mcdecMaxAnnualContributionMinValue), CStr(mcdecMaxAnnualContributionMaxValue))
 			Return False
 		End If
 		If (mdecEmployerShareRate < mcdecEmployerShareRateMinValue) Or (mdecEmployerShareRate > mcdecEmployerShareRateMaxValue) Then
 			'Value out of range
-			glbError.SetError(glbErrNum.errFieldOutOfRange, menmFields.EmployerShareRate, "EmployerShareRate", CStr(mcdecEmployerShareRateMinValue), CStr(mcdecEmployerShareRateMaxValue))
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.EmployerShareRate, "EmployerShareRate", CStr(mcdecEmployerShareRateMinValue), CStr(mcdecEmployerShareRateMaxValue))
 			Return False
 		End If
 		'Check for a null reference value
 		If (Len(mstrEmployerShareExpenseAccountID) <> 0) And (Len(mstrEmployerShareExpenseAccountID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.EmployerShareExpenseAccountID, "EmployerShareExpenseAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.EmployerShareExpenseAccountID, "EmployerShareExpenseAccountID")
 			Return False
 		End If
 		'Validate existence of the parent when a non-null value is present
 		If mstrEmployerShareExpenseAccountID <> String.Empty Then
 			objGXAccounts = GetEmployerShareExpenseAccount()
 			If objGXAccounts Is Nothing Then
-				glbError.SetError(glbErrNum.errParentNotFound _
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 					, menmFields.EmployerShareExpenseAccountID, "EmployerShareExpenseAccountID")
 				Return False
 			End If
 			' InStr searches "E" for TypeCode, so only a type code contained in that string
 			' passes. Adding letters to the string widens the accepted account types.
 			If InStr("E", objGXAccounts.TypeCode) = 0 Then
-				glbError.SetError(glbErrNum.errInvalidAccountType _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode _
 					, menmFields.EmployerShareExpenseAccountID, "EmployerShareExpenseAccountID")
 				Return False
 			End If
 			If Not objGXAccounts.IsPostable Then
-				glbError.SetError(glbErrNum.errAccountNotPostable _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode _
 					, menmFields.EmployerShareExpenseAccountID, "EmployerShareExpenseAccountID")
 				Return False
 			End If
 		End If
 		'Check for a null reference value
 		If (Len(mstrLiabilityAccountID) <> 0) And (Len(mstrLiabilityAccountID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.LiabilityAccountID, "LiabilityAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.LiabilityAccountID, "LiabilityAccountID")
 			Return False
 		End If
 		'Validate existence of the parent when a non-null value is present
 		If mstrLiabilityAccountID <> String.Empty Then
 			objGXAccounts = GetLiabilityAccount()
 			If objGXAccounts Is Nothing Then
-				glbError.SetError(glbErrNum.errParentNotFound _
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 					, menmFields.LiabilityAccountID, "LiabilityAccountID")
 				Return False
 			End If
 			If InStr("L", objGXAccounts.TypeCode) = 0 Then
-				glbError.SetError(glbErrNum.errInvalidAccountType _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode _
 					, menmFields.LiabilityAccountID, "LiabilityAccountID")
 				Return False
 			End If
 			' The liability account is tested with IsUserPostable, while the other three accounts
 			' use IsPostable.
 			If Not objGXAccounts.IsUserPostable Then
-				glbError.SetError(glbErrNum.errAccountNotPostable _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode _
 					, menmFields.LiabilityAccountID, "LiabilityAccountID")
 				Return False
 			End If
 		End If
 		'Check for a null reference value
 		If (Len(mstrExpenseAccountID) <> 0) And (Len(mstrExpenseAccountID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.ExpenseAccountID, "ExpenseAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ExpenseAccountID, "ExpenseAccountID")
 			Return False
 		End If
 		'Validate existence of the parent when a non-null value is present
 		If mstrExpenseAccountID <> String.Empty Then
 			objGXAccounts = GetExpenseAccount()
 			If objGXAccounts Is Nothing Then
-				glbError.SetError(glbErrNum.errParentNotFound _
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 					, menmFields.ExpenseAccountID, "ExpenseAccountID")
 				Return False
 			End If
 			If InStr("E", objGXAccounts.TypeCode) = 0 Then
-				glbError.SetError(glbErrNum.errInvalidAccountType _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode _
 					, menmFields.ExpenseAccountID, "ExpenseAccountID")
 				Return False
 			End If
 			If Not objGXAccounts.IsPostable Then
-				glbError.SetError(glbErrNum.errAccountNotPostable _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode _
 					, menmFields.ExpenseAccountID, "ExpenseAccountID")
 				Return False
 			End If
 		End If
 		'Check for a null reference value
 		If (Len(mstrIncomeAccountID) <> 0) And (Len(mstrIncomeAccountID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.IncomeAccountID, "IncomeAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.IncomeAccountID, "IncomeAccountID")
 			Return False
 		End If
 		'Validate existence of the parent when a non-null value is present
 		If mstrIncomeAccountID <> String.Empty Then
 			objGXAccounts = GetIncomeAccount()
 			If objGXAccounts Is Nothing Then
-				glbError.SetError(glbErrNum.errParentNotFound _
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 					, menmFields.IncomeAccountID, "IncomeAccountID")
 				Return False
 			End If
 			If InStr("I", objGXAccounts.TypeCode) = 0 Then
-				glbError.SetError(glbErrNum.errInvalidAccountType _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode _
 					, menmFields.IncomeAccountID, "IncomeAccountID")
 				Return False
 			End If
 			If Not objGXAccounts.IsPostable Then
-				glbError.SetError(glbErrNum.errAccountNotPostable _
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode _
 					, menmFields.IncomeAccountID, "IncomeAccountID")
 				Return False
 			End If
@@ -346,7 +346,7 @@ Friend Class clsGXDeductions
 		'Ensure that Description doesn't already exist
 		objGXDeductions = prvGXDeductions.GetByDescription(mstrDescription)
 		If (Not objGXDeductions Is Nothing) AndAlso (objGXDeductions.RowID <> mstrRowID) Then
-			glbError.SetError(glbErrNum.errItemExists, menmFields.Description, "Description")
+			glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Description, "Description")
 			Return False
 		End If
 		Return True
@@ -359,18 +359,18 @@ Friend Class clsGXDeductions
 	''' </summary>
 	Protected Function IsValidForDeleteGen() As Boolean
 		If Not prvGXDeductions.Exists(mstrDeductionID) Then
-			glbError.SetError(glbErrNum.errNoKey)
+			glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		If prvGXEmployeeDeductions.CountByDeductionID(mstrDeductionID) > 0 Then
 			'Can't delete because there are occurences of this key in another table
-			glbError.SetError(glbErrNum.errOccurrencesOfKeyExist _
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable _
 				, menmFields.DeductionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EmployeeDeductions))
 			Return False
 		End If
 		If prvGXPayChequeDetails.CountByDeductionID(mstrDeductionID) > 0 Then
 			'Can't delete because there are occurences of this key in another table
-			glbError.SetError(glbErrNum.errOccurrencesOfKeyExist _
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable _
 				, menmFields.DeductionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails))
 			Return False
 		End If
@@ -444,9 +444,9 @@ Friend Class clsGXDeductions
 			' set. A duplicate Description is re-raised as errDeductionExists; every other generic
 			' error passes through unchanged.
 			Select Case glbError.ErrorCode
-				Case glbErrNum.errItemExists
+				Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
 					If glbError.ErrorField = menmFields.Description Then
-						glbError.SetError(glbErrNum.errDeductionExists)
+						glbError.SetError(utlMsgBase.Payroll.DeductionNameMustBeUnique)
 					End If
 			End Select
 			Return False
@@ -470,44 +470,44 @@ Friend Class clsGXDeductions
 	Private Function Validate(ByVal blnIsRemittance As Boolean, ByVal blnIsExpense As Boolean _
 			, ByVal blnIsIncome As Boolean) As Boolean
 		If Description = String.Empty Then
-			glbError.SetError(glbErrNum.errDeductionDescriptionBlank, menmFields.Description)
+			glbError.SetError(utlMsgBase.Payroll.ErPrDeductionNameRequired, menmFields.Description)
 			Return False
 		End If
 		If blnIsRemittance Then
 			If LiabilityAccountID = "" Then
-				glbError.SetError(glbErrNum.errAccountPostableLiability, menmFields.LiabilityAccountID)
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.LiabilityAccountID)
 				Return False
 			End If
 			' Only remittance deductions get this deduction-specific code. The generic range check
 			' still rejects a negative rate for every deduction.
 			If EmployerShareRate < 0 Then
-				glbError.SetError(glbErrNum.errDeductionEmployerShareRateInvalid, menmFields.EmployerShareRate)
+				glbError.SetError(utlMsgBase.Payroll.ErPrEmpShareRateNegative, menmFields.EmployerShareRate)
 				Return False
 			End If
 			' A rate of exactly 0 needs no employer-share expense account. A rate of 0.001 already
 			' requires one.
 			If (EmployerShareRate > 0) And (EmployerShareExpenseAccountID = "") Then
-				glbError.SetError(glbErrNum.errAccountPostableExpense, menmFields.EmployerShareExpenseAccountID)
+				glbError.SetError(utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired, menmFields.EmployerShareExpenseAccountID)
 				Return False
 			End If
 		Else
 			If (blnIsExpense) And (ExpenseAccountID = "") Then
-				glbError.SetError(glbErrNum.errAccountPostableExpense, menmFields.ExpenseAccountID)
+				glbError.SetError(utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired, menmFields.ExpenseAccountID)
 				Return False
 			End If
 			If (blnIsIncome) And (IncomeAccountID = "") Then
-				glbError.SetError(glbErrNum.errAccountPostableIncome, menmFields.IncomeAccountID)
+				glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.IncomeAccountID)
 				Return False
 			End If
 		End If
 		If MaxAnnualContribution < 0 Then
-			glbError.SetError(glbErrNum.errDeductionMaxAnnualContributionInvalid, menmFields.MaxAnnualContribution)
+			glbError.SetError(utlMsgBase.Payroll.ErPrMaxAnnualContribNegative, menmFields.MaxAnnualContribution)
 			Return False
 		End If
 		' Tag is required here even though mcintTagMinLength is 0, so the effective Tag length is
 		' 1 to 3 characters.
 		If Tag = String.Empty Then
-			glbError.SetError(glbErrNum.errTagBlank, menmFields.Tag)
+			glbError.SetError(utlMsgBase.Payroll.ErDeductionInvalidTag, menmFields.Tag)
 			Return False
 		End If
 		Return True

@@ -64,47 +64,47 @@ Friend Class clsGXEmployeeBenefits
 	Public Function IsValidForInsertUpdateGen() As Boolean
 		'Check for a null reference value
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.RowID, "RowID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
 			Return False
 		End If
 		'Check for a null reference value
 		If (Len(mstrEmployeeID) <> 0) And (Len(mstrEmployeeID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.EmployeeID, "EmployeeID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.EmployeeID, "EmployeeID")
 			Return False
 		End If
 		' The blank check comes before the parent lookup because GetEmployee returns Nothing for a
 		' blank ID, which would otherwise be reported as a missing parent.
 		If mstrEmployeeID = String.Empty Then
 			'Key can't be blank
-			glbError.SetError(glbErrNum.errKeyComponentBlank, menmFields.EmployeeID, "EmployeeID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.EmployeeID, "EmployeeID")
 			Return False
 		End If
 		'Validate existence of the parent
 		If GetEmployee() Is Nothing Then
-			glbError.SetError(glbErrNum.errParentNotFound _
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 				, menmFields.EmployeeID, "EmployeeID")
 			Return False
 		End If
 		'Check for a null reference value
 		If (Len(mstrBenefitID) <> 0) And (Len(mstrBenefitID) <> 36) Then
-			glbError.SetError(glbErrNum.errFieldLengthIncorrect, menmFields.BenefitID, "BenefitID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BenefitID, "BenefitID")
 			Return False
 		End If
 		If mstrBenefitID = String.Empty Then
 			'Key can't be blank
-			glbError.SetError(glbErrNum.errKeyComponentBlank, menmFields.BenefitID, "BenefitID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.BenefitID, "BenefitID")
 			Return False
 		End If
 		'Validate existence of the parent
 		If GetBenefit() Is Nothing Then
-			glbError.SetError(glbErrNum.errParentNotFound _
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing _
 				, menmFields.BenefitID, "BenefitID")
 			Return False
 		End If
 		' The range is inclusive, from 0 to 99999999.99; negative amounts are rejected.
 		If (mdecAmount < mcdecAmountMinValue) Or (mdecAmount > mcdecAmountMaxValue) Then
 			'Value out of range
-			glbError.SetError(glbErrNum.errFieldOutOfRange, menmFields.Amount, "Amount", CStr(mcdecAmountMinValue), CStr(mcdecAmountMaxValue))
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", CStr(mcdecAmountMinValue), CStr(mcdecAmountMaxValue))
 			Return False
 		End If
 		Return True
@@ -116,7 +116,7 @@ Friend Class clsGXEmployeeBenefits
 	''' </summary>
 	Protected Function IsValidForDeleteGen() As Boolean
 		If Not prvGXEmployeeBenefits.Exists(mstrEmployeeID, mstrBenefitID) Then
-			glbError.SetError(glbErrNum.errNoKey)
+			glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		Return True

@@ -274,94 +274,94 @@ Friend Class clsGXMemorizedTransactionDetails
         ' An ID must be either empty or exactly 36 characters, the length of a hyphenated GUID
         ' string. Len(Nothing) is 0, so a Nothing field passes this test.
         If (Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidLength, 432, "RowID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, 432, "RowID", "", "")
             Return False
         End If
 
         If (Len(mstrMemorizedTransactionDetailID) <> 0 And Len(mstrMemorizedTransactionDetailID) <> 36) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidLength, 433, "MemorizedTransactionDetailID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, 433, "MemorizedTransactionDetailID", "", "")
             Return False
         End If
 
         If (Len(mstrMemorizedTransactionID) <> 0 And Len(mstrMemorizedTransactionID) <> 36) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidLength, 434, "MemorizedTransactionID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, 434, "MemorizedTransactionID", "", "")
             Return False
         End If
         ' The parent transaction ID is required and must refer to an existing memorized
         ' transaction.
         If (mstrMemorizedTransactionID = String.Empty) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.CantBeNull, 434, "MemorizedTransactionID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, 434, "MemorizedTransactionID", "", "")
             Return False
         Else
             If GetMemorizedTransaction() Is Nothing Then
-                Call glbError.SetError(mgrGXError.enmErrorNums.InvalidForeignKey, 434, "MemorizedTransactionID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, 434, "MemorizedTransactionID", "", "")
                 Return False
             End If
         End If
 
         If mintSortOrder < mcintSortOrderMinValue Or mintSortOrder > mcintSortOrderMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 435, "SortOrder", mcintSortOrderMinValue.ToString, mcintSortOrderMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 435, "SortOrder", mcintSortOrderMinValue.ToString, mcintSortOrderMaxValue.ToString)
             Return False
         End If
 
         ' There is no empty-value exemption here. The detail type must be a member of the static
         ' TransactionDetailType list.
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionDetailType, mstrTransactionDetailType)) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidValue, 436, "TransactionDetailType", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, 436, "TransactionDetailType", "", "")
             Return False
         End If
 
         If (Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidLength, 437, "AccountID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, 437, "AccountID", "", "")
             Return False
         End If
         ' The account is required, must exist and must be postable. objAccount is checked for
         ' Nothing before IsPostable is read.
         If (mstrAccountID = String.Empty) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.CantBeNull, 437, "AccountID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, 437, "AccountID", "", "")
             Return False
         Else
             objAccount = GetAccount()
             If (objAccount Is Nothing) Then
-                Call glbError.SetError(mgrGXError.enmErrorNums.InvalidForeignKey, 437, "AccountID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, 437, "AccountID", "", "")
                 Return False
             End If
             If Not (objAccount.IsPostable) Then
-                Call glbError.SetError(mgrGXError.enmErrorNums.AccountNotPostable, 437, "AccountID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, 437, "AccountID", "", "")
                 Return False
             End If
         End If
 
         If (Len(mstrContactID) <> 0 And Len(mstrContactID) <> 36) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidLength, 438, "ContactID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, 438, "ContactID", "", "")
             Return False
         End If
         ' The contact is optional. It is looked up only when an ID is present.
         If (mstrContactID <> String.Empty) Then
             If GetContact() Is Nothing Then
-                Call glbError.SetError(mgrGXError.enmErrorNums.InvalidForeignKey, 438, "ContactID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, 438, "ContactID", "", "")
                 Return False
             End If
         End If
 
 
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidMaxLength, 439, "Description", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, 439, "Description", "", "")
             Return False
         End If
         ' Description is trimmed on set, so a description of only spaces fails here.
         If Len(mstrDescription) < 1 Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidMinLength, 439, "Description", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, 439, "Description", "", "")
             Return False
         End If
 
         If mdecQuantity < mcdecQuantityMinValue Or mdecQuantity > mcdecQuantityMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 440, "Quantity", mcdecQuantityMinValue.ToString, mcdecQuantityMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 440, "Quantity", mcdecQuantityMinValue.ToString, mcdecQuantityMaxValue.ToString)
             Return False
         End If
 
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 441, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 441, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return False
         End If
 
@@ -369,34 +369,34 @@ Friend Class clsGXMemorizedTransactionDetails
         ' skips the lookup.
         If mstrTaxCode <> String.Empty Then
             If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxesColumnTrans, mstrTaxCode)) Then
-                Call glbError.SetError(mgrGXError.enmErrorNums.InvalidValue, 442, "TaxCode", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, 442, "TaxCode", "", "")
                 Return False
             End If
         End If
 
         ' GSTUsed and PSTUsed have no empty-value exemption. Each must be in the TaxUse list.
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxUse, mstrGSTUsed)) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidValue, 443, "GSTUsed", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, 443, "GSTUsed", "", "")
             Return False
         End If
 
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxUse, mstrPSTUsed)) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidValue, 444, "PSTUsed", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, 444, "PSTUsed", "", "")
             Return False
         End If
 
         If mdecGSTAmount < mcdecGSTAmountMinValue Or mdecGSTAmount > mcdecGSTAmountMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 445, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 445, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecPSTAmount < mcdecPSTAmountMinValue Or mdecPSTAmount > mcdecPSTAmountMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 446, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 446, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecAmountWithoutPST < mcdecAmountWithoutPSTMinValue Or mdecAmountWithoutPST > mcdecAmountWithoutPSTMaxValue Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidRange, 448, "AmountWithoutPST", mcdecAmountWithoutPSTMinValue.ToString, mcdecAmountWithoutPSTMaxValue.ToString)
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, 448, "AmountWithoutPST", mcdecAmountWithoutPSTMinValue.ToString, mcdecAmountWithoutPSTMaxValue.ToString)
             Return False
         End If
         Return True
@@ -409,7 +409,7 @@ Friend Class clsGXMemorizedTransactionDetails
         ' Delete is allowed only when a stored row exists for this detail ID. An unsaved line with
         ' an empty ID is expected to fail.
         If (prvGXMemorizedTransactionDetails.Exists(mstrMemorizedTransactionDetailID) = False) Then
-            Call glbError.SetError(mgrGXError.enmErrorNums.InvalidDeletionNoRows, "", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
@@ -671,9 +671,9 @@ Friend Class clsGXMemorizedTransactionDetails
             ' The generic check reports a short description without saying which line it came
             ' from. This replaces that error with one that carries mintSortOrder, so the user can
             ' find the line. Every other error passes through unchanged.
-            If (glbError.ErrorCode = mgrGXError.enmErrorNums.InvalidMinLength) Then
+            If (glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField) Then
                 If (glbError.ErrorField = menmFields.Description) Then
-                    Call glbError.SetError(mgrGXError.enmErrorNums.InvalidCustomDescriptionMinLength, glbError.ErrorField, mintSortOrder, "", "", "")
+                    Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, glbError.ErrorField, mintSortOrder, "", "", "")
                 End If
             End If
             Return False

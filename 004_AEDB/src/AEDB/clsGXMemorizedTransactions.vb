@@ -356,7 +356,7 @@ Friend Class clsGXMemorizedTransactions
         ' Nothing, so an ID left as Nothing counts as empty.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
 
             Return False
 
@@ -364,7 +364,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrMemorizedTransactionID) <> 0 And Len(mstrMemorizedTransactionID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.MemorizedTransactionID, "MemorizedTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.MemorizedTransactionID, "MemorizedTransactionID", "", "")
 
             Return False
 
@@ -372,7 +372,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrTransactionName) > mcintTransactionNameMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.TransactionName, "TransactionName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.TransactionName, "TransactionName", "", "")
 
             Return False
 
@@ -380,7 +380,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrTransactionName) < mcintTransactionNameMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.TransactionName, "TransactionName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.TransactionName, "TransactionName", "", "")
 
             Return False
 
@@ -390,7 +390,7 @@ Friend Class clsGXMemorizedTransactions
         ' as it is.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionType, mstrTransactionType) Then
 
-            glbError.SetError(menmErrors.ecInvSetting, menmFields.TransactionType, "TransactionType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionType, "TransactionType", "", "")
 
             Return False
 
@@ -398,7 +398,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrReference) > mcintReferenceMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Reference, "Reference", "", "")
 
             Return False
 
@@ -406,7 +406,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrReference) < mcintReferenceMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Reference, "Reference", "", "")
 
             Return False
 
@@ -414,7 +414,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrBankAccountID) <> 0 And Len(mstrBankAccountID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.BankAccountID, "BankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BankAccountID, "BankAccountID", "", "")
 
             Return False
 
@@ -429,7 +429,7 @@ Friend Class clsGXMemorizedTransactions
 
             If clsExistData1 Is Nothing Then
 
-                glbError.SetError(menmErrors.ecDataDoesntExist, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.BankAccountID, "BankAccountID", "", "")
 
                 Return False
 
@@ -439,7 +439,7 @@ Friend Class clsGXMemorizedTransactions
             ' code also passes, because InStr returns 1 when the searched-for string is empty.
             If InStr("BR", clsExistData1.TypeCode) = 0 Then
 
-                glbError.SetError(menmErrors.ecInvalidRelation, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.BankAccountID, "BankAccountID", "", "")
 
                 Return False
 
@@ -447,7 +447,7 @@ Friend Class clsGXMemorizedTransactions
 
             If clsExistData1.IsPostable = False Then
 
-                glbError.SetError(menmErrors.ecAccountMustBePostable, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.BankAccountID, "BankAccountID", "", "")
 
                 Return False
 
@@ -457,7 +457,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
 
             Return False
 
@@ -465,7 +465,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrDescription) < mcintDescriptionMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
 
             Return False
 
@@ -473,7 +473,7 @@ Friend Class clsGXMemorizedTransactions
 
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
 
-            glbError.SetError(menmErrors.ecFldOutOfRange, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
 
             Return False
 
@@ -483,7 +483,7 @@ Friend Class clsGXMemorizedTransactions
         ' 36 characters long and name an existing contact.
         If Len(mstrContactID) <> 0 And Len(mstrContactID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.ContactID, "ContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ContactID, "ContactID", "", "")
 
             Return False
 
@@ -493,7 +493,7 @@ Friend Class clsGXMemorizedTransactions
 
             If GetContact() Is Nothing Then
 
-                glbError.SetError(menmErrors.ecDataDoesntExist, menmFields.ContactID, "ContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ContactID, "ContactID", "", "")
 
                 Return False
 
@@ -503,7 +503,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrPSAContactID) <> 0 And Len(mstrPSAContactID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.PSAContactID, "PSAContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSAContactID, "PSAContactID", "", "")
 
             Return False
 
@@ -513,7 +513,7 @@ Friend Class clsGXMemorizedTransactions
 
             If GetPSAContact() Is Nothing Then
 
-                glbError.SetError(menmErrors.ecDataDoesntExist, menmFields.PSAContactID, "PSAContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSAContactID, "PSAContactID", "", "")
 
                 Return False
 
@@ -523,7 +523,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrNameAndAddress) > mcintNameAndAddressMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.NameAndAddress, "NameAndAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
 
             Return False
 
@@ -531,7 +531,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Len(mstrNameAndAddress) < mcintNameAndAddressMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.NameAndAddress, "NameAndAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
 
             Return False
 
@@ -539,7 +539,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionScreen, mstrScreenEnteredWith) Then
 
-            glbError.SetError(menmErrors.ecInvSetting, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
 
             Return False
 
@@ -552,7 +552,7 @@ Friend Class clsGXMemorizedTransactions
 
         If clsExistData IsNot Nothing AndAlso clsExistData.RowID <> mstrRowID Then
 
-            glbError.SetError(menmErrors.ecDupRowWithRecName, menmFields.TransactionName, "TransactionName, ScreenEnteredWith", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.TransactionName, "TransactionName, ScreenEnteredWith", "", "")
 
             Return False
 
@@ -570,7 +570,7 @@ Friend Class clsGXMemorizedTransactions
 
         If Not prvGXMemorizedTransactions.Exists(mstrMemorizedTransactionID) Then
 
-            glbError.SetError(menmErrors.ecRowDoesntExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
 
             Return False
 
@@ -695,21 +695,21 @@ Friend Class clsGXMemorizedTransactions
 
         If Not IsValidForInsertUpdateGen() Then
 
-            If glbError.ErrorCode = menmErrors.ecDupRowWithRecName Then
+            If glbError.ErrorCode = utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord Then
 
                 If glbError.ErrorField = menmFields.Description Then
 
                     'Add additional information to the error
-                    glbError.SetError(menmErrors.ecDupAddlInfo, "", "", "")
+                    glbError.SetError(utlMsgBase.Memorized.NameMustBeUnique, "", "", "")
 
                 End If
 
-            ElseIf glbError.ErrorCode = menmErrors.ecFldTooShort Then
+            ElseIf glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField Then
 
                 If glbError.ErrorField = menmFields.TransactionName Then
 
                     'Add addtional Information
-                    glbError.SetError(menmErrors.ecSettingNotEmpty, "", "", "")
+                    glbError.SetError(utlMsgBase.Transactions.ErDcMemNameRequired, "", "", "")
 
                 End If
 

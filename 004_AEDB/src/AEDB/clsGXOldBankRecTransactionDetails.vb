@@ -212,7 +212,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         Dim clsExistData As clsGXAccounts
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
 
             Return False
 
@@ -220,7 +220,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Len(mstrOldTransactionDetailID) <> 0 And Len(mstrOldTransactionDetailID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.OldTransactionDetailID, "OldTransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.OldTransactionDetailID, "OldTransactionDetailID", "", "")
 
             Return False
 
@@ -228,7 +228,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Len(mstrOldTransactionID) <> 0 And Len(mstrOldTransactionID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.OldTransactionID, "OldTransactionID", "", "")
 
             Return False
 
@@ -239,7 +239,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         ' ecInvRowID rather than ecMissingRequiredFld.
         If mstrOldTransactionID = String.Empty Then
 
-            glbError.SetError(menmErrors.ecMissingRequiredFld, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.OldTransactionID, "OldTransactionID", "", "")
 
             Return False
 
@@ -247,7 +247,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If (GetOldTransaction() Is Nothing) Then
 
-            glbError.SetError(menmErrors.ecDataDoesntExist, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.OldTransactionID, "OldTransactionID", "", "")
 
             Return False
 
@@ -255,7 +255,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionDetailType, mstrTransactionDetailType) Then
 
-            glbError.SetError(menmErrors.ecInvSetting, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
 
             Return False
 
@@ -263,7 +263,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
 
             Return False
 
@@ -273,7 +273,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         ' code is accepted as long as the account exists and is postable.
         If mstrAccountID = String.Empty Then
 
-            glbError.SetError(menmErrors.ecMissingRequiredFld, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
 
             Return False
 
@@ -283,7 +283,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If clsExistData Is Nothing Then
 
-            glbError.SetError(menmErrors.ecDataDoesntExist, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", "", "")
 
             Return False
 
@@ -291,7 +291,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If clsExistData.IsPostable = False Then
 
-            glbError.SetError(menmErrors.ecAccountMustBePostable, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
 
             Return False
 
@@ -299,7 +299,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
 
             Return False
 
@@ -307,7 +307,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Len(mstrDescription) < mcintDescriptionMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
 
             Return False
 
@@ -316,7 +316,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         ' Detail amounts cannot be negative: the allowed range is 0 to 99999999.99.
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
 
-            glbError.SetError(menmErrors.ecFldOutOfRange, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
 
             Return False
 
@@ -325,7 +325,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         ' Column and ItemClearedOnBankRec must each be a value from their own static setting list.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Column, mstrColumn) Then
 
-            glbError.SetError(menmErrors.ecInvSetting, menmFields.Column, "Column", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.Column, "Column", "", "")
 
             Return False
 
@@ -333,7 +333,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.BankRecCleared, mstrItemClearedOnBankRec) Then
 
-            glbError.SetError(menmErrors.ecInvSetting, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
 
             Return False
 
@@ -349,7 +349,7 @@ Friend Class clsGXOldBankRecTransactionDetails
         ' not by RowID.
         If Not prvGXOldBankRecTransactionDetails.Exists(mstrOldTransactionDetailID) Then
 
-            glbError.SetError(menmErrors.ecRowDoesntExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
 
             Return False
 

@@ -98,7 +98,7 @@ Friend Class clsGXOldBankRecTransactions
 
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
 
             Return False
 
@@ -108,7 +108,7 @@ Friend Class clsGXOldBankRecTransactions
         ' be set.
         If Len(mstrOldTransactionID) <> 0 And Len(mstrOldTransactionID) <> 36 Then
 
-            glbError.SetError(menmErrors.ecInvRowID, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.OldTransactionID, "OldTransactionID", "", "")
 
             Return False
 
@@ -118,7 +118,7 @@ Friend Class clsGXOldBankRecTransactions
         ' fails here.
         If mdtmTransactionDate < #1/1/1900# Then
 
-            glbError.SetError(menmErrors.ecFldOutOfMinRange, menmFields.TransactionDate, "TransactionDate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.TransactionDate, "TransactionDate", "", "")
 
             Return False
 
@@ -126,7 +126,7 @@ Friend Class clsGXOldBankRecTransactions
 
         If Len(mstrReference) > mcintReferenceMaxLength Then
 
-            glbError.SetError(menmErrors.ecFldTooLong, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Reference, "Reference", "", "")
 
             Return False
 
@@ -134,7 +134,7 @@ Friend Class clsGXOldBankRecTransactions
 
         If Len(mstrReference) < mcintReferenceMinLength Then
 
-            glbError.SetError(menmErrors.ecFldTooShort, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Reference, "Reference", "", "")
 
             Return False
 
@@ -149,7 +149,7 @@ Friend Class clsGXOldBankRecTransactions
         ' Existence for delete is looked up by OldTransactionID, the same key GetListKey returns.
         If Not prvGXOldBankRecTransactions.Exists(mstrOldTransactionID) Then
 
-            glbError.SetError(menmErrors.ecRowDoesntExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
 
             Return False
 

@@ -166,58 +166,58 @@ Class clsGXPayTypes
         And (Len(mstrRowID) <> 36) Then
             ' IDs must be empty or exactly 36 characters. A 35-character value fails with
             ' DB_INVALID_LENGTH.
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_LENGTH, clsGXPayTypes.menmFields.RowID, "RowID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXPayTypes.menmFields.RowID, "RowID")
             Return False
         End If
 
         If (Len(mstrPayTypeID) <> 0) _
         And (Len(mstrPayTypeID) <> 36) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_LENGTH, clsGXPayTypes.menmFields.PayTypeID, "PayTypeID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXPayTypes.menmFields.PayTypeID, "PayTypeID")
             Return False
         End If
 
         ' Length is measured after the setter trims the value, so "  Wages  " counts as 5. A
         ' 51-character description fails with DB_TRUNCATION.
         If (Len(mstrDescription) > mcintDescriptionMaxLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_TRUNCATION, clsGXPayTypes.menmFields.Description, "Description")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXPayTypes.menmFields.Description, "Description")
             Return False
         End If
 
         If (Len(mstrDescription) < mcintDescriptionMinLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_SHORT, clsGXPayTypes.menmFields.Description, "Description")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXPayTypes.menmFields.Description, "Description")
             Return False
         End If
 
         If (Len(mstrT4Box) > mcintT4BoxMaxLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_TRUNCATION, clsGXPayTypes.menmFields.T4Box, "T4Box")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXPayTypes.menmFields.T4Box, "T4Box")
             Return False
         End If
 
         If (Len(mstrT4Box) < mcintT4BoxMinLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_SHORT, clsGXPayTypes.menmFields.T4Box, "T4Box")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXPayTypes.menmFields.T4Box, "T4Box")
             Return False
         End If
 
         If (Len(mstrRL1Box) > mcintRL1BoxMaxLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_TRUNCATION, clsGXPayTypes.menmFields.RL1Box, "RL1Box")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXPayTypes.menmFields.RL1Box, "RL1Box")
             Return False
         End If
 
         If (Len(mstrRL1Box) < mcintRL1BoxMinLength) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_SHORT, clsGXPayTypes.menmFields.RL1Box, "RL1Box")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXPayTypes.menmFields.RL1Box, "RL1Box")
             Return False
         End If
 
         If (Len(mstrExpenseAccountID) <> 0) _
         And (Len(mstrExpenseAccountID) <> 36) Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_LENGTH, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
         End If
 
         ' The length check above accepts an empty ID, so an empty ID has to be rejected separately
         ' here.
         If mstrExpenseAccountID = "" Then
-            glbError.SetError(AEDB.ERRORCODES.DB_REQUIRED, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
         End If
 
@@ -225,7 +225,7 @@ Class clsGXPayTypes
         ' foreign key error.
         objExpenseAccount = GetExpenseAccount()
         If objExpenseAccount Is Nothing Then
-            glbError.SetError(AEDB.ERRORCODES.DB_NOT_FOUND_FK, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
         End If
 
@@ -233,12 +233,12 @@ Class clsGXPayTypes
         ' typed "E" is accepted and any other single letter is rejected with
         ' DB_INVALID_EXPENSE_ACCOUNT.
         If InStr("E", objExpenseAccount.TypeCode) = 0 Then
-            glbError.SetError(AEDB.ERRORCODES.DB_INVALID_EXPENSE_ACCOUNT, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
         End If
 
         If Not objExpenseAccount.IsPostable Then
-            glbError.SetError(AEDB.ERRORCODES.DB_ACCOUNT_NOT_POSTABLE, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
         End If
 
@@ -249,7 +249,7 @@ Class clsGXPayTypes
             ' description is allowed. A new record has an empty RowID, so any existing match
             ' counts as a duplicate.
             If objPayTypes.RowID <> mstrRowID Then
-                glbError.SetError(AEDB.ERRORCODES.DB_DUPLICATE_DESCRIPTION, clsGXPayTypes.menmFields.description, "Description")
+                glbError.SetError(utlMsgBase.Payroll.PayTypeNameMustBeUnique, clsGXPayTypes.menmFields.description, "Description")
                 Return False
             End If
         End If
@@ -267,7 +267,7 @@ Class clsGXPayTypes
         If Not prvGXPayTypes.Exists(mstrPayTypeID) Then
             ' Existence is checked by PayTypeID, not RowID, so PayTypeID must be set before asking
             ' whether a delete is valid.
-            glbError.SetError(AEDB.ERRORCODES.DB_NOT_FOUND_DELETE)
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         End If
 
@@ -275,12 +275,12 @@ Class clsGXPayTypes
         If prvGXEmployeePayTypes.CountByPayTypeID(mstrPayTypeID) > 0 Then
             ' A pay type still linked to employees or to pay cheque detail lines cannot be
             ' deleted. The first table found with references is the one named in the error.
-            glbError.SetError(AEDB.ERRORCODES.DB_DELETE_FAILED_RI, clsGXPayTypes.menmFields.PayTypeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EmployeePayTypes))
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXPayTypes.menmFields.PayTypeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EmployeePayTypes))
             Return False
         End If
 
         If prvGXPayChequeDetails.CountByPayTypeID(mstrPayTypeID) > 0 Then
-            glbError.SetError(AEDB.ERRORCODES.DB_DELETE_FAILED_RI, clsGXPayTypes.menmFields.PayTypeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails))
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXPayTypes.menmFields.PayTypeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails))
             Return False
         End If
 
@@ -372,9 +372,9 @@ Class clsGXPayTypes
             ' A duplicate description is reported as DB_INSERT_FAILED_UNIQUE_INDEX instead of
             ' DB_DUPLICATE_DESCRIPTION. Because IsValidForUpdate calls this method, updates get
             ' the insert code too.
-            If lngErrorCode = AEDB.ERRORCODES.DB_DUPLICATE_DESCRIPTION Then
+            If lngErrorCode = utlMsgBase.Payroll.PayTypeNameMustBeUnique Then
                 If glbError.ErrorField = clsGXPayTypes.menmFields.description Then
-                    glbError.SetError(AEDB.ERRORCODES.DB_INSERT_FAILED_UNIQUE_INDEX)
+                    glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord)
                 End If
             End If
 

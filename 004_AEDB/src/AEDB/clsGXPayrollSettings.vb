@@ -397,236 +397,236 @@ Namespace AEDB
             ' Len returns 0 for Nothing, so a Nothing field left by the long constructor gets past
             ' this check.
             If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.RowID, "RowID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrPayrollSettingID) <> 0) And (Len(mstrPayrollSettingID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.PayrollSettingID, "PayrollSettingID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PayrollSettingID, "PayrollSettingID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrChequingAccountID) <> 0) And (Len(mstrChequingAccountID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
             ' This runs after the length check, so an empty ID reports ErrEntityRequired rather
             ' than ErrLenInvalid. In Visual Basic, Nothing compares equal to String.Empty, so a
             ' Nothing ID is also caught here.
             If mstrChequingAccountID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
             ' GetChequingAccount returns Nothing for an empty ID, but that case was rejected
             ' above. A Nothing result here therefore means the key lookup found no account.
             objChequingAccount = Me.GetChequingAccount
             If objChequingAccount Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
             ' InStr searches for TypeCode inside "BR", so "B", "R" and "BR" pass and any other
             ' code fails. A zero-length TypeCode also passes, because InStr returns 1 when the
             ' string searched for is empty.
             If InStr("BR", objChequingAccount.TypeCode) = 0 Then
-                glbError.SetError(menmErrors.ErrInvalidAccountType, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
             ' The chequing, HSF and WCB accounts are tested with IsPostable. The vacation
             ' liability and advances accounts are tested with IsUserPostable.
             If objChequingAccount.IsPostable = False Then
-                glbError.SetError(menmErrors.ErrAccountIsNotPostable, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrVacationPayLiabilityAccountID) <> 0) And (Len(mstrVacationPayLiabilityAccountID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
                 Return (False)
             End If
             If mstrVacationPayLiabilityAccountID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
                 Return (False)
             End If
             objVacationPayLiabilityAccount = Me.GetVacationPayLiabilityAccount
             If objVacationPayLiabilityAccount Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
                 Return (False)
             End If
             ' Only a TypeCode of "L" or a zero-length TypeCode passes, by the same InStr rule as
             ' the chequing check.
             If InStr("L", objVacationPayLiabilityAccount.TypeCode) = 0 Then
-                glbError.SetError(menmErrors.ErrInvalidAccountType, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
                 Return (False)
             End If
             If objVacationPayLiabilityAccount.IsUserPostable = False Then
-                glbError.SetError(menmErrors.ErrAccountIsNotPostable, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.VacationPayLiabilityAccountID, "VacationPayLiabilityAccountID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrAdvancesAccountID) <> 0) And (Len(mstrAdvancesAccountID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
                 Return (False)
             End If
             If mstrAdvancesAccountID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
                 Return (False)
             End If
             objAdvancesAccount = Me.GetAdvancesAccount
             If objAdvancesAccount Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
                 Return (False)
             End If
             ' Only a TypeCode of "A" or a zero-length TypeCode passes.
             If InStr("A", objAdvancesAccount.TypeCode) = 0 Then
-                glbError.SetError(menmErrors.ErrInvalidAccountType, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
                 Return (False)
             End If
             If objAdvancesAccount.IsUserPostable = False Then
-                glbError.SetError(menmErrors.ErrAccountIsNotPostable, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AdvancesAccountID, "AdvancesAccountID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrHSFAccountID) <> 0) And (Len(mstrHSFAccountID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.HSFAccountID, "HSFAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.HSFAccountID, "HSFAccountID", "", "")
                 Return (False)
             End If
             If mstrHSFAccountID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.HSFAccountID, "HSFAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.HSFAccountID, "HSFAccountID", "", "")
                 Return (False)
             End If
             objHSFAccount = Me.GetHSFAccount
             If objHSFAccount Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.HSFAccountID, "HSFAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.HSFAccountID, "HSFAccountID", "", "")
                 Return (False)
             End If
             ' Only a TypeCode of "E" or a zero-length TypeCode passes. The same rule applies to
             ' the WCB account below.
             If InStr("E", objHSFAccount.TypeCode) = 0 Then
-                glbError.SetError(menmErrors.ErrInvalidAccountType, menmFields.HSFAccountID, "HSFAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.HSFAccountID, "HSFAccountID", "", "")
                 Return (False)
             End If
             If objHSFAccount.IsPostable = False Then
-                glbError.SetError(menmErrors.ErrAccountIsNotPostable, menmFields.HSFAccountID, "HSFAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.HSFAccountID, "HSFAccountID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrWCBAccountID) <> 0) And (Len(mstrWCBAccountID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.WCBAccountID, "WCBAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.WCBAccountID, "WCBAccountID", "", "")
                 Return (False)
             End If
             If mstrWCBAccountID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.WCBAccountID, "WCBAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.WCBAccountID, "WCBAccountID", "", "")
                 Return (False)
             End If
             objWCBAccount = Me.GetWCBAccount
             If objWCBAccount Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.WCBAccountID, "WCBAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.WCBAccountID, "WCBAccountID", "", "")
                 Return (False)
             End If
             If InStr("E", objWCBAccount.TypeCode) = 0 Then
-                glbError.SetError(menmErrors.ErrInvalidAccountType, menmFields.WCBAccountID, "WCBAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.WCBAccountID, "WCBAccountID", "", "")
                 Return (False)
             End If
             If objWCBAccount.IsPostable = False Then
-                glbError.SetError(menmErrors.ErrAccountIsNotPostable, menmFields.WCBAccountID, "WCBAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.WCBAccountID, "WCBAccountID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrCRARemittanceContactID) <> 0) And (Len(mstrCRARemittanceContactID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
                 Return (False)
             End If
             If mstrCRARemittanceContactID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
                 Return (False)
             End If
             ' Remittance contacts are checked only for existence; no type or postability rule
             ' applies to them.
             If Me.GetCRARemittanceContact Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CRARemittanceContactID, "CRARemittanceContactID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrQuebecRemittanceContactID) <> 0) And (Len(mstrQuebecRemittanceContactID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
                 Return (False)
             End If
             If mstrQuebecRemittanceContactID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
                 Return (False)
             End If
             If Me.GetQuebecRemittanceContact Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.QuebecRemittanceContactID, "QuebecRemittanceContactID", "", "")
                 Return (False)
             End If
 
             If (Len(mstrWCBRemittanceContactID) <> 0) And (Len(mstrWCBRemittanceContactID) <> 36) Then
-                glbError.SetError(menmErrors.ErrLenInvalid, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
                 Return (False)
             End If
             If mstrWCBRemittanceContactID = String.Empty Then
-                glbError.SetError(menmErrors.ErrEntityRequired, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
                 Return (False)
             End If
             If Me.GetWCBRemittanceContact Is Nothing Then
-                glbError.SetError(menmErrors.ErrForeignTableAccess, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.WCBRemittanceContactID, "WCBRemittanceContactID", "", "")
                 Return (False)
             End If
 
             ' The frequency is valid only when StExists finds it in the RemittanceCRA list. Zero
             ' gets no special treatment.
             If mgrGXStatic.StExists(mgrGXStatic.genmIStatic.RemittanceCRA, mintRemittanceFrequency) = False Then
-                glbError.SetError(menmErrors.ErrInvalidValue, menmFields.RemittanceFrequency, "RemittanceFrequency", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.RemittanceFrequency, "RemittanceFrequency", "", "")
                 Return (False)
             End If
 
             If mgrGXStatic.StExists(mgrGXStatic.genmIStatic.RemittanceWCB, mintWCBRemittanceFrequency) = False Then
-                glbError.SetError(menmErrors.ErrInvalidValue, menmFields.WCBRemittanceFrequency, "WCBRemittanceFrequency", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.WCBRemittanceFrequency, "WCBRemittanceFrequency", "", "")
                 Return (False)
             End If
 
             ' The pay cycle is checked as a trimmed string against the PayCycle list, so letter
             ' case and content must match an entry.
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PayCycle, mstrPreferredPayCycle) = False Then
-                glbError.SetError(menmErrors.ErrInvalidValue, menmFields.PreferredPayCycle, "PreferredPayCycle", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.PreferredPayCycle, "PreferredPayCycle", "", "")
                 Return (False)
             End If
 
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.VacationType, mstrVacationDisplayType) = False Then
-                glbError.SetError(menmErrors.ErrInvalidValue, menmFields.VacationDisplayType, "VacationDisplayType", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.VacationDisplayType, "VacationDisplayType", "", "")
                 Return (False)
             End If
 
             ' Zero is inside these bounds, but ValidateVacationRates still requires VacationRate1
             ' > 0 whenever at least one tier is in use.
             If (mdecVacationRate1 < mcdecVacationRate1MinValue) Or (mdecVacationRate1 > mcdecVacationRate1MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationRate1, "VacationRate1", mcdecVacationRate1MinValue.ToString, mcdecVacationRate1MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationRate1, "VacationRate1", mcdecVacationRate1MinValue.ToString, mcdecVacationRate1MaxValue.ToString)
                 Return (False)
             End If
 
             If (mdecVacationRate2 < mcdecVacationRate2MinValue) Or (mdecVacationRate2 > mcdecVacationRate2MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationRate2, "VacationRate2", mcdecVacationRate2MinValue.ToString, mcdecVacationRate2MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationRate2, "VacationRate2", mcdecVacationRate2MinValue.ToString, mcdecVacationRate2MaxValue.ToString)
                 Return (False)
             End If
 
             If (mdecVacationRate3 < mcdecVacationRate3MinValue) Or (mdecVacationRate3 > mcdecVacationRate3MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationRate3, "VacationRate3", mcdecVacationRate3MinValue.ToString, mcdecVacationRate3MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationRate3, "VacationRate3", mcdecVacationRate3MinValue.ToString, mcdecVacationRate3MaxValue.ToString)
                 Return (False)
             End If
 
             ' The tier starts are whole numbers from 0 to 99. Their order relative to each other
             ' is checked only in ValidateVacationRates.
             If (mintVacationStart1 < mcintVacationStart1MinValue) Or (mintVacationStart1 > mcintVacationStart1MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationStart1, "VacationStart1", mcintVacationStart1MinValue.ToString, mcintVacationStart1MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationStart1, "VacationStart1", mcintVacationStart1MinValue.ToString, mcintVacationStart1MaxValue.ToString)
                 Return (False)
             End If
 
             If (mintVacationStart2 < mcintVacationStart2MinValue) Or (mintVacationStart2 > mcintVacationStart2MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationStart2, "VacationStart2", mcintVacationStart2MinValue.ToString, mcintVacationStart2MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationStart2, "VacationStart2", mcintVacationStart2MinValue.ToString, mcintVacationStart2MaxValue.ToString)
                 Return (False)
             End If
 
             If (mintVacationStart3 < mcintVacationStart3MinValue) Or (mintVacationStart3 > mcintVacationStart3MaxValue) Then
-                glbError.SetError(menmErrors.ErrNumValueOutOfBounds, menmFields.VacationStart3, "VacationStart3", mcintVacationStart3MinValue.ToString, mcintVacationStart3MaxValue.ToString)
+                glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VacationStart3, "VacationStart3", mcintVacationStart3MinValue.ToString, mcintVacationStart3MaxValue.ToString)
                 Return (False)
             End If
 
@@ -635,7 +635,7 @@ Namespace AEDB
             If mdtmLastTD1IndexDate <> glbConstants.cndtEmptyDate Then
                 dtmMin = New DateTime(1900, 1, 1)
                 If mdtmLastTD1IndexDate < dtmMin Then
-                    glbError.SetError(menmErrors.ErrDateTooOld, menmFields.LastTD1IndexDate, "LastTD1IndexDate", "", "")
+                    glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.LastTD1IndexDate, "LastTD1IndexDate", "", "")
                     Return (False)
                 End If
             End If
@@ -649,7 +649,7 @@ Namespace AEDB
             ' Deletion needs only an existing record with this PayrollSettingID; no other field is
             ' checked.
             If prvGXPayrollSettings.Exists(mstrPayrollSettingID) = False Then
-                glbError.SetError(menmErrors.ErrKeyDoesNotExist, "", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, "", "", "")
                 Return (False)
             End If
 
@@ -876,7 +876,7 @@ Namespace AEDB
                    (VacationStart1 < 0) Then
                     ' One error covers every failed comparison, so it does not say which pair
                     ' broke the order.
-                    glbError.SetError(menmErrors.ErrOvertimeParameterEntryError, menmFields.VacationRate1, "", "", "")
+                    glbError.SetError(utlMsgBase.Payroll.ErVacationPayRateInvalid, menmFields.VacationRate1, "", "", "")
                     Return (False)
                 End If
             ElseIf iNumRatesUsed = 2 Then
@@ -886,7 +886,7 @@ Namespace AEDB
                    (VacationStart2 <= VacationStart1) Or
                    (VacationRate1 <= 0) Or
                    (VacationStart1 < 0) Then
-                    glbError.SetError(menmErrors.ErrOvertimeParameterEntryError, menmFields.VacationRate2, "", "", "")
+                    glbError.SetError(utlMsgBase.Payroll.ErVacationPayRateInvalid, menmFields.VacationRate2, "", "", "")
                     Return (False)
                 End If
             ElseIf iNumRatesUsed = 1 Then
@@ -895,7 +895,7 @@ Namespace AEDB
                 ' bounds allow 0.
                 If (VacationRate1 <= 0) Or
                    (VacationStart1 < 0) Then
-                    glbError.SetError(menmErrors.ErrOvertimeParameterEntryError, menmFields.VacationRate3, "", "", "")
+                    glbError.SetError(utlMsgBase.Payroll.ErVacationPayRateInvalid, menmFields.VacationRate3, "", "", "")
                     Return (False)
                 End If
             End If

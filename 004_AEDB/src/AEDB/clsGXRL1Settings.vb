@@ -242,124 +242,124 @@ Friend Class clsGXRL1Settings
         ' An ID passes when blank or exactly 36 characters long. Only the length is checked, not
         ' the content.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_NotBlankNot36_1Ptr, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If Len(mstrRL1SettingID) <> 0 And Len(mstrRL1SettingID) <> 36 Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_NotBlankNot36_1Ptr, menmFields.RL1SettingID, "RL1SettingID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RL1SettingID, "RL1SettingID", "", "")
             Return False
         End If
 
         If Len(mstrTransmitterNumber) > mcintTransmitterNumberMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.TransmitterNumber, "TransmitterNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.TransmitterNumber, "TransmitterNumber", "", "")
             Return False
         End If
 
         If Len(mstrTransmitterNumber) < mcintTransmitterNumberMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.TransmitterNumber, "TransmitterNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.TransmitterNumber, "TransmitterNumber", "", "")
             Return False
         End If
 
         If Len(mstrLanguageOfCommunication) > mcintLanguageOfCommunicationMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.LanguageOfCommunication, "LanguageOfCommunication", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.LanguageOfCommunication, "LanguageOfCommunication", "", "")
             Return False
         End If
 
         If Len(mstrLanguageOfCommunication) < mcintLanguageOfCommunicationMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.LanguageOfCommunication, "LanguageOfCommunication", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.LanguageOfCommunication, "LanguageOfCommunication", "", "")
             Return False
         End If
 
         If Len(mstrContactName) > mcintContactNameMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.ContactName, "ContactName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactName, "ContactName", "", "")
             Return False
         End If
 
         If Len(mstrContactName) < mcintContactNameMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.ContactName, "ContactName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactName, "ContactName", "", "")
             Return False
         End If
 
         If Len(mstrContactAreaCode) > mcintContactAreaCodeMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.ContactAreaCode, "ContactAreaCode", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactAreaCode, "ContactAreaCode", "", "")
             Return False
         End If
 
         If Len(mstrContactAreaCode) < mcintContactAreaCodeMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.ContactAreaCode, "ContactAreaCode", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactAreaCode, "ContactAreaCode", "", "")
             Return False
         End If
 
         If Len(mstrContactTelephoneNumber) > mcintContactTelephoneNumberMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.ContactTelephoneNumber, "ContactTelephoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactTelephoneNumber, "ContactTelephoneNumber", "", "")
             Return False
         End If
 
         If Len(mstrContactTelephoneNumber) < mcintContactTelephoneNumberMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.ContactTelephoneNumber, "ContactTelephoneNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactTelephoneNumber, "ContactTelephoneNumber", "", "")
             Return False
         End If
 
         If Len(mstrContactExtensionNumber) > mcintContactExtensionNumberMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.ContactExtensionNumber, "ContactExtensionNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactExtensionNumber, "ContactExtensionNumber", "", "")
             Return False
         End If
 
         If Len(mstrContactExtensionNumber) < mcintContactExtensionNumberMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.ContactExtensionNumber, "ContactExtensionNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactExtensionNumber, "ContactExtensionNumber", "", "")
             Return False
         End If
 
         If Len(mstrContactEmailAddress) > mcintContactEmailAddressMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.ContactEmailAddress, "ContactEmailAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ContactEmailAddress, "ContactEmailAddress", "", "")
             Return False
         End If
 
         If Len(mstrContactEmailAddress) < mcintContactEmailAddressMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.ContactEmailAddress, "ContactEmailAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ContactEmailAddress, "ContactEmailAddress", "", "")
             Return False
         End If
 
         If Len(mstrCurrentRL1Number) > mcintCurrentRL1NumberMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.CurrentRL1Number, "CurrentRL1Number", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.CurrentRL1Number, "CurrentRL1Number", "", "")
             Return False
         End If
 
         If Len(mstrCurrentRL1Number) < mcintCurrentRL1NumberMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.CurrentRL1Number, "CurrentRL1Number", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.CurrentRL1Number, "CurrentRL1Number", "", "")
             Return False
         End If
 
         ' With Or, both bounds are always evaluated. Both 0 and one above the maximum fail, and
         ' the bounds are passed on for the message.
         If mintCurrentRL1NumberXML < mcintCurrentRL1NumberXMLMinValue Or mintCurrentRL1NumberXML > mcintCurrentRL1NumberXMLMaxValue Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_OutOfRange_3Ptr, menmFields.CurrentRL1NumberXML, "CurrentRL1NumberXML", mcintCurrentRL1NumberXMLMinValue.ToString, mcintCurrentRL1NumberXMLMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.CurrentRL1NumberXML, "CurrentRL1NumberXML", mcintCurrentRL1NumberXMLMinValue.ToString, mcintCurrentRL1NumberXMLMaxValue.ToString)
             Return False
         End If
 
         If mintCurrentFileNumber < mcintCurrentFileNumberMinValue Or mintCurrentFileNumber > mcintCurrentFileNumberMaxValue Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_OutOfRange_3Ptr, menmFields.CurrentFileNumber, "CurrentFileNumber", mcintCurrentFileNumberMinValue.ToString, mcintCurrentFileNumberMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.CurrentFileNumber, "CurrentFileNumber", mcintCurrentFileNumberMinValue.ToString, mcintCurrentFileNumberMaxValue.ToString)
             Return False
         End If
 
         If Len(mstrTypeOfTransmitter) > mcintTypeOfTransmitterMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.TypeOfTransmitter, "TypeOfTransmitter", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.TypeOfTransmitter, "TypeOfTransmitter", "", "")
             Return False
         End If
 
         If Len(mstrTypeOfTransmitter) < mcintTypeOfTransmitterMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.TypeOfTransmitter, "TypeOfTransmitter", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.TypeOfTransmitter, "TypeOfTransmitter", "", "")
             Return False
         End If
 
         If Len(mstrAccountNumber) > mcintAccountNumberMaxLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_GreaterThanMaxLength_2Ptr, menmFields.AccountNumber, "AccountNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.AccountNumber, "AccountNumber", "", "")
             Return False
         End If
 
         If Len(mstrAccountNumber) < mcintAccountNumberMinLength Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_LessThanMinLength_2Ptr, menmFields.AccountNumber, "AccountNumber", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.AccountNumber, "AccountNumber", "", "")
             Return False
         End If
 
@@ -369,7 +369,7 @@ Friend Class clsGXRL1Settings
     Protected Function IsValidForDeleteGen() As Boolean
         ' Deletion is keyed on RL1SettingID, the same key GetListKey returns, not on RowID.
         If Not prvGXRL1Settings.Exists(mstrRL1SettingID) Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_DoesNotExist_0Ptr, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, "", "", "")
             Return False
         End If
         Return True
@@ -550,25 +550,25 @@ Friend Class clsGXRL1Settings
             ' Nothing, as the parameterised constructor allows, also counts as blank because VB's
             ' = treats Nothing as equal to an empty string. TransmitterNumber, extension, email,
             ' type and account number are not required.
-            glbError.SetError(mdiGExpress.genmErrors.geLng_Required_0Ptr, menmFields.LanguageOfCommunication, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.LanguageOfCommunication, "", "", "")
             Return False
         End If
 
         ' Check ContactName
         If ContactName = String.Empty Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_Required_0Ptr, menmFields.ContactName, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ContactName, "", "", "")
             Return False
         End If
 
         ' Check AreaCode
         If ContactAreaCode = String.Empty Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_Required_0Ptr, menmFields.ContactAreaCode, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ContactAreaCode, "", "", "")
             Return False
         End If
 
         ' Check ContactTelephoneNumber
         If ContactTelephoneNumber = String.Empty Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_Required_0Ptr, menmFields.ContactTelephoneNumber, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ContactTelephoneNumber, "", "", "")
             Return False
         End If
 
@@ -585,25 +585,25 @@ Friend Class clsGXRL1Settings
                 ' Length is checked first because the Substring calls below would throw on
                 ' anything shorter than 16 characters. Expected layout is ten digits, then "RS",
                 ' then four digits, for example "1234567892RS0001".
-                glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidAccountNumber, menmFields.AccountNumber, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
 
             ' First 10 Numeric
             If Not IsNumeric(AccountNumber.Substring(0, 10)) Then
-                glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidAccountNumber, menmFields.AccountNumber, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
 
             ' 'RS'
             If AccountNumber.Substring(10, 2) <> "RS" Then
-                glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidAccountNumber, menmFields.AccountNumber, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
 
             ' Last 4 Numeric
             If Not IsNumeric(AccountNumber.Substring(12, 4)) Then
-                glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidAccountNumber, menmFields.AccountNumber, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
 
@@ -611,7 +611,7 @@ Friend Class clsGXRL1Settings
             If GetQuebecChecksum(AccountNumber.Substring(0, 9)) <> CType(AccountNumber.Substring(9, 1), Integer) Then
                 ' The tenth digit must equal GetQuebecChecksum of the first nine. A mismatch gets
                 ' its own error code, separate from the layout failures above.
-                glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidAccountNumberCheckSum, menmFields.AccountNumber, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
 

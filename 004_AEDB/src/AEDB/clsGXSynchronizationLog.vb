@@ -73,26 +73,26 @@ Friend Class clsGXSynchronizationLog
     Public Function IsValidForInsertUpdateGen() As Boolean
         ' An ID passes when blank or exactly 36 characters long. Only the length is checked.
         If Len(mstrBatchID) <> 0 And Len(mstrBatchID) <> 36 Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_NotBlankNot36_1Ptr, menmFields.BatchID, "BatchID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BatchID, "BatchID", "", "")
             Return False
         End If
 
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_NotBlankNot36_1Ptr, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         ' DBTableID must be a named member of mgrDbCommon.genmTable, and any other number is
         ' rejected.
         If Not System.Enum.IsDefined(GetType(mgrDbCommon.genmTable), mintDBTableID) Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidDBObjectPtr, menmFields.DBTableID, "DBTableID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.DBTableID, "DBTableID", "", "")
             Return False
         End If
 
         ' TransactionType must be accepted by StExists for the SyncTransactionType list.
         ' SequenceID and SyncResult are not checked at all.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.SyncTransactionType, mintTransactionType) Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_InvalidDBObjectPtr, menmFields.TransactionType, "TransactionType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionType, "TransactionType", "", "")
             Return False
         End If
 
@@ -102,7 +102,7 @@ Friend Class clsGXSynchronizationLog
     Protected Function IsValidForDeleteGen() As Boolean
         ' Deletion is keyed on SequenceID, the same value GetListKey returns.
         If Not prvGXSynchronizationLog.Exists(mintSequenceID) Then
-            glbError.SetError(mdiGExpress.genmErrors.geLng_DoesNotExist_0Ptr, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, "", "", "")
             Return False
         End If
         Return True
@@ -179,85 +179,85 @@ Friend Class clsGXSynchronizationLog
             Dim strReportLine As String = String.Empty
 
             ' The label depends on DBTableID and, for most tables, on whether TransactionType is
-            ' NewFromGx. Every other transaction type gets the second text. A table not listed
+            ' Insert. Every other transaction type gets the second text. A table not listed
             ' leaves the label empty, so the line begins with a space.
             Select Case DBTableID
-                Case mgrDbCommon.genmTable.gtg95_ClientNote, _
-                        mgrDbCommon.genmTable.gtg97_ClientYearEndNote, _
-                        mgrDbCommon.genmTable.gtg112_ClientSpouseNote, _
-                        mgrDbCommon.genmTable.gtg996_ClientYearEndSpouseNote
+                Case mgrDbCommon.genmTable.AgriStabilityAcresPlanted, _
+                        mgrDbCommon.genmTable.AgriStabilityAcresUnharvested, _
+                        mgrDbCommon.genmTable.AgriStabilityPEIResaleAccounts, _
+                        mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales
 
-                    ' All four note tables share one label, whatever the transaction type.
-                    strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5526_NoteS, "", "", "")
+                    ' All four AgriStability tables share one label, whatever the transaction type.
+                    strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedAgristability, "", "", "")
 
-                Case mgrDbCommon.genmTable.gtg1_ScanalyzerInformation
-                    strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5517_ScanalyzerInformation, "", "", "")
+                Case mgrDbCommon.genmTable.Accounts
+                    strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedAccount, "", "", "")
 
-                Case mgrDbCommon.genmTable.gtg2024_ClientDependantTaxCredit
+                Case mgrDbCommon.genmTable.AgriStabilityCommodities
 
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5791_DependantTaxCreditN, "", "", "")
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedAgriStabilityCommodity, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5792_DependantTaxCreditC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedAgriStabilityCommodity, "", "", "")
                     End If
 
-                Case mgrDbCommon.genmTable.gtg92_UserID
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5515_UserIDN, "", "", "")
+                Case mgrDbCommon.genmTable.CapitalAssets
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCapitalAsset, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5516_UserIDC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCapitalAsset, "", "", "")
                     End If
 
-                Case mgrDbCommon.genmTable.gtg34_Client
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5520_ClientN, "", "", "")
+                Case mgrDbCommon.genmTable.CCASchedule
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCCASchedule, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5521_ClientC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCCASchedule, "", "", "")
                     End If
 
-                Case mgrDbCommon.genmTable.gtg1935_Client_NeedsClientID
-                    ' Uses the same texts as gtg34_Client, so both tables read alike in the
+                Case mgrDbCommon.genmTable.CCAScheduleYears
+                    ' Uses the same texts as CCASchedule, so both tables read alike in the
                     ' report.
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5520_ClientN, "", "", "")
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCCASchedule, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5521_ClientC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCCASchedule, "", "", "")
                     End If
 
-                Case mgrDbCommon.genmTable.gtg277_Rl1_Remove_Prev_Year_RRSPs
-                    strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5518_Rl1_Remove_Prev_Year_RRSPs, "", "", "")
+                Case mgrDbCommon.genmTable.Contacts
+                    strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedContact, "", "", "")
 
-                Case mgrDbCommon.genmTable.gtg36_ClientSpouse
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5523_ClientSpouseN, "", "", "")
+                Case mgrDbCommon.genmTable.MemorizedTransactions
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedMemorizedTransaction, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5524_ClientSpouseC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedMemorizedTransaction, "", "", "")
                     End If
-                Case mgrDbCommon.genmTable.gtg2020_ClientBenefits
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5794_ClientBenefitN, "", "", "")
+                Case mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedOptionalMandatoryInventoryAdjustments, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5795_ClientBenefitC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedOptionalMandatoryInventoryAdjustments, "", "", "")
                     End If
-                Case mgrDbCommon.genmTable.gtg37_ClientDependant
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5522_ClientDependantN, "", "", "")
+                Case mgrDbCommon.genmTable.Transactions
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedTransaction, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5812_ClientDependantC, "", "", "")
-                    End If
-
-                Case mgrDbCommon.genmTable.gtg46_ClientCustomFee
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5787_ClientCustomFeesN, "", "", "")
-                    Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5789_ClientCustomFeesC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedTransaction, "", "", "")
                     End If
 
-                Case mgrDbCommon.genmTable.gtg47_ClientCustomFeeDetail
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.NewFromGx Then
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5790_ClientCustomFeeDetailN, "", "", "")
+                Case mgrDbCommon.genmTable.T1163Codes
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedT1163Code, "", "", "")
                     Else
-                        strReportLine = utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5793_ClientCustomFeeDetailC, "", "", "")
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedT1163Code, "", "", "")
+                    End If
+
+                Case mgrDbCommon.genmTable.T2042Codes
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedT2042Code, "", "", "")
+                    Else
+                        strReportLine = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedT2042Code, "", "", "")
                     End If
 
             End Select
@@ -267,7 +267,7 @@ Friend Class clsGXSynchronizationLog
             ' The reason goes on a second line only when an error message is present. A message
             ' set to Nothing counts as empty here.
             If mstrErrorMessage <> String.Empty Then
-                strReportLine &= vbCrLf & utlMsg.GetString(mdiGExpress.genmTranslationText.tkl5725_Reason, "", "", "") & " " & mstrErrorMessage
+                strReportLine &= vbCrLf & utlMsg.GetString(utlMsgBase.AccountantSync.RptError, "", "", "") & " " & mstrErrorMessage
             End If
 
             Return strReportLine

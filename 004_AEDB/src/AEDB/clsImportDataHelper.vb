@@ -39,7 +39,7 @@ Friend Class clsImportDataHelper
                     ' the method returns False. Any other code is rethrown.
                     Select Case ex.ErrorCode
                         Case -2147467259
-                            ShowErrorMessage(eErrorMessage.ImportConversionAlreadyInUse, "", "")
+                            ShowErrorMessage(utlMsgBase.Database.ErFileAlreadyOpen, "", "")
                         Case Else
                             Throw
                     End Select

@@ -5,6 +5,8 @@ Namespace AEDB
 Class glbConstants
     Friend Const gcblnBeta As Boolean = False
     Friend Const cniDbVersion As Integer = 201304
+    Friend Const gstrEMPTY_STRING As String = ""
+    Friend Const decZero As Decimal = 0D
     ''' <summary>
     ''' In .NET custom formats "/" is the culture's date separator. Under a culture with another
     ''' separator the output changes unless the neutral culture is active.

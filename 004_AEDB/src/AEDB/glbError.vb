@@ -223,7 +223,7 @@ Friend Class glbError
 		Do
 			' The name is "Error", the date as year and two-digit month and day, a dash and a
 			' two-digit counter starting at 01. The first name not yet present ends the loop.
-			strFile = "Error" & Year(Now) & Format(Month(Now), "00") & Format(Day(Now), "00") & "-" & Format(intFile, "00") & ".txt"
+			strFile = "Error" & Year(Now) & Format(Month(Now), "00") & Format(DateAndTime.Day(Now), "00") & "-" & Format(intFile, "00") & ".txt"
 			If Not System.IO.File.Exists(strFile) Then Exit Do
 			If intFile = 99 Then System.IO.File.Delete(strFile)
 			intFile += 1
@@ -240,7 +240,7 @@ Friend Class glbError
 		' The header is written only into an empty report. ClearError empties it before every
 		' exception error. Month and day are not zero-padded here.
 		If (mstrErrorExpMessage = String.Empty) Then
-            mstrErrorExpMessage = Year(Now) & "-" & Month(Now) & "-" & Day(Now) & vbCrLf & vbCrLf
+            mstrErrorExpMessage = Year(Now) & "-" & Month(Now) & "-" & DateAndTime.Day(Now) & vbCrLf & vbCrLf
             ' The code prefix is left out when no code was given (-1).
             If (mintErrorCode <> -1) Then
                 mstrErrorExpMessage &= CStr(mintErrorCode) & " - "

@@ -141,9 +141,9 @@ Friend Class mgrGXAccounts
 
         Select Case intOption
 
-            Case mgrGXStatic.genmPostable.PostableOnly, mgrGXStatic.genmPostable.PostableAll
+            Case mgrGXStatic.genmPostable.Postable, mgrGXStatic.genmPostable.All
                 Return prvGXAccounts.GetActiveListByRange(intAccountNumberMin, intAccountNumberMax)
-            Case mgrGXStatic.genmPostable.PostableExcludeNonUser
+            Case mgrGXStatic.genmPostable.UserPostable
                 Return prvGXAccounts.GetActiveListByRangeExcludeAccountNumberList(intAccountNumberMin, intAccountNumberMax, GetActiveNonUserPostableAccounts)
             Case Else
                 Return Nothing
@@ -156,9 +156,9 @@ Friend Class mgrGXAccounts
 
         Select Case intOption
 
-            Case mgrGXStatic.genmPostable.PostableOnly, mgrGXStatic.genmPostable.PostableAll
+            Case mgrGXStatic.genmPostable.Postable, mgrGXStatic.genmPostable.All
                 Return prvGXAccounts.GetListAll()
-            Case mgrGXStatic.genmPostable.PostableExcludeNonUser
+            Case mgrGXStatic.genmPostable.UserPostable
                 Return prvGXAccounts.GetActiveListExcludeAccountNumberList(GetActiveNonUserPostableAccounts)
             Case Else
                 Return Nothing
@@ -171,9 +171,9 @@ Friend Class mgrGXAccounts
 
         Select Case intOption
 
-            Case mgrGXStatic.genmPostable.PostableOnly, mgrGXStatic.genmPostable.PostableAll
+            Case mgrGXStatic.genmPostable.Postable, mgrGXStatic.genmPostable.All
                 Return prvGXAccounts.GetActiveListByCategory(intCategory)
-            Case mgrGXStatic.genmPostable.PostableExcludeNonUser
+            Case mgrGXStatic.genmPostable.UserPostable
                 Return prvGXAccounts.GetActiveListByCategoryExcludeAccountNumberList(intCategory, GetActiveNonUserPostableAccounts)
             Case Else
                 Return Nothing
@@ -186,9 +186,9 @@ Friend Class mgrGXAccounts
 
         Select Case intOption
 
-            Case mgrGXStatic.genmPostable.PostableOnly, mgrGXStatic.genmPostable.PostableAll
+            Case mgrGXStatic.genmPostable.Postable, mgrGXStatic.genmPostable.All
                 Return prvGXAccounts.GetActiveListByTypeCode(strType)
-            Case mgrGXStatic.genmPostable.PostableExcludeNonUser
+            Case mgrGXStatic.genmPostable.UserPostable
                 Return prvGXAccounts.GetActiveListByTypeCodeExcludeAccountNumberList(strType, GetActiveNonUserPostableAccounts)
             Case Else
                 Return Nothing
@@ -208,9 +208,9 @@ Friend Class mgrGXAccounts
         lst.Add(strAccountIDToExclude)
         Select Case intOption
 
-            Case mgrGXStatic.genmPostable.PostableOnly, mgrGXStatic.genmPostable.PostableAll
+            Case mgrGXStatic.genmPostable.Postable, mgrGXStatic.genmPostable.All
                 Return prvGXAccounts.GetActiveListByTypeCodeExcludeAccountNumberList(strType, lst)
-            Case mgrGXStatic.genmPostable.PostableExcludeNonUser
+            Case mgrGXStatic.genmPostable.UserPostable
                 lst.AddRange(GetActiveNonUserPostableAccounts)
                 Return prvGXAccounts.GetActiveListByTypeCodeExcludeAccountNumberList(strType, lst)
             Case Else
@@ -428,7 +428,7 @@ Friend Class mgrGXAccounts
                 Return "Q"
             Case mgrGXStatic.genmAccountCategory.Income
                 Return "I"
-            Case mgrGXStatic.genmAccountCategory.Expenses
+            Case mgrGXStatic.genmAccountCategory.Expense
                 Return "E"
             Case Else
                 Return String.Empty

@@ -84,11 +84,11 @@ Friend Class mgrGXBusinessInformation
         End If
 
         Select Case intTaxType
-            Case mgrGXStatic.genmTaxRemittanceType.TaxRemittanceGST
+            Case mgrGXStatic.genmTaxRemittanceType.GST
                 ' GST
                 Return Settings.GSTName
 
-            Case mgrGXStatic.genmTaxRemittanceType.TaxRemittancePST
+            Case mgrGXStatic.genmTaxRemittanceType.PST
                 ' PST
                 Return Settings.PSTName
 
@@ -105,13 +105,13 @@ Friend Class mgrGXBusinessInformation
         ' Return the requested tax message name
 
         Select Case intTaxType
-            Case mgrGXStatic.genmTaxRemittanceType.TaxRemittanceGST
+            Case mgrGXStatic.genmTaxRemittanceType.GST
                 Return Settings.GSTName
 
-            Case mgrGXStatic.genmTaxRemittanceType.TaxRemittancePST
+            Case mgrGXStatic.genmTaxRemittanceType.PST
                 Return Settings.PSTName
 
-            Case mgrGXStatic.genmTaxRemittanceType.TaxRemittanceBOTH
+            Case mgrGXStatic.genmTaxRemittanceType.Both
                 Return Settings.GSTName & "/" & Settings.PSTName
 
             Case Else

@@ -99,7 +99,7 @@ Namespace AEDB
             Dim dtmNewFiscalEndDate As Date = DateAdd(DateInterval.Year, 1, dtmOldFiscalEndDate)
             ' A year added to Feb 28 lands on Feb 28. In a leap year that date is moved to Feb 29
             ' so that a month-end stays a month-end. Example: Feb 28 2023 becomes Feb 29 2024.
-            If Date.IsLeapYear(dtmNewFiscalEndDate.Year) And Month(dtmNewFiscalEndDate) = 2 And Day(dtmNewFiscalEndDate) = 28 Then
+            If Date.IsLeapYear(dtmNewFiscalEndDate.Year) And Month(dtmNewFiscalEndDate) = 2 And DateAndTime.Day(dtmNewFiscalEndDate) = 28 Then
                 dtmNewFiscalEndDate = DateAdd(DateInterval.Day, 1, dtmNewFiscalEndDate)
             End If
             Return dtmNewFiscalEndDate
@@ -108,7 +108,7 @@ Namespace AEDB
         Public Shared Function DecrementFiscalBeginDate(dtmOldFiscalBeginDate As Date) As Date
             Dim dtmNewFiscalBeginDate As Date = DateAdd(DateInterval.Year, -1, dtmOldFiscalBeginDate)
             'If old begin date was nonleap to leap it should have been incremented by 1 day
-            If Date.IsLeapYear(dtmOldFiscalBeginDate.Year) And Month(dtmOldFiscalBeginDate) = 2 And Day(dtmOldFiscalBeginDate) = 29 Then
+            If Date.IsLeapYear(dtmOldFiscalBeginDate.Year) And Month(dtmOldFiscalBeginDate) = 2 And DateAndTime.Day(dtmOldFiscalBeginDate) = 29 Then
                 ' A year back from Feb 29 gives Feb 28. The added day makes it Mar 1, matching a
                 ' prior year that ends Feb 28. Example: Feb 29 2024 becomes Mar 1 2023.
                 dtmNewFiscalBeginDate = DateAdd(DateInterval.Day, 1, dtmNewFiscalBeginDate)

@@ -736,6 +736,7 @@ Namespace AEDB
         End Enum
 
         Friend Enum genmContactType As Integer
+            None = 0
             Customer = 1
             Supplier = 2
             Personal = 3

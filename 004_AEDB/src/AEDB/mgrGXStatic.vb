@@ -132,6 +132,11 @@ Namespace AEDB
         Return lst
     End Function
 
+    ''' <summary>Converter for StReports: each Report list item is a clsGXReports.</summary>
+    Private Shared Function ConvertReporttoInteger(ByVal obj As agxListItemInteger) As clsGXReports
+        Return CType(obj, clsGXReports)
+    End Function
+
     Public Shared Function StReports(intID As Integer) As clsGXReports
         If StIDictionary(genmIStatic.Report).ContainsKey(intID) Then Return StIDictionary(genmIStatic.Report).Item(intID)
         Return Nothing

@@ -9,7 +9,7 @@ Imports System.Data.OleDb
 Imports System.Text
 Imports System.Data.SqlServerCe
 
-Namespace PRISANO
+Namespace AEDB
 Partial Public Class AEImport
 
     Partial Private Class iprvChequeDetail

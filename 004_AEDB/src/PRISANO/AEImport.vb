@@ -1,59 +1,9 @@
 Imports System.Text
 Imports System.Runtime.InteropServices
 
-Namespace PRISANO
+Namespace AEDB
 Partial Public Class AEImport
 
-#Region " Class wide Variables "
-
-    Private mobjCurrentFiscalYear As clsGXFiscalYears
-
-#Region " Converted ID's "
-
-    Private mstrAccountsReceivableGUID As String
-    Private mstrAccountsPayableGUID As String
-
-#End Region
-
-#Region " Mapping dictionaries "
-
-    Private mdctAccountMap As Dictionary(Of Integer, String)
-    Private mdctContactsMap As Dictionary(Of Integer, String)
-    Private mdctCCAScheduleMap As Dictionary(Of String, String)
-    Private mdctCapitalAssetMap As Dictionary(Of Integer, String)
-    Private mdctCapAssetAddedByConversion As Dictionary(Of Integer, String)
-
-#End Region
-
-#Region " Mappings_PaymentMethods "
-
-    Private cnsPaymentMethodCash As String
-    Private cnsPaymentMethodCharge As String
-    Private cnsPaymentMethodCreditCard As String
-    Private cnsPaymentMethodCheque As String
-
-#End Region
-
-#End Region
-
-#Region " Class wide mapping tables "
-
-    Private mdctTransactionsMap As Dictionary(Of Integer, String)
-    Private mdctTransactionDetailsMap As Dictionary(Of Integer, String)
-    Private mdctGSTTaxRemittances As Dictionary(Of Integer, String)
-    Private mdctPSTTaxRemittances As Dictionary(Of Integer, String)
-    Private mdctMemorizedTransactionMap As Dictionary(Of Integer, String)
-    Private mdctOldBankRecTransactionsMap As Dictionary(Of Integer, String)
-
-#End Region
-
-#Region " Class wide agristability converted ids and mapping tables "
-    Private mdicGradeMap As Dictionary(Of Integer, Integer) 'maps old gradeid to new commodityid
-    Private mdicCommodityTypeMap As Dictionary(Of Integer, mgrGXStatic.genmAgriStabilityCommodityType)
-    Private mdicCommodities As Dictionary(Of Integer, clsGXAgriStabilityCommodities) 'maps new commodityid to commodity
-    Private mdicCommoditiesAdded As Dictionary(Of Integer, String) '"dictionary" of commodities added that maps old gradeid to new commodityid
-    Private lstAgristabilityCommodityIDs As List(Of String)
-#End Region
 
 #Region " MapTransactionDetails "
 
@@ -786,7 +736,7 @@ Partial Public Class AEImport
 
         ' An old "U" movement on a Market commodity is stored as "I". All other types pass through
         ' unchanged.
-        If objGXAgriStabilityCommodities.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Market And strOldTransactionType = "U" Then
+        If objGXAgriStabilityCommodities.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Inputs And strOldTransactionType = "U" Then
             Return "I"
         End If
 

@@ -1,6 +1,6 @@
 Imports System.Data.SqlServerCe
 
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Wraps a text SqlCeCommand. After Dispose, every method throws because the inner command is
 ''' Nothing.

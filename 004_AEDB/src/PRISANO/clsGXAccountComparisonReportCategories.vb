@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Category within a report map. Its MapID must name an existing map, and it cannot be deleted
 ''' while data rows still refer to its CategoryID.
@@ -117,51 +117,51 @@ Friend Class clsGXAccountComparisonReportCategories
         ' An empty RowID is accepted for a row not yet given one. Any length other than 36 is
         ' rejected.
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If (Len(mstrCategoryID) <> 0) And (Len(mstrCategoryID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.CategoryID, "CategoryID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CategoryID, "CategoryID", "", "")
             Return False
         End If
 
         If (Len(mstrMapID) <> 0) And (Len(mstrMapID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.MapID, "MapID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.MapID, "MapID", "", "")
             Return False
         End If
 
         ' MapID is required. The length check above runs first, so a malformed ID is never looked
         ' up.
         If mstrMapID = String.Empty Then
-            glbError.SetError(amcInvalidReferenceMustBeNull, menmFields.MapID, "MapID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.MapID, "MapID", "", "")
             Return False
         Else
             If GetMap() Is Nothing Then
-                glbError.SetError(amcRowNotFound, menmFields.MapID, "MapID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.MapID, "MapID", "", "")
                 Return False
             End If
         End If
 
         If mintSortOrder < mcintSortOrderMinValue Or mintSortOrder > mcintSortOrderMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.SortOrder, "SortOrder", mcintSortOrderMinValue.ToString, mcintSortOrderMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.SortOrder, "SortOrder", mcintSortOrderMinValue.ToString, mcintSortOrderMaxValue.ToString)
             Return False
         End If
 
         If mintColour < mcintColourMinValue Or mintColour > mcintColourMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.Colour, "Colour", mcintColourMinValue.ToString, mcintColourMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Colour, "Colour", mcintColourMinValue.ToString, mcintColourMaxValue.ToString)
             Return False
         End If
 
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(amcValueInvalidTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         ' Runs on the trimmed value, so a description of only spaces fails here. Values passed to
         ' the constructor are not trimmed.
         If Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(amcValueMustNotBeBlank, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
@@ -173,13 +173,13 @@ Friend Class clsGXAccountComparisonReportCategories
 
         ' Uses CategoryID as the key, not RowID.
         If Not prvGXAccountComparisonReportCategories.Exists(mstrCategoryID) Then
-            glbError.SetError(amcCannotDeleteMainQuery, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         ' Data rows must be deleted before their category.
         If prvGXAccountComparisonReportData.CountByCategoryID(mstrCategoryID) > 0 Then
-            glbError.SetError(amcChildRowsExist, menmFields.CategoryID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AccountComparisonReportData), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CategoryID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AccountComparisonReportData), "", "")
             Return False
         End If
 
@@ -187,7 +187,7 @@ Friend Class clsGXAccountComparisonReportCategories
 
     End Function
 
-    Public Function GetMap() As PRISANO.clsGXAccountComparisonReportMaps
+    Public Function GetMap() As AEDB.clsGXAccountComparisonReportMaps
 
         ' Skips the lookup for an empty MapID and returns Nothing.
         If mstrMapID = String.Empty Then Return Nothing

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Assignment of one account to one report category. The key is CategoryID plus AccountID.
 ''' </summary>
@@ -61,50 +61,50 @@ Friend Class clsGXAccountComparisonReportData
 
     Public Function IsValidForInsertUpdateGen() As Boolean
 
-        Dim objTestAcct As PRISANO.clsGXAccounts
+        Dim objTestAcct As AEDB.clsGXAccounts
 
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If (Len(mstrCategoryID) <> 0) And (Len(mstrCategoryID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.CategoryID, "CategoryID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CategoryID, "CategoryID", "", "")
             Return False
         End If
 
         ' CategoryID is required and must name an existing category. The length check above runs
         ' first.
         If mstrCategoryID = String.Empty Then
-            glbError.SetError(amcInvalidReferenceMustBeNull, menmFields.CategoryID, "CategoryID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CategoryID, "CategoryID", "", "")
             Return False
         Else
             If GetCategory() Is Nothing Then
-                glbError.SetError(amcRowNotFound, menmFields.CategoryID, "CategoryID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CategoryID, "CategoryID", "", "")
                 Return False
             End If
         End If
 
         If (Len(mstrAccountID) <> 0) And (Len(mstrAccountID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
             Return False
         End If
 
         If mstrAccountID = String.Empty Then
-            glbError.SetError(amcInvalidReferenceMustBeNull, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
             Return False
         Else
             objTestAcct = GetAccount()
 
             If objTestAcct Is Nothing Then
-                glbError.SetError(amcRowNotFound, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
 
             ' The account's ClassCode must occur within "PDS". "P", "D" and "S" pass, and so do
             ' "PD" and "DS". An empty ClassCode makes InStr return 1, so it also passes.
             If InStr("PDS", objTestAcct.ClassCode) = 0 Then
-                glbError.SetError(amcNotValidAccount, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
 
@@ -118,7 +118,7 @@ Friend Class clsGXAccountComparisonReportData
 
         ' CategoryID and AccountID together form the lookup key.
         If Not prvGXAccountComparisonReportData.Exists(mstrCategoryID, mstrAccountID) Then
-            glbError.SetError(amcCannotDeleteMainQuery, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
@@ -126,7 +126,7 @@ Friend Class clsGXAccountComparisonReportData
 
     End Function
 
-    Public Function GetCategory() As PRISANO.clsGXAccountComparisonReportCategories
+    Public Function GetCategory() As AEDB.clsGXAccountComparisonReportCategories
 
         If mstrCategoryID = String.Empty Then Return Nothing
 
@@ -135,7 +135,7 @@ Friend Class clsGXAccountComparisonReportData
     End Function
 
 
-    Public Function GetAccount() As PRISANO.clsGXAccounts
+    Public Function GetAccount() As AEDB.clsGXAccounts
 
         If mstrAccountID = String.Empty Then Return Nothing
 

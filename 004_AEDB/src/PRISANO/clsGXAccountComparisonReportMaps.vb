@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Top level of a comparison report. Deleting is blocked while any category refers to its MapID.
 ''' </summary>
@@ -87,29 +87,29 @@ Friend Class clsGXAccountComparisonReportMaps
         Dim objTest As clsGXAccountComparisonReportMaps = Nothing
 
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         ' MapID may be empty here. Only its length is checked.
         If (Len(mstrMapID) <> 0) And (Len(mstrMapID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.MapID, "MapID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.MapID, "MapID", "", "")
             Return False
         End If
 
         ' MapType must be a value listed in the AccountMapType static lookup.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.AccountMapType, mstrMapType) Then
-            glbError.SetError(amcValueMustExistInSStatic, menmFields.MapType, "MapType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.MapType, "MapType", "", "")
             Return False
         End If
 
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(amcValueInvalidTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         If Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(amcValueMustNotBeBlank, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
@@ -130,13 +130,13 @@ Friend Class clsGXAccountComparisonReportMaps
     Protected Function IsValidForDeleteGen() As Boolean
 
         If Not prvGXAccountComparisonReportMaps.Exists(mstrMapID) Then
-            glbError.SetError(amcCannotDeleteMainQuery, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         ' Categories must be deleted before their map.
         If prvGXAccountComparisonReportCategories.CountByMapID(mstrMapID) > 0 Then
-            glbError.SetError(amcChildRowsExist, menmFields.MapID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AccountComparisonReportCategories), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.MapID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AccountComparisonReportCategories), "", "")
             Return False
         End If
 

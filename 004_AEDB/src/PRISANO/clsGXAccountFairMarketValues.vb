@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Quantity and unit value of one account for one month. The key is Year, Month and AccountID.
 ''' </summary>
@@ -103,48 +103,48 @@ Friend Class clsGXAccountFairMarketValues
 
     Public Function IsValidForInsertUpdateGen() As Boolean
 
-        Dim objTestAcct As PRISANO.clsGXAccounts
+        Dim objTestAcct As AEDB.clsGXAccounts
 
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If mintYear < mcintYearMinValue Or mintYear > mcintYearMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.Year, "Year", mcintYearMinValue.ToString(), mcintYearMaxValue.ToString())
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Year, "Year", mcintYearMinValue.ToString(), mcintYearMaxValue.ToString())
             Return False
         End If
 
         If mintMonth < mcintMonthMinValue Or mintMonth > mcintMonthMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.Month, "Month", mcintMonthMinValue.ToString(), mcintMonthMaxValue.ToString())
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Month, "Month", mcintMonthMinValue.ToString(), mcintMonthMaxValue.ToString())
             Return False
         End If
 
         If (Len(mstrAccountID) <> 0) And (Len(mstrAccountID) <> 36) Then
-            glbError.SetError(amcValueMustBe36CharactersWrong, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
             Return False
         End If
 
         If mstrAccountID = String.Empty Then
-            glbError.SetError(amcInvalidReferenceMustBeNull, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
             Return False
         Else
             objTestAcct = GetAccount()
 
             If objTestAcct Is Nothing Then
-                glbError.SetError(amcRowNotFound, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
 
             ' Only a TypeCode of "A" passes, or an empty one, for which InStr returns 1.
             If InStr("A", objTestAcct.TypeCode) = 0 Then
-                glbError.SetError(PRISANO.amcNotValidAccountTypeCode, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
 
             ' After the type check, the account must also allow user posting.
             If Not objTestAcct.IsUserPostable Then
-                glbError.SetError(amcNotValidAccount, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
 
@@ -153,12 +153,12 @@ Friend Class clsGXAccountFairMarketValues
         ' Compares the rounded value. 99999999.9994 is stored as 99999999.999 and passes.
         ' 99999999.9996 becomes 100000000.000 and fails.
         If mdecQuantity < mcdecQuantityMinValue Or mdecQuantity > mcdecQuantityMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.Quantity, "Quantity", mcdecQuantityMinValue.ToString(), mcdecQuantityMaxValue.ToString())
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Quantity, "Quantity", mcdecQuantityMinValue.ToString(), mcdecQuantityMaxValue.ToString())
             Return False
         End If
 
         If mdecUnitValue < mcdecUnitValueMinValue Or mdecUnitValue > mcdecUnitValueMaxValue Then
-            glbError.SetError(amcValueMustBeBetween, menmFields.UnitValue, "UnitValue", mcdecUnitValueMinValue.ToString(), mcdecUnitValueMaxValue.ToString())
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.UnitValue, "UnitValue", mcdecUnitValueMinValue.ToString(), mcdecUnitValueMaxValue.ToString())
             Return False
         End If
 
@@ -170,7 +170,7 @@ Friend Class clsGXAccountFairMarketValues
 
         ' Deletes are keyed on Year, Month and AccountID, not RowID.
         If Not prvGXAccountFairMarketValues.Exists(mintYear, mintMonth, mstrAccountID) Then
-            glbError.SetError(amcCannotDeleteMainQuery, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
@@ -179,7 +179,7 @@ Friend Class clsGXAccountFairMarketValues
     End Function
 
 
-    Public Function GetAccount() As PRISANO.clsGXAccounts
+    Public Function GetAccount() As AEDB.clsGXAccounts
 
         If mstrAccountID = String.Empty Then Return Nothing
 

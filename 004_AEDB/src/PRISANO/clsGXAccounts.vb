@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Friend Class clsGXAccounts
     Implements IComparable
 
@@ -1353,9 +1353,9 @@ Friend Class clsGXAccounts
     ''' ArgumentException.
     ''' </summary>
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        Dim objAccount As PRISANO.clsGXAccounts
+        Dim objAccount As AEDB.clsGXAccounts
 
-        objAccount = TryCast(obj, PRISANO.clsGXAccounts)
+        objAccount = TryCast(obj, AEDB.clsGXAccounts)
         If objAccount Is Nothing Then
             Throw New ArgumentException("Object is not clsGXAccounts")
         Else

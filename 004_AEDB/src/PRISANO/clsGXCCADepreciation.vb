@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Holds one capital cost allowance line as plain values. No property is derived from another here,
 ''' so the caller has to keep the figures consistent with each other.

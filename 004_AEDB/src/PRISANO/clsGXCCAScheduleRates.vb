@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' A read-only tax class row. Its class number, maximum rate and maximum cost are fixed when it is
 ''' constructed.

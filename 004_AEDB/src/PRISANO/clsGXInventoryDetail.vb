@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' One inventory line. Quantity and Amount are set separately and nothing checks that they agree.
 ''' They may be negative, and the totals in clsGXInventoryDetails add them as signed values.

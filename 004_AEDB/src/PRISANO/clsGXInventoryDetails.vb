@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' A list of inventory lines whose totals are recalculated on every read. Nothing is cached.
 ''' </summary>

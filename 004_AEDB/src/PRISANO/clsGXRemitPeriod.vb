@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' A remittance period used as a list item. Nothing checks the dates, so StartDate may come after
 ''' StopDate.

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' A remittance period that also carries a province. The province is stored as given and is not
 ''' checked.

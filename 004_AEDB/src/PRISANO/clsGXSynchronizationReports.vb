@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Record for one synchronization report row. SynchronizationReportID is the list key and the key
 ''' used for the delete lookup.
@@ -86,12 +86,12 @@ Friend Class clsGXSynchronizationReports
 		
 		' An ID may be left empty or be exactly 36 characters long; any other length is rejected.
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXSynchronizationReports.menmFields.RowID, "RowID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationReports.menmFields.RowID, "RowID")
 			Return False
 		End If
 		
 		If (Len(mstrSynchronizationReportID) <> 0) And (Len(mstrSynchronizationReportID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXSynchronizationReports.menmFields.SynchronizationReportID, "SynchronizationReportID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationReports.menmFields.SynchronizationReportID, "SynchronizationReportID")
 			Return False
 		End If
 		
@@ -99,7 +99,7 @@ Friend Class clsGXSynchronizationReports
 		' DateCreated has no empty-date exemption, so a record made with New() fails here until
 		' DateCreated is set.
 		If mdtmDateCreated < #1/1/1900# Then
-			Call glbError.SetError(genmErrors.Generic_FieldCannotContainDateValueEarlierThanasDate, clsGXSynchronizationReports.menmFields.DateCreated, "DateCreated")
+			Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXSynchronizationReports.menmFields.DateCreated, "DateCreated")
 			Return False
 		End If
 		
@@ -109,7 +109,7 @@ Friend Class clsGXSynchronizationReports
 	Protected Function IsValidForDeleteGen() As Boolean
 		
 		If prvGXSynchronizationReports.Exists(mstrSynchronizationReportID) = False Then
-			Call glbError.SetError(genmErrors.Generic_ItemToDeleteCouldNotBeFoundInDatabase)
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Record for system settings. Besides the field checks, inserts and updates also require a set
 ''' DividerDate to fall in a fiscal year.
@@ -276,24 +276,24 @@ Friend Class clsGXSystemSettings
 		' mcintAccountantCopyIDMaxLength (36) characters long. Changing that constant changes
 		' these three checks as well.
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> mcintAccountantCopyIDMaxLength) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXSystemSettings.menmFields.RowID, "RowID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSystemSettings.menmFields.RowID, "RowID")
 			Return False
 		End If
 		
 		If (Len(mstrSystemSettingID) <> 0) And (Len(mstrSystemSettingID) <> mcintAccountantCopyIDMaxLength) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXSystemSettings.menmFields.SystemSettingID, "SystemSettingID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSystemSettings.menmFields.SystemSettingID, "SystemSettingID")
 			Return False
 		End If
 		
 		If (Len(mstrDatabaseID) <> 0) And (Len(mstrDatabaseID) <> mcintAccountantCopyIDMaxLength) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXSystemSettings.menmFields.DatabaseID, "DatabaseID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSystemSettings.menmFields.DatabaseID, "DatabaseID")
 			Return False
 		End If
 		
 		' For example, 12345678 passes, while -1 and 100000000 fail with 0 and 99999999 in the
 		' message.
 		If mintVersionNumber < 0 Or mintVersionNumber > mcintVersionNumberMaxValue Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldCannotContainValueOutOfRange, clsGXSystemSettings.menmFields.VersionNumber, "VersionNumber", CStr(0), CStr(mcintVersionNumberMaxValue))
+			Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXSystemSettings.menmFields.VersionNumber, "VersionNumber", CStr(0), CStr(mcintVersionNumberMaxValue))
 			Return False
 		End If
 		
@@ -301,36 +301,36 @@ Friend Class clsGXSystemSettings
 		' 1/1/1900.
 		If mdtmLastBackedUpTime <> cndtEmptyDate Then
 			If mdtmLastBackedUpTime < #1/1/1900# Then
-				Call glbError.SetError(genmErrors.Generic_FieldCannotContainDateValueEarlierThanasDate, clsGXSystemSettings.menmFields.LastBackedUpTime, "LastBackedUpTime")
+				Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXSystemSettings.menmFields.LastBackedUpTime, "LastBackedUpTime")
 				Return False
 			End If
 		End If
 		
 		' The setter trims first, so the 300-character limit counts only the trimmed text.
 		If Len(mstrLastBackedUpLocation) > mcintLastBackedUpLocationMaxLength Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasTooManyCharacters, clsGXSystemSettings.menmFields.LastBackedUpLocation, "LastBackedUpLocation")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXSystemSettings.menmFields.LastBackedUpLocation, "LastBackedUpLocation")
 			Return False
 		End If
 		If Len(mstrLastBackedUpLocation) < 0 Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldNeedsAtLeastCharacters, clsGXSystemSettings.menmFields.LastBackedUpLocation, "LastBackedUpLocation")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXSystemSettings.menmFields.LastBackedUpLocation, "LastBackedUpLocation")
 			Return False
 		End If
 		
 		' An unset DividerDate is allowed. Only a set date is held to the 1900 lower bound.
 		If mdtmDividerDate <> cndtEmptyDate Then
 			If mdtmDividerDate < #1/1/1900# Then
-				Call glbError.SetError(genmErrors.Generic_FieldCannotContainDateValueEarlierThanasDate, clsGXSystemSettings.menmFields.DividerDate, "DividerDate")
+				Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXSystemSettings.menmFields.DividerDate, "DividerDate")
 				Return False
 			End If
 		End If
 		
 		
 		If Len(mstrAccountantCopyID) > mcintAccountantCopyIDMaxLength Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasTooManyCharacters, clsGXSystemSettings.menmFields.AccountantCopyID, "AccountantCopyID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXSystemSettings.menmFields.AccountantCopyID, "AccountantCopyID")
 			Return False
 		End If
 		If Len(mstrAccountantCopyID) < 0 Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldNeedsAtLeastCharacters, clsGXSystemSettings.menmFields.AccountantCopyID, "AccountantCopyID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXSystemSettings.menmFields.AccountantCopyID, "AccountantCopyID")
 			Return False
 		End If
 		
@@ -340,7 +340,7 @@ Friend Class clsGXSystemSettings
 	Protected Function IsValidForDeleteGen() As Boolean
 		
 		If prvGXSystemSettings.Exists(mstrSystemSettingID) = False Then
-			Call glbError.SetError(genmErrors.Generic_ItemToDeleteCouldNotBeFoundInDatabase)
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		

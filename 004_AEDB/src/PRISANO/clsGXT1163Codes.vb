@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Record for one T1163 code. Code must be unique, Description must not be blank, and ReportSection
 ''' and AccountType must be values listed in their static tables.
@@ -147,40 +147,40 @@ Friend Class clsGXT1163Codes
 		Dim objT1163Code As clsGXT1163Codes
 		
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXT1163Codes.menmFields.RowID, "RowID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXT1163Codes.menmFields.RowID, "RowID")
 			Return False
 		End If
 		
 		If (Len(mstrT1163CodeID) <> 0) And (Len(mstrT1163CodeID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXT1163Codes.menmFields.T1163CodeID, "T1163CodeID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXT1163Codes.menmFields.T1163CodeID, "T1163CodeID")
 			Return False
 		End If
 		
 		' Valid codes run from 1 to 99999999, so a record that passed validation never holds Code
 		' 0.
 		If mintCode < 1 Or mintCode > mcintCodeMaxValue Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldCannotContainValueOutOfRange, clsGXT1163Codes.menmFields.Code, "Code", CStr(1), CStr(mcintCodeMaxValue))
+			Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXT1163Codes.menmFields.Code, "Code", CStr(1), CStr(mcintCodeMaxValue))
 			Return False
 		End If
 		
 		If Len(mstrDescription) > mcintDescriptionMaxLength Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasTooManyCharacters, clsGXT1163Codes.menmFields.Description, "Description")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXT1163Codes.menmFields.Description, "Description")
 			Return False
 		End If
 		' The setter trims, so a Description of only spaces arrives here empty and fails.
 		If Len(mstrDescription) < 1 Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldNeedsAtLeastCharacters, clsGXT1163Codes.menmFields.Description, "Description")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXT1163Codes.menmFields.Description, "Description")
 			Return False
 		End If
 		
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T1163SectionEdit, mstrReportSection) = False Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_ItemPassedAsParameterCouldNotBeFoundInDatabase, clsGXT1163Codes.menmFields.ReportSection, "ReportSection")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, clsGXT1163Codes.menmFields.ReportSection, "ReportSection")
 			Return False
 		End If
 		
 		
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T1163AccountType, mstrAccountType) = False Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_ItemPassedAsParameterCouldNotBeFoundInDatabase, clsGXT1163Codes.menmFields.AccountType, "AccountType")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, clsGXT1163Codes.menmFields.AccountType, "AccountType")
 			Return False
 		End If
 		
@@ -190,7 +190,7 @@ Friend Class clsGXT1163Codes
 		objT1163Code = prvGXT1163Codes.GetByCode(mintCode)
 		If objT1163Code IsNot Nothing Then
 			If objT1163Code.RowID <> mstrRowID Then
-				Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUse, clsGXT1163Codes.menmFields.Code, "Code")
+				Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, clsGXT1163Codes.menmFields.Code, "Code")
 				Return False
 			End If
 		End If
@@ -201,14 +201,14 @@ Friend Class clsGXT1163Codes
 	Protected Function IsValidForDeleteGen() As Boolean
 		
 		If prvGXT1163Codes.Exists(mstrT1163CodeID) = False Then
-			Call glbError.SetError(genmErrors.Generic_ItemToDeleteCouldNotBeFoundInDatabase)
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		
 		' A code still used by any account cannot be deleted. The message names the Accounts
 		' table.
 		If prvGXAccounts.CountByT1163CodeID(mstrT1163CodeID) > 0 Then
-			Call glbError.SetError(genmErrors.Generic_ItemCannotBeDeletedBecauseItIsInUse, clsGXT1163Codes.menmFields.T1163CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts))
+			Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXT1163Codes.menmFields.T1163CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts))
 			Return False
 		End If
 		
@@ -259,14 +259,14 @@ Friend Class clsGXT1163Codes
 	''' </summary>
 	Public Function IsValidForInsert() As Boolean
 		If Not IsValidForInsertUpdateGen() Then
-			If glbError.ErrorCode = genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUse Then
+			If glbError.ErrorCode = utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord Then
 				If glbError.ErrorField = clsGXT1163Codes.menmFields.Code Then
-					Call glbError.SetError(genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUseByDeletedItem)
+					Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord)
 				End If
 				
-			ElseIf glbError.ErrorCode = genmErrors.UDT_FieldNeedsAtLeastCharacters Then
+			ElseIf glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField Then
 				If glbError.ErrorField = clsGXT1163Codes.menmFields.Description Then
-					Call glbError.SetError(genmErrors.Generic_FieldMustContainValueOtherThanSpaces)
+					Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired)
 				End If
 			End If
 			Return False
@@ -305,13 +305,13 @@ Friend Class clsGXT1163Codes
 	Private Function UserCheck() As Boolean
 		If AccountType = "E" Then
 			If mgrGXAccounts.CountByT1163CodeIDTypeCode(T1163CodeID, "I") > 0 Then
-				Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_T1163CodeUsedForBothIncomeAndExpense, clsGXT1163Codes.menmFields.AccountType)
+				Call glbError.SetError(utlMsgBase.T1163T2042.T1163UsedOnIncomeAccount, clsGXT1163Codes.menmFields.AccountType)
 				Return False
 			End If
 		End If
 		If AccountType = "I" Then
 			If mgrGXAccounts.CountByT1163CodeIDTypeCode(T1163CodeID, "E") > 0 Then
-				Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_T1163CodeUsedForBothExpenseAndIncome, clsGXT1163Codes.menmFields.AccountType)
+				Call glbError.SetError(utlMsgBase.T1163T2042.T1163UsedOnExpenseAccount, clsGXT1163Codes.menmFields.AccountType)
 				Return False
 			End If
 		End If

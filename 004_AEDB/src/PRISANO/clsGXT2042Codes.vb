@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Record for one T2042 code. It has the same rules as clsGXT1163Codes, but there is no
 ''' ReportSection and no income/expense check against accounts.
@@ -112,35 +112,35 @@ Friend Class clsGXT2042Codes
 		Dim objT2042Code As clsGXT2042Codes
 		
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXT2042Codes.menmFields.RowID, "RowID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXT2042Codes.menmFields.RowID, "RowID")
 			Return False
 		End If
 		
 		If (Len(mstrT2042CodeID) <> 0) And (Len(mstrT2042CodeID) <> 36) Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasInvalidSize, clsGXT2042Codes.menmFields.T2042CodeID, "T2042CodeID")
+			Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXT2042Codes.menmFields.T2042CodeID, "T2042CodeID")
 			Return False
 		End If
 		
 		' Valid codes run from 1 to 99999999, so a record that passed validation never holds Code
 		' 0.
 		If mintCode < 1 Or mintCode > mcintCodeMaxValue Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldCannotContainValueOutOfRange, clsGXT2042Codes.menmFields.Code, "Code", CStr(1), CStr(mcintCodeMaxValue))
+			Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXT2042Codes.menmFields.Code, "Code", CStr(1), CStr(mcintCodeMaxValue))
 			Return False
 		End If
 		
 		If Len(mstrDescription) > mcintDescriptionMaxLength Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldHasTooManyCharacters, clsGXT2042Codes.menmFields.Description, "Description")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXT2042Codes.menmFields.Description, "Description")
 			Return False
 		End If
 		' The setter trims, so a Description of only spaces arrives here empty and fails.
 		If Len(mstrDescription) < 1 Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.UDT_FieldNeedsAtLeastCharacters, clsGXT2042Codes.menmFields.Description, "Description")
+			Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXT2042Codes.menmFields.Description, "Description")
 			Return False
 		End If
 		
 		
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T2042AccountType, mstrAccountType) = False Then
-			Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_ItemPassedAsParameterCouldNotBeFoundInDatabase, clsGXT2042Codes.menmFields.AccountType, "AccountType")
+			Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, clsGXT2042Codes.menmFields.AccountType, "AccountType")
 			Return False
 		End If
 		
@@ -149,7 +149,7 @@ Friend Class clsGXT2042Codes
 		objT2042Code = prvGXT2042Codes.GetByCode(mintCode)
 		If objT2042Code IsNot Nothing Then
 			If objT2042Code.RowID <> mstrRowID Then
-				Call glbError.SetError(PRISANO.mgrGXStatic.genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUse, clsGXT2042Codes.menmFields.Code, "Code")
+				Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, clsGXT2042Codes.menmFields.Code, "Code")
 				Return False
 			End If
 		End If
@@ -160,14 +160,14 @@ Friend Class clsGXT2042Codes
 	Protected Function IsValidForDeleteGen() As Boolean
 		
 		If prvGXT2042Codes.Exists(mstrT2042CodeID) = False Then
-			Call glbError.SetError(genmErrors.Generic_ItemToDeleteCouldNotBeFoundInDatabase)
+			Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 		
 		' A code still used by any account cannot be deleted. The message names the Accounts
 		' table.
 		If prvGXAccounts.CountByT2042CodeID(mstrT2042CodeID) > 0 Then
-			Call glbError.SetError(genmErrors.Generic_ItemCannotBeDeletedBecauseItIsInUse, clsGXT2042Codes.menmFields.T2042CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts))
+			Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXT2042Codes.menmFields.T2042CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts))
 			Return False
 		End If
 		
@@ -212,14 +212,14 @@ Friend Class clsGXT2042Codes
 	''' </summary>
 	Public Function IsValidForInsert() As Boolean
 		If Not IsValidForInsertUpdateGen() Then
-			If glbError.ErrorCode = genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUse Then
+			If glbError.ErrorCode = utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord Then
 				If glbError.ErrorField = clsGXT2042Codes.menmFields.Code Then
-					Call glbError.SetError(genmErrors.Generic_FieldContainsDataWhichIsAlreadyInUseByDeletedItem)
+					Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord)
 				End If
 				
-			ElseIf glbError.ErrorCode = genmErrors.UDT_FieldNeedsAtLeastCharacters Then
+			ElseIf glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField Then
 				If glbError.ErrorField = clsGXT2042Codes.menmFields.Description Then
-					Call glbError.SetError(genmErrors.Generic_FieldMustContainValueOtherThanSpaces)
+					Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired)
 				End If
 			End If
 			Return False

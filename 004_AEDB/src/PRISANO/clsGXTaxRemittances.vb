@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' One TaxRemittances row. An empty ID string means the ID was not supplied.
 ''' </summary>
@@ -144,50 +144,50 @@ Friend Class clsGXTaxRemittances
 
         ' RowID optional, must be 36 long if not blank
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         ' TaxRemittanceID optional, must be 36 long if not blank
         If Len(mstrTaxRemittanceID) <> 0 And Len(mstrTaxRemittanceID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.TaxRemittanceID, "TaxRemittanceID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TaxRemittanceID, "TaxRemittanceID", "", "")
             Return False
         End If
 
         ' TaxRemittanceNumber must be between min and max
         If mintTaxRemittanceNumber < mcintTaxRemittanceNumberMinValue Or mintTaxRemittanceNumber > mcintTaxRemittanceNumberMaxValue Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.NumberOutOfRange, menmFields.TaxRemittanceNumber, "TaxRemittanceNumber", mcintTaxRemittanceNumberMinValue.ToString, mcintTaxRemittanceNumberMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.TaxRemittanceNumber, "TaxRemittanceNumber", mcintTaxRemittanceNumberMinValue.ToString, mcintTaxRemittanceNumberMaxValue.ToString)
             Return False
         End If
 
         ' StartDate must not be before the lowest date
         If mdtmStartDate < #1/1/1900# Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.DateOutOfRange, menmFields.StartDate, "StartDate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.StartDate, "StartDate", "", "")
             Return False
         End If
 
         ' StopDate must not be before the lowest date
         If mdtmStopDate < #1/1/1900# Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.DateOutOfRange, menmFields.StopDate, "StopDate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.StopDate, "StopDate", "", "")
             Return False
         End If
 
         ' RemittanceType must exist
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.TaxRemittanceType, mintRemittanceType) Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.StaticIDNonExist, menmFields.RemittanceType, "RemittanceType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.RemittanceType, "RemittanceType", "", "")
             Return False
         End If
 
         ' TransactionID optional, must be 36 long if not blank
         If Len(mstrTransactionID) <> 0 And Len(mstrTransactionID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.TransactionID, "TransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionID, "TransactionID", "", "")
             Return False
         End If
 
         ' TransactionID optional, but must exist if supplied
         If mstrTransactionID <> String.Empty Then
             If GetTransaction() Is Nothing Then
-                glbError.SetError(mgrGXStatic.cenmgxErrorCode.ListingNonExist, menmFields.TransactionID, "TransactionID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionID, "TransactionID", "", "")
                 Return False
             End If
         End If
@@ -204,17 +204,17 @@ Friend Class clsGXTaxRemittances
 
         ' Must still exist
         If Not prvGXTaxRemittances.Exists(mstrTaxRemittanceID) Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.RecordNonExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         ' Must not be referred to by TransactionDetails
         If prvGXTransactionDetails.CountByPSTRemittanceID(mstrTaxRemittanceID) > 0 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.ChildExists, menmFields.TaxRemittanceID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TaxRemittanceID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
         If prvGXTransactionDetails.CountByGSTRemittanceID(mstrTaxRemittanceID) > 0 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.ChildExists, menmFields.TaxRemittanceID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TaxRemittanceID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
 

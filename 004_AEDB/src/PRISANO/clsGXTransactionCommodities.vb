@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' One TransactionCommodities row. Its TransactionDetailID and CommodityID are both required, and
 ''' together they must be unique.
@@ -122,49 +122,49 @@ Friend Class clsGXTransactionCommodities
 
         ' RowID optional, must be 36 long if not blank
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         ' TransactionDetailID required, must be 36 long, must exist
         If Len(mstrTransactionDetailID) <> 0 And Len(mstrTransactionDetailID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
             Return False
         End If
         If mstrTransactionDetailID = String.Empty Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldRequired, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
             Return False
         End If
         ' This is reached only with a 36-character ID, so the lookup never gets a blank or
         ' malformed key.
         If GetTransactionDetail() Is Nothing Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.ListingNonExist, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
             Return False
         End If
 
         ' CommodityID required, must be 36 long, must exist
         If Len(mstrCommodityID) <> 0 And Len(mstrCommodityID) <> 36 Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldLength, menmFields.CommodityID, "CommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CommodityID, "CommodityID", "", "")
             Return False
         End If
         If mstrCommodityID = String.Empty Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.FieldRequired, menmFields.CommodityID, "CommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CommodityID, "CommodityID", "", "")
             Return False
         End If
         If GetCommodity() Is Nothing Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.ListingNonExist, menmFields.CommodityID, "CommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CommodityID, "CommodityID", "", "")
             Return False
         End If
 
         ' CropYear must be between min and max
         If mintCropYear < mcintCropYearMinValue Or mintCropYear > mcintCropYearMaxValue Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.NumberOutOfRange, menmFields.CropYear, "CropYear", mcintCropYearMinValue.ToString, mcintCropYearMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.CropYear, "CropYear", mcintCropYearMinValue.ToString, mcintCropYearMaxValue.ToString)
             Return False
         End If
 
         ' Amount must be between min and max
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.NumberOutOfRange, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return False
         End If
 
@@ -172,7 +172,7 @@ Friend Class clsGXTransactionCommodities
         rGXTransactionCommodityTemp = prvGXTransactionCommodities.GetByTransactionDetailIDCommodityID(mstrTransactionDetailID, mstrCommodityID)
         ' AndAlso keeps RowID from being read when no matching row was found.
         If Not rGXTransactionCommodityTemp Is Nothing AndAlso rGXTransactionCommodityTemp.RowID <> mstrRowID Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.AlreadyExists, menmFields.TransactionDetailID, "TransactionDetailID, CommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.TransactionDetailID, "TransactionDetailID, CommodityID", "", "")
             Return False
         End If
 
@@ -187,7 +187,7 @@ Friend Class clsGXTransactionCommodities
 
         ' Must still exist
         If Not prvGXTransactionCommodities.Exists(mstrTransactionDetailID, mstrCommodityID) Then
-            glbError.SetError(mgrGXStatic.cenmgxErrorCode.RecordNonExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Holds one bookkeeping transaction and its insert, update and delete rules. Each check stops at
 ''' the first failure and reports it through glbError.
@@ -73,7 +73,7 @@ Friend Class clsGXTransactions
             ' Nothing is stored as an empty string and other values are trimmed, so later length
             ' and emptiness checks see the trimmed text. The other string setters follow the same
             ' rule.
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrRowID = String.Empty
             Else
                 mstrRowID = Value.Trim
@@ -86,7 +86,7 @@ Friend Class clsGXTransactions
             TransactionID = mstrTransactionID
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrTransactionID = String.Empty
             Else
                 mstrTransactionID = Value.Trim
@@ -127,7 +127,7 @@ Friend Class clsGXTransactions
             TransactionType = mstrTransactionType
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrTransactionType = String.Empty
             Else
                 mstrTransactionType = Value.Trim
@@ -167,7 +167,7 @@ Friend Class clsGXTransactions
             Reference = mstrReference
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrReference = String.Empty
             Else
                 mstrReference = Value.Trim
@@ -180,7 +180,7 @@ Friend Class clsGXTransactions
             Description = mstrDescription
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrDescription = String.Empty
             Else
                 mstrDescription = Value.Trim
@@ -204,7 +204,7 @@ Friend Class clsGXTransactions
             TransactionIDBeingReversed = mstrTransactionIDBeingReversed
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrTransactionIDBeingReversed = String.Empty
             Else
                 mstrTransactionIDBeingReversed = Value.Trim
@@ -253,7 +253,7 @@ Friend Class clsGXTransactions
             NameAndAddress = mstrNameAndAddress
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrNameAndAddress = String.Empty
             Else
                 mstrNameAndAddress = Value.Trim
@@ -266,7 +266,7 @@ Friend Class clsGXTransactions
             PSAContactID = mstrPSAContactID
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrPSAContactID = String.Empty
             Else
                 mstrPSAContactID = Value.Trim
@@ -299,7 +299,7 @@ Friend Class clsGXTransactions
             PSTBasis = mstrPSTBasis
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrPSTBasis = String.Empty
             Else
                 mstrPSTBasis = Value.Trim
@@ -312,7 +312,7 @@ Friend Class clsGXTransactions
             PSTDetail = mstrPSTDetail
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrPSTDetail = String.Empty
             Else
                 mstrPSTDetail = Value.Trim
@@ -334,7 +334,7 @@ Friend Class clsGXTransactions
             InternalNotes = mstrInternalNotes
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrInternalNotes = String.Empty
             Else
                 mstrInternalNotes = Value.Trim
@@ -347,7 +347,7 @@ Friend Class clsGXTransactions
             ExternalNotes = mstrExternalNotes
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrExternalNotes = String.Empty
             Else
                 mstrExternalNotes = Value.Trim
@@ -360,7 +360,7 @@ Friend Class clsGXTransactions
             ScreenEnteredWith = mstrScreenEnteredWith
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrScreenEnteredWith = String.Empty
             Else
                 mstrScreenEnteredWith = Value.Trim
@@ -373,7 +373,7 @@ Friend Class clsGXTransactions
             RemittanceType = mstrRemittanceType
         End Get
         Set(ByVal Value As String)
-            If IsNothing(Value) Then
+            If Information.IsNothing(Value) Then
                 mstrRemittanceType = String.Empty
             Else
                 mstrRemittanceType = Value.Trim
@@ -866,7 +866,7 @@ ByVal blnHasBeenPrinted As Boolean)
 
         dtmDividerDate = mgrGXSystemSettings.Settings().DividerDate
         Select Case mgrGXSystemSettings.Settings().ApplicationMode
-            Case mgrGXStatic.genmApplicationMode.BeforeDividerDate
+            Case mgrGXStatic.genmApplicationMode.Accountant
                 ' A TransactionDate equal to the divider date passes in BeforeDividerDate mode and
                 ' fails in AfterDividerDate mode. Only the date part of TransactionDate is
                 ' compared.
@@ -874,13 +874,13 @@ ByVal blnHasBeenPrinted As Boolean)
                     Call glbError.SetError(5624, clsGXTransactions.menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
                     Return False
                 End If
-            Case mgrGXStatic.genmApplicationMode.AfterDividerDate
+            Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet
                 If TransactionDate.Date <= dtmDividerDate Then
                     Call glbError.SetError(5625, clsGXTransactions.menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
                     Return False
                 End If
             ' Normal mode puts no limit on the date relative to the divider date.
-            Case mgrGXStatic.genmApplicationMode.Normal
+            Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsNotSet
         End Select
 
         ' A transaction set to print needs a name and address. Because the setter trims values, a

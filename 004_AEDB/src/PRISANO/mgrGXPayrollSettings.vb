@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Friend Class mgrGXPayrollSettings
 
 #Region "Access functions"

@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Namespace PRISANO
+Namespace AEDB
 Friend Class mgrGXRL1
 
 	''' <summary>

@@ -1,7 +1,7 @@
 Option Explicit On
 Option Strict On
 
-Namespace PRISANO
+Namespace AEDB
 Friend Class mgrGXSystemSettings
 
 #Region "Members"

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 
 ''' <summary>
 ''' Builds an empty company database in three passes that must run in order: CreateTables, then

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Partial Friend Class prvGXAgriStabilityCommodities
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Partial Class prvGXAgriStabilityCommodities
 
   ''' <summary>

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Friend Class prvGXAgriStabilityPEIPerishableSales
 
 Public Shared Function Insert(ByRef obj As clsGXAgriStabilityPEIPerishableSales) As Integer

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 Friend Class prvGXAgriStabilityPEIResaleAccounts
 
 Public Shared Function Insert(ByRef obj As clsGXAgriStabilityPEIResaleAccounts) As Integer

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Builds the report queries and loads their rows. Every query returns the same ten columns in the
 ''' order MapToObject reads them.

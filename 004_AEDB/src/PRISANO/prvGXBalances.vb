@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' Shared helpers that compute account, contact and cash flow balances by direct SQL over Accounts,
 ''' Transactions and TransactionDetails. Most public methods change the passed dictionaries in

@@ -1,6 +1,6 @@
 Imports System.Collections.Generic
 Imports System.Data
-Namespace PRISANO
+Namespace AEDB
 Friend Class prvGXBankRecDetails
 	''' <summary>
 	''' Fills an empty RowID or BankRecDetailID with a new GUID before writing, so the caller's

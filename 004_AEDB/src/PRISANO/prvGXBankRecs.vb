@@ -1,6 +1,6 @@
 Imports System.Collections.Generic
 Imports System.Data
-Namespace PRISANO
+Namespace AEDB
 Friend Class prvGXBankRecs
 	''' <summary>
 	''' Fills an empty RowID or BankRecID with a new GUID before writing, so the caller's object

@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 ''' <summary>
 ''' This class has no members. It only declares the type.
 ''' </summary>

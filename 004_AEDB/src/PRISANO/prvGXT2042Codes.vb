@@ -1,4 +1,4 @@
-Namespace PRISANO
+Namespace AEDB
 
 ''' <summary>
 ''' Data access for the T2042Codes table, plus a built-in list of line codes that can be stored on

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Drawing.Imaging
 Imports System.Drawing
 
-Namespace PRISANO
+Namespace AEDB
 Friend Class utlCmn
 #Region "Refresh"
     Private Const WM_SETREDRAW As Integer = &HB
