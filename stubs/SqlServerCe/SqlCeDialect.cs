@@ -7,6 +7,8 @@
 //   'yyyy/MM/dd 00:00:00'        -> 'yyyy/MM/dd' (the stored form of a date at midnight)
 //   quoted GUIDs                 -> lowercase text (the stored form of a GUID); N'..' -> '..'
 //   ? and @name parameters       -> named SQLite parameters
+//   UPDATE [T] SET [T].[Col] = x -> UPDATE [T] SET [Col] = x
+//   SELECT T.[Col] ... ORDER BY Col -> ORDER BY T.[Col] (SQL Server orders by the output column)
 //   DDL: NVARCHAR/NCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server
 //   Compact; MONEY/NUMERIC/DECIMAL columns store real numbers ("MONEY REAL"), so whole amounts
 //   do not turn into integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT (FOREIGN KEY, CHECK, UNIQUE,
@@ -78,10 +80,122 @@ namespace System.Data.SqlServerCe
                 return statement;
             }
 
+            if (strFirst == "UPDATE") StripSetQualifiers(tokens);
+            if (strFirst == "SELECT") QualifyOrderByNames(tokens);
+
             bool blnColumnDefinitions = blnDdl && (strSecond == "TABLE");
             var translator = new Translator(tokens, statement, blnColumnDefinitions);
             statement.Sql = Join(translator.Rewrite(0, tokens.Count));
             return statement;
+        }
+
+        /// <summary>
+        /// UPDATE [T] SET [T].[Col] = ...: SQLite takes only the bare column name on the left of
+        /// each assignment, so the table before the dot is dropped there.
+        /// </summary>
+        private static void StripSetQualifiers(List<Token> tokens)
+        {
+            int intDepth = 0;
+            bool blnInSet = false;
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                Token token = tokens[i];
+                if (token.Is("(")) { intDepth++; continue; }
+                if (token.Is(")")) { intDepth--; continue; }
+                if (intDepth != 0) continue;
+                if (token.IsWord("SET")) blnInSet = true;
+                else if (token.IsWord("WHERE") || token.IsWord("FROM")) blnInSet = false;
+                if (!blnInSet || !(token.IsWord("SET") || token.Is(","))) continue;
+                int intTable = NextSignificant(tokens, i + 1);
+                if (intTable < 0 || intTable + 2 >= tokens.Count || !tokens[intTable + 1].Is(".")) continue;
+                if (tokens[intTable].Kind != Kind.Quoted && tokens[intTable].Kind != Kind.Word) continue;
+                int intEquals = NextSignificant(tokens, intTable + 3);
+                if (intEquals < 0 || !tokens[intEquals].Is("=")) continue;
+                tokens.RemoveRange(intTable, 2);
+            }
+        }
+
+        /// <summary>
+        /// SELECT T.[Col] ... ORDER BY Col: SQL Server takes the bare name as the output column
+        /// T.[Col]; SQLite looks it up among the tables and finds it ambiguous when two of them have
+        /// it. Such a name in the outer ORDER BY is qualified as in the select list.
+        /// </summary>
+        private static void QualifyOrderByNames(List<Token> tokens)
+        {
+            int intDepth = 0, intFrom = -1, intOrder = -1;
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (tokens[i].Is("(")) intDepth++;
+                else if (tokens[i].Is(")")) intDepth--;
+                else if (intDepth != 0) continue;
+                else if (tokens[i].IsWord("UNION") || tokens[i].IsWord("EXCEPT") || tokens[i].IsWord("INTERSECT")) return;
+                else if (tokens[i].IsWord("FROM") && intFrom < 0) intFrom = i;
+                else if (tokens[i].IsWord("ORDER") && intFrom >= 0) intOrder = i;
+            }
+            if (intFrom < 0 || intOrder < 0) return;
+            var dctColumns = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+            foreach (List<Token> item in SplitList(tokens, NextSignificant(tokens, 0) + 1, intFrom))
+            {
+                if (item.Count == 3 && item[1].Is(".") && item[2].Kind != Kind.Punct)
+                {
+                    string strName = Unquote(item[2].Text);
+                    dctColumns[strName] = dctColumns.ContainsKey(strName) ? null : item[0].Text + "." + item[2].Text;
+                }
+            }
+            if (dctColumns.Count == 0) return;
+            int intBy = NextSignificant(tokens, intOrder + 1);
+            if (intBy < 0 || !tokens[intBy].IsWord("BY")) return;
+            int intEnd = tokens.FindIndex(intBy, t => t.Is(";"));
+            if (intEnd < 0) intEnd = tokens.Count;
+            intDepth = 0;
+            bool blnItemStart = true;
+            for (int i = intBy + 1; i < intEnd; i++)
+            {
+                Token token = tokens[i];
+                if (token.Kind == Kind.Space) continue;
+                if (token.Is("(")) intDepth++;
+                else if (token.Is(")")) intDepth--;
+                if (intDepth == 0 && token.Is(",")) { blnItemStart = true; continue; }
+                if (blnItemStart && intDepth == 0 && (token.Kind == Kind.Word || token.Kind == Kind.Quoted))
+                {
+                    int intNext = NextSignificant(tokens, i + 1, intEnd);
+                    bool blnAlone = intNext < 0 || tokens[intNext].Is(",") || tokens[intNext].IsWord("ASC") || tokens[intNext].IsWord("DESC");
+                    if (blnAlone && dctColumns.TryGetValue(Unquote(token.Text), out string strQualified) && strQualified != null)
+                        tokens[i] = new Token(Kind.Raw, strQualified);
+                }
+                blnItemStart = false;
+            }
+        }
+
+        /// <summary>The comma-separated items of tokens [start, end) at depth 0, without spaces; a leading DISTINCT or TOP is skipped.</summary>
+        private static List<List<Token>> SplitList(List<Token> tokens, int start, int end)
+        {
+            var items = new List<List<Token>>();
+            var current = new List<Token>();
+            int intDepth = 0;
+            for (int i = start; i < end; i++)
+            {
+                Token token = tokens[i];
+                if (token.Kind == Kind.Space) continue;
+                if (token.Is("(")) intDepth++;
+                else if (token.Is(")")) intDepth--;
+                if (intDepth == 0 && token.Is(","))
+                {
+                    items.Add(current);
+                    current = new List<Token>();
+                    continue;
+                }
+                current.Add(token);
+            }
+            items.Add(current);
+            if (items[0].Count > 0 && (items[0][0].IsWord("DISTINCT") || items[0][0].IsWord("ALL"))) items[0].RemoveAt(0);
+            if (items[0].Count > 0 && items[0][0].IsWord("TOP"))
+            {
+                // TOP n or TOP (n)
+                int intSkip = items[0].Count > 1 && items[0][1].Is("(") ? items[0].FindIndex(t => t.Is(")")) + 1 : 2;
+                items[0].RemoveRange(0, Math.Min(intSkip, items[0].Count));
+            }
+            return items;
         }
 
         #region ALTER TABLE ... ADD CONSTRAINT / DROP CONSTRAINT
