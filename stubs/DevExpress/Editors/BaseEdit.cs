@@ -213,7 +213,8 @@ namespace DevExpress.XtraEditors
         {
             mTextBox = new TextBox { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
             mTextBox.TextChanged += TextBox_TextChanged;
-            mTextBox.Leave += (s, e) => UpdateDisplay();
+            mTextBox.Enter += (s, e) => UpdateDisplay();
+            mTextBox.Leave += (s, e) => OnEditorLeave();
             SetInnerControl(mTextBox);
         }
 
@@ -231,6 +232,9 @@ namespace DevExpress.XtraEditors
             ParseTextToValue(mTextBox.Text);
             base.OnTextChanged(e);
         }
+
+        /// <summary>The text box lost the focus: show the value formatted again.</summary>
+        protected virtual void OnEditorLeave() => UpdateDisplay();
 
         /// <summary>Turns typed text into the edit value.</summary>
         protected virtual void ParseTextToValue(string text)
@@ -289,6 +293,7 @@ namespace DevExpress.XtraEditors
 
         public int SelectionStart { get => mTextBox.SelectionStart; set => mTextBox.SelectionStart = value; }
         public int SelectionLength { get => mTextBox.SelectionLength; set => mTextBox.SelectionLength = value; }
+        public string SelectedText { get => mTextBox.SelectedText; set => mTextBox.SelectedText = value; }
         public void SelectAll() => mTextBox.SelectAll();
 
         protected override void OnGotFocus(EventArgs e)
@@ -327,8 +332,16 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
         }
 
+        string mButtonsShown;
+
         void RebuildButtons()
         {
+            var sig = new System.Text.StringBuilder();
+            foreach (var b in Properties.Buttons)
+                sig.Append(b.Kind).Append('|').Append(b.Caption).Append('|').Append(b.Width).Append('|').Append(b.Enabled).Append(b.Visible)
+                   .Append(b.IsLeft).Append('|').Append(b.Image?.GetHashCode()).Append(';');
+            if (sig.ToString() == mButtonsShown) return;
+            mButtonsShown = sig.ToString();
             mRight.SuspendLayout(); mLeft.SuspendLayout();
             foreach (Control c in mRight.Controls) c.Dispose();
             foreach (Control c in mLeft.Controls) c.Dispose();

@@ -72,6 +72,22 @@ namespace DevExpress.XtraEditors
             }
         }
 
+        /// <summary>The display text; setting it selects the row showing that text (none when no row does).</summary>
+        public override string Text
+        {
+            get => base.Text;
+            set
+            {
+                var list = Properties.GetList();
+                object v = null;
+                if (list != null && !string.IsNullOrEmpty(value))
+                    foreach (var row in list)
+                        if (string.Equals(Convert.ToString(Properties.GetFieldValue(row, Properties.DisplayMember)), value, StringComparison.CurrentCultureIgnoreCase))
+                        { v = Properties.GetFieldValue(row, Properties.ValueMember); break; }
+                EditValue = v;
+            }
+        }
+
         void SetValueTyping(object v)
         {
             mTyping = true;
@@ -360,9 +376,10 @@ namespace DevExpress.XtraEditors
 
         public DateEdit()
         {
-            TextBox.Leave += (s, e) => CommitTypedText();
             TextBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) CommitTypedText(); };
         }
+
+        protected override void OnEditorLeave() => CommitTypedText();
 
         /// <summary>The date held; DateTime.MinValue when none.</summary>
         public DateTime DateTime
