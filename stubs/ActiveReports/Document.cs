@@ -14,7 +14,7 @@ using GrapeCity.ActiveReports.SectionReportModel;
 namespace GrapeCity.ActiveReports.Document.Section
 {
     public enum PageOrientation { Default, Portrait, Landscape }
-    public enum TextAlignment { Left, Center, Right, Justify }
+    public enum TextAlignment { Left, Center, Right }
 
     /// <summary>What a laid-out control left on a page.</summary>
     internal sealed class PageItem

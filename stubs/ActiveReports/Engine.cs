@@ -20,6 +20,7 @@ namespace GrapeCity.ActiveReports
         private readonly SectionReport R;
         private readonly bool mblnPaged;
         private readonly Page mParentPage;
+        private readonly int mintParentPageNumber;
 
         private ReportHeader mRH;
         private PageHeader mPH;
@@ -66,9 +67,9 @@ namespace GrapeCity.ActiveReports
 
         internal ReportEngine(SectionReport report) : this(report, true, null) { }
 
-        private ReportEngine(SectionReport report, bool blnPaged, Page parentPage)
+        private ReportEngine(SectionReport report, bool blnPaged, Page parentPage, int parentPageNumber = 0)
         {
-            R = report; mblnPaged = blnPaged; mParentPage = parentPage;
+            R = report; mblnPaged = blnPaged; mParentPage = parentPage; mintParentPageNumber = parentPageNumber;
         }
 
         private Margins Mg => R.PageSettings.Margins;
@@ -85,7 +86,8 @@ namespace GrapeCity.ActiveReports
 
         private void Run()
         {
-            R.PageNumber = 0;
+            // A subreport is laid out within its parent's page.
+            R.PageNumber = mintParentPageNumber;
             R.CurrentPage = mParentPage;
             R.RaiseReportStart();
             Classify();
@@ -130,9 +132,8 @@ namespace GrapeCity.ActiveReports
         /// <summary>Runs a subreport as one continuous band; its items and height.</summary>
         private static (List<PageItem> Items, float Height) RunSub(SectionReport sub, SectionReport parent)
         {
-            var eng = new ReportEngine(sub, false, parent.CurrentPage);
+            var eng = new ReportEngine(sub, false, parent.CurrentPage, parent.PageNumber);
             eng.Run();
-            sub.PageNumber = parent.PageNumber;
             sub.State = SectionReport.ReportState.Completed;
             return (eng.mFlow, eng.mY);
         }

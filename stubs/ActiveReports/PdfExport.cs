@@ -105,8 +105,7 @@ namespace GrapeCity.ActiveReports.Export.Pdf.Section
                 var tf = new XTextFormatter(g)
                 {
                     Alignment = it.Align == TextAlignment.Center ? XParagraphAlignment.Center
-                              : it.Align == TextAlignment.Right ? XParagraphAlignment.Right
-                              : it.Align == TextAlignment.Justify ? XParagraphAlignment.Justify : XParagraphAlignment.Left
+                              : it.Align == TextAlignment.Right ? XParagraphAlignment.Right : XParagraphAlignment.Left
                 };
                 tf.DrawString(text, font, brush, rc, XStringFormats.TopLeft);
             }

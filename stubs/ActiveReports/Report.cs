@@ -111,7 +111,8 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     public enum NewPage { None, Before, After }
     public enum RepeatStyle { None, OnPage, OnPageIncludeNoDetail }
     public enum GroupKeepTogether { None, FirstDetail, All }
-    public enum ColumnDirection { DownAcross, AcrossDown }
+    /// <summary>Columns of a detail fill across, then down.</summary>
+    public enum ColumnDirection { AcrossDown }
 
     public class Field
     {

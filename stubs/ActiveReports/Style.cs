@@ -68,7 +68,6 @@ namespace GrapeCity.ActiveReports
             {
                 case "center": return TextAlignment.Center;
                 case "right": return TextAlignment.Right;
-                case "justify": return TextAlignment.Justify;
                 default: return TextAlignment.Left;
             }
         }
