@@ -13,15 +13,9 @@ namespace System.Data.SqlServerCe
         private SqlCeTransaction mobjTransaction;
         private readonly SqlCeParameterCollection mobjParameters = new SqlCeParameterCollection();
 
-        public SqlCeCommand() { }
-
-        public SqlCeCommand(string commandText)
+        public SqlCeCommand(string commandText, SqlCeConnection connection)
         {
             CommandText = commandText;
-        }
-
-        public SqlCeCommand(string commandText, SqlCeConnection connection) : this(commandText)
-        {
             mobjConnection = connection;
         }
 
@@ -215,7 +209,7 @@ namespace System.Data.SqlServerCe
                 }
                 if (!hstBound.Add(placeholder.BoundName)) continue;
                 inner.Parameters.Add(new SqliteParameter(placeholder.BoundName,
-                    SqlCeValues.ToStored(parameter.Value, parameter.SqlDbType, parameter.IsTypeSet)));
+                    SqlCeValues.ToStored(parameter.Value, parameter.IsGuid, parameter.IsDate)));
             }
             return inner;
         }

@@ -12,8 +12,6 @@ namespace System.Data.SqlServerCe
         private SqliteConnection mobjInner;
         private SqlCeTransaction mobjTransaction;
 
-        public SqlCeConnection() { }
-
         public SqlCeConnection(string connectionString)
         {
             mstrConnectionString = connectionString ?? string.Empty;

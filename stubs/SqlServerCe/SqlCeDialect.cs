@@ -2,10 +2,10 @@
 // It carries the pieces of SQL Server Compact's dialect that the project's SQL and LINQ to SQL send
 // over to SQLite, token by token, without parsing whole statements:
 //   SELECT TOP(n) / TOP n        -> LIMIT n at the end of that SELECT
-//   CONVERT(type, x), ISNULL, LEN, SUBSTRING, CHARINDEX, GETDATE -> SQLite expressions
-//   DATEPART(part, x), YEAR/MONTH/DAY(x), DATEADD, DATEDIFF -> the sqlce_ functions of SqlCeFunctions
+//   CONVERT(type, x), LEN(x)     -> CAST(x AS ...), LENGTH(RTRIM(x))
+//   DATEPART(part, x), DATEADD   -> the sqlce_ functions of SqlCeFunctions
 //   'yyyy/MM/dd 00:00:00'        -> 'yyyy/MM/dd' (the stored form of a date at midnight)
-//   quoted GUIDs                 -> lowercase text (the stored form of a GUID); N'..' -> '..'
+//   quoted GUIDs                 -> lowercase text (the stored form of a GUID)
 //   ? and @name parameters       -> named SQLite parameters
 //   UPDATE [T] SET [T].[Col] = x -> UPDATE [T] SET [Col] = x
 //   SELECT T.[Col] ... ORDER BY Col -> ORDER BY T.[Col] (SQL Server orders by the output column)
@@ -73,13 +73,6 @@ namespace System.Data.SqlServerCe
             {
                 if (TranslateAlterConstraint(tokens, words, statement)) return statement;
             }
-            if (strFirst == "DROP" && strSecond == "INDEX" && words.Count >= 5 && words[3].Is("."))
-            {
-                // SQL Server's DROP INDEX table.index; index names are database-wide in SQLite.
-                statement.Sql = "DROP INDEX " + words[4].Text;
-                return statement;
-            }
-
             if (strFirst == "UPDATE") StripSetQualifiers(tokens);
             if (strFirst == "SELECT") QualifyOrderByNames(tokens);
 
@@ -203,45 +196,16 @@ namespace System.Data.SqlServerCe
         private static bool TranslateAlterConstraint(List<Token> tokens, List<Token> words, Statement statement)
         {
             string strTable = words[2].Text;
-            if (words[3].IsWord("ADD") && words[4].IsWord("CONSTRAINT") && words.Count > 6)
-            {
-                string strName = words[5].Text;
-                int intStart = tokens.IndexOf(words[4]);
-                string strClause = Join(tokens.GetRange(intStart, tokens.Count - intStart)).Trim().TrimEnd(';').Trim();
-                if (words[6].IsWord("UNIQUE") || words[6].IsWord("PRIMARY"))
-                {
-                    int intOpen = words.FindIndex(6, t => t.Is("("));
-                    int intClose = words.FindIndex(6, t => t.Is(")"));
-                    if (intOpen < 0 || intClose < intOpen) return false;
-                    statement.Sql = "CREATE UNIQUE INDEX " + strName + " ON " + strTable + " " +
-                        Join(words.GetRange(intOpen, intClose - intOpen + 1));
-                    return true;
-                }
-                if (words[6].IsWord("FOREIGN") || words[6].IsWord("CHECK"))
-                {
-                    statement.Special = cmd => EditTable(cmd, strTable, sqlTable =>
-                    {
-                        int intEnd = sqlTable.LastIndexOf(')');
-                        return sqlTable.Substring(0, intEnd).TrimEnd() + ", " + strClause + ")";
-                    }, true);
-                    return true;
-                }
+            if (!words[3].IsWord("ADD") || !words[4].IsWord("CONSTRAINT") || words.Count <= 6 || !words[6].IsWord("FOREIGN"))
                 return false;
-            }
-            if (words[3].IsWord("DROP") && words[4].IsWord("CONSTRAINT"))
+            int intStart = tokens.IndexOf(words[4]);
+            string strClause = Join(tokens.GetRange(intStart, tokens.Count - intStart)).Trim().TrimEnd(';').Trim();
+            statement.Special = cmd => EditTable(cmd, strTable, sqlTable =>
             {
-                string strName = Unquote(words[5].Text);
-                statement.Special = cmd =>
-                {
-                    object index = cmd.InnerScalar("SELECT name FROM sqlite_master WHERE type = 'index' AND name = @n COLLATE NOCASE", strName);
-                    if (index is string strIndex)
-                        cmd.InnerNonQuery("DROP INDEX [" + strIndex + "]");
-                    else
-                        EditTable(cmd, strTable, sqlTable => RemoveConstraint(sqlTable, strName), false);
-                };
-                return true;
-            }
-            return false;
+                int intEnd = sqlTable.LastIndexOf(')');
+                return sqlTable.Substring(0, intEnd).TrimEnd() + ", " + strClause + ")";
+            });
+            return true;
         }
 
         /// <summary>
@@ -249,7 +213,7 @@ namespace System.Data.SqlServerCe
         /// constraint changes that leave the stored rows as they are. Existing rows must satisfy an
         /// added foreign key, or the change is undone and refused.
         /// </summary>
-        private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit, bool checkForeignKeys)
+        private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit)
         {
             string strTable = Unquote(table);
             object[] row = cmd.InnerRow("SELECT name, sql FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", strTable);
@@ -267,7 +231,7 @@ namespace System.Data.SqlServerCe
                 WriteTableSql(cmd, strName, strOld);
                 throw;
             }
-            if (checkForeignKeys && cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
+            if (cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
             {
                 WriteTableSql(cmd, strName, strOld);
                 cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0");
@@ -288,41 +252,6 @@ namespace System.Data.SqlServerCe
             {
                 cmd.InnerNonQuery("PRAGMA writable_schema = OFF");
             }
-        }
-
-        /// <summary>Removes "CONSTRAINT name ..." up to the next comma at the same depth from a CREATE TABLE text.</summary>
-        private static string RemoveConstraint(string sqlTable, string name)
-        {
-            List<Token> tokens = Tokenize(sqlTable);
-            int intDepth = 0;
-            for (int i = 0; i < tokens.Count; i++)
-            {
-                if (tokens[i].Is("(")) intDepth++;
-                else if (tokens[i].Is(")")) intDepth--;
-                else if (intDepth == 1 && tokens[i].IsWord("CONSTRAINT"))
-                {
-                    int j = NextSignificant(tokens, i + 1);
-                    if (j < 0 || !string.Equals(Unquote(tokens[j].Text), name, StringComparison.OrdinalIgnoreCase)) continue;
-                    // The clause ends before the next comma or the closing parenthesis at depth 1.
-                    int intEnd = j, intInner = 0;
-                    while (intEnd < tokens.Count)
-                    {
-                        if (tokens[intEnd].Is("(")) intInner++;
-                        else if (tokens[intEnd].Is(")")) { if (intInner == 0) break; intInner--; }
-                        else if (tokens[intEnd].Is(",") && intInner == 0) break;
-                        intEnd++;
-                    }
-                    // Drop the comma before the clause (or the one after it, for a first clause).
-                    int intStart = i;
-                    int k = i - 1;
-                    while (k >= 0 && tokens[k].Kind == Kind.Space) k--;
-                    if (k >= 0 && tokens[k].Is(",")) intStart = k;
-                    else if (intEnd < tokens.Count && tokens[intEnd].Is(",")) intEnd++;
-                    tokens.RemoveRange(intStart, intEnd - intStart);
-                    return Join(tokens);
-                }
-            }
-            throw new SqlCeException("The constraint does not exist. [ " + name + " ]");
         }
 
         #endregion
@@ -396,11 +325,6 @@ namespace System.Data.SqlServerCe
                                 i = intClose + 1;
                                 continue;
                             }
-                        }
-                        if (strWord == "N" && i + 1 < end && mlstTokens[i + 1].Kind == Kind.String)
-                        {
-                            i++;
-                            continue;
                         }
                         if (mblnColumnDefinitions && IsColumnType(i))
                         {
@@ -509,27 +433,9 @@ namespace System.Data.SqlServerCe
                         string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
                         return "sqlce_datepart(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, close)).Trim() + ")";
                     }
-                    case "YEAR": case "MONTH": case "DAY":
-                        args = Arguments(open, close);
-                        return args.Count == 1 ? "sqlce_datepart(" + PartName(name) + ", " + args[0] + ")" : null;
-                    case "ISNULL":
-                        return "IFNULL(" + string.Join(", ", Arguments(open, close)) + ")";
                     case "LEN":
                         args = Arguments(open, close);
                         return args.Count == 1 ? "LENGTH(RTRIM(" + args[0] + "))" : null;
-                    case "DATALENGTH":
-                        return "LENGTH(" + string.Join(", ", Arguments(open, close)) + ")";
-                    case "SUBSTRING":
-                        return "SUBSTR(" + string.Join(", ", Arguments(open, close)) + ")";
-                    case "CHARINDEX":
-                        args = Arguments(open, close);
-                        if (args.Count == 2) return "INSTR(" + args[1] + ", " + args[0] + ")";
-                        if (args.Count == 3)
-                            return "(CASE WHEN INSTR(SUBSTR(" + args[1] + ", " + args[2] + "), " + args[0] + ") = 0 THEN 0 ELSE INSTR(SUBSTR(" +
-                                args[1] + ", " + args[2] + "), " + args[0] + ") + (" + args[2] + ") - 1 END)";
-                        return null;
-                    case "GETDATE":
-                        return "strftime('%Y/%m/%d %H:%M:%S', 'now', 'localtime')";
                     case "DATEADD":
                     {
                         int intComma = FindTopLevelComma(open, close);
@@ -540,16 +446,6 @@ namespace System.Data.SqlServerCe
                         string strNumber = Join(Rewrite(intComma + 1, intSecond)).Trim();
                         string strDate = Join(Rewrite(intSecond + 1, close)).Trim();
                         return "sqlce_dateadd(" + PartName(strPart) + ", " + strNumber + ", " + strDate + ")";
-                    }
-                    case "DATEDIFF":
-                    {
-                        int intComma = FindTopLevelComma(open, close);
-                        if (intComma < 0) return null;
-                        string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
-                        int intSecond = FindTopLevelComma(intComma, close);
-                        if (intSecond < 0) return null;
-                        return "sqlce_datediff(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, intSecond)).Trim() + ", " +
-                            Join(Rewrite(intSecond + 1, close)).Trim() + ")";
                     }
                     default:
                         return null;
@@ -590,9 +486,7 @@ namespace System.Data.SqlServerCe
             private bool IsColumnType(int i)
             {
                 string strWord = mlstTokens[i].Text;
-                if (!mhstTextTypes.Contains(strWord) && !mhstIntegerTypes.Contains(strWord) && !mhstDecimalTypes.Contains(strWord) &&
-                    !mlstTokens[i].IsWord("ROWGUIDCOL")) return false;
-                if (mlstTokens[i].IsWord("ROWGUIDCOL")) return true;
+                if (!mhstTextTypes.Contains(strWord) && !mhstIntegerTypes.Contains(strWord) && !mhstDecimalTypes.Contains(strWord)) return false;
                 int k = i - 1;
                 while (k >= 0 && mlstTokens[k].Kind == Kind.Space) k--;
                 return k >= 0 && (mlstTokens[k].Kind == Kind.Quoted || mlstTokens[k].Kind == Kind.Word);
@@ -601,7 +495,6 @@ namespace System.Data.SqlServerCe
             private int TranslateColumnType(int i, int end, List<Token> output)
             {
                 Token token = mlstTokens[i];
-                if (token.IsWord("ROWGUIDCOL")) return i + 1;
                 int j = NextSignificant(mlstTokens, i + 1, end);
                 if (mhstIntegerTypes.Contains(token.Text))
                 {

@@ -7,14 +7,12 @@ namespace System.Data.SqlServerCe
 {
     public sealed class SqlCeEngine : IDisposable
     {
-        public SqlCeEngine() { }
-
         public SqlCeEngine(string connectionString)
         {
             LocalConnectionString = connectionString;
         }
 
-        public string LocalConnectionString { get; set; }
+        public string LocalConnectionString { get; }
 
         /// <summary>Creates the data file named by the connection string; an existing file is refused.</summary>
         public void CreateDatabase()

@@ -13,15 +13,10 @@ namespace System.Data.SqlServerCe
 
         public SqlCeException(string message, Exception innerException) : base(message, innerException) { }
 
-        /// <summary>Wraps an engine error, keeping its text and the engine's error code.</summary>
+        /// <summary>Wraps an engine error, keeping its text (e.g. "UNIQUE constraint failed: Accounts.AccountNumber").</summary>
         internal static SqlCeException From(Exception ex)
         {
-            var result = new SqlCeException(ex.Message.Replace("\r\n", " ").Trim(), ex);
-            if (ex is Mono.Data.Sqlite.SqliteException sqlite) result.NativeError = (int)sqlite.ErrorCode;
-            return result;
+            return new SqlCeException(ex.Message.Replace("\r\n", " ").Replace("\n", " ").Trim(), ex);
         }
-
-        /// <summary>The SQLite result code behind the error (19 for a failed constraint), or 0.</summary>
-        public int NativeError { get; private set; }
     }
 }

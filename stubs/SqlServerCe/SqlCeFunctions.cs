@@ -20,7 +20,6 @@ namespace System.Data.SqlServerCe
                 if (mblnRegistered) return;
                 SqliteFunction.RegisterFunction(typeof(DatePartFunction));
                 SqliteFunction.RegisterFunction(typeof(DateAddFunction));
-                SqliteFunction.RegisterFunction(typeof(DateDiffFunction));
                 SqliteFunction.RegisterFunction(typeof(DecimalSumFunction));
                 mblnRegistered = true;
             }
@@ -37,12 +36,8 @@ namespace System.Data.SqlServerCe
             switch (Convert.ToString(part, CultureInfo.InvariantCulture).Trim().ToLowerInvariant())
             {
                 case "year": case "yy": case "yyyy": return "year";
-                case "quarter": case "qq": case "q": return "quarter";
                 case "month": case "mm": case "m": return "month";
-                case "dayofyear": case "dy": case "y": return "dayofyear";
                 case "day": case "dd": case "d": return "day";
-                case "week": case "wk": case "ww": return "week";
-                case "weekday": case "dw": return "weekday";
                 case "hour": case "hh": return "hour";
                 case "minute": case "mi": case "n": return "minute";
                 case "second": case "ss": case "s": return "second";
@@ -52,16 +47,9 @@ namespace System.Data.SqlServerCe
         }
 
         internal static bool IsNull(object value) => value == null || value == DBNull.Value;
-
-        /// <summary>Week of the year with weeks starting on Sunday and 1 January in week 1.</summary>
-        internal static int Week(DateTime date)
-        {
-            int intOffset = (int)new DateTime(date.Year, 1, 1).DayOfWeek;
-            return (date.DayOfYear - 1 + intOffset) / 7 + 1;
-        }
     }
 
-    /// <summary>sqlce_datepart(part, date): DATEPART, YEAR, MONTH and DAY.</summary>
+    /// <summary>sqlce_datepart(part, date): DATEPART.</summary>
     [SqliteFunction(Name = "sqlce_datepart", Arguments = 2, FuncType = FunctionType.Scalar)]
     internal sealed class DatePartFunction : SqliteFunction
     {
@@ -72,12 +60,8 @@ namespace System.Data.SqlServerCe
             switch (SqlCeFunctions.Part(args[0]))
             {
                 case "year": return (long)date.Year;
-                case "quarter": return (long)((date.Month + 2) / 3);
                 case "month": return (long)date.Month;
-                case "dayofyear": return (long)date.DayOfYear;
                 case "day": return (long)date.Day;
-                case "week": return (long)SqlCeFunctions.Week(date);
-                case "weekday": return (long)date.DayOfWeek + 1;
                 case "hour": return (long)date.Hour;
                 case "minute": return (long)date.Minute;
                 case "second": return (long)date.Second;
@@ -99,46 +83,14 @@ namespace System.Data.SqlServerCe
             switch (SqlCeFunctions.Part(args[0]))
             {
                 case "year": date = date.AddYears(intNumber); break;
-                case "quarter": date = date.AddMonths(intNumber * 3); break;
                 case "month": date = date.AddMonths(intNumber); break;
-                case "week": date = date.AddDays(intNumber * 7.0); break;
-                case "dayofyear": case "day": case "weekday": date = date.AddDays(intNumber); break;
+                case "day": date = date.AddDays(intNumber); break;
                 case "hour": date = date.AddHours(intNumber); break;
                 case "minute": date = date.AddMinutes(intNumber); break;
                 case "second": date = date.AddSeconds(intNumber); break;
                 default: date = date.AddMilliseconds(intNumber); break;
             }
             return SqlCeValues.FormatDate(date);
-        }
-    }
-
-    /// <summary>sqlce_datediff(part, start, end): DATEDIFF, the number of part boundaries crossed.</summary>
-    [SqliteFunction(Name = "sqlce_datediff", Arguments = 3, FuncType = FunctionType.Scalar)]
-    internal sealed class DateDiffFunction : SqliteFunction
-    {
-        public override object Invoke(object[] args)
-        {
-            if (SqlCeFunctions.IsNull(args[1]) || SqlCeFunctions.IsNull(args[2])) return DBNull.Value;
-            DateTime start = SqlCeFunctions.ToDate(args[1]);
-            DateTime finish = SqlCeFunctions.ToDate(args[2]);
-            switch (SqlCeFunctions.Part(args[0]))
-            {
-                case "year": return (long)(finish.Year - start.Year);
-                case "quarter": return (long)((finish.Year - start.Year) * 4 + (finish.Month - 1) / 3 - (start.Month - 1) / 3);
-                case "month": return (long)((finish.Year - start.Year) * 12 + finish.Month - start.Month);
-                case "week":
-                    return (long)((finish.Date.AddDays(-(int)finish.DayOfWeek) - start.Date.AddDays(-(int)start.DayOfWeek)).Days / 7);
-                case "dayofyear": case "day": case "weekday": return (long)(finish.Date - start.Date).Days;
-                case "hour": return Ticks(start, finish, TimeSpan.TicksPerHour);
-                case "minute": return Ticks(start, finish, TimeSpan.TicksPerMinute);
-                case "second": return Ticks(start, finish, TimeSpan.TicksPerSecond);
-                default: return Ticks(start, finish, TimeSpan.TicksPerMillisecond);
-            }
-        }
-
-        private static long Ticks(DateTime start, DateTime finish, long unit)
-        {
-            return finish.Ticks / unit - start.Ticks / unit;
         }
     }
 

@@ -10,16 +10,8 @@ namespace System.Data.SqlServerCe
     {
         private string mstrName = string.Empty;
         private object mobjValue;
-        private SqlDbType menmSqlDbType = SqlDbType.NVarChar;
-        private bool mblnTypeSet;
 
         public SqlCeParameter() { }
-
-        public SqlCeParameter(string parameterName, object value)
-        {
-            mstrName = parameterName ?? string.Empty;
-            mobjValue = value;
-        }
 
         public SqlCeParameter(string parameterName, SqlDbType dbType)
         {
@@ -27,25 +19,14 @@ namespace System.Data.SqlServerCe
             SqlDbType = dbType;
         }
 
-        public SqlCeParameter(string parameterName, SqlDbType dbType, int size) : this(parameterName, dbType)
-        {
-            Size = size;
-        }
+        /// <summary>LINQ to SQL sets it to the mapped column's type. The value's own type decides how it is stored.</summary>
+        public SqlDbType SqlDbType { get; set; } = SqlDbType.NVarChar;
 
-        public SqlDbType SqlDbType
-        {
-            get => menmSqlDbType;
-            set { menmSqlDbType = value; mblnTypeSet = true; }
-        }
+        public override DbType DbType { get; set; } = DbType.String;
 
-        public override DbType DbType
-        {
-            get => SqlCeValues.ToDbType(menmSqlDbType);
-            set => SqlDbType = SqlCeValues.ToSqlDbType(value);
-        }
+        internal bool IsGuid => SqlDbType == SqlDbType.UniqueIdentifier || DbType == DbType.Guid;
 
-        /// <summary>True once a type was given; otherwise the value's own type decides how it is stored.</summary>
-        internal bool IsTypeSet => mblnTypeSet;
+        internal bool IsDate => SqlDbType == SqlDbType.DateTime || DbType == DbType.DateTime || DbType == DbType.Date;
 
         public override ParameterDirection Direction { get; set; } = ParameterDirection.Input;
 
@@ -77,8 +58,8 @@ namespace System.Data.SqlServerCe
 
         public override void ResetDbType()
         {
-            menmSqlDbType = SqlDbType.NVarChar;
-            mblnTypeSet = false;
+            SqlDbType = SqlDbType.NVarChar;
+            DbType = DbType.String;
         }
 
         public override string ToString() => mstrName;
@@ -98,21 +79,6 @@ namespace System.Data.SqlServerCe
         public SqlCeParameter Add(string parameterName, SqlDbType type)
         {
             return Add(new SqlCeParameter(parameterName, type));
-        }
-
-        public SqlCeParameter Add(string parameterName, SqlDbType type, int size)
-        {
-            return Add(new SqlCeParameter(parameterName, type, size));
-        }
-
-        public SqlCeParameter Add(string parameterName, object value)
-        {
-            return Add(new SqlCeParameter(parameterName, value));
-        }
-
-        public SqlCeParameter AddWithValue(string parameterName, object value)
-        {
-            return Add(new SqlCeParameter(parameterName, value));
         }
 
         public override int Add(object value)

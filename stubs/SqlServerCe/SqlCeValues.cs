@@ -49,17 +49,12 @@ namespace System.Data.SqlServerCe
             switch (strName.ToLowerInvariant())
             {
                 case "uniqueidentifier": return typeof(Guid);
-                case "datetime": case "date": case "smalldatetime": case "datetime2": return typeof(DateTime);
+                case "datetime": return typeof(DateTime);
                 case "bit": return typeof(bool);
-                case "money": case "smallmoney": case "numeric": case "decimal": return typeof(decimal);
+                case "money": case "numeric": return typeof(decimal);
                 case "int": case "integer": return typeof(int);
-                case "smallint": return typeof(short);
-                case "tinyint": return typeof(byte);
-                case "bigint": return typeof(long);
-                case "float": case "double": return typeof(double);
-                case "real": return typeof(float);
-                case "nvarchar": case "nchar": case "ntext": case "varchar": case "char": case "text": return typeof(string);
-                case "image": case "varbinary": case "binary": case "rowversion": case "timestamp": case "blob": return typeof(byte[]);
+                case "nvarchar": case "ntext": return typeof(string);
+                case "image": return typeof(byte[]);
                 default: return null;
             }
         }
@@ -117,70 +112,23 @@ namespace System.Data.SqlServerCe
             return Convert.ChangeType(value, type, CultureInfo.InvariantCulture);
         }
 
-        /// <summary>A parameter's value as it is bound to SQLite.</summary>
-        internal static object ToStored(object value, SqlDbType type, bool typeSet)
+        /// <summary>A parameter's value as it is bound to SQLite; text given for a GUID or date parameter takes the stored form.</summary>
+        internal static object ToStored(object value, bool isGuid, bool isDate)
         {
             if (value == null || value == DBNull.Value) return DBNull.Value;
             switch (value)
             {
                 case Guid g: return FormatGuid(g);
                 case DateTime d: return FormatDate(d);
-                case DateTimeOffset o: return FormatDate(o.DateTime);
                 case bool b: return b ? 1L : 0L;
                 case decimal m: return (double)m;
                 case char c: return c.ToString();
                 case Enum e: return Convert.ToInt64(e, CultureInfo.InvariantCulture);
-                case TimeSpan t: return t.ToString();
-                case System.Data.Linq.Binary bin: return bin.ToArray();
-            }
-            if (typeSet && value is string str)
-            {
-                if (type == SqlDbType.UniqueIdentifier && Guid.TryParse(str, out Guid g2)) return FormatGuid(g2);
-                if ((type == SqlDbType.DateTime || type == SqlDbType.Date || type == SqlDbType.SmallDateTime) && TryParseDate(str, out DateTime d2)) return FormatDate(d2);
-            }
-            return value;
-        }
-
-        internal static DbType ToDbType(SqlDbType type)
-        {
-            switch (type)
-            {
-                case SqlDbType.BigInt: return DbType.Int64;
-                case SqlDbType.Binary: case SqlDbType.Image: case SqlDbType.VarBinary: case SqlDbType.Timestamp: return DbType.Binary;
-                case SqlDbType.Bit: return DbType.Boolean;
-                case SqlDbType.Char: case SqlDbType.NChar: return DbType.StringFixedLength;
-                case SqlDbType.DateTime: case SqlDbType.SmallDateTime: return DbType.DateTime;
-                case SqlDbType.Date: return DbType.Date;
-                case SqlDbType.Decimal: return DbType.Decimal;
-                case SqlDbType.Float: return DbType.Double;
-                case SqlDbType.Int: return DbType.Int32;
-                case SqlDbType.Money: case SqlDbType.SmallMoney: return DbType.Currency;
-                case SqlDbType.Real: return DbType.Single;
-                case SqlDbType.SmallInt: return DbType.Int16;
-                case SqlDbType.TinyInt: return DbType.Byte;
-                case SqlDbType.UniqueIdentifier: return DbType.Guid;
-                default: return DbType.String;
-            }
-        }
-
-        internal static SqlDbType ToSqlDbType(DbType type)
-        {
-            switch (type)
-            {
-                case DbType.Int64: return SqlDbType.BigInt;
-                case DbType.Binary: return SqlDbType.VarBinary;
-                case DbType.Boolean: return SqlDbType.Bit;
-                case DbType.AnsiStringFixedLength: case DbType.StringFixedLength: return SqlDbType.NChar;
-                case DbType.Date: case DbType.DateTime: case DbType.DateTime2: return SqlDbType.DateTime;
-                case DbType.Decimal: case DbType.VarNumeric: return SqlDbType.Decimal;
-                case DbType.Double: return SqlDbType.Float;
-                case DbType.Int32: case DbType.UInt16: return SqlDbType.Int;
-                case DbType.Currency: return SqlDbType.Money;
-                case DbType.Single: return SqlDbType.Real;
-                case DbType.Int16: case DbType.SByte: return SqlDbType.SmallInt;
-                case DbType.Byte: return SqlDbType.TinyInt;
-                case DbType.Guid: return SqlDbType.UniqueIdentifier;
-                default: return SqlDbType.NVarChar;
+                case string str:
+                    if (isGuid && Guid.TryParse(str, out Guid g2)) return FormatGuid(g2);
+                    if (isDate && TryParseDate(str, out DateTime d2)) return FormatDate(d2);
+                    return str;
+                default: return value;
             }
         }
     }
