@@ -634,6 +634,28 @@ Partial Public Class AEImport
     End Function
 #End Region
 
+#Region " Init commodity maps "
+
+    ' The old file's grade and commodity numbers have no table in this code that gives their new
+    ' AgriStability commodity, so the maps start empty: an old commodity number gets no commodity
+    ' type, and a grade found in the old file has no mapping (GetCommodityIDByOldGradeID).
+
+    Private Sub InitGradeMap()
+        mdicGradeMap = New Dictionary(Of Integer, Integer)
+    End Sub
+
+    Private Sub InitCommodities()
+        mdicCommodities = New Dictionary(Of Integer, clsGXAgriStabilityCommodities)
+        mdicCommoditiesAdded = New Dictionary(Of Integer, String)
+        lstAgristabilityCommodityIDs = New List(Of String)
+    End Sub
+
+    Private Sub InitCommodityTypeMap()
+        mdicCommodityTypeMap = New Dictionary(Of Integer, mgrGXStatic.genmAgriStabilityCommodityType)
+    End Sub
+
+#End Region
+
 #Region " GetCommodityIDByOldGradeID "
 
     Private Function GetCommodityIDByOldGradeID(ByVal intOldGradeID As Integer) As String

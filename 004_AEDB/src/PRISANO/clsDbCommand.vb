@@ -45,6 +45,17 @@ Class clsDbCommand
 
     End Sub
 
+    ''' <summary>
+    ''' The same for a value of another column type. Nothing is stored as a database null.
+    ''' </summary>
+    Public Sub AddParameter(ByVal sParameterName As String, ByVal intType As SqlDbType, ByVal objValue As Object)
+
+        mobjCommand.CommandText = Replace(mobjCommand.CommandText, sParameterName, "?")
+
+        mobjCommand.Parameters.Add(sParameterName, intType).Value = If(objValue, DBNull.Value)
+
+    End Sub
+
     Public Function ExecuteNonQuery() As Integer
 
         Return mobjCommand.ExecuteNonQuery()
