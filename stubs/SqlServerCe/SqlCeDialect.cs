@@ -9,10 +9,10 @@
 //   ? and @name parameters       -> named SQLite parameters
 //   UPDATE [T] SET [T].[Col] = x -> UPDATE [T] SET [Col] = x
 //   SELECT T.[Col] ... ORDER BY Col -> ORDER BY T.[Col] (SQL Server orders by the output column)
-//   DDL: NVARCHAR/NCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server
-//   Compact; MONEY/NUMERIC/DECIMAL columns store real numbers ("MONEY REAL"), so whole amounts
-//   do not turn into integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT (FOREIGN KEY, CHECK, UNIQUE,
-//   PRIMARY KEY) and DROP CONSTRAINT; DROP INDEX table.index.
+//   DDL: NVARCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server Compact;
+//   MONEY/NUMERIC columns store real numbers ("MONEY REAL"), so whole amounts do not turn into
+//   integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT
+//   ... FOREIGN KEY, which SQLite has no statement for, edits the table's stored definition.
 // Declared column types are kept as written, so SqlCeDataReader maps each column back to its type.
 using System.Collections.Generic;
 using System.Globalization;
@@ -210,8 +210,9 @@ namespace System.Data.SqlServerCe
 
         /// <summary>
         /// Changes a table's stored definition in place, as SQLite's documentation describes for
-        /// constraint changes that leave the stored rows as they are. Existing rows must satisfy an
-        /// added foreign key, or the change is undone and refused.
+        /// constraint changes that leave the stored rows as they are. The change is made under a
+        /// savepoint: if the new definition does not load, or existing rows break the added foreign
+        /// key, it is rolled back and refused.
         /// </summary>
         private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit)
         {
@@ -220,22 +221,21 @@ namespace System.Data.SqlServerCe
             if (row == null)
                 throw new SqlCeException("The specified table does not exist. [ " + strTable + " ]");
             string strName = (string)row[0];
-            string strOld = (string)row[1];
-            string strNew = edit(strOld);
-            WriteTableSql(cmd, strName, strNew);
-            // Reading the table loads the new definition, which must parse; if it does not, the old
-            // one is put back.
-            try { cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0"); }
-            catch (SqliteException)
+            cmd.InnerNonQuery("SAVEPOINT sqlce_edit_table");
+            try
             {
-                WriteTableSql(cmd, strName, strOld);
-                throw;
-            }
-            if (cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
-            {
-                WriteTableSql(cmd, strName, strOld);
+                WriteTableSql(cmd, strName, edit((string)row[1]));
+                // Reading the table loads the new definition.
                 cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0");
-                throw new SqlCeException("The constraint cannot be added: rows of " + strName + " do not satisfy it.");
+                if (cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
+                    throw new SqlCeException("The constraint cannot be added: rows of " + strName + " do not satisfy it.");
+                cmd.InnerNonQuery("RELEASE sqlce_edit_table");
+            }
+            catch
+            {
+                cmd.InnerNonQuery("ROLLBACK TO sqlce_edit_table");
+                cmd.InnerNonQuery("RELEASE sqlce_edit_table");
+                throw;
             }
         }
 
@@ -261,11 +261,11 @@ namespace System.Data.SqlServerCe
         private static readonly Regex mrgxDate = new Regex(@"^\d{4}/\d{2}/\d{2}( \d{2}:\d{2}:\d{2}(\.\d{1,7})?)?$", RegexOptions.CultureInvariant);
         private static readonly Regex mrgxGuid = new Regex(@"^\{?[0-9a-fA-F]{8}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{12}\}?$", RegexOptions.CultureInvariant);
         private static readonly HashSet<string> mhstTextTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
-            { "NVARCHAR", "NCHAR", "NTEXT", "VARCHAR", "CHAR", "TEXT", "UNIQUEIDENTIFIER" };
+            { "NVARCHAR", "NTEXT", "UNIQUEIDENTIFIER" };
         private static readonly HashSet<string> mhstDecimalTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
-            { "MONEY", "SMALLMONEY", "NUMERIC", "DECIMAL" };
+            { "MONEY", "NUMERIC" };
         private static readonly HashSet<string> mhstIntegerTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
-            { "INT", "INTEGER", "BIGINT", "SMALLINT", "TINYINT" };
+            { "INT", "INTEGER" };
 
         private sealed class Translator
         {
