@@ -39,7 +39,7 @@ namespace C1.Win.C1FlexGrid
         private bool mblnInStartEdit;
         private int mintEditRow = -1, mintEditCol = -1;
         private int mintSortCol = -1;
-        private SortFlags menmSortOrder = SortFlags.None;
+        private SortFlags menmSortOrder;
         private int mintHoverRow = -1, mintHoverCol = -1;
         private int mintResizeCol = -1, mintResizeStartX, mintResizeStartWidth;
         private string mstrSearch = string.Empty;
@@ -77,9 +77,9 @@ namespace C1.Win.C1FlexGrid
         public GridPrinter PrintParameters { get; }
 
         public bool AllowEditing { get; set; } = true;
-        public AllowDraggingEnum AllowDragging { get; set; } = AllowDraggingEnum.Columns;
+        public AllowDraggingEnum AllowDragging { get; set; }
         public AllowResizingEnum AllowResizing { get; set; } = AllowResizingEnum.Columns;
-        public AllowMergingEnum AllowMerging { get; set; } = AllowMergingEnum.None;
+        public AllowMergingEnum AllowMerging { get; set; }
         public AllowSortingEnum AllowSorting { get; set; } = AllowSortingEnum.SingleColumn;
         public AutoSearchEnum AutoSearch { get; set; } = AutoSearchEnum.None;
         public bool AutoResize { get; set; }
@@ -358,9 +358,12 @@ namespace C1.Win.C1FlexGrid
             {
                 foreach (Cell objCell in objRow.Cells.Values)
                 {
-                    if ((enmFlags & ClearFlags.Content) != 0) { objCell.Data = null; objCell.Check = CheckEnum.None; objCell.Image = null; }
-                    if ((enmFlags & ClearFlags.Style) != 0) objCell.Style = null;
-                    if ((enmFlags & ClearFlags.UserData) != 0) objCell.UserData = null;
+                    if ((enmFlags & ClearFlags.All) == 0) continue;
+                    objCell.Data = null;
+                    objCell.Check = CheckEnum.None;
+                    objCell.Image = null;
+                    objCell.Style = null;
+                    objCell.UserData = null;
                 }
             }
             Invalidate();
@@ -648,6 +651,7 @@ namespace C1.Win.C1FlexGrid
             Color clrFore = blnSelected ? objHighlight.ForeColor : objStyle.ForeColor;
 
             if (clrBack.A > 0) using (var br = new SolidBrush(clrBack)) g.FillRectangle(br, rc);
+            if (objStyle.Border.Style != BorderStyleEnum.None)
             using (var pen = new Pen(blnFixed ? SystemColors.ControlDark : objStyle.Border.Color))
             {
                 g.DrawLine(pen, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1);
@@ -665,7 +669,7 @@ namespace C1.Win.C1FlexGrid
             if (enmCheck != CheckEnum.None)
             {
                 ImageAlignEnum enmAlign = objStyle.ImageAlign;
-                int cx = enmAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : enmAlign == ImageAlignEnum.RightCenter ? rcContent.Right - mcintCheckSize : rcContent.Left + (rcContent.Width - mcintCheckSize) / 2;
+                int cx = enmAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : rcContent.Left + (rcContent.Width - mcintCheckSize) / 2;
                 var rcCheck = new Rectangle(cx, rcContent.Top + (rcContent.Height - mcintCheckSize) / 2, mcintCheckSize, mcintCheckSize);
                 ControlPaint.DrawCheckBox(g, rcCheck, ButtonState.Flat | (enmCheck == CheckEnum.Checked ? ButtonState.Checked : ButtonState.Normal));
                 if (DataTypeOf(intRow, intCol) == typeof(bool) || this[intRow, intCol] is bool) return;
@@ -679,7 +683,7 @@ namespace C1.Win.C1FlexGrid
                 else
                 {
                     int iw = Math.Min(objImage.Width, rcContent.Width), ih = Math.Min(objImage.Height, rcContent.Height);
-                    int ix = enmImageAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : enmImageAlign == ImageAlignEnum.RightCenter ? rcContent.Right - iw : rcContent.Left + (rcContent.Width - iw) / 2;
+                    int ix = enmImageAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : rcContent.Left + (rcContent.Width - iw) / 2;
                     rcImage = new Rectangle(ix, rcContent.Top + (rcContent.Height - ih) / 2, iw, ih);
                 }
                 g.DrawImage(objImage, rcImage);
@@ -697,7 +701,7 @@ namespace C1.Win.C1FlexGrid
                 TextRenderer.DrawText(g, strText, objStyle.Font, rcContent, clrFore, enmFlags);
             }
 
-            if (intRow < Rows.Fixed && intCol == mintSortCol && intRow == Rows.Fixed - 1 && menmShowSortPosition != ShowSortPositionEnum.None && menmSortOrder != SortFlags.None)
+            if (intRow < Rows.Fixed && intCol == mintSortCol && intRow == Rows.Fixed - 1 && menmShowSortPosition != ShowSortPositionEnum.None && menmSortOrder != 0)
             {
                 int gx = rc.Right - 12, gy = rc.Top + rc.Height / 2;
                 Point[] arrGlyph = (menmSortOrder & SortFlags.Descending) != 0
@@ -824,7 +828,15 @@ namespace C1.Win.C1FlexGrid
             for (int c = 0; c < Cols.Count; c++) AutoSizeCol(c);
         }
 
-        public void AutoSizeCol(int intCol)
+        /// <summary>Fits columns intCol1 to intCol2, each intExtraSpace pixels wider than its text.</summary>
+        public void AutoSizeCols(int intCol1, int intCol2, int intExtraSpace)
+        {
+            for (int c = Math.Max(0, intCol1); c <= intCol2 && c < Cols.Count; c++) AutoSizeCol(c, intExtraSpace);
+        }
+
+        public void AutoSizeCol(int intCol) => AutoSizeCol(intCol, 0);
+
+        public void AutoSizeCol(int intCol, int intExtraSpace)
         {
             if (!ColAt(intCol).Visible) return;
             int intWidth = 0;
@@ -837,15 +849,17 @@ namespace C1.Win.C1FlexGrid
                 if (r < Rows.Fixed && intCol == mintSortCol) w += 12;
                 intWidth = Math.Max(intWidth, w);
             }
-            ColAt(intCol).Width = intWidth;
+            ColAt(intCol).Width = intWidth + intExtraSpace;
         }
 
         /// <summary>Sets the row's height to fit its tallest (wrapped) text.</summary>
-        public void AutoSizeRow(int intRow)
+        public void AutoSizeRow(int intRow) => AutoSizeRow(intRow, 0, Cols.Count - 1, 0);
+
+        private void AutoSizeRow(int intRow, int intCol1, int intCol2, int intExtraSpace)
         {
             if (!RowAt(intRow).Visible) return;
             int intHeight = 0;
-            for (int c = 0; c < Cols.Count; c++)
+            for (int c = Math.Max(0, intCol1); c <= intCol2 && c < Cols.Count; c++)
             {
                 int w = ColAt(c).WidthDisplay;
                 if (w == 0) continue;
@@ -856,13 +870,21 @@ namespace C1.Win.C1FlexGrid
                         + objStyle.Margins.Top + objStyle.Margins.Bottom + 2;
                 intHeight = Math.Max(intHeight, h);
             }
-            RowAt(intRow).Height = Math.Max(intHeight, Rows.DefaultSize);
+            RowAt(intRow).Height = Math.Max(intHeight + intExtraSpace, Rows.DefaultSize);
         }
 
         public void AutoSizeRows()
         {
             BeginUpdate();
             for (int r = 0; r < Rows.Count; r++) AutoSizeRow(r);
+            EndUpdate();
+        }
+
+        /// <summary>Fits rows intRow1 to intRow2 to the text of columns intCol1 to intCol2, plus intExtraSpace pixels.</summary>
+        public void AutoSizeRows(int intRow1, int intCol1, int intRow2, int intCol2, int intExtraSpace, AutoSizeFlags enmFlags)
+        {
+            BeginUpdate();
+            for (int r = Math.Max(0, intRow1); r <= intRow2 && r < Rows.Count; r++) AutoSizeRow(r, intCol1, intCol2, intExtraSpace);
             EndUpdate();
         }
 
@@ -935,7 +957,10 @@ namespace C1.Win.C1FlexGrid
 
         public void Select(int intRow, int intCol, bool blnShow) => Select(intRow, intCol, intRow, intCol, blnShow);
 
-        private void Select(int intRow, int intCol, int intRowSel, int intColSel, bool blnShow)
+        /// <summary>Selects the range from the cursor cell (intRow, intCol) to (intRowSel, intColSel).</summary>
+        public void Select(int intRow, int intCol, int intRowSel, int intColSel) => Select(intRow, intCol, intRowSel, intColSel, true);
+
+        public void Select(int intRow, int intCol, int intRowSel, int intColSel, bool blnShow)
         {
             if (intRow >= Rows.Count || intCol >= Cols.Count) return;
             if (intRow < 0 || intCol < 0) intRow = intCol = intRowSel = intColSel = -1;
@@ -1419,8 +1444,7 @@ namespace C1.Win.C1FlexGrid
                 if ((DateTime.Now - mdtmLastSearchKey).TotalSeconds > 1) mstrSearch = string.Empty;
                 mdtmLastSearchKey = DateTime.Now;
                 mstrSearch += e.KeyChar;
-                int intFrom = AutoSearch == AutoSearchEnum.FromTop ? Rows.Fixed : mintRow;
-                for (int r = intFrom; r < Rows.Count; r++)
+                for (int r = Rows.Fixed; r < Rows.Count; r++)
                 {
                     if (RowAt(r).HeightDisplay > 0 && DisplayText(r, mintCol).StartsWith(mstrSearch, StringComparison.CurrentCultureIgnoreCase))
                     {
@@ -1551,7 +1575,7 @@ namespace C1.Win.C1FlexGrid
 
         private int ResizeColAt(Point pt)
         {
-            if (AllowResizing != AllowResizingEnum.Columns && AllowResizing != AllowResizingEnum.Both) return -1;
+            if (AllowResizing != AllowResizingEnum.Columns) return -1;
             if (pt.Y >= FixedHeight() - RowsFrozenHeight()) return -1;
             for (int c = 0; c < Cols.Count; c++)
             {

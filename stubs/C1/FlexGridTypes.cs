@@ -15,29 +15,30 @@ namespace C1.Win.C1FlexGrid
     #region Enums
 
     public enum AggregateEnum { None, Clear, Sum }
-    public enum AllowDraggingEnum { None, Columns, Rows, Both }
-    public enum AllowMergingEnum { None, Free, FixedOnly, Spill, Nodes, Custom }
-    public enum AllowResizingEnum { None, Columns, Rows, Both }
+    public enum AllowDraggingEnum { None }
+    public enum AllowMergingEnum { Free = 1, FixedOnly, Spill, Nodes, Custom }
+    public enum AllowResizingEnum { None, Columns }
     public enum AllowSortingEnum { None, SingleColumn, MultiColumn, Free }
-    public enum AutoSearchEnum { None, FromTop, FromCursor }
+    public enum AutoSearchEnum { None, FromTop }
     [Flags] public enum AutoSizeFlags { None = 0 }
-    public enum BorderStyleEnum { None, Flat, Double, Raised, Inset, Groove, Fillet, Dotted }
+    public enum BorderStyleEnum { None, Flat }
     public enum CellStyleEnum { Normal, Alternate, Fixed, Highlight, Frozen, EmptyArea, GrandTotal, Subtotal0 }
     public enum CheckEnum { None, Checked, Unchecked }
-    [Flags] public enum ClearFlags { Content = 1, Style = 2, UserData = 4, All = 7 }
-    public enum DisplayEnum { TextOnly, None, Stack, ImageOnly, Overlay }
-    [Flags] public enum EditFlags { None = 0, AutoSearch = 1 }
-    [Flags] public enum FileFlags { None = 0, IncludeFixedCells = 1, VisibleOnly = 2, AsDisplayed = 4, SaveMergedRanges = 8, LoadMergedRanges = 16 }
-    public enum FocusRectEnum { None, Light, Heavy }
+    [Flags] public enum ClearFlags { All = 7 }
+    /// <summary>0 (the default): text and images; None: nothing; Stack: text under the image.</summary>
+    public enum DisplayEnum { None = 1, Stack }
+    [Flags] public enum EditFlags { AutoSearch = 1 }
+    [Flags] public enum FileFlags { IncludeFixedCells = 1, VisibleOnly = 2, AsDisplayed = 4, SaveMergedRanges = 8, LoadMergedRanges = 16 }
+    public enum FocusRectEnum { None, Light }
     public enum HighLightEnum { Never, Always, WithFocus }
     public enum HitTestTypeEnum { None, Cell, ColumnHeader, RowHeader }
-    public enum ImageAlignEnum { LeftCenter, CenterCenter, RightCenter, Stretch }
+    public enum ImageAlignEnum { LeftCenter, CenterCenter, Stretch }
     public enum KeyActionEnum { None, MoveDown, MoveAcross, MoveAcrossOut }
-    [Flags] public enum PrintGridFlags { None = 0, ShowPreviewDialog = 1 }
+    [Flags] public enum PrintGridFlags { ShowPreviewDialog = 1 }
     public enum SelectionModeEnum { Default, Cell, CellRange, Row, RowRange, ListBox }
     public enum ShowButtonsEnum { WhenEditing, Always }
     public enum ShowSortPositionEnum { None, Above, Float, Superscript, Trailing, Both }
-    [Flags] public enum SortFlags { None = 0, Ascending = 1, Descending = 2 }
+    [Flags] public enum SortFlags { Ascending = 1, Descending = 2 }
     public enum SubtotalPositionEnum { AboveData, BelowData }
     public enum TextAlignEnum
     {
@@ -282,7 +283,7 @@ namespace C1.Win.C1FlexGrid
 
         public DisplayEnum Display
         {
-            get => menmDisplay ?? Parent?.Display ?? DisplayEnum.TextOnly;
+            get => menmDisplay ?? Parent?.Display ?? 0;
             set { menmDisplay = value; Changed(); }
         }
 
@@ -754,6 +755,12 @@ namespace C1.Win.C1FlexGrid
         internal override object NewItem() => new Row(Grid);
 
         public Row this[int intIndex] => List[intIndex];
+
+        public void Remove(Row objRow)
+        {
+            int intIndex = List.IndexOf(objRow);
+            if (intIndex >= 0) Remove(intIndex);
+        }
 
         public Row Add()
         {

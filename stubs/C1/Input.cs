@@ -13,12 +13,14 @@ using System.Windows.Forms;
 namespace C1.Win.C1Input
 {
     public enum DropDownControlButtonFlags { None = 0 }
-    public enum ErrorActionEnum { ResetValue = 0, ThrowException = 1, SetValueOnError = 2 }
+    /// <summary>0: the text goes back to the last good value; 2: the value becomes ErrorInfo.ValueOnError.</summary>
+    public enum ErrorActionEnum { }
     [Flags] public enum FormatInfoInheritFlags { None = 0 }
-    public enum FormatTypeEnum { DefaultFormat = 0, CustomFormat = 2 }
+    /// <summary>CustomFormat: the value is shown through the box's CustomFormat.</summary>
+    public enum FormatTypeEnum { CustomFormat = 2 }
     public enum InitialSelectionEnum { SelectAll, CaretAtStart }
     public enum VerticalAlignEnum { Top, Center, Middle, Bottom }
-    public enum VisualStyle { Custom, Control, Office2007Black }
+    public enum VisualStyle { Control, Office2007Black }
 
     public delegate void ValidationErrorEventHandler(object sender, ValidationErrorEventArgs e);
     public delegate void PostValidationEventHandler(object sender, PostValidationEventArgs e);
@@ -45,7 +47,7 @@ namespace C1.Win.C1Input
         internal object Value { get; }
     }
 
-    /// <summary>Thrown by a value that fails its check when ErrorInfo.ErrorAction is ThrowException.</summary>
+    /// <summary>A value that fails its checks.</summary>
     public class ValidationException : ApplicationException
     {
         public ValidationException(string strMessage) : base(strMessage) { }
@@ -58,7 +60,7 @@ namespace C1.Win.C1Input
         public bool ShowErrorMessage { get; set; } = true;
         public string ErrorMessage { get; set; } = string.Empty;
         public string ErrorMessageCaption { get; set; } = string.Empty;
-        public ErrorActionEnum ErrorAction { get; set; } = ErrorActionEnum.ResetValue;
+        public ErrorActionEnum ErrorAction { get; set; }
         public object ValueOnError { get; set; }
     }
 
@@ -132,6 +134,7 @@ namespace C1.Win.C1Input
     /// </summary>
     public class C1TextBox : TextBox
     {
+        private const int mcintSetValueOnError = 2;
         private object mobjValue = DBNull.Value;
         private bool mblnSettingText;
         private string mstrEditMask = string.Empty;
@@ -151,7 +154,7 @@ namespace C1.Win.C1Input
 
         public Type DataType { get; set; } = typeof(string);
         public string CustomFormat { get; set; } = string.Empty;
-        public FormatTypeEnum FormatType { get; set; } = FormatTypeEnum.DefaultFormat;
+        public FormatTypeEnum FormatType { get; set; }
         public bool EmptyAsNull { get; set; }
         public bool TextDetached { get; set; }
         public bool AcceptsEscape { get; set; } = true;
@@ -253,17 +256,8 @@ namespace C1.Win.C1Input
             ValidationError?.Invoke(this, new ValidationErrorEventArgs(ErrorInfo, strText));
             if (ErrorInfo.ShowErrorMessage)
                 MessageBox.Show(this, ErrorInfo.ErrorMessage, ErrorInfo.ErrorMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
-            switch (ErrorInfo.ErrorAction)
-            {
-                case ErrorActionEnum.ThrowException:
-                    throw new ValidationException(string.IsNullOrEmpty(ErrorInfo.ErrorMessage) ? "The value is not valid: " + strText : ErrorInfo.ErrorMessage);
-                case ErrorActionEnum.SetValueOnError:
-                    Value = ErrorInfo.ValueOnError;
-                    break;
-                default:
-                    ShowValue();
-                    break;
-            }
+            if ((int)ErrorInfo.ErrorAction == mcintSetValueOnError) Value = ErrorInfo.ValueOnError;
+            else ShowValue();
             return false;
         }
 
@@ -332,8 +326,7 @@ namespace C1.Win.C1Input
         {
             if (ValueIsDbNull) return blnEditing ? string.Empty : (mstrEditMask.Length > 0 && NullText.Length == 0 ? string.Empty : NullText);
             if (mstrEditMask.Length > 0) return Mask(Convert.ToString(mobjValue, CultureInfo));
-            string strFormat = !blnEditing && !string.IsNullOrEmpty(DisplayFormat.CustomFormat) ? DisplayFormat.CustomFormat
-                : FormatType == FormatTypeEnum.CustomFormat ? CustomFormat : string.Empty;
+            string strFormat = !blnEditing && !string.IsNullOrEmpty(DisplayFormat.CustomFormat) ? DisplayFormat.CustomFormat : CustomFormat ?? string.Empty;
             if (blnEditing && mobjValue is IFormattable && strFormat.Length > 0)
             {
                 // Edit form: no grouping, so the text parses back as typed.
