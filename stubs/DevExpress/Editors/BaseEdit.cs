@@ -33,7 +33,7 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>Makes the settings object of this editor kind.</summary>
-        protected virtual RepositoryItem CreateRepositoryItem() => new RepositoryItem();
+        private protected virtual RepositoryItem CreateRepositoryItem() => new RepositoryItem();
 
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public RepositoryItem Properties => mProperties;
@@ -49,7 +49,7 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>Sets the value, unless an EditValueChanging handler cancels; true when it changed.</summary>
-        protected bool SetEditValueCore(object value)
+        private protected bool SetEditValueCore(object value)
         {
             if (Equals(mEditValue, value)) { UpdateDisplay(); return false; }
             var e = new ChangingEventArgs(mEditValue, value);
@@ -63,14 +63,14 @@ namespace DevExpress.XtraEditors
         /// <summary>The shared column settings this in-place editor was made from; its handlers hear this editor too.</summary>
         internal RepositoryItem SourceItem { get; set; }
 
-        protected virtual void OnEditValueChanging(ChangingEventArgs e)
+        private protected virtual void OnEditValueChanging(ChangingEventArgs e)
         {
             mProperties.RaiseEditValueChanging(this, e);
             SourceItem?.RaiseEditValueChanging(this, e);
             EditValueChanging?.Invoke(this, e);
         }
 
-        protected virtual void OnEditValueChanged()
+        private protected virtual void OnEditValueChanged()
         {
             UpdateDisplay();
             mProperties.RaiseEditValueChanged(this, EventArgs.Empty);
@@ -79,17 +79,17 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>Shows the current value in the hosted control.</summary>
-        protected virtual void UpdateDisplay() { }
+        private protected virtual void UpdateDisplay() { }
 
         /// <summary>Called by Properties when a setting changes.</summary>
-        protected internal virtual void OnPropertiesChanged()
+        internal virtual void OnPropertiesChanged()
         {
             ApplyAppearance();
             UpdateDisplay();
         }
 
         /// <summary>Puts the Appearance of Properties on this control and the hosted one.</summary>
-        protected virtual void ApplyAppearance()
+        private protected virtual void ApplyAppearance()
         {
             var a = !Enabled && HasValues(mProperties.AppearanceDisabled) ? mProperties.AppearanceDisabled
                   : mProperties.ReadOnly && HasValues(mProperties.AppearanceReadOnly) ? mProperties.AppearanceReadOnly
@@ -113,8 +113,6 @@ namespace DevExpress.XtraEditors
 
         /// <summary>Enter moves the focus to the next control.</summary>
         public bool EnterMoveNextControl { get => mEnterMoveNext; set => mEnterMoveNext = value; }
-
-        public bool IsModified { get; set; }
 
         protected override bool ProcessDialogKey(Keys keyData)
         {
@@ -142,10 +140,10 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>The native control that shows and edits the value.</summary>
-        protected Control InnerControl => mInner;
+        private protected Control InnerControl => mInner;
 
         /// <summary>Hosts a native control filling the editor and hands its input events on.</summary>
-        protected void SetInnerControl(Control c)
+        private protected void SetInnerControl(Control c)
         {
             mInner = c;
             c.Dock = DockStyle.Fill;
@@ -156,7 +154,7 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>Raises the editor's own input events from a hosted control.</summary>
-        protected void HookChild(Control c)
+        private protected void HookChild(Control c)
         {
             c.KeyDown += (s, e) => OnKeyDown(e);
             c.KeyUp += (s, e) => OnKeyUp(e);
@@ -218,26 +216,25 @@ namespace DevExpress.XtraEditors
             SetInnerControl(mTextBox);
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemTextEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemTextEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)base.Properties;
 
         /// <summary>The hosted text box.</summary>
-        protected TextBox TextBox => mTextBox;
+        private protected TextBox TextBox => mTextBox;
 
         void TextBox_TextChanged(object sender, EventArgs e)
         {
             if (mUpdating) return;
-            IsModified = true;
             ParseTextToValue(mTextBox.Text);
             base.OnTextChanged(e);
         }
 
         /// <summary>The text box lost the focus: show the value formatted again.</summary>
-        protected virtual void OnEditorLeave() => UpdateDisplay();
+        private protected virtual void OnEditorLeave() => UpdateDisplay();
 
         /// <summary>Turns typed text into the edit value.</summary>
-        protected virtual void ParseTextToValue(string text)
+        private protected virtual void ParseTextToValue(string text)
         {
             var rp = Properties;
             object v = text;
@@ -260,7 +257,7 @@ namespace DevExpress.XtraEditors
             return Properties.GetDisplayText(v);
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             if (mUpdating) return;
             string t = GetDisplayText();
@@ -270,7 +267,7 @@ namespace DevExpress.XtraEditors
             base.OnTextChanged(EventArgs.Empty);
         }
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             var rp = Properties;
             mTextBox.MaxLength = rp.MaxLength > 0 ? rp.MaxLength : 32767;
@@ -281,7 +278,7 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>True when typing is not allowed by the editor style.</summary>
-        protected virtual bool IsTextReadOnly => false;
+        private protected virtual bool IsTextReadOnly => false;
 
         public override string Text
         {
@@ -294,7 +291,6 @@ namespace DevExpress.XtraEditors
         public int SelectionStart { get => mTextBox.SelectionStart; set => mTextBox.SelectionStart = value; }
         public int SelectionLength { get => mTextBox.SelectionLength; set => mTextBox.SelectionLength = value; }
         public string SelectedText { get => mTextBox.SelectedText; set => mTextBox.SelectedText = value; }
-        public void SelectAll() => mTextBox.SelectAll();
 
         protected override void OnGotFocus(EventArgs e)
         {
@@ -316,16 +312,16 @@ namespace DevExpress.XtraEditors
             TextBox.BringToFront();
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemButtonEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemButtonEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)base.Properties;
 
         public event ButtonPressedEventHandler ButtonClick;
         public event ButtonPressedEventHandler ButtonPressed;
 
-        protected override bool IsTextReadOnly => Properties.TextEditStyle != TextEditStyles.Standard;
+        private protected override bool IsTextReadOnly => Properties.TextEditStyle != TextEditStyles.Standard;
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             TextBox.Visible = Properties.TextEditStyle != TextEditStyles.HideTextEditor;
             RebuildButtons();
@@ -394,14 +390,14 @@ namespace DevExpress.XtraEditors
             OnClickButton(new ButtonPressedEventArgs(button));
         }
 
-        protected virtual void OnButtonPressed(ButtonPressedEventArgs e)
+        private protected virtual void OnButtonPressed(ButtonPressedEventArgs e)
         {
             Properties.RaiseButtonPressed(this, e);
             (SourceItem as RepositoryItemButtonEdit)?.RaiseButtonPressed(this, e);
             ButtonPressed?.Invoke(this, e);
         }
 
-        protected virtual void OnClickButton(ButtonPressedEventArgs e)
+        private protected virtual void OnClickButton(ButtonPressedEventArgs e)
         {
             Properties.RaiseButtonClick(this, e);
             (SourceItem as RepositoryItemButtonEdit)?.RaiseButtonClick(this, e);
@@ -462,7 +458,7 @@ namespace DevExpress.XtraEditors
     {
         PopupBaseForm mPopup;
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPopupBase();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPopupBase();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)base.Properties;
 
@@ -485,15 +481,15 @@ namespace DevExpress.XtraEditors
             }
         }
 
-        public bool IsPopupOpen => mPopup != null && mPopup.Visible;
+        internal bool IsPopupOpen => mPopup != null && mPopup.Visible;
 
         /// <summary>Makes the control shown in the drop-down.</summary>
-        protected abstract Control CreatePopupControl();
+        private protected abstract Control CreatePopupControl();
         /// <summary>Fills the drop-down from the current settings and value before it shows.</summary>
-        protected virtual void PreparePopup(Control content) { }
+        private protected virtual void PreparePopup(Control content) { }
         /// <summary>Preferred size of the drop-down.</summary>
-        protected virtual Size GetPopupSize(Control content) => new Size(Math.Max(Width, 120), 150);
-        protected virtual void OnPopupClosed() { }
+        private protected virtual Size GetPopupSize(Control content) => new Size(Math.Max(Width, 120), 150);
+        private protected virtual void OnPopupClosed() { }
 
         public virtual void ShowPopup()
         {
@@ -523,7 +519,7 @@ namespace DevExpress.XtraEditors
             if (IsPopupOpen) ClosePopup(); else ShowPopup();
         }
 
-        protected override void OnClickButton(ButtonPressedEventArgs e)
+        private protected override void OnClickButton(ButtonPressedEventArgs e)
         {
             if (e.Button.Kind == ButtonPredefines.Combo || e.Button.Kind == ButtonPredefines.DropDown)
                 SwitchPopupState();

@@ -47,7 +47,7 @@ namespace DevExpress.XtraEditors.Controls
         public int Width { get => mWidth; set { mWidth = value; Change(); } }
         public bool Enabled { get => mEnabled; set { mEnabled = value; Change(); } }
         public bool Visible { get => mVisible; set { mVisible = value; Change(); } }
-        public bool IsLeft { get => mIsLeft; set { mIsLeft = value; Change(); } }
+        internal bool IsLeft => mIsLeft;
         public bool IsDefaultButton { get => mIsDefault; set { mIsDefault = value; Change(); } }
         public Image Image { get => mImage; set { mImage = value; Change(); } }
         public ImageLocation ImageLocation { get => mImageLocation; set { mImageLocation = value; Change(); } }
@@ -153,7 +153,7 @@ namespace DevExpress.XtraEditors.Controls
     public class ImageComboBoxItemCollection : Collection<ImageComboBoxItem>
     {
         /// <summary>The item holding a value, or null.</summary>
-        public ImageComboBoxItem GetItem(object value)
+        internal ImageComboBoxItem GetItem(object value)
         {
             foreach (var i in this) if (Equals(i.Value, value) || (value != null && i.Value != null && value.GetType() != i.Value.GetType() && Equals(Convert.ToString(i.Value), Convert.ToString(value)))) return i;
             return null;
@@ -208,7 +208,7 @@ namespace DevExpress.XtraEditors.Controls
         protected override void RemoveItem(int index) { base.RemoveItem(index); Changed?.Invoke(this, EventArgs.Empty); }
         protected override void ClearItems() { base.ClearItems(); Changed?.Invoke(this, EventArgs.Empty); }
         /// <summary>Index of the item holding a value, or -1.</summary>
-        public int GetItemIndexByValue(object value)
+        internal int GetItemIndexByValue(object value)
         {
             for (int i = 0; i < Count; i++) if (Equals(this[i].Value, value)) return i;
             return -1;

@@ -25,13 +25,13 @@ namespace DevExpress.XtraEditors
             Properties.ListChanged += (s, e) => OnListChanged(e);
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemLookUpEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemLookUpEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemLookUpEdit Properties => (RepositoryItemLookUpEdit)base.Properties;
 
         /// <summary>Raised when the rows of the data source change.</summary>
         public event ListChangedEventHandler ListChanged;
-        protected virtual void OnListChanged(ListChangedEventArgs e) => ListChanged?.Invoke(this, e);
+        private protected virtual void OnListChanged(ListChangedEventArgs e) => ListChanged?.Invoke(this, e);
 
         /// <summary>The data source row of the current value, or null.</summary>
         public object GetSelectedDataRow()
@@ -40,14 +40,14 @@ namespace DevExpress.XtraEditors
             return i < 0 ? null : Properties.GetList()[i];
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             if (mTyping) return;
             base.UpdateDisplay();
         }
 
         /// <summary>Typing selects the first row whose display text starts with the text.</summary>
-        protected override void ParseTextToValue(string text)
+        private protected override void ParseTextToValue(string text)
         {
             var list = Properties.GetList();
             if (list == null || Properties.SearchMode == SearchMode.OnlyInPopup) return;
@@ -99,7 +99,7 @@ namespace DevExpress.XtraEditors
             if (IsHandleCreated) BeginInvoke(a); else a();
         }
 
-        protected override Control CreatePopupControl()
+        private protected override Control CreatePopupControl()
         {
             var lv = new ListView
             {
@@ -125,10 +125,9 @@ namespace DevExpress.XtraEditors
             object row = lv.SelectedItems[0].Tag;
             ClosePopup();
             EditValue = Properties.GetFieldValue(row, Properties.ValueMember);
-            IsModified = true;
         }
 
-        protected override void PreparePopup(Control content)
+        private protected override void PreparePopup(Control content)
         {
             var lv = (ListView)content;
             var rp = Properties;
@@ -170,7 +169,7 @@ namespace DevExpress.XtraEditors
             return Convert.ToString(v);
         }
 
-        protected override Size GetPopupSize(Control content)
+        private protected override Size GetPopupSize(Control content)
         {
             var lv = (ListView)content;
             var rp = Properties;
@@ -186,7 +185,7 @@ namespace DevExpress.XtraEditors
     /// <summary>Text with a list of Properties.Items; EditValue is the chosen item or the typed text.</summary>
     public class ComboBoxEdit : PopupBaseEdit
     {
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemComboBox();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemComboBox();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemComboBox Properties => (RepositoryItemComboBox)base.Properties;
 
@@ -200,14 +199,14 @@ namespace DevExpress.XtraEditors
         }
         public object SelectedItem { get => SelectedIndex >= 0 ? EditValue : null; set => EditValue = value; }
 
-        protected override void OnEditValueChanged()
+        private protected override void OnEditValueChanged()
         {
             base.OnEditValueChanged();
             SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
             SelectedValueChanged?.Invoke(this, EventArgs.Empty);
         }
 
-        protected override Control CreatePopupControl()
+        private protected override Control CreatePopupControl()
         {
             var lb = new ListBox { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, IntegralHeight = false };
             lb.MouseClick += (s, e) => Pick(lb);
@@ -225,10 +224,9 @@ namespace DevExpress.XtraEditors
             object item = lb.SelectedItem;
             ClosePopup();
             EditValue = item;
-            IsModified = true;
         }
 
-        protected override void PreparePopup(Control content)
+        private protected override void PreparePopup(Control content)
         {
             var lb = (ListBox)content;
             lb.BeginUpdate();
@@ -242,7 +240,7 @@ namespace DevExpress.XtraEditors
             lb.SelectedIndex = sel;
         }
 
-        protected override Size GetPopupSize(Control content)
+        private protected override Size GetPopupSize(Control content)
         {
             var lb = (ListBox)content;
             int rows = Math.Max(1, Math.Min(Properties.DropDownRows > 0 ? Properties.DropDownRows : 7, Math.Max(1, lb.Items.Count)));
@@ -253,11 +251,11 @@ namespace DevExpress.XtraEditors
     /// <summary>A combo box listing the installed font names; EditValue is the name.</summary>
     public class FontEdit : ComboBoxEdit
     {
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemFontEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemFontEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemFontEdit Properties => (RepositoryItemFontEdit)base.Properties;
 
-        protected override void PreparePopup(Control content)
+        private protected override void PreparePopup(Control content)
         {
             if (Properties.Items.Count == 0)
             {
@@ -279,11 +277,11 @@ namespace DevExpress.XtraEditors
             Properties.Items.Changed += (s, e) => { if (!mSyncing) ValueFromItems(); };
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCheckedComboBoxEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCheckedComboBoxEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemCheckedComboBoxEdit Properties => (RepositoryItemCheckedComboBoxEdit)base.Properties;
 
-        protected override bool IsTextReadOnly => true;
+        private protected override bool IsTextReadOnly => true;
 
         /// <summary>Checks every item.</summary>
         public void CheckAll()
@@ -323,13 +321,13 @@ namespace DevExpress.XtraEditors
             finally { mSyncing = false; }
         }
 
-        protected override void OnEditValueChanged()
+        private protected override void OnEditValueChanged()
         {
             if (!mSyncing) ItemsFromValue();
             base.OnEditValueChanged();
         }
 
-        protected override Control CreatePopupControl()
+        private protected override Control CreatePopupControl()
         {
             var cl = new CheckedListBox { CheckOnClick = true, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, IntegralHeight = false };
             cl.ItemCheck += (s, e) =>
@@ -339,13 +337,12 @@ namespace DevExpress.XtraEditors
                 mSyncing = true;
                 try { item.CheckState = e.NewValue; } finally { mSyncing = false; }
                 ValueFromItems();
-                IsModified = true;
             };
             cl.KeyDown += (s, e) => { if (e.KeyCode == Keys.Escape || e.KeyCode == Keys.Enter) { ClosePopup(); e.Handled = true; } };
             return cl;
         }
 
-        protected override void PreparePopup(Control content)
+        private protected override void PreparePopup(Control content)
         {
             var cl = (CheckedListBox)content;
             mSyncing = true;
@@ -359,7 +356,7 @@ namespace DevExpress.XtraEditors
             finally { mSyncing = false; }
         }
 
-        protected override Size GetPopupSize(Control content)
+        private protected override Size GetPopupSize(Control content)
         {
             var cl = (CheckedListBox)content;
             int rows = Math.Max(1, Math.Min(Properties.DropDownRows > 0 ? Properties.DropDownRows : 7, Math.Max(1, cl.Items.Count)));
@@ -370,7 +367,7 @@ namespace DevExpress.XtraEditors
     /// <summary>A date editor: typed text or a MonthCalendar drop-down; EditValue is a DateTime or null.</summary>
     public class DateEdit : PopupBaseEdit
     {
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemDateEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemDateEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)base.Properties;
 
@@ -379,7 +376,7 @@ namespace DevExpress.XtraEditors
             TextBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) CommitTypedText(); };
         }
 
-        protected override void OnEditorLeave() => CommitTypedText();
+        private protected override void OnEditorLeave() => CommitTypedText();
 
         /// <summary>The date held; DateTime.MinValue when none.</summary>
         public DateTime DateTime
@@ -400,7 +397,7 @@ namespace DevExpress.XtraEditors
         }
 
         /// <summary>While typing, the value waits until the editor is left or Enter is pressed.</summary>
-        protected override void ParseTextToValue(string text) { }
+        private protected override void ParseTextToValue(string text) { }
 
         void CommitTypedText()
         {
@@ -418,24 +415,24 @@ namespace DevExpress.XtraEditors
             UpdateDisplay();
         }
 
-        protected override Control CreatePopupControl()
+        private protected override Control CreatePopupControl()
         {
             var panel = new Panel { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
             var cal = new MonthCalendar { MaxSelectionCount = 1, Location = new Point(0, 0) };
             var clear = new Button { Text = "Clear", Height = 22, Dock = DockStyle.Bottom, TabStop = false };
-            cal.DateSelected += (s, e) => { ClosePopup(); EditValue = e.Start.Date; IsModified = true; };
+            cal.DateSelected += (s, e) => { ClosePopup(); EditValue = e.Start.Date; };
             cal.KeyDown += (s, e) =>
             {
-                if (e.KeyCode == Keys.Enter) { ClosePopup(); EditValue = cal.SelectionStart.Date; IsModified = true; e.Handled = true; }
+                if (e.KeyCode == Keys.Enter) { ClosePopup(); EditValue = cal.SelectionStart.Date; e.Handled = true; }
                 else if (e.KeyCode == Keys.Escape) { ClosePopup(); e.Handled = true; }
             };
-            clear.Click += (s, e) => { ClosePopup(); EditValue = null; IsModified = true; };
+            clear.Click += (s, e) => { ClosePopup(); EditValue = null; };
             panel.Controls.Add(cal);
             panel.Controls.Add(clear);
             return panel;
         }
 
-        protected override void PreparePopup(Control content)
+        private protected override void PreparePopup(Control content)
         {
             var cal = (MonthCalendar)content.Controls[0];
             var clear = content.Controls[1];
@@ -447,7 +444,7 @@ namespace DevExpress.XtraEditors
             clear.Visible = Properties.ShowClear && Properties.AllowNullInput != DefaultBoolean.False;
         }
 
-        protected override Size GetPopupSize(Control content)
+        private protected override Size GetPopupSize(Control content)
         {
             var cal = (MonthCalendar)content.Controls[0];
             var clear = content.Controls[1];
@@ -459,11 +456,11 @@ namespace DevExpress.XtraEditors
     /// <summary>A colour editor: the drop-down button opens the colour dialog; EditValue is a Color.</summary>
     public class ColorEdit : PopupBaseEdit
     {
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemColorEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemColorEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemColorEdit Properties => (RepositoryItemColorEdit)base.Properties;
 
-        protected override bool IsTextReadOnly => true;
+        private protected override bool IsTextReadOnly => true;
 
         public Color Color
         {
@@ -477,20 +474,20 @@ namespace DevExpress.XtraEditors
             return c.IsNamedColor ? c.Name : c.R + ", " + c.G + ", " + c.B;
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             base.UpdateDisplay();
             if (EditValue is Color c && !c.IsEmpty) { TextBox.BackColor = c; TextBox.ForeColor = c.GetBrightness() < 0.5f ? Color.White : Color.Black; }
         }
 
-        protected override Control CreatePopupControl() => new Panel();
+        private protected override Control CreatePopupControl() => new Panel();
 
         public override void ShowPopup()
         {
             if (!Enabled || Properties.ReadOnly) return;
             using (var dlg = new ColorDialog { Color = Color, FullOpen = Properties.ShowCustomColors, AllowFullOpen = Properties.ShowCustomColors })
             {
-                if (dlg.ShowDialog(FindForm()) == DialogResult.OK) { EditValue = dlg.Color; IsModified = true; }
+                if (dlg.ShowDialog(FindForm()) == DialogResult.OK) { EditValue = dlg.Color; }
             }
         }
     }

@@ -35,7 +35,7 @@ namespace DevExpress.XtraEditors.Repository
         }
 
         /// <summary>The editor that owns these settings (null for a shared column editor).</summary>
-        public BaseEdit OwnerEdit { get; private set; }
+        internal BaseEdit OwnerEdit { get; private set; }
         internal void SetOwner(BaseEdit edit) => OwnerEdit = edit;
 
         public string Name { get; set; } = "";
@@ -50,15 +50,14 @@ namespace DevExpress.XtraEditors.Repository
         /// <summary>Raised by any editor using these settings when its value changes.</summary>
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
-        protected internal virtual void RaiseEditValueChanged(object sender, EventArgs e) => EditValueChanged?.Invoke(sender, e);
-        protected internal virtual void RaiseEditValueChanging(object sender, ChangingEventArgs e) => EditValueChanging?.Invoke(sender, e);
+        internal void RaiseEditValueChanged(object sender, EventArgs e) => EditValueChanged?.Invoke(sender, e);
+        internal void RaiseEditValueChanging(object sender, ChangingEventArgs e) => EditValueChanging?.Invoke(sender, e);
 
         public void BeginInit() => mInit++;
         public void EndInit() { if (mInit > 0 && --mInit == 0) OnPropertiesChanged(); }
-        protected bool IsLoading => mInit > 0;
 
         /// <summary>Tells the owning editor to re-apply the settings.</summary>
-        protected internal virtual void OnPropertiesChanged()
+        internal virtual void OnPropertiesChanged()
         {
             if (mInit == 0) OwnerEdit?.OnPropertiesChanged();
         }
@@ -123,8 +122,8 @@ namespace DevExpress.XtraEditors.Repository
         public TextEditStyles TextEditStyle { get => mStyle; set { mStyle = value; OnPropertiesChanged(); } }
         public event ButtonPressedEventHandler ButtonClick;
         public event ButtonPressedEventHandler ButtonPressed;
-        protected internal virtual void RaiseButtonClick(object sender, ButtonPressedEventArgs e) => ButtonClick?.Invoke(sender, e);
-        protected internal virtual void RaiseButtonPressed(object sender, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(sender, e);
+        internal void RaiseButtonClick(object sender, ButtonPressedEventArgs e) => ButtonClick?.Invoke(sender, e);
+        internal void RaiseButtonPressed(object sender, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(sender, e);
         protected internal override BaseEdit CreateEditor() { var e = new ButtonEdit(); e.Properties.Assign(this); e.SourceItem = this; return e; }
         public override void Assign(RepositoryItem item)
         {
@@ -186,7 +185,7 @@ namespace DevExpress.XtraEditors.Repository
         /// <summary>Raised when the rows of the data source change.</summary>
         public event ListChangedEventHandler ListChanged;
         IBindingList mBound;
-        protected virtual void OnDataSourceChanged()
+        private protected virtual void OnDataSourceChanged()
         {
             if (mBound != null) mBound.ListChanged -= Bound_ListChanged;
             mBound = GetList() as IBindingList;
@@ -327,7 +326,7 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemCheckedComboBoxEdit() { mItems.Changed += (s, e) => OnPropertiesChanged(); }
         public CheckedListBoxItemCollection Items => mItems;
         public int DropDownRows { get; set; } = 7;
-        public char SeparatorChar { get; set; } = ',';
+        internal char SeparatorChar { get; } = ',';
         public object DataSource { get => mDataSource; set { mDataSource = value; FillFromDataSource(); } }
         public string DisplayMember { get => mDisplayMember; set { mDisplayMember = value ?? ""; FillFromDataSource(); } }
         public string ValueMember { get => mValueMember; set { mValueMember = value ?? ""; FillFromDataSource(); } }

@@ -26,7 +26,7 @@ namespace DevExpress.XtraEditors
             base.EditValue = false;
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCheckEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCheckEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemCheckEdit Properties => (RepositoryItemCheckEdit)base.Properties;
 
@@ -36,7 +36,6 @@ namespace DevExpress.XtraEditors
         void Box_CheckStateChanged(object sender, EventArgs e)
         {
             if (mUpdating) return;
-            IsModified = true;
             SetState(mBox.CheckState);
         }
 
@@ -75,13 +74,13 @@ namespace DevExpress.XtraEditors
             set => SetState(value);
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             mUpdating = true;
             try { mBox.CheckState = CheckState; } finally { mUpdating = false; }
         }
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             var rp = Properties;
             mBox.Text = rp.Caption;
@@ -114,7 +113,7 @@ namespace DevExpress.XtraEditors
             SetInnerControl(mPanel);
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemRadioGroup();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemRadioGroup();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemRadioGroup Properties => (RepositoryItemRadioGroup)base.Properties;
 
@@ -126,13 +125,13 @@ namespace DevExpress.XtraEditors
             set => EditValue = value >= 0 && value < Properties.Items.Count ? Properties.Items[value].Value : null;
         }
 
-        protected override void OnEditValueChanged()
+        private protected override void OnEditValueChanged()
         {
             base.OnEditValueChanged();
             SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
         }
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             RebuildButtons();
             base.OnPropertiesChanged();
@@ -165,11 +164,10 @@ namespace DevExpress.XtraEditors
         {
             var rb = (RadioButton)sender;
             if (mUpdating || !rb.Checked) return;
-            IsModified = true;
             EditValue = Properties.Items[(int)rb.Tag].Value;
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             int sel = SelectedIndex;
             mUpdating = true;
@@ -196,7 +194,7 @@ namespace DevExpress.XtraEditors
             SetInnerControl(mPicture);
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPictureEdit();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPictureEdit();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemPictureEdit Properties => (RepositoryItemPictureEdit)base.Properties;
 
@@ -206,7 +204,7 @@ namespace DevExpress.XtraEditors
             set => EditValue = value;
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             var v = EditValue;
             if (v is byte[] bytes && bytes.Length > 0)
@@ -217,7 +215,7 @@ namespace DevExpress.XtraEditors
             else mPicture.Image = v as Image;
         }
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             mPicture.BorderStyle = Properties.BorderStyle == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None
                 : Properties.BorderStyle == BorderStyles.Style3D ? System.Windows.Forms.BorderStyle.Fixed3D : System.Windows.Forms.BorderStyle.FixedSingle;
@@ -234,11 +232,11 @@ namespace DevExpress.XtraEditors
         public ZoomTrackBarControl()
         {
             mTrack = new TrackBar { TickStyle = TickStyle.None, AutoSize = false, Minimum = 0, Maximum = 10, Value = 5 };
-            mTrack.ValueChanged += (s, e) => { if (!mUpdating) { IsModified = true; EditValue = mTrack.Value; } };
+            mTrack.ValueChanged += (s, e) => { if (!mUpdating) { EditValue = mTrack.Value; } };
             SetInnerControl(mTrack);
         }
 
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemZoomTrackBar();
+        private protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemZoomTrackBar();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public new RepositoryItemZoomTrackBar Properties => (RepositoryItemZoomTrackBar)base.Properties;
 
@@ -248,14 +246,14 @@ namespace DevExpress.XtraEditors
             set => EditValue = value;
         }
 
-        protected override void UpdateDisplay()
+        private protected override void UpdateDisplay()
         {
             mUpdating = true;
             try { mTrack.Value = Math.Max(mTrack.Minimum, Math.Min(mTrack.Maximum, Value)); }
             finally { mUpdating = false; }
         }
 
-        protected internal override void OnPropertiesChanged()
+        internal override void OnPropertiesChanged()
         {
             mUpdating = true;
             try { mTrack.Maximum = Math.Max(1, Properties.Middle * 2); } finally { mUpdating = false; }

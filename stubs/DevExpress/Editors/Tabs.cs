@@ -14,8 +14,7 @@ namespace DevExpress.XtraTab
     /// <summary>A page about to be selected; Cancel keeps the current one.</summary>
     public class TabPageChangingEventArgs : CancelEventArgs
     {
-        public TabPageChangingEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
-        public XtraTabPage PrevPage { get; }
+        public TabPageChangingEventArgs(XtraTabPage page) { Page = page; }
         public XtraTabPage Page { get; }
     }
     public delegate void TabPageChangingEventHandler(object sender, TabPageChangingEventArgs e);
@@ -148,7 +147,7 @@ namespace DevExpress.XtraTab
         {
             base.OnSelecting(e);
             if (mSyncing || e.Cancel || e.Action != TabControlAction.Selecting) return;
-            var args = new TabPageChangingEventArgs(SelectedTab as XtraTabPage, e.TabPage as XtraTabPage);
+            var args = new TabPageChangingEventArgs(e.TabPage as XtraTabPage);
             SelectedPageChanging?.Invoke(this, args);
             e.Cancel = args.Cancel;
         }

@@ -24,13 +24,11 @@ namespace DevExpress.Utils
     /// <summary>Asks the handler which tip to show at the mouse position over a client control.</summary>
     public class ToolTipControllerGetActiveObjectInfoEventArgs : EventArgs
     {
-        public ToolTipControllerGetActiveObjectInfoEventArgs(Control control, object obj, ToolTipControlInfo info)
+        public ToolTipControllerGetActiveObjectInfoEventArgs(Control control, ToolTipControlInfo info)
         {
-            SelectedControl = control; SelectedObject = obj; Info = info;
+            SelectedControl = control; Info = info;
         }
         public Control SelectedControl { get; }
-        public object SelectedObject { get; }
-        public Point ControlMousePosition => SelectedControl == null ? Point.Empty : SelectedControl.PointToClient(Control.MousePosition);
         public ToolTipControlInfo Info { get; set; }
     }
     public delegate void ToolTipControllerGetActiveObjectInfoEventHandler(object sender, ToolTipControllerGetActiveObjectInfoEventArgs e);
@@ -94,7 +92,7 @@ namespace DevExpress.Utils
 
         void OnClientMouseMove(Control c)
         {
-            var args = new ToolTipControllerGetActiveObjectInfoEventArgs(c, null, null);
+            var args = new ToolTipControllerGetActiveObjectInfoEventArgs(c, null);
             GetActiveObjectInfo?.Invoke(this, args);
             var info = args.Info;
             if (info == null || string.IsNullOrEmpty(info.Text)) { HideHint(); return; }
@@ -126,7 +124,7 @@ namespace DevExpress.Utils.Menu
         public object Tag { get; set; }
         public bool Visible { get; set; } = true;
         public bool Enabled { get; set; } = true;
-        public bool BeginGroup { get; set; }
+        internal bool BeginGroup { get; set; }
         public Image Image { get; set; }
         public event EventHandler Click;
         /// <summary>Runs the item's Click handlers.</summary>

@@ -85,7 +85,7 @@ namespace DevExpress.Utils
             mOptions.Changed += (s, e) => OnChanged();
             mTextOptions.Changed += (s, e) => OnChanged();
         }
-        protected virtual void OnChanged() => Changed?.Invoke(this, EventArgs.Empty);
+        private protected virtual void OnChanged() => Changed?.Invoke(this, EventArgs.Empty);
 
         public AppearanceOptions Options => mOptions;
         public TextOptions TextOptions => mTextOptions;
@@ -171,7 +171,7 @@ namespace DevExpress.Utils
         public IFormatProvider Format { get; set; }
 
         /// <summary>Formats a value as this format says.</summary>
-        public virtual string GetDisplayText(object value)
+        internal string GetDisplayText(object value)
         {
             if (value == null || value is DBNull) return "";
             if (FormatType == FormatType.None || string.IsNullOrEmpty(FormatString))
@@ -217,7 +217,7 @@ namespace DevExpress.Utils
         public GraphicsCache(Graphics g) { Graphics = g; }
         public GraphicsCache(PaintEventArgs e) : this(e.Graphics) { }
         public Graphics Graphics { get; }
-        public Brush GetSolidBrush(Color color)
+        internal Brush GetSolidBrush(Color color)
         {
             if (!mBrushes.TryGetValue(color, out var b)) mBrushes[color] = b = new SolidBrush(color);
             return b;
