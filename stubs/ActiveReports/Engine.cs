@@ -353,7 +353,9 @@ namespace GrapeCity.ActiveReports
             foreach (var c in ctls)
             {
                 float ch = c.Height;
-                if (c.GrowsWithText || c is RichTextBox)
+                bool blnShrinks = (c is TextBox tb && tb.CanShrink) || (c is ReportInfo rin && rin.CanShrink);
+                if (blnShrinks && string.IsNullOrEmpty(c.ShownText)) ch = 0f;
+                else if (c.GrowsWithText || c is RichTextBox || blnShrinks)
                 {
                     string text = c is RichTextBox rt ? RichText(rt) : c.ShownText;
                     var font = c is RichTextBox rt2 ? rt2.Font : c.LookFont;
@@ -361,7 +363,8 @@ namespace GrapeCity.ActiveReports
                     {
                         float pad = (c.mPadding.Top + c.mPadding.Bottom) / 72f;
                         float need = Page.Measure(text, font, c.Width - (c.mPadding.Left + c.mPadding.Right) / 72f).Height + pad;
-                        ch = Math.Max(ch, need);
+                        if (c.GrowsWithText || c is RichTextBox) ch = Math.Max(ch, need);
+                        if (blnShrinks) ch = Math.Min(ch, need);
                     }
                 }
                 else if (blnFinal && c is SubReport sr && sr.Report != null)
