@@ -205,13 +205,18 @@ namespace DevExpress.XtraEditors
     public class TextEdit : BaseEdit
     {
         readonly TextBox mTextBox;
+        readonly Label mPrompt;
         bool mUpdating;
 
         public TextEdit()
         {
             mTextBox = new TextBox { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
             mTextBox.TextChanged += TextBox_TextChanged;
-            mTextBox.Enter += (s, e) => UpdateDisplay();
+            mTextBox.Enter += (s, e) => { UpdateDisplay(); ShowPrompt(); };
+            mTextBox.Leave += (s, e) => ShowPrompt();
+            mPrompt = new Label { Dock = DockStyle.Fill, ForeColor = SystemColors.GrayText, BackColor = SystemColors.Window, Visible = false, AutoSize = false, TextAlign = ContentAlignment.MiddleLeft, UseMnemonic = false };
+            mPrompt.Click += (s, e) => mTextBox.Focus();
+            mTextBox.Controls.Add(mPrompt);
             mTextBox.Leave += (s, e) => OnEditorLeave();
             SetInnerControl(mTextBox);
         }
@@ -227,6 +232,7 @@ namespace DevExpress.XtraEditors
         {
             if (mUpdating) return;
             ParseTextToValue(mTextBox.Text);
+            ShowPrompt();
             base.OnTextChanged(e);
         }
 
@@ -264,7 +270,21 @@ namespace DevExpress.XtraEditors
             if (mTextBox.Text == t) return;
             mUpdating = true;
             try { mTextBox.Text = t; } finally { mUpdating = false; }
+            ShowPrompt();
             base.OnTextChanged(EventArgs.Empty);
+        }
+
+        /// <summary>Shows Properties.NullValuePrompt in grey while the editor holds no value.</summary>
+        void ShowPrompt()
+        {
+            if (mPrompt == null) return;
+            var rp = Properties;
+            var v = EditValue;
+            bool empty = v == null || v is DBNull || (rp.NullValuePromptShowForEmptyValue && Convert.ToString(v) == "");
+            bool show = rp.NullValuePrompt != "" && empty && mTextBox.Text == "" && (!mTextBox.Focused || rp.ShowNullValuePromptWhenFocused);
+            mPrompt.Text = rp.NullValuePrompt;
+            mPrompt.BackColor = mTextBox.BackColor;
+            mPrompt.Visible = show;
         }
 
         internal override void OnPropertiesChanged()
@@ -275,6 +295,7 @@ namespace DevExpress.XtraEditors
             if (rp.Appearance.Options.UseTextOptions || rp.Appearance.TextOptions.HAlignment != HorzAlignment.Default)
                 mTextBox.TextAlign = rp.Appearance.TextOptions.ToHorizontalAlignment();
             base.OnPropertiesChanged();
+            ShowPrompt();
         }
 
         /// <summary>True when typing is not allowed by the editor style.</summary>
