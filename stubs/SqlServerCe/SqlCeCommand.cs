@@ -78,7 +78,6 @@ namespace System.Data.SqlServerCe
         public override int ExecuteNonQuery()
         {
             SqlCeDialect.Statement statement = Translate();
-            SqliteConnection conn = mobjConnection.Inner;
             try
             {
                 if (statement.Special != null)
