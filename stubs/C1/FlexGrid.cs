@@ -318,7 +318,7 @@ namespace C1.Win.C1FlexGrid
         {
             Cell objCell = GetCell(intRow, intCol, false);
             if (objCell?.Style != null && objCell.Style.HasDataType) return objCell.Style.DataType;
-            if (intRow < Rows.Fixed || intCol < Cols.Fixed) return null;
+            if (intRow < Rows.Fixed || intCol < Cols.Fixed || RowAt(intRow).IsNode) return null;
             Row objRow = RowAt(intRow);
             Column objCol = ColAt(intCol);
             if (objRow.DataType != null) return objRow.DataType;
@@ -487,7 +487,10 @@ namespace C1.Win.C1FlexGrid
             if (objMap != null && objMap.Contains(objValue)) return Convert.ToString(objMap[objValue], CultureInfo.CurrentCulture);
             if (intRow < Rows.Fixed) return Convert.ToString(objValue, CultureInfo.CurrentCulture);
             CellStyle objStyle = DisplayStyle(intRow, intCol);
-            string strFormat = RowAt(intRow).OwnFormat ?? (GetCell(intRow, intCol, false)?.Style == null ? ColAt(intCol).OwnFormat : null) ?? objStyle.Format;
+            CellStyle objCellStyle = GetCell(intRow, intCol, false)?.Style;
+            Column objCol = ColAt(intCol);
+            string strFormat = RowAt(intRow).OwnFormat ?? (objCellStyle != null && objCellStyle.HasFormat ? objCellStyle.Format : null)
+                ?? objCol.OwnFormat ?? (objCol.Style != null && objCol.Style.HasFormat ? objCol.Style.Format : null) ?? objStyle.Format;
             if (!string.IsNullOrEmpty(strFormat) && objValue is IFormattable objFormattable)
             {
                 try { return objFormattable.ToString(strFormat, CultureInfo.CurrentCulture); }
@@ -498,7 +501,9 @@ namespace C1.Win.C1FlexGrid
 
         private TextAlignEnum AlignOf(int intRow, int intCol, CellStyle objStyle)
         {
-            TextAlignEnum enmAlign = RowAt(intRow).OwnTextAlign ?? (objStyle.HasTextAlign || intRow < Rows.Fixed ? objStyle.TextAlign : ColAt(intCol).OwnTextAlign ?? objStyle.TextAlign);
+            Column objCol = ColAt(intCol);
+            TextAlignEnum enmAlign = RowAt(intRow).OwnTextAlign ?? (objStyle.HasTextAlign || intRow < Rows.Fixed ? objStyle.TextAlign
+                : objCol.OwnTextAlign ?? (objCol.Style != null && objCol.Style.HasTextAlign ? objCol.Style.TextAlign : objStyle.TextAlign));
             if (enmAlign != TextAlignEnum.GeneralCenter) return enmAlign;
             object objValue = this[intRow, intCol];
             bool blnNumber = objValue is decimal || objValue is double || objValue is int || objValue is long || objValue is float || objValue is short;
@@ -1287,11 +1292,7 @@ namespace C1.Win.C1FlexGrid
             {
                 object objNew;
                 if (ctl is ComboBox cbo && cbo.SelectedItem is MapItem objItem) objNew = objItem.Key;
-                else
-                {
-                    object objValue = ctl is C1.Win.C1Input.C1TextBox c1 ? c1.Value : ctl.Text;
-                    objNew = Coerce(objValue, DataTypeOf(intRow, intCol));
-                }
+                else objNew = Coerce(ctl.Text, DataTypeOf(intRow, intCol));
                 if (intRow < Rows.Count && intCol < Cols.Count) this[intRow, intCol] = objNew;
             }
             ctl.Visible = false;
