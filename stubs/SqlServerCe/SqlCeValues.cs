@@ -12,12 +12,7 @@ namespace System.Data.SqlServerCe
         internal const string DateTimeFormat = "yyyy/MM/dd HH:mm:ss";
         internal const string DateTimeMillisecondsFormat = "yyyy/MM/dd HH:mm:ss.fff";
 
-        private static readonly string[] mastrDateFormats =
-        {
-            "yyyy/MM/dd", "yyyy/MM/dd HH:mm:ss", "yyyy/MM/dd HH:mm:ss.FFFFFFF", "yyyy/MM/dd HH:mm",
-            "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss.FFFFFFF",
-            "yyyy-MM-dd HH:mm", "yyyyMMdd", "yyyy/M/d", "yyyy/M/d H:mm:ss"
-        };
+        private static readonly string[] mastrDateFormats = { DateFormat, DateTimeFormat, "yyyy/MM/dd HH:mm:ss.FFFFFFF" };
 
         /// <summary>The stored text of a date: the time is left out at midnight, milliseconds only when there are some.</summary>
         internal static string FormatDate(DateTime value)
