@@ -77,6 +77,18 @@ namespace GrapeCity.ActiveReports
             foreach (var f in t.GetFields(BindingFlags.Public | BindingFlags.Instance)) yield return f.Name;
         }
 
+        private readonly Dictionary<string, object[]> mdicColumns = new Dictionary<string, object[]>(StringComparer.OrdinalIgnoreCase);
+
+        /// <summary>The field's values for every row, read once (totals go over them many times).</summary>
+        internal object[] Column(string field)
+        {
+            if (mdicColumns.TryGetValue(field, out var col)) return col;
+            col = new object[mlstRows.Count];
+            for (int i = 0; i < col.Length; i++) col[i] = Get(i, field);
+            mdicColumns[field] = col;
+            return col;
+        }
+
         internal bool Has(string field) => Getter(RowType(), field) != null;
 
         private Type RowType()

@@ -242,9 +242,10 @@ namespace GrapeCity.ActiveReports
             if (t.SummaryRunning == SummaryRunning.Group) b = row;
             else if (t.SummaryRunning == SummaryRunning.All) { a = 0; b = row; }
             var vals = new List<object>();
+            var col = mData.Column(t.DataField);
             for (int i = a; i <= b; i++)
             {
-                var v = mData.Get(i, t.DataField);
+                var v = col[i];
                 if (v != null && !(v is DBNull)) vals.Add(v);
             }
             return Aggregate(vals, t.SummaryFunc);
