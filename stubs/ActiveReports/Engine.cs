@@ -324,8 +324,18 @@ namespace GrapeCity.ActiveReports
                 if ((!blnColumns || mintCol == 0) && mY + est > mBodyBottom + 0.001f && mblnBodyUsed) NextPage();
                 if (s is ReportFooter rf && rf.PrintAtBottom && mY < mBodyBottom - est) mY = mBodyBottom - est;
             }
+            // Boxes that grow with their text are taller by BeforePrint (the code reads their
+            // Height there); the engine's growth is undone once the section is placed.
+            var grown = new List<(ARControl Control, float Design, float Grown)>();
+            foreach (var c in s.Controls.Items)
+            {
+                if (!c.Visible || !(c.GrowsWithText || c is RichTextBox)) continue;
+                float need = TextHeight(c);
+                if (need > c.Height) { grown.Add((c, c.Height, need)); c.Height = need; }
+            }
             s.RaiseBeforePrint();
             var laid = Layout(s, true);
+            foreach (var (c, design, g) in grown) if (c.Height == g) c.Height = design;
             if (blnColumns)
             {
                 int n = mDetail.ColumnCount;
@@ -358,12 +368,9 @@ namespace GrapeCity.ActiveReports
                 if (blnShrinks && string.IsNullOrEmpty(c.ShownText)) ch = 0f;
                 else if (c.GrowsWithText || c is RichTextBox || blnShrinks)
                 {
-                    string text = c is RichTextBox rt ? RichText(rt) : c.ShownText;
-                    var font = c is RichTextBox rt2 ? rt2.Font : c.LookFont;
-                    if (!string.IsNullOrEmpty(text) && !ReportStyle.NoWrap(c.mStyle))
+                    float need = TextHeight(c);
+                    if (need > 0f)
                     {
-                        float pad = (c.mPadding.Top + c.mPadding.Bottom) / 72f;
-                        float need = Page.Measure(text, font, c.Width - (c.mPadding.Left + c.mPadding.Right) / 72f).Height + pad;
                         if (c.GrowsWithText || c is RichTextBox) ch = Math.Max(ch, need);
                         if (blnShrinks) ch = Math.Min(ch, need);
                     }
@@ -411,6 +418,16 @@ namespace GrapeCity.ActiveReports
                 laid.Items.Insert(0, new PageItem { Kind = PageItem.Kinds.Box, Section = s.Name, W = R.PrintWidth, H = height, BackColor = s.BackColor, LineColor = Color.Transparent });
             laid.Breaks.Sort();
             return laid;
+        }
+
+        /// <summary>The height the control's text needs at its width (0 when it has none or does not wrap).</summary>
+        private float TextHeight(ARControl c)
+        {
+            string text = c is RichTextBox rt ? RichText(rt) : c.ShownText;
+            var font = c is RichTextBox rt2 ? rt2.Font : c.LookFont;
+            if (string.IsNullOrEmpty(text) || ReportStyle.NoWrap(c.mStyle)) return 0f;
+            float pad = (c.mPadding.Top + c.mPadding.Bottom) / 72f;
+            return Page.Measure(text, font, c.Width - (c.mPadding.Left + c.mPadding.Right) / 72f).Height + pad;
         }
 
         private string RichText(RichTextBox rt)
