@@ -81,7 +81,7 @@ namespace C1.Win.C1Command
         public HotFrameEnum HotFrame { get; set; }
     }
 
-    public class CommandCollection : IEnumerable
+    public class CommandCollection
     {
         private readonly C1CommandHolder mobjHolder;
         private readonly List<C1Command> mlst = new List<C1Command>();
@@ -96,8 +96,6 @@ namespace C1.Win.C1Command
             mlst.Add(objCommand);
             return mlst.Count - 1;
         }
-
-        public IEnumerator GetEnumerator() => mlst.GetEnumerator();
 
         internal IEnumerable<C1Command> Items => mlst;
     }
@@ -236,7 +234,7 @@ namespace C1.Win.C1Command
         }
     }
 
-    public class CommandLinks : IEnumerable
+    public class CommandLinks
     {
         private readonly C1ToolBar mobjToolBar;
         internal readonly List<C1CommandLink> List = new List<C1CommandLink>();
@@ -255,8 +253,6 @@ namespace C1.Win.C1Command
             }
             mobjToolBar.Rebuild();
         }
-
-        public IEnumerator GetEnumerator() => List.GetEnumerator();
     }
 
     public class ToolBarBorder

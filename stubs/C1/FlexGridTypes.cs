@@ -356,7 +356,7 @@ namespace C1.Win.C1FlexGrid
         }
     }
 
-    public class CellStyleCollection : IEnumerable
+    public class CellStyleCollection
     {
         private readonly List<CellStyle> mlstStyles = new List<CellStyle>();
 
@@ -400,8 +400,6 @@ namespace C1.Win.C1FlexGrid
             mlstStyles.Add(objStyle);
             return objStyle;
         }
-
-        public IEnumerator GetEnumerator() => mlstStyles.GetEnumerator();
 
         internal CellStyleCollection CopyTo(C1FlexGridBase objGrid)
         {

@@ -91,7 +91,7 @@ namespace C1.Win.C1Input
             IncludeMax = blnIncludeMax;
         }
 
-        public object MinValue { get; }
+        internal object MinValue { get; }
         public object MaxValue { get; }
         internal bool IncludeMin { get; }
         internal bool IncludeMax { get; }
@@ -105,7 +105,7 @@ namespace C1.Win.C1Input
         }
     }
 
-    public class ValueIntervalCollection : IEnumerable
+    public class ValueIntervalCollection
     {
         private readonly List<ValueInterval> mlst = new List<ValueInterval>();
 
@@ -119,7 +119,7 @@ namespace C1.Win.C1Input
 
         internal int Count => mlst.Count;
 
-        public IEnumerator GetEnumerator() => mlst.GetEnumerator();
+        internal IEnumerable<ValueInterval> Items => mlst;
     }
 
     public class PostValidation
@@ -240,7 +240,7 @@ namespace C1.Win.C1Input
             if (!(objNew is DBNull) && PostValidation.Intervals.Count > 0)
             {
                 bool blnInside = false;
-                foreach (ValueInterval objInterval in PostValidation.Intervals)
+                foreach (ValueInterval objInterval in PostValidation.Intervals.Items)
                     if (objInterval.Contains(objNew)) { blnInside = true; break; }
                 if (!blnInside) return Fail(strText);
             }

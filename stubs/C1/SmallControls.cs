@@ -33,7 +33,7 @@ namespace C1.Win.C1SuperTooltip
         private readonly ToolTip mobjTip = new ToolTip { OwnerDraw = true };
         private readonly Dictionary<Control, string> mdicTexts = new Dictionary<Control, string>();
 
-        public C1SuperTooltip()
+        private C1SuperTooltip()
         {
             mobjTip.Popup += Tip_Popup;
             mobjTip.Draw += Tip_Draw;
