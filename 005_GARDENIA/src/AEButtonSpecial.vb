@@ -14,6 +14,11 @@ Public Class AEButtonSpecial
         Back
         BNext
         Finish
+        OKButton
+        CancelButton
+        PrintPreview
+        iButtonCustomText
+        patCloseX
     End Enum
 
     Private mintAESpecialType As menmSpecialTypes

@@ -26,6 +26,8 @@ Imports System.ComponentModel
     Public Enum menmGrowDirection
         Horizontal = 0
         Vertical = 1
+        Up = 2
+        Left = 3
     End Enum
 
     Private mintAEGrowDirection As menmGrowDirection

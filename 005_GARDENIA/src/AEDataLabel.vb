@@ -16,6 +16,11 @@ Imports System.ComponentModel
         Center
         Right
         Block
+        None
+        FormattedString
+        MonetaryAmounts
+        gxCurrency
+        MultilineLabel
     End Enum
 
     Private mintAESpecialType As menmSpecialTypes
@@ -33,7 +38,7 @@ Imports System.ComponentModel
         Me.mintAESpecialType = menmSpecialTypes.Left
 
         MyBase.AutoSizeMode = LabelAutoSizeMode.None
-        MyBase.BorderStyle = Controls.BorderStyles.Simple
+        MyBase.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
 
     End Sub
 

@@ -82,9 +82,9 @@ Public Class AEDateEdit
     End Function
 
     ''' <summary>
-    ''' Keeps the current valid range, if any.
+    ''' Keeps the current valid range, if any. Without an argument the date is required.
     ''' </summary>
-    Public Function AESetup(ByVal blnRequired As Boolean) As Boolean
+    Public Function AESetup(Optional ByVal blnRequired As Boolean = True) As Boolean
         mblnRequired = blnRequired
         Call SetupControl()
         AESetup = True

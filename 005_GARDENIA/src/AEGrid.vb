@@ -43,6 +43,8 @@ Partial Public Class AEGrid
         Currency
         PlainText
         Quantity
+        Decimal_AmountSigned
+        Currency_AmountSigned
     End Enum
 
 #Region "Properties"

@@ -78,7 +78,7 @@ Imports System.ComponentModel.Design
 #End Region ' IAEValueStringControl
 
 #Region " Public interface "
-    Public Function AESetup(ByVal strFilter As String, ByVal strTitle As String, Optional ByVal strDefaultDirectory As String = "", Optional ByVal blnClearButton As Boolean = False) As Boolean
+    Public Function AESetup(ByVal strFilter As String, Optional ByVal strTitle As String = "", Optional ByVal strDefaultDirectory As String = "", Optional ByVal blnClearButton As Boolean = False) As Boolean
 
         SetupControl(My.Resources.imgButtonFolder, blnClearButton)
 

@@ -1,10 +1,11 @@
 Imports DevExpress.XtraEditors
 
-Friend Module BaseEditExtensions
+Partial Friend Module BaseEditExtensions
 
     ''' <summary>
     ''' Enter moves focus to the next control on every editor passed here.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Friend Sub AESetCommonLookAndFeel(ctl As BaseEdit)
         ctl.EnterMoveNextControl = True
         utlDevX.SetForeColor(ctl)

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
 
-Friend Module BaseStyleControlExtensions
+Partial Friend Module BaseEditExtensions
 
     ''' <summary>
     ''' For style controls that are not BaseEdit editors, only the fore colour is set.
