@@ -132,7 +132,7 @@ namespace C1.Win.C1Input
     /// UpdateValueWithCurrentText, and on leaving the box unless TextDetached. Value is shown through
     /// CustomFormat while editing and DisplayFormat otherwise; a null value shows NullText.
     /// </summary>
-    public class C1TextBox : TextBox
+    public class C1TextBox : TextBox, ISupportInitialize
     {
         private const int mcintSetValueOnError = 2;
         private object mobjValue = DBNull.Value;
@@ -222,6 +222,11 @@ namespace C1.Win.C1Input
         public event PostValidationEventHandler PostValidated;
 
         protected virtual void OnValueChanged(EventArgs e) => ValueChanged?.Invoke(this, e);
+
+        public void BeginInit() { }
+
+        /// <summary>After the designer's settings, the text shows the value in them.</summary>
+        public void EndInit() => ShowValue();
 
         /// <summary>Parses the text into Value and checks it; False when it is not accepted.</summary>
         public bool UpdateValueWithCurrentText()
