@@ -109,7 +109,7 @@ Friend Class clsGXCapitalAssetFairMarketValues
         'validate capitalassetid
         If (Len(mstrCapitalAssetID) <> 0) And (Len(mstrCapitalAssetID) <> 36) Then
             ' The length test runs first, so only an empty or 36-character ID reaches the empty
-            ' test and the lookup. An empty ID gets XX3033, not the not-found XX3018.
+            ' test and the lookup. An empty ID gets DatagenNew.ForeignKeyRequired, not the not-found DatagenNew.ForeignRecordMissing.
             glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         ElseIf mstrCapitalAssetID = String.Empty Then

@@ -38,7 +38,7 @@ Friend Class clsGXCapitalAssets
     Protected mstrSerialNumber As String = String.Empty
     ''' <summary>
     ''' Nothing for a Date is Date.MinValue, which lies before the purchase date bound. A date that
-    ''' is never set therefore fails with XX3362.
+    ''' is never set therefore fails with DatagenNew.DateTooLow.
     ''' </summary>
     Protected mdtmPurchaseDate As Date = Nothing
     Protected mdecOriginalCost As Decimal
@@ -308,7 +308,7 @@ Friend Class clsGXCapitalAssets
         'validate ccascheduleid
         If (Len(mstrCCAScheduleID) <> 0) And (Len(mstrCCAScheduleID) <> 36) Then
             ' The length test runs first, so only an empty or 36-character ID reaches the empty
-            ' test and the lookup. An empty schedule ID gets XX3033, not the not-found XX3018.
+            ' test and the lookup. An empty schedule ID gets DatagenNew.ForeignKeyRequired, not the not-found DatagenNew.ForeignRecordMissing.
             glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CCAScheduleID, "CCAScheduleID", "", "")
             Return False
         ElseIf mstrCCAScheduleID = String.Empty Then
@@ -440,7 +440,7 @@ Friend Class clsGXCapitalAssets
 
     Protected Function IsValidForDeleteGen() As Boolean
 
-        ' Existence is checked first, so a missing asset reports XX3017 rather than a reference
+        ' Existence is checked first, so a missing asset reports DatagenNew.RecordToDeleteDoesNotExist rather than a reference
         ' count.
         If prvGXCapitalAssets.Exists(mstrCapitalAssetID) = False Then
             glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
@@ -561,7 +561,7 @@ Friend Class clsGXCapitalAssets
 
     Public Function IsValidForInsertUpdate() As Boolean
         ' The drawing-account test runs before the zero test. So a BusinessPercent of 0 with no
-        ' account reports XX5426, and XX2993 is reached only when an account is set. The check
+        ' account reports CapitalAssets.ErCaBusPercentPersDraw, and CapitalAssets.ErCaBusPercent is reached only when an account is set. The check
         ' uses the stored two-place value.
         If Me.mdecBusinessPercent < 100 AndAlso Me.mstrPersonalDrawingAccountID.Length = 0 Then
 

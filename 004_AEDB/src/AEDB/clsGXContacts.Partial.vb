@@ -173,7 +173,7 @@ Partial Friend Class clsGXContacts
             Return False
         End If
         ' Each minimum is checked after its maximum, so an over-long value always reports
-        ' FieldTooLong. A minimum of 0 never triggers.
+        ' DatagenNew.StringTooLargeForField. A minimum of 0 never triggers.
         If Len(mstrFirstName) < mcintFirstNameMinLength Then
             glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.FirstName, "FirstName", "", "")
             Return False
@@ -356,7 +356,7 @@ Partial Friend Class clsGXContacts
         objContact = prvGXContacts.GetByCompanyNameFirstNameLastName(mstrCompanyName, mstrFirstName, mstrLastName)
         ' All three values must match together. The same company with a different first or last
         ' name is allowed. The error is raised against CompanyName with the combined list as its
-        ' label, and IsValidForInsert passes DuplicateMultipleKeys through unchanged.
+        ' label, and IsValidForInsert passes DatagenNew.UniqueUsedByAnotherRecordMulti through unchanged.
         If Not objContact Is Nothing AndAlso objContact.RowID <> mstrRowID Then
             glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti, menmFields.CompanyName, "CompanyName, FirstName, LastName", "", "")
             Return False
@@ -546,7 +546,7 @@ Partial Friend Class clsGXContacts
     ''' </summary>
     Private Function CheckCreditLimit() As Boolean
         ' Only the lower bound is checked here. A value above 99,999,999.99 is caught later by
-        ' IsValidForInsertUpdateGen with InvalidValueRange.
+        ' IsValidForInsertUpdateGen with DatagenNew.NumericValueInvalid.
         If Me.CreditLimit < 0 Then
             glbError.SetError(utlMsgBase.Accounts.ErCdNegativeCreditLimit, menmFields.LastName, "", "", "")
             Return False

@@ -523,7 +523,7 @@ Partial Friend Class clsGXContacts
         End If
         '' Perform all common validations.
         If Not IsValidForInsertUpdateGen() Then
-            ' A DuplicateKeys error on CompanyName or GeneralDisplayName is replaced with a
+            ' A DatagenNew.UniqueUsedByAnotherRecord error on CompanyName or GeneralDisplayName is replaced with a
             ' field-specific message. Every other error code from the common checks is left as
             ' set.
             Select Case glbError.ErrorCode

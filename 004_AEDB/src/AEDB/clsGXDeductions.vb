@@ -441,7 +441,7 @@ Friend Class clsGXDeductions
 		If Not Validate(blnIsRemittance, blnIsExpense, blnIsIncome) Then Return False
 		If Not IsValidForInsertUpdateGen() Then
 			' This relies on ErrorCode and ErrorField still holding what the failing generic check
-			' set. A duplicate Description is re-raised as errDeductionExists; every other generic
+			' set. A duplicate Description is re-raised as Payroll.DeductionNameMustBeUnique; every other generic
 			' error passes through unchanged.
 			Select Case glbError.ErrorCode
 				Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord

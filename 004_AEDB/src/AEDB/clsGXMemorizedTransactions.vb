@@ -422,7 +422,7 @@ Friend Class clsGXMemorizedTransactions
 
         ' The bank account is optional, but when one is given it must exist, have a matching type
         ' code and be postable. The length check above runs first, so a malformed ID reports
-        ' ecInvRowID instead of a failed lookup.
+        ' DatagenNew.GuidValueInvalid instead of a failed lookup.
         If mstrBankAccountID <> String.Empty Then
 
             clsExistData1 = GetBankAccount()
@@ -688,7 +688,7 @@ Friend Class clsGXMemorizedTransactions
 #Region "Methods"
 
     ''' <summary>
-    ''' A too-short TransactionName is reported as ecSettingNotEmpty instead of ecFldTooShort. Other
+    ''' A too-short TransactionName is reported as Transactions.ErDcMemNameRequired instead of DatagenNew.StringTooSmallForField. Other
     ''' failures keep the error set by IsValidForInsertUpdateGen.
     ''' </summary>
     Public Function IsValidForInsert() As Boolean

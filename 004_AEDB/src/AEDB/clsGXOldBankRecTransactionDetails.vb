@@ -236,7 +236,7 @@ Friend Class clsGXOldBankRecTransactionDetails
 
         ' The parent transaction is required here, although clsGXOldBankRecTransactions allows its
         ' own ID to be empty. The length check above runs first, so a malformed ID reports
-        ' ecInvRowID rather than ecMissingRequiredFld.
+        ' DatagenNew.GuidValueInvalid rather than DatagenNew.ForeignKeyRequired.
         If mstrOldTransactionID = String.Empty Then
 
             glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.OldTransactionID, "OldTransactionID", "", "")

@@ -165,7 +165,7 @@ Class clsGXPayTypes
         If (Len(mstrRowID) <> 0) _
         And (Len(mstrRowID) <> 36) Then
             ' IDs must be empty or exactly 36 characters. A 35-character value fails with
-            ' DB_INVALID_LENGTH.
+            ' DatagenNew.GuidValueInvalid.
             glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXPayTypes.menmFields.RowID, "RowID")
             Return False
         End If
@@ -177,7 +177,7 @@ Class clsGXPayTypes
         End If
 
         ' Length is measured after the setter trims the value, so "  Wages  " counts as 5. A
-        ' 51-character description fails with DB_TRUNCATION.
+        ' 51-character description fails with DatagenNew.StringTooLargeForField.
         If (Len(mstrDescription) > mcintDescriptionMaxLength) Then
             glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXPayTypes.menmFields.Description, "Description")
             Return False
@@ -231,7 +231,7 @@ Class clsGXPayTypes
 
         ' Passes only when the account's TypeCode is found inside the string "E", so an account
         ' typed "E" is accepted and any other single letter is rejected with
-        ' DB_INVALID_EXPENSE_ACCOUNT.
+        ' DatagenNew.AccountWrongTypeCode.
         If InStr("E", objExpenseAccount.TypeCode) = 0 Then
             glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, clsGXPayTypes.menmFields.ExpenseAccountID, "ExpenseAccountID")
             Return False
@@ -362,15 +362,15 @@ Class clsGXPayTypes
         Dim lngErrorCode As Integer
 
         ' Validate runs first, so an empty Description or ExpenseAccountID fails with codes 674 or
-        ' 675. The DB_INVALID_SHORT and DB_REQUIRED checks in IsValidForInsertUpdateGen only
+        ' 675. The DatagenNew.StringTooSmallForField and DatagenNew.ForeignKeyRequired checks in IsValidForInsertUpdateGen only
         ' report them when that method is called directly.
         If Not Me.Validate() Then Return False
 
         If Not IsValidForInsertUpdateGen() Then
 
             lngErrorCode = glbError.ErrorCode
-            ' A duplicate description is reported as DB_INSERT_FAILED_UNIQUE_INDEX instead of
-            ' DB_DUPLICATE_DESCRIPTION. Because IsValidForUpdate calls this method, updates get
+            ' A duplicate description is reported as DatagenNew.UniqueUsedByAnotherRecord instead of
+            ' Payroll.PayTypeNameMustBeUnique. Because IsValidForUpdate calls this method, updates get
             ' the insert code too.
             If lngErrorCode = utlMsgBase.Payroll.PayTypeNameMustBeUnique Then
                 If glbError.ErrorField = clsGXPayTypes.menmFields.description Then

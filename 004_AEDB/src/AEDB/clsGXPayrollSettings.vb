@@ -410,8 +410,8 @@ Namespace AEDB
                 glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
                 Return (False)
             End If
-            ' This runs after the length check, so an empty ID reports ErrEntityRequired rather
-            ' than ErrLenInvalid. In Visual Basic, Nothing compares equal to String.Empty, so a
+            ' This runs after the length check, so an empty ID reports DatagenNew.ForeignKeyRequired rather
+            ' than DatagenNew.GuidValueInvalid. In Visual Basic, Nothing compares equal to String.Empty, so a
             ' Nothing ID is also caught here.
             If mstrChequingAccountID = String.Empty Then
                 glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ChequingAccountID, "ChequingAccountID", "", "")

@@ -197,8 +197,8 @@ Friend Class clsGXTaxRemittances
     End Function
 
     ''' <summary>
-    ''' Existence is checked before references, so a missing record reports RecordNonExist rather
-    ''' than ChildExists.
+    ''' Existence is checked before references, so a missing record reports DatagenNew.RecordToDeleteDoesNotExist rather
+    ''' than DatagenNew.UsedByAnotherTable.
     ''' </summary>
     Protected Function IsValidForDeleteGen() As Boolean
 
