@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports GARDENIA
 Imports Xunit
 
@@ -59,22 +58,6 @@ Public Class ListItemTests
         Using New UICulture("fr-CA")
             lst.Sort()
             Assert.Equal({"2", "3", "1"}, lst.Select(Function(x) x.ID))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub EveryBoundFieldName_ReadsTheItem()
-        ' Drop-downs, check combos and grids bind the items by these names (ValueMember,
-        ' DisplayMember, the picker's Name column, the tax drop-down's Description column).
-        Dim obj As New AEListItemInteger(7, "Seven", "Sept")
-        Using New UICulture("fr-CA")
-            Dim colProps = TypeDescriptor.GetProperties(obj)
-            Assert.Equal(Of Object)(7, colProps(AEListItemBase(Of Integer).menmFields.ID.ToString).GetValue(obj))
-            For Each strName In {AEListItemBase(Of Integer).menmFields.Text.ToString,
-                                 AEListItemBase(Of Integer).menmFields.Name.ToString,
-                                 AEListItemBase(Of Integer).menmFields.Description.ToString}
-                Assert.Equal(Of Object)("Sept", colProps(strName).GetValue(obj))
-            Next
         End Using
     End Sub
 

@@ -25,9 +25,10 @@ Public Class PickerGridTests
             grd.AESelectItems(New List(Of String) From {"E3", "E1"})
             Assert.Equal({"E1", "E3"}, grd.AEGetSelectedItems().Select(Function(x) x.ID).OrderBy(Function(x) x))
 
-            grd.AEFilter("FIELD")
             Dim grv = CType(grd.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+            grd.AEFilter("FIELD")
             Assert.Equal(2, grv.DataRowCount)
+            Assert.Equal(Of Object)("Oat field", grv.GetRowCellValue(1, AEListItemBase(Of String).menmFields.Name.ToString))
         End Using
     End Sub
 
