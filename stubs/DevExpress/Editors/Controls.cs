@@ -133,7 +133,8 @@ namespace DevExpress.XtraEditors.Controls
     public class ComboBoxItemCollection : Collection<object>
     {
         internal event EventHandler Changed;
-        public void AddRange(object[] items) { foreach (var i in items) Items.Add(i); Changed?.Invoke(this, EventArgs.Empty); }
+        /// <summary>Adds each element of an array or list.</summary>
+        public void AddRange(System.Collections.ICollection items) { foreach (var i in items) Items.Add(i); Changed?.Invoke(this, EventArgs.Empty); }
         protected override void InsertItem(int index, object item) { base.InsertItem(index, item); Changed?.Invoke(this, EventArgs.Empty); }
         protected override void SetItem(int index, object item) { base.SetItem(index, item); Changed?.Invoke(this, EventArgs.Empty); }
         protected override void RemoveItem(int index) { base.RemoveItem(index); Changed?.Invoke(this, EventArgs.Empty); }
