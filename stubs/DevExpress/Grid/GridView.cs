@@ -149,7 +149,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridMenuType MenuType { get; }
         public DXPopupMenu Menu { get; set; }
         public GridHitInfo HitInfo { get; }
-        public bool Allow { get; set; } = true;
+        internal bool Allow { get; set; } = true;
     }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
 
@@ -1140,6 +1140,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             h.CellValuePushed += Host_CellValuePushed;
             h.CellFormatting += Host_CellFormatting;
             h.RowPrePaint += Host_RowPrePaint;
+            h.CellPainting += Host_CellPainting;
+            h.CellBeginEdit += Host_CellBeginEdit;
             h.CellMouseDown += Host_CellMouseDown;
             h.CellMouseClick += Host_CellMouseClick;
             h.CellMouseDoubleClick += Host_CellMouseDoubleClick;
@@ -1176,6 +1178,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             h.CellValuePushed -= Host_CellValuePushed;
             h.CellFormatting -= Host_CellFormatting;
             h.RowPrePaint -= Host_RowPrePaint;
+            h.CellPainting -= Host_CellPainting;
+            h.CellBeginEdit -= Host_CellBeginEdit;
             h.CellMouseDown -= Host_CellMouseDown;
             h.CellMouseClick -= Host_CellMouseClick;
             h.CellMouseDoubleClick -= Host_CellMouseDoubleClick;
@@ -1262,7 +1266,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 var dc = new DataGridViewTextBoxColumn
                 {
                     Tag = c, HeaderText = c.HeaderText, Width = c.Width, MinimumWidth = 4,
-                    SortMode = DataGridViewColumnSortMode.Programmatic, ReadOnly = true, ValueType = typeof(object),
+                    SortMode = DataGridViewColumnSortMode.Programmatic, ReadOnly = c.ColumnEdit != null || !CanEdit(c), ValueType = typeof(object),
                 };
                 var ha = c.AppearanceHeader;
                 if (ha.Options.UseFont) dc.HeaderCell.Style.Font = ha.Font;
@@ -1323,6 +1327,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 mFooterPanel.Height = FooterFont().Height + 10;
             }
             h.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
+            h.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
         }
         bool OptionsPrintMultiline => false;
 
@@ -1364,7 +1369,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 st.Alignment = ToAlignment(a.TextOptions.HAlignment, a.TextOptions.VAlignment);
                 st.WrapMode = a.TextOptions.WordWrap == WordWrap.Wrap ? DataGridViewTriState.True : DataGridViewTriState.False;
             }
-            else if (IsNumeric(e.DesiredType) || IsNumericColumn(col)) st.Alignment = DataGridViewContentAlignment.MiddleRight;
+            else if (col.ColumnEdit == null && IsNumericColumn(col)) st.Alignment = DataGridViewContentAlignment.MiddleRight;
             bool selected = IsMultiSelect && IsRowSelected(d.Handle);
             if (selected) { st.BackColor = Blend(st.BackColor.IsEmpty ? SystemColors.Window : st.BackColor, SystemColors.Highlight); }
             if (!OptionsSelection.EnableAppearanceFocusedRow)
@@ -1391,6 +1396,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 if (mFocusRectStyle == DrawFocusRectStyle.None) e.PaintParts &= ~DataGridViewPaintParts.Focus;
                 return;
             }
+            if (mHost.RowHeadersVisible) e.PaintHeader(true);
             e.Handled = true;
             var g = e.Graphics;
             var state = g.Save();
@@ -1404,6 +1410,33 @@ namespace DevExpress.XtraGrid.Views.Grid
                 }
             }
             finally { g.Restore(state); }
+        }
+
+        /// <summary>Draws the image of an image combo box cell (the status column).</summary>
+        void Host_CellPainting(object sender, DataGridViewCellPaintingEventArgs e)
+        {
+            if (e.RowIndex < 0 || e.RowIndex >= mDisplay.Count || e.ColumnIndex < 0) return;
+            var d = mDisplay[e.RowIndex];
+            if (d.Kind != RowKind.Data || !(mHost.Columns[e.ColumnIndex].Tag is GridColumn col) || !(col.ColumnEdit is RepositoryItemImageComboBox ic)) return;
+            e.Paint(e.CellBounds, e.PaintParts & ~DataGridViewPaintParts.ContentForeground);
+            var item = ic.Items.GetItem(GetRowCellValue(d.Handle, col));
+            var images = ic.SmallImages as ImageList;
+            if (item != null && images != null && item.ImageIndex >= 0 && item.ImageIndex < images.Images.Count)
+            {
+                var img = images.Images[item.ImageIndex];
+                int x = ic.GlyphAlignment == HorzAlignment.Far ? e.CellBounds.Right - img.Width - 2
+                    : ic.GlyphAlignment == HorzAlignment.Near ? e.CellBounds.X + 2 : e.CellBounds.X + (e.CellBounds.Width - img.Width) / 2;
+                e.Graphics.DrawImage(img, x, e.CellBounds.Y + (e.CellBounds.Height - img.Height) / 2, img.Width, img.Height);
+            }
+            e.Handled = true;
+        }
+
+        /// <summary>Text editing of a plain cell: only in an editable view, and ShowingEditor may stop it.</summary>
+        void Host_CellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
+        {
+            var col = mHost.Columns[e.ColumnIndex].Tag as GridColumn;
+            if (e.RowIndex >= mDisplay.Count || mDisplay[e.RowIndex].Kind != RowKind.Data || col == null || col == mSelectorColumn
+                || col.ColumnEdit != null || !CanEdit(col) || !RaiseShowingEditor()) e.Cancel = true;
         }
 
         void PaintGroupRow(GraphicsCache cache, GroupRow grp, Rectangle rowBounds, int rowIndex)
@@ -1512,6 +1545,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var e = new PopupMenuShowingEventArgs(type, menu, hit);
             PopupMenuShowing?.Invoke(this, e);
             if (!e.Allow || e.Menu == null || e.Menu.Items.Count == 0) return;
+            if (control is GridHost host) host.SuppressNextContextMenu = true;
             e.Menu.ShowPopup(control, location);
         }
 
@@ -1741,7 +1775,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var editor = col.ColumnEdit.CreateEditor();
             if (editor == null) return;
             mEditor = editor; mEditorColumn = col; mEditorHandle = d.Handle;
-            editor.EditValue = GetRowCellValue(d.Handle, col);
+            SetEditorValueQuiet(editor, GetRowCellValue(d.Handle, col));
             editor.Font = mHost.Font;
             GridControl.Controls.Add(editor);
             PlaceEditor();
@@ -1749,6 +1783,14 @@ namespace DevExpress.XtraGrid.Views.Grid
             editor.Leave += Editor_Leave;
             editor.Focus();
             ForwardClick(click, rowIndex, columnIndex);
+        }
+
+        /// <summary>Gives an in-place editor its value without raising the item's change events.</summary>
+        internal static void SetEditorValueQuiet(BaseEdit editor, object value)
+        {
+            var source = editor.SourceItem;
+            editor.SourceItem = null;
+            try { editor.EditValue = value; } finally { editor.SourceItem = source; }
         }
 
         /// <summary>Passes the mouse press that opened the editor on to the part of the editor under it (a button).</summary>
@@ -1805,7 +1847,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// <summary>Shows the data source's values again (in the open editor too when updateEditorValue).</summary>
         public void RefreshEditor(bool updateEditorValue)
         {
-            if (mEditor != null && updateEditorValue) mEditor.EditValue = GetRowCellValue(mEditorHandle, mEditorColumn);
+            if (mEditor != null && updateEditorValue) SetEditorValueQuiet(mEditor, GetRowCellValue(mEditorHandle, mEditorColumn));
             mSummaryCache.Clear();
             mHost?.Invalidate();
             mFooterPanel?.Invalidate();

@@ -82,7 +82,7 @@ namespace DevExpress.XtraTreeList
         public TreeListNode Node { get; }
         public TreeListColumn Column { get; }
         public Rectangle Bounds { get; }
-        public AppearanceObject Appearance { get; }
+        internal AppearanceObject Appearance { get; }
     }
     public delegate void CustomDrawNodeCellEventHandler(object sender, CustomDrawNodeCellEventArgs e);
 
@@ -111,8 +111,8 @@ namespace DevExpress.XtraTreeList
     {
         internal PopupMenuShowingEventArgs(DXPopupMenu menu, Point point) { Menu = menu; Point = point; }
         public DXPopupMenu Menu { get; set; }
-        public Point Point { get; }
-        public bool Allow { get; set; } = true;
+        internal Point Point { get; }
+        internal bool Allow { get; set; } = true;
     }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
 
@@ -377,6 +377,7 @@ namespace DevExpress.XtraTreeList
             if (mRowHeight > 0) mHost.RowTemplate.Height = mRowHeight;
             mHost.RowCount = mShown.Count;
             if (mFocused != null && !mShown.Contains(mFocused)) mFocused = null;
+            if (mFocused == null && mShown.Count > 0) mFocused = mShown[0];
             if (mFocused != null) FocusedNode = mFocused;
             else if (mHost.CurrentCell != null && mHost.CurrentCell.RowIndex < mShown.Count) mFocused = mShown[mHost.CurrentCell.RowIndex];
             mHost.Invalidate();
@@ -586,7 +587,7 @@ namespace DevExpress.XtraTreeList
             var editor = item.CreateEditor();
             if (editor == null) return;
             mEditor = editor; mEditorNode = node; mEditorColumn = col;
-            editor.EditValue = GetCellValue(node, col);
+            DevExpress.XtraGrid.Views.Grid.GridView.SetEditorValueQuiet(editor, GetCellValue(node, col));
             var r = mHost.GetCellDisplayRectangle(columnIndex, rowIndex, false);
             r.Offset(mHost.Location);
             editor.Bounds = r;
@@ -692,8 +693,7 @@ namespace DevExpress.XtraTreeList.Nodes
         internal TreeListNode(TreeList tree, object record, int index) { TreeList = tree; Record = record; Id = index; }
         public TreeList TreeList { get; }
         internal object Record { get; }
-        /// <summary>Index of the record in the data source.</summary>
-        public int Id { get; }
+        internal int Id { get; }
         internal TreeListNode ParentNode { get; set; }
         internal List<TreeListNode> ChildNodes { get; } = new List<TreeListNode>();
         internal bool ExpandedCore { get; set; }
