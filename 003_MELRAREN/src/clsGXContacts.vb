@@ -788,9 +788,9 @@ Partial Friend Class clsGXContacts
             ' Types "G" and "H" share one prefix and "X" and "Y" share another. Any other type
             ' returns the plain list name.
             Case "G", "H"
-                Return GetString(-876471296, "", "", "") & " " & Me.ListName
+                Return utlMsg.GetString(-876471296, "", "", "") & " " & Me.ListName
             Case "X", "Y"
-                Return GetString(-876471294, "", "", "") & " " & Me.ListName
+                Return utlMsg.GetString(-876471294, "", "", "") & " " & Me.ListName
             Case Else
                 Return Me.ListName
         End Select

@@ -1,6 +1,6 @@
 Imports System.Diagnostics
 Imports System.ComponentModel
-Imports mgr = AEF.mgrGXStatic
+Imports mgr = MELRAREN.mgrGXStatic
 
 Friend Class frmAbout
     Inherits frmBase

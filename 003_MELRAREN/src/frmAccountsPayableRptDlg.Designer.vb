@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAccountsPayableRptDlg
-    Inherits ixdedorReportForm
+    Inherits agxReportForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -42,7 +42,7 @@ Partial Class frmAccountsPayableRptDlg
         Me.grpType = New System.Windows.Forms.GroupBox()
         Me.chkOutstandingInvoices = New GARDENIA.AECheckEdit()
         Me.grpDate = New System.Windows.Forms.GroupBox()
-        Me.ixdedorDateRange = New ixdedorDateRange()
+        Me.ixdedorDateRange = New agxDateRange()
         Me.grpSupplier.SuspendLayout()
         CType(Me.bizContact.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkAccountsWithZeroBalances.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -225,5 +225,5 @@ Partial Class frmAccountsPayableRptDlg
     End Sub
     Friend WithEvents bizContact As AEPickerLabelContact
     Friend WithEvents grpDate As System.Windows.Forms.GroupBox
-    Friend WithEvents ixdedorDateRange As ixdedorDateRange
+    Friend WithEvents ixdedorDateRange As agxDateRange
 End Class

@@ -3,7 +3,7 @@ Imports System.Diagnostics.CodeAnalysis
 
 <SuppressMessage("Microsoft.Performance", "CA1809")>
 Friend Class frmAccountsPayableRptDlg
-    Inherits ixdedorReportForm
+    Inherits agxReportForm
 
     ''' <summary>
     ''' Any setup error is recorded and False is returned, with no message shown here.
@@ -31,7 +31,7 @@ Friend Class frmAccountsPayableRptDlg
         bizContact.AESetup(mgrGXStatic.genmContactType.Supplier, False)
 
         'include as at date
-        ixdedorDateRange.ixdedorIncludeAsAt = True
+        ixdedorDateRange.agxIncludeAsAt = True
 
     End Sub
 
@@ -176,7 +176,7 @@ Friend Class frmAccountsPayableRptDlg
             bizContact.Visible = True
             ' With SuppressEvents on, selecting Single from code shows the picker field without
             ' opening it.
-            If Not ixdedorReportSettings.SuppressEvents Then bizContact.AEShowPicker()
+            If Not agxReportSettings.SuppressEvents Then bizContact.AEShowPicker()
         End If
 
     End Sub
@@ -218,7 +218,7 @@ Friend Class frmAccountsPayableRptDlg
         End Select
 
         ' Aged uses only the as-at date; every other type gets the full range back.
-        ixdedorDateRange.ixdedorAsAtOnly(sender Is optAged)
+        ixdedorDateRange.agxAsAtOnly(sender Is optAged)
 
     End Sub
 

@@ -9,9 +9,6 @@ Partial Class frmBenchmarking
 
 #End Region
 
-    Private Property mobjDirtyHelper As DirtyHelperNew
-    Private Property mobjDirtyTemp As DirtyHelperNew
-
 #Region "Summary - Events - Production Unit Costing"
 
     ''' <summary>

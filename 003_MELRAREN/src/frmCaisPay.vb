@@ -1,5 +1,6 @@
 Imports C1.Win.C1FlexGrid
 Imports C1.Win.C1FlexGrid.Util
+Imports MELRAREN.utlFlex
 
 Friend Class frmCAISPay
     Inherits MELRAREN.frmBase

@@ -65,7 +65,7 @@ Partial Class frmCashFlow5YearRptDlg
     End Property
 
     Public Overrides Function GenerateGrid() As Boolean
-        Dim rptData As List(Of Structures.clsLinqCashFlow)
+        Dim rptData As List(Of clsLinqCashFlow)
 
         ' The projection flag goes to both the query and the grid fill below, so the two calls
         ' must get the same value.

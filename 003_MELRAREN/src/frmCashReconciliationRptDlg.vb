@@ -84,7 +84,7 @@ Partial Class frmCashReconciliationRptDlg
 #Region "Private Functions"
 
     Private Function GenerateReport() As Boolean
-        Dim rptData As List(Of Structures.clsLinqCashReconciliation)
+        Dim rptData As List(Of clsLinqCashReconciliation)
         Dim d1, d2, t As Date
         Dim account1, account2 As Long
         Dim sDateRange As String

@@ -1,3 +1,5 @@
+Imports MELRAREN.utlMsg
+
 Friend Class frmEagleExport
     Implements IAEForm
     ''' <summary>

@@ -14,7 +14,7 @@ Partial Class frmFMPro
     Friend WithEvents btnClose As GARDENIA.AEButton
     Friend WithEvents btnNext As GARDENIA.AEButton
     Friend WithEvents btnPrevious As GARDENIA.AEButton
-    Friend WithEvents agxFlxMain As TorvaVex.agxFlexGrid
+    Friend WithEvents agxFlxMain As MELRAREN.agxFlexGrid
     Friend WithEvents chkShowAll As GARDENIA.AECheckEdit
     Friend WithEvents lblStep3 As System.Windows.Forms.Label
     Friend WithEvents lblStep2 As System.Windows.Forms.Label
@@ -57,7 +57,7 @@ Partial Class frmFMPro
         Me.lblStep1 = New System.Windows.Forms.Label()
         Me.lblFMProFile = New System.Windows.Forms.Label()
         Me.tabGrid = New System.Windows.Forms.TabPage()
-        Me.agxFlxMain = New TorvaVex.agxFlexGrid()
+        Me.agxFlxMain = New MELRAREN.agxFlexGrid()
         Me.chkShowAll = New GARDENIA.AECheckEdit()
         Me.lblStep3 = New System.Windows.Forms.Label()
         Me.btnNext = New GARDENIA.AEButton()

@@ -10,16 +10,16 @@ Partial Class frmFairMarketValue
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents cflxGen As GARDENIA.agxFlexGrid
-    Friend WithEvents cflxCap As GARDENIA.agxFlexGrid
-    Friend WithEvents lblYear As GARDENIA.agxLabel
+    Friend WithEvents cflxGen As MELRAREN.agxFlexGrid
+    Friend WithEvents cflxCap As MELRAREN.agxFlexGrid
+    Friend WithEvents lblYear As MELRAREN.agxLabel
     Friend WithEvents cboYear As GARDENIA.AEDropDownInteger
     Friend WithEvents btnClose As GARDENIA.AEButton
     Friend WithEvents btnSave As GARDENIA.AEButton
-    Friend WithEvents tlbGeneralAssets As GARDENIA.agxToolbar
-    Friend WithEvents tlbCapitalAssets As GARDENIA.agxToolbar
+    Friend WithEvents tlbGeneralAssets As MELRAREN.agxToolbar
+    Friend WithEvents tlbCapitalAssets As MELRAREN.agxToolbar
     Friend WithEvents cboView As GARDENIA.AEDropDownInteger
-    Friend WithEvents lblView As GARDENIA.agxLabel
+    Friend WithEvents lblView As MELRAREN.agxLabel
     Friend WithEvents tabMain As System.Windows.Forms.TabControl
     Friend WithEvents cmlExcelCapitalAssets As C1.Win.C1Command.C1CommandLink
     Friend WithEvents cmlPrintCapitalAssets As C1.Win.C1Command.C1CommandLink
@@ -48,8 +48,8 @@ Partial Class frmFairMarketValue
         Me.tbpGeneralAssets = New System.Windows.Forms.TabPage()
         Me.lblGeneralAssets = New System.Windows.Forms.Label()
         Me.pnlGeneralAssets = New System.Windows.Forms.Panel()
-        Me.cflxGen = New GARDENIA.agxFlexGrid()
-        Me.tlbGeneralAssets = New GARDENIA.agxToolbar()
+        Me.cflxGen = New MELRAREN.agxFlexGrid()
+        Me.tlbGeneralAssets = New MELRAREN.agxToolbar()
         Me.C1CommandHolder1 = New C1.Win.C1Command.C1CommandHolder()
         Me.cmdPrint = New C1.Win.C1Command.C1Command()
         Me.cmdExcel = New C1.Win.C1Command.C1Command()
@@ -57,17 +57,17 @@ Partial Class frmFairMarketValue
         Me.cmlExcelGeneralAssets = New C1.Win.C1Command.C1CommandLink()
         Me.tbpCapitalAssets = New System.Windows.Forms.TabPage()
         Me.pnlCapitalAssets = New System.Windows.Forms.Panel()
-        Me.cflxCap = New GARDENIA.agxFlexGrid()
-        Me.tlbCapitalAssets = New GARDENIA.agxToolbar()
+        Me.cflxCap = New MELRAREN.agxFlexGrid()
+        Me.tlbCapitalAssets = New MELRAREN.agxToolbar()
         Me.cmlPrintCapitalAssets = New C1.Win.C1Command.C1CommandLink()
         Me.cmlExcelCapitalAssets = New C1.Win.C1Command.C1CommandLink()
         Me.lblCapitalAssets = New System.Windows.Forms.Label()
-        Me.lblYear = New GARDENIA.agxLabel()
+        Me.lblYear = New MELRAREN.agxLabel()
         Me.cboYear = New GARDENIA.AEDropDownInteger()
         Me.btnClose = New GARDENIA.AEButton()
         Me.btnSave = New GARDENIA.AEButton()
         Me.cboView = New GARDENIA.AEDropDownInteger()
-        Me.lblView = New GARDENIA.agxLabel()
+        Me.lblView = New MELRAREN.agxLabel()
         Me.tabMain.SuspendLayout()
         Me.tbpGeneralAssets.SuspendLayout()
         Me.pnlGeneralAssets.SuspendLayout()

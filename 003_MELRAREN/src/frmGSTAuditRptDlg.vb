@@ -21,7 +21,7 @@ Friend Class frmGSTAuditRptDlg
     End Function
 
     Private Sub SetGUIStrings()
-        grpDate.Text = GetString(650091732, "", "", "")
+        grpDate.Text = utlMsg.GetString(650091732, "", "", "")
     End Sub
 
     Private Sub SetControls()

@@ -144,7 +144,7 @@ Friend Class frmGXMemorizedSelect
         If cflxName.Rows.Count <= 1 Then Exit Sub
 
         'on demande confirmation
-        If ShowConfirmation(AEMessages.MsgConf_DeleteTransaction, "", "", "") <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(AEMessages.MsgConf_DeleteTransaction, "", "", "") <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
 
         SetMemorized()
 
@@ -166,10 +166,10 @@ Friend Class frmGXMemorizedSelect
 
     Private Sub FormatGrid()
 
-        FlxFmt(cflxName, 2)
+        utlForm.FlxFmt(cflxName, 2)
         ' The ID column is one pixel wide and shown only to carry the key that SetMemorized reads.
-        FlxFmtCol(cflxName, menmCols.ID, "", 1, False, C1.Win.C1FlexGrid.TextAlignEnum.CenterBottom)
-        FlxFmtCol(cflxName, menmCols.Name, mastrCols(menmCols.Name), 100, True, C1.Win.C1FlexGrid.TextAlignEnum.LeftCenter)
+        utlForm.FlxFmtCol(cflxName, menmCols.ID, "", 1, False, C1.Win.C1FlexGrid.TextAlignEnum.CenterBottom)
+        utlForm.FlxFmtCol(cflxName, menmCols.Name, mastrCols(menmCols.Name), 100, True, C1.Win.C1FlexGrid.TextAlignEnum.LeftCenter)
 
     End Sub
 

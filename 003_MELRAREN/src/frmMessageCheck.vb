@@ -1,3 +1,5 @@
+Imports MELRAREN.utlMsg
+
 ''' <summary>
 ''' Modal message box that returns the chosen DialogResult and whether "Don't show this again" was
 ''' ticked.

@@ -14,11 +14,6 @@ Partial Friend Class frmPayrollWizard
     ''' </summary>
     Private mblnLoading As Boolean = True
 
-    ''' <summary>
-    ''' The initializer runs once per form instance, so each wizard tracks its own DirtyHelperNew.
-    ''' </summary>
-    Private Property mobjDirty As New DirtyHelperNew
-
     Public Sub New()
         InitializeComponent()
     End Sub

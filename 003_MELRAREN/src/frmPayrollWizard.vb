@@ -89,8 +89,9 @@ Partial Friend Class frmPayrollWizard
     ''' <summary>
     ''' This is declared WithEvents so the form can handle its events with Handles clauses.
     ''' Replacing the instance moves those handlers to the new object.
+    ''' The initializer runs once per form instance, so each wizard tracks its own DirtyHelperNew.
     ''' </summary>
-    Private WithEvents mobjDirty As DirtyHelperNew
+    Private WithEvents mobjDirty As New DirtyHelperNew
     Private mblnControlsSet As Boolean
     Private mobjPayrollSettings As clsGXPayrollSettings
 

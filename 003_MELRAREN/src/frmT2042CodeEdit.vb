@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports MELRAREN.utlMsg
 
 Partial Friend Class frmT2042CodeEdit
 	Inherits frmBase

@@ -21,8 +21,8 @@ Partial Class frmTransactionNotes
     Private Sub InitializeComponent()
         Me.btnCancel = New GARDENIA.AEButton()
         Me.btnOk = New GARDENIA.AEButton()
-        Me.txtInternalNotes = New AEControls.agxTextBox()
-        Me.txtExternalNotes = New AEControls.agxTextBox()
+        Me.txtInternalNotes = New MELRAREN.agxTextBox()
+        Me.txtExternalNotes = New MELRAREN.agxTextBox()
         Me.lblInternalNotes = New System.Windows.Forms.Label()
         Me.lblExternalNotes = New System.Windows.Forms.Label()
         CType(Me.txtInternalNotes, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -126,8 +126,8 @@ Partial Class frmTransactionNotes
     End Sub
     Friend WithEvents btnCancel As GARDENIA.AEButton
     Friend WithEvents btnOk As GARDENIA.AEButton
-    Friend WithEvents txtInternalNotes As AEControls.agxTextBox
-    Friend WithEvents txtExternalNotes As AEControls.agxTextBox
+    Friend WithEvents txtInternalNotes As MELRAREN.agxTextBox
+    Friend WithEvents txtExternalNotes As MELRAREN.agxTextBox
     Friend WithEvents lblInternalNotes As Label
     Friend WithEvents lblExternalNotes As Label
 End Class

@@ -70,10 +70,10 @@ Friend Class mgrGXBudget
         dicPreviousBudget = GetBudgetDictionaryByFiscalYearID(objPrevYear.FiscalYearID)
         If (dicPreviousBudget.Count = 0) Then Return True
 
-        intResponse = utlMsg.ShowMessageCustom(GetString(-1143662123),
-                                            GetString(599649066),
+        intResponse = utlMsg.ShowMessageCustom(utlMsg.GetString(-1143662123),
+                                            utlMsg.GetString(599649066),
                                             utlMsg.MessageIcons.Question,
-                                            New String() {GetString(1417269844), GetString(-25795189), GetString(-363150683)})
+                                            New String() {utlMsg.GetString(1417269844), utlMsg.GetString(-25795189), utlMsg.GetString(-363150683)})
         If (intResponse Is Nothing) Then Return True 'User closed the dialog box
 
         ' Response indexes follow the button order passed above.

@@ -247,7 +247,7 @@ Partial Friend Class mgrGXStatic
         objList.Add(New clsGXReports(8, 0, True, "Recent Reports", "Rapports récents", String.Empty, String.Empty))
         ' This entry uses the shorter constructor, with a single GetString text and no description
         ' pair. Its group number 99 is used by no report in this list.
-        objList.Add(New clsGXReports(9, 99, True, GetString(SS.L_globalr_aljvoj96678, "", "", "")))
+        objList.Add(New clsGXReports(9, 99, True, utlMsg.GetString(SS.L_globalr_aljvoj96678, "", "", "")))
 
 
         ' The |GST| and |PST| markers stay inside the text. Every string of these two reports,
@@ -340,7 +340,7 @@ Partial Friend Class mgrGXStatic
                                      "Use this selection to generate a professional looking cover page to accompany your printed reports.",
                                      "Cette section du panneau de configuration vous permet de produire une page couverture qui donnera une apparence professionnelle aux rapports que vous imprimez."))
         ' The same GetString text is appended to both the English and the French description.
-        objList.Add(New clsGXReports(41, 7, False, "RL-1", "RL-1", "Use this selection to produce an RL-1 (Statement of Employment and Other Income) slip for employees. " & GetString(SS.L_homtxz_aapx, "", "", ""), "Cette section du panneau de configuration vous permet de produire un feuillet RL-1 (Revenus d’emploi et revenus divers) pour vos employés. " & GetString(SS.L_homtxz_aapx, "", "", "")))
+        objList.Add(New clsGXReports(41, 7, False, "RL-1", "RL-1", "Use this selection to produce an RL-1 (Statement of Employment and Other Income) slip for employees. " & utlMsg.GetString(SS.L_homtxz_aapx, "", "", ""), "Cette section du panneau de configuration vous permet de produire un feuillet RL-1 (Revenus d’emploi et revenus divers) pour vos employés. " & utlMsg.GetString(SS.L_homtxz_aapx, "", "", "")))
         objList.Add(New clsGXReports(42, 4, False, "Cash Reconciliation", "Rapprochement de l’encaisse", "Use this selection to display a listing of income and expense accounts that have receivables or payables outstanding, reconciled to a cash basis.", "Cette section du panneau de configuration vous permet d’afficher la liste des comptes de revenus et de dépenses associés à des montants à recevoir ou à payer en souffrance, rapprochés selon la méthode de comptabilité de caisse."))
         objList.Add(New clsGXReports(43, 1, False, "Loan", "Prêt", "Use this selection to produce reports on your loan accounts. The accounts that will be displayed on this report are liability accounts set up with account type Loan.", "Cette section du panneau de configuration vous permet de produire un rapport faisant état de vos comptes de prêt. Les comptes inclus dans ce rapport sont des comptes de passif dont le type de compte est Prêt."))
         ' Reports 38 and 39 are added after 43, so a report's position in the list does not follow
@@ -352,7 +352,7 @@ Partial Friend Class mgrGXStatic
         objList.Add(New clsGXReports(46, 2, False, "Imported Accountant Changes", "Modifications importées du comptable", "Use this selection to view past the accountant's changes reports. This report lists all transactions imported from the accountant and any errors that were reported at the time.", "Cette section du panneau de configuration vous permet de consulter les rapports des modifications du comptable." & ChrW(&HA0) & "Ce rapport contient une liste de toutes les transactions importées à partir de la version comptable et de toutes les erreurs signalées."))
         ' All four texts come from two keys. Each key is read with "E" for the English slot and
         ' with "F" for the French slot.
-        objList.Add(New clsGXReports(47, 3, False, GetStringByLanguage(SS.L_avxn_xaf_jonpgau, "E", "", "", ""), GetStringByLanguage(SS.L_avxn_xaf_jonpgau, "F", "", "", ""), GetStringByLanguage(SS.L_nhppl_aonoz_alx, "E", "", "", ""), GetStringByLanguage(SS.L_nhppl_aonoz_alx, "F", "", "", "")))
+        objList.Add(New clsGXReports(47, 3, False, utlMsg.GetStringByLanguage(SS.L_avxn_xaf_jonpgau, "E", "", "", ""), utlMsg.GetStringByLanguage(SS.L_avxn_xaf_jonpgau, "F", "", "", ""), utlMsg.GetStringByLanguage(SS.L_nhppl_aonoz_alx, "E", "", "", ""), utlMsg.GetStringByLanguage(SS.L_nhppl_aonoz_alx, "F", "", "", "")))
 
     End Sub
 

@@ -2,6 +2,7 @@ Option Explicit On
 Option Strict On
 
 Imports GrapeCity.ActiveReports.SectionReportModel
+Imports MELRAREN.utlMsg
 
 Friend Class rptInvoice05
 

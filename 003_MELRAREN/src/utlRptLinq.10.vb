@@ -27,7 +27,7 @@ Partial Friend Class utlRptLinq
 
         ' Lines of type "V" count whatever their benefit or pay type; otherwise one HSF-flagged
         ' benefit or pay type suffices. With no matching lines the sum is null, so this returns 0.
-        Return (From pcd In dc.PayChequeDetails Where (pcd.DetailType = "V" Or (From b In dc.Benefits Where b.BenefitID = pcd.BenefitID And b.HSF = True).Any Or (From pt In dc.PayTypes Where pt.PayTypeID = pcd.PayTypeID And pt.HSF = True).Any) And pcd.PayChequeID = strPayChequeID Select pcd.Amount).Sum.GetValueOrDefault
+        Return (From pcd In dc.PayChequeDetails Where (pcd.DetailType = "V" Or (From b In dc.Benefits Where b.BenefitID = pcd.BenefitID And b.HSF = True).Any Or (From pt In dc.PayTypes Where pt.PayTypeID = pcd.PayTypeID And pt.HSF = True).Any) And pcd.PayChequeID = strPayChequeID Select CType(pcd.Amount, Decimal?)).Sum.GetValueOrDefault
 
     End Function
 

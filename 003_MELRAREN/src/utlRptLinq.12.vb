@@ -1,13 +1,13 @@
-Partial Module utlRptLinq
+Partial Friend Class utlRptLinq
 
-	Friend Function GetCustomRemittancePeriodList(ByVal strTag As String, ByVal objFiscalYear As clsGXFiscalYears) As Dictionary(Of String, clsGXPayrollRemittances)
+	Friend Shared Function GetCustomRemittancePeriodList(ByVal strTag As String, ByVal objFiscalYear As clsGXFiscalYears) As Dictionary(Of String, clsGXPayrollRemittances)
 		Using dc As clsDbDataContext = glbConnections.Connection.CreateDataContext
 			' ToDictionary runs the query before the context is disposed.
 			Return (From pr In dc.PayrollRemittances Where pr.RemittanceType = 4 And (From pcd In dc.PayChequeDetails Join d In dc.Deductions On pcd.DeductionID Equals d.DeductionID Where pcd.PayrollRemittanceID = pr.PayrollRemittanceID And d.Tag = strTag).Any Order By pr.StartDate Descending, pr.StopDate Descending, pr.PayrollRemittanceNumber Descending).ToDictionary(Function(X) X.PayrollRemittanceID, Function(Y) Y)
 		End Using
 	End Function
 
-	Friend Function GetReportData_Bank(ByVal AccountId As String, ByVal startDate As Date, ByVal endDate As Date) As List(Of clsLinqBank)
+	Friend Shared Function GetReportData_Bank(ByVal AccountId As String, ByVal startDate As Date, ByVal endDate As Date) As List(Of clsLinqBank)
 		Using dc As clsDbDataContext = glbConnections.Connection.CreateDataContext
 			' Both dates are inclusive and opening balances are excluded. Any cleared flag other
 			' than "Y", including null, gets the second text.
@@ -15,7 +15,7 @@ Partial Module utlRptLinq
 		End Using
 	End Function
 
-	Friend Function EmployeeYTD_AddCPP2QPP2(ByVal employeeYtds As List(Of clsLinqEmployeeYTD)) As List(Of clsLinqEmployeeYTD)
+	Friend Shared Function EmployeeYTD_AddCPP2QPP2(ByVal employeeYtds As List(Of clsLinqEmployeeYTD)) As List(Of clsLinqEmployeeYTD)
 		Dim cppList As List(Of clsLinqEmployeeYTD) = (From x In employeeYtds Where x.DeductionType = "C" Or x.DeductionType = "D").ToList
 		For Each i As clsLinqEmployeeYTD In cppList
 			Dim newCPP2QPP2 As clsLinqEmployeeYTD = i.Clone
@@ -29,10 +29,10 @@ Partial Module utlRptLinq
 		Return employeeYtds
 	End Function
 
-	Friend Function GetReportData_CCASchedule(ByVal strFiscalYearID As String) As List(Of clsLinqCCADepreciation)
+	Friend Shared Function GetReportData_CCASchedule(ByVal strFiscalYearID As String) As List(Of clsLinqCCADepreciation)
 		Using dc As clsDbDataContext = glbConnections.Connection.CreateDataContext
 			Return QueryCCADepreciation(dc, strFiscalYearID).ToList
 		End Using
 	End Function
 
-End Module
+End Class

@@ -2,11 +2,11 @@ Imports AEF.db
 Imports AEFC1FlexGridLib
 Imports System.Linq.Expressions
 
-Partial Module utlRptLinq
+Partial Friend Class utlRptLinq
 
 #Region " Income Expense General "
 
-    Public Function GetReportData_IncomeExpenseGeneral(dteStart As DateTime, dteEnd As DateTime, _
+    Public Shared Function GetReportData_IncomeExpenseGeneral(dteStart As DateTime, dteEnd As DateTime, _
                                                        blnIsDetail As Boolean, blnIsCash As Boolean, _
                                                        lstEnterpriseIDs As List(Of String), lstInvAdjustAccountIDs As List(Of String)) As List(Of clsGXAccountBalance)
         ' lstInvAdjustAccountIDs Added 1/14/19
@@ -46,7 +46,7 @@ Partial Module utlRptLinq
 
 #Region " Income Expense 5 Year for Chart "
 
-    Public Function GetReportData_IncomeExpense5YearForChart(dteStart As DateTime, dteEnd As DateTime, blnIsCash As Boolean, lstAccounts As List(Of clsGXAccounts), dicSplits As Dictionary(Of String, Decimal)) As List(Of clsLinqIncExp5Year)
+    Public Shared Function GetReportData_IncomeExpense5YearForChart(dteStart As DateTime, dteEnd As DateTime, blnIsCash As Boolean, lstAccounts As List(Of clsGXAccounts), dicSplits As Dictionary(Of String, Decimal)) As List(Of clsLinqIncExp5Year)
         Dim lstAmounts As New List(Of clsLinqIncExp5Year)
         Dim intYear As Integer
         ' The upper bound is 5, so six slots exist, but only indices 0 to 4 are filled.
@@ -149,7 +149,7 @@ Partial Module utlRptLinq
 
 #Region " Net Worth "
 
-    Private Function GetVirtualTransactionAmount(objFiscalYear As clsGXFiscalYears) As Decimal
+    Private Shared Function GetVirtualTransactionAmount(objFiscalYear As clsGXFiscalYears) As Decimal
         Dim dicFirstBalances As Dictionary(Of String, clsGXAccountBalance)
         Dim objFiscalYearFirst As clsGXFiscalYears = mgrGXFiscalYears.GetLeastRecentFiscalYear()
 
@@ -198,7 +198,7 @@ Partial Module utlRptLinq
 
     End Function
 
-    Friend Function GetReportData_NetWorthSummary(dteStartDate As Date, dteEndDate As Date) As List(Of clsLinqNetWorth)
+    Friend Shared Function GetReportData_NetWorthSummary(dteStartDate As Date, dteEndDate As Date) As List(Of clsLinqNetWorth)
         Dim dicAccounts As Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalancesCash(dteStartDate, dteEndDate)
         ' Liabilities are shifted up by 100000. BuildNetWorthListWithTotals compares this shifted
         ' number with mcintCapitalAssetAccountNumberStart to decide where the capital asset block
@@ -221,7 +221,7 @@ Partial Module utlRptLinq
 
     End Function
 
-    Friend Function GetReportData_NetWorthDetail(dteStartDate As Date, dteEndDate As Date) As List(Of clsLinqNetWorth)
+    Friend Shared Function GetReportData_NetWorthDetail(dteStartDate As Date, dteEndDate As Date) As List(Of clsLinqNetWorth)
         Dim dicAccounts As Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalancesCash(dteStartDate, dteEndDate)
         ' Zero balances are dropped here, before projection, but H and T heading and total rows
         ' are always kept.
@@ -242,7 +242,7 @@ Partial Module utlRptLinq
 
     End Function
 
-    Private Function BuildNetWorthListWithTotals(lstBalances As IEnumerable(Of clsLinqNetWorth), lstCapitalAssets As IEnumerable(Of clsLinqNetWorth)) As List(Of clsLinqNetWorth)
+    Private Shared Function BuildNetWorthListWithTotals(lstBalances As IEnumerable(Of clsLinqNetWorth), lstCapitalAssets As IEnumerable(Of clsLinqNetWorth)) As List(Of clsLinqNetWorth)
         Dim lstReports As New List(Of clsLinqNetWorth)
         Dim blnCapitalAssetTotalAdded As Boolean = False
         Dim decSubTotal As Decimal = 0
@@ -310,7 +310,7 @@ Partial Module utlRptLinq
 
     End Function
 
-    Friend Function GetReportData_NetWorthChartListByMonth(objFiscalYear As clsGXFiscalYears) As List(Of clsLinqNetWorthChart)
+    Friend Shared Function GetReportData_NetWorthChartListByMonth(objFiscalYear As clsGXFiscalYears) As List(Of clsLinqNetWorthChart)
         Dim lstData As New List(Of clsLinqNetWorthChart)
         ' Each monthly point is cumulative from the start of the least recent fiscal year, not
         ' from the start of objFiscalYear.
@@ -333,7 +333,7 @@ Partial Module utlRptLinq
         Return lstData
     End Function
 
-    Friend Function GetReportData_NetWorthChartFiveYear(dteAsAt As DateTime) As clsLinqNetWorthChart
+    Friend Shared Function GetReportData_NetWorthChartFiveYear(dteAsAt As DateTime) As clsLinqNetWorthChart
         Dim objReturn As New clsLinqNetWorthChart
         Dim dteStartDate As DateTime = mgrGXFiscalYears.GetLeastRecentFiscalYear().FiscalYearBegin
         Dim dteEndDate As DateTime
@@ -356,7 +356,7 @@ Partial Module utlRptLinq
         Return objReturn
     End Function
 
-    Private Function GetReportData_NetWorthChartByDateRange(dteStartDate As DateTime, dteEndDate As DateTime) As clsLinqNetWorthChart
+    Private Shared Function GetReportData_NetWorthChartByDateRange(dteStartDate As DateTime, dteEndDate As DateTime) As clsLinqNetWorthChart
         Dim decTotalAssets As Decimal = 0
         Dim decTotalLiabilities As Decimal = 0
         Dim objReturn As New clsLinqNetWorthChart
@@ -389,4 +389,4 @@ Partial Module utlRptLinq
 
 #End Region
 
-End Module
+End Class

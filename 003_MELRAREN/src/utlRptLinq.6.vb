@@ -1,5 +1,6 @@
 Imports System.Data.Linq.SqlClient
 Imports System.Linq.Dynamic
+Imports MELRAREN.utlMsg
 
 Partial Friend Class utlRptLinq
 

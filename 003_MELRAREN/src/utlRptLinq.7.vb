@@ -1,7 +1,7 @@
 Imports AECollectionUtilities
 Imports AECollectionUtilities.DictionaryExtensions
 
-Partial Module utlRptLinq
+Partial Friend Class utlRptLinq
 
 
 #Region " ----------- BALANCE SHEET ----------- "
@@ -9,7 +9,7 @@ Partial Module utlRptLinq
     ''' Builds the single-year balance sheet as at dteAsAt. strDepRate "N" skips depreciation. Any
     ''' other value is passed on as the rate.
     ''' </summary>
-    Friend Function GetReportData_BalanceSheetSingleYear(ByVal blnSummary As Boolean, ByVal strDepRate As String, ByVal dteAsAt As Date) As List(Of clsLinqBalanceSheet)
+    Friend Shared Function GetReportData_BalanceSheetSingleYear(ByVal blnSummary As Boolean, ByVal strDepRate As String, ByVal dteAsAt As Date) As List(Of clsLinqBalanceSheet)
 
         Dim dicBalances As Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalances(dteAsAt)
 
@@ -142,7 +142,7 @@ Partial Module utlRptLinq
     ''' <param name="classCode"></param>
     ''' <returns></returns>
     ''' <remarks>This is only for BS report</remarks>
-    Private Function GetCol2ValueFromClass(ByVal amount As Decimal, ByVal classCode As String) As Decimal
+    Private Shared Function GetCol2ValueFromClass(ByVal amount As Decimal, ByVal classCode As String) As Decimal
 
         Select Case classCode
             Case "H", "T"
@@ -162,7 +162,7 @@ Partial Module utlRptLinq
     ''' <param name="blnSummary"></param>
     ''' <returns></returns>
     ''' <remarks>No need to worry about H and T since their amount will always be zero</remarks>
-    Private Function GetCol1ValueFromClass(ByVal amount As Decimal, ByVal classCode As String, ByVal blnSummary As Boolean) As Decimal
+    Private Shared Function GetCol1ValueFromClass(ByVal amount As Decimal, ByVal classCode As String, ByVal blnSummary As Boolean) As Decimal
 
         Select Case classCode
             Case "H", "T"
@@ -188,7 +188,7 @@ Partial Module utlRptLinq
     ''' <param name="blnSummary"></param>
     ''' <returns></returns>
     ''' <remarks>Because default does not have any P tots, it will return 0. and since it only checks for P tots, H and T totals will not get affected.</remarks>
-    Private Function GetBalanceFromClass(ByVal amount As Decimal, ByVal classCode As String, ByVal blnSummary As Boolean) As Decimal
+    Private Shared Function GetBalanceFromClass(ByVal amount As Decimal, ByVal classCode As String, ByVal blnSummary As Boolean) As Decimal
 
         Select Case classCode
             Case "H"
@@ -213,7 +213,7 @@ Partial Module utlRptLinq
     ''' <param name="objCCADep"></param>
     ''' <param name="strDepRate"></param>
     ''' <remarks></remarks>
-    Private Sub MergeAccountBalanceDepreciation(ByVal dicDest As IDictionary(Of String, clsGXAccountBalance), ByVal objCCADep As clsLinqCCADepreciation, ByVal strDepRate As String)
+    Private Shared Sub MergeAccountBalanceDepreciation(ByVal dicDest As IDictionary(Of String, clsGXAccountBalance), ByVal objCCADep As clsLinqCCADepreciation, ByVal strDepRate As String)
 
         ' A depreciation row whose account is missing, or is not type "C", is skipped without
         ' error.
@@ -238,7 +238,7 @@ Partial Module utlRptLinq
     ''' Builds up to five fiscal years side by side. Each account gets one row with one column per
     ''' year.
     ''' </summary>
-    Friend Function GetReportData_BalanceSheetFiveYear(ByVal blnSummary As Boolean, ByVal strDepRate As String) As List(Of clsLinqBalanceSheet)
+    Friend Shared Function GetReportData_BalanceSheetFiveYear(ByVal blnSummary As Boolean, ByVal strDepRate As String) As List(Of clsLinqBalanceSheet)
 
         Using data As clsDbDataContext = glbConnections.Connection.CreateDataContext
 
@@ -308,7 +308,7 @@ Partial Module utlRptLinq
 
     End Function
 
-    Private Sub MergeBalanceSheetFiveYear(ByVal dicDest As IDictionary(Of String, clsLinqBalanceSheet), ByVal objBalance As clsGXAccountBalance, ByVal intFiscal As Integer, ByVal blnSummary As Boolean)
+    Private Shared Sub MergeBalanceSheetFiveYear(ByVal dicDest As IDictionary(Of String, clsLinqBalanceSheet), ByVal objBalance As clsGXAccountBalance, ByVal intFiscal As Integer, ByVal blnSummary As Boolean)
 
         ' The row's description and class come from the first year that contains the account.
         If dicDest.ContainsKey(objBalance.AccountID) = False Then
@@ -346,7 +346,7 @@ Partial Module utlRptLinq
     ''' Cleared items sort first, because True sorts before False when descending. Within that, rows
     ''' sort by transaction date, then audit number.
     ''' </summary>
-    Friend Function GetReportData_TempBankRecHistory(ByVal lstBankRecDetails As List(Of clsGXBankRecDetails)) As List(Of clsLinqBankRecHistory)
+    Friend Shared Function GetReportData_TempBankRecHistory(ByVal lstBankRecDetails As List(Of clsGXBankRecDetails)) As List(Of clsLinqBankRecHistory)
 
         Using db As clsDbDataContext = glbConnections.Connection.CreateDataContext
 
@@ -369,7 +369,7 @@ Partial Module utlRptLinq
 #End Region
 
 #Region " ------------- EMPLOYEES -------------- "
-    Friend Function GetReportData_EmployeeListingSummary(ByVal lstEmpIDs As List(Of String)) As List(Of clsGXEmployees)
+    Friend Shared Function GetReportData_EmployeeListingSummary(ByVal lstEmpIDs As List(Of String)) As List(Of clsGXEmployees)
 
         Using con As clsDbDataContext = glbConnections.Connection.CreateDataContext
 
@@ -385,7 +385,7 @@ Partial Module utlRptLinq
 #End Region
 
 #Region " ------------ INVENTORY -------------- "
-    Friend Function GetReportData_InventorySummary(ByVal objFilter As clsReportInventoryFilter) As List(Of clsLinqInventory)
+    Friend Shared Function GetReportData_InventorySummary(ByVal objFilter As clsReportInventoryFilter) As List(Of clsLinqInventory)
 
         ' Only postable accounts of type "V" are included, using balances as at the filter's end
         ' date.
@@ -432,7 +432,7 @@ Partial Module utlRptLinq
     ''' Returns an empty list when the start date is on or before the start of the first valid
     ''' fiscal year. Otherwise it returns one opening row per matching account.
     ''' </summary>
-    Private Function GetReportData_AdvancedInventoryOpeningBalance(ByVal strAgristabilityCommodityID As String, ByVal dtmStartDate As DateTime) As List(Of clsLinqAdvancedInventory)
+    Private Shared Function GetReportData_AdvancedInventoryOpeningBalance(ByVal strAgristabilityCommodityID As String, ByVal dtmStartDate As DateTime) As List(Of clsLinqAdvancedInventory)
         Dim lstAdvInv As New List(Of clsLinqAdvancedInventory)
 
         If dtmStartDate > mgrGXFiscalYears.GetFirstValidFiscalYear.FiscalYearBegin Then
@@ -483,7 +483,7 @@ Partial Module utlRptLinq
     ''' Compares accrual and cash balances for accounts between intStartAccount and intEndAccount,
     ''' both bounds included. A start above the end returns an empty list.
     ''' </summary>
-    Friend Function GetReportData_CashReconcilliation(ByVal dteStartDate As Date, ByVal dteEndDate As Date, ByVal intStartAccount As Integer, ByVal intEndAccount As Integer) As List(Of clsLinqCashReconciliation)
+    Friend Shared Function GetReportData_CashReconcilliation(ByVal dteStartDate As Date, ByVal dteEndDate As Date, ByVal intStartAccount As Integer, ByVal intEndAccount As Integer) As List(Of clsLinqCashReconciliation)
 
         Dim objBalances As ICollection(Of clsGXAccountBalance) = mgrGXBalances.GetAccountBalancesCash(dteStartDate, dteEndDate).Values
 
@@ -501,4 +501,4 @@ Partial Module utlRptLinq
 
 #End Region
 
-End Module
+End Class

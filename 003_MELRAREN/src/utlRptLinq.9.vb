@@ -71,7 +71,7 @@ Partial Class utlRptLinq
         Return (From pcd In dc.PayChequeDetails
                 Where pcd.PayChequeID = payChequeId _
                     And pcd.DetailType = "R"
-                Select pcd.Amount).Sum.GetValueOrDefault
+                Select CType(pcd.Amount, Decimal?)).Sum.GetValueOrDefault
     End Function
     Private Shared Function QueryRemittanceNonTaxBenefits(dc As clsDbDataContext,
                                                          ByVal strPayChequeID As String) As Decimal

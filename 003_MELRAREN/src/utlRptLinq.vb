@@ -53,4 +53,11 @@ Partial Friend Class utlRptLinq
       Return lstAgedData
    End Function
 
+   ''' <summary>
+   ''' Whole days from dteFrom to dteTo, times of day left out (negative when dteTo comes first).
+   ''' </summary>
+   Private Shared Function DateDiffToDay(ByVal dteFrom As Date, ByVal dteTo As Date) As Integer
+      Return (dteTo.Date - dteFrom.Date).Days
+   End Function
+
 End Class

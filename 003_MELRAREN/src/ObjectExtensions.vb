@@ -1,0 +1,34 @@
+Imports System.Runtime.CompilerServices
+
+''' <summary>
+''' Object helpers called as extensions (IsNothing and Self copied from AEDB's ObjectExtensions,
+''' which is Friend there).
+''' </summary>
+Friend Module ObjectExtensions
+    ''' <summary>
+    ''' Returns whether a nullable reference type is Nothing.
+    ''' </summary>
+    <Extension()> _
+    Public Function IsNothing(ByVal obj As Object) As Boolean
+        ' Extension calls are static, so this works on a Nothing receiver without a
+        ' NullReferenceException.
+        Return obj Is Nothing
+    End Function
+
+    ''' <summary>
+    ''' Use if "Me" scoping is needed for LINQ expressions.
+    ''' </summary>
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function Self(Of T)(ByVal obj As T) As T
+        Return obj
+    End Function
+
+    ''' <summary>
+    ''' Returns whether the type is the given type or derives from it.
+    ''' </summary>
+    <Extension()> _
+    Public Function IsTypeOrSubclassOf(ByVal typThis As Type, ByVal typOther As Type) As Boolean
+        Return typThis Is typOther OrElse typThis.IsSubclassOf(typOther)
+    End Function
+
+End Module
