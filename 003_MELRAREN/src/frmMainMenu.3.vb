@@ -54,10 +54,10 @@ Partial Friend Class frmMainMenu
         bwCheckForUpdates.RunWorkerAsync()
         bwPreLoadControls.RunWorkerAsync()
 
-        Dim response As enmOpenDatabaseResponse = GXOpenLastDatabase()
+        Dim response As menmGXDatabaseResult = GXOpenLastDatabase()
 
         Select Case response
-            Case enmOpenDatabaseResponse.NoDatabase, enmOpenDatabaseResponse.NoAccess, enmOpenDatabaseResponse.Cancel
+            Case menmGXDatabaseResult.intNotFound, menmGXDatabaseResult.intError, menmGXDatabaseResult.intCancelled
                 GXShowStartup()
         End Select
 
