@@ -53,7 +53,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         /// <summary>Redraws the header of a band (all bands for null).</summary>
         public void InvalidateBandHeader(GridBand band) => mBandPanel?.Invalidate();
 
-        public new BandedGridHitInfo CalcHitInfo(Point pt)
+        internal new BandedGridHitInfo CalcHitInfo(Point pt)
         {
             var h = CalcHitInfoCore(pt, new BandedGridHitInfo());
             if (mBandPanel != null && mBandPanel.Visible && mBandPanel.Bounds.Contains(pt)) h.Kind = HitKind.Band;
@@ -188,7 +188,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         public BandedGridColumn() { }
         /// <summary>The band the column sits under.</summary>
-        public GridBand OwnerBand { get; internal set; }
+        internal GridBand OwnerBand { get; set; }
     }
 
     /// <summary>The columns of a banded view.</summary>
@@ -221,7 +221,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         public string Caption { get => mCaption; set { mCaption = value ?? ""; View?.InvalidateHostPanels(); } }
         /// <summary>The columns under this band, left to right.</summary>
         public GridBandColumnCollection Columns => mColumns ?? (mColumns = new GridBandColumnCollection(this));
-        public OptionsBand OptionsBand => mOptionsBand ?? (mOptionsBand = CreateOptionsBand());
+        internal OptionsBand OptionsBand => mOptionsBand ?? (mOptionsBand = CreateOptionsBand());
         protected virtual OptionsBand CreateOptionsBand() => new OptionsBand();
     }
 
@@ -230,8 +230,8 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         readonly BandedGridView mView;
         public GridBandCollection(BandedGridView view, GridBand ownerBand) { mView = view; OwnerBand = ownerBand; }
-        public GridBand OwnerBand { get; }
-        public GridBand this[int index] => (GridBand)List[index];
+        internal GridBand OwnerBand { get; }
+        internal GridBand this[int index] => (GridBand)List[index];
         /// <summary>Makes a new band of the view's kind.</summary>
         public virtual GridBand CreateBand() => new GridBand();
         /// <summary>Adds a new band and returns it.</summary>
@@ -241,7 +241,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
             Add(b);
             return b;
         }
-        public void Add(GridBand band) { if (!List.Contains(band)) List.Add(band); }
+        internal void Add(GridBand band) { if (!List.Contains(band)) List.Add(band); }
         protected override void OnInsertComplete(int index, object value)
         {
             base.OnInsertComplete(index, value);
@@ -315,7 +315,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         internal BandHeaderCustomDrawEventArgs(GraphicsCache cache, ObjectPainter painter, GridBandInfoArgs info, AppearanceObject appearance, GridBand band)
         { Cache = cache; Painter = painter; Info = info; Appearance = appearance; Band = band; }
         public GraphicsCache Cache { get; }
-        public Graphics Graphics => Cache.Graphics;
         public ObjectPainter Painter { get; }
         public GridBandInfoArgs Info { get; }
         public AppearanceObject Appearance { get; }
@@ -370,7 +369,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo
             Band = band; Bounds = bounds; Caption = caption;
             CaptionRect = Rectangle.Inflate(bounds, -4, -2);
         }
-        public GridBand Band { get; }
+        internal GridBand Band { get; }
         public string Caption { get; set; }
         public Rectangle CaptionRect { get; }
         /// <summary>The part of the header inside a rectangle.</summary>

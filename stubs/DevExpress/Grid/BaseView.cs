@@ -273,7 +273,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumn Column { get; }
         public int ListSourceRowIndex { get; }
         public bool IsGetData { get; }
-        public bool IsSetData => !IsGetData;
         public object Value { get; set; }
     }
     public delegate void CustomColumnDataEventHandler(object sender, CustomColumnDataEventArgs e);
@@ -286,8 +285,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumn Column { get; }
         public object Value1 { get; }
         public object Value2 { get; }
-        public int ListSourceRowIndex1 { get; }
-        public int ListSourceRowIndex2 { get; }
+        internal int ListSourceRowIndex1 { get; }
+        internal int ListSourceRowIndex2 { get; }
         public int Result { get; set; }
         public bool Handled { get; set; }
     }
@@ -309,7 +308,6 @@ namespace DevExpress.XtraGrid.Views.Base
         internal RowObjectCustomDrawEventArgs(GraphicsCache cache, ObjectPainter painter, ObjectInfoArgs info, AppearanceObject appearance, int rowHandle)
         { Cache = cache; Painter = painter; Info = info; Appearance = appearance; RowHandle = rowHandle; }
         public GraphicsCache Cache { get; }
-        public Graphics Graphics => Cache.Graphics;
         public ObjectPainter Painter { get; }
         public ObjectInfoArgs Info { get; }
         public AppearanceObject Appearance { get; }

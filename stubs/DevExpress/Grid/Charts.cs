@@ -67,7 +67,7 @@ namespace DevExpress.XtraCharts
     {
         readonly ChartControl mChart;
         internal ChartTitleCollection(ChartControl chart) { mChart = chart; }
-        public ChartTitle this[int index] => (ChartTitle)List[index];
+        internal ChartTitle this[int index] => (ChartTitle)List[index];
         public int Add(ChartTitle title) { int i = List.Add(title); mChart.Invalidate(); return i; }
         public new IEnumerator<ChartTitle> GetEnumerator() { foreach (ChartTitle t in List) yield return t; }
     }
@@ -80,15 +80,15 @@ namespace DevExpress.XtraCharts
             Argument = argument;
             Values = values ?? new double[0];
         }
-        public object Argument { get; }
-        public double[] Values { get; }
+        internal object Argument { get; }
+        internal double[] Values { get; }
         public object Tag { get; set; }
     }
 
     public class SeriesPointCollection : CollectionBase, IEnumerable<SeriesPoint>
     {
         internal event EventHandler Changed;
-        public SeriesPoint this[int index] => (SeriesPoint)List[index];
+        internal SeriesPoint this[int index] => (SeriesPoint)List[index];
         public int Add(SeriesPoint point) => List.Add(point);
         protected override void OnInsertComplete(int index, object value) { base.OnInsertComplete(index, value); Changed?.Invoke(this, EventArgs.Empty); }
         protected override void OnClearComplete() { base.OnClearComplete(); Changed?.Invoke(this, EventArgs.Empty); }
@@ -100,7 +100,7 @@ namespace DevExpress.XtraCharts
     {
         public Series() { }
         public Series(string name, ViewType viewType) { Name = name; View = viewType; }
-        public string Name { get; set; } = "";
+        internal string Name { get; set; } = "";
         internal ViewType View { get; set; }
         public SeriesPointCollection Points { get; } = new SeriesPointCollection();
     }
@@ -109,7 +109,7 @@ namespace DevExpress.XtraCharts
     {
         readonly ChartControl mChart;
         internal SeriesCollection(ChartControl chart) { mChart = chart; }
-        public Series this[int index] => (Series)List[index];
+        internal Series this[int index] => (Series)List[index];
         public int Add(Series series) => List.Add(series);
         protected override void OnInsertComplete(int index, object value)
         {

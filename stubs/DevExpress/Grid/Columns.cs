@@ -143,7 +143,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool ShowCaption { get; set; } = true;
         public DefaultBoolean AllowSort { get; set; } = DefaultBoolean.Default;
         public DefaultBoolean AllowGroup { get; set; } = DefaultBoolean.Default;
-        public bool AllowEdit { get; set; } = true;
+        internal bool AllowEdit { get; set; } = true;
     }
 
     public class OptionsColumnFilter
@@ -181,14 +181,14 @@ namespace DevExpress.XtraGrid.Columns
             return c;
         }
         /// <summary>Adds a column (nothing if it is already there).</summary>
-        public void Add(GridColumn column)
+        internal void Add(GridColumn column)
         {
             if (column == null || List.Contains(column)) return;
             List.Add(column);
         }
-        public int IndexOf(GridColumn column) => List.IndexOf(column);
-        public bool Contains(GridColumn column) => List.Contains(column);
-        public void Remove(GridColumn column) { if (List.Contains(column)) List.Remove(column); }
+        internal int IndexOf(GridColumn column) => List.IndexOf(column);
+        internal bool Contains(GridColumn column) => List.Contains(column);
+        internal void Remove(GridColumn column) { if (List.Contains(column)) List.Remove(column); }
 
         protected override void OnInsertComplete(int index, object value)
         {
@@ -226,7 +226,7 @@ namespace DevExpress.XtraGrid.Columns
     /// <summary>A column and the direction it sorts the rows.</summary>
     public class GridColumnSortInfo
     {
-        public GridColumnSortInfo(GridColumn column, ColumnSortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
+        internal GridColumnSortInfo(GridColumn column, ColumnSortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
         public GridColumn Column { get; }
         public ColumnSortOrder SortOrder { get; internal set; }
     }
@@ -238,8 +238,8 @@ namespace DevExpress.XtraGrid.Columns
         readonly List<GridColumnSortInfo> mItems = new List<GridColumnSortInfo>();
         internal GridColumnSortInfoCollection(ColumnView view) { mView = view; }
 
-        public int Count => mItems.Count;
-        public GridColumnSortInfo this[int index] => mItems[index];
+        internal int Count => mItems.Count;
+        internal GridColumnSortInfo this[int index] => mItems[index];
 
         /// <summary>Sorts by a column at a position of the list (moves it there if already sorting).</summary>
         public void Insert(int index, GridColumn column, ColumnSortOrder sortOrder)

@@ -203,11 +203,11 @@ namespace DevExpress.XtraGrid
     {
         readonly GridControl mGrid;
         internal ViewRepositoryCollection(GridControl grid) { mGrid = grid; }
-        public BaseView this[int index] => (BaseView)List[index];
-        public void Add(BaseView view) { if (!List.Contains(view)) List.Add(view); if (view.GridControl != mGrid) view.GridControl = mGrid; }
+        internal BaseView this[int index] => (BaseView)List[index];
+        internal void Add(BaseView view) { if (!List.Contains(view)) List.Add(view); if (view.GridControl != mGrid) view.GridControl = mGrid; }
         public void AddRange(BaseView[] views) { foreach (var v in views) Add(v); }
-        public bool Contains(BaseView view) => List.Contains(view);
-        public void Remove(BaseView view) => List.Remove(view);
+        internal bool Contains(BaseView view) => List.Contains(view);
+        internal void Remove(BaseView view) => List.Remove(view);
         public new IEnumerator<BaseView> GetEnumerator() { foreach (BaseView v in List) yield return v; }
     }
 
@@ -247,7 +247,7 @@ namespace DevExpress.XtraGrid
 
     public class StyleFormatConditionCollection : CollectionBase, IEnumerable<StyleFormatCondition>
     {
-        public StyleFormatCondition this[int index] => (StyleFormatCondition)List[index];
+        internal StyleFormatCondition this[int index] => (StyleFormatCondition)List[index];
         public int Add(StyleFormatCondition condition) => List.Add(condition);
         public new IEnumerator<StyleFormatCondition> GetEnumerator() { foreach (StyleFormatCondition c in List) yield return c; }
     }
@@ -316,7 +316,7 @@ namespace DevExpress.XtraGrid
 
     public class GridFormatRuleCollection : CollectionBase, IEnumerable<GridFormatRule>
     {
-        public GridFormatRule this[int index] => (GridFormatRule)List[index];
+        internal GridFormatRule this[int index] => (GridFormatRule)List[index];
         public int Add(GridFormatRule rule) => List.Add(rule);
         public new IEnumerator<GridFormatRule> GetEnumerator() { foreach (GridFormatRule r in List) yield return r; }
     }
@@ -325,7 +325,7 @@ namespace DevExpress.XtraGrid
     public class GridSummaryItem
     {
         public GridSummaryItem() { }
-        public GridSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat)
+        internal GridSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat)
         { SummaryType = summaryType; FieldName = fieldName ?? ""; DisplayFormat = displayFormat ?? ""; }
         public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
         public string FieldName { get; set; } = "";
@@ -350,17 +350,17 @@ namespace DevExpress.XtraGrid
     public class GridGroupSummaryItem : GridSummaryItem
     {
         public GridGroupSummaryItem() { }
-        public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInGroupColumnFooter, string displayFormat)
+        internal GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInGroupColumnFooter, string displayFormat)
             : base(summaryType, fieldName, displayFormat) { ShowInGroupColumnFooter = showInGroupColumnFooter; }
         /// <summary>The column under which the summary shows in group footers; null shows it in the group row.</summary>
-        public GridColumn ShowInGroupColumnFooter { get; set; }
+        internal GridColumn ShowInGroupColumnFooter { get; set; }
     }
 
     public class GridGroupSummaryItemCollection : CollectionBase, IEnumerable<GridGroupSummaryItem>
     {
         readonly GridView mView;
         internal GridGroupSummaryItemCollection(GridView view) { mView = view; }
-        public GridGroupSummaryItem this[int index] => (GridGroupSummaryItem)List[index];
+        internal GridGroupSummaryItem this[int index] => (GridGroupSummaryItem)List[index];
         public GridGroupSummaryItem Add(SummaryItemType summaryType, string fieldName, GridColumn showInGroupColumnFooter)
         {
             var item = new GridGroupSummaryItem(summaryType, fieldName, showInGroupColumnFooter, "");
@@ -380,7 +380,7 @@ namespace DevExpress.XtraGrid
 
     public class GridColumnSummaryItemCollection : CollectionBase, IEnumerable<GridColumnSummaryItem>
     {
-        public GridColumnSummaryItem this[int index] => (GridColumnSummaryItem)List[index];
+        internal GridColumnSummaryItem this[int index] => (GridColumnSummaryItem)List[index];
         internal void Add(GridColumnSummaryItem item) => List.Add(item);
         public new IEnumerator<GridColumnSummaryItem> GetEnumerator() { foreach (GridColumnSummaryItem i in List) yield return i; }
     }
@@ -434,7 +434,7 @@ namespace DevExpress.XtraGrid.Registrator
     /// <summary>The kinds of view a grid can create.</summary>
     public class InfoCollection : CollectionBase, IEnumerable<BaseInfoRegistrator>
     {
-        public BaseInfoRegistrator this[int index] => (BaseInfoRegistrator)List[index];
+        internal BaseInfoRegistrator this[int index] => (BaseInfoRegistrator)List[index];
         public void Add(BaseInfoRegistrator registrator) => List.Add(registrator);
         public new IEnumerator<BaseInfoRegistrator> GetEnumerator() { foreach (BaseInfoRegistrator r in List) yield return r; }
     }

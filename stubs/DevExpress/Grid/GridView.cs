@@ -110,7 +110,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             HorzLine = Register("HorzLine"); VertLine = Register("VertLine");
         }
         public AppearanceObject HeaderPanel { get; }
-        public AppearanceObject Row { get; }
+        internal AppearanceObject Row { get; }
         public AppearanceObject GroupRow { get; }
         public AppearanceObject GroupFooter { get; }
         public AppearanceObject FooterPanel { get; }
@@ -135,7 +135,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     /// <summary>A click on a data cell.</summary>
     public class RowCellClickEventArgs : MouseEventArgs
     {
-        public RowCellClickEventArgs(MouseEventArgs e, int rowHandle, GridColumn column)
+        internal RowCellClickEventArgs(MouseEventArgs e, int rowHandle, GridColumn column)
             : base(e.Button, e.Clicks, e.X, e.Y, e.Delta) { RowHandle = rowHandle; Column = column; }
         public int RowHandle { get; }
         public GridColumn Column { get; }
@@ -156,7 +156,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     /// <summary>A table view: rows of the data source, grouped and sorted by its columns.</summary>
     public class GridView : ColumnView
     {
-        public const int InvalidRowHandle = int.MinValue;
+        internal const int InvalidRowHandle = int.MinValue;
 
         enum RowKind { Data, Group, GroupFooter }
         struct DisplayRow
@@ -373,7 +373,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event CustomSummaryEventHandler CustomSummaryCalculate;
         public event RowCellStyleEventHandler RowCellStyle;
         public event RowObjectCustomDrawEventHandler CustomDrawGroupRow;
-        public event RowCellClickEventHandler RowCellClick;
+        internal event RowCellClickEventHandler RowCellClick;
         public event PopupMenuShowingEventHandler PopupMenuShowing;
         /// <summary>Raised when the view scrolls sideways.</summary>
         public event EventHandler LeftCoordChanged;
@@ -1105,7 +1105,7 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         /// <summary>What is at a point of the grid control.</summary>
         public GridHitInfo CalcHitInfo(Point pt) => CalcHitInfoCore(pt, new GridHitInfo());
-        public GridHitInfo CalcHitInfo(int x, int y) => CalcHitInfo(new Point(x, y));
+        internal GridHitInfo CalcHitInfo(int x, int y) => CalcHitInfo(new Point(x, y));
 
         internal T CalcHitInfoCore<T>(Point pt, T info) where T : GridHitInfo
         {
@@ -2085,7 +2085,7 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
             RowHandle = rowHandle; Level = level; Column = column; GroupText = groupText; Bounds = bounds;
             DataBounds = dataBounds; ButtonBounds = buttonBounds; Expanded = expanded;
         }
-        public int Level { get; }
+        internal int Level { get; }
         public GridColumn Column { get; }
         public string GroupText { get; set; }
         public Rectangle DataBounds { get; }

@@ -725,7 +725,7 @@ namespace DevExpress.XtraTreeList.Menu
     /// <summary>The context menu of a node.</summary>
     public class TreeListNodeMenu : DXPopupMenu
     {
-        public TreeListNodeMenu(TreeListNode node) { Node = node; }
+        internal TreeListNodeMenu(TreeListNode node) { Node = node; }
         public TreeListNode Node { get; }
     }
 }
@@ -761,7 +761,7 @@ namespace DevExpress.XtraTreeList.Columns
         internal void SetWidthQuiet(int w) => mWidth = Math.Max(1, w);
         public FormatInfo Format { get; } = new FormatInfo();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
-        public RepositoryItem ColumnEdit { get => mColumnEdit; set { mColumnEdit = value; mTree?.OnColumnsChanged(); } }
+        internal RepositoryItem ColumnEdit { get => mColumnEdit; set { mColumnEdit = value; mTree?.OnColumnsChanged(); } }
         public override string ToString() => mCaption.Length > 0 ? mCaption : mFieldName;
     }
 
