@@ -116,19 +116,19 @@ Friend Class clsGXAccountFairMarketValues
 
         ' RowID may be empty; otherwise it must be exactly 36 characters.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(menmError.FieldLengthInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
                               menmFields.RowID, _
                               "RowID", "", "")
             Return False
         End If
         If mintYear < mcintYearMinValue Or mintYear > mcintYearMaxValue Then
-            glbError.SetError(menmError.FieldRangeInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                               menmFields.Year, _
                               "Year", mcintYearMinValue.ToString, mcintYearMaxValue.ToString)
             Return False
         End If
         If mintMonth < mcintMonthMinValue Or mintMonth > mcintMonthMaxValue Then
-            glbError.SetError(menmError.FieldRangeInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                               menmFields.Month, _
                               "Month", mcintMonthMinValue.ToString, mcintMonthMaxValue.ToString)
             Return False
@@ -136,7 +136,7 @@ Friend Class clsGXAccountFairMarketValues
         ' An empty AccountID passes this length check, but the next check rejects it, so AccountID
         ' is required.
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
-            glbError.SetError(menmError.FieldLengthInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
                               menmFields.AccountID, _
                               "AccountID", "", "")
             Return False
@@ -144,7 +144,7 @@ Friend Class clsGXAccountFairMarketValues
         ' A Nothing AccountID set through the constructor also compares equal to String.Empty
         ' here.
         If Me.AccountID = String.Empty Then
-            glbError.SetError(menmError.FieldMissing, _
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, _
                               menmFields.AccountID, _
                               "AccountID", "", "")
             Return False
@@ -153,7 +153,7 @@ Friend Class clsGXAccountFairMarketValues
         ' key.
         objGXAccounts = Me.GetAccount
         If objGXAccounts Is Nothing Then
-            glbError.SetError(menmError.DependentTable, _
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, _
                               menmFields.AccountID, _
                               "AccountID", "", "")
             Return False
@@ -161,33 +161,33 @@ Friend Class clsGXAccountFairMarketValues
         ' InStr searches for TypeCode inside "A", so an account of type "A" passes. An empty or
         ' Nothing TypeCode also passes, because InStr returns 1 for an empty search string.
         If InStr("A", objGXAccounts.TypeCode) = 0 Then
-            glbError.SetError(menmError.ReferencedItemInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, _
                               menmFields.AccountID, _
                               "AccountID", "", "")
             Return False
         End If
         ' Accounts that are not user-postable are reported as control accounts and rejected.
         If objGXAccounts.IsUserPostable = False Then
-            glbError.SetError(menmError.ReferencedItemIsControlAccount, _
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, _
                               menmFields.AccountID, _
                               "AccountID", "", "")
             Return False
         End If
         If mdecQuantity < mcdecQuantityMinValue Or _
                 mdecQuantity > mcdecQuantityMaxValue Then
-            glbError.SetError(menmError.FieldRangeInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                               menmFields.Quantity, _
                               "Quantity", mcdecQuantityMinValue.ToString, mcdecQuantityMaxValue.ToString)
             Return False
         End If
         If mdecUnitValue < mcdecUnitValueMinValue Or _
                 mdecUnitValue > mcdecUnitValueMaxValue Then
-            glbError.SetError(menmError.FieldRangeInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                               menmFields.UnitValue, _
                               "UnitValue", mcdecUnitValueMinValue.ToString, mcdecUnitValueMaxValue.ToString)
             Return False
         ElseIf Not utlCmn.CheckDecimals(mdecUnitValue, 2) Then
-            glbError.SetError(menmError.FieldDecimalsInvalid, _
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, _
                               menmFields.UnitValue, _
                               "UnitValue", mcdecUnitValueMinValue.ToString, mcdecUnitValueMaxValue.ToString)
             Return False
@@ -203,7 +203,7 @@ Friend Class clsGXAccountFairMarketValues
     Protected Function IsValidForDeleteGen() As Boolean
 
         If prvGXAccountFairMarketValues.Exists(mintYear, mintMonth, mstrAccountID) = False Then
-            glbError.SetError(menmError.DeleteRestricted, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

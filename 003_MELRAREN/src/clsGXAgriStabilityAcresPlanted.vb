@@ -109,29 +109,29 @@ Friend Class clsGXAgriStabilityAcresPlanted
 
       ' An empty RowID passes; any other value must be exactly 36 characters after trimming.
       If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.RowID, "RowID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
          Return False
       End If
 
       If Len(mstrAgriStabilityAcresPlantedID) <> 0 And Len(mstrAgriStabilityAcresPlantedID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.AgriStabilityAcresPlantedID, "AgriStabilityAcresPlantedID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AgriStabilityAcresPlantedID, "AgriStabilityAcresPlantedID")
          Return False
       End If
 
       If Len(mstrAgriStabilityCommodityID) <> 0 And Len(mstrAgriStabilityCommodityID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
          Return False
       End If
       ' Commodity is optional, so it is looked up only when an ID is given.
       If mstrAgriStabilityCommodityID <> String.Empty Then
          If GetAgriStabilityCommodity() Is Nothing Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
             Return False
          End If
       End If
 
       If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.AccountID, "AccountID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID")
          Return False
       End If
       ' Account is optional too, but a given account must exist, be postable and carry an allowed
@@ -139,35 +139,35 @@ Friend Class clsGXAgriStabilityAcresPlanted
       If mstrAccountID <> String.Empty Then
          Dim oAccount As clsGXAccounts = GetAccount()
          If oAccount Is Nothing Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.AccountID, "AccountID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID")
             Return False
          End If
          ' InStr looks for TypeCode inside "V", so "V" passes. An empty code also passes, because
          ' InStr returns 1 for an empty search string.
          If InStr("V", oAccount.TypeCode) = 0 Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.BadAccountType, menmFields.AccountID, "AccountID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, "AccountID")
             Return False
          End If
          If Not oAccount.IsPostable Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.RowNotPostable, menmFields.AccountID, "AccountID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID")
             Return False
          End If
       End If
 
       If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
       If mstrFiscalYearID = String.Empty Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoEntryNotAllowed, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       ElseIf GetFiscalYear() Is Nothing Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
 
       If mdecAcres < mcdecAcresMinValue Or mdecAcres > mcdecAcresMaxValue Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.ValueOutOfRange, menmFields.Acres, "Acres", mcdecAcresMinValue.ToString(), mcdecAcresMaxValue.ToString())
+         Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Acres, "Acres", mcdecAcresMinValue.ToString(), mcdecAcresMaxValue.ToString())
          Return False
       End If
 
@@ -179,7 +179,7 @@ Friend Class clsGXAgriStabilityAcresPlanted
    Protected Function IsValidForDeleteGen() As Boolean
 
       If Not prvGXAgriStabilityAcresPlanted.Exists(mstrAgriStabilityAcresPlantedID) Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.EntryToBeDeletedDoesNotExist)
+         Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
          Return False
       End If
 
@@ -304,7 +304,7 @@ Friend Class clsGXAgriStabilityAcresPlanted
       If mstrAccountID <> String.Empty Then
          oTemp = prvGXAgriStabilityAcresPlanted.GetByAccountIDFiscalYearID(mstrAccountID, mstrFiscalYearID)
          If oTemp IsNot Nothing AndAlso oTemp.RowID <> mstrRowID Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.UniqueKeyViolation, menmFields.AccountID, "AccountID, FiscalYearID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.AccountID, "AccountID, FiscalYearID")
             Return False
          End If
       End If
@@ -312,7 +312,7 @@ Friend Class clsGXAgriStabilityAcresPlanted
       If mstrAgriStabilityCommodityID <> String.Empty Then
          oTemp = prvGXAgriStabilityAcresPlanted.GetByAgriStabilityCommodityIDFiscalYearID(mstrAgriStabilityCommodityID, mstrFiscalYearID)
          If oTemp IsNot Nothing AndAlso oTemp.RowID <> mstrRowID Then
-            Call glbError.SetError(mgrDbCommon.genmErrorCodes.UniqueKeyViolation, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID, FiscalYearID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID, FiscalYearID")
             Return False
          End If
       End If

@@ -74,38 +74,38 @@ Friend Class clsGXAgriStabilityAcresUnharvested
    Public Function IsValidForInsertUpdateGen() As Boolean
 
       If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.RowID, "RowID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
          Return False
       End If
 
       If Len(mstrAgriStabilityCommodityID) <> 0 And Len(mstrAgriStabilityCommodityID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
          Return False
       End If
       ' An empty ID fails here instead of being skipped, so a commodity is mandatory.
       If mstrAgriStabilityCommodityID = String.Empty Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoEntryNotAllowed, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
          Return False
       ElseIf GetAgriStabilityCommodity() Is Nothing Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
          Return False
       End If
 
       If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
       If mstrFiscalYearID = String.Empty Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoEntryNotAllowed, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       ElseIf GetFiscalYear() Is Nothing Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
 
       ' Inclusive range of 0 to 100000, checked on the rounded value.
       If mdecAcres < mcdecAcresMinValue Or mdecAcres > mcdecAcresMaxValue Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.ValueOutOfRange, menmFields.Acres, "Acres", mcdecAcresMinValue.ToString(), mcdecAcresMaxValue.ToString())
+         Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Acres, "Acres", mcdecAcresMinValue.ToString(), mcdecAcresMaxValue.ToString())
          Return False
       End If
 
@@ -119,7 +119,7 @@ Friend Class clsGXAgriStabilityAcresUnharvested
       ' The record is found by its commodity and fiscal year pair, the same pair that GetListKey
       ' joins.
       If Not prvGXAgriStabilityAcresUnharvested.Exists(mstrAgriStabilityCommodityID, mstrFiscalYearID) Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.EntryToBeDeletedDoesNotExist)
+         Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
          Return False
       End If
 

@@ -91,38 +91,38 @@ Friend Class clsGXAgriStabilityCommodities
       Dim oTemp As clsGXAgriStabilityCommodities = Nothing
 
       If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.RowID, "RowID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
          Return False
       End If
 
       If Len(mstrAgriStabilityCommodityID) <> 0 And Len(mstrAgriStabilityCommodityID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID")
          Return False
       End If
 
       ' CommodityType must be a value in the AgriStabilityCommodityType static list. Zero, the
       ' default, passes only if that list contains it.
       If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.AgriStabilityCommodityType, mintCommodityType) Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.InvalidStatic, menmFields.CommodityType, "CommodityType")
+         Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.CommodityType, "CommodityType")
          Return False
       End If
 
       ' Description must be 1 to 300 characters after trimming. A description of only spaces, set
       ' through the property, fails as too short.
       If Len(mstrDescription) > mcintDescriptionMaxLength Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooLong, menmFields.Description, "Description")
+         Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description")
          Return False
       ElseIf Len(mstrDescription) < 1 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShort, menmFields.Description, "Description")
+         Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description")
          Return False
       End If
 
       ' The code may be empty and holds at most 10 characters.
       If Len(mstrAgriStabilityCode) > mcintAgriStabilityCodeMaxLength Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooLong, menmFields.AgriStabilityCode, "AgriStabilityCode")
+         Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.AgriStabilityCode, "AgriStabilityCode")
          Return False
       ElseIf Len(mstrAgriStabilityCode) < 0 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShort, menmFields.AgriStabilityCode, "AgriStabilityCode")
+         Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.AgriStabilityCode, "AgriStabilityCode")
          Return False
       End If
 
@@ -130,7 +130,7 @@ Friend Class clsGXAgriStabilityCommodities
       ' record's RowID. This lets an update match its own saved row.
       oTemp = prvGXAgriStabilityCommodities.GetByCommodityTypeDescriptionAgriStabilityCode(mintCommodityType, mstrDescription, mstrAgriStabilityCode)
       If oTemp IsNot Nothing AndAlso oTemp.RowID <> mstrRowID Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.UniqueKeyViolation, menmFields.CommodityType, "CommodityType, Description, AgriStabilityCode")
+         Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.CommodityType, "CommodityType, Description, AgriStabilityCode")
          Return False
       End If
 
@@ -141,24 +141,24 @@ Friend Class clsGXAgriStabilityCommodities
    Protected Function IsValidForDeleteGen() As Boolean
 
       If Not prvGXAgriStabilityCommodities.Exists(mstrAgriStabilityCommodityID) Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.EntryToBeDeletedDoesNotExist)
+         Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
          Return False
       End If
 
       ' Child tables are checked in this order, so the error names the first table that still
       ' refers to the commodity.
       If prvGXTransactionDetails.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.RowHasChildren, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails))
+         Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails))
          Return False
       End If
 
       If prvGXAgriStabilityAcresPlanted.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.RowHasChildren, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted))
+         Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted))
          Return False
       End If
 
       If prvGXAgriStabilityAcresUnharvested.CountByAgriStabilityCommodityID(mstrAgriStabilityCommodityID) > 0 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.RowHasChildren, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested))
+         Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.AgriStabilityCommodityID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested))
          Return False
       End If
 
@@ -257,7 +257,7 @@ Friend Class clsGXAgriStabilityCommodities
       End If
 
       If lngCount > 0 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.DuplicateEntry, menmFields.Description)
+         Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Description)
          Return False
       Else
          Return True

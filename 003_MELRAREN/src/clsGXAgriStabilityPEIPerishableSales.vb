@@ -73,38 +73,38 @@ Friend Class clsGXAgriStabilityPEIPerishableSales
    Public Function IsValidForInsertUpdateGen() As Boolean
 
       If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.RowID, "RowID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
          Return False
       End If
 
       If Len(mstrTransactionDetailID) <> 0 And Len(mstrTransactionDetailID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.TransactionDetailID, "TransactionDetailID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionDetailID, "TransactionDetailID")
          Return False
       End If
       ' Both references are required, and an empty ID fails before any lookup.
       If mstrTransactionDetailID = String.Empty Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoEntryNotAllowed, menmFields.TransactionDetailID, "TransactionDetailID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.TransactionDetailID, "TransactionDetailID")
          Return False
       ElseIf GetTransactionDetail() Is Nothing Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.TransactionDetailID, "TransactionDetailID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionDetailID, "TransactionDetailID")
          Return False
       End If
 
       If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> 36 Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.FieldTooShortLong, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
       If mstrFiscalYearID = String.Empty Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoEntryNotAllowed, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       ElseIf GetFiscalYear() Is Nothing Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.NoMatchingEntry, menmFields.FiscalYearID, "FiscalYearID")
+         Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, "FiscalYearID")
          Return False
       End If
 
       ' Only a lower bound is checked, so any later date passes.
       If mdtmPaymentDate < #1/1/1900# Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.DateOutOfRange, menmFields.PaymentDate, "PaymentDate")
+         Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.PaymentDate, "PaymentDate")
          Return False
       End If
 
@@ -116,7 +116,7 @@ Friend Class clsGXAgriStabilityPEIPerishableSales
    Protected Function IsValidForDeleteGen() As Boolean
 
       If Not prvGXAgriStabilityPEIPerishableSales.Exists(mstrTransactionDetailID) Then
-         Call glbError.SetError(mgrDbCommon.genmErrorCodes.EntryToBeDeletedDoesNotExist)
+         Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
          Return False
       End If
 

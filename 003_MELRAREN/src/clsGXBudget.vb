@@ -385,177 +385,177 @@ Friend Class clsGXBudget
 		' Only empty or exactly 36 characters passes. Empty is allowed for RowID and BudgetID, and
 		' the format checks run before any lookup by key.
 		If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-			SetError(ermSErrorNumbers.StringValueNEMin, menmFields.RowID, "RowID", "", "")
+			SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
 			Exit Function
 		End If
 
 		If (Len(mstrBudgetID) <> 0) And (Len(mstrBudgetID) <> 36) Then
-			SetError(ermSErrorNumbers.StringValueNEMin, menmFields.BudgetID, "BudgetID", "", "")
+			SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BudgetID, "BudgetID", "", "")
 			Exit Function
 		End If
 
 		If (Len(mstrFiscalYearID) <> 0) And (Len(mstrFiscalYearID) <> 36) Then
-			SetError(ermSErrorNumbers.StringValueNEMin, menmFields.FiscalYearID, "FiscalYearID", "", "")
+			SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID", "", "")
 			Exit Function
 		End If
 
 		' Here empty is rejected, because the fiscal year is required and has no default.
 		If mstrFiscalYearID = String.Empty Then
-			SetError(ermSErrorNumbers.NoDefault, menmFields.FiscalYearID, "FiscalYearID", "", "")
+			SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, "FiscalYearID", "", "")
 			Exit Function
 		End If
 
 		' The reference must exist, so this check comes after the format and empty checks.
 		If GetFiscalYear() Is Nothing Then
-			SetError(ermSErrorNumbers.ReferentialIntegrityInvalid, menmFields.FiscalYearID, "FiscalYearID", System.String.Empty, System.String.Empty)
+			SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, "FiscalYearID", System.String.Empty, System.String.Empty)
 			Exit Function
 		End If
 
 		If (Len(mstrAccountID) <> 0) And (Len(mstrAccountID) <> 36) Then
-			SetError(ermSErrorNumbers.StringValueNEMin, menmFields.AccountID, "AccountID", "", "")
+			SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
 			Exit Function
 		End If
 
 		If mstrAccountID = String.Empty Then
-			SetError(ermSErrorNumbers.NoDefault, menmFields.AccountID, "AccountID", "", "")
+			SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
 			Exit Function
 		End If
 
 		Dim objAccount As clsGXAccounts = Me.GetAccount
 
 		If objAccount Is Nothing Then
-			SetError(ermSErrorNumbers.ReferentialIntegrityInvalid, menmFields.AccountID, "AccountID", System.String.Empty, System.String.Empty)
+			SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", System.String.Empty, System.String.Empty)
 			Exit Function
 		End If
 
 		' Only accounts whose ClassCode occurs in "PDSHT" can carry a budget. InStr matches
 		' substrings, so a code such as "SH" also passes, and InStr returns 1 for an empty code.
 		If InStr("PDSHT", objAccount.ClassCode) = 0 Then
-			SetError(ermSErrorNumbers.InvalidParameter, menmFields.AccountID, "AccountID", "", "")
+			SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
 			Exit Function
 		End If
 
 		If (mdecJan < mcdecJanMinValue) Or (mdecJan > mcdecJanMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Jan, "Jan", mcdecJanMinValue.ToString(), mcdecJanMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jan, "Jan", mcdecJanMinValue.ToString(), mcdecJanMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecJan, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Jan, "Jan", mcdecJanMinValue.ToString(), mcdecJanMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jan, "Jan", mcdecJanMinValue.ToString(), mcdecJanMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecFeb < mcdecFebMinValue) Or (mdecFeb > mcdecFebMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Feb, "Feb", mcdecFebMinValue.ToString(), mcdecFebMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Feb, "Feb", mcdecFebMinValue.ToString(), mcdecFebMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecFeb, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Feb, "Feb", mcdecFebMinValue.ToString(), mcdecFebMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Feb, "Feb", mcdecFebMinValue.ToString(), mcdecFebMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecMar < mcdecMarMinValue) Or (mdecMar > mcdecMarMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Mar, "Mar", mcdecMarMinValue.ToString(), mcdecMarMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Mar, "Mar", mcdecMarMinValue.ToString(), mcdecMarMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecMar, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Mar, "Mar", mcdecMarMinValue.ToString(), mcdecMarMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Mar, "Mar", mcdecMarMinValue.ToString(), mcdecMarMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecApr < mcdecAprMinValue) Or (mdecApr > mcdecAprMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Apr, "Apr", mcdecAprMinValue.ToString(), mcdecAprMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Apr, "Apr", mcdecAprMinValue.ToString(), mcdecAprMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecApr, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Apr, "Apr", mcdecAprMinValue.ToString(), mcdecAprMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Apr, "Apr", mcdecAprMinValue.ToString(), mcdecAprMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecMay < mcdecMayMinValue) Or (mdecMay > mcdecMayMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.May, "May", mcdecMayMinValue.ToString(), mcdecMayMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.May, "May", mcdecMayMinValue.ToString(), mcdecMayMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecMay, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.May, "May", mcdecMayMinValue.ToString(), mcdecMayMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.May, "May", mcdecMayMinValue.ToString(), mcdecMayMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecJun < mcdecJunMinValue) Or (mdecJun > mcdecJunMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Jun, "Jun", mcdecJunMinValue.ToString(), mcdecJunMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jun, "Jun", mcdecJunMinValue.ToString(), mcdecJunMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecJun, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Jun, "Jun", mcdecJunMinValue.ToString(), mcdecJunMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jun, "Jun", mcdecJunMinValue.ToString(), mcdecJunMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecJul < mcdecJulMinValue) Or (mdecJul > mcdecJulMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Jul, "Jul", mcdecJulMinValue.ToString(), mcdecJulMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jul, "Jul", mcdecJulMinValue.ToString(), mcdecJulMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecJul, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Jul, "Jul", mcdecJulMinValue.ToString(), mcdecJulMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jul, "Jul", mcdecJulMinValue.ToString(), mcdecJulMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecAug < mcdecAugMinValue) Or (mdecAug > mcdecAugMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Aug, "Aug", mcdecAugMinValue.ToString(), mcdecAugMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Aug, "Aug", mcdecAugMinValue.ToString(), mcdecAugMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecAug, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Aug, "Aug", mcdecAugMinValue.ToString(), mcdecAugMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Aug, "Aug", mcdecAugMinValue.ToString(), mcdecAugMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecSep < mcdecSepMinValue) Or (mdecSep > mcdecSepMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Sep, "Sep", mcdecSepMinValue.ToString(), mcdecSepMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Sep, "Sep", mcdecSepMinValue.ToString(), mcdecSepMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecSep, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Sep, "Sep", mcdecSepMinValue.ToString(), mcdecSepMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Sep, "Sep", mcdecSepMinValue.ToString(), mcdecSepMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecOct < mcdecOctMinValue) Or (mdecOct > mcdecOctMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Oct, "Oct", mcdecOctMinValue.ToString(), mcdecOctMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Oct, "Oct", mcdecOctMinValue.ToString(), mcdecOctMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecOct, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Oct, "Oct", mcdecOctMinValue.ToString(), mcdecOctMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Oct, "Oct", mcdecOctMinValue.ToString(), mcdecOctMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecNov < mcdecNovMinValue) Or (mdecNov > mcdecNovMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Nov, "Nov", mcdecNovMinValue.ToString(), mcdecNovMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Nov, "Nov", mcdecNovMinValue.ToString(), mcdecNovMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecNov, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Nov, "Nov", mcdecNovMinValue.ToString(), mcdecNovMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Nov, "Nov", mcdecNovMinValue.ToString(), mcdecNovMaxValue.ToString())
 			Exit Function
 		End If
 
 		If (mdecDec < mcdecDecMinValue) Or (mdecDec > mcdecDecMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Dec, "Dec", mcdecDecMinValue.ToString(), mcdecDecMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Dec, "Dec", mcdecDecMinValue.ToString(), mcdecDecMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecDec, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Dec, "Dec", mcdecDecMinValue.ToString(), mcdecDecMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Dec, "Dec", mcdecDecMinValue.ToString(), mcdecDecMaxValue.ToString())
 			Exit Function
 		End If
 
 		' BudgetType must be a value in the static BudgetType list. Type 3 is the one the totals
 		' treat as a single yearly figure.
 		If mgrGXStatic.StExists(mgrGXStatic.genmIStatic.BudgetType, mintBudgetType) = False Then
-			SetError(ermSErrorNumbers.StaticValueNotFound, menmFields.BudgetType, "BudgetType", System.String.Empty, System.String.Empty)
+			SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.BudgetType, "BudgetType", System.String.Empty, System.String.Empty)
 			Exit Function
 		End If
 
 		If (mdecYearly < mcdecYearlyMinValue) Or (mdecYearly > mcdecYearlyMaxValue) Then
-			SetError(ermSErrorNumbers.DecimalValueOOR, menmFields.Yearly, "Yearly", mcdecYearlyMinValue.ToString(), mcdecYearlyMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Yearly, "Yearly", mcdecYearlyMinValue.ToString(), mcdecYearlyMaxValue.ToString())
 			Exit Function
 		End If
 		If utlCmn.CheckDecimals(mdecYearly, 2) = False Then
-			SetError(ermSErrorNumbers.DecimalWrongNumberDecs, menmFields.Yearly, "Yearly", mcdecYearlyMinValue.ToString(), mcdecYearlyMaxValue.ToString())
+			SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Yearly, "Yearly", mcdecYearlyMinValue.ToString(), mcdecYearlyMaxValue.ToString())
 			Exit Function
 		End If
 
@@ -565,7 +565,7 @@ Friend Class clsGXBudget
 		objOld = prvGXBudget.GetByFiscalYearIDAccountID(mstrFiscalYearID, mstrAccountID)
 		If (objOld Is Nothing) = False Then
 			If objOld.RowID <> mstrRowID Then
-				SetError(ermSErrorNumbers.CrossFieldKeyExists, menmFields.FiscalYearID, "FiscalYearID, AccountID", "", "")
+				SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti, menmFields.FiscalYearID, "FiscalYearID, AccountID", "", "")
 				Exit Function
 			End If
 		End If
@@ -579,7 +579,7 @@ Friend Class clsGXBudget
 		' Existence is checked by BudgetID, not RowID. Deletion fails if the record is gone since
 		' it was loaded.
 		If prvGXBudget.Exists(mstrBudgetID) = False Then
-			SetError(ermSErrorNumbers.RecordDeletedSinceLoaded, "", "", "")
+			SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
 			Exit Function
 		End If
 
@@ -609,7 +609,7 @@ Friend Class clsGXBudget
 		' Every amount has already been checked to be at least zero, so a total of zero or less
 		' means all thirteen amounts are zero.
 		If Total <= 0D Then
-			SetError(ermSErrorNumbers.BudgetTotalNotPositive, "", "", "")
+			SetError(utlMsgBase.Budget.BudgetAmountRequired, "", "", "")
 			Return False
 		End If
 		Return True

@@ -484,59 +484,59 @@ Friend Class clsGXBusinessInformation
         ' Key fields accept either empty or exactly 36 characters; any other length is an
         ' invalid-length error.
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInvalidLength, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
             CInt(menmFields.RowID), "RowID", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf (Len(mstrBusinessInformationID) <> 0) And (Len(mstrBusinessInformationID) <> 36) Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInvalidLength, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
             CInt(menmFields.BusinessInformationID), "BusinessInformationID", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrFirstName) > mcintFirstNameMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.FirstName), "FirstName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrFirstName) < mcintFirstNameMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.FirstName), "FirstName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrLastName) > mcintLastNameMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.LastName), "LastName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrLastName) < mcintLastNameMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.LastName), "LastName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCompanyName) > mcintCompanyNameMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.CompanyName), "CompanyName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCompanyName) < mcintCompanyNameMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.CompanyName), "CompanyName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrAddress1) > mcintAddress1MaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.Address1), "Address1", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrAddress1) < mcintAddress1MinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.Address1), "Address1", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrAddress2) > mcintAddress2MaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.Address2), "Address2", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrAddress2) < mcintAddress2MinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.Address2), "Address2", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCity) > mcintCityMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.City), "City", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCity) < mcintCityMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.City), "City", "", "")
             IsValidForInsertUpdateGen = False
 
@@ -544,83 +544,83 @@ Friend Class clsGXBusinessInformation
         Me.mstrProvince) = False Then
             ' Province, TypeOfBusiness, PSTBasis and PSTDetail must each be found in their lookup
             ' list through mgrGXStatic.StExists.
-            Call glbError.SetError(glbErrorNumber.mceintDataNonExisting, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, _
                                             CInt(menmFields.Province), "Province", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPostalCode) > mcintPostalCodeMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.PostalCode), "PostalCode", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPostalCode) < mcintPostalCodeMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.PostalCode), "PostalCode", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPhoneNumber) > mcintPhoneNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.PhoneNumber), "PhoneNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPhoneNumber) < mcintPhoneNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.PhoneNumber), "PhoneNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCellPhoneNumber) > mcintCellPhoneNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.CellPhoneNumber), "CellPhoneNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrCellPhoneNumber) < mcintCellPhoneNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.CellPhoneNumber), "CellPhoneNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrFaxNumber) > mcintFaxNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.FaxNumber), "FaxNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrFaxNumber) < mcintFaxNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.FaxNumber), "FaxNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrEMail) > mcintEMailMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.EMail), "EMail", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrEMail) < mcintEMailMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.EMail), "EMail", "", "")
             IsValidForInsertUpdateGen = False
 
         ElseIf mgrGXStatic.StExists(mgrGXStatic.genmSStatic.BusinessType, _
         Me.mstrTypeOfBusiness) = False Then
-            Call glbError.SetError(glbErrorNumber.mceintDataNonExisting, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, _
                                             CInt(menmFields.TypeOfBusiness), "TypeOfBusiness", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrQuebecEnterpriseNumber) > mcintQuebecEnterpriseNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.QuebecEnterpriseNumber), "QuebecEnterpriseNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrQuebecEnterpriseNumber) < mcintQuebecEnterpriseNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.QuebecEnterpriseNumber), "QuebecEnterpriseNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrGSTName) > mcintGSTNameMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.GSTName), "GSTName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrGSTName) < mcintGSTNameMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.GSTName), "GSTName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPSTName) > mcintPSTNameMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.PSTName), "PSTName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPSTName) < mcintPSTNameMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.PSTName), "PSTName", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf mdecGSTRate < mcdecGSTRateMinValue Or _
         mdecGSTRate > mcdecGSTRateMaxValue Then
             ' The rate limits are passed along as the bounds for the out-of-range message.
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputDecimalOutOfRange, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                             CInt(menmFields.GSTRate), _
                             "GSTRate", _
                             mcdecGSTRateMinValue.ToString, _
@@ -628,53 +628,53 @@ Friend Class clsGXBusinessInformation
             IsValidForInsertUpdateGen = False
         ElseIf mdecPSTRate < mcdecPSTRateMinValue Or _
         mdecPSTRate > mcdecPSTRateMaxValue Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputDecimalOutOfRange, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                             CInt(menmFields.PSTRate), _
                             "PSTRate", _
                             mcdecPSTRateMinValue.ToString, _
                             mcdecPSTRateMaxValue.ToString)
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrGSTRegistrationNumber) > mcintGSTRegistrationNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.GSTRegistrationNumber), "GSTRegistrationNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrGSTRegistrationNumber) < mcintGSTRegistrationNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.GSTRegistrationNumber), "GSTRegistrationNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPSTRegistrationNumber) > mcintPSTRegistrationNumberMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.PSTRegistrationNumber), "PSTRegistrationNumber", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrPSTRegistrationNumber) < mcintPSTRegistrationNumberMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.PSTRegistrationNumber), "PSTRegistrationNumber", "", "")
             IsValidForInsertUpdateGen = False
 
         ElseIf mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PSTBasis, _
         Me.mstrPSTBasis) = False Then
-            Call glbError.SetError(glbErrorNumber.mceintDataNonExisting, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, _
                                             CInt(menmFields.PSTBasis), "PSTBasis", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PSTDetail, _
         Me.mstrPSTDetail) = False Then
-            Call glbError.SetError(glbErrorNumber.mceintDataNonExisting, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, _
                                             CInt(menmFields.PSTDetail), "PSTDetail", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf (Len(mstrCurrentFiscalYearID) <> 0) And (Len(mstrCurrentFiscalYearID) <> 36) Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInvalidLength, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
             CInt(menmFields.CurrentFiscalYearID), "CurrentFiscalYearID", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf mstrCurrentFiscalYearID = String.Empty Then
-            Call glbError.SetError(glbErrorNumber.mceintDataMandatory, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, _
             CInt(menmFields.CurrentFiscalYearID), "CurrentFiscalYearID", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Me.GetCurrentFiscalYear Is Nothing Then
-            Call glbError.SetError(glbErrorNumber.mceintDataNotFoundForeignKeys, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, _
                                             CInt(menmFields.CurrentFiscalYearID), "CurrentFiscalYearID", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf mdtmStartupDate < #1/1/1900# Then
-            Call glbError.SetError(glbErrorNumber.mceintDataDateOutOfRange, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, _
                                            CInt(menmFields.StartupDate), _
                                            "StartupDate", _
                                            "", _
@@ -682,11 +682,11 @@ Friend Class clsGXBusinessInformation
             IsValidForInsertUpdateGen = False
 
         ElseIf Len(mstrWebAddress) > mcintWebAddressMaxLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooLong, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                             CInt(menmFields.WebAddress), "WebAddress", "", "")
             IsValidForInsertUpdateGen = False
         ElseIf Len(mstrWebAddress) < mcintWebAddressMinLength Then
-            Call glbError.SetError(glbErrorNumber.mceintDataInvalidInputTooShort, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                             CInt(menmFields.WebAddress), "WebAddress", "", "")
             IsValidForInsertUpdateGen = False
         Else
@@ -702,7 +702,7 @@ Friend Class clsGXBusinessInformation
 
         'no references
         If prvGXBusinessInformation.Exists(mstrBusinessInformationID) = False Then
-            Call glbError.SetError(glbErrorNumber.mceintUnexpected, "", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             IsValidForDeleteGen = False
         Else
             IsValidForDeleteGen = True
@@ -878,7 +878,7 @@ Friend Class clsGXBusinessInformation
         ' Because this runs first, an empty company name is always reported with this specific
         ' code and never as the generic too-short error.
         If Me.CompanyName = String.Empty Then
-            Call glbError.SetError(glbErrorNumber.mceintBusinessInformationCompanyNameMandatory, CInt(menmFields.CompanyName), "", "", "")
+            Call glbError.SetError(utlMsgBase.Business.ErBuConame, CInt(menmFields.CompanyName), "", "", "")
             Return False
         End If
         ' A rate above 0 and below 0.01 is multiplied by 100, e.g. 0.005 becomes 0.5, while 0.05
@@ -892,7 +892,7 @@ Friend Class clsGXBusinessInformation
         ' checks, but this runs first and reports its own GST error code instead of the generic
         ' out-of-range one.
         If Me.GSTRate * 100 < 0 Or Me.GSTRate * 100 > 100 Then
-            Call glbError.SetError(glbErrorNumber.mceintBusinessInformationGSTRateInvalid, _
+            Call glbError.SetError(utlMsgBase.Business.ErBuGSTRateInvalid, _
                                     CInt(menmFields.GSTRate), _
                                     "", _
                                     "", _
@@ -905,7 +905,7 @@ Friend Class clsGXBusinessInformation
         End If
         ' Same 0 to 1 range as the generic check, reported with the PST-specific error code.
         If (Me.PSTRate * 100 < 0) Or (Me.PSTRate * 100 > 100) Then
-            Call glbError.SetError(glbErrorNumber.mceintBusinessInformationPSTRateInvalid, _
+            Call glbError.SetError(utlMsgBase.Business.ErBuPSTRateInvalid, _
                                     CInt(menmFields.PSTRate), _
                                     "", _
                                     "", _

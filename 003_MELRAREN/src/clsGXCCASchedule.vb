@@ -85,7 +85,7 @@ Friend Class clsGXCCASchedule
 
 	''' <summary>
 	''' Checks run in a fixed order and stop at the first failure, leaving the code and field in
-	''' glbError. Each ID may be empty or exactly glbcintGUIDLength characters long. The two account
+	''' glbError. Each ID may be empty or exactly glbConstants.cintGUIDLength characters long. The two account
 	''' IDs are then also required.
 	''' </summary>
 	Public Function IsValidForInsertUpdateGen() As Boolean
@@ -93,84 +93,84 @@ Friend Class clsGXCCASchedule
 		' Exit with True if all tests pass.
 
 		' Test RowID.
-		If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.RowID, "RowID")
+		If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
 			Return False
 		End If
 
 		' Test CCAScheduleID.
-		If Len(mstrCCAScheduleID) <> 0 And Len(mstrCCAScheduleID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.CCAScheduleID, "CCAScheduleID")
+		If Len(mstrCCAScheduleID) <> 0 And Len(mstrCCAScheduleID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CCAScheduleID, "CCAScheduleID")
 			Return False
 		End If
 
 		' Test ClassNumber.
 		If Len(mstrClassNumber) > mcintClassNumberMaxLength Then
-			glbError.SetError(mcReturnCodes.LengthTooBig, menmFields.ClassNumber, "ClassNumber")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ClassNumber, "ClassNumber")
 			Return False
 		End If
 		If Len(mstrClassNumber) < mcintClassNumberMinLength Then
-			glbError.SetError(mcReturnCodes.LengthTooSmall, menmFields.ClassNumber, "ClassNumber")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ClassNumber, "ClassNumber")
 			Return False
 		End If
 
 		' Test BookValueAccountID.
-		If Len(mstrBookValueAccountID) <> 0 And Len(mstrBookValueAccountID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.BookValueAccountID, "BookValueAccountID")
+		If Len(mstrBookValueAccountID) <> 0 And Len(mstrBookValueAccountID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BookValueAccountID, "BookValueAccountID")
 			Return False
 		End If
 		' An empty ID passes the length test above, so this check is what makes the book value
 		' account mandatory.
 		If mstrBookValueAccountID = String.Empty Then
-			glbError.SetError(mcReturnCodes.FieldMissing, menmFields.BookValueAccountID, "BookValueAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.BookValueAccountID, "BookValueAccountID")
 			Return False
 		End If
 		' Test subordinate object.
 		Dim objAccount As clsGXAccounts = GetBookValueAccount()
 		' The ID is non-empty here, so Nothing means the lookup found no account for it.
 		If objAccount Is Nothing Then
-			glbError.SetError(mcReturnCodes.InvalidKey, menmFields.BookValueAccountID, "BookValueAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.BookValueAccountID, "BookValueAccountID")
 			Return False
 		End If
 		' Test type.
 		If Not (InStr("C", objAccount.TypeCode) > 0) Then
 			' The account's type code must be found within the text "C". The accepted types are
 			' listed in that string.
-			glbError.SetError(mcReturnCodes.AccountTypeWrong, menmFields.BookValueAccountID, "BookValueAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.BookValueAccountID, "BookValueAccountID")
 			Return False
 		End If
 		' Test postable
 		If objAccount.IsPostable = False Then
-			glbError.SetError(mcReturnCodes.PostValueWrong, menmFields.BookValueAccountID, "BookValueAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.BookValueAccountID, "BookValueAccountID")
 			Return False
 		End If
 
 		' Test AccumulatedDepreciationAccountID.
-		If Len(mstrAccumulatedDepreciationAccountID) <> 0 And Len(mstrAccumulatedDepreciationAccountID) <> glbcintGUIDLength Then
+		If Len(mstrAccumulatedDepreciationAccountID) <> 0 And Len(mstrAccumulatedDepreciationAccountID) <> glbConstants.cintGUIDLength Then
 			' The accumulated depreciation account follows the same rules as the book value
 			' account: it is required, must be found, must have a type in "C" and must be
 			' postable.
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
 			Return False
 		End If
 		If mstrAccumulatedDepreciationAccountID = String.Empty Then
-			glbError.SetError(mcReturnCodes.FieldMissing, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
 			Return False
 		End If
 		' Test subordinate object.
 		Dim objAccountAccumulatedDepreciationAccount As clsGXAccounts = GetAccumulatedDepreciationAccount()
 		If objAccountAccumulatedDepreciationAccount Is Nothing Then
-			glbError.SetError(mcReturnCodes.InvalidKey, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
 			Return False
 		End If
 		' Test type.
 		If Not (InStr("C", objAccountAccumulatedDepreciationAccount.TypeCode) > 0) Then
-			glbError.SetError(mcReturnCodes.AccountTypeWrong, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
 			Return False
 		End If
 		' Test postable
 		If objAccountAccumulatedDepreciationAccount.IsPostable = False Then
-			glbError.SetError(mcReturnCodes.PostValueWrong, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
+			glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccumulatedDepreciationAccountID, "AccumulatedDepreciationAccountID")
 			Return False
 		End If
 
@@ -183,19 +183,19 @@ Friend Class clsGXCCASchedule
 
 		' Test whether object exists.
 		If Not prvGXCCASchedule.Exists(mstrCCAScheduleID) Then
-			glbError.SetError(mcReturnCodes.ObjectExists)
+			glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 
 		' Test dependencies on CapitalAssets.
 		If prvGXCapitalAssets.CountByCCAScheduleID(mstrCCAScheduleID) > 0 Then
-			glbError.SetError(mcReturnCodes.StillInUse, menmFields.CCAScheduleID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CapitalAssets))
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CCAScheduleID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CapitalAssets))
 			Return False
 		End If
 
 		' Test dependencies on CCAScheduleYears.
 		If prvGXCCAScheduleYears.CountByCCAScheduleID(mstrCCAScheduleID) > 0 Then
-			glbError.SetError(mcReturnCodes.StillInUse, menmFields.CCAScheduleID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CCAScheduleYears))
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CCAScheduleID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CCAScheduleYears))
 			Return False
 		End If
 
@@ -279,12 +279,12 @@ Friend Class clsGXCCASchedule
 			' Otherwise that number is refused. The match is on exact text, so "10.10" is not
 			' treated as 10.1.
 			If mstrClassNumber <> "10.1" Then
-				glbError.SetError(mcReturnCodes.ClassNumberMustBeTenPointOne, menmFields.ClassNumber)
+				glbError.SetError(utlMsgBase.CapitalAssets.ErCCAClassno, menmFields.ClassNumber)
 				Return False
 			End If
 		Else
 			If mstrClassNumber = "10.1" Then
-				glbError.SetError(mcReturnCodes.ClassNumberCannotBeTenPointOne, menmFields.ClassNumber)
+				glbError.SetError(utlMsgBase.CapitalAssets.ErCCANo101Class, menmFields.ClassNumber)
 				Return False
 			End If
 		End If
@@ -301,7 +301,7 @@ Friend Class clsGXCCASchedule
 		' from the count.
 		If mstrClassNumber <> "10.1" Then
 			If prvGXCCASchedule.CountByClassNumberExcludeID(mstrClassNumber, mstrCCAScheduleID) > 0 Then
-				glbError.SetError(mcReturnCodes.UNQClassNumber, menmFields.ClassNumber)
+				glbError.SetError(utlMsgBase.CapitalAssets.ErCCAClassdup, menmFields.ClassNumber)
 				Return False
 			End If
 		End If

@@ -101,60 +101,60 @@ Friend Class clsGXCCAScheduleYears
 		' Exit with True if all tests pass.
 
 		' Test RowID.
-		If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.RowID, "RowID")
+		If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
 			Return False
 		End If
 
 		' Test CCAScheduleID.
-		If Len(mstrCCAScheduleID) <> 0 And Len(mstrCCAScheduleID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.CCAScheduleID, "CCAScheduleID")
+		If Len(mstrCCAScheduleID) <> 0 And Len(mstrCCAScheduleID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CCAScheduleID, "CCAScheduleID")
 			Return False
 		End If
 		If mstrCCAScheduleID = String.Empty Then
-			glbError.SetError(mcReturnCodes.FieldMissing, menmFields.CCAScheduleID, "CCAScheduleID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CCAScheduleID, "CCAScheduleID")
 			Return False
 		End If
 		' This is reached only with a non-empty ID of the right length, so Nothing here means no
 		' schedule has that key.
 		If GetCCASchedule() Is Nothing Then
-			glbError.SetError(mcReturnCodes.InvalidKey, menmFields.CCAScheduleID, "CCAScheduleID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CCAScheduleID, "CCAScheduleID")
 			Return False
 		End If
 
 		' Test FiscalYearID.
-		If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> glbcintGUIDLength Then
-			glbError.SetError(mcReturnCodes.IDLength, menmFields.FiscalYearID, "FiscalYearID")
+		If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> glbConstants.cintGUIDLength Then
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID")
 			Return False
 		End If
 		If mstrFiscalYearID = String.Empty Then
-			glbError.SetError(mcReturnCodes.FieldMissing, menmFields.FiscalYearID, "FiscalYearID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, "FiscalYearID")
 			Return False
 		End If
 		If GetFiscalYear() Is Nothing Then
-			glbError.SetError(mcReturnCodes.InvalidKey, menmFields.FiscalYearID, "FiscalYearID")
+			glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, "FiscalYearID")
 			Return False
 		End If
 
 		' BeginningBalance.
 		If mdecBeginningBalance < mcdecBeginningBalanceMinValue Or mdecBeginningBalance > mcdecBeginningBalanceMaxValue Then
-			glbError.SetError(mcReturnCodes.ValueOutOfRange, menmFields.BeginningBalance, "BeginningBalance", mcdecBeginningBalanceMinValue.ToString, mcdecBeginningBalanceMaxValue.ToString)
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.BeginningBalance, "BeginningBalance", mcdecBeginningBalanceMinValue.ToString, mcdecBeginningBalanceMaxValue.ToString)
 			Return False
 		End If
 		If Not utlCmn.CheckDecimals(mdecBeginningBalance, 2) Then
-			glbError.SetError(mcReturnCodes.NumberOfDecimalsInvalid, menmFields.BeginningBalance, "BeginningBalance", mcdecBeginningBalanceMinValue.ToString, mcdecBeginningBalanceMaxValue.ToString)
+			glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.BeginningBalance, "BeginningBalance", mcdecBeginningBalanceMinValue.ToString, mcdecBeginningBalanceMaxValue.ToString)
 			Return False
 		End If
 
 		' Test UserDepreciationRate.
 		If mdecUserDepreciationRate < mcdecUserDepreciationRateMinValue Or mdecUserDepreciationRate > mcdecUserDepreciationRateMaxValue Then
-			glbError.SetError(mcReturnCodes.ValueOutOfRange, menmFields.UserDepreciationRate, "UserDepreciationRate", mcdecUserDepreciationRateMinValue.ToString, mcdecUserDepreciationRateMaxValue.ToString)
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.UserDepreciationRate, "UserDepreciationRate", mcdecUserDepreciationRateMinValue.ToString, mcdecUserDepreciationRateMaxValue.ToString)
 			Return False
 		End If
 
 		' Test MaximumCCADepreciationRate.
 		If mdecMaximumCCADepreciationRate < mcdecMaximumCCADepreciationRateMinValue Or mdecMaximumCCADepreciationRate > mcdecMaximumCCADepreciationRateMaxValue Then
-			glbError.SetError(mcReturnCodes.ValueOutOfRange, menmFields.MaximumCCADepreciationRate, "MaximumCCADepreciationRate", mcdecMaximumCCADepreciationRateMinValue.ToString, mcdecMaximumCCADepreciationRateMaxValue.ToString)
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.MaximumCCADepreciationRate, "MaximumCCADepreciationRate", mcdecMaximumCCADepreciationRateMinValue.ToString, mcdecMaximumCCADepreciationRateMaxValue.ToString)
 			Return False
 		End If
 
@@ -167,7 +167,7 @@ Friend Class clsGXCCAScheduleYears
 
 		' Test whether object exists.
 		If Not prvGXCCAScheduleYears.Exists(mstrCCAScheduleID, mstrFiscalYearID) Then
-			glbError.SetError(mcReturnCodes.ObjectExists)
+			glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
 			Return False
 		End If
 
@@ -241,7 +241,7 @@ Friend Class clsGXCCAScheduleYears
 
 		' Test whether the depreciation rate is greater than the maximum CCA depreciation rate.
 		If mdecUserDepreciationRate > mdecMaximumCCADepreciationRate Then
-			glbError.SetError(mcReturnCodes.UserRateGreaterThanMaxCCARate, menmFields.UserDepreciationRate)
+			glbError.SetError(utlMsgBase.CapitalAssets.ErCCAUserrate, menmFields.UserDepreciationRate)
 			Return False
 		End If
 

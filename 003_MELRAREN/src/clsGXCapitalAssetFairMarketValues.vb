@@ -81,48 +81,48 @@ Class clsGXCapitalAssetFairMarketValues
         ' An empty RowID is accepted; otherwise it must be exactly 36 characters, the length of a
         ' GUID in text form.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(eLength, menmFields.RowID, "RowID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
             Return False
         End If
 
         If mintYear < mcintYearMinValue Or mintYear > mcintYearMaxValue Then
-            glbError.SetError(eRange, menmFields.Year, "Year", mcintYearMinValue.ToString, mcintYearMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Year, "Year", mcintYearMinValue.ToString, mcintYearMaxValue.ToString)
             Return False
         End If
 
         If mintMonth < mcintMonthMinValue Or mintMonth > mcintMonthMaxValue Then
-            glbError.SetError(eRange, menmFields.Month, "Month", mcintMonthMinValue.ToString, mcintMonthMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Month, "Month", mcintMonthMinValue.ToString, mcintMonthMaxValue.ToString)
             Return False
         End If
 
         ' Runs before the required check, so an empty ID passes here and is reported as required
         ' instead.
         If Len(mstrCapitalAssetID) <> 0 And Len(mstrCapitalAssetID) <> 36 Then
-            glbError.SetError(eLength, menmFields.CapitalAssetID, "CapitalAssetID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CapitalAssetID, "CapitalAssetID")
             Return False
         End If
 
         If mstrCapitalAssetID = String.Empty Then
-            glbError.SetError(eRequired, menmFields.CapitalAssetID, "CapitalAssetID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.CapitalAssetID, "CapitalAssetID")
             Return False
         End If
 
         ' Looked up only after the ID is known to be non-empty and 36 characters long.
         If GetCapitalAsset() Is Nothing Then
-            glbError.SetError(eForience, menmFields.CapitalAssetID, "CapitalAssetID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CapitalAssetID, "CapitalAssetID")
             Return False
         End If
 
 
         If mdecTotalValue < mcdecTotalValueMinValue Or mdecTotalValue > mcdecTotalValueMaxValue Then
-            glbError.SetError(eRange, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
             Return False
         End If
 
         ' The range is checked first, so an out-of-range value is reported as a range error rather
         ' than a decimals error.
         If Not utlCmn.CheckDecimals(mdecTotalValue, 2) Then
-            glbError.SetError(eDecimals, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.TotalValue, "TotalValue", mcdecTotalValueMinValue.ToString, mcdecTotalValueMaxValue.ToString)
             Return False
         End If
 
@@ -133,7 +133,7 @@ Class clsGXCapitalAssetFairMarketValues
 
         ' Existence is checked by year, month and asset ID, not by RowID.
         If Not prvGXCapitalAssetFairMarketValues.Exists(mintYear, mintMonth, mstrCapitalAssetID) Then
-            glbError.SetError(eRecordNotFound)
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         End If
 

@@ -286,39 +286,39 @@ Friend Class clsGXCashFlow
         ' measured after the setter trimmed the value.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
             ' RowID
-            glbError.SetError(menmError.LengthMustEqual, menmFields.RowID, menmFields.RowID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, menmFields.RowID.ToString(), "", "")
             Return False
         End If
 
         If Len(mstrCashFlowID) <> 0 And Len(mstrCashFlowID) <> 36 Then
             ' CashFlowID
-            glbError.SetError(menmError.LengthMustEqual, menmFields.CashFlowID, menmFields.CashFlowID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CashFlowID, menmFields.CashFlowID.ToString(), "", "")
             Return False
         End If
 
         If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> 36 Then
             ' FiscalYearID
-            glbError.SetError(menmError.LengthMustEqual, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
             Return False
         ElseIf mstrFiscalYearID = String.Empty Then
-            glbError.SetError(menmError.BlankNotAllowed, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
             Return False
         ElseIf GetFiscalYear() Is Nothing Then
-            glbError.SetError(menmError.ParentMissingUndel, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString(), "", "")
             Return False
         End If
 
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
             ' AccountID
-            glbError.SetError(menmError.LengthMustEqual, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
             Return False
         ElseIf mstrAccountID <> String.Empty Then
             Dim cdaAccount As clsGXAccounts = GetAccount()
             If cdaAccount Is Nothing Then
-                glbError.SetError(menmError.ParentMissingUndel, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
                 Return False
             ElseIf InStr("PDSHT", cdaAccount.ClassCode) = 0 Then
-                glbError.SetError(menmError.CashFlowBadAccountTypeCode, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, menmFields.AccountID.ToString(), "", "")
                 Return False
             End If
         End If
@@ -328,127 +328,127 @@ Friend Class clsGXCashFlow
         ' from Jan to Dec, and only the first bad one is reported.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.CashflowSection, mstrSection) Then
             ' StTableName
-            glbError.SetError(menmError.EnumNotValid, menmFields.Section, menmFields.Section.ToString(), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.Section, menmFields.Section.ToString(), "", "")
             Return False
 
         ElseIf mdecJan < mcdecJanMinValue Or mdecJan > mcdecJanMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Jan, menmFields.Jan.ToString(), mcdecJanMinValue.ToString, mcdecJanMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jan, menmFields.Jan.ToString(), mcdecJanMinValue.ToString, mcdecJanMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecJan, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Jan, menmFields.Jan.ToString(), mcdecJanMinValue.ToString, mcdecJanMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jan, menmFields.Jan.ToString(), mcdecJanMinValue.ToString, mcdecJanMaxValue.ToString)
             Return False
 
         ElseIf mdecFeb < mcdecFebMinValue Or mdecFeb > mcdecFebMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Feb, menmFields.Feb.ToString(), mcdecFebMinValue.ToString, mcdecFebMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Feb, menmFields.Feb.ToString(), mcdecFebMinValue.ToString, mcdecFebMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecFeb, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Feb, menmFields.Feb.ToString(), mcdecFebMinValue.ToString, mcdecFebMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Feb, menmFields.Feb.ToString(), mcdecFebMinValue.ToString, mcdecFebMaxValue.ToString)
             Return False
 
         ElseIf mdecMar < mcdecMarMinValue Or mdecMar > mcdecMarMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Mar, menmFields.Mar.ToString(), mcdecMarMinValue.ToString, mcdecMarMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Mar, menmFields.Mar.ToString(), mcdecMarMinValue.ToString, mcdecMarMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecMar, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Mar, menmFields.Mar.ToString(), mcdecMarMinValue.ToString, mcdecMarMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Mar, menmFields.Mar.ToString(), mcdecMarMinValue.ToString, mcdecMarMaxValue.ToString)
             Return False
 
         ElseIf mdecApr < mcdecAprMinValue Or mdecApr > mcdecAprMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Apr, menmFields.Apr.ToString(), mcdecAprMinValue.ToString, mcdecAprMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Apr, menmFields.Apr.ToString(), mcdecAprMinValue.ToString, mcdecAprMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecApr, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Apr, menmFields.Apr.ToString(), mcdecAprMinValue.ToString, mcdecAprMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Apr, menmFields.Apr.ToString(), mcdecAprMinValue.ToString, mcdecAprMaxValue.ToString)
             Return False
 
         ElseIf mdecMay < mcdecMayMinValue Or mdecMay > mcdecMayMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.May, menmFields.May.ToString(), mcdecMayMinValue.ToString, mcdecMayMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.May, menmFields.May.ToString(), mcdecMayMinValue.ToString, mcdecMayMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecMay, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.May, menmFields.May.ToString(), mcdecMayMinValue.ToString, mcdecMayMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.May, menmFields.May.ToString(), mcdecMayMinValue.ToString, mcdecMayMaxValue.ToString)
             Return False
 
         ElseIf mdecJun < mcdecJunMinValue Or mdecJun > mcdecJunMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Jun, menmFields.Jun.ToString(), mcdecJunMinValue.ToString, mcdecJunMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jun, menmFields.Jun.ToString(), mcdecJunMinValue.ToString, mcdecJunMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecJun, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Jun, menmFields.Jun.ToString(), mcdecJunMinValue.ToString, mcdecJunMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jun, menmFields.Jun.ToString(), mcdecJunMinValue.ToString, mcdecJunMaxValue.ToString)
             Return False
 
         ElseIf mdecJul < mcdecJulMinValue Or mdecJul > mcdecJulMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Jul, menmFields.Jul.ToString(), mcdecJulMinValue.ToString, mcdecJulMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Jul, menmFields.Jul.ToString(), mcdecJulMinValue.ToString, mcdecJulMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecJul, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Jul, menmFields.Jul.ToString(), mcdecJulMinValue.ToString, mcdecJulMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Jul, menmFields.Jul.ToString(), mcdecJulMinValue.ToString, mcdecJulMaxValue.ToString)
             Return False
 
         ElseIf mdecAug < mcdecAugMinValue Or mdecAug > mcdecAugMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Aug, menmFields.Aug.ToString(), mcdecAugMinValue.ToString, mcdecAugMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Aug, menmFields.Aug.ToString(), mcdecAugMinValue.ToString, mcdecAugMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecAug, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Aug, menmFields.Aug.ToString(), mcdecAugMinValue.ToString, mcdecAugMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Aug, menmFields.Aug.ToString(), mcdecAugMinValue.ToString, mcdecAugMaxValue.ToString)
             Return False
 
         ElseIf mdecSep < mcdecSepMinValue Or mdecSep > mcdecSepMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Sep, menmFields.Sep.ToString(), mcdecSepMinValue.ToString, mcdecSepMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Sep, menmFields.Sep.ToString(), mcdecSepMinValue.ToString, mcdecSepMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecSep, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Sep, menmFields.Sep.ToString(), mcdecSepMinValue.ToString, mcdecSepMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Sep, menmFields.Sep.ToString(), mcdecSepMinValue.ToString, mcdecSepMaxValue.ToString)
             Return False
 
         ElseIf mdecOct < mcdecOctMinValue Or mdecOct > mcdecOctMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Oct, menmFields.Oct.ToString(), mcdecOctMinValue.ToString, mcdecOctMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Oct, menmFields.Oct.ToString(), mcdecOctMinValue.ToString, mcdecOctMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecOct, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Oct, menmFields.Oct.ToString(), mcdecOctMinValue.ToString, mcdecOctMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Oct, menmFields.Oct.ToString(), mcdecOctMinValue.ToString, mcdecOctMaxValue.ToString)
             Return False
 
         ElseIf mdecNov < mcdecNovMinValue Or mdecNov > mcdecNovMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Nov, menmFields.Nov.ToString(), mcdecNovMinValue.ToString, mcdecNovMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Nov, menmFields.Nov.ToString(), mcdecNovMinValue.ToString, mcdecNovMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecNov, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Nov, menmFields.Nov.ToString(), mcdecNovMinValue.ToString, mcdecNovMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Nov, menmFields.Nov.ToString(), mcdecNovMinValue.ToString, mcdecNovMaxValue.ToString)
             Return False
 
         ElseIf mdecDec < mcdecDecMinValue Or mdecDec > mcdecDecMaxValue Then
             ' CurrencyColumn
-            glbError.SetError(menmError.LimitsNotValid, menmFields.Dec, menmFields.Dec.ToString(), mcdecDecMinValue.ToString, mcdecDecMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Dec, menmFields.Dec.ToString(), mcdecDecMinValue.ToString, mcdecDecMaxValue.ToString)
             Return False
 
         ElseIf Not utlCmn.CheckDecimals(mdecDec, 2) Then
             ' DecimalColumn
-            glbError.SetError(menmError.DecimalNotValid, menmFields.Dec, menmFields.Dec.ToString(), mcdecDecMinValue.ToString, mcdecDecMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Dec, menmFields.Dec.ToString(), mcdecDecMinValue.ToString, mcdecDecMaxValue.ToString)
             Return False
 
         End If
@@ -459,7 +459,7 @@ Friend Class clsGXCashFlow
         clsOther = prvGXCashFlow.GetByFiscalYearIDAccountIDSection(mstrFiscalYearID, mstrAccountID, mstrSection)
         If Not clsOther Is Nothing Then
             If clsOther.RowID <> mstrRowID Then
-                glbError.SetError(menmError.FoundInvalidForInsert, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString + ", " + menmFields.AccountID.ToString + ", " + menmFields.Section.ToString, "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti, menmFields.FiscalYearID, menmFields.FiscalYearID.ToString + ", " + menmFields.AccountID.ToString + ", " + menmFields.Section.ToString, "", "")
                 Return False
             End If
         End If
@@ -472,7 +472,7 @@ Friend Class clsGXCashFlow
 
         ' Delete only requires that the CashFlowID exists. No other rows are consulted.
         If Not prvGXCashFlow.Exists(mstrCashFlowID) Then
-            glbError.SetError(menmError.CannotDeleteNotExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

@@ -78,27 +78,27 @@ Friend Class clsGXCommodities
         ' An empty key passes so that a record without keys yet can still validate; any non-empty
         ' key must be exactly 36 characters. And evaluates both sides, which is harmless here.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrDbCommon.genmError.PropertyHasInvalidValue, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
 
         ElseIf Len(mstrCommodityID) <> 0 And Len(mstrCommodityID) <> 36 Then
-            glbError.SetError(mgrDbCommon.genmError.PropertyHasInvalidValue, menmFields.CommodityID, "CommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CommodityID, "CommodityID", "", "")
             Return False
 
         ElseIf Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(genmError.PropertyHasTooManyCharacters, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(genmError.PropertyEmpty, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Len(mstrQuantityLabel) > mcintQuantityLabelMaxLength Then
-            glbError.SetError(genmError.PropertyHasTooManyCharacters, menmFields.QuantityLabel, "QuantityLabel", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.QuantityLabel, "QuantityLabel", "", "")
             Return False
 
         ElseIf Len(mstrQuantityLabel) < mcintQuantityLabelMinLength Then
-            glbError.SetError(genmError.PropertyEmpty, menmFields.QuantityLabel, "QuantityLabel", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.QuantityLabel, "QuantityLabel", "", "")
             Return False
         Else
             ' The duplicate lookup runs only after every length check passes. A match with the
@@ -107,7 +107,7 @@ Friend Class clsGXCommodities
             objSameKey = prvGXCommodities.GetByDescription(mstrDescription)
             If Not objSameKey Is Nothing Then
                 If objSameKey.RowID <> mstrRowID Then
-                    glbError.SetError(genmError.DuplicateRecord, menmFields.Description, "Description", "", "")
+                    glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Description, "Description", "", "")
                     Return False
                 End If
             End If
@@ -121,26 +121,26 @@ Friend Class clsGXCommodities
         ' The existence check comes first, so a row deleted elsewhere reports RowNoLongerExists
         ' rather than an in-use error.
         If Not prvGXCommodities.Exists(mstrCommodityID) Then
-            glbError.SetError(genmError.RowNoLongerExists, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         ' Only the first table found using the commodity is named in the error; later tables are
         ' not checked.
         If prvGXTransactionCommoditiesExpense.CountByCommodityID((mstrCommodityID)) > 0 Then
-            glbError.SetError(genmError.RecordInUse, menmFields.CommodityID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CommodityID, _
                     mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesExpense), "", "")
             Return False
         End If
 
         If prvGXBenchmarkingSettings.CountByCostOfProductionCommodityID((mstrCommodityID)) > 0 Then
-            glbError.SetError(genmError.RecordInUse, menmFields.CommodityID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CommodityID, _
                     mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BenchmarkingSettings), "", "")
             Return False
         End If
 
         If prvGXTransactionCommoditiesProduction.CountByCommodityID((mstrCommodityID)) > 0 Then
-            glbError.SetError(genmError.RecordInUse, menmFields.CommodityID, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.CommodityID, _
                     mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesProduction), "", "")
             Return False
         End If
@@ -184,10 +184,10 @@ Friend Class clsGXCommodities
             ' Only Description errors are turned into their insert-specific codes; every other
             ' error is left as set.
             Select Case glbError.ErrorCode
-                Case genmError.PropertyEmpty
-                    If glbError.ErrorField = menmFields.Description Then glbError.SetError(genmError.PropertyEmptyOnInsert, menmFields.Description, "", "", "")
-                Case genmError.DuplicateRecord
-                    If glbError.ErrorField = menmFields.Description Then glbError.SetError(genmError.DuplicateRecordOnInsert, menmFields.Description, "", "", "")
+                Case utlMsgBase.DatagenNew.StringTooSmallForField
+                    If glbError.ErrorField = menmFields.Description Then glbError.SetError(utlMsgBase.Commodities.DescriptionRequired, menmFields.Description, "", "", "")
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
+                    If glbError.ErrorField = menmFields.Description Then glbError.SetError(utlMsgBase.Commodities.DescriptionMustBeUnique, menmFields.Description, "", "", "")
             End Select
             Return False
         Else

@@ -112,7 +112,7 @@ Friend Class clsGXEmployeeRL1Numbers
             Return True
         End If
         If Me.RL1Number.Length <> 9 Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_LENGTH_EQUAL, _
+            glbError.SetError(utlMsgBase.Setup.ErPaRL1NumberInvalid, _
                               clsGXEmployeeRL1Numbers.menmFields.RL1Number)
             Return False
         End If
@@ -125,7 +125,7 @@ Friend Class clsGXEmployeeRL1Numbers
     Public Function IsValidForInsertUpdateGen() As Boolean
         '  check for a valid length in the RowID 
         If Len(mstrRowID) > 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_TYPE, _
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
                               clsGXEmployeeRL1Numbers.menmFields.RowID, _
                               "RowID")
             Return False
@@ -133,7 +133,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a valid length in the EmployeeID 
         If Len(mstrEmployeeID) > 0 And Len(mstrEmployeeID) <> 36 Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_TYPE, _
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, _
                               clsGXEmployeeRL1Numbers.menmFields.EmployeeID, _
                               "EmployeeID")
             Return False
@@ -141,7 +141,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a required value in the EmployeeID
         If mstrEmployeeID = String.Empty Then
-            glbError.SetError(ErrorMessages.menmError.AE_MUST_EXIST, _
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, _
                               clsGXEmployeeRL1Numbers.menmFields.EmployeeID, _
                               "EmployeeID")
             Return False
@@ -149,7 +149,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a foreign key violation in the EmployeeID
         If GetEmployee() Is Nothing Then
-            glbError.SetError(ErrorMessages.menmError.AE_FK_VIOLATION, _
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, _
                               clsGXEmployeeRL1Numbers.menmFields.EmployeeID, _
                               "EmployeeID")
             Return False
@@ -157,7 +157,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a value outside the valid range in the Index
         If mintIndex < mcintIndexMinValue Or mintIndex > mcintIndexMaxValue Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_LIMITS, _
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, _
                               clsGXEmployeeRL1Numbers.menmFields.Index, _
                               "Index", _
                               mcintIndexMinValue.ToString, _
@@ -167,7 +167,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a valid length in the RL1Number
         If Len(mstrRL1Number) > mcintRL1NumberMaxLength Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_LENGTH_MAX, _
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, _
                               clsGXEmployeeRL1Numbers.menmFields.RL1Number, _
                               "RL1Number")
             Return False
@@ -175,7 +175,7 @@ Friend Class clsGXEmployeeRL1Numbers
 
         '  check for a valid length in the RL1Number
         If Len(mstrRL1Number) < mcintRL1NumberMinLength Then
-            glbError.SetError(ErrorMessages.menmError.AE_INVALID_LENGTH_MIN, _
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, _
                               clsGXEmployeeRL1Numbers.menmFields.RL1Number, _
                               "RL1Number")
             Return False
@@ -187,7 +187,7 @@ Friend Class clsGXEmployeeRL1Numbers
     Protected Function IsValidForDeleteGen() As Boolean
         '  check for a foreign key reference in the clsGXEmployeeRL1Numbers table from the clsGXEmployeeRL1Numbers table
         If Not prvGXEmployeeRL1Numbers.Exists(mstrEmployeeID, mintIndex) Then
-            glbError.SetError(ErrorMessages.menmError.AE_HAS_REFERENCE)
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         End If
 

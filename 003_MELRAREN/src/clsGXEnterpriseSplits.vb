@@ -74,21 +74,21 @@ Friend Class clsGXEnterpriseSplits
 
     Public Function IsValidForInsertUpdateGen() As Boolean
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbConstants.cintGUIDLength Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.RowID, "RowID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
             Return False
         End If
 
         ' Unlike RowID, both foreign keys are required. An empty ID fails with
         ' ErrorForeignKeyRequired instead of passing.
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> glbConstants.cintGUIDLength Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.AccountID, "AccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID")
             Return False
 
         ElseIf mstrAccountID = String.Empty Then
             '''
             ''' the foreign key is nullable, must be != null
             '''
-            glbError.SetError(glbErrorEnum.ErrorForeignKeyRequired, menmFields.AccountID, "AccountID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID")
             Return False
         Else
             '''
@@ -98,32 +98,32 @@ Friend Class clsGXEnterpriseSplits
             ' Only an ID of GUID length reaches this lookup. An ID of the right length that
             ' has no stored account fails as not found.
             If objAccount Is Nothing Then
-                glbError.SetError(glbErrorEnum.ErrorForeignKeyNotFound, menmFields.AccountID, "AccountID")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID")
                 Return False
             Else
                 ' The account's type code must be found within "EIJ". Other types are rejected
                 ' before the postable check runs.
                 If InStr("EIJ", objAccount.TypeCode) = 0 Then
-                    glbError.SetError(glbErrorEnum.ErrorAccountInvalid, menmFields.AccountID, "AccountID")
+                    glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, "AccountID")
                     Return False
                 End If
 
                 'Make sure the account is a postable account
                 If objAccount.IsPostable = False Then
-                    glbError.SetError(glbErrorEnum.ErrorAccountNotPostable, menmFields.AccountID, "AccountID")
+                    glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID")
                     Return False
                 End If
             End If
         End If
 
         If Len(mstrEnterpriseID) <> 0 And Len(mstrEnterpriseID) <> glbConstants.cintGUIDLength Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.EnterpriseID, "EnterpriseID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.EnterpriseID, "EnterpriseID")
             Return False
         ElseIf mstrEnterpriseID = String.Empty Then
             '''
             ''' the foreign key is nullable, must be != null
             '''
-            glbError.SetError(glbErrorEnum.ErrorForeignKeyRequired, menmFields.EnterpriseID, "EnterpriseID")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.EnterpriseID, "EnterpriseID")
             Return False
         Else
             '''
@@ -131,7 +131,7 @@ Friend Class clsGXEnterpriseSplits
             '''
             Dim objEnterprises As clsGXEnterprises = GetEnterprise()
             If objEnterprises Is Nothing Then
-                glbError.SetError(glbErrorEnum.ErrorForeignKeyNotFound, menmFields.EnterpriseID, "EnterpriseID")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.EnterpriseID, "EnterpriseID")
                 Return False
             End If
         End If
@@ -140,7 +140,7 @@ Friend Class clsGXEnterpriseSplits
         ' property, 100.04 is stored as 100.0 and passes, while 100.06 becomes 100.1 and
         ' fails.
         If mdecPercent < mcdecPercentMinValue Or mdecPercent > mcdecPercentMaxValue Then
-            glbError.SetError(glbErrorEnum.ErrorValueOutofRange, menmFields.Percent, "Percent", mcdecPercentMinValue.ToString, mcdecPercentMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Percent, "Percent", mcdecPercentMinValue.ToString, mcdecPercentMaxValue.ToString)
             Return False
         End If
 
@@ -152,7 +152,7 @@ Friend Class clsGXEnterpriseSplits
         ''' The passed-in record can't be deleted because it does not exist
         ''' </summary>
         If prvGXEnterpriseSplits.Exists(mstrAccountID, mstrEnterpriseID) = False Then
-            glbError.SetError(glbErrorEnum.ErrorNoRowToDelete)
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         End If
         Return True

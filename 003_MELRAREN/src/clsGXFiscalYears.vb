@@ -87,12 +87,12 @@ Friend Class clsGXFiscalYears
     Public Function IsValidForInsertUpdateGen() As Boolean
 
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbConstants.cintGUIDLength Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.RowID, "RowID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
             Return False
         End If
 
         If Len(mstrFiscalYearID) <> 0 And Len(mstrFiscalYearID) <> glbConstants.cintGUIDLength Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.FiscalYearID, "FiscalYearID")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.FiscalYearID, "FiscalYearID")
             Return False
         End If
 
@@ -101,7 +101,7 @@ Friend Class clsGXFiscalYears
         ''' Check that the date is after the database minimum supported date (1900, 1, 1)
         ''' 
         If mdtmFiscalYearBegin < #1/1/1900# Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidDate, menmFields.FiscalYearBegin, "FiscalYearBegin")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.FiscalYearBegin, "FiscalYearBegin")
             Return False
         End If
 
@@ -109,7 +109,7 @@ Friend Class clsGXFiscalYears
         ''' Check that the date is after the database minimum supported date (1900, 1, 1)
         ''' 
         If mdtmFiscalYearEnd < #1/1/1900# Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidDate, menmFields.FiscalYearEnd, "FiscalYearEnd")
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.FiscalYearEnd, "FiscalYearEnd")
             Return False
         End If
 
@@ -122,7 +122,7 @@ Friend Class clsGXFiscalYears
         ''' The passed-in record can't be deleted due to its being referenced by rows in referencing tables.
         ''' </summary>
         If prvGXFiscalYears.Exists(mstrFiscalYearID) = False Then
-            glbError.SetError(glbErrorEnum.ErrorNoRowToDelete)
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         Else
             '''
@@ -131,47 +131,47 @@ Friend Class clsGXFiscalYears
             '''               
 
             If prvGXBusinessInformation.CountByCurrentFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BusinessInformation))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BusinessInformation))
                 Return False
             End If
             If prvGXBenchmarkingSettings.CountByProductionUnitCostingFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BenchmarkingSettings))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BenchmarkingSettings))
                 Return False
             End If
             If prvGXCashFlow.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CashFlow))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CashFlow))
                 Return False
             End If
             If prvGXBudget.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Budget))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Budget))
                 Return False
             End If
             If prvGXOptionalMandatoryInventoryAdjustments.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments))
                 Return False
             End If
             If prvGXAgriStabilityAcresPlanted.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresPlanted))
                 Return False
             End If
             If prvGXAgriStabilityAcresUnharvested.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityAcresUnharvested))
                 Return False
             End If
             If prvGXAgriStabilityPEIResaleAccounts.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIResaleAccounts))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIResaleAccounts))
                 Return False
             End If
             If prvGXCCAScheduleYears.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CCAScheduleYears))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CCAScheduleYears))
                 Return False
             End If
             If prvGXAgriStabilityPEIPerishableSales.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales))
                 Return False
             End If
             If prvGXCashFlowBeginningCash.CountByFiscalYearID(mstrFiscalYearID) > 0 Then
-                glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CashFlowBeginningCash))
+                glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.FiscalYearID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.CashFlowBeginningCash))
                 Return False
             End If
         End If
@@ -215,13 +215,13 @@ Friend Class clsGXFiscalYears
 
     Public ReadOnly Property FiscalYearString() As String
         Get
-            Return $"{utlMsg.GetString(glbResStringEnum.modGXFiscalYears_Year)} {DropDownString}"
+            Return $"{utlMsg.GetString(utlMsgBase.Common.FiscalYear)} {DropDownString}"
         End Get
     End Property
 
     Public ReadOnly Property RetainEarningsString() As String
         Get
-            Return $"{utlMsg.GetString(glbResStringEnum.modGXFiscalYears_RetainedEarnings)} {DropDownString}"
+            Return $"{utlMsg.GetString(utlMsgBase.rptRetainedEarnings.titlePart)} {DropDownString}"
         End Get
     End Property
 
@@ -232,9 +232,9 @@ Friend Class clsGXFiscalYears
             ' In English the year text comes after the years, and in other cultures it comes
             ' before them.
             If glbCulture.IsEnglish Then
-                strFiscalYearText = $"{DropDownString} {utlMsg.GetString(glbResStringEnum.modGXFiscalYears_Year)}"
+                strFiscalYearText = $"{DropDownString} {utlMsg.GetString(utlMsgBase.Common.FiscalYear)}"
             Else
-                strFiscalYearText = $"{utlMsg.GetString(glbResStringEnum.modGXFiscalYears_Year)} {DropDownString}"
+                strFiscalYearText = $"{utlMsg.GetString(utlMsgBase.Common.FiscalYear)} {DropDownString}"
             End If
 
             Return strFiscalYearText
@@ -299,7 +299,7 @@ Friend Class clsGXFiscalYears
         ' rejected.
         If FiscalYearBegin <> DateAdd(DateInterval.Day, 1, objFiscalYear.FiscalYearEnd) Then
 
-            glbError.SetError(glbErrorEnum.ErrorInvalidNextFiscalYear, menmFields.FiscalYearEnd)
+            glbError.SetError(utlMsgBase.frmFiscalYears.BeginningMustBeImmediatelyAfter, menmFields.FiscalYearEnd)
             Return False
         End If
 
@@ -318,7 +318,7 @@ Friend Class clsGXFiscalYears
         ' An edited year may not end after the most recent stored year. Only the end dates are
         ' compared.
         If FiscalYearEnd > objFiscalYear.FiscalYearEnd Then
-            glbError.SetError(glbErrorEnum.ErrorInvalidEditFiscalYear, menmFields.FiscalYearEnd)
+            glbError.SetError(utlMsgBase.frmFiscalYears.CanOnlyShortenCurrent, menmFields.FiscalYearEnd)
             Return False
         End If
 
@@ -329,7 +329,7 @@ Friend Class clsGXFiscalYears
 
         'Check that the begin date is not before the prior year end date
         If FiscalYearEnd < FiscalYearBegin Then
-            glbError.SetError(glbErrorEnum.ErrorDateOutOfRange, menmFields.FiscalYearEnd)
+            glbError.SetError(utlMsgBase.frmFiscalYears.YearEndBeforeYearBegin, menmFields.FiscalYearEnd)
             Return False
         End If
 
@@ -338,7 +338,7 @@ Friend Class clsGXFiscalYears
         ' than that fails with ErrorMaximum12MonthFiscalYear.
         Dim DateCapValue As Date = mgrGXFiscalYears.IncrementFiscalEndDate(DateAdd(DateInterval.Day, -1, FiscalYearBegin))
         If FiscalYearEnd > DateCapValue Then
-            glbError.SetError(glbErrorEnum.ErrorMaximum12MonthFiscalYear, menmFields.FiscalYearEnd)
+            glbError.SetError(utlMsgBase.frmFiscalYears.FiscalYearMoreThanOneYear, menmFields.FiscalYearEnd)
             Return False
         End If
 

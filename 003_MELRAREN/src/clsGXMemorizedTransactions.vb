@@ -288,45 +288,45 @@ Class clsGXMemorizedTransactions
 
         'RowID US - GUID
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return (False)
         End If
 
         'MemorizedTransactionID US - GUID
         If Len(mstrMemorizedTransactionID) <> 0 And Len(mstrMemorizedTransactionID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.MemorizedTransactionID, "MemorizedTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.MemorizedTransactionID, "MemorizedTransactionID", "", "")
             Return (False)
         End If
 
         'TransactionName CR - Length
         If Len(mstrTransactionName) > mcintTransactionNameMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.TransactionName, "TransactionName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.TransactionName, "TransactionName", "", "")
             Return (False)
         End If
         If Len(mstrTransactionName) < mcintTransactionNameMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.TransactionName, "TransactionName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.TransactionName, "TransactionName", "", "")
             Return (False)
         End If
 
         'TransactionType M - ST
         If Not mgrGXStatic.StExists(genmSStatic.TransactionType, mstrTransactionType) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_UNKNOWN_ST_VALUE, menmFields.TransactionType, "TransactionType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionType, "TransactionType", "", "")
             Return (False)
         End If
 
         'Reference Op - Length
         If Len(mstrReference) > mcintReferenceMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Reference, "Reference", "", "")
             Return (False)
         End If
         If Len(mstrReference) < mcintReferenceMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.Reference, "Reference", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Reference, "Reference", "", "")
             Return (False)
         End If
 
         'BankAccountID Op - GUID
         If Len(mstrBankAccountID) <> 0 And Len(mstrBankAccountID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.BankAccountID, "BankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BankAccountID, "BankAccountID", "", "")
             Return (False)
         End If
         ' Key checks run only after the length check, so the account lookup never receives a value
@@ -335,86 +335,86 @@ Class clsGXMemorizedTransactions
             'Special key verification : BankAccountID must be in accounts, type code must be B or R, must be postable
             Dim objAccount As clsGXAccounts = GetBankAccount()
             If objAccount Is Nothing Then
-                glbError.SetError(AEERR_CODE.MELRAREN_INEXISTANT_KEY, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.BankAccountID, "BankAccountID", "", "")
                 Return (False)
             ElseIf InStr("BR", objAccount.TypeCode) = 0 Then
-                glbError.SetError(AEERR_CODE.MELRAREN_ACCOUNT_TYPE_CODE, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.BankAccountID, "BankAccountID", "", "")
                 Return (False)
             ElseIf Not objAccount.IsPostable Then
-                glbError.SetError(AEERR_CODE.MELRAREN_ACCOUNT_POSTABLE, menmFields.BankAccountID, "BankAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.BankAccountID, "BankAccountID", "", "")
                 Return (False)
             End If
         End If
 
         'Description CR - Length
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return (False)
         End If
         ' Description must keep at least one character after trimming.
         If Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return (False)
         End If
 
         'Amount Op - Min - Max - Decimals
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DECIMAL_DOMAIN_OVERFLOW, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
         ElseIf Not CheckDecimals(mdecAmount, 2) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DECIMAL_PRECISION_OVERFLOW, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
         End If
 
         'ContactID Op - GUID
         If Len(mstrContactID) <> 0 And Len(mstrContactID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.ContactID, "ContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ContactID, "ContactID", "", "")
             Return (False)
         End If
         If mstrContactID <> String.Empty Then
             'Special key verification : ContactID must be in contacts
             If GetContact() Is Nothing Then
-                glbError.SetError(AEERR_CODE.MELRAREN_INEXISTANT_KEY, menmFields.ContactID, "ContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ContactID, "ContactID", "", "")
                 Return (False)
             End If
         End If
 
         'PSAContactID Op - GUID
         If Len(mstrPSAContactID) <> 0 And Len(mstrPSAContactID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.PSAContactID, "PSAContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSAContactID, "PSAContactID", "", "")
             Return (False)
         End If
         If mstrPSAContactID <> String.Empty Then
             'Special key verification : PSAContactID must be in contacts
             If GetPSAContact() Is Nothing Then
-                glbError.SetError(AEERR_CODE.MELRAREN_INEXISTANT_KEY, menmFields.PSAContactID, "PSAContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSAContactID, "PSAContactID", "", "")
                 Return (False)
             End If
         End If
 
         'NameAndAddress Op - Length
         If Len(mstrNameAndAddress) > mcintNameAndAddressMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.NameAndAddress, "NameAndAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
             Return (False)
         End If
         If Len(mstrNameAndAddress) < mcintNameAndAddressMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.NameAndAddress, "NameAndAddress", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
             Return (False)
         End If
 
         'ScreenEnteredWith M - ST
         If Not mgrGXStatic.StExists(genmSStatic.TransactionScreen, mstrScreenEnteredWith) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_UNKNOWN_ST_VALUE, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
             Return (False)
         End If
 
         'Memo CR - Length
         If Len(mstrMemo) > mcintMemoMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.Memo, "Memo", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Memo, "Memo", "", "")
             Return (False)
         End If
         If Len(mstrMemo) < mcintMemoMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.Memo, "Memo", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Memo, "Memo", "", "")
             Return (False)
         End If
 
@@ -424,7 +424,7 @@ Class clsGXMemorizedTransactions
             ' A match with the same RowID is this record being updated, so resaving it unchanged
             ' is not a duplicate. The error is reported on the TransactionName field.
             If objMemorizedTransaction.RowID <> mstrRowID Then
-                glbError.SetError(AEERR_CODE.MELRAREN_DUP_KEY, menmFields.TransactionName, "TransactionName, ScreenEnteredWith", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.TransactionName, "TransactionName, ScreenEnteredWith", "", "")
                 Return (False)
             End If
         End If
@@ -440,7 +440,7 @@ Class clsGXMemorizedTransactions
     Protected Function IsValidForDeleteGen() As Boolean
         ' Deletion only requires the ID to exist; no other field is checked.
         If prvGXMemorizedTransactions.Exists(mstrMemorizedTransactionID) = False Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DELETE_NOT_EXISTING, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return (False)
         End If
 
@@ -693,14 +693,14 @@ Class clsGXMemorizedTransactions
             Select Case glbError.ErrorCode
                 ' A TransactionName that is blank after trimming is reported with the blank-name
                 ' code; other too-short fields keep the generic code.
-                Case AEERR_CODE.MELRAREN_STRING_TOO_SHORT
+                Case utlMsgBase.DatagenNew.StringTooSmallForField
                     Select Case glbError.ErrorField
                         Case menmFields.TransactionName
-                            glbError.SetError(AEERR_CODE.MELRAREN_MEMORIZED_TRANSACTION_NAME_BLANK, "", "", "")
+                            glbError.SetError(utlMsgBase.Transactions.ErDcMemNameRequired, "", "", "")
                     End Select
-                Case AEERR_CODE.MELRAREN_DUP_KEY
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                     If glbError.ErrorField = menmFields.Description Then
-                        glbError.SetError(AEERR_CODE.MELRAREN_MEMORIZED_TRANSACTION_DUPLICATE, "", "", "")
+                        glbError.SetError(utlMsgBase.Memorized.NameMustBeUnique, "", "", "")
                     End If
             End Select
             Return (False)

@@ -158,83 +158,83 @@ Class clsGXOldBankRecTransactionDetails
     Public Function IsValidForInsertUpdateGen() As Boolean
         'RowID US - GUID
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return (False)
         End If
 
         'OldTransactionDetailID US - GUID
         If Len(mstrOldTransactionDetailID) <> 0 And Len(mstrOldTransactionDetailID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.OldTransactionDetailID, "OldTransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.OldTransactionDetailID, "OldTransactionDetailID", "", "")
             Return (False)
         End If
 
         'OldTransactionID M - GUID - Field exists
         If Len(mstrOldTransactionID) <> 0 And Len(mstrOldTransactionID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.OldTransactionID, "OldTransactionID", "", "")
             Return (False)
         End If
         If mstrOldTransactionID = String.Empty Then
-            glbError.SetError(AEERR_CODE.MELRAREN_BLANK_LOCAL_FK, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.OldTransactionID, "OldTransactionID", "", "")
             Return (False)
         ElseIf GetOldTransaction() Is Nothing Then
-            glbError.SetError(AEERR_CODE.MELRAREN_INEXISTANT_KEY, menmFields.OldTransactionID, "OldTransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.OldTransactionID, "OldTransactionID", "", "")
             Return (False)
         End If
 
         'TransactionDetailType M - ST
         If Not mgrGXStatic.StExists(genmSStatic.TransactionDetailType, mstrTransactionDetailType) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_UNKNOWN_ST_VALUE, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
             Return (False)
         End If
 
         'AccountID M - GUID - Field exists
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_NOT_GUID, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
             Return (False)
         End If
         If mstrAccountID = String.Empty Then
-            glbError.SetError(AEERR_CODE.MELRAREN_BLANK_LOCAL_FK, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
             Return (False)
         Else
             'Special key verification : AccountID must be postable in accounts
             Dim objAccount As clsGXAccounts = GetAccount()
             If objAccount Is Nothing Then
-                glbError.SetError(AEERR_CODE.MELRAREN_INEXISTANT_KEY, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", "", "")
                 Return (False)
             ElseIf Not objAccount.IsPostable Then
-                glbError.SetError(AEERR_CODE.MELRAREN_ACCOUNT_POSTABLE, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
                 Return (False)
             End If
         End If
 
         'Description CR - Length
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_LONG, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return (False)
         End If
         If Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(AEERR_CODE.MELRAREN_STRING_TOO_SHORT, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return (False)
         End If
 
         'Amount Op - Min - Max - Decimals
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DECIMAL_DOMAIN_OVERFLOW, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
         ElseIf Not CheckDecimals(mdecAmount, 2) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DECIMAL_PRECISION_OVERFLOW, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
         End If
 
         'Column M - ST
         If Not mgrGXStatic.StExists(genmSStatic.Column, mstrColumn) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_UNKNOWN_ST_VALUE, menmFields.Column, "Column", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.Column, "Column", "", "")
             Return (False)
         End If
 
         'ItemClearedOnBankRec M - ST
         If Not mgrGXStatic.StExists(genmSStatic.BankRecCleared, mstrItemClearedOnBankRec) Then
-            glbError.SetError(AEERR_CODE.MELRAREN_UNKNOWN_ST_VALUE, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
             Return (False)
         End If
 
@@ -249,7 +249,7 @@ Class clsGXOldBankRecTransactionDetails
     Protected Function IsValidForDeleteGen() As Boolean
         ' Deletion only requires the detail ID to exist; no other field is checked.
         If prvGXOldBankRecTransactionDetails.Exists(mstrOldTransactionDetailID) = False Then
-            glbError.SetError(AEERR_CODE.MELRAREN_DELETE_NOT_EXISTING, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return (False)
         End If
 

@@ -462,13 +462,13 @@ Friend Class clsGXPayCheques
 
         'Check RowID.
         If Len(mstrRowID) <> 0 And Not Len(mstrRowID) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.RowID, "RowID", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         'Check PayChequeID.
         If Len(mstrPayChequeID) <> 0 And Not Len(mstrPayChequeID) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.PayChequeID, "PayChequeID", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.PayChequeID, "PayChequeID", "", "")
             Return False
         End If
 
@@ -476,63 +476,63 @@ Friend Class clsGXPayCheques
 
         'Check PayPeriodEndDate.
         If mdtmPayPeriodEndDate < #1/1/1900# Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDateSpec), menmFields.PayPeriodEndDate, "PayPeriodEndDate", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DateTooLow), menmFields.PayPeriodEndDate, "PayPeriodEndDate", "", "")
             Return False
         End If
 
         'Check ChequeDate.
         If mdtmChequeDate < #1/1/1900# Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDateSpec), menmFields.ChequeDate, "ChequeDate", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DateTooLow), menmFields.ChequeDate, "ChequeDate", "", "")
             Return False
         End If
 
         'Check ChequeType.
         If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PayChequeType, mstrChequeType) = False Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueNotFound), menmFields.ChequeType, "ChequeType", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NotWithinEnumLimits), menmFields.ChequeType, "ChequeType", "", "")
             Return False
         End If
 
         'Check EmployeeID.
         If Len(mstrEmployeeID) <> 0 And Not Len(mstrEmployeeID) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.EmployeeID, "EmployeeID", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.EmployeeID, "EmployeeID", "", "")
             Return False
         End If
 
         ' EmployeeID is required. Once the length check passes, a blank value is rejected
         ' outright, and a non-blank value must load through GetEmployee.
         If CStr(mstrEmployeeID) = "" Then
-            Call glbError.SetError(glbError.enmCode.eFieldBlankOnlyAllowedFor, menmFields.EmployeeID, "EmployeeID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.EmployeeID, "EmployeeID", "", "")
             Return False
         ElseIf Me.GetEmployee Is Nothing Then
             'Check if parent object exists.
-            Call glbError.SetError(glbError.enmCode.eParentNotFound, menmFields.EmployeeID, "EmployeeID", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.EmployeeID, "EmployeeID", "", "")
             Return False
         End If
 
         'Check ChequeNumber.
         If Len(mstrChequeNumber) > mcintChequeNumberMaxLength Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthDBSpec), menmFields.ChequeNumber, "ChequeNumber", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.StringTooLargeForField), menmFields.ChequeNumber, "ChequeNumber", "", "")
             Return False
         ElseIf Len(mstrChequeNumber) < 0 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthDBSpecNeg), menmFields.ChequeNumber, "ChequeNumber", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.StringTooSmallForField), menmFields.ChequeNumber, "ChequeNumber", "", "")
             Return False
         End If
 
         'Check NetAmount.
         If mdecNetAmount < mcdecNetAmountMinValue Or mdecNetAmount > mcdecNetAmountMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.NetAmount, "NetAmount", mcdecNetAmountMinValue.ToString(), mcdecNetAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.NetAmount, "NetAmount", mcdecNetAmountMinValue.ToString(), mcdecNetAmountMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecNetAmount, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.NetAmount, "NetAmount", mcdecNetAmountMinValue.ToString(), mcdecNetAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.NetAmount, "NetAmount", mcdecNetAmountMinValue.ToString(), mcdecNetAmountMaxValue.ToString())
             Return False
         End If
 
         'Check GrossAmount.
         If mdecGrossAmount < mcdecGrossAmountMinValue Or mdecGrossAmount > mcdecGrossAmountMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.GrossAmount, "GrossAmount", mcdecGrossAmountMinValue.ToString(), mcdecGrossAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.GrossAmount, "GrossAmount", mcdecGrossAmountMinValue.ToString(), mcdecGrossAmountMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecGrossAmount, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.GrossAmount, "GrossAmount", mcdecGrossAmountMinValue.ToString(), mcdecGrossAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.GrossAmount, "GrossAmount", mcdecGrossAmountMinValue.ToString(), mcdecGrossAmountMaxValue.ToString())
             Return False
         End If
 
@@ -540,7 +540,7 @@ Friend Class clsGXPayCheques
 
         'Check TransactionID.
         If Len(mstrTransactionID) <> 0 And Not Len(mstrTransactionID) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.TransactionID, "TransactionID", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.TransactionID, "TransactionID", "", "")
             Return False
         End If
 
@@ -550,14 +550,14 @@ Friend Class clsGXPayCheques
             'Only check if parent object exists when field is not empty.
             If Me.GetTransaction Is Nothing Then
                 'Check if parent object exists.
-                Call glbError.SetError(glbError.enmCode.eParentNotFound, menmFields.TransactionID, "TransactionID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionID, "TransactionID", "", "")
                 Return False
             End If
         End If
 
         'Check PayChequeIDBeingReversed.
         If Len(mstrPayChequeIDBeingReversed) <> 0 And Not Len(mstrPayChequeIDBeingReversed) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.PayChequeIDBeingReversed, "PayChequeIDBeingReversed", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.PayChequeIDBeingReversed, "PayChequeIDBeingReversed", "", "")
             Return False
         End If
 
@@ -567,14 +567,14 @@ Friend Class clsGXPayCheques
             'Only check if parent object exists when field is not empty.
             If Me.GetPayChequeBeingReversed Is Nothing Then
                 'Check if parent object exists.
-                Call glbError.SetError(glbError.enmCode.eParentNotFound, menmFields.PayChequeIDBeingReversed, "PayChequeIDBeingReversed", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PayChequeIDBeingReversed, "PayChequeIDBeingReversed", "", "")
                 Return False
             End If
         End If
 
         'Check WCBPayrollRemittanceID.
         If Len(mstrWCBPayrollRemittanceID) <> 0 And Not Len(mstrWCBPayrollRemittanceID) = 36 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthSpec), menmFields.WCBPayrollRemittanceID, "WCBPayrollRemittanceID", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.GuidValueInvalid), menmFields.WCBPayrollRemittanceID, "WCBPayrollRemittanceID", "", "")
             Return False
         End If
 
@@ -582,7 +582,7 @@ Friend Class clsGXPayCheques
             'Only check if parent object exists when field is not empty.
             If Me.GetWCBPayrollRemittance Is Nothing Then
                 'Check if parent object exists.
-                Call glbError.SetError(glbError.enmCode.eParentNotFound, menmFields.WCBPayrollRemittanceID, "WCBPayrollRemittanceID", "", "")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.WCBPayrollRemittanceID, "WCBPayrollRemittanceID", "", "")
                 Return False
             End If
         End If
@@ -591,32 +591,32 @@ Friend Class clsGXPayCheques
         If CStr(mstrWCBTaxTable) <> "" Then
             'Validate StaticData exists only if field is not blank.
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrWCBTaxTable) = False Then
-                Call glbError.SetError(CInt(glbError.enmCode.eFieldValueNotFound), menmFields.WCBTaxTable, "WCBTaxTable", "", "")
+                Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NotWithinEnumLimits), menmFields.WCBTaxTable, "WCBTaxTable", "", "")
                 Return False
             End If
         End If
 
         'Check WCBEligibleWages.
         If mdecWCBEligibleWages < mcdecWCBEligibleWagesMinValue Or mdecWCBEligibleWages > mcdecWCBEligibleWagesMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.WCBEligibleWages, "WCBEligibleWages", mcdecWCBEligibleWagesMinValue.ToString(), mcdecWCBEligibleWagesMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.WCBEligibleWages, "WCBEligibleWages", mcdecWCBEligibleWagesMinValue.ToString(), mcdecWCBEligibleWagesMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecWCBEligibleWages, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.WCBEligibleWages, "WCBEligibleWages", mcdecWCBEligibleWagesMinValue.ToString(), mcdecWCBEligibleWagesMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.WCBEligibleWages, "WCBEligibleWages", mcdecWCBEligibleWagesMinValue.ToString(), mcdecWCBEligibleWagesMaxValue.ToString())
             Return False
         End If
 
         'Check WCBRate.
         If mdecWCBRate < mcdecWCBRateMinValue Or mdecWCBRate > mcdecWCBRateMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.WCBRate, "WCBRate", mcdecWCBRateMinValue.ToString(), mcdecWCBRateMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.WCBRate, "WCBRate", mcdecWCBRateMinValue.ToString(), mcdecWCBRateMaxValue.ToString())
             Return False
         End If
 
         'Check WCBAmount.
         If mdecWCBAmount < mcdecWCBAmountMinValue Or mdecWCBAmount > mcdecWCBAmountMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.WCBAmount, "WCBAmount", mcdecWCBAmountMinValue.ToString(), mcdecWCBAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.WCBAmount, "WCBAmount", mcdecWCBAmountMinValue.ToString(), mcdecWCBAmountMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecWCBAmount, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.WCBAmount, "WCBAmount", mcdecWCBAmountMinValue.ToString(), mcdecWCBAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.WCBAmount, "WCBAmount", mcdecWCBAmountMinValue.ToString(), mcdecWCBAmountMaxValue.ToString())
             Return False
         End If
 
@@ -626,41 +626,41 @@ Friend Class clsGXPayCheques
         If CStr(mstrHSFTaxTable) <> "" Then
             'Validate StaticData exists only if field is not blank.
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrHSFTaxTable) = False Then
-                Call glbError.SetError(CInt(glbError.enmCode.eFieldValueNotFound), menmFields.HSFTaxTable, "HSFTaxTable", "", "")
+                Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NotWithinEnumLimits), menmFields.HSFTaxTable, "HSFTaxTable", "", "")
                 Return False
             End If
         End If
 
         'Check HSFEligibleWages.
         If mdecHSFEligibleWages < mcdecHSFEligibleWagesMinValue Or mdecHSFEligibleWages > mcdecHSFEligibleWagesMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.HSFEligibleWages, "HSFEligibleWages", mcdecHSFEligibleWagesMinValue.ToString(), mcdecHSFEligibleWagesMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.HSFEligibleWages, "HSFEligibleWages", mcdecHSFEligibleWagesMinValue.ToString(), mcdecHSFEligibleWagesMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecHSFEligibleWages, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.HSFEligibleWages, "HSFEligibleWages", mcdecHSFEligibleWagesMinValue.ToString(), mcdecHSFEligibleWagesMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.HSFEligibleWages, "HSFEligibleWages", mcdecHSFEligibleWagesMinValue.ToString(), mcdecHSFEligibleWagesMaxValue.ToString())
             Return False
         End If
 
         'Check HSFRate.
         If mdecHSFRate < mcdecHSFRateMinValue Or mdecHSFRate > mcdecHSFRateMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.HSFRate, "HSFRate", mcdecHSFRateMinValue.ToString(), mcdecHSFRateMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.HSFRate, "HSFRate", mcdecHSFRateMinValue.ToString(), mcdecHSFRateMaxValue.ToString())
             Return False
         End If
 
         'Check HSFAmount.
         If mdecHSFAmount < mcdecHSFAmountMinValue Or mdecHSFAmount > mcdecHSFAmountMaxValue Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldValueSpec), menmFields.HSFAmount, "HSFAmount", mcdecHSFAmountMinValue.ToString(), mcdecHSFAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), menmFields.HSFAmount, "HSFAmount", mcdecHSFAmountMinValue.ToString(), mcdecHSFAmountMaxValue.ToString())
             Return False
         ElseIf Not CheckDecimals(mdecHSFAmount, 2) Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldDecimalSpec), menmFields.HSFAmount, "HSFAmount", mcdecHSFAmountMinValue.ToString(), mcdecHSFAmountMaxValue.ToString())
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), menmFields.HSFAmount, "HSFAmount", mcdecHSFAmountMinValue.ToString(), mcdecHSFAmountMaxValue.ToString())
             Return False
         End If
 
         'Check Memo.
         If Len(mstrMemo) > mcintMemoMaxLength Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthDBSpec), menmFields.Memo, "Memo", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.StringTooLargeForField), menmFields.Memo, "Memo", "", "")
             Return False
         ElseIf Len(mstrMemo) < 0 Then
-            Call glbError.SetError(CInt(glbError.enmCode.eFieldLengthDBSpecNeg), menmFields.Memo, "Memo", "", "")
+            Call glbError.SetError(CInt(utlMsgBase.DatagenNew.StringTooSmallForField), menmFields.Memo, "Memo", "", "")
             Return False
         End If
 
@@ -669,7 +669,7 @@ Friend Class clsGXPayCheques
             objPayCheque = prvGXPayCheques.GetByTransactionID(mstrTransactionID)
             If objPayCheque IsNot Nothing Then
                 If CStr(objPayCheque.RowID) <> CStr(mstrRowID) Then
-                    Call glbError.SetError(glbError.enmCode.eRelationAlreadyExists, menmFields.TransactionID, "TransactionID", "", "")
+                    Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.TransactionID, "TransactionID", "", "")
                     Return False
                 End If
             End If
@@ -688,17 +688,17 @@ Friend Class clsGXPayCheques
 
         'Check if pay cheque still exists.
         If prvGXPayCheques.Exists(mstrPayChequeID) = False Then
-            Call glbError.SetError(glbError.enmCode.eObjectNotFound, "", "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         'Check if pay cheque is still referenced by children.
         If prvGXPayCheques.CountByPayChequeIDBeingReversed(mstrPayChequeID) > 0 Then
-            Call glbError.SetError(glbError.enmCode.eRelationChildExists, CInt(menmFields.PayChequeID), mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayCheques), "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, CInt(menmFields.PayChequeID), mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayCheques), "", "")
             Return False
         End If
         If prvGXPayChequeDetails.CountByPayChequeID(mstrPayChequeID) > 0 Then
-            Call glbError.SetError(glbError.enmCode.eRelationChildExists, CInt(menmFields.PayChequeID), mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails), "", "")
+            Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, CInt(menmFields.PayChequeID), mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails), "", "")
             Return False
         End If
 

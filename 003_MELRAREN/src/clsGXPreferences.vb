@@ -935,44 +935,44 @@ Friend Class clsGXPreferences
         'insure valid length of rowid
 
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         'insure valid length of preferenceid
 
         If Len(mstrPreferenceID) <> 0 And Len(mstrPreferenceID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.PreferenceID, "PreferenceID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PreferenceID, "PreferenceID", "", "")
             Return False
         End If
 
         'insure password is valid length
         If Len(mstrPassword) > mcintPasswordMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.Password, "Password", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Password, "Password", "", "")
             Return False
         End If
 
         If Len(mstrPassword) < mcintPasswordMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.Password, "Password", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Password, "Password", "", "")
             Return False
         End If
 
         'insure BackupReminderDays is within min/max range
 
         If mintBackupReminderDays < mcintBackupReminderDaysMinValue Or mintBackupReminderDays > mcintBackupReminderDaysMaxValue Then
-            glbError.SetError(menmError.OutOfRange, menmFields.BackupReminderDays, "BackupReminderDays", mcintBackupReminderDaysMinValue.ToString, mcintBackupReminderDaysMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.BackupReminderDays, "BackupReminderDays", mcintBackupReminderDaysMinValue.ToString, mcintBackupReminderDaysMaxValue.ToString)
             Return False
         End If
 
         'insure defaultdate exists
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.DefaultDate, mintDefaultDate) Then
-            glbError.SetError(menmError.InvalidCode, menmFields.DefaultDate, "DefaultDate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.DefaultDate, "DefaultDate", "", "")
             Return False
         End If
 
         'insure agristabilityprovince exists
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrAgriStabilityProvince) Then
-            glbError.SetError(menmError.InvalidCode, menmFields.AgriStabilityProvince, "AgriStabilityProvince", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.AgriStabilityProvince, "AgriStabilityProvince", "", "")
             Return False
         End If
 
@@ -986,7 +986,7 @@ Friend Class clsGXPreferences
         'insure chequingaccountid is postable chartered account
 
         If Len(mstrChequingAccountID) <> 0 And Len(mstrChequingAccountID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
             Return False
         End If
 
@@ -995,7 +995,7 @@ Friend Class clsGXPreferences
         ' DoesNotExist instead of CantBeNull. It also catches a field left as Nothing by the full
         ' constructor, because Nothing = String.Empty is True for VB strings.
         If mstrChequingAccountID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
             Return False
         End If
 
@@ -1004,7 +1004,7 @@ Friend Class clsGXPreferences
         ' with that key was found.
         Dim objChequingAccount As clsGXAccounts = Me.GetChequingAccount
         If objChequingAccount Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
             Return False
         End If
 
@@ -1013,14 +1013,14 @@ Friend Class clsGXPreferences
         ' CantBeOtherEntryType. Any substring of "BR" passes, including "BR" itself, so this is
         ' not an exact one-letter match.
         If InStr("BR", objChequingAccount.TypeCode) = 0 Then
-            glbError.SetError(menmError.CantBeOtherEntryType, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
             Return False
         End If
 
         ' A summary account is refused even when its type is right. The type test runs first, so
         ' an account that is both the wrong type and a summary reports CantBeOtherEntryType.
         If objChequingAccount.IsPostable = False Then
-            glbError.SetError(menmError.RecordIsSummary, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.ChequingAccountID, "ChequingAccountID", "", "")
             Return False
         End If
 
@@ -1034,17 +1034,17 @@ Friend Class clsGXPreferences
         If Len(mstrGSTReceivableContactID) <> 0 And Len(mstrGSTReceivableContactID) <> 36 Then
             ' The contacts follow the same order as the chequing account: length, then not empty,
             ' then existence. Contacts have no type or postable test.
-            glbError.SetError(menmError.InvalidLength, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
             Return False
         End If
 
         If mstrGSTReceivableContactID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
             Return False
         End If
 
         If Me.GetGSTReceivableContact Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.GSTReceivableContactID, "GSTReceivableContactID", "", "")
             Return False
         End If
 
@@ -1056,17 +1056,17 @@ Friend Class clsGXPreferences
         'insure gstpayablecontactid exists
 
         If Len(mstrGSTPayableContactID) <> 0 And Len(mstrGSTPayableContactID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
             Return False
         End If
 
         If mstrGSTPayableContactID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
             Return False
         End If
 
         If Me.GetGSTPayableContact Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.GSTPayableContactID, "GSTPayableContactID", "", "")
             Return False
         End If
 
@@ -1078,17 +1078,17 @@ Friend Class clsGXPreferences
         'insure pstreceivablecontactid exists
 
         If Len(mstrPSTReceivableContactID) <> 0 And Len(mstrPSTReceivableContactID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
             Return False
         End If
 
         If mstrPSTReceivableContactID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
             Return False
         End If
 
         If Me.GetPSTReceivableContact Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSTReceivableContactID, "PSTReceivableContactID", "", "")
             Return False
         End If
 
@@ -1099,17 +1099,17 @@ Friend Class clsGXPreferences
         'insure pstpayablecontactid exists
 
         If Len(mstrPSTPayableContactID) <> 0 And Len(mstrPSTPayableContactID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
             Return False
         End If
 
         If mstrPSTPayableContactID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
             Return False
         End If
 
         If Me.GetPSTPayableContact Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSTPayableContactID, "PSTPayableContactID", "", "")
             Return False
         End If
 
@@ -1120,19 +1120,19 @@ Friend Class clsGXPreferences
         'insure poscashcontactid exists
 
         If Len(mstrPOSCashContactID) <> 0 And Len(mstrPOSCashContactID) <> 36 Then
-            glbError.SetError(menmError.InvalidLength, menmFields.POSCashContactID, "POSCashContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.POSCashContactID, "POSCashContactID", "", "")
             Return False
         End If
 
         If mstrPOSCashContactID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.POSCashContactID, "POSCashContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.POSCashContactID, "POSCashContactID", "", "")
             Return False
         End If
 
         ' The POS cash contact is required just like the tax contacts; an empty ID fails with
         ' CantBeNull before any lookup.
         If Me.GetPOSCashContact Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.POSCashContactID, "POSCashContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.POSCashContactID, "POSCashContactID", "", "")
             Return False
         End If
 
@@ -1147,18 +1147,18 @@ Friend Class clsGXPreferences
         If Len(mstrPOSBankAccountID) <> 0 And Len(mstrPOSBankAccountID) <> 36 Then
             ' The POS bank account gets the full account rule set: key length, not empty, exists,
             ' type code within "BR", and postable.
-            glbError.SetError(menmError.InvalidLength, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
             Return False
         End If
 
         If mstrPOSBankAccountID = String.Empty Then
-            glbError.SetError(menmError.CantBeNull, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
             Return False
         End If
 
         Dim objPOSBankAccount As clsGXAccounts = Me.GetPOSBankAccount
         If objPOSBankAccount Is Nothing Then
-            glbError.SetError(menmError.DoesNotExist, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
             Return False
         End If
 
@@ -1166,12 +1166,12 @@ Friend Class clsGXPreferences
         ' the code does not occur inside "BR", so "B" and "R" pass and any other single letter
         ' fails.
         If InStr("BR", objPOSBankAccount.TypeCode) = 0 Then
-            glbError.SetError(menmError.CantBeOtherEntryType, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
             Return False
         End If
 
         If objPOSBankAccount.IsPostable = False Then
-            glbError.SetError(menmError.RecordIsSummary, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.POSBankAccountID, "POSBankAccountID", "", "")
             Return False
         End If
 
@@ -1181,7 +1181,7 @@ Friend Class clsGXPreferences
         If mintInvoiceCopiesToPrint < mcintInvoiceCopiesToPrintMinValue Or mintInvoiceCopiesToPrint > mcintInvoiceCopiesToPrintMaxValue Then
             ' Zero copies is accepted. The upper limit of 99999999 is well inside the Integer
             ' range, so this comparison cannot overflow.
-            glbError.SetError(menmError.OutOfRange, menmFields.InvoiceCopiesToPrint, "InvoiceCopiesToPrint", mcintInvoiceCopiesToPrintMinValue.ToString, mcintInvoiceCopiesToPrintMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.InvoiceCopiesToPrint, "InvoiceCopiesToPrint", mcintInvoiceCopiesToPrintMinValue.ToString, mcintInvoiceCopiesToPrintMaxValue.ToString)
             Return False
         End If
 
@@ -1189,36 +1189,36 @@ Friend Class clsGXPreferences
 
         If mintNextInvoiceNumber < mcintNextInvoiceNumberMinValue Or mintNextInvoiceNumber > mcintNextInvoiceNumberMaxValue Then
             ' The range is 0 to 99999999 inclusive, so a negative number fails with OutOfRange.
-            glbError.SetError(menmError.OutOfRange, menmFields.NextInvoiceNumber, "NextInvoiceNumber", mcintNextInvoiceNumberMinValue.ToString, mcintNextInvoiceNumberMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.NextInvoiceNumber, "NextInvoiceNumber", mcintNextInvoiceNumberMinValue.ToString, mcintNextInvoiceNumberMaxValue.ToString)
             Return False
         End If
 
         'insure InvoicePrinterName is valid length
         If Len(mstrInvoicePrinterName) > mcintInvoicePrinterNameMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.InvoicePrinterName, "InvoicePrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.InvoicePrinterName, "InvoicePrinterName", "", "")
             Return False
         End If
 
         If Len(mstrInvoicePrinterName) < mcintInvoicePrinterNameMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.InvoicePrinterName, "InvoicePrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.InvoicePrinterName, "InvoicePrinterName", "", "")
             Return False
         End If
 
         'insure StatementCopiesToPrint is within min/max range
 
         If mintStatementCopiesToPrint < mcintStatementCopiesToPrintMinValue Or mintStatementCopiesToPrint > mcintStatementCopiesToPrintMaxValue Then
-            glbError.SetError(menmError.OutOfRange, menmFields.StatementCopiesToPrint, "StatementCopiesToPrint", mcintStatementCopiesToPrintMinValue.ToString, mcintStatementCopiesToPrintMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.StatementCopiesToPrint, "StatementCopiesToPrint", mcintStatementCopiesToPrintMinValue.ToString, mcintStatementCopiesToPrintMaxValue.ToString)
             Return False
         End If
 
         'insure StatementPrinterName is valid length
         If Len(mstrStatementPrinterName) > mcintStatementPrinterNameMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.StatementPrinterName, "StatementPrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.StatementPrinterName, "StatementPrinterName", "", "")
             Return False
         End If
 
         If Len(mstrStatementPrinterName) < mcintStatementPrinterNameMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.StatementPrinterName, "StatementPrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.StatementPrinterName, "StatementPrinterName", "", "")
             Return False
         End If
 
@@ -1226,29 +1226,29 @@ Friend Class clsGXPreferences
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.StatementFormat, mstrStatementFormat) Then
             ' The statement format must be a code in the StatementFormat static list. After New()
             ' the field is Nothing until it is set.
-            glbError.SetError(menmError.InvalidCode, menmFields.StatementFormat, "StatementFormat", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.StatementFormat, "StatementFormat", "", "")
             Return False
         End If
 
         'insure StatementMessage is valid length
         If Len(mstrStatementMessage) > mcintStatementMessageMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.StatementMessage, "StatementMessage", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.StatementMessage, "StatementMessage", "", "")
             Return False
         End If
 
         If Len(mstrStatementMessage) < mcintStatementMessageMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.StatementMessage, "StatementMessage", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.StatementMessage, "StatementMessage", "", "")
             Return False
         End If
 
         'insure ChequePrinterName is valid length
         If Len(mstrChequePrinterName) > mcintChequePrinterNameMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.ChequePrinterName, "ChequePrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ChequePrinterName, "ChequePrinterName", "", "")
             Return False
         End If
 
         If Len(mstrChequePrinterName) < mcintChequePrinterNameMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.ChequePrinterName, "ChequePrinterName", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ChequePrinterName, "ChequePrinterName", "", "")
             Return False
         End If
 
@@ -1256,48 +1256,48 @@ Friend Class clsGXPreferences
         If Len(mstrChequeTemplateID) <> 0 And Len(mstrChequeTemplateID) <> 36 Then
             ' The template key follows the same length rule as the other keys: empty, or exactly
             ' 36 characters.
-            glbError.SetError(menmError.InvalidLength, menmFields.ChequeTemplateID, "ChequeTemplateID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ChequeTemplateID, "ChequeTemplateID", "", "")
             Return False
         End If
 
         'insure chequetemplateid is valid if not NULL
         If mstrChequeTemplateID <> String.Empty Then
             If Me.GetChequeTemplate Is Nothing Then
-                glbError.SetError(menmError.DoesNotExist, menmFields.ChequeTemplateID, "ChequeTemplateID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ChequeTemplateID, "ChequeTemplateID", "", "")
                 Return False
             End If
         End If
 
         'insure ImagesFolder is valid length
         If Len(mstrImagesFolder) > mcintImagesFolderMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.ImagesFolder, "ImagesFolder", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.ImagesFolder, "ImagesFolder", "", "")
             Return False
         End If
 
         If Len(mstrImagesFolder) < mcintImagesFolderMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.ImagesFolder, "ImagesFolder", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.ImagesFolder, "ImagesFolder", "", "")
             Return False
         End If
 
         'insure AppUserID is valid length
         If Len(mstrAppUserID) > mcintAppUserIDMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.AppUserID, "AppUserID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.AppUserID, "AppUserID", "", "")
             Return False
         End If
 
         If Len(mstrAppUserID) < mcintAppUserIDMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.AppUserID, "AppUserID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.AppUserID, "AppUserID", "", "")
             Return False
         End If
 
         'insure AppPassword is valid length
         If Len(mstrAppPassword) > mcintAppPasswordMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.AppPassword, "AppPassword", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.AppPassword, "AppPassword", "", "")
             Return False
         End If
 
         If Len(mstrAppPassword) < mcintAppPasswordMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.AppPassword, "AppPassword", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.AppPassword, "AppPassword", "", "")
             Return False
         End If
 
@@ -1305,13 +1305,13 @@ Friend Class clsGXPreferences
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.FairMarketValueView, mintFairMarketValueView) Then
             ' The fair market value view is an integer code that must be present in its static
             ' list.
-            glbError.SetError(menmError.InvalidCode, menmFields.FairMarketValueView, "FairMarketValueView", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.FairMarketValueView, "FairMarketValueView", "", "")
             Return False
         End If
 
         'insure invoicetemplate exists
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.InvoiceTemplate, mintInvoiceTemplate) Then
-            glbError.SetError(menmError.InvalidCode, menmFields.InvoiceTemplate, "InvoiceTemplate", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.InvoiceTemplate, "InvoiceTemplate", "", "")
             Return False
         End If
 
@@ -1320,49 +1320,49 @@ Friend Class clsGXPreferences
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.InvoiceDateFormat, mstrInvoiceDateFormat) Then
             ' The invoice date format must be a listed code. It is not checked as a date pattern
             ' here.
-            glbError.SetError(menmError.InvalidCode, menmFields.InvoiceDateFormat, "InvoiceDateFormat", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.InvoiceDateFormat, "InvoiceDateFormat", "", "")
             Return False
         End If
 
         'insure InvoiceFont is valid length
         If Len(mstrInvoiceFont) > mcintInvoiceFontMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.InvoiceFont, "InvoiceFont", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.InvoiceFont, "InvoiceFont", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceFont) < mcintInvoiceFontMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.InvoiceFont, "InvoiceFont", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.InvoiceFont, "InvoiceFont", "", "")
             Return False
         End If
 
 
         If Len(mstrInvoiceGreeting) > mcintInvoiceGreetingMaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.InvoiceGreeting, "InvoiceGreeting", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.InvoiceGreeting, "InvoiceGreeting", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceGreeting) < mcintInvoiceGreetingMinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.InvoiceGreeting, "InvoiceGreeting", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.InvoiceGreeting, "InvoiceGreeting", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceTerms1) > mcintInvoiceTerms1MaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.InvoiceTerms1, "InvoiceTerms1", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.InvoiceTerms1, "InvoiceTerms1", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceTerms1) < mcintInvoiceTerms1MinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.InvoiceTerms1, "InvoiceTerms1", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.InvoiceTerms1, "InvoiceTerms1", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceTerms2) > mcintInvoiceTerms2MaxLength Then
-            glbError.SetError(menmError.TooLong, menmFields.InvoiceTerms2, "InvoiceTerms2", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.InvoiceTerms2, "InvoiceTerms2", "", "")
             Return False
         End If
 
         If Len(mstrInvoiceTerms2) < mcintInvoiceTerms2MinLength Then
-            glbError.SetError(menmError.TooShort, menmFields.InvoiceTerms2, "InvoiceTerms2", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.InvoiceTerms2, "InvoiceTerms2", "", "")
             Return False
         End If
 
@@ -1375,7 +1375,7 @@ Friend Class clsGXPreferences
 
         'insure record exists
         If prvGXPreferences.Exists(mstrPreferenceID) = False Then
-            glbError.SetError(menmError.MissingFromDatabase, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

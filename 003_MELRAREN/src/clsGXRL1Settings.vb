@@ -235,143 +235,143 @@ Friend Class clsGXRL1Settings
         ' This code validates each property against the database field.
         ' Verify RowID
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXRL1Settings.menmFields.RowID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXRL1Settings.menmFields.RowID,
              "RowID", "", "")
 
             Return False
         End If
         ' Verify RL1SettingID
         If Len(mstrRL1SettingID) <> 0 And Len(mstrRL1SettingID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXRL1Settings.menmFields.RL1SettingID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXRL1Settings.menmFields.RL1SettingID,
              "RL1SettingID", "", "")
 
             Return False
         End If
         ' Verify TransmitterNumber
         If Len(mstrTransmitterNumber) > 8 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.TransmitterNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.TransmitterNumber,
              "TransmitterNumber", "", "")
 
             Return False
         ElseIf Len(mstrTransmitterNumber) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.TransmitterNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.TransmitterNumber,
              "TransmitterNumber", "", "")
 
             Return False
         End If
         ' Verify ContactName
         If Len(mstrContactName) > mcintContactNameMaxLength Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.ContactName,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.ContactName,
              "ContactName", "", "")
 
             Return False
         ElseIf Len(mstrContactName) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.ContactName,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.ContactName,
              "ContactName", "", "")
 
             Return False
         End If
         ' Verify ContactAreaCode
         If Len(mstrContactAreaCode) > 3 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.ContactAreaCode,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.ContactAreaCode,
              "ContactAreaCode", "", "")
 
             Return False
         ElseIf Len(mstrContactAreaCode) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.ContactAreaCode,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.ContactAreaCode,
              "ContactAreaCode", "", "")
 
             Return False
         End If
         ' Verify ContactTelephoneNumber
         If Len(mstrContactTelephoneNumber) > 8 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.ContactTelephoneNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.ContactTelephoneNumber,
              "ContactTelephoneNumber", "", "")
 
             Return False
         ElseIf Len(mstrContactTelephoneNumber) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.ContactTelephoneNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.ContactTelephoneNumber,
              "ContactTelephoneNumber", "", "")
 
             Return False
         End If
         ' Verify ContactExtensionNumber
         If Len(mstrContactExtensionNumber) > 5 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.ContactExtensionNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.ContactExtensionNumber,
              "ContactExtensionNumber", "", "")
 
             Return False
         ElseIf Len(mstrContactExtensionNumber) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.ContactExtensionNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.ContactExtensionNumber,
              "ContactExtensionNumber", "", "")
 
             Return False
         End If
         ' Verify ContactEmailAddress
         If Len(mstrContactEmailAddress) > mcintContactEmailAddressMaxLength Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.ContactEmailAddress,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.ContactEmailAddress,
              "ContactEmailAddress", "", "")
 
             Return False
         ElseIf Len(mstrContactEmailAddress) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.ContactEmailAddress,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.ContactEmailAddress,
              "ContactEmailAddress", "", "")
 
             Return False
         End If
         ' Verify CurrentRL1Number
         If Len(mstrCurrentRL1Number) > 9 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.CurrentRL1Number,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.CurrentRL1Number,
              "CurrentRL1Number", "", "")
 
             Return False
         ElseIf Len(mstrCurrentRL1Number) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.CurrentRL1Number,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.CurrentRL1Number,
              "CurrentRL1Number", "", "")
 
             Return False
         End If
         ' Verify CurrentRL1NumberXML
         If mintCurrentRL1NumberXML < mcintCurrentRL1NumberXMLMinValue Or mintCurrentRL1NumberXML > mcintCurrentRL1NumberXMLMaxValue Then
-            glbError.SetError(mgrDbCommon.menmErrors.ValueOutOfRange, clsGXRL1Settings.menmFields.CurrentRL1NumberXML,
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXRL1Settings.menmFields.CurrentRL1NumberXML,
              "CurrentRL1NumberXML", mcintCurrentRL1NumberXMLMinValue.ToString, mcintCurrentRL1NumberXMLMaxValue.ToString)
 
             Return False
         End If
         ' Verify CurrentFileNumber
         If mintCurrentFileNumber < mcintCurrentFileNumberMinValue Or mintCurrentFileNumber > mcintCurrentFileNumberMaxValue Then
-            glbError.SetError(mgrDbCommon.menmErrors.ValueOutOfRange, clsGXRL1Settings.menmFields.CurrentFileNumber,
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXRL1Settings.menmFields.CurrentFileNumber,
              "CurrentFileNumber", mcintCurrentFileNumberMinValue.ToString, mcintCurrentFileNumberMaxValue.ToString)
 
             Return False
         End If
         ' Verify TypeOfTransmitter
         If Len(mstrTypeOfTransmitter) > 1 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooLong, clsGXRL1Settings.menmFields.TypeOfTransmitter,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXRL1Settings.menmFields.TypeOfTransmitter,
              "TypeOfTransmitter", "", "")
 
             Return False
         ElseIf Len(mstrTypeOfTransmitter) < 0 Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooShort, clsGXRL1Settings.menmFields.TypeOfTransmitter,
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXRL1Settings.menmFields.TypeOfTransmitter,
              "TypeOfTransmitter", "", "")
 
             Return False
         End If
         ' Verify NAICSCode
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.NAICSCode, mstrNAICSCode) Then
-            glbError.SetError(mgrDbCommon.menmErrors.RelatedItemExists, clsGXRL1Settings.menmFields.NAICSCode,
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXRL1Settings.menmFields.NAICSCode,
              "NAICSCode", "", "")
 
             Return False
         End If
         ' Verify Section5Renumeration
         If mdecSection5Renumeration < mcdecSection5RenumerationMinValue Or mdecSection5Renumeration > mcdecSection5RenumerationMaxValue Then
-            glbError.SetError(mgrDbCommon.menmErrors.ValueOutOfRange, clsGXRL1Settings.menmFields.Section5Renumeration,
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXRL1Settings.menmFields.Section5Renumeration,
              "Section5Renumeration", mcdecSection5RenumerationMinValue.ToString, mcdecSection5RenumerationMaxValue.ToString)
 
             Return False
         ElseIf Not utlCmn.CheckDecimals(mdecSection5Renumeration, 2) Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldTooManyDecimals, clsGXRL1Settings.menmFields.Section5Renumeration,
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, clsGXRL1Settings.menmFields.Section5Renumeration,
              "Section5Renumeration", mcdecSection5RenumerationMinValue.ToString, mcdecSection5RenumerationMaxValue.ToString)
 
             Return False
@@ -384,7 +384,7 @@ Friend Class clsGXRL1Settings
     Protected Function IsValidForDeleteGen() As Boolean
         ' Verify that the row exists
         If Not prvGXRL1Settings.Exists(mstrRL1SettingID) Then
-            glbError.SetError(mgrDbCommon.menmErrors.ItemDoesNotExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, "", "", "")
             Return False
         End If
         Return True
@@ -521,15 +521,15 @@ Friend Class clsGXRL1Settings
     ''' </summary>
     Private Function CheckRequired() As Boolean
         If ContactName = String.Empty Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldRequired, clsGXRL1Settings.menmFields.ContactName, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, clsGXRL1Settings.menmFields.ContactName, "", "", "")
             Return False
         End If
         If ContactAreaCode = String.Empty Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldRequired, clsGXRL1Settings.menmFields.ContactAreaCode, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, clsGXRL1Settings.menmFields.ContactAreaCode, "", "", "")
             Return False
         End If
         If ContactTelephoneNumber = String.Empty Then
-            glbError.SetError(mgrDbCommon.menmErrors.FieldRequired, clsGXRL1Settings.menmFields.ContactTelephoneNumber, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, clsGXRL1Settings.menmFields.ContactTelephoneNumber, "", "", "")
             Return False
         End If
         Return True

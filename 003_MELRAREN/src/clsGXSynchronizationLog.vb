@@ -93,26 +93,26 @@ Friend Class clsGXSynchronizationLog
         ' This code validates each property against the database field.
         ' Verify BatchID
         If Len(mstrBatchID) <> 0 And Len(mstrBatchID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationLog.menmFields.BatchID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationLog.menmFields.BatchID,
              "BatchID", "", "")
             Return False
         End If
         ' Verify RowID
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationLog.menmFields.RowID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationLog.menmFields.RowID,
              "RowID", "", "")
             Return False
         End If
         ' Verify DBTableID
         If Not [Enum].IsDefined(GetType(mgrDbCommon.genmTable), mintDBTableID) Then
-            glbError.SetError(mgrDbCommon.menmErrors.RelatedItemExists, clsGXSynchronizationLog.menmFields.DBTableID,
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXSynchronizationLog.menmFields.DBTableID,
              "DBTableID", "", "")
 
             Return False
         End If
         ' Verify TransactionType
         If Not mgrGXStatic.StExists(mgrGXStatic.genmIStatic.SyncTransactionType, mintTransactionType) Then
-            glbError.SetError(mgrDbCommon.menmErrors.RelatedItemExists, clsGXSynchronizationLog.menmFields.TransactionType,
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXSynchronizationLog.menmFields.TransactionType,
              "TransactionType", "", "")
 
             Return False
@@ -125,7 +125,7 @@ Friend Class clsGXSynchronizationLog
     Protected Function IsValidForDeleteGen() As Boolean
         ' Verify that the row exists
         If Not prvGXSynchronizationLog.Exists(mintSequenceID) Then
-            glbError.SetError(mgrDbCommon.menmErrors.ItemDoesNotExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, "", "", "")
             Return False
         End If
         Return True
@@ -211,26 +211,26 @@ Friend Class clsGXSynchronizationLog
                 Case mgrDbCommon.genmTable.Accounts
                     strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Accounts, "", "", "")
                 Case mgrDbCommon.genmTable.AgriStabilityCommodities
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryDeleted, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.CapitalAssets
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetDeleted, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.CCASchedule
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
                     End If
                 ' Shares the CCA schedule labels with CCASchedule.
                 Case mgrDbCommon.genmTable.CCAScheduleYears
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
@@ -238,13 +238,13 @@ Friend Class clsGXSynchronizationLog
                 Case mgrDbCommon.genmTable.Contacts
                     strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Contacts, "", "", "")
                 Case mgrDbCommon.genmTable.MemorizedTransactions
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsDeleted, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsDeleted, "", "", "")
@@ -252,19 +252,19 @@ Friend Class clsGXSynchronizationLog
                 ' For these last three tables any non-Add type is labelled as modified; the
                 ' earlier tables label it as deleted.
                 Case mgrDbCommon.genmTable.Transactions
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionModified, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.T1163Codes
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesModified, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.T2042Codes
-                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Add Then
+                    If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesAdded, "", "", "")
                     Else
                         strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesModified, "", "", "")

@@ -77,19 +77,19 @@ Friend Class clsGXSynchronizationReports
         ' This code validates each property against the database field.
         ' Verify RowID
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationReports.menmFields.RowID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationReports.menmFields.RowID,
              "RowID", "", "")
             Return False
         End If
         ' Verify SynchronizationReportID
         If Len(mstrSynchronizationReportID) <> 0 And Len(mstrSynchronizationReportID) <> 36 Then
-            glbError.SetError(mgrDbCommon.menmErrors.InvalidSize, clsGXSynchronizationReports.menmFields.SynchronizationReportID,
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXSynchronizationReports.menmFields.SynchronizationReportID,
              "SynchronizationReportID", "", "")
             Return False
         End If
         ' Verify DateCreated
         If mdtmDateCreated < #1/1/1900# Then
-            glbError.SetError(mgrDbCommon.menmErrors.DateOutOfRange, clsGXSynchronizationReports.menmFields.DateCreated,
+            glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXSynchronizationReports.menmFields.DateCreated,
              "DateCreated", "", "")
             Return False
         End If
@@ -101,7 +101,7 @@ Friend Class clsGXSynchronizationReports
     Protected Function IsValidForDeleteGen() As Boolean
         ' Verify that the row exists
         If Not prvGXSynchronizationReports.Exists(mstrSynchronizationReportID) Then
-            glbError.SetError(mgrDbCommon.menmErrors.ItemDoesNotExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, "", "", "")
             Return False
         End If
         Return True

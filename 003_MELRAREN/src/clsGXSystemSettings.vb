@@ -224,19 +224,19 @@ Friend Class clsGXSystemSettings
         ' from mcintAccountantCopyIDMaxLength, so changing that constant also changes these three
         ' ID checks.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> mcintAccountantCopyIDMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
 
         ElseIf Len(mstrSystemSettingID) <> 0 And Len(mstrSystemSettingID) <> mcintAccountantCopyIDMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.SystemSettingID, "SystemSettingID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.SystemSettingID, "SystemSettingID", "", "")
             Return False
 
         ElseIf Len(mstrDatabaseID) <> 0 And Len(mstrDatabaseID) <> mcintAccountantCopyIDMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.DatabaseID, "DatabaseID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.DatabaseID, "DatabaseID", "", "")
             Return False
 
         ElseIf mintVersionNumber < mcintVersionNumberMinValue Or mintVersionNumber > mcintVersionNumberMaxValue Then
-            glbError.SetError(glbConstants.cnintErrorType_DataRangeError, menmFields.VersionNumber, "VersionNumber", mcintVersionNumberMinValue.ToString, mcintVersionNumberMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.VersionNumber, "VersionNumber", mcintVersionNumberMinValue.ToString, mcintVersionNumberMaxValue.ToString)
             Return False
 
         ElseIf mdtmLastBackedUpTime <> glbConstants.cndtEmptyDate AndAlso mdtmLastBackedUpTime < #1/1/1900# Then
@@ -244,12 +244,12 @@ Friend Class clsGXSystemSettings
             Return False
 
         ElseIf Len(mstrLastBackedUpLocation) > mcintLastBackedUpLocationMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataTooLong, menmFields.LastBackedUpLocation, "LastBackedUpLocation", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.LastBackedUpLocation, "LastBackedUpLocation", "", "")
             Return False
 
         ElseIf Len(mstrLastBackedUpLocation) < mcintLastBackedUpLocationMinLength Then
             'Field LastBackedUpLocation cannot be empty.
-            glbError.SetError(glbConstants.cnintErrorType_FieldCannotBeEmpty, menmFields.LastBackedUpLocation, "LastBackedUpLocation", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.LastBackedUpLocation, "LastBackedUpLocation", "", "")
             Return False
 
         ElseIf mdtmDividerDate <> glbConstants.cndtEmptyDate AndAlso mdtmDividerDate < #1/1/1900# Then
@@ -257,12 +257,12 @@ Friend Class clsGXSystemSettings
             Return False
 
         ElseIf Len(mstrAccountantCopyID) > mcintAccountantCopyIDMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataTooLong, menmFields.AccountantCopyID, "AccountantCopyID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.AccountantCopyID, "AccountantCopyID", "", "")
             Return False
 
         ElseIf Len(mstrAccountantCopyID) < mcintAccountantCopyIDMinLength Then
             'Field AccountantCopyID cannot be empty.
-            glbError.SetError(glbConstants.cnintErrorType_FieldCannotBeEmpty, menmFields.AccountantCopyID, "AccountantCopyID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.AccountantCopyID, "AccountantCopyID", "", "")
             Return False
 
         End If
@@ -277,7 +277,7 @@ Friend Class clsGXSystemSettings
     Protected Function IsValidForDeleteGen() As Boolean
 
         If Not prvGXSystemSettings.Exists(mstrSystemSettingID) Then
-            glbError.SetError(glbConstants.cnintErrorType_AlreadyDeleted, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 

@@ -516,57 +516,57 @@ Friend Class clsGXTransactionDetails
         ' Every ID field is either empty or exactly 36 characters. The length test comes first, so
         ' a wrong-length ID is reported as FIELD_LENGTH and never looked up.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If Len(mstrTransactionDetailID) <> 0 And Len(mstrTransactionDetailID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionDetailID, "TransactionDetailID", "", "")
             Return False
         End If
 
         ' TransactionID and AccountID are required. The other ID links are optional and are looked
         ' up only when non-empty.
         If Len(mstrTransactionID) <> 0 And Len(mstrTransactionID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.TransactionID, "TransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionID, "TransactionID", "", "")
             Return False
         ElseIf mstrTransactionID = String.Empty Then
-            glbError.SetError(glbErrorCode.MISSING_KEY, menmFields.TransactionID, "TransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.TransactionID, "TransactionID", "", "")
             Return False
         ElseIf GetTransaction() Is Nothing Then
-            glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.TransactionID, "TransactionID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionID, "TransactionID", "", "")
             Return False
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionDetailType, mstrTransactionDetailType) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionDetailType, "TransactionDetailType", "", "")
             Return False
         End If
 
         If Len(mstrAccountID) <> 0 And Len(mstrAccountID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AccountID, "AccountID", "", "")
             Return False
         ElseIf mstrAccountID = String.Empty Then
-            glbError.SetError(glbErrorCode.MISSING_KEY, menmFields.AccountID, "AccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.AccountID, "AccountID", "", "")
             Return False
         Else
             Dim objAccount As clsGXAccounts = GetAccount()
 
             If objAccount Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AccountID, "AccountID", "", "")
                 Return False
             ElseIf Not objAccount.IsPostable Then
-                glbError.SetError(glbErrorCode.ACCOUNT_MUST_BE_POSTABLE, menmFields.AccountID, "AccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.AccountID, "AccountID", "", "")
                 Return False
             End If
         End If
 
         If Len(mstrContactID) <> 0 And Len(mstrContactID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.ContactID, "ContactID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ContactID, "ContactID", "", "")
             Return False
         ElseIf mstrContactID <> String.Empty Then
             If GetContact() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.ContactID, "ContactID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ContactID, "ContactID", "", "")
                 Return False
             End If
         End If
@@ -574,23 +574,23 @@ Friend Class clsGXTransactionDetails
         ' Length is measured after the setter's trim, so a description of only spaces has length 0
         ' and fails the minimum of 1.
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(glbErrorCode.MAX_LENGTH_EXCEEDED, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
         ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(glbErrorCode.MIN_LENGTH_EXCEEDED, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         If mdecQuantity < mcdecQuantityMinValue Or mdecQuantity > mcdecQuantityMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.Quantity, "Quantity", mcdecQuantityMinValue.ToString, mcdecQuantityMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Quantity, "Quantity", mcdecQuantityMinValue.ToString, mcdecQuantityMaxValue.ToString)
             Return False
         End If
 
         If Len(mstrQuantityLabel) > mcintQuantityLabelMaxLength Then
-            glbError.SetError(glbErrorCode.MAX_LENGTH_EXCEEDED, menmFields.QuantityLabel, "QuantityLabel", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.QuantityLabel, "QuantityLabel", "", "")
             Return False
         ElseIf Len(mstrQuantityLabel) < mcintQuantityLabelMinLength Then
-            glbError.SetError(glbErrorCode.MIN_LENGTH_EXCEEDED, menmFields.QuantityLabel, "QuantityLabel", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.QuantityLabel, "QuantityLabel", "", "")
             Return False
         End If
 
@@ -598,75 +598,75 @@ Friend Class clsGXTransactionDetails
         ' 10.125 is stored but rejected here. SetAmountAndColumn is how a signed amount gets in
         ' range.
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return False
         End If
         If Not utlCmn.CheckDecimals(mdecAmount, 2) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecScreenAmount < mcdecScreenAmountMinValue Or mdecScreenAmount > mcdecScreenAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.ScreenAmount, "ScreenAmount", mcdecScreenAmountMinValue.ToString, mcdecScreenAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.ScreenAmount, "ScreenAmount", mcdecScreenAmountMinValue.ToString, mcdecScreenAmountMaxValue.ToString)
             Return False
         End If
         ' ScreenAmount alone allows 4 decimal places and a negative value. The GST and PST fields
         ' allow negatives but only 2 places.
         If Not utlCmn.CheckDecimals(mdecScreenAmount, 4) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.ScreenAmount, "ScreenAmount", mcdecScreenAmountMinValue.ToString, mcdecScreenAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.ScreenAmount, "ScreenAmount", mcdecScreenAmountMinValue.ToString, mcdecScreenAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecGSTAmount < mcdecGSTAmountMinValue Or mdecGSTAmount > mcdecGSTAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.GSTAmount, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.GSTAmount, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
             Return False
         End If
         If Not utlCmn.CheckDecimals(mdecGSTAmount, 2) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.GSTAmount, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.GSTAmount, "GSTAmount", mcdecGSTAmountMinValue.ToString, mcdecGSTAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecScreenGSTAmount < mcdecScreenGSTAmountMinValue Or mdecScreenGSTAmount > mcdecScreenGSTAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.ScreenGSTAmount, "ScreenGSTAmount", mcdecScreenGSTAmountMinValue.ToString, mcdecScreenGSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.ScreenGSTAmount, "ScreenGSTAmount", mcdecScreenGSTAmountMinValue.ToString, mcdecScreenGSTAmountMaxValue.ToString)
             Return False
         End If
         If Not utlCmn.CheckDecimals(mdecScreenGSTAmount, 2) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.ScreenGSTAmount, "ScreenGSTAmount", mcdecScreenGSTAmountMinValue.ToString, mcdecScreenGSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.ScreenGSTAmount, "ScreenGSTAmount", mcdecScreenGSTAmountMinValue.ToString, mcdecScreenGSTAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecPSTAmount < mcdecPSTAmountMinValue Or mdecPSTAmount > mcdecPSTAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.PSTAmount, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.PSTAmount, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
             Return False
         End If
         If Not utlCmn.CheckDecimals(mdecPSTAmount, 2) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.PSTAmount, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.PSTAmount, "PSTAmount", mcdecPSTAmountMinValue.ToString, mcdecPSTAmountMaxValue.ToString)
             Return False
         End If
 
         If mdecScreenPSTAmount < mcdecScreenPSTAmountMinValue Or mdecScreenPSTAmount > mcdecScreenPSTAmountMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
             Return False
         End If
         If Not utlCmn.CheckDecimals(mdecScreenPSTAmount, 2) Then
-            glbError.SetError(glbErrorCode.TOO_MANY_DECIMALS, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.ScreenPSTAmount, "ScreenPSTAmount", mcdecScreenPSTAmountMinValue.ToString, mcdecScreenPSTAmountMaxValue.ToString)
             Return False
         End If
 
         ' PSTUsed and ScreenPSTUsed are both checked against the PST tax-use table, not the GST
         ' one.
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxUsePST, mstrPSTUsed) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.PSTUsed, "PSTUsed", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.PSTUsed, "PSTUsed", "", "")
             Return False
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxUsePST, mstrScreenPSTUsed) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.ScreenPSTUsed, "ScreenPSTUsed", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ScreenPSTUsed, "ScreenPSTUsed", "", "")
             Return False
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxUse, mstrGSTUsed) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.GSTUsed, "GSTUsed", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.GSTUsed, "GSTUsed", "", "")
             Return False
         End If
 
@@ -674,111 +674,111 @@ Friend Class clsGXTransactionDetails
         ' always exist in their tables.
         If mstrTaxCode <> String.Empty Then
             If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TaxesColumnTrans, mstrTaxCode) Then
-                glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.TaxCode, "TaxCode", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TaxCode, "TaxCode", "", "")
                 Return False
             End If
         End If
 
         If mintDetailRowOrder < mcintDetailRowOrderMinValue Or mintDetailRowOrder > mcintDetailRowOrderMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.DetailRowOrder, "DetailRowOrder", mcintDetailRowOrderMinValue.ToString, mcintDetailRowOrderMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.DetailRowOrder, "DetailRowOrder", mcintDetailRowOrderMinValue.ToString, mcintDetailRowOrderMaxValue.ToString)
             Return False
         End If
 
         If mintDetailRowGroup < mcintDetailRowGroupMinValue Or mintDetailRowGroup > mcintDetailRowGroupMaxValue Then
-            glbError.SetError(glbErrorCode.OUT_OF_RANGE, menmFields.DetailRowGroup, "DetailRowGroup", mcintDetailRowGroupMinValue.ToString, mcintDetailRowGroupMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.DetailRowGroup, "DetailRowGroup", mcintDetailRowGroupMinValue.ToString, mcintDetailRowGroupMaxValue.ToString)
             Return False
         End If
 
 
         If Len(mstrDetailRowParentID) <> 0 And Len(mstrDetailRowParentID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.DetailRowParentID, "DetailRowParentID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.DetailRowParentID, "DetailRowParentID", "", "")
             Return False
         ElseIf mstrDetailRowParentID <> String.Empty Then
             If GetDetailRowParent() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.DetailRowParentID, "DetailRowParentID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.DetailRowParentID, "DetailRowParentID", "", "")
                 Return False
             End If
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionEditType, mstrDetailRowType) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.DetailRowType, "DetailRowType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.DetailRowType, "DetailRowType", "", "")
             Return False
         End If
 
         If Len(mstrGSTRemittanceID) <> 0 And Len(mstrGSTRemittanceID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.GSTRemittanceID, "GSTRemittanceID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.GSTRemittanceID, "GSTRemittanceID", "", "")
             Return False
         ElseIf mstrGSTRemittanceID <> String.Empty Then
             If GetGSTRemittance() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.GSTRemittanceID, "GSTRemittanceID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.GSTRemittanceID, "GSTRemittanceID", "", "")
                 Return False
             End If
         End If
 
         If Len(mstrPSTRemittanceID) <> 0 And Len(mstrPSTRemittanceID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.PSTRemittanceID, "PSTRemittanceID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSTRemittanceID, "PSTRemittanceID", "", "")
             Return False
         ElseIf mstrPSTRemittanceID <> String.Empty Then
             If GetPSTRemittance() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.PSTRemittanceID, "PSTRemittanceID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSTRemittanceID, "PSTRemittanceID", "", "")
                 Return False
             End If
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Column, mstrColumn) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.Column, "Column", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.Column, "Column", "", "")
             Return False
         End If
 
         If Len(mstrCapitalAssetID) <> 0 And Len(mstrCapitalAssetID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
             Return False
         ElseIf mstrCapitalAssetID <> String.Empty Then
             If GetCapitalAsset() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.CapitalAssetID, "CapitalAssetID", "", "")
                 Return False
             End If
         End If
 
         If mstrInventoryTransactionType <> String.Empty Then
             If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.InventoryTransactionType, mstrInventoryTransactionType) Then
-                glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.InventoryTransactionType, "InventoryTransactionType", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.InventoryTransactionType, "InventoryTransactionType", "", "")
                 Return False
             End If
         End If
 
         If Len(mstrAgriStabilityCommodityID) <> 0 And Len(mstrAgriStabilityCommodityID) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID", "", "")
             Return False
         ElseIf mstrAgriStabilityCommodityID <> String.Empty Then
             If GetAgriStabilityCommodity() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.AgriStabilityCommodityID, "AgriStabilityCommodityID", "", "")
                 Return False
             End If
         End If
 
         If Len(mstrTransactionDetailIDBeingReversed) <> 0 And Len(mstrTransactionDetailIDBeingReversed) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.TransactionDetailIDBeingReversed, "TransactionDetailIDBeingReversed", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionDetailIDBeingReversed, "TransactionDetailIDBeingReversed", "", "")
             Return False
         ElseIf mstrTransactionDetailIDBeingReversed <> String.Empty Then
             If GetTransactionDetailBeingReversed() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.TransactionDetailIDBeingReversed, "TransactionDetailIDBeingReversed", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionDetailIDBeingReversed, "TransactionDetailIDBeingReversed", "", "")
                 Return False
             End If
         End If
 
         If Len(mstrTransactionIDBeingPaidOff) <> 0 And Len(mstrTransactionIDBeingPaidOff) <> 36 Then
-            glbError.SetError(glbErrorCode.FIELD_LENGTH, menmFields.TransactionIDBeingPaidOff, "TransactionIDBeingPaidOff", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionIDBeingPaidOff, "TransactionIDBeingPaidOff", "", "")
             Return False
         ElseIf mstrTransactionIDBeingPaidOff <> String.Empty Then
             If GetTransactionBeingPaidOff() Is Nothing Then
-                glbError.SetError(glbErrorCode.NO_SUCH_PARENT, menmFields.TransactionIDBeingPaidOff, "TransactionIDBeingPaidOff", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionIDBeingPaidOff, "TransactionIDBeingPaidOff", "", "")
                 Return False
             End If
         End If
 
         If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.BankRecCleared, mstrItemClearedOnBankRec) Then
-            glbError.SetError(glbErrorCode.INVALID_ST_CODE, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ItemClearedOnBankRec, "ItemClearedOnBankRec", "", "")
             Return False
         End If
 
@@ -790,7 +790,7 @@ Friend Class clsGXTransactionDetails
         If objTest IsNot Nothing AndAlso objTest.RowID <> mstrRowID Then
             ' The duplicate is reported against the TransactionID field, with both key columns
             ' named in the text.
-            glbError.SetError(glbErrorCode.INSERT_DUPLICATE, menmFields.TransactionID, "TransactionID, DetailRowOrder", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti, menmFields.TransactionID, "TransactionID, DetailRowOrder", "", "")
             Return False
         End If
 
@@ -806,31 +806,31 @@ Friend Class clsGXTransactionDetails
     Protected Function IsValidForDeleteGen() As Boolean
         ' A line never saved fails here before any dependency count is run.
         If Not prvGXTransactionDetails.Exists(mstrTransactionDetailID) Then
-            glbError.SetError(glbErrorCode.NO_SUCH_ENTRY, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
         If prvGXTransactionDetails.CountByDetailRowParentID(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
         If prvGXTransactionDetails.CountByTransactionDetailIDBeingReversed(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
             Return False
         End If
         If prvGXTransactionCommoditiesExpense.CountByTransactionDetailID(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesExpense), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesExpense), "", "")
             Return False
         End If
         If prvGXBankRecDetails.CountByTransactionDetailID(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BankRecDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BankRecDetails), "", "")
             Return False
         End If
         If prvGXAgriStabilityPEIPerishableSales.CountByTransactionDetailID(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales), "", "")
             Return False
         End If
         If prvGXTransactionCommoditiesProduction.CountByTransactionDetailID(mstrTransactionDetailID) > 0 Then
-            glbError.SetError(glbErrorCode.USED_ON_TABLE, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesProduction), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionDetailID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionCommoditiesProduction), "", "")
             Return False
         End If
 
@@ -1130,9 +1130,9 @@ Friend Class clsGXTransactionDetails
             ' A too-short description is re-reported under its own code with the row order. Other
             ' codes keep the generated error and only gain ErrorRow. glbError.ErrorField is cast
             ' back to menmFields, so SetError must have been given a menmFields value.
-            If glbError.ErrorCode = glbErrorCode.MIN_LENGTH_EXCEEDED Then
+            If glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField Then
                 If CType(glbError.ErrorField, menmFields) = menmFields.Description Then
-                    glbError.SetError(glbErrorCode.TRANSACTION_DETAIL_MISSING_DESCRIPTION, menmFields.Description, DetailRowOrder, "", "", "")
+                    glbError.SetError(utlMsgBase.Transactions.ErDcMemo, menmFields.Description, DetailRowOrder, "", "", "")
                 End If
             Else
                 glbError.ErrorRow = DetailRowOrder
@@ -1183,7 +1183,7 @@ Friend Class clsGXTransactionDetails
 
         ' Current earnings can never take a direct posting, whatever the detail type.
         If objAccount.AccountID = mgrGXMandatoryAccountSettings.Settings.CurrentEarningsAccountID Then
-            glbError.SetError(glbErrorCode.CANNOT_POST_DIRECTLY_TO_CURRENT_EARNINGS, menmFields.AccountID, DetailRowGroup, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.AccountWrongIllegalManadatory, menmFields.AccountID, DetailRowGroup, "", "", "")
             Return False
         End If
 
@@ -1192,13 +1192,13 @@ Friend Class clsGXTransactionDetails
         Select Case TransactionDetailType
             Case "X", "Y"
                 If AccountID <> mgrGXMandatoryAccountSettings.Settings.AccountsPayableAccountID Then
-                    glbError.SetError(glbErrorCode.INVALID_ACCOUNT_FOR_TRANSACTION_LINE_TYPE, menmFields.AccountID, DetailRowGroup, "", "", "")
+                    glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, DetailRowGroup, "", "", "")
                     Return False
                 End If
 
             Case "G", "H"
                 If AccountID <> mgrGXMandatoryAccountSettings.Settings.AccountsReceivableAccountID Then
-                    glbError.SetError(glbErrorCode.INVALID_ACCOUNT_FOR_TRANSACTION_LINE_TYPE, menmFields.AccountID, DetailRowGroup, "", "", "")
+                    glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, DetailRowGroup, "", "", "")
                     Return False
                 End If
         End Select
@@ -1207,7 +1207,7 @@ Friend Class clsGXTransactionDetails
         ' ("M") are instead checked against the type's list of valid detail types.
         If DetailRowType = "H" Then
             If Not objTT.HeaderDetailType = TransactionDetailType Then
-                glbError.SetError(glbErrorCode.TYPE_NOT_VALID_TRANSACTION_TYPE, menmFields.TransactionDetailType, DetailRowGroup, objTDT.Abbrev, "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErDcTranstypebad, menmFields.TransactionDetailType, DetailRowGroup, objTDT.Abbrev, "", "")
                 Return False
             End If
         End If
@@ -1217,30 +1217,30 @@ Friend Class clsGXTransactionDetails
             ' characters, not a list of codes. Example: ValidDetailTypes "ABF" with type "F" gives
             ' 3, so the type passes.
             If InStr(objTT.ValidDetailTypes, TransactionDetailType) = 0 Then
-                glbError.SetError(glbErrorCode.TYPE_NOT_VALID_TRANSACTION_TYPE, menmFields.TransactionDetailType, DetailRowGroup, objTDT.Abbrev, "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErDcTranstypebad, menmFields.TransactionDetailType, DetailRowGroup, objTDT.Abbrev, "", "")
                 Return False
             End If
         End If
 
         ' A missing contact is rejected only for "G", "X", "H" and "Y". Other detail types that
         ' need a contact pass this block with an empty ContactID.
-        If objTDT.ContactType <> glbeContactType.ctNone Then
+        If objTDT.ContactType <> mgrGXStatic.genmContactType.None Then
             If ContactID = String.Empty Then
                 Select Case TransactionDetailType
                     Case "G"
-                        glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_INVENTORY_PURCHASED_LINE, menmFields.ContactID, DetailRowGroup, "", "", "")
+                        glbError.SetError(utlMsgBase.Transactions.ErDcNocust, menmFields.ContactID, DetailRowGroup, "", "", "")
                         Return False
 
                     Case "X"
-                        glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_CAPITAL_PURCHASED_LINE, menmFields.ContactID, DetailRowGroup, "", "", "")
+                        glbError.SetError(utlMsgBase.Transactions.ErDcNosupp, menmFields.ContactID, DetailRowGroup, "", "", "")
                         Return False
 
                     Case "H"
-                        glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_CHARGE_LINE, menmFields.ContactID, DetailRowGroup, "", "", "")
+                        glbError.SetError(utlMsgBase.Accounts.ErCdCustbad, menmFields.ContactID, DetailRowGroup, "", "", "")
                         Return False
 
                     Case "Y"
-                        glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_RECEIVABLE_LINE, menmFields.ContactID, DetailRowGroup, "", "", "")
+                        glbError.SetError(utlMsgBase.Accounts.ErCdSuppbad, menmFields.ContactID, DetailRowGroup, "", "", "")
                         Return False
                 End Select
             End If
@@ -1250,7 +1250,7 @@ Friend Class clsGXTransactionDetails
         If DetailRowType = "M" Then
             If objTDT.AccountType <> String.Empty Then
                 If Not objAccount.TypeCode = objTDT.AccountType Then
-                    glbError.SetError(glbErrorCode.INVALID_ACCOUNT_FOR_TRANSACTION_LINE_TYPE, menmFields.AccountID, DetailRowGroup, "AccountID", "", "")
+                    glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.AccountID, DetailRowGroup, "AccountID", "", "")
                     Return False
                 End If
             End If
@@ -1258,7 +1258,7 @@ Friend Class clsGXTransactionDetails
 
         If TransactionDetailType = "C" Then
             If CapitalAssetID = String.Empty Then
-                glbError.SetError(glbErrorCode.CAPITALASSET_REQUIRED_FOR_CAPITAL_PURCHASED_LINE, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
+                glbError.SetError(utlMsgBase.Accounts.ErAcNocacreated, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
                 Return False
             End If
         End If
@@ -1266,7 +1266,7 @@ Friend Class clsGXTransactionDetails
 
         If TransactionDetailType = "F" Then
             If CapitalAssetID = String.Empty Then
-                glbError.SetError(glbErrorCode.CAPITALASSET_REQUIRED_FOR_CAPITAL_SOLD_LINE, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
+                glbError.SetError(utlMsgBase.Accounts.ErAcNocasel, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
                 Return False
             End If
 
@@ -1274,7 +1274,7 @@ Friend Class clsGXTransactionDetails
             ' the purchase date check.
             If objT.TransactionIDBeingReversed = String.Empty Then
                 If Not mgrGXCapitalAssets.IsAvailableForSale(CapitalAssetID, TransactionID) Then
-                    glbError.SetError(glbErrorCode.CAPITAL_ASSET_NOT_AVAILABLE_FOR_SALE, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
+                    glbError.SetError(utlMsgBase.CapitalAssets.ErCaAlreadySold, menmFields.CapitalAssetID, DetailRowGroup, "", "", "")
                     Return False
                 End If
 
@@ -1287,7 +1287,7 @@ Friend Class clsGXTransactionDetails
                 ' must not be earlier.
                 If datPurchaseDate <> glbConstants.cndtEmptyDate Then
                     If (objT.TransactionDate < datPurchaseDate) Then
-                        glbError.SetError(glbErrorCode.CAPITAL_ASSET_NOT_PURCHASED_UNTIL_AFTER_TRANSACTION_DATE, menmFields.CapitalAssetID, DetailRowGroup, Format(datPurchaseDate, "d"), "", "")
+                        glbError.SetError(utlMsgBase.Transactions.ErCapitalAssetSaleBeforePurchaseDate, menmFields.CapitalAssetID, DetailRowGroup, Format(datPurchaseDate, "d"), "", "")
                         Return False
                     End If
                 End If
@@ -1296,7 +1296,7 @@ Friend Class clsGXTransactionDetails
 
         If TransactionDetailType = "H" Or TransactionDetailType = "Y" Then
             If TransactionIDBeingPaidOff = String.Empty Then
-                glbError.SetError(glbErrorCode.CHARGES_PAID_AND_PAYMENTS_RECEIVED_LINE_REQUIRES_TRANSACTION_TO_PAY_OFF, menmFields.AccountID, DetailRowGroup, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErApOpennotsel, menmFields.AccountID, DetailRowGroup, "", "", "")
                 Return False
             End If
 
@@ -1310,13 +1310,13 @@ Friend Class clsGXTransactionDetails
                     ' Outside sync this blocks the save. During sync it only adds an entry to
                     ' glbErrorLog and checking goes on, so UserCheck can still return True.
                     If Not blnIsSync Then
-                        glbError.SetError(glbErrorCode.IS_BEING_PAID_OFF_BY_AN_UNPROCESSED_REVERSED_TRANSACTION, menmFields.AccountID, DetailRowGroup, "", "", "")
+                        glbError.SetError(utlMsgBase.Transactions.ErCantApplyPaymentToReversedCharge, menmFields.AccountID, DetailRowGroup, "", "", "")
                         Return False
                     Else
                         If TransactionDetailType = "H" Then
-                            glbErrorLog.AddError(glbErrorCode.CHARGES_PAYMENTS_ALREADY_REVERSED, menmFields.AccountID, objT.RowID, "", "", "")
+                            glbErrorLog.AddError(utlMsgBase.AccountantSync.ErPaymentCantApplyToReversedReceivable, menmFields.AccountID, objT.RowID, "", "", "")
                         Else
-                            glbErrorLog.AddError(glbErrorCode.RECEIVABLE_ALREADY_REVERSED, menmFields.AccountID, objT.RowID, "", "", "")
+                            glbErrorLog.AddError(utlMsgBase.AccountantSync.ErPaymentCantApplyToReversedPayable, menmFields.AccountID, objT.RowID, "", "", "")
                         End If
 
                     End If
@@ -1348,9 +1348,9 @@ Friend Class clsGXTransactionDetails
                 ' Amount 80 in the other column gives 50 + 80 = 130, so nothing is logged.
                 If objPayee.Balance - decSignedAmount < 0 Then
                     If TransactionDetailType = "H" Then
-                        glbErrorLog.AddError(glbErrorCode.CHARGES_PAID_NOW_EXCEEDS_CHARGE, menmFields.AccountID, objT.RowID, "", "", "")
+                        glbErrorLog.AddError(utlMsgBase.AccountantSync.ErReceivableOverPaid, menmFields.AccountID, objT.RowID, "", "", "")
                     Else
-                        glbErrorLog.AddError(glbErrorCode.PAYMENTS_RECEIVED_NOW_EXCEEDS_PAYMENT, menmFields.AccountID, objT.RowID, "", "", "")
+                        glbErrorLog.AddError(utlMsgBase.AccountantSync.ErPayableOverPaid, menmFields.AccountID, objT.RowID, "", "", "")
                     End If
                 End If
             End If
@@ -1359,14 +1359,14 @@ Friend Class clsGXTransactionDetails
             ' Only "H" and "Y" lines may name a transaction to pay off. Every other detail type
             ' must leave it empty.
             If TransactionIDBeingPaidOff <> String.Empty Then
-                glbError.SetError(glbErrorCode.NOT_ALLOW_TO_ENTER_TRANSACTION_ID_BEING_PAID_OFF, menmFields.AccountID, DetailRowGroup, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErArApPaidOffSet, menmFields.AccountID, DetailRowGroup, "", "", "")
                 Return False
             End If
         End If
 
         If TransactionDetailType = "4" Then
             If ContactID = String.Empty Then
-                glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_REIMBURSABLE_EXPENSES_LINE, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErPsaContactRequiredReimbursable, "", "", "")
                 Return False
             End If
 
@@ -1374,19 +1374,19 @@ Friend Class clsGXTransactionDetails
             ' transaction's PSAContactID. The comparison is exact, so the two IDs must match
             ' character for character.
             If ContactID <> objT.PSAContactID Then
-                glbError.SetError(glbErrorCode.CONTACTID_MUST_MATCH_PSA_CONTACTID_FOR_REIMBURSABLE_EXPENSES_LINE, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErPsaContactMustMatch, "", "", "")
                 Return False
             End If
         End If
 
         If TransactionDetailType = "5" Then
             If ContactID = String.Empty Then
-                glbError.SetError(glbErrorCode.CONTACTID_REQUIRED_FOR_FORWARDING_MARKUP_LINE, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErPsaContactRequiredMarkup, "", "", "")
                 Return False
             End If
 
             If ContactID <> objT.PSAContactID Then
-                glbError.SetError(glbErrorCode.CONTACTID_MUST_MATCH_PSA_CONTACTID_FOR_REIMBURSABLE_EXPENSES_LINE, "", "", "")
+                glbError.SetError(utlMsgBase.Transactions.ErPsaContactMustMatch, "", "", "")
                 Return False
             End If
         End If

@@ -543,69 +543,69 @@ Friend Class clsGXTransactions
 		' RowID
 		If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
 			' RowID has to be a GUID
-			glbError.SetError(menmError.DataRowIDInvalid, menmFields.RowID, "RowID", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
 			Return False
 		End If
 
 		' TransactionID
 		If Len(mstrTransactionID) <> 0 And Len(mstrTransactionID) <> 36 Then
 			' TransactionID has to be a GUID
-			glbError.SetError(menmError.DataRowIDInvalid, menmFields.TransactionID, "TransactionID", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionID, "TransactionID", "", "")
 			Return False
 		End If
 
 		' TransactionDate
 		If mdtmTransactionDate < #1/1/1900# Then
 			' TransactionDate must be >= 1/1/1900
-			glbError.SetError(menmError.DataDateTooOld, menmFields.TransactionDate, "TransactionDate", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, menmFields.TransactionDate, "TransactionDate", "", "")
 			Return False
 		End If
 
 		' TransactionType
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionType, mstrTransactionType) = False Then
-			glbError.SetError(menmError.DataValidListItem, menmFields.TransactionType, "TransactionType", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.TransactionType, "TransactionType", "", "")
 			Return False
 		End If
 
 		' Reference
 		If Len(mstrReference) > mcintReferenceMaxLength Then
-			glbError.SetError(menmError.DataMaxValue, menmFields.Reference, "Reference", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Reference, "Reference", "", "")
 			Return False
 		End If
 		If Len(mstrReference) < 0 Then
-			glbError.SetError(menmError.DataMinValue, menmFields.Reference, "Reference", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Reference, "Reference", "", "")
 			Return False
 		End If
 
 		' Description
 		If Len(mstrDescription) > 50 Then
-			glbError.SetError(menmError.DataMaxValue, menmFields.Description, "Description", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
 			Return False
 		End If
 		' The setter trims, so a description of only spaces set through the property has length 0
 		' and fails here.
 		If Len(mstrDescription) < 1 Then
-			glbError.SetError(menmError.DataMinValue, menmFields.Description, "Description", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
 			Return False
 		End If
 
 		' Amount
 		If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
-			glbError.SetError(menmError.DataRange, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString())
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString())
 			Return False
 		End If
 		' This runs after the range check, so an out-of-range amount reports DataRange, not a
 		' decimals error.
 		If Not utlCmn.CheckDecimals(mdecAmount, 2) Then
 			' Too many decimal places
-			glbError.SetError(menmError.DataTooManyDecimals, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString())
+			glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString())
 			Return False
 		End If
 
 		' TransactionIDBeingReversed
 		If Len(mstrTransactionIDBeingReversed) <> 0 And Len(mstrTransactionIDBeingReversed) <> 36 Then
 			' TransactionIDBeingReversed has to be a GUID
-			glbError.SetError(menmError.DataRowIDInvalid, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
 			Return False
 		End If
 
@@ -616,97 +616,97 @@ Friend Class clsGXTransactions
 			' transaction it reverses has been saved.
 			If GetTransactionBeingReversed() Is Nothing Then
 				' TransactionIDBeingReversed does not exist as a record
-				glbError.SetError(menmError.DataParentRowDoesNotExist, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
 				Return False
 			End If
 		End If
 
 		' NameAndAddress
 		If Len(mstrNameAndAddress) > mcintNameAndAddressMaxLength Then
-			glbError.SetError(menmError.DataMaxValue, menmFields.NameAndAddress, "NameAndAddress", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
 			Return False
 		End If
 		If Len(mstrNameAndAddress) < 0 Then
-			glbError.SetError(menmError.DataMinValue, menmFields.NameAndAddress, "NameAndAddress", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.NameAndAddress, "NameAndAddress", "", "")
 			Return False
 		End If
 
 		' PSAContactID
 		If Len(mstrPSAContactID) <> 0 And Len(mstrPSAContactID) <> 36 Then
 			' PSAContactID has to be a GUID
-			glbError.SetError(menmError.DataRowIDInvalid, menmFields.PSAContactID, "PSAContactID", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.PSAContactID, "PSAContactID", "", "")
 			Return False
 		End If
 
 		If mstrPSAContactID = String.Empty = False Then
 			If GetPSAContact() Is Nothing Then
 				' PSAContactID does not exist as a record
-				glbError.SetError(menmError.DataParentRowDoesNotExist, menmFields.PSAContactID, "PSAContactID", "", "")
+				glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.PSAContactID, "PSAContactID", "", "")
 				Return False
 			End If
 		End If
 
 		' GSTRate
 		If mdecGSTRate < mcdecGSTRateMinValue Or mdecGSTRate > mcdecGSTRateMaxValue Then
-			glbError.SetError(menmError.DataRange, menmFields.GSTRate, "GSTRate", mcdecGSTRateMinValue.ToString(), mcdecGSTRateMaxValue.ToString())
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.GSTRate, "GSTRate", mcdecGSTRateMinValue.ToString(), mcdecGSTRateMaxValue.ToString())
 			Return False
 		End If
 
 		' PSTRate
 		If mdecPSTRate < mcdecPSTRateMinValue Or mdecPSTRate > mcdecPSTRateMaxValue Then
-			glbError.SetError(menmError.DataRange, menmFields.PSTRate, "PSTRate", mcdecPSTRateMinValue.ToString(), mcdecPSTRateMaxValue.ToString())
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.PSTRate, "PSTRate", mcdecPSTRateMinValue.ToString(), mcdecPSTRateMaxValue.ToString())
 			Return False
 		End If
 
 		' PSTBasis
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PSTBasis, mstrPSTBasis) = False Then
-			glbError.SetError(menmError.DataValidListItem, menmFields.PSTBasis, "PSTBasis", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.PSTBasis, "PSTBasis", "", "")
 			Return False
 		End If
 
 		' PSTDetail
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PSTDetail, mstrPSTDetail) = False Then
-			glbError.SetError(menmError.DataValidListItem, menmFields.PSTDetail, "PSTDetail", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.PSTDetail, "PSTDetail", "", "")
 			Return False
 		End If
 
 		' SoftwareVersionEnteredWith
 		If mintSoftwareVersionEnteredWith < 0 Or mintSoftwareVersionEnteredWith > mcintSoftwareVersionEnteredWithMaxValue Then
-			glbError.SetError(menmError.DataRange, menmFields.SoftwareVersionEnteredWith, "SoftwareVersionEnteredWith", mcintSoftwareVersionEnteredWithMinValue.ToString(), mcintSoftwareVersionEnteredWithMaxValue.ToString())
+			glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.SoftwareVersionEnteredWith, "SoftwareVersionEnteredWith", mcintSoftwareVersionEnteredWithMinValue.ToString(), mcintSoftwareVersionEnteredWithMaxValue.ToString())
 			Return False
 		End If
 
 		' ScreenEnteredWith
 		If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.TransactionScreen, mstrScreenEnteredWith) = False Then
-			glbError.SetError(menmError.DataValidListItem, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.ScreenEnteredWith, "ScreenEnteredWith", "", "")
 			Return False
 		End If
 
 		' RemittanceType
 		If mstrRemittanceType = String.Empty = False Then
 			If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.RemittanceType, mstrRemittanceType) = False Then
-				glbError.SetError(menmError.DataValidListItem, menmFields.RemittanceType, "RemittanceType", "", "")
+				glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, menmFields.RemittanceType, "RemittanceType", "", "")
 				Return False
 			End If
 		End If
 
 		' Memo
 		If Len(mstrMemo) > 50 Then
-			glbError.SetError(menmError.DataMaxValue, menmFields.Memo, "Memo", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Memo, "Memo", "", "")
 			Return False
 		End If
 		If Len(mstrMemo) < 0 Then
-			glbError.SetError(menmError.DataMinValue, menmFields.Memo, "Memo", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Memo, "Memo", "", "")
 			Return False
 		End If
 
 		' Fitid
 		If Len(mstrFitid) > mcintFitidMaxLength Then
-			glbError.SetError(menmError.DataMaxValue, menmFields.Fitid, "Fitid", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Fitid, "Fitid", "", "")
 			Return False
 		End If
 		If Len(mstrFitid) < 0 Then
-			glbError.SetError(menmError.DataMinValue, menmFields.Fitid, "Fitid", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Fitid, "Fitid", "", "")
 			Return False
 		End If
 
@@ -715,7 +715,7 @@ Friend Class clsGXTransactions
 		If objExisting Is Nothing = False Then
 			If objExisting.RowID <> mstrRowID Then
 				' AuditNumber already exists
-				glbError.SetError(menmError.DataUniqueKey, menmFields.AuditNumber, "AuditNumber", "", "")
+				glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.AuditNumber, "AuditNumber", "", "")
 				Return False
 			End If
 		End If
@@ -730,49 +730,49 @@ Friend Class clsGXTransactions
 		' Check this record exists
 		If prvGXTransactions.Exists(mstrTransactionID) = False Then
 			' Record does not exist
-			glbError.SetError(menmError.DataRowDoesNotExist, "", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in TransactionDetails.
 		If prvGXTransactionDetails.CountByTransactionIDBeingPaidOff(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in TransactionDetails.
 		If prvGXTransactionDetails.CountByTransactionID(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TransactionDetails), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in Transactions.
 		If prvGXTransactions.CountByTransactionIDBeingReversed(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Transactions), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Transactions), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in PayCheques.
 		If prvGXPayCheques.CountByTransactionID(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayCheques), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayCheques), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in FMPROImportRecords.
 		If prvGXFMPROImportRecords.CountByTransactionID(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.FMPROImportRecords), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.FMPROImportRecords), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in TaxRemittances.
 		If prvGXTaxRemittances.CountByTransactionID(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TaxRemittances), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.TaxRemittances), "", "")
 			Return False
 		End If
 
 		' Cannot delete because referenced by a record in PayrollRemittances.
 		If prvGXPayrollRemittances.CountByTransactionID(mstrTransactionID) > 0 Then
-			glbError.SetError(menmError.DataDeleteReferenced, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayrollRemittances), "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.TransactionID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayrollRemittances), "", "")
 			Return False
 		End If
 
@@ -951,7 +951,7 @@ Friend Class clsGXTransactions
 		If mgrGXActivation.ActivationMode = mgrGXStatic.genmActivationMode.NotActivated Then
 			If mgrGXActivation.IsOverTransactionLimit() Then
 				' No more transactions can be entered in trial mode
-				glbError.SetError(menmError.ActivationTrialLimitReached, "", "", "")
+				glbError.SetError(utlMsgBase.Application.ErDBOver50Transactions, "", "", "")
 				Return False
 			End If
 		End If
@@ -959,13 +959,13 @@ Friend Class clsGXTransactions
 		' Perform generic validation
 		If IsValidForInsertUpdateGen() = False Then
 			' If it is in trial mode and has an empty description change the error
-			If glbError.ErrorCode = menmError.DataMinValue Then
+			If glbError.ErrorCode = utlMsgBase.DatagenNew.StringTooSmallForField Then
 				If glbError.ErrorField = menmFields.Description Then
-					glbError.SetError(menmError.BalancesInTrialEmptyDescription, menmFields.Description, "", "", "")
+					glbError.SetError(utlMsgBase.Transactions.ErDcDesc, menmFields.Description, "", "", "")
 				End If
-			ElseIf glbError.ErrorCode = menmError.DataRange Then
+			ElseIf glbError.ErrorCode = utlMsgBase.DatagenNew.NumericValueInvalid Then
 				If glbError.ErrorField = menmFields.Amount Then
-					glbError.SetError(menmError.BalancesInTrialZeroAmount, menmFields.Amount, mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString(), "")
+					glbError.SetError(utlMsgBase.Transactions.ErDcTotalBad, menmFields.Amount, mcdecAmountMinValue.ToString(), mcdecAmountMaxValue.ToString(), "")
 				End If
 			End If
 			Return False
@@ -975,7 +975,7 @@ Friend Class clsGXTransactions
 		If blnIgnoreDetails = False Then
 			' There must be at least 2 detail to encapsulate the amount
 			If lstDetails Is Nothing OrElse lstDetails.Count = 0 Then
-				glbError.SetError(menmError.TransactionDetailCountInvalid, "", "", "")
+				glbError.SetError(utlMsgBase.Transactions.ErNoTransGen, "", "", "")
 				Return False
 			Else
 				If lstDetails IsNot Nothing Then
@@ -1025,7 +1025,7 @@ Friend Class clsGXTransactions
 		If TransactionIDBeingReversed = String.Empty Then
 			' All three failures here use DataOnlyOneLevelOfReversal, so callers cannot tell the
 			' cases apart by error code alone.
-			glbError.SetError(menmError.DataOnlyOneLevelOfReversal, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.BusinessRuleValueInvalid, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
 			Return False
 		End If
 
@@ -1037,13 +1037,13 @@ Friend Class clsGXTransactions
 		otrnReversing = GetTransactionBeingReversed()
 		If otrnReversing Is Nothing Then
 			' TransactionIDBeingReversed must reverse an existing transaction
-			glbError.SetError(menmError.DataOnlyOneLevelOfReversal, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.BusinessRuleValueInvalid, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
 			Return False
 		End If
 
 		' A reversal cannot itself be reversed
 		If otrnReversing.TransactionIDBeingReversed = String.Empty = False Then
-			glbError.SetError(menmError.DataOnlyOneLevelOfReversal, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
+			glbError.SetError(utlMsgBase.DatagenNew.BusinessRuleValueInvalid, menmFields.TransactionIDBeingReversed, "TransactionIDBeingReversed", "", "")
 			Return False
 		End If
 
@@ -1068,7 +1068,7 @@ Friend Class clsGXTransactions
 		' of 0.
 		If (TransactionType = "P" Or TransactionType = "R") And Amount = 0.0@ Then
 			' Cannot enter a transaction with a value of zero
-			glbError.SetError(menmError.DataTransactionMustNotBeZero, menmFields.Amount, "", "", "")
+			glbError.SetError(utlMsgBase.Transactions.ErZeroARAP, menmFields.Amount, "", "", "")
 			Return False
 		End If
 
@@ -1081,12 +1081,12 @@ Friend Class clsGXTransactions
 				' may post only from 1 April. TransactionDate.Date drops the time of day before
 				' the compare.
 				If TransactionDate.Date > dtmDividerDate Then
-					glbError.SetError(menmError.BusinessTransactionOn_OrAfter, menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
+					glbError.SetError(utlMsgBase.AccountantSync.ErDividerDateAccountant, menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
 					Return False
 				End If
 			Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet
 				If TransactionDate.Date <= dtmDividerDate Then
-					glbError.SetError(menmError.AccountantTransactionAfter, menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
+					glbError.SetError(utlMsgBase.AccountantSync.ErDividerDateClient, menmFields.TransactionDate, dtmDividerDate.ToString("d"), "", "")
 					Return False
 				End If
 			' With no dividing date set, no date restriction applies here.
@@ -1095,7 +1095,7 @@ Friend Class clsGXTransactions
 
 		' A paper cheque must have a payee
 		If PrintChecked = True And NameAndAddress = String.Empty Then
-			glbError.SetError(menmError.TransactionPayeeRequired, menmFields.NameAndAddress, "", "", "")
+			glbError.SetError(utlMsgBase.Transactions.ErNameAddBad, menmFields.NameAndAddress, "", "", "")
 			Return False
 		End If
 
@@ -1129,7 +1129,7 @@ Friend Class clsGXTransactions
 		' 100.00 against C 60.00 and C 40.00 passes, while D 100.00 against C 99.99 fails.
 		If decDebits <> decCredits Then
 			' Cannot enter a transaction that does not balance
-			glbError.SetError(menmError.TransactionMustBalance, menmFields.Amount, "", "", "")
+			glbError.SetError(utlMsgBase.Transactions.ErGJOutofBalance, menmFields.Amount, "", "", "")
 			Return False
 		End If
 		' All check passed

@@ -98,7 +98,7 @@ Friend Class frmContactEdit
             Select Case mgrGXSystemSettings.Settings.ApplicationMode
                 Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsNotSet
 
-                Case mgrGXStatic.genmApplicationMode.InClientYearEndMode, mgrGXStatic.genmApplicationMode.ConsolidatedParentYearEndMode
+                Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet, mgrGXStatic.genmApplicationMode.Accountant
                     utlForm.SetReadOnly(Me, True)
 
                     'Allow Cancel button for YE mode

@@ -120,7 +120,7 @@ Friend Class frmContactList
         Select Case mgrGXSystemSettings.Settings.ApplicationMode
             ' No restriction applies until the dividing date is set.
             Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsNotSet
-            Case mgrGXStatic.genmApplicationMode.ActiveYEDateNotReached, mgrGXStatic.genmApplicationMode.ClosedYE
+            Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet, mgrGXStatic.genmApplicationMode.Accountant
                 btnDelete.Enabled = False
                 btnMerge.Enabled = False
                 btnEdit.Text = utlMsg.GetString(-1906544130, "", "", "") 'Edit History...

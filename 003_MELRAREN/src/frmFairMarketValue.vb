@@ -301,7 +301,7 @@ Friend Class frmFairMarketValue
         Dim enmView As mgrGXStatic.genmFairMarketValueView = CType(cboView.AEValue, mgrGXStatic.genmFairMarketValueView)
 
         Select Case enmView
-            Case mgrGXStatic.genmFairMarketValueView.Annual
+            Case mgrGXStatic.genmFairMarketValueView.Annually
                 Return utlMsg.GetString(-502852892, "", "", "")
             Case mgrGXStatic.genmFairMarketValueView.Quarterly
                 Select Case (intMonth - 1) \ 3 + 1
@@ -344,7 +344,7 @@ Friend Class frmFairMarketValue
                 blnIsMonth = True
             Case mgrGXStatic.genmFairMarketValueView.Quarterly
                 blnIsQuart = True
-            Case mgrGXStatic.genmFairMarketValueView.Annual
+            Case mgrGXStatic.genmFairMarketValueView.Annually
                 blnIsAnnual = True
         End Select
 
@@ -727,7 +727,7 @@ Friend Class frmFairMarketValue
                                 Select Case intYearEnd
                                     Case mgrGXStatic.genmFairMarketValueView.Quarterly
                                         intSpread = 2
-                                    Case mgrGXStatic.genmFairMarketValueView.Annual
+                                    Case mgrGXStatic.genmFairMarketValueView.Annually
                                         intSpread = 11
                                     Case Else
                                         intSpread = 0
@@ -795,7 +795,7 @@ Friend Class frmFairMarketValue
                                 Select Case intView
                                     Case mgrGXStatic.genmFairMarketValueView.Quarterly
                                         intSpread = 2
-                                    Case mgrGXStatic.genmFairMarketValueView.Annual
+                                    Case mgrGXStatic.genmFairMarketValueView.Annually
                                         intSpread = 11
                                     Case Else
                                         intSpread = 0

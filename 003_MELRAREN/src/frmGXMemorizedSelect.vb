@@ -69,8 +69,8 @@ Friend Class frmGXMemorizedSelect
         Select Case mgrGXSystemSettings.Settings.ApplicationMode
             ' No restriction applies in this mode.
             Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsNotSet
-            Case mgrGXStatic.genmApplicationMode.ClientReporting, _
-                 mgrGXStatic.genmApplicationMode.ClientEntry
+            Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet, _
+                 mgrGXStatic.genmApplicationMode.Accountant
                 btnDelete.Enabled = False
                 mblnYERestrict = True
         End Select

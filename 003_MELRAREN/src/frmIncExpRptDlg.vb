@@ -120,14 +120,14 @@ Friend Class frmIncExpRptDlg
 
         Select Case intReportType
             Case mgrGXStatic.genmIncExpReportType.Detail, mgrGXStatic.genmIncExpReportType.Summary
-                lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.Blank, utlMsg.GetString(-1071061069, "", "", "")))
+                lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.General, utlMsg.GetString(-1071061069, "", "", "")))
                 lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.FiveYear, utlMsg.GetString(235268374, "", "", "")))
                 If mgrGXPreferences.Settings.ShowEnterprises Then
                     lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.Enterprise, utlMsg.GetString(-594934224, "", "", "")))
                 End If
 
             Case mgrGXStatic.genmIncExpReportType.LineChart, mgrGXStatic.genmIncExpReportType.BarChart
-                lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.Blank, utlMsg.GetString(-1071061069, "", "", "")))
+                lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.General, utlMsg.GetString(-1071061069, "", "", "")))
                 lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.FiveYearIncome, utlMsg.GetString(1503484564, "", "", "")))
                 lstItems.Add(New GARDENIA.AEListItemInteger(mgrGXStatic.genmIncExpReportStyle.FiveYearExpense, utlMsg.GetString(-1670934679, "", "", "")))
         End Select
@@ -220,7 +220,7 @@ Friend Class frmIncExpRptDlg
 
         'only do this if we select dates from the fiscal year
         ' dateFrom and dateTo will be hidden so user cant change so it is ok
-        If (Not cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.Blank) And (Not cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.Enterprise) Then
+        If (Not cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.General) And (Not cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.Enterprise) Then
 
             'confirm date ranges
             If txtStartDate.AEValue > txtEndDate.AEValue Then
@@ -291,7 +291,7 @@ Friend Class frmIncExpRptDlg
             ' Any style other than these three leaves the function with its default return value,
             ' False.
             Select Case cboReportStyle.AEValue
-                Case mgrGXStatic.genmIncExpReportStyle.Blank
+                Case mgrGXStatic.genmIncExpReportStyle.General
                     Return GenerateCurrentYearReport(strRate, dteStartDate, dteEndDate, objCurrentYear, blnUseEnterprises, lstEnterprises, lstInvAdjustmentAccountIDs)
 
                 Case mgrGXStatic.genmIncExpReportStyle.FiveYear

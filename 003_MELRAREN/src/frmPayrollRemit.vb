@@ -347,7 +347,7 @@ Friend Class frmPayrollRemit
         Dim blnVisible As Boolean = False
 
         'CRA (Also Quebec)
-        If Me.mobjSettings.RemittanceFrequency <> mgrGXStatic.genmRemittanceCRA.None Then
+        If Me.mobjSettings.RemittanceFrequency <> mgrGXStatic.genmRemittanceCRA.Never Then
             ' Quebec shares the CRA frequency setting, so both period lists load together and both
             ' buttons hide together.
             Me.mlstCRAPeriods = mgrGXPayrollRemit.LoadUnremittedComboCurrentFiscal(mgrGXStatic.genmPayrollRemittanceType.CRA, "")
@@ -360,7 +360,7 @@ Friend Class frmPayrollRemit
         End If
 
         'WCB
-        If Me.mobjSettings.WCBRemittanceFrequency <> mgrGXStatic.genmRemittanceWCB.None Then
+        If Me.mobjSettings.WCBRemittanceFrequency <> mgrGXStatic.genmRemittanceWCB.Never Then
             Me.mlstWCBPeriods = mgrGXPayrollRemit.LoadUnremittedWCBComboCurrentFiscal
             blnVisible = True
         Else
@@ -369,7 +369,7 @@ Friend Class frmPayrollRemit
         End If
 
         'Custom Tags
-        If Me.mobjSettings.RemittanceFrequency <> mgrGXStatic.genmRemittanceCRA.None Then
+        If Me.mobjSettings.RemittanceFrequency <> mgrGXStatic.genmRemittanceCRA.Never Then
 
             'Setup the tag type radio buttons
             'Does nothing if there is no custom stuff

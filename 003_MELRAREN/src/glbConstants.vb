@@ -50,6 +50,11 @@ Friend NotInheritable Class glbConstants
     ''' </summary>
     Friend Const cnsng16th As Single = (1.0F / 16.0F)         ' Width of 1/16 based on 0.1"
 
+    ''' <summary>
+    ''' Length of a key written as a GUID string, e.g. "3f2504e0-4f89-11d3-9a0c-0305e82c3301".
+    ''' </summary>
+    Friend Const cintGUIDLength As Integer = 36
+
     Friend Shared ReadOnly Property cndtEmptyDate As Date
         Get
             ' Nothing converted to Date is Date.MinValue, 1/1/0001 00:00:00, so empty-date checks

@@ -152,7 +152,7 @@ Friend Class mgrGXCapitalAssets
 
     Public Shared Function CanDelete(ByVal obj As clsGXCapitalAssets) As Boolean
         If Not IsAvailableForSale(obj.CapitalAssetID) Then
-            glbError.SetError(eError.CapitalAssetNotAvailableForSale)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaDelact)
             Return False
         End If
         Return True
@@ -290,7 +290,7 @@ Friend Class mgrGXCapitalAssets
         ' available for sale needs the new part dated before the current fiscal year.
         If IsPurchasedOrSold(objOld.CapitalAssetID) Then
             If Not mgrGXFiscalYears.IsValidDateCurrentFiscal(objNew.PurchaseDate, False) Then
-                glbError.SetError(eError.DateNotInCurrentFiscalYear, 172)
+                glbError.SetError(utlMsgBase.CapitalAssets.ErCaPurchnotfiscal, 172)
                 Return False
             End If
             If Not CheckCapitalAssetForTransaction(objNew, objNew.GetCCASchedule.ClassNumber, True) Then
@@ -298,7 +298,7 @@ Friend Class mgrGXCapitalAssets
             End If
         ElseIf IsAvailableForSale(objOld.CapitalAssetID) Then
             If mgrGXFiscalYears.IsValidDateCurrentFiscal(objNew.PurchaseDate, False) Then
-                glbError.SetError(eError.DateInCurrentFiscalYear, 172)
+                glbError.SetError(utlMsgBase.CapitalAssets.ErCaDate, 172)
                 Return False
             End If
             If Not CheckCapitalAssetForSetup(objOld) Then
@@ -310,23 +310,23 @@ Friend Class mgrGXCapitalAssets
         End If
         ' These checks apply to the old part after its amounts have been split off.
         If objOld.OriginalCost < 0 Then
-            glbError.SetError(eError.NegativeValueNotAllowed, 173)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitamt, 173)
             Return False
         End If
         If objOld.AdjustedCost < 0 Then
-            glbError.SetError(eError.NegativeValueNotAllowed, 174)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitamt, 174)
             Return False
         End If
         If objOld.GSTPaid < 0 Then
-            glbError.SetError(eError.NegativeValueNotAllowed, 175)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitamt, 175)
             Return False
         End If
         If objOld.PSTPaid < 0 Then
-            glbError.SetError(eError.NegativeValueNotAllowed, 177)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitamt, 177)
             Return False
         End If
         If objOld.NetBookValue < 0 Then
-            glbError.SetError(eError.NegativeValueNotAllowed, 181)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitamt, 181)
             Return False
         End If
         Return True
@@ -360,26 +360,26 @@ Friend Class mgrGXCapitalAssets
                     ' A class 10.1 asset must cost at least the class maximum. A lower cost
                     ' sets the error but leaves the amounts unchanged.
                     If obj.AdjustedCost < decMaximumCost Then
-                        glbError.SetError(eError.LimitedCCAVehicleCostNoGSTAllowed, decMaximumCost.ToString("##,###,###.00;(##,###,###.00)"))
+                        glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101, decMaximumCost.ToString("##,###,###.00;(##,###,###.00)"))
                         Return False
                     ElseIf obj.GSTPaid + obj.PSTPaid = 0 Then
                         Return True
                     ElseIf obj.BusinessPercent >= 90 Then
                         If obj.GSTPaid > decGSTPaidMax Then
-                            glbError.SetError(eError.CapitalAssetExcessGSTPaid, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
+                            glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101GTE90Bus, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
                             obj.OriginalCost += obj.GSTPaid - decGSTPaidMax
                             obj.AdjustedCost += obj.GSTPaid - decGSTPaidMax
                             obj.GSTPaid = decGSTPaidMax
                             Return False
                         ElseIf obj.PSTPaid > decPSTPaidMax Then
-                            glbError.SetError(eError.CapitalAssetExcessPSTPaid, decPSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
+                            glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationQc101GTE90BusPST, decPSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
                             obj.OriginalCost += obj.PSTPaid - decPSTPaidMax
                             obj.AdjustedCost += obj.PSTPaid - decPSTPaidMax
                             obj.PSTPaid = decPSTPaidMax
                             Return False
                         End If
                     ElseIf obj.BusinessPercent < 90 Then
-                        glbError.SetError(eError.CapitalAssetLimitedGSTPSTNotAllowed)
+                        glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationQc101LT90Bus)
                         obj.OriginalCost += obj.GSTPaid + obj.PSTPaid
                         obj.AdjustedCost += obj.GSTPaid + obj.PSTPaid
                         obj.GSTPaid = 0
@@ -390,7 +390,7 @@ Friend Class mgrGXCapitalAssets
                     If obj.GSTPaid + obj.PSTPaid = 0 OrElse obj.BusinessPercent > 50 Then
                         Return True
                     Else
-                        glbError.SetError(eError.CapitalAssetRestaurantNotEligibleITC)
+                        glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationQc10LT50Bus)
                         obj.OriginalCost += obj.GSTPaid + obj.PSTPaid
                         obj.AdjustedCost += obj.GSTPaid + obj.PSTPaid
                         obj.GSTPaid = 0
@@ -401,7 +401,7 @@ Friend Class mgrGXCapitalAssets
                     If obj.GSTPaid + obj.PSTPaid = 0 Then
                         Return True
                     ElseIf obj.BusinessPercent <= 10 Then
-                        glbError.SetError(eError.CapitalAssetEmployeeUnderTenPercentNotEligibleITC)
+                        glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationQc68LT10Bus)
                         obj.OriginalCost += obj.GSTPaid + obj.PSTPaid
                         obj.AdjustedCost += obj.GSTPaid + obj.PSTPaid
                         obj.GSTPaid = 0
@@ -410,7 +410,7 @@ Friend Class mgrGXCapitalAssets
                     ElseIf obj.BusinessPercent >= 90 Then
                         Return True
                     Else
-                        glbError.SetError(eError.CapitalAssetEmployeeITCAmountsAdjust)
+                        glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationQc68LT90Bus)
                         ' The share for non-business use moves to cost. At 60% business use
                         ' and 500 GST, round(0.4 × 500) = 200 is added to both costs and GST
                         ' drops to 300. PST is handled the same way.
@@ -425,32 +425,32 @@ Friend Class mgrGXCapitalAssets
             End Select
         ElseIf strCCAClassNumber = "10.1" Then
             If obj.AdjustedCost < decMaximumCost Then
-                glbError.SetError(eError.LimitedCCAVehicleCostNoGSTAllowed, decMaximumCost.ToString("##,###,###.00;(##,###,###.00)"))
+                glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101, decMaximumCost.ToString("##,###,###.00;(##,###,###.00)"))
                 Return False
             ElseIf obj.GSTPaid = 0 Then
                 Return True
             ElseIf mgrGXBusinessInformation.Settings.TypeOfBusiness = "C" Then
                 If obj.BusinessPercent > 50 And obj.GSTPaid > decGSTPaidMax Then
-                    glbError.SetError(eError.CapitalAssetVehicleExcessGSTPaid, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
+                    glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101GT50Bus, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
                     obj.OriginalCost += obj.GSTPaid - decGSTPaidMax
                     obj.AdjustedCost += obj.GSTPaid - decGSTPaidMax
                     obj.GSTPaid = decGSTPaidMax
                     Return False
                 ElseIf obj.BusinessPercent <= 50 Then
-                    glbError.SetError(eError.CapitalAssetVehicleNoGSTPaidAllowed)
+                    glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101LTE50Bus)
                     obj.OriginalCost += obj.GSTPaid
                     obj.AdjustedCost += obj.GSTPaid
                     obj.GSTPaid = 0
                     Return False
                 End If
             ElseIf obj.BusinessPercent >= 90 And obj.GSTPaid > decGSTPaidMax Then
-                glbError.SetError(eError.CapitalAssetExcessGSTPaid, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
+                glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101GTE90Bus, decGSTPaidMax.ToString("##,###,###.00;(##,###,###.00)"))
                 obj.OriginalCost += obj.GSTPaid - decGSTPaidMax
                 obj.AdjustedCost += obj.GSTPaid - decGSTPaidMax
                 obj.GSTPaid = decGSTPaidMax
                 Return False
             ElseIf obj.BusinessPercent < 90 Then
-                glbError.SetError(eError.CapitalAssetVehicleLimitedGSTNotAllowed)
+                glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidation101LT90Bus)
                 obj.OriginalCost += obj.GSTPaid
                 obj.AdjustedCost += obj.GSTPaid
                 obj.GSTPaid = 0
@@ -460,7 +460,7 @@ Friend Class mgrGXCapitalAssets
             ' For all other classes outside Quebec, GST is moved to cost when business use is
             ' 50% or less.
             If obj.GSTPaid <> 0 AndAlso obj.BusinessPercent <= 50 Then
-                glbError.SetError(eError.CapitalAssetNoGSTPaidAllowed)
+                glbError.SetError(utlMsgBase.CapitalAssets.CAAddValidationLTE50Bus)
                 obj.OriginalCost += obj.GSTPaid
                 obj.AdjustedCost += obj.GSTPaid
                 obj.GSTPaid = 0
@@ -473,20 +473,20 @@ Friend Class mgrGXCapitalAssets
     Private Shared Function CheckCapitalAsset(ByVal obj As clsGXCapitalAssets) As Boolean
         ' The order decides which error is reported when several fields fail.
         If obj.Description.Length = 0 Then
-            glbError.SetError(eError.CapitalAssetDescriptionNotDefined, 170)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaDesc, 170)
             Return False
         ElseIf obj.PurchaseDate = glbConstants.cndtEmptyDate Then
-            glbError.SetError(eError.DateInCurrentFiscalYear, 172)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaDate, 172)
             Return False
         ElseIf obj.BusinessPercent = 0 Then
-            glbError.SetError(eError.CapitalAssetBusinessUsePercentageZero, 182)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaBusPercent, 182)
             Return False
         ElseIf obj.BusinessPercent < 100 And obj.PersonalDrawingAccountID.Length = 0 Then
-            glbError.SetError(eError.CapitalAssetPersonalDrawingsAccountNotDefined, 183)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaBusPercentPersDraw, 183)
             Return False
         ElseIf obj.PurchaseDate <= #11/20/2018# And obj.UseAcceleratedInvestmentIncentive Or
                 obj.PurchaseDate >= #1/1/2034# And obj.UseAcceleratedInvestmentIncentive Then
-            glbError.SetError(eError.CapitalAssetNotEligibleAcceleratedInvestmentIncentive, 186)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaUseAcceleratedInvestmentIncentiveInvalidForPurchaseDate, 186)
             Return False
         Else
             Return True
@@ -501,7 +501,7 @@ Friend Class mgrGXCapitalAssets
         ' treated as setup entries and must be dated before the current fiscal year begins.
         If obj.CapitalAssetID.Length = 0 OrElse (Not IsPurchased(obj.CapitalAssetID) AndAlso IsAvailableForSale(obj.CapitalAssetID)) Then
             If obj.PurchaseDate >= mgrGXBusinessInformation.Settings.GetCurrentFiscalYear.FiscalYearBegin Then
-                glbError.SetError(eError.DateInCurrentFiscalYear, 172)
+                glbError.SetError(utlMsgBase.CapitalAssets.ErCaDate, 172)
                 Return False
             End If
         End If
@@ -513,10 +513,10 @@ Friend Class mgrGXCapitalAssets
         ' Class 10.1 assets cannot be split. On refusal the error is set and Nothing is
         ' returned.
         If objOld.GetCCASchedule.ClassNumber = "10.1" Then
-            glbError.SetError(eError.SplitNotAllowedClass101)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplit101)
             Return Nothing
         ElseIf Not IsAvailableForSale(objOld.CapitalAssetID) Then
-            glbError.SetError(eError.SplitNotAllowedNotAvailableForSale)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCaSplitsold)
             Return Nothing
         Else
             ' The new part copies the use-related fields and the CCA schedule, and starts with
@@ -594,11 +594,11 @@ Friend Class mgrGXCapitalAssets
         ' These checks show a message box and return Nothing, so callers must handle a Nothing
         ' result.
         If obj Is Nothing Then
-            utlMsg.ShowErrorMessage(eError.ObjectNotInstantiated)
+            utlMsg.ShowErrorMessage(utlMsgBase.CapitalAssets.DepToolErNoAssets)
             Return Nothing
         End If
         If obj.AssetLife = 0 Then
-            utlMsg.ShowErrorMessage(eError.AssetHasLifeOfZero)
+            utlMsg.ShowErrorMessage(utlMsgBase.CapitalAssets.DepToolErNoAssetLife)
             Return Nothing
         End If
         Dim objCCASchedule As clsGXCCASchedule = mgrGXCCASchedule.GetCCAScheduleByKey(obj.CCAScheduleID)

@@ -913,6 +913,7 @@ Partial Friend Class mgrGXStatic
         HasNonZeroBalance = 3
     End Enum
     Friend Enum genmContactType
+        None = 0
         Customer = 1
         Supplier = 2
         Personal = 3

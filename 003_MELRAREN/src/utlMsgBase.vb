@@ -936,6 +936,13 @@ Friend Class utlMsgBase
         'new in 201903
         ErAccountantCantFullyEditSale = 2025961857
         ErAccountantCantReverseSale = 1699813867
+        ''' <summary>
+        ''' Transaction line checks with no key of their own in the message table; each takes
+        ''' the value after the member before it.
+        ''' </summary>
+        ErPsaContactRequiredReimbursable
+        ErPsaContactRequiredMarkup
+        ErPsaContactMustMatch
     End Enum
 
     Friend Enum UserMessages
@@ -1113,6 +1120,8 @@ Friend Class utlMsgBase
 
         DeductionAmountOrPercent = 860357712
         ErDeductionNoEmployerShareOnTax = -1845666878
+        ''' <summary>A benefit that is not taxable may not carry a payroll tax code; this key follows the one above.</summary>
+        ErPrNonTaxableBenefitTaxCode
     End Enum
 
     ''' <summary>

@@ -185,7 +185,7 @@ Public Class utlPayrollTax
         ' When no row survives the filter, a no-data error is set and no grid is shown.
         If (lstFinal.Count = 0) Then
 
-            Call glbError.SetError(glbErrorEnum.ReportNoData, "", "", "")
+            Call glbError.SetError(utlMsgBase.Reports.ErRptNothingtodo, "", "", "")
             Return False
 
         Else

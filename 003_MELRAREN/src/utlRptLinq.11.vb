@@ -22,7 +22,7 @@ Partial Friend Class utlRptLinq
             ' Tax table sorts before dates, so periods group by table. Unlike the tax-type
             ' list, periods without pay cheques stay, and their key ends in a bare comma.
             Return (From pr In dc.PayrollRemittances
-                    Where pr.RemittanceType = genmPayrollRemittanceType.rtWCB
+                    Where pr.RemittanceType = genmPayrollRemittanceType.WCB
                     Select pr, strTaxTable = (From pc In dc.PayCheques Where pc.WCBPayrollRemittanceID = pr.PayrollRemittanceID Select pc.WCBTaxTable).FirstOrDefault
                     Order By strTaxTable Descending, pr.StartDate Descending, pr.StopDate Descending).ToDictionary(Function(X) X.pr.PayrollRemittanceID & "," & X.strTaxTable, Function(Y) Y.pr)
         End Using
