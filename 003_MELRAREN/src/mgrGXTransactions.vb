@@ -211,7 +211,7 @@ Friend Class mgrGXTransactions
     ''' Builds a header from the given values plus the tax rates, PST basis and PST detail from the
     ''' business settings, copied onto the header at creation.
     ''' </summary>
-    Private Shared Function GetStandardHeader(ByVal strScreenEnteredWith As String, strTransactionType As String, dtmTransactionDate As Date, strReference As String, strDescription As String, strInternalNotes As String, strExternalNotes As String) As clsGXTransactions
+    Friend Shared Function GetStandardHeader(ByVal strScreenEnteredWith As String, strTransactionType As String, dtmTransactionDate As Date, strReference As String, strDescription As String, strInternalNotes As String, strExternalNotes As String) As clsGXTransactions
 
         '----------------------------------------------------------------------------------------------
         'Purpose: Return an new transaction with the standard values populated
