@@ -1062,6 +1062,51 @@ Friend Enum genmSStatic
     YesNo
     T4Box45
     T4Box29
+    ' The starter accounts the new-file settings point at (mgrNewDatabase.GetAccountID): each
+    ' value is the StarterID of that account in GenStarterAccounts.
+    CashandBank = 1001
+    AccountsReceivable = 1002
+    GSTPayable = 1003
+    PSTPayable = 1004
+    Advances = 1005
+    CCAD1 = 1006
+    CCAD1Exp = 1007
+    CCAD6 = 1008
+    CCAD6Exp = 1009
+    CCAD8 = 1010
+    CCAD8Exp = 1011
+    CCAD10 = 1012
+    CCAD10Exp = 1013
+    CCAD16 = 1014
+    CCAD16Exp = 1015
+    CCAD45 = 1016
+    CCAD45Exp = 1017
+    CCAD50 = 1018
+    CCAD50Exp = 1019
+    AccountsPayable = 1020
+    GSTReceivable = 1021
+    PSTReceivable = 1022
+    CPPPayablePayrollTaxes = 1023
+    EIPayablePayrollTaxes = 1024
+    IncomeTaxPayPayrollTaxes = 1025
+    QPIPPayablePayrollTaxes = 1026
+    VacationPayLiability = 1027
+    RetainedEarnings = 1028
+    CurrentEarnings = 1029
+    CapitalGains = 1030
+    WagesExpense = 1031
+    WagesExpenseServComp = 1032
+    CPPEmpExpense = 1033
+    CPPExpServComp = 1034
+    EIEmployerPremiumsExpense = 1035
+    QPIPEmpPremiumsExp = 1036
+    QPIPEmpPremiumsExpServComp = 1037
+    HealthSafetyFund = 1038
+    WorkersCompensBd = 1039
+    AutomobileExpense = 1040
+    MealsExpense = 1041
+    CCADepreciationExpense = 1042
+    CapitalLoss = 1043
 End Enum
 
 #End Region
