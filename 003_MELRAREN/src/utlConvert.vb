@@ -5,17 +5,15 @@ Friend Class utlConvert
 
     ''' <summary>
     ''' Applies the changes between the file's version and this one and records this version in
-    ''' SystemSettings. The schema of this version is the only one the code holds (AEDB's
-    ''' prvDbCreate), so there is no structure change to apply before the version is recorded.
-    ''' With blnSilent a failure is left in glbError; otherwise it is also shown.
+    ''' SystemSettings (prvDbUpgrade.ConvertVersion, one transaction). With blnSilent a failure is
+    ''' left in glbError; otherwise it is also shown.
     ''' </summary>
     Public Shared Function ConvertDatabase(ByVal blnSilent As Boolean) As Boolean
         Dim objSettings As clsGXSystemSettings = mgrGXSystemSettings.GetRecordNoCache()
 
         If objSettings.VersionNumber >= glbConstants.cniDbVersion Then Return True
 
-        objSettings.VersionNumber = glbConstants.cniDbVersion
-        If mgrGXSystemSettings.UpdateSystemSettings(objSettings) = False Then
+        If prvDbUpgrade.ConvertVersion(glbConnections.Connection, objSettings.VersionNumber) = False Then
             If Not blnSilent Then glbError.ShowError()
             Return False
         End If
