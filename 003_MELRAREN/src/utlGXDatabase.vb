@@ -74,15 +74,8 @@ Friend Class utlGXDatabase
                 Return CloseAfterFailure()
             End If
 
-            If blnRequirePassword AndAlso AskPassword(strFileName) = False Then Return CloseAfterFailure()
-
-            ' An accountant's copy opens only under an accountant activation, the one mode whose
-            ' menus and dialogs handle it.
-            If mgrGXSystemSettings.Settings.IsAccountantCopy AndAlso mgrGXActivation.ActivationMode <> mgrGXStatic.genmActivationMode.ActivatedAccountantMode Then
-                glbError.SetError(glbError.enmErrorCode.GX_LicenseNotCurrent)
-                Return CloseAfterFailure()
-            End If
-
+            ' The settings below are read with this version's columns, so an older file is converted
+            ' first.
             If intVersion < glbConstants.cniDbVersion Then
                 If blnConfirmConvert AndAlso utlMsg.ShowConfirmation(utlMsgBase.Database.ConvertToLatest, mgrGXSystemSettings.GetVersionString(intVersion), mgrGXSystemSettings.GetVersionString(glbConstants.cniDbVersion)) <> DialogResult.Yes Then
                     glbError.SetError(glbError.enmErrorCode.DataAccessOperationCancelled)
@@ -90,6 +83,15 @@ Friend Class utlGXDatabase
                 End If
                 If utlConvert.ConvertDatabase(True) = False Then Return CloseAfterFailure()
                 mgrDbCommon.ResetSettings()
+            End If
+
+            If blnRequirePassword AndAlso AskPassword(strFileName) = False Then Return CloseAfterFailure()
+
+            ' An accountant's copy opens only under an accountant activation, the one mode whose
+            ' menus and dialogs handle it.
+            If mgrGXSystemSettings.Settings.IsAccountantCopy AndAlso mgrGXActivation.ActivationMode <> mgrGXStatic.genmActivationMode.ActivatedAccountantMode Then
+                glbError.SetError(glbError.enmErrorCode.GX_LicenseNotCurrent)
+                Return CloseAfterFailure()
             End If
 
             mgrGXSystemSettings.ResetSession()
