@@ -1,8 +1,10 @@
 Imports System.Runtime.CompilerServices
 
+Namespace Extensions
 ''' <summary>
 ''' Object helpers called as extensions (IsNothing and Self copied from AEDB's ObjectExtensions,
-''' which is Friend there).
+''' which is Friend there). They stand in a namespace of their own, imported by the files that
+''' call them: visible everywhere, IsNothing(obj) would bind to Me.IsNothing() inside classes.
 ''' </summary>
 Friend Module ObjectExtensions
     ''' <summary>
@@ -32,3 +34,4 @@ Friend Module ObjectExtensions
     End Function
 
 End Module
+End Namespace

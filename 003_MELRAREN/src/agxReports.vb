@@ -6,6 +6,7 @@ Imports System.ComponentModel
 Imports System.Text
 Imports System.Xml
 Imports System.Xml.Serialization
+Imports MELRAREN.Extensions
 
 
 ''' <summary>

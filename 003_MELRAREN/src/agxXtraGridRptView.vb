@@ -531,7 +531,7 @@ Partial Friend Class agxXtraGridRptView
             MyBase.PopulateColumns()
         End If
     End Sub
-    Public Sub agxAddRunningBalance(strFieldName As String, strCaption As String, intStyle As enmStyle, dcSourceColumn As DataColumn, blnPerGroup As Boolean)
+    Public Sub agxAddRunningBalance(strFieldName As String, strCaption As String, intStyle As enmStyle, dcSourceColumn As DataColumn, Optional blnPerGroup As Boolean = True)
         'source column for unbound column
         'style for unbound column
         agxBeginUpdate()
@@ -747,6 +747,14 @@ Partial Friend Class agxXtraGridRptView
                 Me.Columns(dc.ColumnName).SortOrder = intSortOrder
             Next
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The form the report grids call, with the order left out for ascending: VB takes no Optional
+    ''' parameter beside a ParamArray, so the one or two columns come as optional parameters.
+    ''' </summary>
+    Public Sub agxSort(Optional intSortOrder As ColumnSortOrder = ColumnSortOrder.Ascending, Optional dc1 As DataColumn = Nothing, Optional dc2 As DataColumn = Nothing)
+        agxSort(intSortOrder, (From dc In {dc1, dc2} Where dc IsNot Nothing).ToArray())
     End Sub
 
     Public Delegate Function CustomSummaryDelegate(flx As agxXtraGridRptView, intGroupRowHandle As Integer, strFieldName As String) As Object

@@ -196,7 +196,7 @@ Friend Class clsGXBankRecDetails
         ElseIf (mdecAmount < mcdecAmountMinValue) Or (mdecAmount > mcdecAmountMaxValue) Then
             glbError.SetError(-272612277, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString) '-272612277 Number should be from {1} to {2}
             IsValidForInsertUpdateGen = False
-        ElseIf CheckDecimals(mdecAmount, 2) = False Then
+        ElseIf utlCmn.CheckDecimals(mdecAmount, 2) = False Then
             glbError.SetError(112174595, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
             IsValidForInsertUpdateGen = False
         Else

@@ -1,6 +1,8 @@
 Option Strict Off
 Option Explicit On
 
+Imports MELRAREN.utlCmn
+
 
 ''' <summary>
 ''' Validation layer for one bank reconciliation: a bank account, a bank date and four amounts.

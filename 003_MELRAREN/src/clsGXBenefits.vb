@@ -44,7 +44,7 @@ Friend Class clsGXBenefits
     Friend Const mcintRL1BoxMinLength As Integer = 0
     Friend Const mcintRL1BoxMaxLength As Integer = 3
 
-    Public Property RowID() As String
+    Public Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
         Get
             RowID = mstrRowID
         End Get
@@ -389,7 +389,19 @@ Friend Class clsGXBenefits
         Return Me.IsValidForInsert(blnIsCashBenefit)
     End Function
 
-    Public Function IsValidForDelete() As Boolean
+    ''' <summary>
+    ''' The picker's form of the insert and update checks: a benefit that names an expense account
+    ''' is a cash benefit, as the benefit edit form reads it.
+    ''' </summary>
+    Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
+        Return IsValidForInsert(ExpenseAccountID <> "")
+    End Function
+
+    Public Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
+        Return IsValidForUpdate(ExpenseAccountID <> "")
+    End Function
+
+    Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
 
         If Not IsValidForDeleteGen() Then
             Return False

@@ -1,3 +1,5 @@
+Imports MELRAREN.utlCmn
+
 ''' <summary>
 ''' Holds one capital asset record. Insert, update and delete go through the IsValidFor methods,
 ''' which report the first failure through glbError and return False.

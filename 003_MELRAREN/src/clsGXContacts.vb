@@ -396,7 +396,7 @@ Partial Friend Class clsGXContacts
             ' The range error passes the min and max as text arguments. Changing the constants
             ' also changes the message.
             SetError(-272612277, CInt(menmFields.CreditLimit), "CreditLimit", mcdecCreditLimitMinValue.ToString, mcdecCreditLimitMaxValue.ToString)
-        ElseIf CheckDecimals(mdecCreditLimit, 2) = False Then
+        ElseIf utlCmn.CheckDecimals(mdecCreditLimit, 2) = False Then
             SetError(112174595, CInt(menmFields.CreditLimit), "CreditLimit", mcdecCreditLimitMinValue.ToString, mcdecCreditLimitMaxValue.ToString)
 
         ElseIf mdtmLastReceivablesStatementDate <> cndtEmptyDate AndAlso mdtmLastReceivablesStatementDate < #1/1/1900# Then

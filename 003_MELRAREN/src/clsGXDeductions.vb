@@ -315,7 +315,7 @@ Implements GARDENIA.IAEPickerData
          glbError.SetError(-272612277, menmFields.MaxAnnualContribution, "MaxAnnualContribution", mcdecMaxAnnualContributionMinValue.ToString, mcdecMaxAnnualContributionMaxValue.ToString)
          IsValidForInsertUpdateGen = False
 
-      ElseIf Not CheckDecimals(mdecMaxAnnualContribution, 2) Then
+      ElseIf Not utlCmn.CheckDecimals(mdecMaxAnnualContribution, 2) Then
          glbError.SetError(112174595, menmFields.MaxAnnualContribution, "MaxAnnualContribution", mcdecMaxAnnualContributionMinValue.ToString, mcdecMaxAnnualContributionMaxValue.ToString)
          IsValidForInsertUpdateGen = False
 
@@ -640,7 +640,20 @@ Implements GARDENIA.IAEPickerData
       Return IsValidForInsert(blnIsRemittance, blnIsExpense, blnIsIncome)
    End Function
 
-   Public Function IsValidForDelete() As Boolean
+   ''' <summary>
+   ''' The picker's form of the insert and update checks, with the flags read from the stored
+   ''' accounts as the deduction edit form reads them: remitted when a liability account is set,
+   ''' income when an income account is set, otherwise expense when an expense account is set.
+   ''' </summary>
+   Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
+      Return IsValidForInsert(LiabilityAccountID <> "", ExpenseAccountID <> "" AndAlso IncomeAccountID = "", IncomeAccountID <> "")
+   End Function
+
+   Public Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
+      Return IsValidForInsert()
+   End Function
+
+   Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
 
       If Not IsValidForDeleteGen() Then
 

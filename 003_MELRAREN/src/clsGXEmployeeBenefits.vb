@@ -120,7 +120,7 @@ Friend Class clsGXEmployeeBenefits
          glbError.SetError(-272612277, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
          IsValidForInsertUpdateGen = False
 
-      ElseIf Not CheckDecimals(mdecAmount, 2) Then
+      ElseIf Not utlCmn.CheckDecimals(mdecAmount, 2) Then
          glbError.SetError(112174595, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
          IsValidForInsertUpdateGen = False
 

@@ -139,7 +139,7 @@ Friend Class clsGXEmployees
     End Enum
 
     ' Public properties corresponding to table columns
-    Public Property RowID() As String
+    Public Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
         Get
             RowID = mstrRowID
         End Get
@@ -874,7 +874,7 @@ Friend Class clsGXEmployees
 #End Region ' Initialize from DB Row
 
 
-    Public Function GetListKey() As String
+    Public Function GetListKey() As String Implements GARDENIA.IAEPickerData.GetListKey
         Return mstrEmployeeID
     End Function
 
@@ -1052,7 +1052,7 @@ Friend Class clsGXEmployees
     End Function
 
     Public Function GetAddressLabelROE() As String
-        Return utlCmn.FormatAddress(GetFullName, Address1, Address2, City, Province, PostalCode)
+        Return utlCmn.FormatAddress(GetFullName, Address1, Address2, City, Province, PostalCode, "", "")
     End Function
 
     ''' <summary>
@@ -1096,8 +1096,16 @@ Friend Class clsGXEmployees
 
     End Function
 
+    ''' <summary>
+    ''' The picker's form of the insert check: with no pay type, benefit or deduction lists, the
+    ''' record's own rules and the general column checks run, the same ones as IsValidForUpdate().
+    ''' </summary>
+    Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
+        Return IsValidForUpdate()
+    End Function
 
-    Public Overloads Function IsValidForUpdate() As Boolean
+
+    Public Overloads Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
 
         ' Validate runs before the general checks on purpose. A missing employee number, tag or
         ' name therefore gets its "required" message instead of the generic minimum-length error
@@ -1125,7 +1133,7 @@ Friend Class clsGXEmployees
         Return IsValidForInsert(lstPayTypes, lstBenefits, lstDeductions)
     End Function
 
-    Public Function IsValidForDelete() As Boolean
+    Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
         'CR1718
         If prvGXEmployees.CountAccuredVacationByEmpNo(EmployeeID) Then
             ' This is raised when accrued vacation pay still exists for the employee.

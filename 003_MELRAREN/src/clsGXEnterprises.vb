@@ -26,7 +26,7 @@ Friend Class clsGXEnterprises
            IsActive = 379
        End Enum
 
-       Public Property RowID() As String
+       Public Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
            Get
                Return mstrRowID
            End Get

@@ -1,6 +1,8 @@
 Option Strict On
 Option Explicit On
 
+Imports MELRAREN.utlCmn
+
 ''' <summary>
 ''' One line of a memorized transaction, sorted by SortOrder. The string setters trim the value
 ''' and turn Nothing into an empty string, and the decimal setters round.

@@ -221,7 +221,7 @@ Class clsGXOldBankRecTransactionDetails
         If mdecAmount < mcdecAmountMinValue Or mdecAmount > mcdecAmountMaxValue Then
             glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
-        ElseIf Not CheckDecimals(mdecAmount, 2) Then
+        ElseIf Not utlCmn.CheckDecimals(mdecAmount, 2) Then
             glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)
             Return (False)
         End If

@@ -1,5 +1,8 @@
 Option Explicit On
 Option Strict On
+
+Imports MELRAREN.utlCmn
+
 ''' <summary>
 ''' Holds one pay cheque row. The IsValidFor functions return False on the first problem they find,
 ''' and the reason is recorded through glbError.SetError.

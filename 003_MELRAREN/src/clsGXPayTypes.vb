@@ -42,7 +42,7 @@ Class clsGXPayTypes
 	Friend Const mcintRL1BoxMinLength As Integer = 0
 	Friend Const mcintRL1BoxMaxLength As Integer = 3
 
-	Public Overloads Property RowID() As String
+	Public Overloads Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
 		Get
 			RowID = mstrRowID
 		End Get
@@ -399,7 +399,7 @@ Class clsGXPayTypes
 		mstrExpenseAccountID = String.Empty
 	End Sub
 
-	Public Function IsValidForInsert() As Boolean
+	Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
 
 		' Validate runs first, so an empty Description or ExpenseAccountID gets its own error
 		' codes instead of the ones raised in IsValidForInsertUpdateGen.
@@ -430,14 +430,14 @@ Class clsGXPayTypes
 		Return True
 	End Function
 
-	Public Function IsValidForUpdate() As Boolean
+	Public Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
 		' Update applies exactly the same rules as insert, including the duplicate-description
 		' check.
 		Return IsValidForInsert()
 	End Function
 
 
-	Public Function IsValidForDelete() As Boolean
+	Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
 
 		If Not IsValidForDeleteGen() Then
 			Return False

@@ -20,7 +20,7 @@ Friend Class clsGXT1163Codes
     Friend Const mcintDescriptionMaxLength As Integer = 500
 #End Region
 #Region " Properties"
-    Public Property RowID() As String
+    Public Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
         Get
             Return mstrRowID
         End Get
@@ -189,7 +189,7 @@ Friend Class clsGXT1163Codes
         Return True
     End Function
 
-    Public Function GetListKey() As String
+    Public Function GetListKey() As String Implements GARDENIA.IAEPickerData.GetListKey
         Return mstrT1163CodeID
     End Function
 
@@ -251,7 +251,7 @@ Friend Class clsGXT1163Codes
     ''' InvalidDuplicateData, and an already-used Code becomes InvalidDuplicateNumber. Any other
     ''' error is left as set.
     ''' </summary>
-    Public Function IsValidForInsert() As Boolean
+    Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
 
         If Not IsValidForInsertUpdateGen() Then
 
@@ -282,13 +282,13 @@ Friend Class clsGXT1163Codes
     ''' <summary>
     ''' Update applies exactly the insert rules, including the error remapping and UserCheck.
     ''' </summary>
-    Public Function IsValidForUpdate() As Boolean
+    Public Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
 
         Return IsValidForInsert()
 
     End Function
 
-    Public Function IsValidForDelete() As Boolean
+    Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
 
         If Not IsValidForDeleteGen() Then
             Return False

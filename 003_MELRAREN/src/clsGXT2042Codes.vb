@@ -18,7 +18,7 @@ Friend Class clsGXT2042Codes
     Friend Const mcintDescriptionMaxLength As Integer = 500
 #End Region
 #Region " Properties"
-    Public Property RowID() As String
+    Public Property RowID() As String Implements GARDENIA.IAEPickerData.RowID
         Get
             Return mstrRowID
         End Get
@@ -157,7 +157,7 @@ Friend Class clsGXT2042Codes
         Return True
     End Function
 
-    Public Function GetListKey() As String
+    Public Function GetListKey() As String Implements GARDENIA.IAEPickerData.GetListKey
         Return mstrT2042CodeID
     End Function
 
@@ -212,7 +212,7 @@ Friend Class clsGXT2042Codes
     ''' An empty Description is reported as InvalidDuplicateData and a used Code as
     ''' InvalidDuplicateNumber. Other errors pass through unchanged.
     ''' </summary>
-    Public Function IsValidForInsert() As Boolean
+    Public Function IsValidForInsert() As Boolean Implements GARDENIA.IAEPickerData.IsValidForInsert
 
         If Not IsValidForInsertUpdateGen() Then
 
@@ -239,13 +239,13 @@ Friend Class clsGXT2042Codes
     ''' <summary>
     ''' Update applies exactly the insert rules and error remapping.
     ''' </summary>
-    Public Function IsValidForUpdate() As Boolean
+    Public Function IsValidForUpdate() As Boolean Implements GARDENIA.IAEPickerData.IsValidForUpdate
 
         Return IsValidForInsert()
 
     End Function
 
-    Public Function IsValidForDelete() As Boolean
+    Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
 
         If Not IsValidForDeleteGen() Then
             Return False

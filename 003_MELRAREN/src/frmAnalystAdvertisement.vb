@@ -9,7 +9,7 @@ Friend Class frmAnalystAdvertisement
     ''' Neither sets up nor shows the form and returns False; use the overload taking a
     ''' clsCeresUpdate.
     ''' </summary>
-    Public Function InitializeForm() As Boolean Implements IAEForm.InitializeForm
+    Public Overloads Function InitializeForm() As Boolean Implements IAEForm.InitializeForm
 
         MsgBox("Call the other initialize.")
         ' Call overload initialize now - overload requires an argument defined.

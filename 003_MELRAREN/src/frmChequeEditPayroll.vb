@@ -1,3 +1,5 @@
+Imports MELRAREN.Extensions
+
 Friend Class frmChequeEditPayroll
     Inherits MELRAREN.frmBase
 

@@ -8,6 +8,7 @@ Imports AEBO.clsGXEmployees
 Imports AEBO.clsGXPayChequeDetails.clsGXDeductions
 Imports System.ComponentModel
 Imports System.Windows.Forms
+Imports MELRAREN.Extensions
 
 Friend Class frmChequeEditVacation
 

@@ -1,5 +1,6 @@
 Imports C1.Win.C1FlexGrid
 Imports GrapeCity.ActiveReports.Document
+Imports MELRAREN.Extensions
 
 Friend Class frmGXStatementPrint
     Inherits MELRAREN.frmBase

@@ -118,6 +118,15 @@ Friend Class frmInventoryDetailEdit
         End Function
 
         ''' <summary>
+        ''' This grid shows no status column, so no row carries a status.
+        ''' </summary>
+        Public ReadOnly Property RowStatus As GARDENIA.AEGrid.menmRowStatus Implements GARDENIA.IAEGridData.RowStatus
+            Get
+                Return GARDENIA.AEGrid.menmRowStatus.None
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Only NotifyPropertyChanged sets this to True. Any assignment through the setter clears
         ''' it, so Save uses it to mark a row as written.
         ''' </summary>

@@ -70,6 +70,15 @@ Friend Class frmInventoryIncExpSetup
         End Sub
 
         ''' <summary>
+        ''' This grid shows no status column, so no row carries a status.
+        ''' </summary>
+        Public ReadOnly Property RowStatus As GARDENIA.AEGrid.menmRowStatus Implements GARDENIA.IAEGridData.RowStatus
+            Get
+                Return GARDENIA.AEGrid.menmRowStatus.None
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Only NotifyPropertyChanged sets the flag. Any assignment here, whatever its value,
         ''' clears it.
         ''' </summary>

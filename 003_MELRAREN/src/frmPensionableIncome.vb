@@ -236,8 +236,8 @@ Friend Class frmPensionableIncome
 
             Dim objDefault As New clsCalculatedAndMaxValues
             objDefault.RL1BoxA = mmgrRL1.GetBoxA(lstPayroll)
-            objDefault.RL1BoxG = mmgrRL1.GetBoxG(Me.TaxYear, lstPayroll)
-            objDefault.RL1BoxI = mmgrRL1.GetBoxI(Me.TaxYear, lstPayroll)
+            objDefault.RL1BoxG = mmgrRL1.GetBoxG(Me.TaxYear, lstPayroll, Nothing)
+            objDefault.RL1BoxI = mmgrRL1.GetBoxI(Me.TaxYear, lstPayroll, Nothing)
             objDefault.MaxPPIPEarnings = mgrCRA.GetPPIPEarningsMax(objEmployee.TaxTable, Me.TaxYear)
             objDefault.TaxTable = objEmployee.TaxTable
 

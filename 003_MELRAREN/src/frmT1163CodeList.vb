@@ -42,7 +42,7 @@ Friend Class frmT1163CodeList
         AESetupBase(Me)
 
         'Setup the filter box.
-        flxMain.agxSetFilter(lblFilter, txtFilter)
+        flxMain.agxSetFilter(lblFilter, txtFilter, menmCols.CodeString)
 
         'Show buttons if dialog is in select mode.
         btnSelect.Visible = mblnSelect

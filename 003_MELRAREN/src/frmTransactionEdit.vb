@@ -103,7 +103,7 @@ Partial Friend Class frmTransactionEdit
     ''' Evaluated once, when the form instance is constructed, so every record stamped with it
     ''' shares the moment the form opened, not the moment of saving; HH gives a 24-hour clock.
     ''' </summary>
-    Private mstrTimeStamp As String = Format(Now, "yyyy/MM/dd HH:mm:ss") 'apply analyst time stamp to created and changeby
+    Private mstrTimeStamp As String = Strings.Format(Now, "yyyy/MM/dd HH:mm:ss") 'apply analyst time stamp to created and changeby
     ''' <summary>
     ''' Negatives show in parentheses, and # drops the leading zero: 1234.5 shows as "1,234.50",
     ''' -1234.5 as "(1,234.50)", 0.5 as ".50" and 0 as ".00".

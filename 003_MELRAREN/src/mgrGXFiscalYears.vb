@@ -253,7 +253,7 @@ Friend Class mgrGXFiscalYears
 		'is it a leap year
 		If Date.IsLeapYear(dtmNewFiscalEndDate.Year) = True _
 		AndAlso Month(dtmNewFiscalEndDate) = 2 _
-		AndAlso Day(dtmNewFiscalEndDate) = 28 Then 'add extra day in leap year
+		AndAlso DateAndTime.Day(dtmNewFiscalEndDate) = 28 Then 'add extra day in leap year
 
 			' DateAdd keeps Feb 28 when the new year is a leap year. For example, Feb 28 2023
 			' becomes Feb 28 2024, and this step moves it to Feb 29 2024. Going from Feb 29 2024
@@ -275,7 +275,7 @@ Friend Class mgrGXFiscalYears
 		'Special case : if the passed date is Feb 29, then the adjusted date should be Mar 1 instead of Feb 28 (as given by DateAdd function)
 		If Date.IsLeapYear(dtmOldFiscalBeginDate.Year) = True _
 		AndAlso Month(dtmOldFiscalBeginDate) = 2 _
-		AndAlso Day(dtmOldFiscalBeginDate) = 29 Then 'add extra day in leap year
+		AndAlso DateAndTime.Day(dtmOldFiscalBeginDate) = 29 Then 'add extra day in leap year
 
 			' Feb 29 2024 minus one year gives Feb 28 2023 from DateAdd. One day is then added,
 			' giving Mar 1 2023.

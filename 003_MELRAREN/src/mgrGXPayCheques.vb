@@ -1,4 +1,5 @@
 Imports AEFramework
+Imports MELRAREN.Extensions
 
 ''' <summary>
 ''' Coordinates pay cheques and their detail lines and keeps employee accrued advances and vacation

@@ -7,6 +7,7 @@ Imports GrapeCity.ActiveReports
 Imports GrapeCity.ActiveReports.Document
 Imports GrapeCity.ActiveReports.Export.Pdf
 Imports GrapeCity.ActiveReports.SectionReportModel
+Imports MELRAREN.utlCmn
 
 Friend Class mgrGXRL1
 
@@ -1011,8 +1012,8 @@ Friend Class mgrGXRL1
         For intBox = 1 To 4
             If obj.BoxOptional.Count >= intBox Then
                 Dim boxable = obj.BoxOptional.ElementAtOrDefault(intBox - 1)
-                sbData.Append_X(5, boxable.code)
-                sbData.Append99(13, boxable.amount)
+                sbData.Append_X(5, boxable.strBoxNo)
+                sbData.Append99(13, boxable.decBoxValue)
             Else
                 sbData.Append_X(5, String.Empty)
                 sbData.Append_X(15, String.Empty)
@@ -1119,8 +1120,8 @@ Friend Class mgrGXRL1
         Dim intOptionBoxCount = 1 ' 1-based
         For Each boxable In objRL1.BoxOptional
             With lstTextBoxes(intOptionBoxCount - 1)
-                .txtOptionCodeTextBox.Value = boxable.code
-                .txtOptionAmountTextBox.Value = boxable.amount
+                .txtOptionCodeTextBox.Value = boxable.strBoxNo
+                .txtOptionAmountTextBox.Value = boxable.decBoxValue
 
             End With
             intOptionBoxCount += 1
@@ -1451,8 +1452,8 @@ Friend Class mgrGXRL1
         ' writes other items case (RensCompl, optional fields 201, 235, A-1, A-2 ...)
         For Each boxable In objRL1.BoxOptional
             objWriter.WriteStartElement(menmColsExport.CaseRensCompl.ToString)
-            objWriter.WriteElementString(menmColsExport.CodeRensCompl.ToString, boxable.code)
-            objWriter.WriteElementValue(menmColsExport.DonneeRensCompl, boxable.amount)
+            objWriter.WriteElementString(menmColsExport.CodeRensCompl.ToString, boxable.strBoxNo)
+            objWriter.WriteElementValue(menmColsExport.DonneeRensCompl, boxable.decBoxValue)
             objWriter.WriteEndElement() ' menmColsExport.CaseRensCompl.ToString
         Next
 

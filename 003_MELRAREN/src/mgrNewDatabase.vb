@@ -1,3 +1,5 @@
+Imports MELRAREN.utlCmn
+
 ''' <summary>
 ''' Creates a new data file, either from starter accounts chosen by province, business type,
 ''' categories and commodities, or by copying setup from another file. Run state is kept in fields

@@ -1,3 +1,5 @@
+Imports MELRAREN.utlCmn
+
 Partial Class prvGXAgriStabilityCommodities
 
 

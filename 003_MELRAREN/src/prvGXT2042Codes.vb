@@ -1,6 +1,7 @@
 Imports System.Linq
 Imports System.Collections.Generic
 Imports System.Collections
+Imports MELRAREN.utlCmn
 
 ''' <summary>
 ''' Shared data access for the T2042Codes table, plus the built-in list of code lines that can be

@@ -49,7 +49,7 @@ Friend Class rptInvoice03
         txtBusinessName.Text = mobjBusiness.CompanyName
         txtBusinessAddress.Text = mobjInvoice.GetInvoiceAddress
         txtBusinessContact.Text = mobjInvoice.GetInvoiceContactLine("-")
-        picLogo.Image = utlCmn.GetImageFromByteArray(ByteArray:=mobjPreferences.InvoiceLogo)
+        picLogo.Image = utlCmn.GetImageFromByteArray(mobjPreferences.InvoiceLogo)
 
         txtCustomerName.Text = mobjTransaction.NameAddressFirstLine
         txtCustomerAddress.Text = mobjTransaction.NameAddressRemainingLines
@@ -95,7 +95,7 @@ Friend Class rptInvoice03
         lblGST.Text = utlMsg.AddColon(String.Format(FORMAT_SALES_TAX, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2")))
         lblPST.Text = utlMsg.AddColon(String.Format(FORMAT_SALES_TAX, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2")))
         ' Puts the registration numbers on one line, joined by " - ".
-        txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers(separator:="-").Replace(vbCrLf, " - ")
+        txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers("-").Replace(vbCrLf, " - ")
         txtInvoiceGreeting.Text = mobjPreferences.InvoiceGreeting
 
         txtInvoiceTerms.Text = mobjPreferences.GetInvoiceTerms
@@ -110,30 +110,30 @@ Friend Class rptInvoice03
 
     Private Sub SetDataFields()
         'Set the FIELDS.
-        utlReport.SetGroupHeader(Section:=GroupHeaderOutside, Value:=clsLinqInvoice.menmCols.TransactionId)
-        utlReport.SetField(Field:=txtDescription, Value:=clsLinqInvoice.menmCols.Description)
-        utlReport.SetFieldQuantityFlexDecimal(Field:=txtQuantity, Value:=clsLinqInvoice.menmCols.Quantity)
-        utlReport.SetFieldInvoiceUnitPrice(Field:=txtUnitPrice, Value:=clsLinqInvoice.menmCols.UnitPrice)
-        utlReport.SetFieldCurrencyWithDollar(Field:=txtAmount, Value:=clsLinqInvoice.menmCols.Amount, ShowZeroInRed:=True)
+        utlReport.SetGroupHeader(header:=GroupHeaderOutside, enm:=clsLinqInvoice.menmCols.TransactionId)
+        utlReport.SetField(ctl:=txtDescription, enm:=clsLinqInvoice.menmCols.Description)
+        utlReport.SetFieldQuantityFlexDecimal(txt:=txtQuantity, enm:=clsLinqInvoice.menmCols.Quantity)
+        utlReport.SetFieldInvoiceUnitPrice(txt:=txtUnitPrice, enm:=clsLinqInvoice.menmCols.UnitPrice)
+        utlReport.SetFieldCurrencyWithDollar(txt:=txtAmount, enm:=clsLinqInvoice.menmCols.Amount, blnZeroIsBlank:=False)
         ' The Amount column is bound here with the designer's GrandTotal summary, so this shows
         ' the sum of the line amounts.
-        utlReport.SetFieldCurrencyWithDollar(Field:=txtSubTotal, Value:=clsLinqInvoice.menmCols.Amount, ShowZeroInRed:=True)
-        utlReport.SetFieldCurrencyWithDollar(Field:=txtGST, Value:=clsLinqInvoice.menmCols.GST, ShowZeroInRed:=True)
-        utlReport.SetFieldCurrencyWithDollar(Field:=txtPST, Value:=clsLinqInvoice.menmCols.PST, ShowZeroInRed:=True)
-        utlReport.SetFieldCurrencyWithDollar(Field:=txtTotal, Value:=clsLinqInvoice.menmCols.Total, ShowZeroInRed:=True)
+        utlReport.SetFieldCurrencyWithDollar(txt:=txtSubTotal, enm:=clsLinqInvoice.menmCols.Amount, blnZeroIsBlank:=False)
+        utlReport.SetFieldCurrencyWithDollar(txt:=txtGST, enm:=clsLinqInvoice.menmCols.GST, blnZeroIsBlank:=False)
+        utlReport.SetFieldCurrencyWithDollar(txt:=txtPST, enm:=clsLinqInvoice.menmCols.PST, blnZeroIsBlank:=False)
+        utlReport.SetFieldCurrencyWithDollar(txt:=txtTotal, enm:=clsLinqInvoice.menmCols.Total, blnZeroIsBlank:=False)
 
         'Invisible fields
-        mtxtQuanityLabel = utlReport.CreateHiddenField(DetailSection:=Detail, Value:=clsLinqInvoice.menmCols.QuantityLabel)
-        mtxtGST = utlReport.CreateHiddenField(DetailSection:=Detail, Value:=clsLinqInvoice.menmCols.GST)
-        mtxtPST = utlReport.CreateHiddenField(DetailSection:=Detail, Value:=clsLinqInvoice.menmCols.PST)
-        minfPageCount = utlReport.CreateReportInfoField(FooterSection:=PageFooter, Value:="{PageCount}")
+        mtxtQuanityLabel = utlReport.CreateHiddenField(section:=Detail, enm:=clsLinqInvoice.menmCols.QuantityLabel)
+        mtxtGST = utlReport.CreateHiddenField(section:=Detail, enm:=clsLinqInvoice.menmCols.GST)
+        mtxtPST = utlReport.CreateHiddenField(section:=Detail, enm:=clsLinqInvoice.menmCols.PST)
+        minfPageCount = utlReport.CreateReportInfoField(section:=PageFooter, strFormatString:="{PageCount}")
     End Sub
 
     Private Sub SetGuiStrings()
         lblFrom.Text = utlMsg.GetStringAddColon(-1111508329)  ' "From:"
         lblTo.Text = utlMsg.GetStringAddColon(-1937064792)  '"To:"
         lblDescription.Text = utlMsg.GetString(-1203825117)   'Description
-        lblQuantity.Text = utlMsg.GetString(nID:=795869968)     '"Quantity"
+        lblQuantity.Text = utlMsg.GetString(795869968)     '"Quantity"
         lblUnitPrice.Text = utlMsg.GetString(1603936210)   'Unit Price
         lblAmount.Text = utlMsg.GetString(532834465)   'Amount
         lblSubTotal.Text = utlMsg.GetStringAddColon(-1419759265) ' SubTotal

@@ -322,7 +322,7 @@ Friend Class utlInvoice
     End Sub
 
     Public Sub MatchHeights(ctlReference As GrapeCity.ActiveReports.SectionReportModel.ARControl, _
-                            ctlTheRest() As GrapeCity.ActiveReports.SectionReportModel.ARControl)
+                            ParamArray ctlTheRest() As GrapeCity.ActiveReports.SectionReportModel.ARControl)
 
         For Each ctl As GrapeCity.ActiveReports.SectionReportModel.ARControl In ctlTheRest
             ' Controls only ever grow, and only when the reference is more than 1.5 times taller.
@@ -334,7 +334,7 @@ Friend Class utlInvoice
 
     End Sub
 
-    Public Function GetLongest(ctlAll() As GrapeCity.ActiveReports.SectionReportModel.ARControl) As Single
+    Public Function GetLongest(ParamArray ctlAll() As GrapeCity.ActiveReports.SectionReportModel.ARControl) As Single
 
         Dim sngLongest As Single = 0.0F
 

@@ -179,7 +179,7 @@ Friend Class utlReport
   ''' <summary>
   ''' Codes match by exact, case-sensitive string, so "o" is not treated as "O".
   ''' </summary>
-  Public Shared Function GetTransactionTypeText(ByVal strTransactionType As String, ByVal blnUnknownIsBlank As Boolean) As String
+  Public Shared Function GetTransactionTypeText(ByVal strTransactionType As String, Optional ByVal blnUnknownIsBlank As Boolean = False) As String
     Select Case strTransactionType
       Case "O"
         Return utlMsg.GetString(-194165325, "", "", "")

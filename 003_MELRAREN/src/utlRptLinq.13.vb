@@ -10,7 +10,7 @@ Partial Friend Class utlRptLinq
     Friend Shared Function GetReportData_CCASchedule(strFiscalYearID As String, blnIsStandard As Boolean) As List(Of clsLinqCCADepreciation)
         Dim rptDT As List(Of clsLinqCCADepreciation)
 
-        Using dc As New clsDbDataContext(glbConnections.Connection.DBMSType, glbConnections.Connection.ConnectionString)
+        Using dc As clsDbDataContext = glbConnections.Connection.CreateDataContext
 
             Dim rptQuery = QueryCCADepreciation(dc, strFiscalYearID)
 

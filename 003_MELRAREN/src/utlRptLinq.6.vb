@@ -1,6 +1,7 @@
 Imports System.Data.Linq.SqlClient
 Imports System.Linq.Dynamic
 Imports MELRAREN.utlMsg
+Imports MELRAREN.utlCmn
 
 Partial Friend Class utlRptLinq
 

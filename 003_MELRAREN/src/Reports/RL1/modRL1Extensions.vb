@@ -46,7 +46,6 @@ Module modRL1Extensions
     '   Sub:            SetMoneyFormatted
     '   Description:    Sets a label as money, from an amount found in a field, with the decimal point replaced by 3 spaces
     '----------------------------------------------------------------------------------------------------
-    <Extension>
     Public Sub SetMoneyFormatted(rpt As GrapeCityActiveReportsSectionReport, lbl As Label, strField As String)
         ' A null field converts to 0 under CDec; DBNull throws.
         Dim dec As Decimal = CDec(rpt.Fields(strField).Value)
@@ -71,7 +70,6 @@ Module modRL1Extensions
     '   Sub:            SetSubMoney
     '   Description:    Sets the SubReport as money
     '----------------------------------------------------------------------------------------------------
-    <Extension>
     Public Sub SetSubMoney(rpt As GrapeCityActiveReportsSectionReport, srpt As SubReport, strField As String, Optional fnc As Func(Of Decimal, Decimal) = Nothing)
         Dim dec As Decimal = CDec(rpt.Fields(strField).Value)
         ' A zero amount leaves the sub-report unset and the box blank; fnc runs only after this
@@ -86,7 +84,6 @@ Module modRL1Extensions
     '   Sub:            SetSubText
     '   Description:    Sets the SubReport as text
     '----------------------------------------------------------------------------------------------------
-    <Extension>
     Public Sub SetSubText(rpt As GrapeCityActiveReportsSectionReport, srpt As SubReport, strField As String, Optional sngCharWidthInInches As Single = csngDefaultCharWidthInInches)
         Dim str As String = CStr(rpt.Fields(strField).Value)
         ' Blank or whitespace-only text leaves the sub-report unset; otherwise the text is passed
