@@ -5,6 +5,81 @@
 ''' </summary>
 Friend Class clsGXPreferences
 
+    ''' <summary>
+    ''' Column positions in prvGXPreferences' SELECT list, in the same order; MapToObject reads each
+    ''' value by this index.
+    ''' </summary>
+    Friend Enum Columns
+        RowID
+        PreferenceID
+        Password
+        SubtractTaxesFromTotal
+        ShowPrintDateOnReports
+        ShowNextTransactionNumber
+        BackupReminderDays
+        ShowReversed
+        ShowDocumentNumberUsedWarning
+        DefaultDate
+        AgriStabilityProvince
+        ShowStartupScreen
+        ShowPSA
+        ShowDetailedInventory
+        ShowTransactionsCommodities
+        ChequingAccountID
+        GSTReceivableContactID
+        GSTPayableContactID
+        PSTReceivableContactID
+        PSTPayableContactID
+        POSCashContactID
+        POSBankAccountID
+        ShowCashFlowInventoryRows
+        ShowCashFlowLastYearColumn
+        InvoiceCopiesToPrint
+        NextInvoiceNumber
+        InvoicePrinterName
+        StatementCopiesToPrint
+        StatementPrinterName
+        StatementFormat
+        PrintCompanyNameOnStatement
+        StatementMessage
+        ChequePrinterName
+        ChequeTemplateID
+        ChequePrintImmediately
+        ImagesFolder
+        AppUserID
+        AppPassword
+        FairMarketValueView
+        ShowCapitalAssets
+        ShowPOS
+        ShowEnterprises
+        ShowBenchmarking
+        ShowBudget
+        ShowCashflow
+        ShowAssetDepreciation
+        ShowOptMandInventory
+        ShowFMV
+        ShowBankRec
+        ShowLoanCalculator
+        ShowDataImport
+        ShowDataExport
+        ShowStatements
+        ShowCheques
+        ReportLogoLeft
+        ReportLogoRight
+        ReportFooter
+        InvoiceTemplate
+        InvoiceDateFormat
+        InvoiceShowUnitPrice
+        InvoiceFont
+        InvoiceColour
+        InvoiceLogo
+        InvoiceGreeting
+        InvoiceTerms1
+        InvoiceTerms2
+        ShowPayroll
+        ShowContactsLastNameFirst
+    End Enum
+
     Friend Enum menmFields
         ''' <summary>
         ''' Each following member is one more than the one before, so RowID is 563, PreferenceID is

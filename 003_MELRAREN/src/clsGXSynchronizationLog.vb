@@ -207,74 +207,74 @@ Friend Class clsGXSynchronizationLog
                 ' All four of these tables are labelled as Farms.
                 Case mgrDbCommon.genmTable.AgriStabilityAcresPlanted, mgrDbCommon.genmTable.AgriStabilityAcresUnharvested,
                mgrDbCommon.genmTable.AgriStabilityPEIResaleAccounts, mgrDbCommon.genmTable.AgriStabilityPEIPerishableSales
-                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Farms, "", "", "")
+                    strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedAgristability, "", "", "")
                 Case mgrDbCommon.genmTable.Accounts
-                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Accounts, "", "", "")
+                    strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedAccount, "", "", "")
                 Case mgrDbCommon.genmTable.AgriStabilityCommodities
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedAgriStabilityCommodity, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedAgriStabilityCommodity, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.CapitalAssets
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCapitalAsset, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.FixedAssetDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCapitalAsset, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.CCASchedule
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCCASchedule, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCCASchedule, "", "", "")
                     End If
                 ' Shares the CCA schedule labels with CCASchedule.
                 Case mgrDbCommon.genmTable.CCAScheduleYears
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedCCASchedule, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.CcaScheduleDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedCCASchedule, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.Contacts
-                    strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.Contacts, "", "", "")
+                    strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedContact, "", "", "")
                 Case mgrDbCommon.genmTable.MemorizedTransactions
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedMemorizedTransaction, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.MemorizedAccountsDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedMemorizedTransaction, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedOptionalMandatoryInventoryAdjustments, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.InventoryAdjustmentsDeleted, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedOptionalMandatoryInventoryAdjustments, "", "", "")
                     End If
                 ' For these last three tables any non-Add type is labelled as modified; the
                 ' earlier tables label it as deleted.
                 Case mgrDbCommon.genmTable.Transactions
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedTransaction, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.TransactionModified, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedTransaction, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.T1163Codes
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedT1163Code, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T1163CodesModified, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedT1163Code, "", "", "")
                     End If
                 Case mgrDbCommon.genmTable.T2042Codes
                     If TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesAdded, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.AddedT2042Code, "", "", "")
                     Else
-                        strTable = utlMsg.GetString(clsCommonCodes.menmCommonLabels.T2042CodesModified, "", "", "")
+                        strTable = utlMsg.GetString(utlMsgBase.SyncronizationLog.UpdatedT2042Code, "", "", "")
                     End If
             End Select
             strTable = strTable & " " & mstrObjectString
             ' The error goes on its own line after CRLF. The result is the label, a space and the
-            ' object string, then the Error2 label and the message.
+            ' object string, then the RptError label and the message.
             If mstrErrorMessage <> String.Empty Then
-                strTable = strTable & vbCrLf & utlMsg.GetString(clsCommonCodes.menmCommonLabels.Error2, "", "", "") & " " &
+                strTable = strTable & vbCrLf & utlMsg.GetString(utlMsgBase.AccountantSync.RptError, "", "", "") & " " &
              mstrErrorMessage
             End If
             Return strTable

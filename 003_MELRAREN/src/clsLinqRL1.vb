@@ -1,5 +1,62 @@
 Class clsLinqRL1
     ''' <summary>
+    ''' Report field names: utlReport.SetField binds each slip text box to the member's name.
+    ''' </summary>
+    Public Enum menmCols
+        EmployerName
+        EmployerAddress1
+        EmployerAddress2
+        EmployerAddress1Display
+        EmployerAddress2Display
+        EmployerAddress3Display
+        EmployerCity
+        EmployerProvince
+        EmployerPostalCode
+        EmployeeID
+        EmployeeFirstName
+        EmployeeLastName
+        EmployeeFullName
+        EmployeeAddress1
+        EmployeeAddress2
+        EmployeeAddress1Display
+        EmployeeAddress2Display
+        EmployeeAddress3Display
+        EmployeeCity
+        EmployeeProvince
+        EmployeePostalCode
+        EmployeeSIN
+        BoxA
+        BoxBA
+        BoxBB
+        BoxC
+        BoxD
+        BoxE
+        BoxF
+        BoxG
+        BoxH
+        BoxI
+        BoxJ
+        BoxK
+        BoxL
+        BoxM
+        BoxN
+        BoxO
+        BoxOCode
+        BoxP
+        BoxR
+        BoxS
+        BoxT
+        BoxV
+        BoxW
+        SlipCode
+        RL1NumberBox
+        RL1NumberOldBox
+        RL1NumberXMLBox
+        Authorization
+        QRCodeText
+    End Enum
+
+    ''' <summary>
     ''' This returns this same instance, not a copy.
     ''' </summary>
     Public ReadOnly Property Self As clsLinqRL1

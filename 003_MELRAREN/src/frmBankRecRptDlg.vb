@@ -35,7 +35,7 @@ Friend Class frmBankRecRptDlg
     ''' depend on this account change raising that event.
     ''' </summary>
     Private Sub SetControls()
-        bizBankAccount.AEValue = PREFERENCE.ChequingAccountID
+        bizBankAccount.AEValue = mgrGXPreferences.Settings.ChequingAccountID
         If bizBankAccount.AEValue = String.Empty Then
             bizBankAccount.AESelectFirst()
         End If

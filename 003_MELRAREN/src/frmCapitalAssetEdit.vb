@@ -793,33 +793,33 @@ Friend Class frmCapitalAssetEdit
             End Select
 
             Select Case glbError.ErrorField
-                Case enmCeresAssetFields.DescriptionField
+                Case clsGXCapitalAssets.menmFields.Description
                     txtDescription.Focus()
-                Case enmCeresAssetFields.PurchaseDateField
+                Case clsGXCapitalAssets.menmFields.PurchaseDate
                     txtPurchaseDate.Focus()
-                Case enmCeresAssetFields.TagField
+                Case clsGXCapitalAssets.menmFields.Tag
                     cboTag.Focus()
-                Case enmCeresAssetFields.SerialNumberField
+                Case clsGXCapitalAssets.menmFields.SerialNumber
                     txtSerialNumber.Focus()
-                Case enmCeresAssetFields.BusinessPercentField
+                Case clsGXCapitalAssets.menmFields.BusinessPercent
                     txtBusinessPercent.Focus()
-                Case enmCeresAssetFields.PersonalDrawingAccountField
+                Case clsGXCapitalAssets.menmFields.PersonalDrawingAccountID
                     bizPersonalPortionAccountID.Focus()
-                Case enmCeresAssetFields.OriginalCostField
+                Case clsGXCapitalAssets.menmFields.OriginalCost
                     txtOriginalCost.Focus()
-                Case enmCeresAssetFields.AdjustedCostField
+                Case clsGXCapitalAssets.menmFields.AdjustedCost
                     txtAdjustedCost.Focus()
-                Case enmCeresAssetFields.GSTClaimedField, enmCeresAssetFields.PSTClaimedField
+                Case clsGXCapitalAssets.menmFields.ScreenPSTAmount, clsGXCapitalAssets.menmFields.PSTPaid
                     txtPSTPaid.Focus()
-                Case enmCeresAssetFields.GSTPaidField
+                Case clsGXCapitalAssets.menmFields.GSTPaid
                     txtGSTPaid.Focus()
-                Case enmCeresAssetFields.AssetLifeField
+                Case clsGXCapitalAssets.menmFields.AssetLife
                     txtAssetLife.Focus()
-                Case enmCeresAssetFields.SalvageValueField
+                Case clsGXCapitalAssets.menmFields.SalvageValue
                     txtSalvageValue.Focus()
-                Case enmCeresAssetFields.DepreciationRateField
+                Case clsGXCapitalAssets.menmFields.ManagementDepreciationRate
                     txtDepreciationRate.Focus()
-                Case enmCeresAssetFields.NetBookValueField
+                Case clsGXCapitalAssets.menmFields.NetBookValue
                     txtNetBookValue.Focus()
             End Select
         Catch

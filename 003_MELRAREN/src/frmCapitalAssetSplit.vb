@@ -235,27 +235,27 @@ Friend Class frmCapitalAssetSplit
     End Sub
     Private Sub SetErrorFocus()
         Select Case glbError.ErrorField
-            Case CapitalAssetFields.Description
+            Case clsGXCapitalAssets.menmFields.Description
                 txtDescription.Focus()
-            Case CapitalAssetFields.SerialNumber
+            Case clsGXCapitalAssets.menmFields.SerialNumber
                 txtSerialNumber.Focus()
-            Case CapitalAssetFields.PurchaseDate
+            Case clsGXCapitalAssets.menmFields.PurchaseDate
                 txtPurchaseDate.Focus()
-            Case CapitalAssetFields.OriginalCost
+            Case clsGXCapitalAssets.menmFields.OriginalCost
                 txtOriginalCost.Focus()
-            Case CapitalAssetFields.AdjustedCost
+            Case clsGXCapitalAssets.menmFields.AdjustedCost
                 txtAdjustedCost.Focus()
-            Case CapitalAssetFields.GSTPaid
+            Case clsGXCapitalAssets.menmFields.GSTPaid
                 txtGSTPaid.Focus()
-            Case CapitalAssetFields.PSTPaid
+            Case clsGXCapitalAssets.menmFields.PSTPaid
                 txtPSTPaid.Focus()
-            Case CapitalAssetFields.AssetLife
+            Case clsGXCapitalAssets.menmFields.AssetLife
                 txtAssetLife.Focus()
-            Case CapitalAssetFields.SalvageValue
+            Case clsGXCapitalAssets.menmFields.SalvageValue
                 txtSalvageValue.Focus()
-            Case CapitalAssetFields.ManagementDepreciationRate
+            Case clsGXCapitalAssets.menmFields.ManagementDepreciationRate
                 txtDepreciationRate.Focus()
-            Case CapitalAssetFields.NetBookValue
+            Case clsGXCapitalAssets.menmFields.NetBookValue
                 txtNetBookValue.Focus()
         End Select
     End Sub

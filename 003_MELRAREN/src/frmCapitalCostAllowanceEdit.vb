@@ -184,17 +184,17 @@ Friend Class frmCapitalCostAllowanceEdit
     Private Sub SetErrorFocus()
         Try
             Select Case glbError.ErrorField
-                Case EnumFieldsCapitalCostAllowanceSchedule.ClassNumber
+                Case clsGXCCASchedule.menmFields.ClassNumber
                     txtClassNumber.Focus()
-                Case EnumFieldsCapitalCostAllowanceSchedule.BookValueAccountID
+                Case clsGXCCASchedule.menmFields.BookValueAccountID
                     bizBookValueAccountID.Focus()
-                Case EnumFieldsCapitalCostAllowanceSchedule.AccumulatedDepreciationAccountID
+                Case clsGXCCASchedule.menmFields.AccumulatedDepreciationAccountID
                     bizAccumDepAccountID.Focus()
-                Case EnumFieldsCapitalCostAllowanceSchedule.BeginningBalance
+                Case clsGXCCAScheduleYears.menmFields.BeginningBalance
                     txtBeginningBalance.Focus()
-                Case EnumFieldsCapitalCostAllowanceSchedule.UserRate
+                Case clsGXCCAScheduleYears.menmFields.UserDepreciationRate
                     txtUserCCARate.Focus()
-                Case EnumFieldsCapitalCostAllowanceSchedule.MaximumRate
+                Case clsGXCCAScheduleYears.menmFields.MaximumCCADepreciationRate
                     txtMaxCCARate.Focus()
             End Select
         Catch ex As Exception
@@ -209,7 +209,7 @@ Friend Class frmCapitalCostAllowanceEdit
         ' This class should only be created through CIF maintenance
         If mobjCCASchedule.ClassNumber = "10.1" Then
             ' display error indicating the user can not create 10.1 class
-            glbError.SetError(EnumErrorCodesBusinessTier.Create_101_Error)
+            glbError.SetError(utlMsgBase.CapitalAssets.ErCCANo101Class)
             Return False
         End If
 
@@ -236,7 +236,7 @@ Friend Class frmCapitalCostAllowanceEdit
             Select Case glbError.ErrorCode
                 ' For an existing class, Yes falls through and the dialog is accepted. No keeps
                 ' the dialog open.
-                Case EnumErrorCodesBusinessTier.CCAClassExists
+                Case utlMsgBase.CapitalAssets.ErCCAConfirmSameAccounts
                     If utlMsg.ShowConfirmation(glbError.ErrorCode) = DialogResult.Yes Then
 
                     Else

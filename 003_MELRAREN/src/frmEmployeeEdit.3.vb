@@ -84,14 +84,14 @@ Partial Friend Class frmEmployeeEdit
 
     Private Sub MapToPayTypesGrid(intRow As Integer, ByRef obj As clsGXEmployeePayTypes)
 
-        flxPayTypes(intRow, cintColPayTypesID) = obj.PayTypeID
-        flxPayTypes(intRow, cintColPayTypeDescription) = obj.GetPayType.Description
-        flxPayTypes(intRow, cintColPayTypeQuantity) = obj.Quantity
-        flxPayTypes(intRow, cintColPayTypeRate) = obj.Rate
+        flxPayTypes(intRow, menmColsPay.intPayTypeID) = obj.PayTypeID
+        flxPayTypes(intRow, menmColsPay.intPayTypeName) = obj.GetPayType.Description
+        flxPayTypes(intRow, menmColsPay.intQuantity) = obj.Quantity
+        flxPayTypes(intRow, menmColsPay.intRate) = obj.Rate
         ' The amount column is derived as quantity times rate, so 40 at 25.50 shows 1020. It is
         ' never read back on save.
-        flxPayTypes(intRow, cintColPayTypeAmount) = obj.Quantity * obj.Rate
-        flxPayTypes(intRow, cintColPayTypeRL1BoxOSource) = obj.RL1BoxOSource
+        flxPayTypes(intRow, menmColsPay.intAmount) = obj.Quantity * obj.Rate
+        flxPayTypes(intRow, menmColsPay.intRL1BoxOSource) = obj.RL1BoxOSource
 
     End Sub
     Private Sub MapToBenefitsGrid()
@@ -113,9 +113,9 @@ Partial Friend Class frmEmployeeEdit
 
     Private Sub MapToBenefitsGrid(intRow As Integer, ByRef obj As clsGXEmployeeBenefits)
 
-        flxBenefits(intRow, cintColBenefitID) = obj.BenefitID
-        flxBenefits(intRow, cintColBenefitDescription) = obj.GetBenefit.Description
-        flxBenefits(intRow, cintColBenefitAmount) = obj.Amount
+        flxBenefits(intRow, menmColsBen.intBenefitID) = obj.BenefitID
+        flxBenefits(intRow, menmColsBen.intBenefitName) = obj.GetBenefit.Description
+        flxBenefits(intRow, menmColsBen.intAmount) = obj.Amount
 
     End Sub
     Private Sub MapToDeductionsGrid()
@@ -137,17 +137,17 @@ Partial Friend Class frmEmployeeEdit
 
     Private Sub MapToDeductionsGrid(intRow As Integer, ByRef obj As clsGXEmployeeDeductions)
 
-        flxDeductions(intRow, cintColDeductionID) = obj.DeductionID
-        flxDeductions(intRow, cintColDeductionDescription) = obj.GetDeduction.Description
+        flxDeductions(intRow, menmColsDed.intDeductionID) = obj.DeductionID
+        flxDeductions(intRow, menmColsDed.intDeductionName) = obj.GetDeduction.Description
 
         ' A deduction is held as either a percent or an amount. A Percent above zero wins; zero or
         ' negative shows the Amount instead.
         If obj.Percent > 0 Then
-            flxDeductions(intRow, cintColCalculationType) = mgrGXStatic.genmDeductionCalculationType.Percent
-            flxDeductions(intRow, cintColCalculationValue) = obj.Percent
+            flxDeductions(intRow, menmColsDed.intCalculationType) = mgrGXStatic.genmDeductionCalculationType.Percent
+            flxDeductions(intRow, menmColsDed.intAmount) = obj.Percent
         Else
-            flxDeductions(intRow, cintColCalculationType) = mgrGXStatic.genmDeductionCalculationType.Amount
-            flxDeductions(intRow, cintColCalculationValue) = obj.Amount
+            flxDeductions(intRow, menmColsDed.intCalculationType) = mgrGXStatic.genmDeductionCalculationType.Amount
+            flxDeductions(intRow, menmColsDed.intAmount) = obj.Amount
         End If
 
     End Sub
@@ -208,14 +208,14 @@ Partial Friend Class frmEmployeeEdit
         mlstPayTypes = New List(Of clsGXEmployeePayTypes)
 
         For intListCount As Integer = flxPayTypes.agxFirstRow To flxPayTypes.agxRowCount
-            Dim objRL1BoxOSource As Object = flxPayTypes.GetUserData(intListCount, cintColPayTypeRL1BoxOSource)
+            Dim objRL1BoxOSource As Object = flxPayTypes.GetUserData(intListCount, menmColsPay.intRL1BoxOSource)
             mlstPayTypes.Add(New clsGXEmployeePayTypes With {
-                                 .PayTypeID = flxPayTypes(intListCount, cintColPayTypesID),
-                                 .Quantity = flxPayTypes(intListCount, cintColPayTypeQuantity),
-                                 .Rate = flxPayTypes(intListCount, cintColPayTypeRate),
+                                 .PayTypeID = flxPayTypes(intListCount, menmColsPay.intPayTypeID),
+                                 .Quantity = flxPayTypes(intListCount, menmColsPay.intQuantity),
+                                 .Rate = flxPayTypes(intListCount, menmColsPay.intRate),
                                  .RL1BoxOSource = If(TypeOf objRL1BoxOSource Is ValueTuple(Of Boolean, Object),
                                                      CType(objRL1BoxOSource, ValueTuple(Of Boolean, Object)).Item2,
-                                                     flxPayTypes(intListCount, cintColPayTypeRL1BoxOSource))})
+                                                     flxPayTypes(intListCount, menmColsPay.intRL1BoxOSource))})
         Next
 
 
@@ -227,8 +227,8 @@ Partial Friend Class frmEmployeeEdit
 
         For intListCount As Integer = flxBenefits.agxFirstRow To flxBenefits.agxRowCount
             mlstBenefits.Add(New clsGXEmployeeBenefits With {
-                                 .BenefitID = flxBenefits(intListCount, cintColBenefitID),
-                                 .Amount = flxBenefits(intListCount, cintColBenefitAmount)})
+                                 .BenefitID = flxBenefits(intListCount, menmColsBen.intBenefitID),
+                                 .Amount = flxBenefits(intListCount, menmColsBen.intAmount)})
         Next
 
     End Sub
@@ -240,12 +240,12 @@ Partial Friend Class frmEmployeeEdit
 
             ' Only one of Percent and Amount is filled from the value cell, and the other is saved
             ' as 0. This mirrors how MapToDeductionsGrid chose the calculation type.
-            Dim blnPercent As Boolean = CInt(flxDeductions(intListCount, cintColCalculationType)) = mgrGXStatic.genmDeductionCalculationType.Percent
+            Dim blnPercent As Boolean = CInt(flxDeductions(intListCount, menmColsDed.intCalculationType)) = mgrGXStatic.genmDeductionCalculationType.Percent
 
             mlstDeductions.Add(New clsGXEmployeeDeductions With {
-                                 .DeductionID = flxDeductions(intListCount, cintColDeductionID),
-                                 .Percent = If(blnPercent, flxDeductions(intListCount, cintColCalculationValue), 0),
-                                 .Amount = If(Not blnPercent, flxDeductions(intListCount, cintColCalculationValue), 0)})
+                                 .DeductionID = flxDeductions(intListCount, menmColsDed.intDeductionID),
+                                 .Percent = If(blnPercent, flxDeductions(intListCount, menmColsDed.intAmount), 0),
+                                 .Amount = If(Not blnPercent, flxDeductions(intListCount, menmColsDed.intAmount), 0)})
         Next
 
     End Sub
@@ -346,70 +346,70 @@ Partial Friend Class frmEmployeeEdit
 
             Select Case glbError.ErrorField
 
-                Case eKeyID.EmployeeNumber
+                Case clsGXEmployees.menmFields.EmployeeNumber
                     Me.tabMain.SelectedTab = tbpPersonal
                     ctxtEmployeeNumber.Focus()
 
-                Case eKeyID.EmployeeLocationTag
+                Case clsGXEmployees.menmFields.Tag
                     Me.tabMain.SelectedTab = tbpPersonal
                     ' For a location tag error, the tag field is reset to "GEN" before it gets
                     ' focus.
                     ctxtTag.Value = "GEN"
                     ctxtTag.Focus()
 
-                Case eKeyID.EmployeeJobTitle
+                Case clsGXEmployees.menmFields.JobTitle
                     Me.tabMain.SelectedTab = tbpPersonal
                     txtJobTitle.Focus()
 
-                Case eKeyID.EmployeeLastName
+                Case clsGXEmployees.menmFields.LastName
                     Me.tabMain.SelectedTab = tbpPersonal
                     ctxtLastName.Focus()
 
-                Case eKeyID.EmployeeFirstName
+                Case clsGXEmployees.menmFields.FirstName
                     Me.tabMain.SelectedTab = tbpPersonal
                     ctxtFirstName.Focus()
 
-                Case eKeyID.EmployeeSIN
+                Case clsGXEmployees.menmFields.SIN
                     Me.tabMain.SelectedTab = tbpPersonal
                     ctxtSIN.Focus()
 
-                Case eKeyID.EmployeeDateOfBirth
+                Case clsGXEmployees.menmFields.DateOfBirth
                     Me.tabMain.SelectedTab = tbpPersonal
                     txtDateOfBirth.Focus()
 
-                Case eKeyID.EmployeeDateHired
+                Case clsGXEmployees.menmFields.DateHired
                     Me.tabMain.SelectedTab = tbpPayroll
                     txtDateHired.Focus()
 
-                Case eKeyID.EmployeeVacationPayExpenseAccountID
+                Case clsGXEmployees.menmFields.VacationPayExpenseAccountID
                     Me.tabMain.SelectedTab = tbpPayroll
                     bizVacExpAcct.Focus()
 
-                Case eKeyID.EmployeeDateTerminated
+                Case clsGXEmployees.menmFields.DateTerminated
                     Me.tabMain.SelectedTab = tbpPayroll
                     txtDateTerminated.Focus()
 
-                Case eKeyID.EmployeeWCBRate
+                Case clsGXEmployees.menmFields.WCBRate
                     Me.tabMain.SelectedTab = tbpPayroll
                     ctxWCBRate.Focus()
 
-                Case eKeyID.EmployeeCodeT4Box29
+                Case clsGXEmployees.menmFields.T4Box29
                     Me.tabMain.SelectedTab = tbpPayroll
                     cboT4Box29.Focus()
 
-                Case eKeyID.EmployeeCodeRL1BoxOSource
+                Case clsGXEmployees.menmFields.RL1BoxOSource
                     Me.tabMain.SelectedTab = tbpPayroll
                     cboRL1BoxOSource.Focus()
 
-                Case eKeyID.EmployeePayTypesGridQuantity
+                Case clsGXEmployeePayTypes.menmFields.Quantity
                     Me.tabMain.SelectedTab = tbpCheque
                     flxPayTypes.Focus()
 
-                Case eKeyID.EmployeeDeductionsGridAmount
+                Case clsGXEmployeeDeductions.menmFields.Amount
                     Me.tabMain.SelectedTab = tbpCheque
                     flxDeductions.Focus()
 
-                Case eKeyID.EmployeeBenefitsGridAmount
+                Case clsGXEmployeeBenefits.menmFields.Amount
                     Me.tabMain.SelectedTab = tbpCheque
                     flxBenefits.Focus()
 
@@ -495,10 +495,10 @@ Partial Friend Class frmEmployeeEdit
         lblRL1BoxOSource.Visible = blnVisible
         lblRL1BoxOSourceLong.Visible = blnVisible
         cboRL1BoxOSource.Visible = blnVisible
-        flxPayTypes.Cols.Item(cintColPayTypeRL1BoxOSource).Visible = blnVisible
+        flxPayTypes.Cols.Item(menmColsPay.intRL1BoxOSource).Visible = blnVisible
         ' When the RL1 column is hidden, the description column grows by that column's width,
         ' keeping the grid's overall column width the same.
-        flxPayTypes.Cols.Item(cintColPayTypeDescription).Width = mcintColWidthPayTypeName + If(blnVisible, 0, mcintColWidthRL1BoxOSource)
+        flxPayTypes.Cols.Item(menmColsPay.intPayTypeName).Width = mcintColWidthPayTypeName + If(blnVisible, 0, mcintColWidthRL1BoxOSource)
     End Sub
 
     Private Sub btnAddPayType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPayType.Click
@@ -508,7 +508,7 @@ Partial Friend Class frmEmployeeEdit
         Dim objPayType As clsGXEmployeePayTypes
 
         For intListCount As Integer = flxPayTypes.agxFirstRow To flxPayTypes.agxLastRow
-            lstCurrentIDs.Add(flxPayTypes(intListCount, cintColPayTypesID))
+            lstCurrentIDs.Add(flxPayTypes(intListCount, menmColsPay.intPayTypeID))
         Next
 
         If Not objPicker.InitializeForm(frmPicker.menmPickerType.PayTypes, False, True, lstCurrentIDs) Then
@@ -554,7 +554,7 @@ Partial Friend Class frmEmployeeEdit
         Dim objBenefit As clsGXEmployeeBenefits
 
         For intListCount As Integer = flxBenefits.agxFirstRow To flxBenefits.agxLastRow
-            lstCurrentIDs.Add(flxBenefits(intListCount, cintColBenefitID))
+            lstCurrentIDs.Add(flxBenefits(intListCount, menmColsBen.intBenefitID))
         Next
 
         If Not objPicker.InitializeForm(frmPicker.menmPickerType.Benefits, False, True, lstCurrentIDs) Then

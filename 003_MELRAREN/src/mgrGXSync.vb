@@ -273,7 +273,7 @@ Friend Class mgrGXSync
 
                             Select Case objLog.TransactionType
 
-                                Case clsGXSynchronizationLog.enmTransactionType.Inserted, clsGXSynchronizationLog.enmTransactionType.Updated
+                                Case mgrGXStatic.genmSyncTransactionType.Insert, mgrGXStatic.genmSyncTransactionType.Update
                                     If dicInsertRowIDs.ContainsKey(objLog.RowID) = False Then
                                         ' only the first insert/update matters
                                         lstLogAll.Add(objLog)
@@ -284,7 +284,7 @@ Friend Class mgrGXSync
                                         LogWrite("1," & objLog.SequenceID & ",reduntant," & objLog.ToString)
                                     End If
 
-                                Case clsGXSynchronizationLog.enmTransactionType.Deleted
+                                Case mgrGXStatic.genmSyncTransactionType.Delete
                                     lstLogAll.Add(objLog)
                                     dicDeleteRowIDs.Add(objLog.RowID, objLog.RowID)
 
@@ -299,7 +299,7 @@ Friend Class mgrGXSync
                 ' get rid of inserts that were deleted
                 For Each objLog As clsGXSynchronizationLog In lstLogAll1
                     Select Case objLog.TransactionType
-                        Case clsGXSynchronizationLog.enmTransactionType.Inserted, clsGXSynchronizationLog.enmTransactionType.Updated
+                        Case mgrGXStatic.genmSyncTransactionType.Insert, mgrGXStatic.genmSyncTransactionType.Update
                             If dicDeleteRowIDs.ContainsKey(objLog.RowID) = True Then
                                 LogWrite("1," & objLog.SequenceID & ",insert/update was deleted," & objLog.ToString)
                             Else
@@ -349,34 +349,34 @@ Friend Class mgrGXSync
                     objLog.SyncResult = mgrGXStatic.genmSyncResult.Skipped
                     Select Case objLog.DBTableID
 
-                        Case clsGXSynchronizationLog.enmDBTableID.Account
+                        Case mgrDbCommon.genmTable.Accounts
                             If SyncAccounts(objLog, lstAccounts) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.AgriStabilityCommodities
+                        Case mgrDbCommon.genmTable.AgriStabilityCommodities
                             If SyncAgriStabilityCommodities(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.CapitalAssets
+                        Case mgrDbCommon.genmTable.CapitalAssets
                             If SyncCapitalAssets(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.CCASchedule
+                        Case mgrDbCommon.genmTable.CCASchedule
                             If SyncCCASchedule(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.CCAScheduleYears
+                        Case mgrDbCommon.genmTable.CCAScheduleYears
                             If SyncCCAScheduleYears(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.Contacts
+                        Case mgrDbCommon.genmTable.Contacts
                             If SyncContacts(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.MemorizedTransactions
+                        Case mgrDbCommon.genmTable.MemorizedTransactions
                             If SyncMemorizedTransactions(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.OptionalMandatoryInventoryAdjustments
+                        Case mgrDbCommon.genmTable.OptionalMandatoryInventoryAdjustments
                             If SyncOptionalMandatoryInventoryAdjustments(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.T1163Codes
+                        Case mgrDbCommon.genmTable.T1163Codes
                             If SyncT1163Codes(objLog) = False Then Return False
 
-                        Case clsGXSynchronizationLog.enmDBTableID.T2042Codes
+                        Case mgrDbCommon.genmTable.T2042Codes
                             If SyncT2042Codes(objLog) = False Then Return False
 
                     End Select
@@ -402,10 +402,10 @@ Friend Class mgrGXSync
 
                 For Each objLog In lstLogAll
                     ClearError()
-                    If objLog.TransactionType <> clsGXSynchronizationLog.enmTransactionType.Deleted Then
+                    If objLog.TransactionType <> mgrGXStatic.genmSyncTransactionType.Delete Then
                         Select Case objLog.DBTableID
 
-                            Case clsGXSynchronizationLog.enmDBTableID.Transactions
+                            Case mgrDbCommon.genmTable.Transactions
                                 If SyncTransactions(objLog) = False Then Return False
 
                         End Select
@@ -526,7 +526,7 @@ Friend Class mgrGXSync
 
         For Each obj As clsGXSynchronizationLog In lstLog
 
-            If obj.DBTableID = clsGXSynchronizationLog.enmDBTableID.Account AndAlso obj.TransactionType = clsGXSynchronizationLog.enmTransactionType.Inserted Then
+            If obj.DBTableID = mgrDbCommon.genmTable.Accounts AndAlso obj.TransactionType = mgrGXStatic.genmSyncTransactionType.Insert Then
 
                 SetDb(menmDb.Accountant)
                 objAccount = prvGXAccounts.GetByRowID(obj.RowID)
@@ -631,7 +631,7 @@ Friend Class mgrGXSync
         Dim objAccount As clsGXAccounts = Nothing
 
         Select Case objLog.TransactionType
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 For Each mobj As clsGXAccounts In lst
                     If mobj.RowID = objLog.RowID Then
                         objAccount = mobj
@@ -681,7 +681,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 ' Perform unique object test
 
                 SetDb(menmDb.Accountant)
@@ -725,7 +725,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = objAgriStabilityCommodity.Description
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objAgriStabilityCommodity = prvGXAgriStabilityCommodities.GetByRowID(objLog.RowID)
                 If objAgriStabilityCommodity Is Nothing Then
@@ -770,7 +770,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objContact = prvGXContacts.GetByRowID(objLog.RowID)
                 If objContact Is Nothing Then
@@ -832,7 +832,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objClsSchedule = prvGXCCASchedule.GetByRowID(objLog.RowID)
                 If objClsSchedule Is Nothing Then
@@ -884,7 +884,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = objClsSchedule.ClassNumber
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objClsSchedule = prvGXCCASchedule.GetByRowID(objLog.RowID)
                 If objClsSchedule Is Nothing Then
@@ -928,7 +928,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objScheduleYear = prvGXCCAScheduleYears.GetByRowID(objLog.RowID)
                 If objScheduleYear Is Nothing Then
@@ -965,7 +965,7 @@ Friend Class mgrGXSync
                     End If
                 End If
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objScheduleYear = prvGXCCAScheduleYears.GetByRowID(objLog.RowID)
                 If objScheduleYear Is Nothing Then
@@ -1002,7 +1002,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objAsset = prvGXCapitalAssets.GetByRowID(objLog.RowID)
                 If objAsset Is Nothing Then
@@ -1028,7 +1028,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = objAsset.Description
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objAsset = prvGXCapitalAssets.GetByRowID(objLog.RowID)
                 If objAsset Is Nothing Then
@@ -1071,7 +1071,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objTransactions = prvGXMemorizedTransactions.GetByRowID(objLog.RowID)
                 lstDetails = prvGXMemorizedTransactionDetails.GetListByMemorizedTransactionID(objTransactions.MemorizedTransactionID)
@@ -1117,7 +1117,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = objTransactions.TransactionName
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objTransactions = prvGXMemorizedTransactions.GetByRowID(objLog.RowID)
                 If objTransactions Is Nothing Then
@@ -1172,7 +1172,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objInventoryAdjustments = prvGXOptionalMandatoryInventoryAdjustments.GetByRowID(objLog.RowID)
                 If objInventoryAdjustments Is Nothing Then
@@ -1195,7 +1195,7 @@ Friend Class mgrGXSync
                 ' report text varies with regional settings.
                 objLog.ObjectString = objInventoryAdjustments.GetFiscalYear.FiscalYearEnd.ToString("d") & " " & objInventoryAdjustments.MandatoryInventoryAdjustmentAmount.ToString("c") & " " & objInventoryAdjustments.OptionalInventoryAdjustmentAmount.ToString("c")
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 objInventoryAdjustments = prvGXOptionalMandatoryInventoryAdjustments.GetByRowID(objLog.RowID)
                 If objInventoryAdjustments Is Nothing Then
@@ -1350,7 +1350,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 ' A reversal whose original is gone locally loses its link and is inserted as a
                 ' plain transaction. blnReversal stays False, so the detail links are cleared
                 ' below.
@@ -1406,7 +1406,7 @@ Friend Class mgrGXSync
                     End If
                 End If
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 If objtransaction.TransactionIDBeingReversed <> String.Empty Then
                     If prvGXTransactions.Exists(objtransaction.TransactionIDBeingReversed) = False Then
                         ' original transaction has been deleted
@@ -1470,7 +1470,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 ' Perform unique object test
 
                 SetDb(menmDb.Accountant)
@@ -1515,7 +1515,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = Obj.Description
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 Obj = prvGXT1163Codes.GetByRowID(objLog.RowID)
                 If Obj Is Nothing Then
@@ -1559,7 +1559,7 @@ Friend Class mgrGXSync
 
         Select Case objLog.TransactionType
 
-            Case clsGXSynchronizationLog.enmTransactionType.Inserted
+            Case mgrGXStatic.genmSyncTransactionType.Insert
                 ' Perform unique object test
 
                 SetDb(menmDb.Accountant)
@@ -1605,7 +1605,7 @@ Friend Class mgrGXSync
 
                 objLog.ObjectString = Obj.Description
 
-            Case clsGXSynchronizationLog.enmTransactionType.Updated
+            Case mgrGXStatic.genmSyncTransactionType.Update
                 SetDb(menmDb.Accountant)
                 Obj = prvGXT2042Codes.GetByRowID(objLog.RowID)
                 If Obj Is Nothing Then

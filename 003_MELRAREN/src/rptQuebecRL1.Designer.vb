@@ -924,12 +924,12 @@ Friend Class rptQuebecRL1
         utlReport.SetField(Me.txtBoxV1, clsLinqRL1.menmCols.BoxV, "")
         utlReport.SetField(Me.txtBoxW1, clsLinqRL1.menmCols.BoxW, "")
         utlReport.SetField(Me.txtBoxR1, clsLinqRL1.menmCols.BoxR, "")
-        utlReport.SetField(Me.txtCode1, clsLinqRL1.menmCols.BoxOSource, "")
+        utlReport.SetField(Me.txtCode1, clsLinqRL1.menmCols.BoxOCode, "")
         utlReport.SetField(Me.lblAuth1, clsLinqRL1.menmCols.Authorization, "")
         utlReport.SetField(Me.txtOldRL1No1, clsLinqRL1.menmCols.RL1NumberOldBox, "")
         utlReport.SetField(Me.TextBox18, clsLinqRL1.menmCols.RL1NumberXMLBox, "")
 
-        utlReport.SetField(Me.txtCode, clsLinqRL1.menmCols.RL1Type, "")
+        utlReport.SetField(Me.txtCode, clsLinqRL1.menmCols.SlipCode, "")
         utlReport.SetField(Me.txtCodeText, clsLinqRL1.menmCols.QRCodeText, "")
 
     End Sub

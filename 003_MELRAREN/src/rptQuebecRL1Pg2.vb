@@ -16,7 +16,7 @@ Partial Class rptQuebecRL1Pg2
         SetDataFields()
     End Sub
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
-        ' txtCode already holds the bound RL1Type value here, because SetDataFields bound it at
+        ' txtCode already holds the bound SlipCode value here, because SetDataFields bound it at
         ' ReportStart.
         Dim strCode As String = txtCode.Text
 
@@ -102,11 +102,11 @@ Partial Class rptQuebecRL1Pg2
         utlReport.SetField(txtBoxV1, clsLinqRL1.menmCols.BoxV, "")
         utlReport.SetField(txtBoxW1, clsLinqRL1.menmCols.BoxW, "")
         utlReport.SetField(txtBoxR1, clsLinqRL1.menmCols.BoxR, "")
-        utlReport.SetField(txtCode1, clsLinqRL1.menmCols.BoxOSource, "")
+        utlReport.SetField(txtCode1, clsLinqRL1.menmCols.BoxOCode, "")
         utlReport.SetField(lblAuth1, clsLinqRL1.menmCols.Authorization, "")
         utlReport.SetField(txtOldRL1No1, clsLinqRL1.menmCols.RL1NumberOldBox, "")
         utlReport.SetField(txtRL1Number, clsLinqRL1.menmCols.RL1NumberXMLBox, "")
-        utlReport.SetField(txtCode, clsLinqRL1.menmCols.RL1Type, "")
+        utlReport.SetField(txtCode, clsLinqRL1.menmCols.SlipCode, "")
 
     End Sub
 End Class

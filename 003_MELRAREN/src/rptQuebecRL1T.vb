@@ -151,13 +151,13 @@ Partial Class rptQuebecRL1T
 		utlReport.SetField(txtBoxV1, clsLinqRL1.menmCols.BoxV, "")
 		utlReport.SetField(txtBoxW1, clsLinqRL1.menmCols.BoxW, "")
 		utlReport.SetField(txtBoxR1, clsLinqRL1.menmCols.BoxR, "")
-		utlReport.SetField(txtCode1, clsLinqRL1.menmCols.BoxOSource, "")
+		utlReport.SetField(txtCode1, clsLinqRL1.menmCols.BoxOCode, "")
         utlReport.SetField(lblAuth1, clsLinqRL1.menmCols.Authorization, "")
 
         utlReport.SetField(txtOldRL1No1, clsLinqRL1.menmCols.RL1NumberOldBox, "")
         utlReport.SetField(TextBox18, clsLinqRL1.menmCols.RL1NumberXMLBox, "")
 
-        utlReport.SetField(txtCode, clsLinqRL1.menmCols.RL1Type, "")
+        utlReport.SetField(txtCode, clsLinqRL1.menmCols.SlipCode, "")
         utlReport.SetField(txtCodeText, clsLinqRL1.menmCols.QRCodeText, "")
     End Sub
 End Class
