@@ -174,53 +174,53 @@ Friend Class clsGXBenefits
         ' An ID is either empty (not yet assigned) or exactly 36 characters, the length of a
         ' hyphenated GUID string. Anything in between is rejected.
         If (Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36) Then
-            glbError.SetError(kError.IDInvalid, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
         End If
 
         If (Len(mstrBenefitID) <> 0) And (Len(mstrBenefitID) <> 36) Then
-            glbError.SetError(kError.IDInvalid, menmFields.BenefitID, "BenefitID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.BenefitID, "BenefitID", "", "")
             Return False
         End If
 
         ' The maximum is checked before the minimum. An empty description fails the minimum of
         ' 1 with FieldTooShort, which IsValidForInsert turns into BenefitDescriptionRequired.
         If Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(kError.FieldTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         If Len(mstrDescription) < mcintDescriptionMinLength Then
-            glbError.SetError(kError.FieldTooShort, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
         End If
 
         If Len(mstrT4Box) > mcintT4BoxMaxLength Then
-            glbError.SetError(kError.FieldTooLong, menmFields.T4Box, "T4Box", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.T4Box, "T4Box", "", "")
             Return False
         End If
 
         ' The minimum is 0 and Len returns 0 for Nothing, so a missing box passes both length
         ' checks.
         If Len(mstrT4Box) < mcintT4BoxMinLength Then
-            glbError.SetError(kError.FieldTooShort, menmFields.T4Box, "T4Box", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.T4Box, "T4Box", "", "")
             Return False
         End If
 
         If Len(mstrRL1Box) > mcintRL1BoxMaxLength Then
-            glbError.SetError(kError.FieldTooLong, menmFields.RL1Box, "RL1Box", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.RL1Box, "RL1Box", "", "")
             Return False
         End If
 
         If Len(mstrRL1Box) < mcintRL1BoxMinLength Then
-            glbError.SetError(kError.FieldTooShort, menmFields.RL1Box, "RL1Box", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.RL1Box, "RL1Box", "", "")
             Return False
         End If
 
         ' The ID shape is checked before the account lookup below, so the lookup only sees
         ' empty or 36-character IDs.
         If (Len(mstrExpenseAccountID) <> 0) And (Len(mstrExpenseAccountID) <> 36) Then
-            glbError.SetError(kError.IDInvalid, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
             Return False
         End If
 
@@ -232,19 +232,19 @@ Friend Class clsGXBenefits
             objGXA = GetExpenseAccount()
 
             If objGXA Is Nothing Then
-                glbError.SetError(kError.AccountNotExist, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
                 Return False
             End If
 
             ' InStr looks for TypeCode inside "E". TypeCode "E" passes, and any other letter
             ' such as "R" gives 0 and is refused.
             If InStr("E", objGXA.TypeCode) = 0 Then
-                glbError.SetError(kError.AccountType, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
                 Return False
             End If
 
             If Not objGXA.IsPostable Then
-                glbError.SetError(kError.AccountNotPostable, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, menmFields.ExpenseAccountID, "ExpenseAccountID", "", "")
                 Return False
             End If
         End If
@@ -254,7 +254,7 @@ Friend Class clsGXBenefits
         objGXB = prvGXBenefits.GetByDescription(mstrDescription)
         If Not objGXB Is Nothing Then
             If objGXB.RowID <> mstrRowID Then
-                glbError.SetError(kError.BenefitDescriptionNotUnique, menmFields.Description, "Description", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Description, "Description", "", "")
                 Return False
             End If
         End If
@@ -271,21 +271,21 @@ Friend Class clsGXBenefits
 
         'Check Existence
         If Not prvGXBenefits.Exists(mstrBenefitID) Then
-            glbError.SetError(kError.BenefitNotExist, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
         End If
 
         'foreign key constraints
         blnConstraint = prvGXEmployeeBenefits.CountByBenefitID(mstrBenefitID) > 0
         If blnConstraint Then
-            glbError.SetError(kError.FKConstraint, menmFields.BenefitID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EmployeeBenefits), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.BenefitID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EmployeeBenefits), "", "")
             Return False
         End If
 
         'foreign key constraints
         blnConstraint = prvGXPayChequeDetails.CountByBenefitID(mstrBenefitID) > 0
         If blnConstraint Then
-            glbError.SetError(kError.FKConstraint, menmFields.BenefitID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails), "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.BenefitID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayChequeDetails), "", "")
             Return False
         End If
 
@@ -359,13 +359,13 @@ Friend Class clsGXBenefits
 
         If Not IsValidForInsertUpdateGen() Then
             Select Case glbError.ErrorCode
-                Case kError.FieldTooShort
+                Case utlMsgBase.DatagenNew.StringTooSmallForField
                     If glbError.ErrorField = menmFields.Description Then
-                        glbError.SetError(kError.BenefitDescriptionRequired, menmFields.Description, "", "", "")
+                        glbError.SetError(utlMsgBase.Payroll.ErPrBenefitNameRequired, menmFields.Description, "", "", "")
                     End If
-                Case kError.BenefitDescriptionNotUnique
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                     If glbError.ErrorField = menmFields.Description Then
-                        glbError.SetError(kError.BenefitLongDescriptionNotUnique, menmFields.Description, "", "", "")
+                        glbError.SetError(utlMsgBase.Payroll.BenefitNameMustBeUnique, menmFields.Description, "", "", "")
                     End If
             End Select
 
@@ -414,7 +414,7 @@ Friend Class clsGXBenefits
 
         ' A cash benefit must name an expense account. Non-cash benefits may leave it empty.
         If blnIsCashBenefit And ExpenseAccountID = "" Then
-            glbError.SetError(kError.ExpenseAccountRequired, menmFields.ExpenseAccountID, "", "", "")
+            glbError.SetError(utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired, menmFields.ExpenseAccountID, "", "", "")
             Return False
         End If
 
@@ -431,7 +431,7 @@ Friend Class clsGXBenefits
                 ((Not IsTaxable) And HSF) Or _
                 ((Not IsTaxable) And WCB) Then
 
-            glbError.SetError(kError.NonTaxableBenefitTaxCodeNotAllowed, menmFields.IsTaxable, "IsTaxable", "", "")
+            glbError.SetError(utlMsgBase.Payroll.ErPrNonTaxableBenefitTaxCode, menmFields.IsTaxable, "IsTaxable", "", "")
             Return False
         End If
 

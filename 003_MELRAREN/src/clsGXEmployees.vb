@@ -575,163 +575,163 @@ Friend Class clsGXEmployees
         ' Key columns are either empty (not yet assigned) or exactly 36 characters, the length of
         ' a hyphenated GUID string. Any other length fails before a lookup is attempted.
         If ((Len(mstrRowID) <> 0) And (Len(mstrRowID) <> 36)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidPrimaryKey, clsGXEmployees.menmFields.RowID, "RowID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXEmployees.menmFields.RowID, "RowID")
             Return False
         End If
         If ((Len(mstrEmployeeID) <> 0) And (Len(mstrEmployeeID) <> 36)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidPrimaryKey, clsGXEmployees.menmFields.EmployeeID, "EmployeeID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXEmployees.menmFields.EmployeeID, "EmployeeID")
             Return False
         End If
         If Len(mstrEmployeeNumber) > mcintEmployeeNumberMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
             Return False
         End If
         If Len(mstrEmployeeNumber) < mcintEmployeeNumberMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
             Return False
         End If
         If Len(mstrTag) > mcintTagMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.Tag, "Tag")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.Tag, "Tag")
             Return False
         End If
         If Len(mstrTag) < mcintTagMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.Tag, "Tag")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.Tag, "Tag")
             Return False
         End If
         If Len(mstrFirstName) > mcintFirstNameMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.FirstName, "FirstName")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.FirstName, "FirstName")
             Return False
         End If
         If Len(mstrFirstName) < mcintFirstNameMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.FirstName, "FirstName")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.FirstName, "FirstName")
             Return False
         End If
         If Len(mstrMiddleInitial) > mcintMiddleInitialMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.MiddleInitial, "MiddleInitial")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.MiddleInitial, "MiddleInitial")
             Return False
         End If
         If Len(mstrMiddleInitial) < mcintMiddleInitialMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.MiddleInitial, "MiddleInitial")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.MiddleInitial, "MiddleInitial")
             Return False
         End If
         If Len(mstrLastName) > mcintLastNameMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.LastName, "LastName")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.LastName, "LastName")
             Return False
         End If
         If Len(mstrLastName) < mcintLastNameMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.LastName, "LastName")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.LastName, "LastName")
             Return False
         End If
         If Len(mstrAddress1) > mcintAddress1MaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.Address1, "Address1")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.Address1, "Address1")
             Return False
         End If
         If Len(mstrAddress1) < mcintAddress1MinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.Address1, "Address1")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.Address1, "Address1")
             Return False
         End If
         If Len(mstrAddress2) > mcintAddress2MaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.Address2, "Address2")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.Address2, "Address2")
             Return False
         End If
         If Len(mstrAddress2) < mcintAddress2MinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.Address2, "Address2")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.Address2, "Address2")
             Return False
         End If
         If Len(mstrCity) > mcintCityMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.City, "City")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.City, "City")
             Return False
         End If
         If Len(mstrCity) < mcintCityMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.City, "City")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.City, "City")
             Return False
         End If
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrProvince)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.Province, "Province")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.Province, "Province")
             Return False
         End If
         If Len(mstrPostalCode) > mcintPostalCodeMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.PostalCode, "PostalCode")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.PostalCode, "PostalCode")
             Return False
         End If
         If Len(mstrPostalCode) < mcintPostalCodeMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.PostalCode, "PostalCode")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.PostalCode, "PostalCode")
             Return False
         End If
         If Len(mstrPhoneNumber) > mcintPhoneNumberMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.PhoneNumber, "PhoneNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.PhoneNumber, "PhoneNumber")
             Return False
         End If
         If Len(mstrPhoneNumber) < mcintPhoneNumberMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.PhoneNumber, "PhoneNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.PhoneNumber, "PhoneNumber")
             Return False
         End If
         If Len(mstrFaxNumber) > mcintFaxNumberMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.FaxNumber, "FaxNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.FaxNumber, "FaxNumber")
             Return False
         End If
         If Len(mstrFaxNumber) < mcintFaxNumberMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.FaxNumber, "FaxNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.FaxNumber, "FaxNumber")
             Return False
         End If
         If Len(mstrSIN) > mcintSINMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.SIN, "SIN")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.SIN, "SIN")
             Return False
         End If
         If Len(mstrSIN) < mcintSINMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.SIN, "SIN")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.SIN, "SIN")
             Return False
         End If
         ' SINExpiryDate and DateTerminated may hold the empty-date value. Only a set date is held
         ' to the 1900 floor, while DateOfBirth and DateHired get no such exemption.
         If ((mdtmSINExpiryDate <> glbConstants.cndtEmptyDate) AndAlso (mdtmSINExpiryDate < #1/1/1900#)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidDate, clsGXEmployees.menmFields.SINExpiryDate, "SINExpiryDate")
+            Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXEmployees.menmFields.SINExpiryDate, "SINExpiryDate")
             Return False
         End If
         If mdtmDateOfBirth < #1/1/1900# Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidDate, clsGXEmployees.menmFields.DateOfBirth, "DateOfBirth")
+            Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXEmployees.menmFields.DateOfBirth, "DateOfBirth")
             Return False
         End If
         If mdtmDateHired < #1/1/1900# Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidDate, clsGXEmployees.menmFields.DateHired, "DateHired")
+            Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXEmployees.menmFields.DateHired, "DateHired")
             Return False
         End If
         If ((mdtmDateTerminated <> glbConstants.cndtEmptyDate) AndAlso (mdtmDateTerminated < #1/1/1900#)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidDate, clsGXEmployees.menmFields.DateTerminated, "DateTerminated")
+            Call glbError.SetError(utlMsgBase.DatagenNew.DateTooLow, clsGXEmployees.menmFields.DateTerminated, "DateTerminated")
             Return False
         End If
         ' TaxTable is looked up in the Province static list, so a tax table code must be one of
         ' the province codes.
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrTaxTable)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.TaxTable, "TaxTable")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.TaxTable, "TaxTable")
             Return False
         End If
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.PayCycle, mstrPayCycle)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.PayCycle, "PayCycle")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.PayCycle, "PayCycle")
             Return False
         End If
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.EmployeeStatus, mstrStatus)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.Status, "Status")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.Status, "Status")
             Return False
         End If
         If Not (mgrGXStatic.StExists(mgrGXStatic.genmSStatic.RetainVacation, mstrRetainVacationPay)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.RetainVacationPay, "RetainVacationPay")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.RetainVacationPay, "RetainVacationPay")
             Return False
         End If
         If ((mdecAccruedVacationPay < mcdecAccruedVacationPayMinValue) Or (mdecAccruedVacationPay > mcdecAccruedVacationPayMaxValue)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinMaxRange, clsGXEmployees.menmFields.AccruedVacationPay, "AccruedVacationPay",
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXEmployees.menmFields.AccruedVacationPay, "AccruedVacationPay",
                 mcdecAccruedVacationPayMinValue.ToString, mcdecAccruedVacationPayMaxValue.ToString)
             Return False
         End If
         If Not (utlCmn.CheckDecimals(mdecAccruedVacationPay, 2)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_CheckDecimals, clsGXEmployees.menmFields.AccruedVacationPay, "AccruedVacationPay",
+            Call glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, clsGXEmployees.menmFields.AccruedVacationPay, "AccruedVacationPay",
                  mcdecAccruedVacationPayMinValue.ToString, mcdecAccruedVacationPayMaxValue.ToString)
             Return False
         End If
         ' The format check comes first, so GetVacationPayExpenseAccount below only ever receives
         ' an empty or 36-character key.
         If ((Len(mstrVacationPayExpenseAccountID) <> 0) And (Len(mstrVacationPayExpenseAccountID) <> 36)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_InvalidPrimaryKey, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
+            Call glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
             Return False
         End If
         ' The account is optional. When one is given it must exist, pass the type test and be
@@ -739,46 +739,46 @@ Friend Class clsGXEmployees
         If mstrVacationPayExpenseAccountID <> String.Empty Then
             Dim objAccount As MELRAREN.clsGXAccounts = Me.GetVacationPayExpenseAccount()
             If objAccount Is Nothing Then
-                Call glbError.SetError(glbConstants.cniE_Data_InvalidForeignKey, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
+                Call glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
                 Return False
             Else
                 If InStr("E", objAccount.TypeCode) = 0 Then
-                    Call glbError.SetError(glbConstants.cniE_Employee_VacPayExpenseAccountType, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
+                    Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongTypeCode, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
                     Return False
                 End If
                 If objAccount.IsPostable = False Then
-                    Call glbError.SetError(glbConstants.cniE_AccountNotPostable, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
+                    Call glbError.SetError(utlMsgBase.DatagenNew.AccountWrongClassCode, clsGXEmployees.menmFields.VacationPayExpenseAccountID, "VacationPayExpenseAccountID")
                     Return False
                 End If
             End If
         End If
         If ((mdecAccruedAdvances < mcdecAccruedAdvancesMinValue) Or (mdecAccruedAdvances > mcdecAccruedAdvancesMaxValue)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinMaxRange, clsGXEmployees.menmFields.AccruedAdvances, "AccruedAdvances",
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXEmployees.menmFields.AccruedAdvances, "AccruedAdvances",
                 mcdecAccruedAdvancesMinValue.ToString, mcdecAccruedAdvancesMaxValue.ToString)
             Return False
         End If
         If Not (utlCmn.CheckDecimals(mdecAccruedAdvances, 2)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_CheckDecimals, clsGXEmployees.menmFields.AccruedAdvances, "AccruedAdvances",
+            Call glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, clsGXEmployees.menmFields.AccruedAdvances, "AccruedAdvances",
                 mcdecAccruedAdvancesMinValue.ToString, mcdecAccruedAdvancesMaxValue.ToString)
             Return False
         End If
         If ((mdecTD1ClaimProvincial < mcdecTD1ClaimProvincialMinValue) Or (mdecTD1ClaimProvincial > mcdecTD1ClaimProvincialMaxValue)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinMaxRange, clsGXEmployees.menmFields.TD1ClaimProvincial, "TD1ClaimProvincial",
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXEmployees.menmFields.TD1ClaimProvincial, "TD1ClaimProvincial",
                 mcdecTD1ClaimProvincialMinValue.ToString, mcdecTD1ClaimProvincialMaxValue.ToString)
             Return False
         End If
         If Not (utlCmn.CheckDecimals(mdecTD1ClaimProvincial, 2)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_CheckDecimals, clsGXEmployees.menmFields.TD1ClaimProvincial, "TD1ClaimProvincial",
+            Call glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, clsGXEmployees.menmFields.TD1ClaimProvincial, "TD1ClaimProvincial",
                 mcdecTD1ClaimProvincialMinValue.ToString, mcdecTD1ClaimProvincialMaxValue.ToString)
             Return False
         End If
         If ((mdecTD1ClaimFederal < mcdecTD1ClaimFederalMinValue) Or (mdecTD1ClaimFederal > mcdecTD1ClaimFederalMaxValue)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinMaxRange, clsGXEmployees.menmFields.TD1ClaimFederal, "TD1ClaimFederal",
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXEmployees.menmFields.TD1ClaimFederal, "TD1ClaimFederal",
                 mcdecTD1ClaimFederalMinValue.ToString, mcdecTD1ClaimFederalMaxValue.ToString)
             Return False
         End If
         If Not (utlCmn.CheckDecimals(mdecTD1ClaimFederal, 2)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_CheckDecimals, clsGXEmployees.menmFields.TD1ClaimFederal, "TD1ClaimFederal",
+            Call glbError.SetError(utlMsgBase.DatagenNew.DecimalsInvalid, clsGXEmployees.menmFields.TD1ClaimFederal, "TD1ClaimFederal",
                 mcdecTD1ClaimFederalMinValue.ToString, mcdecTD1ClaimFederalMaxValue.ToString)
             Return False
         End If
@@ -786,36 +786,36 @@ Friend Class clsGXEmployees
         ' TaxTable, PayCycle, Status and RetainVacationPay are always looked up, with no empty
         ' exemption.
         If ((mstrRL1BoxOSource <> String.Empty) AndAlso (Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.RL1BoxOSource, mstrRL1BoxOSource))) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.RL1BoxOSource, "RL1BoxOSource")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.RL1BoxOSource, "RL1BoxOSource")
             Return False
         End If
         If Len(mstrRPPRegistrationNumber) > mcintRPPRegistrationNumberMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.RPPRegistrationNumber, "RPPRegistrationNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.RPPRegistrationNumber, "RPPRegistrationNumber")
             Return False
         End If
         If Len(mstrRPPRegistrationNumber) < mcintRPPRegistrationNumberMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.RPPRegistrationNumber, "RPPRegistrationNumber")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.RPPRegistrationNumber, "RPPRegistrationNumber")
             Return False
         End If
         If ((mdecWCBRate < mcdecWCBRateMinValue) Or (mdecWCBRate > mcdecWCBRateMaxValue)) Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinMaxRange, clsGXEmployees.menmFields.WCBRate, "WCBRate", mcdecWCBRateMinValue.ToString,
+            Call glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, clsGXEmployees.menmFields.WCBRate, "WCBRate", mcdecWCBRateMinValue.ToString,
                 mcdecWCBRateMaxValue.ToString)
             Return False
         End If
         If Len(mstrJobTitle) > mcintJobTitleMaxLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MaxLen, clsGXEmployees.menmFields.JobTitle, "JobTitle")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, clsGXEmployees.menmFields.JobTitle, "JobTitle")
             Return False
         End If
         If Len(mstrJobTitle) < mcintJobTitleMinLength Then
-            Call glbError.SetError(glbConstants.cniE_Data_MinLen, clsGXEmployees.menmFields.JobTitle, "JobTitle")
+            Call glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, clsGXEmployees.menmFields.JobTitle, "JobTitle")
             Return False
         End If
         If ((mstrT4Box45 <> String.Empty) AndAlso (Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T4Box45, mstrT4Box45))) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.T4Box45, "T4Box45")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.T4Box45, "T4Box45")
             Return False
         End If
         If ((mstrT4Box29 <> String.Empty) AndAlso (Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T4Box29, mstrT4Box29))) Then
-            Call glbError.SetError(glbConstants.cniE_Data_ExistsErr, clsGXEmployees.menmFields.T4Box29, "T4Box29")
+            Call glbError.SetError(utlMsgBase.DatagenNew.NotWithinEnumLimits, clsGXEmployees.menmFields.T4Box29, "T4Box29")
             Return False
         End If
 
@@ -827,7 +827,7 @@ Friend Class clsGXEmployees
             ' passes. Any other row holding the number fails, including when this record's RowID
             ' is still empty.
             If objEmp.RowID <> mstrRowID Then
-                Call glbError.SetError(glbConstants.cniE_Data_NotUnique, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
+                Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, clsGXEmployees.menmFields.EmployeeNumber, "EmployeeNumber")
                 Return False
             End If
         End If
@@ -841,13 +841,13 @@ Friend Class clsGXEmployees
 
         ' Existence is checked by EmployeeID, not RowID.
         If Not prvGXEmployees.Exists(mstrEmployeeID) Then
-            Call glbError.SetError(glbConstants.cniE_Data_RowDoesNotExist)
+            Call glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
             Return False
         End If
         ' An employee referenced by any pay cheque cannot be deleted. The error names the pay
         ' cheques table so the user knows what is blocking it.
         If prvGXPayCheques.CountByEmployeeID(mstrEmployeeID) > 0 Then
-            Call glbError.SetError(glbConstants.cniE_Data_KeyExists, clsGXEmployees.menmFields.EmployeeID, _
+            Call glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, clsGXEmployees.menmFields.EmployeeID, _
                 mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.PayCheques))
             Return False
         End If
@@ -1085,9 +1085,9 @@ Friend Class clsGXEmployees
         If Not (IsValidForInsertUpdateGen()) Then
             ' Only a uniqueness failure on EmployeeNumber is swapped for the employee-specific
             ' message. Any other error from the general checks is passed on unchanged.
-            If glbError.ErrorCode = glbConstants.cniE_Data_NotUnique _
+            If glbError.ErrorCode = utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord _
                     AndAlso glbError.ErrorField = clsGXEmployees.menmFields.EmployeeNumber Then
-                Call glbError.SetError(glbConstants.cniE_EmployeeNotUnique)
+                Call glbError.SetError(utlMsgBase.Payroll.EmployeeNumberMustBeUnique)
             End If
             Return False
         End If
@@ -1116,9 +1116,9 @@ Friend Class clsGXEmployees
 
         ' General validations / checks
         If Not (IsValidForInsertUpdateGen()) Then
-            If glbError.ErrorCode = glbConstants.cniE_Data_NotUnique _
+            If glbError.ErrorCode = utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord _
                     AndAlso glbError.ErrorField = clsGXEmployees.menmFields.EmployeeNumber Then
-                Call glbError.SetError(glbConstants.cniE_EmployeeNotUnique)
+                Call glbError.SetError(utlMsgBase.Payroll.EmployeeNumberMustBeUnique)
             End If
             Return False
         End If
@@ -1160,59 +1160,59 @@ Friend Class clsGXEmployees
 
         'validate employee number
         If mstrEmployeeNumber = String.Empty Then
-            Call glbError.SetError(glbConstants.cniE_EmployeeNumberRequired, clsGXEmployees.menmFields.EmployeeNumber)
+            Call glbError.SetError(utlMsgBase.Payroll.ErEmployeeNumberInvalid, clsGXEmployees.menmFields.EmployeeNumber)
             Return False
         End If
         'validate tag
         If mstrTag = String.Empty Then
-            Call glbError.SetError(glbConstants.cniE_TagRequired, clsGXEmployees.menmFields.Tag)
+            Call glbError.SetError(utlMsgBase.Payroll.ErDeductionInvalidTag, clsGXEmployees.menmFields.Tag)
             Return False
         End If
         'validate last name
         If mstrLastName = String.Empty Then
-            Call glbError.SetError(glbConstants.cniE_EmployeeLastNameRequired, clsGXEmployees.menmFields.LastName)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrLastName, clsGXEmployees.menmFields.LastName)
             Return False
         End If
         'validate first name
         If mstrFirstName = String.Empty Then
-            Call glbError.SetError(glbConstants.cniE_EmployeeFirstNameRequired, clsGXEmployees.menmFields.FirstName)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrFirstName, clsGXEmployees.menmFields.FirstName)
             Return False
         End If
         'validate SIN
         If Not mgrGXEmployees.CheckSIN(Me.SIN) Then
-            Call glbError.SetError(glbConstants.cniE_InvalidSIN, clsGXEmployees.menmFields.SIN)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrSin, clsGXEmployees.menmFields.SIN)
             Return False
         End If
         'validate Date of Birth
         If Me.DateOfBirth = glbConstants.cndtEmptyDate Then
-            Call glbError.SetError(glbConstants.cniE_DateofBirthRequired, clsGXEmployees.menmFields.DateOfBirth)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrBirthDate, clsGXEmployees.menmFields.DateOfBirth)
             Return False
         End If
         'validate Date Hired
         If Me.DateHired = glbConstants.cndtEmptyDate Then
-            Call glbError.SetError(glbConstants.cniE_DateHiredRequired, clsGXEmployees.menmFields.DateHired)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrHireDate, clsGXEmployees.menmFields.DateHired)
             Return False
         End If
         'if vacation pay is used, if retain vacation pay is not 0
         'validate that a vacation liability account is defined
         If mgrGXPayrollSettings.VacationPayUsed() = True And Me.RetainVacationPay <> "0" _
                 And Me.VacationPayExpenseAccountID = "" Then
-            Call glbError.SetError(glbConstants.cniE_VacPayExpenseAccountRequired, clsGXEmployees.menmFields.VacationPayExpenseAccountID)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired, clsGXEmployees.menmFields.VacationPayExpenseAccountID)
             Return False
         End If
         'validate that date terminated is defined if status is terminated
         If Me.DateTerminated = glbConstants.cndtEmptyDate And Me.Status.ToString = "T" Then
-            Call glbError.SetError(glbConstants.cniE_DateTerminatedRequired, clsGXEmployees.menmFields.DateTerminated)
+            Call glbError.SetError(utlMsgBase.Common.ErGenDate, clsGXEmployees.menmFields.DateTerminated)
             Return False
         End If
         'validate that Date Terminated cannot be before Date Hired when Status = Terminated
         If Me.DateTerminated < Me.DateHired And Me.Status.ToString = "T" Then
-            Call glbError.SetError(glbConstants.cniE_DateTerminatedShouldNotBeLessThanHiredDate, clsGXEmployees.menmFields.DateTerminated)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrEmployeeDateTerminated, clsGXEmployees.menmFields.DateTerminated)
             Return False
         End If
         'validate that Date Terminated cannot be entered when status is not terminated
         If Me.DateTerminated <> glbConstants.cndtEmptyDate And Me.Status.ToString <> "T" Then
-            Call glbError.SetError(glbConstants.cniE_DateTerminatedRequiresTerminatedStatus, clsGXEmployees.menmFields.DateTerminated)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrEmpterm, clsGXEmployees.menmFields.DateTerminated)
             Return False
         End If
         'CR1025
@@ -1235,7 +1235,7 @@ Friend Class clsGXEmployees
 
         'check that there is atleast one pay type selected
         If lstPayTypes.Count = 0 Then
-            Call glbError.SetError(glbConstants.cniE_EmployeeRequiresPayType, clsGXEmployeePayTypes.menmFields.PayTypeID)
+            Call glbError.SetError(utlMsgBase.Payroll.ErPrPayTypeRequired, clsGXEmployeePayTypes.menmFields.PayTypeID)
             Return False
         End If
 
@@ -1278,7 +1278,7 @@ Friend Class clsGXEmployees
             objHTab.Add(objDeductions.DeductionID, objDeductions.DeductionID)
             'do not allow ACC's with post-tax deductions
             If prvGXDeductions.GetByKey(objDeductions.DeductionID).DeductionType = "G" And Me.TaxTable <> "QC" Then
-                Call glbError.SetError(glbConstants.cniE_NoPSTDeductionWithACCs, clsGXEmployeeDeductions.menmFields.DeductionID)
+                Call glbError.SetError(utlMsgBase.Payroll.EmployeePPIPInvalidDeduction, clsGXEmployeeDeductions.menmFields.DeductionID)
                 Return False
             End If
         Next
@@ -1289,7 +1289,7 @@ Friend Class clsGXEmployees
         'CR1025
         If Me.T4Box29 = "17" Then
             If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T4Box29, Me.T4Box29) Then
-                Call glbError.SetError(glbConstants.cniE_InvalidCodeForBox29, clsGXEmployees.menmFields.T4Box29)
+                Call glbError.SetError(utlMsgBase.Payroll.ErPrBox29, clsGXEmployees.menmFields.T4Box29)
                 Return False
             End If
         End If
@@ -1300,7 +1300,7 @@ Friend Class clsGXEmployees
         'SEP108
         If Me.RL1BoxOSource = "RZ" Then
             If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.RL1BoxOSource, Me.RL1BoxOSource) Then
-                Call glbError.SetError(glbConstants.cniE_InvalidCodeForRL1BoxOSource, clsGXEmployees.menmFields.RL1BoxOSource)
+                Call glbError.SetError(utlMsgBase.Payroll.ErPrRL1BoxOSource, clsGXEmployees.menmFields.RL1BoxOSource)
                 Return False
             End If
         End If

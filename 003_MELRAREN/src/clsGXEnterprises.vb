@@ -103,28 +103,28 @@ Friend Class clsGXEnterprises
            ' An empty ID passes because a new record may not have one yet. Any other length that
            ' differs from cintGUIDLength is rejected.
            If Len(mstrRowID) <> 0 And Len(mstrRowID) <> glbConstants.cintGUIDLength Then
-               glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.RowID, "RowID")
+               glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID")
                Return False
            End If
 
            If Len(mstrEnterpriseID) <> 0 And Len(mstrEnterpriseID) <> glbConstants.cintGUIDLength Then
-               glbError.SetError(glbErrorEnum.ErrorInvalidGUID2, menmFields.EnterpriseID, "EnterpriseID")
+               glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.EnterpriseID, "EnterpriseID")
                Return False
            End If
 
            If Len(mstrDescription) > mcintDescriptionMaxLength Then
-               glbError.SetError(glbErrorEnum.ErrorMaximumData, menmFields.Description, "Description")
+               glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description")
                Return False
            ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
-               glbError.SetError(glbErrorEnum.ErrorTooShort, menmFields.Description, "Description")
+               glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description")
                Return False
            End If
 
            If Len(mstrNotes) > mcintNotesMaxLength Then
-               glbError.SetError(glbErrorEnum.ErrorMaximumData, menmFields.Notes, "Notes")
+               glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Notes, "Notes")
                Return False
            ElseIf Len(mstrNotes) < mcintNotesMinLength Then
-               glbError.SetError(glbErrorEnum.ErrorTooShort, menmFields.Notes, "Notes")
+               glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Notes, "Notes")
                Return False
            End If
 
@@ -135,7 +135,7 @@ Friend Class clsGXEnterprises
            If clsExistingObject IsNot Nothing Then
                'If the existing record is not the same as the current ID then show the duplicate error message
                If clsExistingObject.RowID <> mstrRowID Then
-                   glbError.SetError(glbErrorEnum.ErrorDuplicated, menmFields.Description, "Description")
+                   glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Description, "Description")
                    Return False
                End If
            End If
@@ -148,7 +148,7 @@ Friend Class clsGXEnterprises
            ''' The passed-in record can't be deleted due to its being referenced by rows in referencing tables.
            ''' </summary>
            If prvGXEnterprises.Exists(mstrEnterpriseID) = False Then
-               glbError.SetError(glbErrorEnum.ErrorNoRowToDelete)
+               glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist)
                Return False
            Else
                '''
@@ -156,11 +156,11 @@ Friend Class clsGXEnterprises
                ''' and throw error GS1012 accordingly
                '''               
                If prvGXReportFilterEnterprises.CountByEnterpriseID(mstrEnterpriseID) > 0 Then
-                   glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.EnterpriseID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.ReportFilterEnterprises))
+                   glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.EnterpriseID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.ReportFilterEnterprises))
                    Return False
                End If
                If prvGXEnterpriseSplits.CountByEnterpriseID(mstrEnterpriseID) > 0 Then
-                   glbError.SetError(glbErrorEnum.ErrorCantDeleteBecauseReferenced, menmFields.EnterpriseID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EnterpriseSplits))
+                   glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, menmFields.EnterpriseID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.EnterpriseSplits))
                    Return False
                End If
 
@@ -208,9 +208,9 @@ Friend Class clsGXEnterprises
                ' A duplicate Description is reported again as ErrorDuplicated2, with no field.
                ' Any other error from the general check is left as it was set.
                Select Case glbError.ErrorCode
-                   Case glbErrorEnum.ErrorDuplicated
+                   Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                        If glbError.ErrorField = menmFields.Description Then    'Enterprise Name can not be duplicated
-                           glbError.SetError(glbErrorEnum.ErrorDuplicated2)
+                           glbError.SetError(utlMsgBase.Enterprise.EnterpriseDescriptionMustBeUnique)
                        End If
                End Select
 
@@ -242,7 +242,7 @@ Friend Class clsGXEnterprises
            ' A value set through the property has already been trimmed, so a name made only of
            ' spaces counts as empty here.
            If Description = String.Empty Then
-               glbError.SetError(glbErrorEnum.ErrorRequiredField, menmFields.Description)
+               glbError.SetError(utlMsgBase.Business.ErEnName, menmFields.Description)
                Return False
            Else
                Return True

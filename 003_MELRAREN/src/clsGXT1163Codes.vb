@@ -122,34 +122,34 @@ Friend Class clsGXT1163Codes
 
         ' Each ID is either empty (not yet inserted) or exactly 36 characters.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
 
         ElseIf Len(mstrT1163CodeID) <> 0 And Len(mstrT1163CodeID) <> 36 Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.T1163CodeID, "T1163CodeID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.T1163CodeID, "T1163CodeID", "", "")
             Return False
 
         ElseIf mintCode < mcintCodeMinValue Or mintCode > mcintCodeMaxValue Then
-            glbError.SetError(glbConstants.cnintErrorType_DataRangeError, menmFields.Code, "Code", mcintCodeMinValue.ToString, mcintCodeMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Code, "Code", mcintCodeMinValue.ToString, mcintCodeMaxValue.ToString)
             Return False
 
         ElseIf Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
             'Field Description cannot be empty.
-            glbError.SetError(glbConstants.cnintErrorType_FieldCannotBeEmpty, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T1163SectionEdit, mstrReportSection) Then
             'mstrReportSection is not a valid SList english string
-            glbError.SetError(glbConstants.cnintErrorType_InvalidStaticSelection, CInt(menmFields.ReportSection), "ReportSection", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, CInt(menmFields.ReportSection), "ReportSection", "", "")
             Return False
 
         ElseIf Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T1163AccountType, mstrAccountType) Then
             'mstrAccountType is not a valid SList english string
-            glbError.SetError(glbConstants.cnintErrorType_InvalidStaticSelection, CInt(menmFields.AccountType), "AccountType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, CInt(menmFields.AccountType), "AccountType", "", "")
             Return False
 
         End If
@@ -160,7 +160,7 @@ Friend Class clsGXT1163Codes
         ' existing match rejects it. An update may match its own row.
         If Not udtAccountsAccountExisting Is Nothing Then
             If udtAccountsAccountExisting.RowID <> mstrRowID Then
-                glbError.SetError(glbconstants.cnintErrorType_RecordAlreadyExists, menmFields.Code, "Code", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Code, "Code", "", "")
                 Return False
             End If
         End If
@@ -176,11 +176,11 @@ Friend Class clsGXT1163Codes
 
         'Can only delete if record exists.
         If Not prvGXT1163Codes.Exists(mstrT1163CodeID) Then
-            glbError.SetError(glbConstants.cnintErrorType_AlreadyDeleted, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
 
         ElseIf prvGXAccounts.CountByT1163CodeID(mstrT1163CodeID) > 0 Then
-            glbError.SetError(glbconstants.cnintErrorType_RecordInUseByOtherTable, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, _
             menmFields.T1163CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts), "", "")
             Return False
 
@@ -258,14 +258,14 @@ Friend Class clsGXT1163Codes
             ' This relies on the failed check having just set glbError.ErrorCode and ErrorField.
             Select Case glbError.ErrorCode
 
-                Case glbConstants.cnintErrorType_FieldCannotBeEmpty
+                Case utlMsgBase.DatagenNew.StringTooSmallForField
                     If glbError.ErrorField = menmFields.Description Then
-                        glbError.SetError(glbConstants.cnintErrorType_InvalidDuplicateData, "", "", "")
+                        glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, "", "", "")
                     End If
 
-                Case glbConstants.cnintErrorType_RecordAlreadyExists
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                     If glbError.ErrorField = menmFields.Code Then
-                        glbError.SetError(glbConstants.cnintErrorType_InvalidDuplicateNumber, "", "", "")
+                        glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, "", "", "")
                     End If
 
             End Select
@@ -322,13 +322,13 @@ Friend Class clsGXT1163Codes
 
         If AccountType = "E" AndAlso mgrGXAccounts.CountByT1163CodeIDTypeCode(T1163CodeID, "I") > 0 Then
             'Account Type must be set to Income if used on the Income Statement
-            glbError.SetError(glbConstants.cnintErrorType_AccountTypeMustBeIncomeForIncomeStatement, menmFields.AccountType, "", "", "")
+            glbError.SetError(utlMsgBase.T1163T2042.T1163UsedOnIncomeAccount, menmFields.AccountType, "", "", "")
             Return False
         End If
 
         If AccountType = "I" AndAlso mgrGXAccounts.CountByT1163CodeIDTypeCode(T1163CodeID, "E") > 0 Then
             'Account Type must be set to Expense if used on the Expense Statement
-            glbError.SetError(glbConstants.cnintErrorType_AccountTypeMustBeExpenseForIncomeStatement, menmFields.AccountType, "", "", "")
+            glbError.SetError(utlMsgBase.T1163T2042.T1163UsedOnExpenseAccount, menmFields.AccountType, "", "", "")
             Return False
         End If
 

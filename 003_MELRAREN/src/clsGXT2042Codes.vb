@@ -96,29 +96,29 @@ Friend Class clsGXT2042Codes
 
         ' Each ID is either empty (not yet inserted) or exactly 36 characters.
         If Len(mstrRowID) <> 0 And Len(mstrRowID) <> 36 Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.RowID, "RowID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.RowID, "RowID", "", "")
             Return False
 
         ElseIf Len(mstrT2042CodeID) <> 0 And Len(mstrT2042CodeID) <> 36 Then
-            glbError.SetError(glbConstants.cnintErrorType_DataBaseVariableValue, menmFields.T2042CodeID, "T2042CodeID", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.GuidValueInvalid, menmFields.T2042CodeID, "T2042CodeID", "", "")
             Return False
 
         ElseIf mintCode < mcintCodeMinValue Or mintCode > mcintCodeMaxValue Then
-            glbError.SetError(glbConstants.cnintErrorType_DataRangeError, menmFields.Code, "Code", mcintCodeMinValue.ToString, mcintCodeMaxValue.ToString)
+            glbError.SetError(utlMsgBase.DatagenNew.NumericValueInvalid, menmFields.Code, "Code", mcintCodeMinValue.ToString, mcintCodeMaxValue.ToString)
             Return False
 
         ElseIf Len(mstrDescription) > mcintDescriptionMaxLength Then
-            glbError.SetError(glbConstants.cnintErrorType_DataTooLong, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooLargeForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Len(mstrDescription) < mcintDescriptionMinLength Then
             'Field Description cannot be empty.
-            glbError.SetError(glbConstants.cnintErrorType_FieldCannotBeEmpty, menmFields.Description, "Description", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.StringTooSmallForField, menmFields.Description, "Description", "", "")
             Return False
 
         ElseIf Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T2042AccountType, mstrAccountType) Then
             'mstrAccountType is not a valid SList english string
-            glbError.SetError(glbConstants.cnintErrorType_InvalidStaticSelection, CInt(menmFields.AccountType), "AccountType", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.ForeignRecordMissing, CInt(menmFields.AccountType), "AccountType", "", "")
             Return False
 
         End If
@@ -129,7 +129,7 @@ Friend Class clsGXT2042Codes
         ' match rejects it, while an update may match its own row.
         If Not udtAccountsAccountExisting Is Nothing Then
             If udtAccountsAccountExisting.RowID <> mstrRowID Then
-                glbError.SetError(glbconstants.cnintErrorType_RecordAlreadyExists, menmFields.Code, "Code", "", "")
+                glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.Code, "Code", "", "")
                 Return False
             End If
         End If
@@ -144,11 +144,11 @@ Friend Class clsGXT2042Codes
 
         'Can only delete if record exists.
         If Not prvGXT2042Codes.Exists(mstrT2042CodeID) Then
-            glbError.SetError(glbConstants.cnintErrorType_AlreadyDeleted, "", "", "")
+            glbError.SetError(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist, "", "", "")
             Return False
 
         ElseIf prvGXAccounts.CountByT2042CodeID(mstrT2042CodeID) > 0 Then
-            glbError.SetError(glbconstants.cnintErrorType_RecordInUseByOtherTable, _
+            glbError.SetError(utlMsgBase.DatagenNew.UsedByAnotherTable, _
             menmFields.T2042CodeID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.Accounts), "", "")
             Return False
 
@@ -218,14 +218,14 @@ Friend Class clsGXT2042Codes
 
             Select Case glbError.ErrorCode
 
-                Case glbConstants.cnintErrorType_FieldCannotBeEmpty
+                Case utlMsgBase.DatagenNew.StringTooSmallForField
                     If glbError.ErrorField = menmFields.Description Then
-                        glbError.SetError(glbConstants.cnintErrorType_InvalidDuplicateData, "", "", "")
+                        glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, "", "", "")
                     End If
 
-                Case glbConstants.cnintErrorType_RecordAlreadyExists
+                Case utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord
                     If glbError.ErrorField = menmFields.Code Then
-                        glbError.SetError(glbConstants.cnintErrorType_InvalidDuplicateNumber, "", "", "")
+                        glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, "", "", "")
                     End If
 
             End Select

@@ -71,7 +71,7 @@ Friend Class frmT1163CodeList
 
         ' In UserMode and ClientDividingDateIsNotSet, delete is left to Enable.
         Select Case mgrGXSystemSettings.Settings.ApplicationMode
-            Case mgrGXStatic.genmApplicationMode.UserMode
+            Case mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet
             Case mgrGXStatic.genmApplicationMode.Accountant
                 'disables the delete button in accountant mode
                 btnDelete.Enabled = False

@@ -11,6 +11,29 @@ Imports MELRAREN.utlCmn
 
 Friend Class mgrGXRL1
 
+    ''' <summary>
+    ''' Field names of the RL-1 summary report: each member names a property of clsLinqRL1Summary.
+    ''' </summary>
+    Public Enum menmColsSummary
+        RL1Date
+        NumberRL1SlipsPaper
+        NumberRL1SlipsOnLine
+        TransmitterNo
+        Name
+        Address
+        Address1
+        Address2
+        Address3
+        PostalCode
+        QuebecEnterpriseNumber
+        AccountNumberFirst10
+        AccountNumberLast4
+        ContactAreaCode
+        ContactTelephoneNumber
+        ContactExtensionNumber
+        Authorization
+    End Enum
+
     ' Encapsulation of Revenu Quebec's non-public slip identification number and slip identification authorization.
     Private Structure clsRL1SlipConstants_2023
         Public Const cnsSlipIdentificationCode As String = "15XV"
