@@ -67,7 +67,8 @@ Friend Class mgrGXTransactionsProcess
             ElseIf objMem.OriginalColumn <> String.Empty Then
                 strColumn = objMem.OriginalColumn
             Else
-                strColumn = mgrGXStatic.StTransactionDetailType(objMem.TransactionDetailType).DefaultColumn
+                Dim objTDT As clsGXTransactionDetailType = mgrGXStatic.StTransactionDetailType(objMem.TransactionDetailType)
+                strColumn = If(objTDT Is Nothing, String.Empty, objTDT.DefaultColumn)
                 If strColumn = String.Empty Then strColumn = "D"
             End If
 
