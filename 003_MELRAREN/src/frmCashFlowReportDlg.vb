@@ -62,7 +62,7 @@ Friend Class frmCashFlowReportDlg
     ''' The grid window is shown modeless, the dialog stays open, and the result is always True.
     ''' </summary>
     Public Function GenerateReport() As Boolean
-        Dim lstData As List(Of clsGXRptCashFlow)
+        Dim lstData As List(Of clsGXCashFlow)
         Dim frm As frmGXCashFlowStatementGrid
         Dim bShowZero As Boolean
 

@@ -166,7 +166,7 @@ Partial Class frmTransactionEdit
         Loop
     End Sub
     Private Function DetailCheckForOpen(ByVal strContactID As String) As Boolean
-        Dim lstPayments As Generic.List(Of clsGXOpenPayments)
+        Dim lstPayments As Generic.List(Of clsGXChargesAndPayments)
         ' Picking the contact already on the row skips the open-item check, so the row's existing
         ' payments are kept.
         If Not mobjTd.Contact Is Nothing AndAlso mobjTd.Contact.ContactID = strContactID Then Return True

@@ -476,9 +476,9 @@ NEXTITEM:
     ''' </summary>
     Public Shared Function StGetActiveStatusBoolean(intActivity As Integer) As Boolean?
         Select Case intActivity
-            Case mgrGXCustomer.genmActivityStatus.Active
+            Case genmActiveStatus.Active
                 Return True
-            Case mgrGXCustomer.genmActivityStatus.InActive
+            Case genmActiveStatus.Inactive
                 Return False
             Case Else
                 Return Nothing
