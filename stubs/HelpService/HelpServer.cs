@@ -1,10 +1,12 @@
 // Stand-in for the help/activation web service that MivaDex.WebService.WebServiceManager posts XML
 // to (the real server cannot be had here). It answers a HelpSystemLookupRequest from the table of
-// help addresses it holds, with the ErrorCode values MivaDex.HelpManager reads; any other request
-// is taken for an activation request and is always refused.
+// help addresses it holds, with the ErrorCode values MivaDex.HelpManager reads; an UpdateRequest
+// from the program versions it holds (13 when the caller's version is the newest); any other
+// request is taken for an activation request and is always refused.
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Net;
 using System.Text;
 using System.Threading;
@@ -16,10 +18,14 @@ namespace HelpService
     {
         // The codes of MivaDex.HelpManager.ErrorCode.
         private const int mcintSuccess = 0, mcintInvalidProgram = 13, mcintInvalidScreen = 14, mcintURLNotFound = 15;
+        // The update check's "up to date" (mgrGXActivation).
+        private const int mcintUpToDate = 13;
 
         // Program key -> screen key -> { English URL, French URL }.
         private readonly Dictionary<string, Dictionary<string, string[]>> mdicTopics =
             new Dictionary<string, Dictionary<string, string[]>>(StringComparer.OrdinalIgnoreCase);
+        // Program version -> its download address (may be empty).
+        private readonly SortedDictionary<int, string> mdicVersions = new SortedDictionary<int, string>();
         private readonly HttpListener mobjListener = new HttpListener();
 
         /// <summary>Listens on the scheme, host and port of strUrl (any path).</summary>
@@ -36,6 +42,11 @@ namespace HelpService
                     mdicTopics[strProgramKey] = new Dictionary<string, string[]>(StringComparer.OrdinalIgnoreCase);
                 mdicTopics[strProgramKey][strScreenKey] = new[] { strEnglishURL, strFrenchURL };
             }
+        }
+
+        public void AddVersion(int intVersion, string strDownloadURI)
+        {
+            lock (mdicVersions) mdicVersions[intVersion] = strDownloadURI;
         }
 
         public void Start()
@@ -83,6 +94,18 @@ namespace HelpService
 
         private XElement Answer(XElement xeRequest)
         {
+            if (xeRequest.Name.LocalName == "UpdateRequest")
+            {
+                int intVersion = (int?)xeRequest.Element("Version") ?? 0;
+                lock (mdicVersions)
+                {
+                    if (mdicVersions.Count == 0 || mdicVersions.Keys.Last() <= intVersion)
+                        return new XElement("UpdateResponse", new XElement("ErrorCode", mcintUpToDate));
+                    return new XElement("UpdateResponse", new XElement("ErrorCode", mcintSuccess),
+                        new XElement("LatestVersion", mdicVersions.Keys.Last()),
+                        new XElement("DownloadURI", mdicVersions.Values.Last()));
+                }
+            }
             if (xeRequest.Name.LocalName != "HelpSystemLookupRequest")
             {
                 // Activation (and anything else): always refused.

@@ -1,8 +1,9 @@
 // Runs the help/activation web service stand-in (HelpServer) from the command line:
 //   mono HelpService.exe URL [TABLE]
-// URL, e.g. http://127.0.0.1:8765/service/api/activation/activate, is what the appSetting
-// MivaDex.WebServiceEndpoint of the program names. TABLE is a text file of help addresses, one a
-// line: ProgramKey<TAB>ScreenKey<TAB>EnglishURL<TAB>FrenchURL.
+// URL, e.g. http://127.0.0.1:8765/service/api/activation/activate, is what the environment
+// variable MIVADEX_WEBSERVICE_ENDPOINT of the program names. TABLE is a text file of help
+// addresses, one a line: ProgramKey<TAB>ScreenKey<TAB>EnglishURL<TAB>FrenchURL, and of program
+// versions offered to the update check: Version<TAB>DownloadURI.
 using System;
 using System.IO;
 using System.Threading;
@@ -25,6 +26,7 @@ namespace HelpService
                 {
                     string[] astrParts = strLine.Split('\t');
                     if (astrParts.Length >= 4) objServer.Add(astrParts[0], astrParts[1], astrParts[2], astrParts[3]);
+                    else if (astrParts.Length == 2) objServer.AddVersion(int.Parse(astrParts[0]), astrParts[1]);
                 }
             }
             objServer.Start();
