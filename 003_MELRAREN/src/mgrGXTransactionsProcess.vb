@@ -4,7 +4,8 @@
 ''' here: a Process method fills the header and detail list, which GetHeader and GetDetails return,
 ''' or sets glbError and returns False.
 ''' Rows: an "H" row for the header account (bank, receivable or payable), one "M" row per screen
-''' line, and "D" rows derived from a line (taxes, inventory moves, inventory adjustment offsets).
+''' line, "D" rows derived from a line (inventory moves, inventory adjustment offsets) and "T" rows
+''' totalling each tax account.
 ''' </summary>
 Friend Class mgrGXTransactionsProcess
 
@@ -54,6 +55,7 @@ Friend Class mgrGXTransactionsProcess
         Dim blnHasHeaderRow As Boolean = (objTT.HeaderDetailType <> String.Empty And objTT.ID <> "I")
         Dim decTotal As Decimal = 0D
         Dim dicOffsets As New Dictionary(Of String, Decimal)
+        Dim dicTaxes As New Dictionary(Of String, Decimal)
 
         Dim lstSorted As New List(Of clsGXMemorizedTransactionDetails)(lstMemDetails)
         lstSorted.Sort()
@@ -75,9 +77,16 @@ Friend Class mgrGXTransactionsProcess
             If objMem.TransactionDetailType = "H" Or objMem.TransactionDetailType = "Y" Then
                 decTotal += AddPayments(objMem, strColumn)
             Else
-                Dim decLine As Decimal = AddLine(objMem, strColumn, dicOffsets)
+                Dim decLine As Decimal = AddLine(objMem, strColumn, dicOffsets, dicTaxes)
                 If decLine = Decimal.MinValue Then Return False
                 decTotal += decLine
+            End If
+        Next
+
+        ' One total row per tax; the lines keep their own tax amounts.
+        For Each kvp As KeyValuePair(Of String, Decimal) In dicTaxes
+            If kvp.Value <> 0 Then
+                mlstDetails.Add(NewDetail(kvp.Key, GetTaxAccountID(kvp.Key), mobjHeader.Description, kvp.Value, 0D, 0, "T"))
             End If
         Next
 
@@ -146,12 +155,12 @@ Friend Class mgrGXTransactionsProcess
     End Function
 
     ''' <summary>
-    ''' Posts one screen line with its GST and PST rows and, for an account tied to inventory, the
-    ''' inventory rows. Returns the amount the line adds on its side (taxes included), or
-    ''' Decimal.MinValue after setting glbError.
+    ''' Posts one screen line and, for an account tied to inventory, the inventory rows; its GST and
+    ''' PST are added to dicTaxes (by tax detail type, debit-positive). Returns the amount the line
+    ''' adds on its side (taxes included), or Decimal.MinValue after setting glbError.
     ''' </summary>
     Private Function AddLine(ByVal objMem As clsGXMemorizedTransactionDetails, ByVal strColumn As String,
-                             ByVal dicOffsets As Dictionary(Of String, Decimal)) As Decimal
+                             ByVal dicOffsets As Dictionary(Of String, Decimal), ByVal dicTaxes As Dictionary(Of String, Decimal)) As Decimal
 
         Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccount(objMem.AccountID)
         Dim decAmount As Decimal = utlCmn.Round(objMem.Total, 2)
@@ -192,21 +201,8 @@ Friend Class mgrGXTransactionsProcess
         End With
         mlstDetails.Add(objM)
 
-        If decGST <> 0 Then
-            If blnSale Then
-                mlstDetails.Add(NewDetail("U", mgrGXMandatoryAccountSettings.Settings.GSTReceivedAccountID, objMem.Description, Signed(decGST, strColumn), 0D, objMem.SortOrder, "D"))
-            Else
-                mlstDetails.Add(NewDetail("T", mgrGXMandatoryAccountSettings.Settings.GSTPaidAccountID, objMem.Description, Signed(decGST, strColumn), 0D, objMem.SortOrder, "D"))
-            End If
-        End If
-
-        If decPST <> 0 And Not blnPSTInLine Then
-            If blnSale Then
-                mlstDetails.Add(NewDetail("Z", mgrGXMandatoryAccountSettings.Settings.PSTReceivedAccountID, objMem.Description, Signed(decPST, strColumn), 0D, objMem.SortOrder, "D"))
-            Else
-                mlstDetails.Add(NewDetail("P", mgrGXMandatoryAccountSettings.Settings.PSTPaidAccountID, objMem.Description, Signed(decPST, strColumn), 0D, objMem.SortOrder, "D"))
-            End If
-        End If
+        If decGST <> 0 Then AddTax(dicTaxes, If(blnSale, "U", "T"), Signed(decGST, strColumn))
+        If decPST <> 0 And Not blnPSTInLine Then AddTax(dicTaxes, If(blnSale, "Z", "P"), Signed(decPST, strColumn))
 
         If objAccount IsNot Nothing Then
             If objAccount.TypeCode = "V" Then
@@ -222,6 +218,26 @@ Friend Class mgrGXTransactionsProcess
 
         Return decLineTotal
 
+    End Function
+
+    Private Shared Sub AddTax(ByVal dicTaxes As Dictionary(Of String, Decimal), ByVal strTaxType As String, ByVal decDebit As Decimal)
+        If Not dicTaxes.ContainsKey(strTaxType) Then dicTaxes.Add(strTaxType, 0D)
+        dicTaxes(strTaxType) += decDebit
+    End Sub
+
+    ''' <summary>
+    ''' The mandatory account of a tax detail type: T GST paid, U GST collected, P PST paid, Z PST
+    ''' collected.
+    ''' </summary>
+    Private Shared Function GetTaxAccountID(ByVal strTaxType As String) As String
+        With mgrGXMandatoryAccountSettings.Settings
+            Select Case strTaxType
+                Case "T" : Return .GSTPaidAccountID
+                Case "U" : Return .GSTReceivedAccountID
+                Case "P" : Return .PSTPaidAccountID
+                Case Else : Return .PSTReceivedAccountID
+            End Select
+        End With
     End Function
 
     ''' <summary>
