@@ -138,5 +138,18 @@ Friend Class clsReportInventoryFilter
         mintAccountNumberStart = intAccountNumberStart
         mintAccountNumberEnd = intAccountNumberEnd
     End Sub
+    ''' <summary>
+    ''' Where-predicate of FilterByAccountNumber: the row is that one account.
+    ''' </summary>
+    Public Function AccountNumber_Predicate(ByVal objRow As clsLinqInventory) As Boolean
+        Return objRow.AccountNumber = mintAccountNumberStart
+    End Function
+    ''' <summary>
+    ''' Where-predicate of FilterByAccountNumberRange: the row's account number lies within both
+    ''' bounds, which count as inside.
+    ''' </summary>
+    Public Function AccountRange_Predicate(ByVal objRow As clsLinqInventory) As Boolean
+        Return objRow.AccountNumber >= mintAccountNumberStart AndAlso objRow.AccountNumber <= mintAccountNumberEnd
+    End Function
 
 End Class

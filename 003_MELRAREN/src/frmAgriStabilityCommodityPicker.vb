@@ -35,7 +35,7 @@ Friend Class frmAgriStabilityCommodityPicker
 
         AESetupBase(Me)
 
-        flxList.agxSetFilter(lblFilter, txtFilter, frmBase.meFilterBehaviour.StartsWith, frmBase.meFilterPosition.AnyColumn)
+        flxList.agxSetFilter(lblFilter, txtFilter, menmCols.Search)
         SetGuiStrings()
         LoadCombos()
         FormatGrid()

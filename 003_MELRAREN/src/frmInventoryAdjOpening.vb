@@ -213,15 +213,15 @@ Friend Class frmInventoryAdjOpening
         ' For a reference error only the focus moves; the caller then shows the message through
         ' glbError.ShowError.
         Select Case glbError.ErrorField
-            Case clsGXTransactions.ColumnIndexes.TransactionDate
+            Case clsGXTransactions.menmFields.TransactionDate
                 Call utlMsg.ShowErrorMessage(ACSErrors.CPS_DATE_IN_CLOSED_FISCAL_YEAR, "", "")
                 txtTransactionDate.Focus()
 
-            Case clsGXTransactions.ColumnIndexes.GXDescription
+            Case clsGXTransactions.menmFields.Description
                 Call utlMsg.ShowErrorMessage(ACSErrors.CPS_INV_ADJ_DESCRIPTION, "", "")
                 cboDescription.Focus()
 
-            Case clsGXTransactions.ColumnIndexes.Reference
+            Case clsGXTransactions.menmFields.Reference
                 cboReference.Focus()
         End Select
     End Sub

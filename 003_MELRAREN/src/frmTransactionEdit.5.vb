@@ -23,19 +23,19 @@ Partial Class frmTransactionEdit
             objContact = bizContact.AEGetContact
             If objContact IsNot Nothing Then
                 Select Case cboTransactionType.AEValue
-                    Case mgrGXStatic.genmstrSpending
+                    Case mgrGXStatic.genmTransactionType.Withdrawal
                         If objContact.DefaultExpenseAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultExpenseAccount)
                         End If
-                    Case mgrGXStatic.genmstrDeposit
+                    Case mgrGXStatic.genmTransactionType.Deposit
                         If objContact.DefaultIncomeAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultIncomeAccount)
                         End If
-                    Case mgrGXStatic.genmstrReceipt
+                    Case mgrGXStatic.genmTransactionType.ReceivableCharge
                         If objContact.DefaultIncomeAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultIncomeAccount)
                         End If
-                    Case mgrGXStatic.genmstrPayment
+                    Case mgrGXStatic.genmTransactionType.PayableCharge
                         If objContact.DefaultExpenseAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultExpenseAccount)
                         End If
@@ -653,8 +653,8 @@ Partial Class frmTransactionEdit
         End If
 
         ' Payments and receipts take the header's ContactID. All other types take PSAContactID.
-        If obj.Header.TransactionType = mgrGXStatic.genmstrPayment Or _
-           obj.Header.TransactionType = mgrGXStatic.genmstrReceipt Then
+        If obj.Header.TransactionType = mgrGXStatic.genmTransactionType.PayableCharge Or _
+           obj.Header.TransactionType = mgrGXStatic.genmTransactionType.ReceivableCharge Then
             bizContact.AEValue = obj.Header.ContactID
         Else
             bizContact.AEValue = obj.Header.PSAContactID

@@ -149,7 +149,7 @@ Class mgrEmailCsvContacts
         Return GetFileAsArrayList(strFileName)
     End Function
 
-    Public ReadOnly Property intError As Integer
+    Public ReadOnly Property intError As Integer Implements IAEDataExternal(Of clsGXContacts).intError
         Get
             Return mintError
         End Get

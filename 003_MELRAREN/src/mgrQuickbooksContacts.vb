@@ -9,7 +9,7 @@ Friend Class mgrQuickbooksContacts
     Private mintError As Integer = 0
     Private mintFailed As Integer = 0
 
-    Public ReadOnly Property intError As Integer
+    Public ReadOnly Property intError As Integer Implements IAEDataExternal(Of clsGXContacts).intError
         Get
             Return mintError
         End Get

@@ -10,7 +10,7 @@ Friend Class mgrQuickbooksEmployees
 
     Private mintId As Integer
 
-    Public ReadOnly Property intError As Integer
+    Public ReadOnly Property intError As Integer Implements IAEDataExternal(Of clsGXEmployees).intError
         Get
             Return mintError
         End Get

@@ -44,7 +44,7 @@ Friend Class mgrSimplyContacts
         End Get
     End Property
 
-    Public ReadOnly Property intError() As Integer
+    Public ReadOnly Property intError() As Integer Implements IAEDataExternal(Of clsGXContacts).intError
         Get
             Return mintError
         End Get

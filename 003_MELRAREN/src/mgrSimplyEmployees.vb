@@ -44,7 +44,7 @@ Friend Class mgrSimplyEmployees
         End Get
     End Property
 
-    Public ReadOnly Property intError() As Integer
+    Public ReadOnly Property intError() As Integer Implements IAEDataExternal(Of clsGXEmployees).intError
         Get
             Return mintError
         End Get

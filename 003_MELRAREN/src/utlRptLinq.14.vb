@@ -96,8 +96,8 @@ Partial Friend Class utlRptLinq
                             ' The advance and drawing lists are only filled when blnIsNotCorp is
                             ' set, which this guard relies on. Every one of those accounts must
                             ' have a balance entry.
-                            .PersonalAdvance = lstAccountsAdvances.Sum(Function(X) lstBalances.Item(X.ID).Balance)
-                            .PersonalDrawings = lstAccountsDrawings.Sum(Function(X) lstBalances.Item(X.ID).Balance)
+                            .PersonalAdvance = lstAccountsAdvances.Sum(Function(X) lstBalances.Item(X.AccountID).Balance)
+                            .PersonalDrawings = lstAccountsDrawings.Sum(Function(X) lstBalances.Item(X.AccountID).Balance)
                         End If
                     End If
                     ' For corporate businesses, and for the final year, the advance and drawing

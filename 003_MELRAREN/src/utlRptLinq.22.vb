@@ -194,7 +194,7 @@ Partial Friend Class utlRptLinq
     End Sub
 
     Friend Shared Sub PayrollCheque_AppendCPP2QPP2(lstDetails As List(Of clsLinqPayrollDetail), dicEmpBals As clsGXPayrollYTD, lstDeductions As List(Of clsGXDeductions), strCraSource As String, decCppQppMax As Decimal)
-        Dim arrCraDnIds As String() = (From d In lstDeductions Where d.CRASource = strCraSource Select d.DeductionID).ToArray
+        Dim arrCraDnIds As String() = (From d In lstDeductions Where d.DeductionType = strCraSource Select d.DeductionID).ToArray
         ' This snapshot is taken before inserting, so the new "2" lines are never split again.
         Dim craDetails As List(Of clsLinqPayrollDetail) = (From d In lstDetails Where arrCraDnIds.Contains(d.DeductionId)).ToList
         Dim strDescr2 As String = String.Concat(mgrGXStatic.StText(mgrGXStatic.genmSStatic.CRASource, strCraSource), " 2")
