@@ -177,8 +177,17 @@ Friend Class mgrGXTransactionsProcess
         Dim strSide As String = strColumn
         If decAmount = 0 And objMem.Quantity < 0 Then strSide = OtherColumn(strColumn)
 
+        ' The personal share of an income or expense account goes to its personal account.
+        Dim decPersonal As Decimal = 0D
+        Dim decPersonalQuantity As Decimal = 0D
+        If objAccount IsNot Nothing AndAlso (objAccount.TypeCode = "I" Or objAccount.TypeCode = "E") AndAlso objAccount.PersonalAccountID <> String.Empty _
+                AndAlso objAccount.PercentBusiness > 0 AndAlso objAccount.PercentBusiness < 100 Then
+            decPersonal = utlCmn.Round(decAmount * (100 - objAccount.PercentBusiness) / 100, 2)
+            decPersonalQuantity = utlCmn.Round(Math.Abs(objMem.Quantity) * (100 - objAccount.PercentBusiness) / 100, 3)
+        End If
+
         Dim objM As clsGXTransactionDetails = NewDetail(objMem.TransactionDetailType, objMem.AccountID, objMem.Description,
-                                                        Signed(decAmount, strSide), Math.Abs(objMem.Quantity), objMem.SortOrder, "M")
+                                                        Signed(decAmount - decPersonal, strSide), Math.Abs(objMem.Quantity) - decPersonalQuantity, objMem.SortOrder, "M")
         With objM
             .ContactID = objMem.ContactID
             .ScreenAmount = objMem.Amount
@@ -200,6 +209,12 @@ Friend Class mgrGXTransactionsProcess
             .CCASchedule101 = objMem.CCASchedule101
         End With
         mlstDetails.Add(objM)
+
+        If decPersonal <> 0 Or decPersonalQuantity <> 0 Then
+            Dim objPersonal As clsGXAccounts = objAccount.GetPersonalAccount()
+            Dim strPersonalType As String = If(objPersonal IsNot Nothing AndAlso objPersonal.TypeCode = "P", "S", "D")
+            mlstDetails.Add(NewDetail(strPersonalType, objAccount.PersonalAccountID, objMem.Description, Signed(decPersonal, strSide), decPersonalQuantity, objMem.SortOrder, "D"))
+        End If
 
         If decGST <> 0 Then AddTax(dicTaxes, If(blnSale, "U", "T"), Signed(decGST, strColumn))
         If decPST <> 0 And Not blnPSTInLine Then AddTax(dicTaxes, If(blnSale, "Z", "P"), Signed(decPST, strColumn))
