@@ -1364,12 +1364,14 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (a.Options.UseFont) st.Font = a.Font;
             if (a.Options.UseForeColor && !a.ForeColor.IsEmpty) st.ForeColor = a.ForeColor;
             if (a.Options.UseBackColor && !a.BackColor.IsEmpty && a.BackColor.A > 0) st.BackColor = a.BackColor;
+            bool numeric = col.ColumnEdit == null && IsNumericColumn(col);
             if (a.Options.UseTextOptions)
             {
-                st.Alignment = ToAlignment(a.TextOptions.HAlignment, a.TextOptions.VAlignment);
+                var ha = a.TextOptions.HAlignment == HorzAlignment.Default && numeric ? HorzAlignment.Far : a.TextOptions.HAlignment;
+                st.Alignment = ToAlignment(ha, a.TextOptions.VAlignment);
                 st.WrapMode = a.TextOptions.WordWrap == WordWrap.Wrap ? DataGridViewTriState.True : DataGridViewTriState.False;
             }
-            else if (col.ColumnEdit == null && IsNumericColumn(col)) st.Alignment = DataGridViewContentAlignment.MiddleRight;
+            else if (numeric) st.Alignment = DataGridViewContentAlignment.MiddleRight;
             bool selected = IsMultiSelect && IsRowSelected(d.Handle);
             if (selected) { st.BackColor = Blend(st.BackColor.IsEmpty ? SystemColors.Window : st.BackColor, SystemColors.Highlight); }
             if (!OptionsSelection.EnableAppearanceFocusedRow)
@@ -1958,6 +1960,12 @@ namespace DevExpress.XtraGrid.Views.Grid
                 if (c.UnboundType == UnboundColumnType.Bound)
                     for (int i = 0; i < n; i++) w = Math.Max(w, TextRenderer.MeasureText(GetDisplayText(c, GetListValue(i, c)), cf).Width + 10);
                 else w = Math.Max(w, 90);
+                if (!mDataDirty)
+                {
+                    var ff = FooterFont();
+                    if (OptionsView.ShowFooter) w = Math.Max(w, TextRenderer.MeasureText(GetFooterText(c), ff).Width + 14);
+                    foreach (var g in mGroups) w = Math.Max(w, TextRenderer.MeasureText(GetGroupFooterText(g.Handle, c), ff).Width + 10);
+                }
                 c.SetWidthQuiet(Math.Min(w, 600));
             }
             mColumnsDirty = true;
