@@ -11,11 +11,11 @@ Partial Class frmBenchmarking
         flxResultsASP.agxAddCol(agxFlexGridBenchmarking.meStyle.iString, 40, True)
         flxResultsASP.agxAddCol(agxFlexGridBenchmarking.meStyle.iStringRight, 50, True)
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.AverageSalePriceCurrentYear, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.frmBenchmarking.lblMenuASP, "", "", "")
         flxResultsASP.agxAddRowTitle(mstrCurrentReportTitle)
 
         Dim strGridHeader As String
-        strGridHeader = utlMsg.GetString(genmText.Account, "", "", "") & "," & utlMsg.GetString(genmText.Account, "", "", "") & "," & txtEndDateASP.AEValue.Year
+        strGridHeader = utlMsg.GetString(utlMsgBase.Reports.RptAccount, "", "", "") & "," & utlMsg.GetString(utlMsgBase.Reports.RptAccount, "", "", "") & "," & txtEndDateASP.AEValue.Year
 
         flxResultsASP.agxAddRowHeader(strGridHeader)
 
@@ -56,11 +56,11 @@ Partial Class frmBenchmarking
             flxResultsASP.agxAddCol(agxFlexGridBenchmarking.meStyle.iStringRight, 20, True)
         Next
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.AverageSalePriceCurrentYear, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.frmBenchmarking.lblMenuASP, "", "", "")
         flxResultsASP.agxAddRowTitle(mstrCurrentReportTitle)
         ' strGridHeader is appended with no separator, so it must bring its own leading comma for
         ' each year column or the headings shift left by one.
-        flxResultsASP.agxAddRowHeader(utlMsg.GetString(genmText.Account, "", "", "") & "," & utlMsg.GetString(genmText.Account, "", "", "") & strGridHeader)
+        flxResultsASP.agxAddRowHeader(utlMsg.GetString(utlMsgBase.Reports.RptAccount, "", "", "") & "," & utlMsg.GetString(utlMsgBase.Reports.RptAccount, "", "", "") & strGridHeader)
 
         For Each objLAFR As clsLinqBenchmarking_ASP In mobjReports.lstASPSummary
 
@@ -105,7 +105,7 @@ Partial Class frmBenchmarking
     Private Sub lnkExpensesEM_Click(sender As Object, e As EventArgs) Handles lnkExpensesEM.Click
 
         Dim frmExpenses As New frmBenchmarkingExpense
-        frmExpenses.InitializeForm(mlstExpenseCategoriesEM, mlstExpenseCategoryAccountsEM, mobjReports.GetExpenseAccounts, utlMsg.GetString(genmText.Expenses, String.Empty, String.Empty, String.Empty))
+        frmExpenses.InitializeForm(mlstExpenseCategoriesEM, mlstExpenseCategoryAccountsEM, mobjReports.GetExpenseAccounts, utlMsg.GetString(utlMsgBase.Reports.RptExpenses, String.Empty, String.Empty, String.Empty))
 
         ' The report is marked dirty and regenerated only on OK. Any other dialog result leaves
         ' the screen as it is.
@@ -196,15 +196,15 @@ Partial Class frmBenchmarking
         flxResultsEM.agxAddCol(agxFlexGridBenchmarking.meStyle.iStringRight, 6, True)
         flxResultsEM.agxAddCol(agxFlexGridBenchmarking.meStyle.iPercent, 25, True)
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.EfficiencyMeasures, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.Reports.RptEfficiencyMeasuresReport, "", "", "")
         flxResultsEM.agxAddRowTitle(mstrCurrentReportTitle)
 
         flxResultsEM.agxAddRowHeader(
-            utlMsg.GetString(genmText.Total, "", "", "") & "," &
-            utlMsg.GetString(genmText.Total, "", "", "") & "," &
-            utlMsg.GetString(genmText.Expense, "", "", "") & ",," &
-            utlMsg.GetString(genmText.Income, "", "", "") & ",," &
-            utlMsg.GetString(genmText.Ratio, "", "", ""))
+            utlMsg.GetString(utlMsgBase.Reports.RptTotal, "", "", "") & "," &
+            utlMsg.GetString(utlMsgBase.Reports.RptTotal, "", "", "") & "," &
+            utlMsg.GetString(utlMsgBase.Reports.RptExpense1, "", "", "") & ",," &
+            utlMsg.GetString(utlMsgBase.Reports.RptIncome, "", "", "") & ",," &
+            utlMsg.GetString(utlMsgBase.Reports.RptRatio, "", "", ""))
 
         For Each objBE As clsLinqBenchmarking_EM In mobjReports.lstEMSummary
 
@@ -257,11 +257,11 @@ Partial Class frmBenchmarking
             flxResultsEM.agxAddCol(agxFlexGridBenchmarking.meStyle.iPercent, 14, True)
         Next
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.EfficiencyMeasures, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.Reports.RptEfficiencyMeasuresReport, "", "", "")
         flxResultsEM.agxAddRowTitle(mstrCurrentReportTitle)
 
         flxResultsEM.agxAddRowHeader(
-            utlMsg.GetString(genmText.Total, "", "", "") &
+            utlMsg.GetString(utlMsgBase.Reports.RptTotal, "", "", "") &
             objLinq.GridHeader)
 
         Dim intIndexColumn As Integer
@@ -438,7 +438,7 @@ Partial Class frmBenchmarking
         flxResultsFR.agxAddCol(agxFlexGridBenchmarking.meStyle.iString, 0, False)
         flxResultsFR.agxAddCol(agxFlexGridBenchmarking.meStyle.iString, 100, True)
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.FinancialRatios, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.Reports.RptFinancialRatiosReport, "", "", "")
         flxResultsFR.agxAddRowTitle(mstrCurrentReportTitle)
         flxResultsFR.agxSetCellBackColorBold(flxResultsFR.agxLastRow(), 1, Color.FromArgb(230, 230, 230).ToArgb())
 
@@ -499,10 +499,10 @@ Partial Class frmBenchmarking
             flxResultsFR.agxAddCol(agxFlexGridBenchmarking.meStyle.iRatio, 14, True)
         Next
 
-        mstrCurrentReportTitle = utlMsg.GetString(genmText.FinancialRatios, "", "", "")
+        mstrCurrentReportTitle = utlMsg.GetString(utlMsgBase.Reports.RptFinancialRatiosReport, "", "", "")
         flxResultsFR.agxAddRowTitle(mstrCurrentReportTitle)
 
-        flxResultsFR.agxAddRowHeader(utlMsg.GetString(genmText.RatioName, "", "", "") & strGridHeader)
+        flxResultsFR.agxAddRowHeader(utlMsg.GetString(utlMsgBase.frmBenchmarking.RatioName, "", "", "") & strGridHeader)
 
         For YearsBack As Integer = intYears To 0 Step -1
             intIndexColumn = intYears - YearsBack + 1
@@ -647,7 +647,7 @@ Partial Class frmBenchmarking
         Dim frmExpenses As New frmBenchmarkingExpense
         ' This edits the same expense category lists as the Efficiency Measures link, so a change
         ' made here also applies when that report is next generated.
-        frmExpenses.InitializeForm(mlstExpenseCategoriesEM, mlstExpenseCategoryAccountsEM, mobjReports.GetExpenseAccounts, utlMsg.GetString(genmText.Expenses, String.Empty, String.Empty, String.Empty))
+        frmExpenses.InitializeForm(mlstExpenseCategoriesEM, mlstExpenseCategoryAccountsEM, mobjReports.GetExpenseAccounts, utlMsg.GetString(utlMsgBase.Reports.RptExpenses, String.Empty, String.Empty, String.Empty))
 
         If frmExpenses.ShowDialog = DialogResult.OK Then
             mobjDirtyHelper.IsDirty = True

@@ -52,8 +52,8 @@ Partial Friend Class frmBudget
         SetupTreeCols(treIncome, mlstBudgetLineIncome)
         SetupTreeCols(treExpense, mlstBudgetLineExpense)
 
-        SetupChart(chtIncome, utlMsg.GetString(EnumMessage.strIncome))
-        SetupChart(chtExpense, utlMsg.GetString(EnumMessage.strExpense))
+        SetupChart(chtIncome, utlMsg.GetString(utlMsgBase.frmBudget.chtIncome))
+        SetupChart(chtExpense, utlMsg.GetString(utlMsgBase.frmBudget.chtExpense))
 
         UpdateHeaders()
         UpdateCharts()
@@ -71,32 +71,32 @@ Partial Friend Class frmBudget
     End Function
 
     Private Sub SetGuiStrings()
-        Me.Text = utlMsg.GetString(EnumMessage.strBudgets)
+        Me.Text = utlMsg.GetString(utlMsgBase.frmBudget.Budgets)
 
-        btnClose.Text = utlMsg.GetString(EnumMessage.strClose)
-        btnGenerate.Text = utlMsg.GetString(EnumMessage.strGenerateGraphs)
-        btnGenerateGrid.Text = utlMsg.GetString(EnumMessage.strGenerate)
+        btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose)
+        btnGenerate.Text = utlMsg.GetString(utlMsgBase.frmBudget.GenerateGraphs)
+        btnGenerateGrid.Text = utlMsg.GetString(utlMsgBase.Common.ButtonGenerate)
 
-        ckbEditBudgetIncome.Text = utlMsg.GetString(EnumMessage.strEditBudget)
-        ckbEditBudgetExpense.Text = utlMsg.GetString(EnumMessage.strEditExpenseBudget)
+        ckbEditBudgetIncome.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbEditBudgetIncome)
+        ckbEditBudgetExpense.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbEditBudgetExpense)
 
-        ckbQuarter1.Text = utlMsg.GetString(EnumMessage.str1stQuarter)
-        ckbQuarter2.Text = utlMsg.GetString(EnumMessage.str2ndQuarter)
-        ckbQuarter3.Text = utlMsg.GetString(EnumMessage.str3rdQuarter)
-        ckbQuarter4.Text = utlMsg.GetString(EnumMessage.str4thQuarter)
-        ckbFiscalYear.Text = utlMsg.GetString(EnumMessage.strFiscalYearToDate)
+        ckbQuarter1.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbQuarter1)
+        ckbQuarter2.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbQuarter2)
+        ckbQuarter3.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbQuarter3)
+        ckbQuarter4.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbQuarter4)
+        ckbFiscalYear.Text = utlMsg.GetString(utlMsgBase.frmBudget.ckbFiscalYear)
 
-        lblDateType.Text = utlMsg.GetString(EnumMessage.strDateType)
-        lblAccountingMethod.Text = utlMsg.GetStringAddColon(EnumMessage.strAccountingMethod)
-        lblEnterprises.Text = utlMsg.GetString(EnumMessage.strEnterprise)
-        lblFiscalYear.Text = utlMsg.GetString(EnumMessage.strFiscalYear)
-        lblShowColumn.Text = utlMsg.GetString(EnumMessage.strShowColumn)
-        lblExpenseHeader.Text = utlMsg.GetString(EnumMessage.strTotalBudget)
-        lblExpenseHeaderOf.Text = utlMsg.GetString(EnumMessage.strOf)
-        lblIncomeHeader.Text = utlMsg.GetString(EnumMessage.strBudget)
-        lblIncomeHeaderOf.Text = utlMsg.GetString(EnumMessage.strOf)
-        lblNet.Text = utlMsg.GetString(EnumMessage.strNetIncome)
-        lblNetOf.Text = utlMsg.GetString(EnumMessage.strOf)
+        lblDateType.Text = utlMsg.GetString(utlMsgBase.frmBudget.lblDateType)
+        lblAccountingMethod.Text = utlMsg.GetStringAddColon(utlMsgBase.Common.Method)
+        lblEnterprises.Text = utlMsg.GetString(utlMsgBase.Reports.RptEnterprise)
+        lblFiscalYear.Text = utlMsg.GetString(utlMsgBase.Common.FiscalYear)
+        lblShowColumn.Text = utlMsg.GetString(utlMsgBase.frmBudget.lblShowColumn)
+        lblExpenseHeader.Text = utlMsg.GetString(utlMsgBase.frmBudget.TotalBudget)
+        lblExpenseHeaderOf.Text = utlMsg.GetString(utlMsgBase.frmBudget.HeaderOf)
+        lblIncomeHeader.Text = utlMsg.GetString(utlMsgBase.Common.Budget)
+        lblIncomeHeaderOf.Text = utlMsg.GetString(utlMsgBase.frmBudget.HeaderOf)
+        lblNet.Text = utlMsg.GetString(utlMsgBase.Common.NetIncome)
+        lblNetOf.Text = utlMsg.GetString(utlMsgBase.frmBudget.HeaderOf)
 
     End Sub
     Private Sub SetupControls()
@@ -276,9 +276,9 @@ Partial Friend Class frmBudget
         ctl.Columns(16).Visible = False 'YearTotal%
         ctl.Columns(11).Visible = False 'EndingAmt%
 
-        SetTeeListColumnDefaults(ctl.Columns(4), utlMsg.GetString(EnumMessage.strAccount), 330, menmColType.Normal)
-        SetTeeListColumnDefaults(ctl.Columns(9), utlMsg.GetString(EnumMessage.strActual), 90, menmColType.Currency)
-        SetTeeListColumnDefaults(ctl.Columns(10), utlMsg.GetString(EnumMessage.strBudgets), 90, menmColType.Currency)
+        SetTeeListColumnDefaults(ctl.Columns(4), utlMsg.GetString(utlMsgBase.Common.Account), 330, menmColType.Normal)
+        SetTeeListColumnDefaults(ctl.Columns(9), utlMsg.GetString(utlMsgBase.Common.Actual), 90, menmColType.Currency)
+        SetTeeListColumnDefaults(ctl.Columns(10), utlMsg.GetString(utlMsgBase.frmBudget.Budgets), 90, menmColType.Currency)
         SetTeeListColumnDefaults(ctl.Columns(12), mgrGXStatic.StText(mgrGXStatic.genmIStatic.BudgetShowColumn, 2), 90, menmColType.Percent)
 
         ' Column 14 was hidden above, and SetTeeListColumnDefaults does not change Visible, so

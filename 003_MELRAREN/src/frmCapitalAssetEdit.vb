@@ -188,31 +188,31 @@ Friend Class frmCapitalAssetEdit
 
     Private Sub SetGUIStrings()
 
-        lblPersonalAdjCostLabel.Text = utlMsg.GetString(enmLangConstants.l_both_PersonalAdjustedCost) 'Personal Portion
-        lblTag.agxText = utlMsg.GetString(enmLangConstants.l_both_Tag)
-        lblSerialNumber.Text = utlMsg.GetString(enmLangConstants.l_both_SerialNumber)
-        lblPurchaseDate.Text = utlMsg.GetString(enmLangConstants.l_both_PurchaseDate) 'Purchase date:
-        lblBusinessPercent.Text = utlMsg.GetString(enmLangConstants.l_both_BusinessPercent) 'Business %:
-        lblPersonalPortionAcctLabel.Text = utlMsg.GetString(enmLangConstants.l_both_PersonalLimitedPartnerAcct) 'Personal drawings account:
-        lblOriginalCost.Text = utlMsg.GetString(enmLangConstants.l_both_OriginalCost) 'Original cost (including taxes not claimed):
-        lblAdjustedCost.Text = utlMsg.GetString(enmLangConstants.l_both_AdjustedCost) 'Adjusted cost (including taxes not claimed):
-        lblGSTPaid.Text = utlMsg.GetString(enmLangConstants.l_both_GSTHSTClaimed) 'GST/HST claimed:
-        lblPSTPaid.Text = utlMsg.GetString(enmLangConstants.l_both_PSTClaimed) 'PST claimed:
-        lblCCAClassAndDescription.Text = utlMsg.GetString(enmLangConstants.l_both_CCAClassAndDescription) 'CCA class and description:
-        lblBusinessAdjCostLabel.Text = utlMsg.GetString(enmLangConstants.l_both_BusinessAdjustedCost) 'Business portion:
-        lblAssetLife.Text = utlMsg.GetString(enmLangConstants.l_both_AssetLife) 'Asset life (years):
-        lblSalvageValue.Text = utlMsg.GetString(enmLangConstants.l_both_SalvageValue) 'Salvage value:
-        lblDepreciationRate.Text = utlMsg.GetString(enmLangConstants.l_both_DepreciationRate) 'Depreciation rate:
-        lblNetBookValue.Text = utlMsg.GetString(enmLangConstants.l_both_NetBookValue) 'Net book value:
-        btnCancel.Text = utlMsg.GetString(enmLangConstants.l_both_Cancel_AccessKey)
-        lnkAssetClassHelp.Text = utlMsg.GetString(enmLangConstants.l_both_ClassesOfDepreciableProperty)
-        chkUseAcceleratedInvestmentIncentive.Text = utlMsg.GetString(enmLangConstants.l_both_UseAcceleratedInvestmentIncentive)
-        chkUseDesignatedImmediateExpensingProperty.Text = utlMsg.GetString(enmLangConstants.l_both_UseDesignatedImmediateExpensing)
+        lblPersonalAdjCostLabel.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblPersonalAdjCostLabel) 'Personal Portion
+        lblTag.agxText = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblTag)
+        lblSerialNumber.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblSerialNumber)
+        lblPurchaseDate.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblPurchaseDate) 'Purchase date:
+        lblBusinessPercent.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblBusinessPercent) 'Business %:
+        lblPersonalPortionAcctLabel.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblPersonalPortionAcctLabel) 'Personal drawings account:
+        lblOriginalCost.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblOriginalCost) 'Original cost (including taxes not claimed):
+        lblAdjustedCost.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblAdjustedCost) 'Adjusted cost (including taxes not claimed):
+        lblGSTPaid.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblGSTPaid) 'GST/HST claimed:
+        lblPSTPaid.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblPSTPaid) 'PST claimed:
+        lblCCAClassAndDescription.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblCCAClassAndDescription) 'CCA class and description:
+        lblBusinessAdjCostLabel.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblBusinessAdjCostLabel) 'Business portion:
+        lblAssetLife.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblAssetLife) 'Asset life (years):
+        lblSalvageValue.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblSalvageValue) 'Salvage value:
+        lblDepreciationRate.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblDepreciationRate) 'Depreciation rate:
+        lblNetBookValue.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lblNetBookValue) 'Net book value:
+        btnCancel.Text = utlMsg.GetString(utlMsgBase.Common.ButtonCancel)
+        lnkAssetClassHelp.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.lnkAssetClassHelp)
+        chkUseAcceleratedInvestmentIncentive.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.chkUseAcceleratedInvestmentIncentive)
+        chkUseDesignatedImmediateExpensingProperty.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.chkUseDesignatedImmediateExpensingProperty)
 
         If mblnViaTransaction Then
-            btnSave.Text = utlMsg.GetString(enmLangConstants.l_both_Add_AccessKey)
+            btnSave.Text = utlMsg.GetString(utlMsgBase.Common.ButtonAdd)
         Else
-            btnSave.Text = utlMsg.GetString(enmLangConstants.l_both_Save_AccessKey)
+            btnSave.Text = utlMsg.GetString(utlMsgBase.Common.ButtonSave)
         End If
 
     End Sub
@@ -226,15 +226,15 @@ Friend Class frmCapitalAssetEdit
 
     Private Sub SetCaptions()
         If mblnAddMode Then
-            Me.Text = utlMsg.GetString(enmLangConstants.l_both_AddCapitalAsset) 'Add Capital Assets
+            Me.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.TitleAdd) 'Add Capital Assets
             If mblnViaTransaction Then
-                lblOriginalCost.Text = utlMsg.GetString(enmLangConstants.l_both_PurchasedOriginalCost) 'Original cost with taxes (not claimed):
-                lblAdjustedCost.Text = utlMsg.GetString(enmLangConstants.l_both_PurchasedAdjustedCost)
-                lblGSTPaid.Text = utlMsg.GetString(enmLangConstants.l_both_GSTPaid) 'GST paid:
-                lblPSTPaid.Text = utlMsg.GetString(enmLangConstants.l_both_PSTPaid) 'PST paid:
+                lblOriginalCost.Text = utlMsg.GetString(utlMsgBase.CapitalAssets.CAEditCaptionTransOrgCost) 'Original cost with taxes (not claimed):
+                lblAdjustedCost.Text = utlMsg.GetString(utlMsgBase.CapitalAssets.CAEditCaptionTransAdjCost)
+                lblGSTPaid.Text = utlMsg.GetString(utlMsgBase.CapitalAssets.CAEditCaptionTransGSTPaid) 'GST paid:
+                lblPSTPaid.Text = utlMsg.GetString(utlMsgBase.CapitalAssets.CAEditCaptionTransPSTPaid) 'PST paid:
             End If
         Else
-            Me.Text = mobjCapitalAsset.Description + " - " + utlMsg.GetString(enmLangConstants.l_both_Edit)
+            Me.Text = mobjCapitalAsset.Description + " - " + utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.TitleEdit)
         End If
     End Sub
 
@@ -357,10 +357,10 @@ Friend Class frmCapitalAssetEdit
             .agxSelectionOff()
             .agxExtendLastCol = True
 
-            .agxAddCol(agxFlexGrid.meStyle.iHyperlink, utlMsg.GetString(enmLangConstants.l_both_TransactionNumber), 70)
-            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(enmLangConstants.l_both_Date), 65)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(enmLangConstants.l_both_Type), 210)
-            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(enmLangConstants.l_both_Amount), 90)
+            .agxAddCol(agxFlexGrid.meStyle.iHyperlink, utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.ColumnHeaderAuditNumber), 70)
+            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.ColumnHeaderTransactionDate), 65)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.ColumnHeaderTransactionDetailType), 210)
+            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.ColumnHeaderAmount), 90)
 
             .AutoSizeRow(0)
 
@@ -399,7 +399,7 @@ Friend Class frmCapitalAssetEdit
                         ' --- transaction detail is a reversing
                         If (mgrGXTransactions.GetReversedOriginalAuditByDetailID(objCGXTransactionDetails.TransactionDetailIDBeingReversed)) <> objTransaction.AuditNumber Then
                             ' --- reversed original is on a different date
-                            strTransactionType = utlMsg.GetString(enmLangConstants.l_both_ReversedIn) + " " + strTransactionType
+                            strTransactionType = utlMsg.GetString(utlMsgBase.frmCapitalAssetEdit.ReversedIn) + " " + strTransactionType
                         End If
                     End If
 

@@ -128,22 +128,22 @@ Partial Friend Class frmGXInvoicePrint
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, String.Empty, 20, True)
 
             ' Date Collumn
-            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(menmMessage.giDateColHeading, "", "", ""), 80, True)
+            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(utlMsgBase.Revenue.InvPrtColumnHeaderDate, "", "", ""), 80, True)
 
             ' Number Column
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(menmMessage.giNumberColHeading, "", "", ""), 80, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.Revenue.InvPrtColumnHeaderNumber, "", "", ""), 80, True)
 
             ' Payee Info
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(menmMessage.giPayeeInfoColHeading, "", "", ""), 230, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.Revenue.InvPrtColumnHeaderDescription, "", "", ""), 230, True)
 
             ' Amount
-            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(menmMessage.giAmountColHeading, "", "", ""), 95, True)
+            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(utlMsgBase.Revenue.InvPrtColumnHeaderAmount, "", "", ""), 95, True)
 
             ' Printed
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, utlMsg.GetString(menmMessage.giPrintedColHeading, "", "", ""), 65, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, utlMsg.GetString(utlMsgBase.Revenue.InvPrtColumnHeaderPrinted, "", "", ""), 65, True)
 
             ' Number of Copies
-            .agxAddCol(agxFlexGrid.meStyle.iNumberofCopies, utlMsg.GetString(menmMessage.giNumberofCopiesheading, "", "", ""), 100, True, 3)
+            .agxAddCol(agxFlexGrid.meStyle.iNumberofCopies, utlMsg.GetString(utlMsgBase.frmStatementQueue.lblNumCopies, "", "", ""), 100, True, 3)
 
             ' Hidden Transaction Object
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, String.Empty, 0, False)
@@ -169,7 +169,7 @@ Partial Friend Class frmGXInvoicePrint
             End If
 
         Next iRow
-        Me.lblStatus.Text = (utlMsg.GetString(menmMessage.giSelectedItems, marlSelected.Count.ToString, CStr(Me.flxMain.Rows.Count - 1), ""))
+        Me.lblStatus.Text = (utlMsg.GetString(utlMsgBase.Queues.InvoicesSelected, marlSelected.Count.ToString, CStr(Me.flxMain.Rows.Count - 1), ""))
     End Sub
 
     Private Sub MapToGrid()
@@ -205,9 +205,9 @@ Partial Friend Class frmGXInvoicePrint
                 End If
                 Me.flxMain.Item(iRow, meCols.iAmountVal) = objTrans.Amount
                 If objTrans.HasBeenPrinted Then
-                    Me.flxMain.Item(iRow, meCols.iPrinted) = utlMsg.GetString(menmMessage.giPrintedValTrue, "", "", "")
+                    Me.flxMain.Item(iRow, meCols.iPrinted) = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
                 Else
-                    Me.flxMain.Item(iRow, meCols.iPrinted) = utlMsg.GetString(menmMessage.giPrintedValFalse, "", "", "")
+                    Me.flxMain.Item(iRow, meCols.iPrinted) = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
                 End If
                 ' Every reloaded row starts unticked, with copies reset to the preference value,
                 ' so any ticks or copy changes made before a reload are lost.
@@ -275,7 +275,7 @@ Partial Friend Class frmGXInvoicePrint
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
 
         If marlSelected.Count = 0 Then
-            utlMsg.ShowErrorMessage(menmMessage.giNoSelectedItems, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErSelectBeforePrint, "", "")
             Exit Sub
         End If
 
@@ -286,7 +286,7 @@ Partial Friend Class frmGXInvoicePrint
     Private Sub btnPreview_Click(sender As Object, e As EventArgs) Handles btnPreview.Click
 
         If marlSelected.Count = 0 Then
-            utlMsg.ShowErrorMessage(menmMessage.giNoSelectedItemsPreview, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErSelectBeforePreview, "", "")
             Exit Sub
         End If
 
@@ -308,7 +308,7 @@ Partial Friend Class frmGXInvoicePrint
         ' A missing or empty printer stops everything before any report is built and sends the
         ' user to Preferences.
         If sPrinter Is Nothing OrElse sPrinter.Length = 0 Then
-            utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
             Me.OpenPreferences()
             Exit Sub
         End If
@@ -350,7 +350,7 @@ Partial Friend Class frmGXInvoicePrint
 
         Windows.Forms.Cursor.Current = Cursors.Default
 
-        frmRptVwr.Text = utlMsg.GetString(menmMessage.giInvoicePrint, "", "", "")
+        frmRptVwr.Text = utlMsg.GetString(utlMsgBase.Reports.RptPrintInvoice, "", "", "")
         frmRptVwr.Viewer1.Document.Printer.PrinterSettings.PrinterName = sPrinter
         ' Stays at 1 because copies are already in the page list; a higher value would multiply
         ' them again.
@@ -372,14 +372,14 @@ Partial Friend Class frmGXInvoicePrint
                         frmRptVwr.Viewer1.Print(False, False)
                     End If
                 Catch excErr As System.Drawing.Printing.InvalidPrinterException
-                    utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+                    utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
                     OpenPreferences()
                     Exit Sub
 
                 End Try
 
             Else
-                utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
                 OpenPreferences()
                 Exit Sub
             End If
@@ -401,7 +401,7 @@ Partial Friend Class frmGXInvoicePrint
                 ' Uses the ticks as they are now, which must be the same rows that were collated
                 ' for printing.
                 If .GetCellCheck(nRow, meCols.iSelected) = CheckEnum.Checked Then
-                    .Item(nRow, meCols.iPrinted) = utlMsg.GetString(menmMessage.giPrintedValTrue, "", "", "")
+                    .Item(nRow, meCols.iPrinted) = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
 
                     objTrans = .Item(nRow, meCols.objInvoice)
                     objTrans.HasBeenPrinted = True
@@ -437,13 +437,13 @@ Partial Friend Class frmGXInvoicePrint
 
         'Check that there is a warning message to print and a printer to print to or quit
         If objPreferences.GetInvoicePrinterOrDefault Is Nothing Then
-            utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
             Return Nothing
         End If
 
         'Check that copies to print is more than 0 or quit
         If objPreferences.InvoiceCopiesToPrint = 0 Or objPreferences.GetInvoicePrinterOrDefault.Length = 0 Then
-            utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
             Return Nothing
         End If
 
@@ -466,13 +466,13 @@ Partial Friend Class frmGXInvoicePrint
 
         'check that there is a warning mesage to print and a printer to print to or Quit Cancel Sub
         If msPrinterName = String.Empty Then
-            utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
             Return False
         End If
 
         'check that copies to print is more than 0  or Quit Cancel Sub
         If mgrGXPreferences.Settings.InvoiceCopiesToPrint = 0 Then
-            utlMsg.ShowErrorMessage(menmMessage.giPrinterNotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
             Return False
         End If
 
@@ -546,7 +546,7 @@ Partial Friend Class frmGXInvoicePrint
 
         ' Set in both languages, replacing the designer caption with the text from the message
         ' table.
-        Me.chkIncludePrinted.Text = utlMsg.GetString(menmMessage.giIncludePrintedItems, "", "", "") ' Include Items Already Printed
+        Me.chkIncludePrinted.Text = utlMsg.GetString(utlMsgBase.Queues.chkIncludePrinted, "", "", "") ' Include Items Already Printed
 
     End Sub
 

@@ -85,7 +85,7 @@ Friend Class frmGXStatementPrint
 
     Private Sub SetGUIStrings()
 
-        Me.chkIncPaidInvoice.Text = utlMsg.GetString(utlMsg.msgmEnum.iSP_IncludePaidInvoices_msg, "", "", "")
+        Me.chkIncPaidInvoice.Text = utlMsg.GetString(utlMsgBase.frmStatementQueue.optShowPaidInvoices, "", "", "")
 
     End Sub
 
@@ -123,10 +123,10 @@ Friend Class frmGXStatementPrint
             ' the matching contact in mlstStatementQueue.
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, String.Empty, 0, False)
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, String.Empty, 18, True)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsg.msgmEnum.iSP_CustomerInfo_msg, "", "", ""), 280, True)
-            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(utlMsg.msgmEnum.iSP_FC_msg, "", "", ""), 100, True)
-            .agxAddCol(agxFlexGrid.meStyle.iNumberofCopies, utlMsg.GetString(utlMsg.msgmEnum.iSP_NumberOfCopies_pmt, "", "", ""), 100, True, 3)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, utlMsg.GetString(utlMsg.msgmEnum.iSP_LastPrint_msg, "", "", ""), 80, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.frmStatementQueue.lblTableContact, "", "", ""), 280, True)
+            .agxAddCol(agxFlexGrid.meStyle.iCurrencyReadOnly, utlMsg.GetString(utlMsgBase.Queues.StatementAmount, "", "", ""), 100, True)
+            .agxAddCol(agxFlexGrid.meStyle.iNumberofCopies, utlMsg.GetString(utlMsgBase.frmStatementQueue.lblNumCopies, "", "", ""), 100, True, 3)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnlyCentre, utlMsg.GetString(utlMsgBase.frmStatementQueue.lblTableDate, "", "", ""), 80, True)
             .AutoSizeRow(0)
         End With
 
@@ -167,7 +167,7 @@ Friend Class frmGXStatementPrint
             End If
         Next
 
-        Me.lblStatus.agxText = utlMsg.GetString(utlMsg.msgmEnum.iSP_NumOfNumStatements1_msg, Me.marlSelected.Count.ToString, CStr(Me.flxMain.Rows.Count - 1), "")
+        Me.lblStatus.agxText = utlMsg.GetString(utlMsgBase.Queues.StatementsSelected, Me.marlSelected.Count.ToString, CStr(Me.flxMain.Rows.Count - 1), "")
 
     End Sub
 
@@ -261,7 +261,7 @@ Friend Class frmGXStatementPrint
 
         'validate that at least one was selected
         If Me.marlSelected.Count = 0 Then
-            utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_NoItemsSelected_msg, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErSelectBeforePrint, "", "")
             Exit Sub
         End If
         Me.PrintSelectedStatements(False)
@@ -272,7 +272,7 @@ Friend Class frmGXStatementPrint
 
         'validate that at least one was selected
         If Me.marlSelected.Count = 0 Then
-            utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_NoItemsPreviewed_msg, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErSelectBeforePreview, "", "")
             Exit Sub
         End If
         PrintSelectedStatements(True)
@@ -290,7 +290,7 @@ Friend Class frmGXStatementPrint
             ' Every ticked row is checked before any statement is built, so one zero count stops
             ' the whole run.
             If Me.flxMain.GetCellCheck(iRow, meCols.iSelected) = CheckEnum.Checked AndAlso CInt(Me.flxMain.Item(iRow, meCols.iNumCopies)) = 0 Then
-                utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_PrNumInvalidOpenPref_msg, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
                 Me.OpenPreferences()
                 Exit Sub
             End If
@@ -326,12 +326,12 @@ Friend Class frmGXStatementPrint
 
         'validate that something was added to the preview page
         If objfrmPrintPreview.Viewer1.Document.Pages.Count = 0 Then
-            utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_NothingToPrintCheck_msg, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Reports.ErRptNothingtodo, "", "")
             Exit Sub
         End If
 
         Cursor.Current = Cursors.Default
-        objfrmPrintPreview.Text = utlMsg.GetString(utlMsg.msgmEnum.iSP_PrintStatements_msg, "", "", "")
+        objfrmPrintPreview.Text = utlMsg.GetString(utlMsgBase.Reports.RptStatement, "", "", "")
         objfrmPrintPreview.Viewer1.Document.Printer.PrinterSettings.PrinterName = strStatementPrinter
         ' Copies are already duplicated in the document, so the printer is set to print one copy.
         objfrmPrintPreview.Viewer1.Document.Printer.DefaultPageSettings.PrinterSettings.Copies = 1
@@ -353,11 +353,11 @@ Friend Class frmGXStatementPrint
                     Me.MarkGeneratedAndPrinted()
 
                 Catch ex As Drawing.Printing.InvalidPrinterException
-                    utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_PrNumInvalidOpenPref_msg, "", "")
+                    utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
                     Me.OpenPreferences()
                 End Try
             Else
-                utlMsg.ShowErrorMessage(utlMsg.msgmEnum.iSP_PrNumInvalidOpenPref_msg, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete, "", "")
                 Me.OpenPreferences()
             End If
         End If

@@ -32,18 +32,18 @@ Friend Class frmGeneralLedgerRptDlg
         'Caption and Text Strings
         With Me
             'NOTE: form caption is set in the designer
-            grpDate.Text = utlMsg.GetString(utlMsgCodes.agxDate, "", "", "")
-            grpAccounts.Text = utlMsg.GetString(utlMsgCodes.agxAccounts, "", "", "")
-            optAccountSingle.Text = utlMsg.GetString(utlMsgCodes.agxSingle, "", "", "")
-            optAccountRange.Text = utlMsg.GetString(utlMsgCodes.agxRange, "", "", "")
-            optAccountAll.Text = utlMsg.GetString(utlMsgCodes.agxAll, "", "", "")
+            grpDate.Text = utlMsg.GetString(utlMsgBase.Reports.grpDate, "", "", "")
+            grpAccounts.Text = utlMsg.GetString(utlMsgBase.Reports.grpAccount, "", "", "")
+            optAccountSingle.Text = utlMsg.GetString(utlMsgBase.Reports.optAccountSingle, "", "", "")
+            optAccountRange.Text = utlMsg.GetString(utlMsgBase.Reports.optAccountRange, "", "", "")
+            optAccountAll.Text = utlMsg.GetString(utlMsgBase.Reports.optAccountAll, "", "", "")
 
-            lblStartAccount.Text = utlMsg.GetStringAddColon(utlMsgCodes.agxFrom, String.Empty)
-            lblEndAccount.Text = utlMsg.GetStringAddColon(utlMsgCodes.agxTo, "")
+            lblStartAccount.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptFrom, String.Empty)
+            lblEndAccount.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptTo, "")
 
-            chkDateSort.Text = utlMsg.GetString(utlMsgCodes.agxSortbyDate, "", "", "")
-            chkCash.Text = utlMsg.GetString(utlMsgCodes.agxCash, "", "", "")
-            chkIncOpenBalance.Text = utlMsg.GetString(utlMsgCodes.agxIncludeOpenBalanceOnly, "", "", "")
+            chkDateSort.Text = utlMsg.GetString(utlMsgBase.frmReportsGeneralLedgerRptDlg.chkSort, "", "", "")
+            chkCash.Text = utlMsg.GetString(utlMsgBase.frmReportsGeneralLedgerRptDlg.chkCash, "", "", "")
+            chkIncOpenBalance.Text = utlMsg.GetString(utlMsgBase.frmReportsGeneralLedgerRptDlg.chkOpeningBalance, "", "", "")
 
 
         End With
@@ -75,7 +75,7 @@ Friend Class frmGeneralLedgerRptDlg
                 ' An empty AEValue means no account was picked; return False so no report is built
                 ' and focus goes to the missing field.
                 If bizStartAccount.AEValue = String.Empty Then
-                    glbError.SetError(utlMsgCodes.agxValueRequired, "", "", "")
+                    glbError.SetError(utlMsgBase.Accounts.ErAcAcctnotfnd, "", "", "")
                     bizStartAccount.Focus()
                     Return False
                 End If
@@ -85,12 +85,12 @@ Friend Class frmGeneralLedgerRptDlg
                 ' Range needs both ends; each empty picker is reported and focused separately,
                 ' start first.
                 If bizStartAccount.AEValue = String.Empty Then
-                    glbError.SetError(utlMsgCodes.agxValueRequired, "", "", "")
+                    glbError.SetError(utlMsgBase.Accounts.ErAcAcctnotfnd, "", "", "")
                     bizStartAccount.Focus()
                     Return False
                 End If
                 If bizEndAccount.AEValue = String.Empty Then
-                    glbError.SetError(utlMsgCodes.agxValueRequired, "", "", "")
+                    glbError.SetError(utlMsgBase.Accounts.ErAcAcctnotfnd, "", "", "")
                     bizEndAccount.Focus()
                     Return False
                 End If
@@ -115,7 +115,7 @@ Friend Class frmGeneralLedgerRptDlg
         ' A Nothing or empty list stops here with a message, leaving the viewer unchanged and
         ' returning False.
         If lstLinqItems Is Nothing OrElse lstLinqItems.Count = 0 Then
-            utlMsg.ShowMessage(utlMsgCodes.agxNoDataFound, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+            utlMsg.ShowMessage(utlMsgBase.Reports.ErRptNothingtodo, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
             Return False
         End If
         Dim newReport As New rptGeneralLedger
@@ -135,7 +135,7 @@ Friend Class frmGeneralLedgerRptDlg
         ' IsCash is the inverse of the accrual flag, so a True IsAccrual gives an accrual report.
         newReport.IsCash = Not objFilter.IsAccrual
 
-        mfrmReportViewer.SetActiveReport(newReport, utlMsg.GetString(utlMsgCodes.agxGeneralLedger, "", "", ""))
+        mfrmReportViewer.SetActiveReport(newReport, utlMsg.GetString(utlMsgBase.rptGeneralLedger.Title, "", "", ""))
         ' Success is judged by whether the viewer ended up with content, not by this method
         ' reaching its end.
         Return mfrmReportViewer.HasContent

@@ -74,7 +74,7 @@ Friend Class frmPayrollRemit
 
             'Setup all remit types
             If Not SetupRemitTypes() Then
-                glbError.SetError(glbError.SysError.PayrollRemittanceSetup, "", "", "")
+                glbError.SetError(utlMsgBase.Payroll.RemittancesHaveBeenTurnedOff, "", "", "")
                 Return False
             End If
 
@@ -85,7 +85,7 @@ Friend Class frmPayrollRemit
             SetControls()
 
         Catch ex As System.Exception
-            glbError.SetError(ex, glbError.NonSysError.FormLoad, Me.Name, "", "")
+            glbError.SetError(ex, utlMsgBase.Exceptions.InitializeForm, Me.Name, "", "")
             Return False
         End Try
 
@@ -121,27 +121,27 @@ Friend Class frmPayrollRemit
 
     Private Sub SetGUIStrings()
 
-        Me.Text = utlMsg.GetString(GetStringID.PayrollRemittanceTitle, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.Title, "", "", "")
 
-        Me.tbpRemittanceInformation.Text = utlMsg.GetString(GetStringID.Header_RemittanceInformation, "", "", "")
-        Me.tbpReportPreview.Text = utlMsg.GetString(GetStringID.Header_ReportPreview, "", "", "")
+        Me.tbpRemittanceInformation.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.tbpRemittanceInformation, "", "", "")
+        Me.tbpReportPreview.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.tbpReportPreview, "", "", "")
 
-        Me.lblHeaderNew.Text = utlMsg.GetString(GetStringID.Label_Type, "", "", "")
+        Me.lblHeaderNew.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblRemittanceType, "", "", "")
 
 
-        Me.optCRA.Text = utlMsg.GetString(GetStringID.Payroll_CRAName, "", "", "")
-        Me.optQuebec.Text = utlMsg.GetString(GetStringID.Payroll_QuebecName, "", "", "")
+        Me.optCRA.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.optCRA, "", "", "")
+        Me.optQuebec.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.optQuebec, "", "", "")
         Me.optWCB.Text = mgrGXStatic.StText(mgrGXStatic.genmSStatic.WCBName, mgrGXBusinessInformation.Settings.Province)
-        Me.btnRecord.Text = utlMsg.GetString(GetStringID.CommandButton_RecordEllipsis, "", "", "")
+        Me.btnRecord.Text = utlMsg.GetString(utlMsgBase.Common.ButtonRecord, "", "", "")
 
-        Me.lblRemContactLabel.Text = utlMsg.GetString(GetStringID.Payroll_ChargeToLabel, "", "", "")
+        Me.lblRemContactLabel.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblRemContactLabel, "", "", "")
 
-        Me.lblHSFRate.Text = utlMsg.GetString(GetStringID.Prompt_HSFRateLabel, "", "", "")
-        Me.btnPrint.Text = utlMsg.GetString(GetStringID.CommandButton_PrintEllipsis, "", "", "")
+        Me.lblHSFRate.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblHSFRate, "", "", "")
+        Me.btnPrint.Text = utlMsg.GetString(utlMsgBase.Common.ButtonPrint, "", "", "")
 
-        Me.btnClose.Text = utlMsg.GetString(GetStringID.CommandButton_Close, "", "", "")
+        Me.btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose, "", "", "")
 
-        Me.stpTips.SetToolTip(btnInternalNotes, utlMsg.GetString(GetStringID.ToolTip_InternalNotes, "", "", ""))
+        Me.stpTips.SetToolTip(btnInternalNotes, utlMsg.GetString(utlMsgBase.frmTransactionNotes.lblInternalNotes, "", "", ""))
 
     End Sub
 
@@ -180,13 +180,13 @@ Friend Class frmPayrollRemit
 
         ' Check if the contact is set if not ask for it to be set.  
         If bizContact.AEValue = String.Empty Then
-            utlMsg.ShowErrorMessage(glbError.Simple.PayrollSyntax, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.frmPayrollRemit.PayrollSyntax, "", "")
             bizContact.Focus()
             Return False
         End If
 
         'Warnings
-        If utlMsg.ShowConfirmation(StringConfirmation2Paras.RemittanceRemit, mstrRemitName, mdecTotalRemit.ToString("c"), "") = DialogResult.No Then
+        If utlMsg.ShowConfirmation(utlMsgBase.frmPayrollRemit.ConfirmRemit, mstrRemitName, mdecTotalRemit.ToString("c"), "") = DialogResult.No Then
             Return False
         End If
 
@@ -404,7 +404,7 @@ Friend Class frmPayrollRemit
             objRadio.Name = "optTag" & objItem.ID
             objRadio.Size = Me.optCRA.Size
             objRadio.TabIndex = intIndex
-            objRadio.Text = utlMsg.GetString(GetStringID.Payroll_TagRemitCaption, objItem.ID, "", "")
+            objRadio.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.optTag, objItem.ID, "", "")
             Me.flwOptions.Controls.Add(objRadio)
 
 
@@ -448,29 +448,29 @@ Friend Class frmPayrollRemit
                 mintRemitType = mgrGXStatic.genmPayrollRemittanceType.CRA
                 mstrRemitTag = String.Empty
                 mstrRemitName = mgrGXStatic.StText(mgrGXStatic.genmIStatic.PayrollRemittanceType, mintRemitType)
-                mstrReportTitle = utlMsg.GetString(GetStringID.Report_CRA, "", "", "")
+                mstrReportTitle = utlMsg.GetString(utlMsgBase.rptRemittance.Title, "", "", "")
                 mlstRemitPeriods = mlstCRAPeriods
                 mstrRemitContactID = mobjSettings.CRARemittanceContactID
 
-                mstrRemitHeader = utlMsg.GetString(GetStringID.Label_CRARemitType, "", "", "")
+                mstrRemitHeader = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsCRA, "", "", "")
 
             Case optQuebec.Checked
                 mintRemitType = mgrGXStatic.genmPayrollRemittanceType.Quebec
                 mstrRemitTag = String.Empty
                 mstrRemitName = mgrGXStatic.StText(mgrGXStatic.genmIStatic.PayrollRemittanceType, mintRemitType)
-                mstrReportTitle = utlMsg.GetString(GetStringID.Report_Quebec, "", "", "")
+                mstrReportTitle = utlMsg.GetString(utlMsgBase.rptQuebecRemittance.Title, "", "", "")
                 mlstRemitPeriods = mlstQuebecPeriods
                 mstrRemitContactID = mobjSettings.QuebecRemittanceContactID
-                mstrRemitHeader = utlMsg.GetString(GetStringID.Label_QuebecRemitType, "", "", "")
+                mstrRemitHeader = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsQuebec, "", "", "")
 
             Case optWCB.Checked
                 mintRemitType = mgrGXStatic.genmPayrollRemittanceType.WCB
                 mstrRemitTag = String.Empty
                 mstrRemitName = mgrGXStatic.StText(mgrGXStatic.genmSStatic.WCBName, mgrGXBusinessInformation.Settings.Province)
-                mstrReportTitle = utlMsg.GetString(GetStringID.Report_WCB, "", "", "")
+                mstrReportTitle = utlMsg.GetString(utlMsgBase.rptWCBRemit.Title, "", "", "")
                 mlstRemitPeriods = mlstWCBPeriods
                 mstrRemitContactID = mobjSettings.WCBRemittanceContactID
-                mstrRemitHeader = utlMsg.GetString(GetStringID.Label_WCBRemitType, mstrRemitName, "", "")
+                mstrRemitHeader = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsWCB, mstrRemitName, "", "")
 
 
             Case Else
@@ -480,12 +480,12 @@ Friend Class frmPayrollRemit
                 ' tag ID is the key into both dictionaries.
                 mstrRemitTag = Me.mdicTagNames(CType(sender, RadioButton))
                 mstrRemitName = Me.mstrRemitTag
-                mstrReportTitle = utlMsg.GetString(GetStringID.Report_CustomRemittance, "", "", "")
+                mstrReportTitle = utlMsg.GetString(utlMsgBase.rptRemittanceGn.Title, "", "", "")
                 mlstRemitPeriods = Me.mdicTagPeriods.Item(Me.mstrRemitTag)
                 ' Custom tags have no contact setting of their own and are charged to the CRA
                 ' remittance contact by default.
                 mstrRemitContactID = mobjSettings.CRARemittanceContactID
-                mstrRemitHeader = utlMsg.GetString(GetStringID.Label_TagRemitType, mstrRemitTag, "", "")
+                mstrRemitHeader = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsTag, mstrRemitTag, "", "")
         End Select
 
 
@@ -569,7 +569,7 @@ Friend Class frmPayrollRemit
             Me.btnPrint.Enabled = True
             Me.btnRecord.Enabled = True
             Me.bizContact.Enabled = True
-            lblMessage.Text = utlMsg.GetString(GetStringID.Message_GenerateRemittanceShown, "", "", "")
+            lblMessage.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsRecord1, "", "", "")
         Else
             Me.btnInternalNotes.Enabled = False
             Me.btnPrint.Enabled = False
@@ -623,7 +623,7 @@ Friend Class frmPayrollRemit
         End Select
 
         'Set the total remit
-        lblMessage.Text = utlMsg.GetString(GetStringID.Message_RemittanceTotalTitle, mdecTotalRemit.ToString("c"), "", "")
+        lblMessage.Text = utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblInstructionsRecord1WithAmount, mdecTotalRemit.ToString("c"), "", "")
         Cursor.Current = Cursors.Default
         mblnRemitIsGenerated = True
         Return True
@@ -641,8 +641,8 @@ Friend Class frmPayrollRemit
         ' A generic report error here means the period has nothing to remit, so it is replaced by
         ' the more specific message before being shown.
         If mobjRemitResult.Success = False Then
-            If glbError.ErrorCode = glbError.NonSysError.Report Then
-                glbError.SetError(glbError.NonSysError.PayrollRemittanceNothingToRemittance, "", "", "")
+            If glbError.ErrorCode = utlMsgBase.Reports.ErRptNothingtodo Then
+                glbError.SetError(utlMsgBase.Payroll.ErPrNothingtoremit, "", "", "")
             End If
             glbError.ShowError()
             Return False
@@ -669,7 +669,7 @@ Friend Class frmPayrollRemit
 
         'Ensure we have cheques
         If mlstWCBPayCheques.Count = 0 Then
-            utlMsg.ShowErrorMessage(glbError.NonSysError.PayrollRemittanceNothingToRemittance, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Payroll.ErPrNothingtoremit, "", "")
             Return False
         End If
 
@@ -717,7 +717,7 @@ Friend Class frmPayrollRemit
 
             Dim objReportViewer As New frmReportViewer
             With objReportViewer
-                .Text = utlMsg.GetString(GetStringID.FormTitle_WCBReportForm, "", "", "")
+                .Text = utlMsg.GetString(utlMsgBase.rptWCBRemit.Title, "", "", "")
 
                 'Set the report 
                 .Viewer1.Document = mdocLastReport
@@ -749,16 +749,16 @@ Friend Class frmPayrollRemit
         Select Case CType(mgrGXPayrollSettings.Settings.RemittanceFrequency, mgrGXStatic.genmRemittanceCRA)
 
             Case mgrGXStatic.genmRemittanceCRA.Monthly
-                Return utlMsg.GetString(GetStringID.Prompt_MonthlyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitMonthly, "", "", "")
 
             Case mgrGXStatic.genmRemittanceCRA.Quarterly
-                Return utlMsg.GetString(GetStringID.Prompt_QuarterlyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitQuarterly, "", "", "")
 
             Case mgrGXStatic.genmRemittanceCRA.BiMonthly
-                Return utlMsg.GetString(GetStringID.Prompt_BiMonthlyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitBiMonthly, "", "", "")
 
             Case mgrGXStatic.genmRemittanceCRA.Weekly
-                Return utlMsg.GetString(GetStringID.Prompt_WeeklyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitWeekly, "", "", "")
             Case Else
                 Return String.Empty
         End Select
@@ -768,16 +768,16 @@ Friend Class frmPayrollRemit
         Select Case CType(mgrGXPayrollSettings.Settings.WCBRemittanceFrequency, mgrGXStatic.genmRemittanceWCB)
 
             Case mgrGXStatic.genmRemittanceWCB.Monthly
-                Return utlMsg.GetString(GetStringID.Prompt_MonthlyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitMonthly, "", "", "")
 
             Case mgrGXStatic.genmRemittanceWCB.Quarterly
-                Return utlMsg.GetString(GetStringID.Prompt_QuarterlyRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitQuarterly, "", "", "")
 
             Case mgrGXStatic.genmRemittanceWCB.SemiAnnually
-                Return utlMsg.GetString(GetStringID.Prompt_SemiAnnualRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitSemiAnnually, "", "", "")
 
             Case mgrGXStatic.genmRemittanceWCB.Annually
-                Return utlMsg.GetString(GetStringID.Prompt_AnnualRemittanceForLabel, "", "", "")
+                Return utlMsg.GetString(utlMsgBase.Payroll.PrPayrollRemitAnnually, "", "", "")
 
             Case Else
                 Return String.Empty
@@ -884,19 +884,19 @@ Friend Class frmPayrollRemit
         Me.flxReport.agxAddRowTitle(Me.mstrReportTitle)
         Me.flxReport.agxAddRowHeader( _
            "AUDITNUMBER," _
-           & utlMsg.GetString(GetStringID.Report_ColumnDate, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.WizardCaption_Name, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_ColumnChkNo, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_GrossPay, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_NetAdvanceRepayment, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_ITX, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_CPP, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_EmployeeEI, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_QPP, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_PPIP, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Payroll_EmployeeRemittance, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Payroll_EmployerRemittance, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Payroll_TotalRemittance, "", "", "") _
+           & utlMsg.GetString(utlMsgBase.rptRemittance.lblChequeDate, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblEmployeeName, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblChequeNumber, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblGrossPay, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblAdvance, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblITX, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblCPP, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblEI, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptQuebecRemittance.lblQPP, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptQuebecRemittance.lblPPIP, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittanceGn.lblEmployeeDeduction, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittanceGn.lblEmployerShare, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.frmPayrollRemit.lblRemTotalRemit, "", "", "") _
            )
 
         'Set the proper data
@@ -943,7 +943,7 @@ Friend Class frmPayrollRemit
         ' including ones hidden later for this type.
         Me.flxReport.agxAddRow()
         Me.flxReport.agxSetRowBold(Me.flxReport.agxLastRow)
-        Me.flxReport.Item(Me.flxReport.agxLastRow(), 1) = utlMsg.GetStringAddColon(GetStringID.Report_TotalColon, "")
+        Me.flxReport.Item(Me.flxReport.agxLastRow(), 1) = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptTotal, "")
         Me.flxReport.Item(Me.flxReport.agxLastRow(), 4) = decTotalGrossPay
         Me.flxReport.Item(Me.flxReport.agxLastRow(), 5) = decTotalAdvanceRepay
         Me.flxReport.Item(Me.flxReport.agxLastRow(), 6) = decTotalSumITX
@@ -1040,15 +1040,15 @@ Friend Class frmPayrollRemit
         Me.flxReport.agxAddRowTitle(Me.mstrReportTitle)
         Me.flxReport.agxAddRowHeader( _
            "AUDITNUMBER," _
-           & utlMsg.GetString(GetStringID.Report_ColumnDate, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.WizardCaption_Name, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_ColumnChkNo, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_GrossPay, "", "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_WCBEligibleWages, strWCB, "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_WCBRate, strWCB, "", "") _
-           & "," & utlMsg.GetString(GetStringID.Label_WCBAmount, strWCB, "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_YTDWCBEarnings, strWCB, "", "") _
-           & "," & utlMsg.GetString(GetStringID.Report_WCBMax, strWCB, "", "") _
+           & utlMsg.GetString(utlMsgBase.rptRemittance.lblChequeDate, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblEmployeeName, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblChequeNumber, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptRemittance.lblGrossPay, "", "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBEligiblePay, strWCB, "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBRate, strWCB, "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBAmount, strWCB, "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBYTD, strWCB, "", "") _
+           & "," & utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBMax, strWCB, "", "") _
            )
 
         'Set the proper data
@@ -1083,7 +1083,7 @@ Friend Class frmPayrollRemit
         ' maximum are per-employee values.
         Me.flxReport.agxSetRowBold(Me.flxReport.agxLastRow)
 
-        Me.flxReport.Item(Me.flxReport.agxLastRow(), 1) = utlMsg.GetStringAddColon(GetStringID.Report_TotalColon, "")
+        Me.flxReport.Item(Me.flxReport.agxLastRow(), 1) = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptTotal, "")
 
         Me.flxReport.Item(Me.flxReport.agxLastRow(), 4) = decTotalGrossPay
         Me.flxReport.Item(Me.flxReport.agxLastRow(), 5) = decTotalEligibleWages

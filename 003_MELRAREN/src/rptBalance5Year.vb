@@ -963,9 +963,9 @@ Friend Class rptBalance5Year
     Public WriteOnly Property IsSummary As Boolean
         Set(value As Boolean)
             If value Then
-                mstrTitle = utlMsg.GetString(StringId.ReportTitle_BalanceSheetSummary, "", "", "")
+                mstrTitle = utlMsg.GetString(utlMsgBase.Reports.RptBalanceSummary, "", "", "")
             Else
-                mstrTitle = utlMsg.GetString(StringId.ReportTitle_BalanceSheetDetail, "", "", "")
+                mstrTitle = utlMsg.GetString(utlMsgBase.Reports.RptBalanceDetail, "", "", "")
             End If
         End Set
     End Property
@@ -976,11 +976,11 @@ Friend Class rptBalance5Year
             ' the government-departments subtitle.
             Select Case value
                 Case "M"
-                    mstrTitleDepreciation = utlMsg.GetString(StringId.ReportTitle_MUNICIPALITIES, "", "", "")
+                    mstrTitleDepreciation = utlMsg.GetString(utlMsgBase.Reports.RptMaxCRA, "", "", "")
                 Case "U"
-                    mstrTitleDepreciation = utlMsg.GetString(StringId.ReportTitle_UTILITIES, "", "", "")
+                    mstrTitleDepreciation = utlMsg.GetString(utlMsgBase.Reports.RptUserDep, "", "", "")
                 Case Else
-                    mstrTitleDepreciation = utlMsg.GetString(StringId.ReportTitle_GOVERNMENTDEPTS, "", "", "")
+                    mstrTitleDepreciation = utlMsg.GetString(utlMsgBase.Reports.RptNoDepCalc, "", "", "")
             End Select
         End Set
     End Property
@@ -1065,11 +1065,11 @@ Friend Class rptBalance5Year
     Private Sub GroupHeader_Format(sender As Object, e As EventArgs) Handles GroupHeader.Format
         Select Case CType(mtxtAcctCategory.AsInteger(3), mgrGXStatic.genmAccountCategory)
             Case mgrGXStatic.genmAccountCategory.Assets
-                lblGroupTitle.Text = utlMsg.GetString(StringId.ReportBalanceSheetAssets, "", "", "")
+                lblGroupTitle.Text = utlMsg.GetString(utlMsgBase.Reports.RptAssets1, "", "", "")
             Case mgrGXStatic.genmAccountCategory.Liabilities
-                lblGroupTitle.Text = utlMsg.GetString(StringId.ReportBalanceSheetLiabilitiesEquity, "", "", "")
+                lblGroupTitle.Text = utlMsg.GetString(utlMsgBase.Reports.RptLiabilities1, "", "", "")
             Case Else
-                lblGroupTitle.Text = utlMsg.GetString(StringId.ReportBalanceSheetEquity, "", "", "")
+                lblGroupTitle.Text = utlMsg.GetString(utlMsgBase.Reports.RptEquity1, "", "", "")
         End Select
 
         ' Initialize totals
@@ -1122,7 +1122,7 @@ Friend Class rptBalance5Year
         ' copied into the member totals for the report footer instead.
         Select Case CType(mtxtAcctCategory.AsInteger(3), mgrGXStatic.genmAccountCategory)
             Case mgrGXStatic.genmAccountCategory.Assets
-                lblGroupFooter.Text = utlMsg.GetString(StringId.ReportTotalAssets, "", "", "")
+                lblGroupFooter.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotalAssets2, "", "", "")
 
                 lblAssetLine5.Visible = True
                 lblAssetLine4.Visible = True
@@ -1130,7 +1130,7 @@ Friend Class rptBalance5Year
                 lblAssetLine2.Visible = True
                 lblAssetLine1.Visible = True
             Case mgrGXStatic.genmAccountCategory.Liabilities
-                lblGroupFooter.Text = utlMsg.GetString(StringId.ReportTotalLiabilities, "", "", "")
+                lblGroupFooter.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotalLiab, "", "", "")
 
                 mdecLiabilityTotal5 = mdecCol5GroupTotal
                 mdecLiabilityTotal4 = mdecCol4GroupTotal
@@ -1140,7 +1140,7 @@ Friend Class rptBalance5Year
             ' Any category other than Assets or Liabilities is stored as equity. If several such
             ' groups appear, the last one's totals are the ones kept.
             Case Else
-                lblGroupFooter.Text = utlMsg.GetString(StringId.ReportTotalEquity, "", "", "")
+                lblGroupFooter.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotalEquity, "", "", "")
 
                 mdecEquityTotal5 = mdecCol5GroupTotal
                 mdecEquityTotal4 = mdecCol4GroupTotal

@@ -34,7 +34,7 @@ Partial Class rptInvoice01
     End Sub
 
     Private Sub SetPages()
-        Me.infPageNumber.FormatString = utlMsg.GetString(MessageNumbers.ReportPageNumberFormat, "", "", "")
+        Me.infPageNumber.FormatString = utlMsg.GetString(utlMsgBase.frmReportViewer.PageFormatString, "", "", "")
     End Sub
 
     Private Sub MapToReport()
@@ -90,16 +90,16 @@ Partial Class rptInvoice01
 
         Dim strPaymentMethod As String = String.Empty
         With mobjTransaction
-            If .IsCharge Then strPaymentMethod &= ", " & utlMsg.GetString(MessageNumbers.Charge, "", "", "")
-            If .IsCash Then strPaymentMethod &= ", " & utlMsg.GetString(MessageNumbers.Cash, "", "", "")
-            If .IsCheque Then strPaymentMethod &= ", " & utlMsg.GetString(MessageNumbers.Cheque, "", "", "")
-            If .IsCreditCard Then strPaymentMethod &= ", " & utlMsg.GetString(MessageNumbers.CreditCard, "", "", "")
+            If .IsCharge Then strPaymentMethod &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCharge, "", "", "")
+            If .IsCash Then strPaymentMethod &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCash, "", "", "")
+            If .IsCheque Then strPaymentMethod &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCheque, "", "", "")
+            If .IsCreditCard Then strPaymentMethod &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCreditCard, "", "", "")
         End With
         If strPaymentMethod <> String.Empty Then
             ' Each method was appended with a leading ", ", so Substring(2) drops only the first
             ' separator: ", Cash, Cheque" becomes "Cash, Cheque". With no method set, the line
             ' prints blank.
-            Me.txtPaidBy.Text = utlMsg.GetStringAddColon(MessageNumbers.PaidBy, "") & " " & strPaymentMethod.Substring(2)
+            Me.txtPaidBy.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptPaidBy, "") & " " & strPaymentMethod.Substring(2)
         Else
             Me.txtPaidBy.Text = String.Empty
         End If
@@ -144,16 +144,16 @@ Partial Class rptInvoice01
     End Sub
 
     Private Sub SetGuiStrings()
-        Me.lblInvoice.Text = utlMsg.GetString(MessageNumbers.Invoice, "", "", "")
-        Me.lblSoldTo.Text = utlMsg.GetString(MessageNumbers.ReportSoldTo, "", "", "")
-        Me.lblInvoiceDateLabel.Text = utlMsg.GetString(MessageNumbers.ReportDate, "", "", "")
-        Me.lblInvoiceNumberLabel.Text = utlMsg.GetString(MessageNumbers.TransactionReference, "", "", "")
-        Me.lblDescription.Text = utlMsg.GetString(MessageNumbers.Description, "", "", "")
-        Me.lblQuantity.Text = utlMsg.GetString(MessageNumbers.Quantity, "", "", "")
-        Me.lblUnitPrice.Text = utlMsg.GetString(MessageNumbers.Price, "", "", "")
-        Me.lblAmount.Text = utlMsg.GetString(MessageNumbers.Amount, "", "", "")
-        Me.lblSubTotal.Text = utlMsg.GetString(MessageNumbers.SubTotal, "", "", "")
-        Me.lblTotal.Text = utlMsg.GetString(MessageNumbers.Total, "", "", "")
+        Me.lblInvoice.Text = utlMsg.GetString(utlMsgBase.Reports.RptInvoice, "", "", "")
+        Me.lblSoldTo.Text = utlMsg.GetString(utlMsgBase.Reports.RptSoldTo, "", "", "")
+        Me.lblInvoiceDateLabel.Text = utlMsg.GetString(utlMsgBase.Reports.RptDate, "", "", "")
+        Me.lblInvoiceNumberLabel.Text = utlMsg.GetString(utlMsgBase.Reports.RptReference, "", "", "")
+        Me.lblDescription.Text = utlMsg.GetString(utlMsgBase.Reports.RptDescription, "", "", "")
+        Me.lblQuantity.Text = utlMsg.GetString(utlMsgBase.Reports.RptQuantity, "", "", "")
+        Me.lblUnitPrice.Text = utlMsg.GetString(utlMsgBase.Reports.RptPrice, "", "", "")
+        Me.lblAmount.Text = utlMsg.GetString(utlMsgBase.Reports.RptAmount, "", "", "")
+        Me.lblSubTotal.Text = utlMsg.GetString(utlMsgBase.Reports.RptSubTotal, "", "", "")
+        Me.lblTotal.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotal, "", "", "")
     End Sub
 
 #Region "hidden field processing related"

@@ -53,7 +53,7 @@ Friend Class rptInvoice04
     End Sub
 
     Private Sub SetPages()
-        infPageNumber.FormatString = utlMsg.GetString(utlMsg.enmMissing.Msg356, "", "", "")
+        infPageNumber.FormatString = utlMsg.GetString(utlMsgBase.frmReportViewer.PageFormatString, "", "", "")
     End Sub
 
     Private Sub MapToReport()
@@ -106,22 +106,22 @@ Friend Class rptInvoice04
         '--- Paid by
         strPaidBy = String.Empty
         If mobjTransaction.IsCharge Then
-            strPaidBy &= ", " & utlMsg.GetString(utlMsg.enmMissing.Msg2432, "", "", "")
+            strPaidBy &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCharge, "", "", "")
         End If
         If mobjTransaction.IsCash Then
-            strPaidBy &= ", " & utlMsg.GetString(utlMsg.enmMissing.Msg2380, "", "", "")
+            strPaidBy &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCash, "", "", "")
         End If
         If mobjTransaction.IsCheque Then
-            strPaidBy &= ", " & utlMsg.GetString(utlMsg.enmMissing.Msg2381, "", "", "")
+            strPaidBy &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCheque, "", "", "")
         End If
         If mobjTransaction.IsCreditCard Then
-            strPaidBy &= ", " & utlMsg.GetString(utlMsg.enmMissing.Msg15956, "", "", "")
+            strPaidBy &= ", " & utlMsg.GetString(utlMsgBase.Reports.RptCreditCard, "", "", "")
         End If
         If strPaidBy <> String.Empty Then
             ' Substring(2) drops the leading ", " left by the first method appended, so cash plus
             ' cheque prints as the prefix followed by the cash and cheque names joined by ", ".
             ' When no flag is set, the line stays blank.
-            txtPaidBy.Text = utlMsg.GetStringAddColon(utlMsg.enmMissing.Msg2453, "") & " " & strPaidBy.Substring(2)
+            txtPaidBy.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptPaidBy, "") & " " & strPaidBy.Substring(2)
         Else
             txtPaidBy.Text = String.Empty
         End If
@@ -170,16 +170,16 @@ Friend Class rptInvoice04
 
     End Sub
     Private Sub SetGuiStrings()
-        lblInvoice.Text = utlMsg.GetString(utlMsg.enmMissing.Msg3654, "", "", "")
-        lblInvoiceDate.Text = utlMsg.GetStringAddColon(utlMsg.enmMissing.Msg3659, "")
-        lblInvoiceNumber.Text = utlMsg.GetStringAddColon(utlMsg.enmMissing.Msg3655, "")
-        lblDescription.Text = utlMsg.GetString(utlMsg.enmMissing.Msg3676, "", "", "")
-        lblQuantity.Text = utlMsg.GetString(utlMsg.enmMissing.Msg2999, "", "", "")
-        lblUnitPrice.Text = utlMsg.GetString(utlMsg.enmMissing.Msg3384, "", "", "")
-        lblAmount.Text = utlMsg.GetString(utlMsg.enmMissing.Msg4000, "", "", "")
-        lblSubTotal.Text = utlMsg.GetStringAddColon(utlMsg.enmMissing.Msg2508, "")
-        lblTotal.Text = utlMsg.GetStringAddColon(utlMsg.enmMissing.Msg2445, "")
-        lblTerms.Text = utlMsg.GetString(utlMsg.enmMissing.Msg2531, "", "", "")
+        lblInvoice.Text = utlMsg.GetString(utlMsgBase.Reports.RptInvoice, "", "", "")
+        lblInvoiceDate.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptInvoiceDate, "")
+        lblInvoiceNumber.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptInvoiceNumberSign, "")
+        lblDescription.Text = utlMsg.GetString(utlMsgBase.Reports.RptDescription, "", "", "")
+        lblQuantity.Text = utlMsg.GetString(utlMsgBase.Reports.RptQuantity, "", "", "")
+        lblUnitPrice.Text = utlMsg.GetString(utlMsgBase.Reports.RptPrice, "", "", "")
+        lblAmount.Text = utlMsg.GetString(utlMsgBase.Reports.RptAmount, "", "", "")
+        lblSubTotal.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptSubTotal, "")
+        lblTotal.Text = utlMsg.GetStringAddColon(utlMsgBase.Reports.RptTotal, "")
+        lblTerms.Text = utlMsg.GetString(utlMsgBase.Reports.RptTermsAndConditions, "", "", "")
 
     End Sub
 

@@ -935,11 +935,11 @@ Friend Class rptPayrollSetup
         If prxLanguage.IsEnglish() Then
             ' English puts the first header word on top. French reverses the order of the two
             ' lines, and the RL-1 label reuses the second T4 header string.
-            lblT4Box.Text = utlMsg.GetString(modMessages.enmString.misT4Header1, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misT4Header2, "", "", "")
-            lblRL1Box.Text = utlMsg.GetString(modMessages.enmString.misRL1Header1, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misT4Header2, "", "", "")
+            lblT4Box.Text = utlMsg.GetString(utlMsgBase.Reports.RptT4, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.rptPayrollSetup.T4Header2, "", "", "")
+            lblRL1Box.Text = utlMsg.GetString(utlMsgBase.Reports.RptRL1, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.rptPayrollSetup.T4Header2, "", "", "")
         Else
-            lblT4Box.Text = utlMsg.GetString(modMessages.enmString.misT4Header2, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misT4Header1, "", "", "")
-            lblRL1Box.Text = utlMsg.GetString(modMessages.enmString.misT4Header2, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misRL1Header1, "", "", "")
+            lblT4Box.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.T4Header2, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.RptT4, "", "", "")
+            lblRL1Box.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.T4Header2, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.RptRL1, "", "", "")
         End If
 
         ' The hidden field bound to RecordType carries the current group's type. A type not listed
@@ -947,10 +947,10 @@ Friend Class rptPayrollSetup
         recordType = mtxtGroupRecordType.Value
         Select Case recordType
             Case clsLinqPayrollSetup.enmRecordType.PayType
-                lblDescription.Text = utlMsg.GetString(modMessages.enmString.misTypeLabel, "", "", "")
-                lblAcctNo.Text = utlMsg.GetString(modMessages.enmString.misAcctNoLabel, "", "", "")
-                lblROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misROEEarnings1, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misROEEarnings2, "", "", "")
-                lblROEHours.Text = utlMsg.GetString(modMessages.enmString.misROEHours1, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misROEHours2, "", "", "")
+                lblDescription.Text = utlMsg.GetString(utlMsgBase.Reports.RptPayType, "", "", "")
+                lblAcctNo.Text = utlMsg.GetString(utlMsgBase.Reports.RptAcctNo, "", "", "")
+                lblROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.rptROEEarnings1, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.rptROEEarnings2, "", "", "")
+                lblROEHours.Text = utlMsg.GetString(utlMsgBase.Reports.rptROEHours1, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.rptROEHours2, "", "", "")
 
 
                 ' For pay types the ROE earnings and hours headers sit over the tag and liability
@@ -962,13 +962,13 @@ Friend Class rptPayrollSetup
                     lblROEEarnings.Font = New System.Drawing.Font("Arial", 7.5, FontStyle.Bold)
                 End If
 
-                lblCol7.Text = utlMsg.GetString(modMessages.enmString.misCol7Header1, "", "", "")
+                lblCol7.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.Col7Header1, "", "", "")
 
                 ' The WCB column heading is the province-specific name taken from the business's
                 ' province setting.
                 lblCol8.Text = mgrGXStatic.StText(mgrGXStatic.genmSStatic.WCBName, mgrGXBusinessInformation.Settings.Province)
 
-                lblCol9.Text = utlMsg.GetString(modMessages.enmString.misCol9Header1, "", "", "")
+                lblCol9.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.Col9Header1, "", "", "")
 
 
                 If prxLanguage.IsEnglish() Then
@@ -982,16 +982,16 @@ Friend Class rptPayrollSetup
 
             Case clsLinqPayrollSetup.enmRecordType.Benefit
 
-                lblDescription.Text = utlMsg.GetString(modMessages.enmString.misBenefitNameLabel, "", "", "")
-                lblAcctNo.Text = utlMsg.GetString(modMessages.enmString.misAcctNoLabel, "", "", "")
-                lblTag.Text = utlMsg.GetString(modMessages.enmString.misBenefitTagLabel, "", "", "")
-                lblROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misROEEarnings1, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misROEEarnings2, "", "", "")
+                lblDescription.Text = utlMsg.GetString(utlMsgBase.Reports.RptBenefit, "", "", "")
+                lblAcctNo.Text = utlMsg.GetString(utlMsgBase.Reports.RptAcctNo, "", "", "")
+                lblTag.Text = utlMsg.GetString(utlMsgBase.Reports.RptTag, "", "", "")
+                lblROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.rptROEEarnings1, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.rptROEEarnings2, "", "", "")
 
                 ' Benefits have no ROE hours column, so ROE earnings takes the liability account
                 ' column position.
                 lblROEEarnings.Left = lblLiabAcctNo.Left
 
-                lblCol7.Text = utlMsg.GetString(modMessages.enmString.misCol7Header1, "", "", "")
+                lblCol7.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.Col7Header1, "", "", "")
                 lblCol8.Text = mgrGXStatic.StText(mgrGXStatic.genmSStatic.WCBName, mgrGXBusinessInformation.Settings.Province)
                 lblCol9.Text = String.Empty
 
@@ -1001,21 +1001,21 @@ Friend Class rptPayrollSetup
 
             Case clsLinqPayrollSetup.enmRecordType.Deduction
 
-                lblDescription.Text = utlMsg.GetString(modMessages.enmString.misDedNameLabel, "", "", "")
-                lblSource.Text = utlMsg.GetString(modMessages.enmString.misSourceLabel, "", "", "")
+                lblDescription.Text = utlMsg.GetString(utlMsgBase.Reports.RptDeduction, "", "", "")
+                lblSource.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.SourceLabel, "", "", "")
 
-                lblAcctNo.Text = utlMsg.GetString(modMessages.enmString.misLiabilityAcctNo, "", "", "")
-                lblTag.Text = utlMsg.GetString(modMessages.enmString.misTagNoLabel, "", "", "")
-                lblLiabAcctNo.Text = utlMsg.GetString(modMessages.enmString.misExpenseAcctNo, "", "", "")
+                lblAcctNo.Text = utlMsg.GetString(utlMsgBase.Reports.RptLiabilityCrAccount, "", "", "")
+                lblTag.Text = utlMsg.GetString(utlMsgBase.Reports.RptDeductionCrTag, "", "", "")
+                lblLiabAcctNo.Text = utlMsg.GetString(utlMsgBase.Reports.RptExpenseCrAccount, "", "", "")
 
-                lblCol7.Text = utlMsg.GetString(modMessages.enmString.misCol7Header2, "", "", "")
+                lblCol7.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.Col7Header2, "", "", "")
                 ' French reverses the two header lines, as with the T4 and RL-1 headers.
                 If prxLanguage.IsEnglish() Then
-                    lblCol8.Text = utlMsg.GetString(modMessages.enmString.misYourN, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misAcctNoLabel, "", "", "")
+                    lblCol8.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.YourN, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.Reports.RptAcctNo, "", "", "")
                 Else
-                    lblCol8.Text = utlMsg.GetString(modMessages.enmString.misAcctNoLabel, "", "", "") + vbCrLf + utlMsg.GetString(modMessages.enmString.misYourN, "", "", "")
+                    lblCol8.Text = utlMsg.GetString(utlMsgBase.Reports.RptAcctNo, "", "", "") + vbCrLf + utlMsg.GetString(utlMsgBase.rptPayrollSetup.YourN, "", "", "")
                 End If
-                lblCol9.Text = utlMsg.GetString(modMessages.enmString.misCol9Header2, "", "", "")
+                lblCol9.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.Col9Header2, "", "", "")
 
                 lblCol7.Alignment = TextAlignment.Center
                 lblCol8.Alignment = TextAlignment.Center
@@ -1048,31 +1048,31 @@ Friend Class rptPayrollSetup
         ' type shows a percentage, where 0.04 × 100 prints as "4.00".
         If lSettings.VacationDisplayType = "W" Then
             lMultiplier = 52
-            lTypeText = utlMsg.GetString(modMessages.enmString.misWeek, "", "", "")
+            lTypeText = utlMsg.GetString(utlMsgBase.Reports.RptWeeks, "", "", "")
             lNumber = "0"
         Else
             lMultiplier = 100
-            lTypeText = utlMsg.GetString(modMessages.enmString.misPct, "", "", "")
+            lTypeText = utlMsg.GetString(utlMsgBase.Reports.RptPercent, "", "", "")
             lNumber = "0.00"
         End If
         ' A zero rate prints the no-vacation-pay text instead of the start year and rate. Each of
         ' the three rates is tested on its own.
         If lSettings.VacationRate1 <> 0 Then
-            lblRate1.Text = utlMsg.GetString(modMessages.enmString.misAfterYear, "", "", "") + " " + CStr(lSettings.VacationStart1) + " " + utlMsg.GetString(modMessages.enmString.misPayVacationRate, "", "", "") + " " + (lSettings.VacationRate1 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
+            lblRate1.Text = utlMsg.GetString(utlMsgBase.Reports.RptAfter, "", "", "") + " " + CStr(lSettings.VacationStart1) + " " + utlMsg.GetString(utlMsgBase.rptPayrollSetup.PayVacationRate, "", "", "") + " " + (lSettings.VacationRate1 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
         Else
-            lblRate1.Text = utlMsg.GetString(modMessages.enmString.misNoVacationPay, "", "", "")
+            lblRate1.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.NoVacationPay, "", "", "")
         End If
 
         If lSettings.VacationRate2 <> 0 Then
-            lblRate2.Text = utlMsg.GetString(modMessages.enmString.misAfterYear, "", "", "") + " " + CStr(lSettings.VacationStart2) + " " + utlMsg.GetString(modMessages.enmString.misPayVacationRate, "", "", "") + " " + (lSettings.VacationRate2 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
+            lblRate2.Text = utlMsg.GetString(utlMsgBase.Reports.RptAfter, "", "", "") + " " + CStr(lSettings.VacationStart2) + " " + utlMsg.GetString(utlMsgBase.rptPayrollSetup.PayVacationRate, "", "", "") + " " + (lSettings.VacationRate2 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
         Else
-            lblRate2.Text = utlMsg.GetString(modMessages.enmString.misNoVacationPay, "", "", "")
+            lblRate2.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.NoVacationPay, "", "", "")
         End If
 
         If lSettings.VacationRate3 <> 0 Then
-            lblRate3.Text = utlMsg.GetString(modMessages.enmString.misAfterYear, "", "", "") + " " + CStr(lSettings.VacationStart3) + " " + utlMsg.GetString(modMessages.enmString.misPayVacationRate, "", "", "") + " " + (lSettings.VacationRate3 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
+            lblRate3.Text = utlMsg.GetString(utlMsgBase.Reports.RptAfter, "", "", "") + " " + CStr(lSettings.VacationStart3) + " " + utlMsg.GetString(utlMsgBase.rptPayrollSetup.PayVacationRate, "", "", "") + " " + (lSettings.VacationRate3 * lMultiplier).ToString(lNumber) + " " + lTypeText + "."
         Else
-            lblRate3.Text = utlMsg.GetString(modMessages.enmString.misNoVacationPay, "", "", "")
+            lblRate3.Text = utlMsg.GetString(utlMsgBase.rptPayrollSetup.NoVacationPay, "", "", "")
         End If
 
         lSettings = Nothing
@@ -1091,9 +1091,9 @@ Friend Class rptPayrollSetup
             lDeductionType = mtxtDeductionType.Value
 
 			If lDeductionType = "N" Then
-                txtSource.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtSource.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             Else
-                txtSource.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtSource.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
                 lDeductionSource = mgrGXStatic.StCRASource(lDeductionType)
                 txtT4Box.Text = lDeductionSource.T4BoxNo
                 txtRL1Box.Text = lDeductionSource.RL1BoxNo
@@ -1149,29 +1149,29 @@ Friend Class rptPayrollSetup
             ' The benefit tag column is Yes whenever the benefit has an account number, and No
             ' when the formatted number is empty.
             If txtAcctNo.Text.Length > 0 Then
-                txtTag.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtTag.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtTag.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtTag.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
             ' The bound text is read as a Boolean here and then replaced by the Yes/No text. A row
             ' therefore never keeps the raw bound value.
             If txtROEEarnings.Text Then
-                txtROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
             If mtxtCol7Benefit.Value Then
-                txtCol7.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtCol7.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtCol7.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtCol7.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
             If mtxtCol8Benefit.Value Then
-                txtCol8.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtCol8.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtCol8.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtCol8.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
             ' Control positions stay in force from one row to the next. So each record-type branch
@@ -1199,32 +1199,32 @@ Friend Class rptPayrollSetup
 
             ' For pay types both ROE earnings and ROE hours show as Yes/No flags.
             If txtROEEarnings.Text Then
-                txtROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtROEEarnings.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtROEEarnings.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
             If txtROEHours.Text Then
-                txtROEHours.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtROEHours.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtROEHours.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtROEHours.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
             txtROEEarnings.Left = lblTag.Left
             txtROEHours.Left = lblLiabAcctNo.Left
             If mtxtCol7PayType.Value Then
-                txtCol7.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtCol7.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtCol7.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtCol7.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
             If mtxtCol8PayType.Value Then
-                txtCol8.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtCol8.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtCol8.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtCol8.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
             If mtxtCol9PayType.Value Then
-                txtCol9.Text = utlMsg.GetString(modMessages.enmString.misYes, "", "", "")
+                txtCol9.Text = utlMsg.GetString(utlMsgBase.Reports.RptYes, "", "", "")
             Else
-                txtCol9.Text = utlMsg.GetString(modMessages.enmString.misNo, "", "", "")
+                txtCol9.Text = utlMsg.GetString(utlMsgBase.Reports.RptNo, "", "", "")
             End If
 
         End If
@@ -1275,7 +1275,7 @@ Friend Class rptPayrollSetup
 		Dim lSubReport As New rptCommonHeaderSubReport
 
 		' Set the subreports data source
-		lSubReport.ReportName = utlMsg.GetString(modMessages.enmString.misPayrollSetupHeader, "", "", "")
+		lSubReport.ReportName = utlMsg.GetString(utlMsgBase.rptPayrollSetup.ReportTitle, "", "", "")
 		' Giving the subreport this report's print width lines its header up with the rest of the
 		' page.
 		lSubReport.PrintWidth = Me.PrintWidth

@@ -1141,6 +1141,13 @@ Friend Class utlMsgBase
         lblCheques = -2110935490
         lblInvoices = 1468790402
         chkIncludePrinted = 181725050
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        InvoicesSelected
+        StatementAmount
+        StatementsSelected
     End Enum
 
     ''' <summary>
@@ -2191,6 +2198,11 @@ Friend Class utlMsgBase
         lblQuantityCOP = -1500102823
         lnkTransactionsCOP = -1444335714
         lblProductionPeriodCOP = -202085972
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        RatioName
     End Enum
 
     Friend Enum frmBenchmarkingExpense
@@ -2238,6 +2250,14 @@ Friend Class utlMsgBase
         mnu_DeleteBudget = -408529157
         mnu_GLReport = -1770814456
         ConfirmDelete = -1766150639
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        Budgets
+        GenerateGraphs
+        TotalBudget
+        HeaderOf
     End Enum
 
     Friend Enum frmBudgetValues
@@ -2471,6 +2491,11 @@ Friend Class utlMsgBase
 
         chkUseAcceleratedInvestmentIncentive = -216931051
         chkUseDesignatedImmediateExpensingProperty = -1907880785
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ReversedIn
     End Enum
 
     Friend Enum frmCapitalAssetSetup
@@ -3755,6 +3780,11 @@ Friend Class utlMsgBase
         lblTag = 1360992861
 
         ConfirmRemit = 2023000422
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        PayrollSyntax
     End Enum
 
     Friend Enum frmPayrollWizard
@@ -5136,6 +5166,19 @@ Friend Class utlMsgBase
 
         Title = -1434398018
         ReportTitle = 807334596
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        T4Header2
+        Col7Header1
+        Col9Header1
+        SourceLabel
+        Col7Header2
+        YourN
+        Col9Header2
+        PayVacationRate
+        NoVacationPay
     End Enum
 
     Friend Enum rptPayrollTax
