@@ -1383,6 +1383,7 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         bool IsNumericColumn(GridColumn col)
         {
+            if (col.UnboundType == UnboundColumnType.Decimal || col.UnboundType == UnboundColumnType.Integer) return true;
             var pd = Descriptor(col);
             return pd != null && IsNumeric(Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType);
         }

@@ -577,7 +577,7 @@ namespace DevExpress.XtraTreeList
             var node = mShown[rowIndex];
             var col = mHost.Columns[columnIndex].Tag as TreeListColumn;
             if (col == null || !col.OptionsColumn.AllowEdit) return;
-            mFocused = node;
+            FocusedNode = node;
             var item = GetCellEdit(node, col);
             if (item == null) return;
             var e = new CancelEventArgs();
