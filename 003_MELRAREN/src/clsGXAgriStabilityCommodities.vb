@@ -181,7 +181,7 @@ Friend Class clsGXAgriStabilityCommodities
    ''' <summary>
    ''' Sets fields directly, so the ID and RowID stay empty and no trimming applies.
    ''' </summary>
-   Public Sub New(ByVal intCommodityType As Integer, ByVal strDescription As String, ByVal strAgriStabilityCode As String)
+   Public Sub New(ByVal intCommodityType As Integer, ByVal strDescription As String, Optional ByVal strAgriStabilityCode As String = "")
 
       mintCommodityType = intCommodityType
       mstrDescription = strDescription

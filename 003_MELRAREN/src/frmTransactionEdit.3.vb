@@ -70,6 +70,7 @@ Partial Class frmTransactionEdit
         End If
         bizContact.AESetup(intContactType, True, True)
     End Sub
+    Private ang As Boolean                               'set while mccboTdTransType_Leave runs
     Private Sub mccboTdTransType_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mccboTdTransType.Leave
         ' The selectors opened here move focus and can raise Leave again; the flag stops a nested
         ' run until this one finishes.

@@ -48,7 +48,7 @@ Partial Friend Class mgrGXStatic
     End Function
 
     ''' <summary>
-    ''' Integer-table version. The added row's ID is a genmDropDownSpecial code, so it must not
+    ''' Integer-table version. The added row's ID is a genmDropDownResult code, so it must not
     ''' repeat an ID already in the table or Add throws.
     ''' </summary>
     Public Shared Function StGetGridList(intTable As genmIStatic, Optional intOption As genmDropDownOptions = 0, Optional blnSort As Boolean = False) As Specialized.ListDictionary
@@ -73,13 +73,13 @@ Partial Friend Class mgrGXStatic
     Public Shared Sub StSLoadComboApplyOptions(lst As Generic.List(Of AEListItemString), intOption As genmDropDownOptions)
         Select Case intOption
             Case genmDropDownOptions.AddAllTop
-                lst.Insert(0, New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownSpecial.All)))
+                lst.Insert(0, New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownResult.All)))
             Case genmDropDownOptions.AddNoneTop
-                lst.Insert(0, New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownSpecial.None)))
+                lst.Insert(0, New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownResult.None)))
             Case genmDropDownOptions.AddAllBottom
-                lst.Add(New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownSpecial.All)))
+                lst.Add(New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownResult.All)))
             Case genmDropDownOptions.AddNoneBottom
-                lst.Add(New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownSpecial.None)))
+                lst.Add(New AEListItemString(String.Empty, StText(genmIStatic.DropDownResult, genmDropDownResult.None)))
             Case genmDropDownOptions.AddBlankTop
                 lst.Insert(0, New AEListItemString(String.Empty, String.Empty))
         End Select
@@ -88,17 +88,17 @@ Partial Friend Class mgrGXStatic
     Public Shared Sub StILoadComboApplyOptions(lst As Generic.List(Of AEListItemInteger), intOption As genmDropDownOptions)
         Select Case intOption
             Case genmDropDownOptions.AddAllTop
-                lst.Insert(0, New AEListItemInteger(genmDropDownSpecial.All, StText(genmIStatic.DropDownResult, genmDropDownSpecial.All)))
+                lst.Insert(0, New AEListItemInteger(genmDropDownResult.All, StText(genmIStatic.DropDownResult, genmDropDownResult.All)))
             Case genmDropDownOptions.AddNoneTop
-                lst.Insert(0, New AEListItemInteger(genmDropDownSpecial.None, StText(genmIStatic.DropDownResult, genmDropDownSpecial.None)))
+                lst.Insert(0, New AEListItemInteger(genmDropDownResult.None, StText(genmIStatic.DropDownResult, genmDropDownResult.None)))
             Case genmDropDownOptions.AddAllBottom
-                lst.Add(New AEListItemInteger(genmDropDownSpecial.All, StText(genmIStatic.DropDownResult, genmDropDownSpecial.All)))
+                lst.Add(New AEListItemInteger(genmDropDownResult.All, StText(genmIStatic.DropDownResult, genmDropDownResult.All)))
             Case genmDropDownOptions.AddNoneBottom
-                lst.Add(New AEListItemInteger(genmDropDownSpecial.None, StText(genmIStatic.DropDownResult, genmDropDownSpecial.None)))
+                lst.Add(New AEListItemInteger(genmDropDownResult.None, StText(genmIStatic.DropDownResult, genmDropDownResult.None)))
             Case genmDropDownOptions.AddBlankTop
                 ' The blank row reuses the None code with empty text, so selecting it reads back
                 ' the same as selecting "None".
-                lst.Insert(0, New AEListItemInteger(genmDropDownSpecial.None, String.Empty))
+                lst.Insert(0, New AEListItemInteger(genmDropDownResult.None, String.Empty))
         End Select
     End Sub
 
