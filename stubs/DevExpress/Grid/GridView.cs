@@ -886,6 +886,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             get
             {
                 EnsureBuilt();
+                if (mPendingFocus != InvalidRowHandle) return mPendingFocus;
                 var cell = mHost?.CurrentCell;
                 if (cell == null || cell.RowIndex < 0 || cell.RowIndex >= mDisplay.Count) return mHostlessFocus;
                 var d = mDisplay[cell.RowIndex];
@@ -896,6 +897,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 EnsureBuilt();
                 mHostlessFocus = value;
                 if (mHost == null || !IsActive) return;
+                mPendingFocus = mHost.IsHandleCreated && mHost.Visible ? InvalidRowHandle : value;
                 if (!mDisplayIndex.ContainsKey(value))
                 {
                     // Expand the groups holding the row so that it can be shown.
@@ -909,10 +911,10 @@ namespace DevExpress.XtraGrid.Views.Grid
                 if (mHost.ColumnCount == 0 || row >= mHost.RowCount) return;
                 int col = mHost.CurrentCell?.ColumnIndex ?? FirstDataColumnIndex();
                 if (col < 0) col = 0;
-                try { mHost.CurrentCell = mHost.Rows[row].Cells[col]; } catch (InvalidOperationException) { }
+                try { mHost.CurrentCell = mHost.Rows[row].Cells[col]; } catch (Exception) { }
             }
         }
-        int mHostlessFocus = InvalidRowHandle;
+        int mHostlessFocus = InvalidRowHandle, mPendingFocus = InvalidRowHandle;
 
         GroupRow FindGroupOfRow(int handle)
         {
@@ -1006,7 +1008,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             EnsureBuilt();
             if (mHost == null || !mDisplayIndex.TryGetValue(rowHandle, out int row)) return;
             if (row < mHost.FirstDisplayedScrollingRowIndex || row >= mHost.FirstDisplayedScrollingRowIndex + mHost.DisplayedRowCount(false))
-                try { mHost.FirstDisplayedScrollingRowIndex = row; } catch (InvalidOperationException) { }
+                try { mHost.FirstDisplayedScrollingRowIndex = row; } catch (Exception) { }
         }
 
         public void MovePrev() => MoveBy(-1);
@@ -1156,6 +1158,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             h.ColumnWidthChanged += Host_ColumnWidthChanged;
             h.ColumnDisplayIndexChanged += Host_ColumnDisplayIndexChanged;
             h.Resize += Host_Resize;
+            h.VisibleChanged += Host_VisibleChanged;
+            Appearance.Changed += Appearance_Changed;
             h.DialogKey = Host_DialogKey;
             mFooterPanel = new BufferedPanel { Dock = DockStyle.Bottom, Visible = false };
             mFooterPanel.Paint += FooterPanel_Paint;
@@ -1194,6 +1198,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             h.ColumnWidthChanged -= Host_ColumnWidthChanged;
             h.ColumnDisplayIndexChanged -= Host_ColumnDisplayIndexChanged;
             h.Resize -= Host_Resize;
+            h.VisibleChanged -= Host_VisibleChanged;
+            Appearance.Changed -= Appearance_Changed;
             h.DialogKey = null;
             h.RowCount = 0;
             h.Columns.Clear();
@@ -1232,16 +1238,27 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (mHost == null) return;
             mGroupInfos.Clear();
             int first = mHost.RowCount > 0 ? mHost.FirstDisplayedScrollingRowIndex : 0;
-            if (mHost.RowCount != mDisplay.Count)
+            int height = mRowHeight > 0 ? mRowHeight : AutoRowHeight();
+            if (mHost.RowCount != mDisplay.Count || mHost.RowTemplate.Height != height)
             {
                 mHost.RowCount = 0;
-                if (mRowHeight > 0) mHost.RowTemplate.Height = mRowHeight;
+                mHost.RowTemplate.Height = height;
                 mHost.RowCount = mDisplay.Count;
             }
-            if (first > 0 && first < mHost.RowCount) try { mHost.FirstDisplayedScrollingRowIndex = first; } catch (InvalidOperationException) { }
+            if (first > 0 && first < mHost.RowCount) try { mHost.FirstDisplayedScrollingRowIndex = first; } catch (Exception) { }
             mHost.Invalidate();
             mFooterPanel?.Invalidate();
             InvalidateHostPanels();
+        }
+
+        /// <summary>Row height fitting the largest cell font (the fonts change with zooming).</summary>
+        int AutoRowHeight()
+        {
+            var font = Appearance.Row.Options.UseFont ? Appearance.Row.Font : mHost.Font;
+            int h = font.Height;
+            foreach (var c in DisplayColumns()) if (c.AppearanceCell.Options.UseFont) h = Math.Max(h, c.AppearanceCell.Font.Height);
+            if (Appearance.GroupRow.Options.UseFont) h = Math.Max(h, Appearance.GroupRow.Font.Height);
+            return h + 9;
         }
 
         void RebuildHostColumns()
@@ -1718,6 +1735,24 @@ namespace DevExpress.XtraGrid.Views.Grid
                 InvalidateHostPanels();
                 LeftCoordChanged?.Invoke(this, EventArgs.Empty);
             }
+        }
+
+        void Appearance_Changed(object sender, EventArgs e)
+        {
+            mColumnsDirty = true;
+            if (!IsLockUpdate && IsActive) UpdateHost();
+        }
+
+        /// <summary>A row focused before the grid was shown gets the focus when it shows.</summary>
+        void Host_VisibleChanged(object sender, EventArgs e)
+        {
+            if (mHost == null || !mHost.Visible || mPendingFocus == InvalidRowHandle) return;
+            BeginInvokeSafe(() =>
+            {
+                int wanted = mPendingFocus;
+                mPendingFocus = InvalidRowHandle;
+                if (mHost != null && wanted != InvalidRowHandle) { FocusedRowHandle = wanted; MakeRowVisible(wanted); }
+            });
         }
 
         void Host_Resize(object sender, EventArgs e) { mFooterPanel?.Invalidate(); InvalidateHostPanels(); }
