@@ -411,7 +411,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var pd = Descriptor(column);
             if (pd == null || pd.IsReadOnly) return;
             object item = mList[listIndex];
-            object v = ConvertTo(value, pd.PropertyType);
+            object v = item is DataRowView && (value == null || value is DBNull) ? DBNull.Value : ConvertTo(value, pd.PropertyType);
             if (Equals(pd.GetValue(item), v)) return;
             var edit = item as IEditableObject;
             edit?.BeginEdit();
@@ -423,7 +423,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         static object ConvertTo(object value, Type type)
         {
             if (value == null || value is DBNull)
-                return type.IsValueType && Nullable.GetUnderlyingType(type) == null ? (type == typeof(object) ? value : DBNull.Value is object && type.IsValueType ? Activator.CreateInstance(type) : null) : (type == typeof(object) ? value : null);
+                return type.IsValueType && Nullable.GetUnderlyingType(type) == null ? Activator.CreateInstance(type) : null;
             var t = Nullable.GetUnderlyingType(type) ?? type;
             if (t.IsInstanceOfType(value)) return value;
             try
