@@ -46,7 +46,7 @@ Friend Class frmAgriStabilityCommodityPicker
     End Function
 
     Private Sub Form_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        flxList.agxTurnOnHighlighting(btnAll, agxFlexGrid.meColumn.Check)
+        flxList.agxTurnOnHighlighting(btnAll, menmCols.Description)
     End Sub
 
 

@@ -164,9 +164,9 @@ Friend Class frmCompetitorWizard
 
             If needsTypesCheckboxes Then
                 .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, aCaptions(2), If(needChoice, 350, 368), True) ' Name
-                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iBooleanEditable, agxFlexGrid.meStyle.iBooleanReadOnly), aCaptions(3), 58, True) ' Customer
-                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iBooleanEditable, agxFlexGrid.meStyle.iBooleanReadOnly), aCaptions(4), 58, True) ' Supplier
-                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iBooleanEditable, agxFlexGrid.meStyle.iBooleanReadOnly), aCaptions(5), 58, True) ' Personal
+                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iCheckBox, agxFlexGrid.meStyle.iCheckBoxReadOnly), aCaptions(3), 58, True) ' Customer
+                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iCheckBox, agxFlexGrid.meStyle.iCheckBoxReadOnly), aCaptions(4), 58, True) ' Supplier
+                .agxAddCol(If(IsEditable, agxFlexGrid.meStyle.iCheckBox, agxFlexGrid.meStyle.iCheckBoxReadOnly), aCaptions(5), 58, True) ' Personal
             Else
                 .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, aCaptions(2), If(needChoice, 525, 543), True)
             End If

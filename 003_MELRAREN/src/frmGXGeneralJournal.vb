@@ -288,11 +288,11 @@ Friend Class frmGXGeneralJournal
 		If e.Row > 0 Then
 			Select Case e.Col
 				Case menmCols.Delete
-					If CInt(cflxGrid.Item(e.Row, menmCols.Delete)) = utlForm.menmButtonImages.intGridRedCrossHover Or CInt(cflxGrid.Item(e.Row, menmCols.Delete)) = utlForm.menmButtonImages.intGridRedCrossDown Then
+					If CInt(cflxGrid.Item(e.Row, menmCols.Delete)) = utlForm.menmButtonImages.intGridRedCrossHover Or CInt(cflxGrid.Item(e.Row, menmCols.Delete)) = utlForm.menmButtonImages.intGridRedCrossClick Then
 						cflxGrid.Item(e.Row, menmCols.Delete) = utlForm.menmButtonImages.intGridRedCross
 					End If
 				Case menmCols.Add
-					If CInt(cflxGrid.Item(e.Row, menmCols.Add)) = utlForm.menmButtonImages.intGridGreenPlusHover Or CInt(cflxGrid.Item(e.Row, menmCols.Add)) = utlForm.menmButtonImages.intGridGreenPlusDown Then
+					If CInt(cflxGrid.Item(e.Row, menmCols.Add)) = utlForm.menmButtonImages.intGridGreenPlusHover Or CInt(cflxGrid.Item(e.Row, menmCols.Add)) = utlForm.menmButtonImages.intGridGreenPlusClick Then
 						cflxGrid.Item(e.Row, menmCols.Add) = utlForm.menmButtonImages.intGridGreenPlus
 					End If
 			End Select
@@ -319,11 +319,11 @@ Friend Class frmGXGeneralJournal
 		If cflxGrid.Row > 0 Then
 			Select Case cflxGrid.Col
 				Case 7
-					If CInt(cflxGrid.Item(cflxGrid.Row, 7)) = utlForm.menmButtonImages.intGridRedCrossDown Then
+					If CInt(cflxGrid.Item(cflxGrid.Row, 7)) = utlForm.menmButtonImages.intGridRedCrossClick Then
 						cflxGrid.Item(cflxGrid.Row, 7) = utlForm.menmButtonImages.intGridRedCrossHover
 					End If
 				Case 8
-					If CInt(cflxGrid.Item(cflxGrid.Row, 8)) = utlForm.menmButtonImages.intGridGreenPlusDown Then
+					If CInt(cflxGrid.Item(cflxGrid.Row, 8)) = utlForm.menmButtonImages.intGridGreenPlusClick Then
 						cflxGrid.Item(cflxGrid.Row, 8) = utlForm.menmButtonImages.intGridGreenPlusHover
 					End If
 			End Select

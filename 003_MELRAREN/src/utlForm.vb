@@ -1265,6 +1265,7 @@ Friend Class utlForm
     intGridRedCross
     intGridRedCrossHover
     intGridRedCrossClick
+    intProcessing                      'a Delete cell in progress; no image is mapped to it
   End Enum
 
 #End Region

@@ -468,7 +468,7 @@ Friend Class utlRptGrids
 				datRow.GroupSort = CType(objLoan.GroupSort, Integer)
 				datRow.Balance =
 					If(
-						objLoan.GroupSort = clsLinqLoan.enmGroupSort.FYLoan,
+						objLoan.GroupSort = clsLinqLoan.enmGroupSort.OpeningBalance,
 						objLoan.OpeningBalance,
 						objLoan.Additions - objLoan.Payments)
 				If objLoan.AuditNumber.HasValue Then .agxSetDrillDown(datRow, datTable.AuditNumberColumn, New clsDrillDownTransaction(objLoan.AuditNumber.Value))

@@ -68,7 +68,7 @@ Partial Friend Class utlRptLinq
              Join a As clsGXAccounts In mgrGXAccounts.GetAccountsDictionary.Values On bal.AccountID Equals a.AccountID _
              From detail As clsLinqGeneralLedger In qryGLDetail.Where(Function(D) D.AccountID = bal.AccountID).DefaultIfEmpty _
              Select bal, a, detail, _
-                    blnHideBalance = (isBeginningOfYear AndAlso ((bal.AccountCategory = mgrGXStatic.genmAccountCategory.Income Or bal.AccountCategory = mgrGXStatic.genmAccountCategory.Expenses) _
+                    blnHideBalance = (isBeginningOfYear AndAlso ((bal.AccountCategory = mgrGXStatic.genmAccountCategory.Income Or bal.AccountCategory = mgrGXStatic.genmAccountCategory.Expense) _
                                         Or (blnTrading AndAlso (a.TypeCode = "P" Or a.TypeCode = "D")))) _
                                      Or (a.AccountID = mgrGXMandatoryAccountSettings.Settings.CurrentEarningsAccountID) _
              ).Where(Function(q) q.detail IsNot Nothing OrElse (q.bal.Balance <> Decimal.Zero And q.bal.IsPostable = True And Not q.blnHideBalance) _
