@@ -63,10 +63,6 @@ Friend Class mgrGXAgriStabilitySKExcel
         Return IO.Path.Combine(utlLocal.GetMyDocuments(), strName & " AgriStability.xls")
     End Function
 
-    Public Shared Function GetTemplateFileName() As String
-        Return IO.Path.Combine(utlLocal.GetAgriStabilityTemplatePath(), mcstrTemplateFileName)
-    End Function
-
     ''' <summary>
     ''' Fills a copy of the template and writes it to strFileName, replacing any file there.
     ''' Receivables and payables are written only for the cash method, which needs them to reach
@@ -105,6 +101,10 @@ Friend Class mgrGXAgriStabilitySKExcel
 #End Region
 
 #Region " Sheets "
+
+    Private Shared Function GetTemplateFileName() As String
+        Return IO.Path.Combine(utlLocal.GetAgriStabilityTemplatePath(), mcstrTemplateFileName)
+    End Function
 
     Private Shared Function GetSheet(ByVal wbk As HSSFWorkbook, ByVal strName As String) As ISheet
         Dim sht As ISheet = wbk.GetSheet(strName)
