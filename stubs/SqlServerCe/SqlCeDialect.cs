@@ -12,7 +12,8 @@
 //   DDL: NVARCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server Compact;
 //   MONEY/NUMERIC columns store real numbers ("MONEY REAL"), so whole amounts do not turn into
 //   integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT
-//   ... FOREIGN KEY, which SQLite has no statement for, edits the table's stored definition.
+//   ... FOREIGN KEY, which SQLite has no statement for, edits the table's stored definition;
+//   ALTER TABLE DROP CONSTRAINT makes the table again without it, keeping its rows.
 // Declared column types are kept as written, so SqlCeDataReader maps each column back to its type.
 using System.Collections.Generic;
 using System.Globalization;
@@ -196,6 +197,12 @@ namespace System.Data.SqlServerCe
         private static bool TranslateAlterConstraint(List<Token> tokens, List<Token> words, Statement statement)
         {
             string strTable = words[2].Text;
+            if (words[3].IsWord("DROP") && words[4].IsWord("CONSTRAINT"))
+            {
+                string strConstraint = Unquote(words[5].Text);
+                statement.Special = cmd => EditTable(cmd, strTable, sqlTable => RemoveConstraint(sqlTable, strConstraint), true);
+                return true;
+            }
             if (!words[3].IsWord("ADD") || !words[4].IsWord("CONSTRAINT") || words.Count <= 6 || !words[6].IsWord("FOREIGN"))
                 return false;
             int intStart = tokens.IndexOf(words[4]);
@@ -209,12 +216,44 @@ namespace System.Data.SqlServerCe
         }
 
         /// <summary>
+        /// The stored table definition without its table constraint CONSTRAINT [name] ... and the
+        /// comma before it; the clause runs to the next comma or the table's closing parenthesis.
+        /// </summary>
+        private static string RemoveConstraint(string sqlTable, string name)
+        {
+            List<Token> tokens = Tokenize(sqlTable);
+            int intDepth = 0, intComma = -1;
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (tokens[i].Is("(")) intDepth++;
+                else if (tokens[i].Is(")")) intDepth--;
+                else if (intDepth == 1 && tokens[i].Is(",")) intComma = i;
+                else if (intDepth == 1 && tokens[i].IsWord("CONSTRAINT") && intComma >= 0 && NextSignificant(tokens, intComma + 1) == i)
+                {
+                    int intName = NextSignificant(tokens, i + 1);
+                    if (intName < 0 || !string.Equals(Unquote(tokens[intName].Text), name, StringComparison.OrdinalIgnoreCase)) continue;
+                    int intEnd = intName + 1, intInner = 0;
+                    for (; intEnd < tokens.Count; intEnd++)
+                    {
+                        if (tokens[intEnd].Is("(")) intInner++;
+                        else if (tokens[intEnd].Is(")") && intInner-- == 0) break;
+                        else if (tokens[intEnd].Is(",") && intInner == 0) break;
+                    }
+                    tokens.RemoveRange(intComma, intEnd - intComma);
+                    return Join(tokens);
+                }
+            }
+            throw new SqlCeException("The constraint does not exist. [ " + name + " ]");
+        }
+
+        /// <summary>
         /// Changes a table's stored definition in place, as SQLite's documentation describes for
-        /// constraint changes that leave the stored rows as they are. The change is made under a
+        /// constraint changes that leave the stored rows as they are, or, with rebuild, makes the
+        /// table again under the new definition (RebuildTable). The change is made under a
         /// savepoint: if the new definition does not load, or existing rows break the added foreign
         /// key, it is rolled back and refused.
         /// </summary>
-        private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit)
+        private static void EditTable(SqlCeCommand cmd, string table, Func<string, string> edit, bool rebuild = false)
         {
             string strTable = Unquote(table);
             object[] row = cmd.InnerRow("SELECT name, sql FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", strTable);
@@ -224,7 +263,8 @@ namespace System.Data.SqlServerCe
             cmd.InnerNonQuery("SAVEPOINT sqlce_edit_table");
             try
             {
-                WriteTableSql(cmd, strName, edit((string)row[1]));
+                if (rebuild) RebuildTable(cmd, strName, edit((string)row[1]));
+                else WriteTableSql(cmd, strName, edit((string)row[1]));
                 // Reading the table loads the new definition.
                 cmd.InnerNonQuery("SELECT * FROM [" + strName + "] LIMIT 0");
                 if (cmd.InnerRow("PRAGMA foreign_key_check([" + strName + "])") != null)
@@ -236,6 +276,42 @@ namespace System.Data.SqlServerCe
                 cmd.InnerNonQuery("ROLLBACK TO sqlce_edit_table");
                 cmd.InnerNonQuery("RELEASE sqlce_edit_table");
                 throw;
+            }
+        }
+
+        /// <summary>
+        /// Makes a table again under a new definition, for changes the stored definition alone cannot
+        /// carry (a UNIQUE or PRIMARY KEY constraint has its own index). The rows wait in a temporary
+        /// copy while the table is dropped and created again under its own name, so the foreign keys
+        /// of other tables still point at it; they are deferred meanwhile, and the rows coming back
+        /// answer for the ones that left. The table's indexes, triggers and identity counter are
+        /// made again as they were.
+        /// </summary>
+        private static void RebuildTable(SqlCeCommand cmd, string name, string sql)
+        {
+            string strTable = "[" + name + "]";
+            string strOthers = cmd.InnerScalar("SELECT group_concat(sql, '; ') FROM sqlite_master WHERE tbl_name = @n AND type IN ('index', 'trigger') AND sql IS NOT NULL", name) as string;
+            object objSequence = cmd.InnerRow("SELECT 1 FROM sqlite_master WHERE name = 'sqlite_sequence'") == null ? null
+                : cmd.InnerScalar("SELECT seq FROM sqlite_sequence WHERE name = @n", name);
+            object objDeferred = cmd.InnerScalar("PRAGMA defer_foreign_keys");
+            cmd.InnerNonQuery("PRAGMA defer_foreign_keys = ON");
+            try
+            {
+                cmd.InnerNonQuery("CREATE TEMP TABLE [sqlce_rebuild] AS SELECT * FROM " + strTable);
+                cmd.InnerNonQuery("DROP TABLE main." + strTable);
+                cmd.InnerNonQuery(sql);
+                cmd.InnerNonQuery("INSERT INTO main." + strTable + " SELECT * FROM temp.[sqlce_rebuild]");
+                cmd.InnerNonQuery("DROP TABLE temp.[sqlce_rebuild]");
+                if (!string.IsNullOrEmpty(strOthers)) cmd.InnerNonQuery(strOthers);
+                if (objSequence != null)
+                {
+                    cmd.InnerNonQuery("DELETE FROM sqlite_sequence WHERE name = @n", name);
+                    cmd.InnerNonQuery("INSERT INTO sqlite_sequence (name, seq) VALUES (@n, @s)", name, objSequence);
+                }
+            }
+            finally
+            {
+                cmd.InnerNonQuery("PRAGMA defer_foreign_keys = " + Convert.ToInt64(objDeferred, CultureInfo.InvariantCulture).ToString(CultureInfo.InvariantCulture));
             }
         }
 
