@@ -53,7 +53,8 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseEditValueChanged(object sender, EventArgs e) => EditValueChanged?.Invoke(sender, e);
         internal void RaiseEditValueChanging(object sender, ChangingEventArgs e) => EditValueChanging?.Invoke(sender, e);
 
-        public void BeginInit() => mInit++;
+        public void BeginInit() { mInit++; OnBeginInit(); }
+        private protected virtual void OnBeginInit() { }
         public void EndInit() { if (mInit > 0 && --mInit == 0) OnPropertiesChanged(); }
 
         /// <summary>Tells the owning editor to re-apply the settings.</summary>
@@ -117,7 +118,19 @@ namespace DevExpress.XtraEditors.Repository
     {
         readonly EditorButtonCollection mButtons = new EditorButtonCollection();
         TextEditStyles mStyle;
-        public RepositoryItemButtonEdit() { mButtons.Changed += (s, e) => OnPropertiesChanged(); }
+        // A new item starts with one default button, as code that makes one reads Buttons(0) at once;
+        // the designer lists every button itself, so BeginInit takes the untouched default away.
+        readonly EditorButton mDefaultButton;
+        public RepositoryItemButtonEdit()
+        {
+            mDefaultButton = this is RepositoryItemPopupBase ? new EditorButton(ButtonPredefines.Combo) : new EditorButton();
+            mButtons.Add(mDefaultButton);
+            mButtons.Changed += (s, e) => OnPropertiesChanged();
+        }
+        private protected override void OnBeginInit()
+        {
+            if (mButtons.Count == 1 && mButtons[0] == mDefaultButton) mButtons.Clear();
+        }
         public EditorButtonCollection Buttons => mButtons;
         public TextEditStyles TextEditStyle { get => mStyle; set { mStyle = value; OnPropertiesChanged(); } }
         public event ButtonPressedEventHandler ButtonClick;
