@@ -141,7 +141,7 @@ Friend Class AEPickerLookupAgristability
         Else
 
             'show common item list dialog
-            Dim intType As Integer = utlMsg.ShowMessage(utlMsg.genmMesg.InventoryItemType,
+            Dim intType As Integer = utlMsg.ShowMessage(utlMsgBase.frmAgriStabilityCommodityList.PickFromList,
                                                         "", "", "", utlMsg.MessageButtons.YesNoCancel, utlMsg.MessageIcons.None)
             ' Yes adds from the common list and No creates a new commodity. Cancel or any other
             ' result leaves everything unchanged.

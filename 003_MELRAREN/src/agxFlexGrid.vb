@@ -1320,14 +1320,14 @@ Friend Class agxFlexGrid
 
             If decTemp < decLower Or decTemp > decUpper Then
                 If bMsgDisplay Then
-                    utlMsg.ShowErrorMessage(eMsg.intOutsideRange, decLower.ToString, decUpper.ToString)
+                    utlMsg.ShowErrorMessage(utlMsgBase.Application.NumberOutsideLimits, decLower.ToString, decUpper.ToString)
                 End If
                 Return False
             End If
 
         Catch ex As Exception
             If bMsgDisplay Then
-                utlMsg.ShowErrorMessage(eMsg.intTextInvalid, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.Application.NotANumber, "", "")
             End If
             Return False
         End Try
@@ -1440,7 +1440,7 @@ Friend Class agxFlexGrid
         mintFilterColAnywhere = intFilterColAnywhere
         mintFilterColBeginning = intFilterColBeginning
 
-        mlblFilterLabel.Text = utlMsg.GetStringAddColon(eMsgStrings.intGridFilterLabel, "")
+        mlblFilterLabel.Text = utlMsg.GetStringAddColon(utlMsgBase.agxFlexGrid.lblFilter, "")
 
         ' makes box look like it has no border and goes with this filter
         Me.BorderStyle = C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum.Light3D

@@ -39,11 +39,11 @@ Friend Class frmAnalystAppGetData
 
   Private Sub SetGUIStrings()
 
-    Me.Text = utlMsg.GetString(utlMsgID.cWARNING_CITY_AGENCY_IMPORT)
-    Me.lblPassword.Text = utlMsg.GetString(utlMsgID.cLABEL_PASSWORD)
-    Me.lblUserID.Text = utlMsg.GetString(utlMsgID.cLABEL_EMAIL)
-    btnCancel.Text = utlMsg.GetString(utlMsgID.cBUTTON_CLOSE)
-    btnImport.Text = utlMsg.GetString(utlMsgID.cBUTTON_IMPORT)
+    Me.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppGetData.Title)
+    Me.lblPassword.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppGetData.lblPassword)
+    Me.lblUserID.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppGetData.lblUserID)
+    btnCancel.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose)
+    btnImport.Text = utlMsg.GetString(utlMsgBase.Common.ButtonImport)
 
   End Sub
 
@@ -137,13 +137,13 @@ Friend Class frmAnalystAppGetData
       strECADData.Add(strSource)
       utlCloud.SaveDownload(txtUserID.Text.Trim, strECADData)
     ElseIf status = Net.HttpStatusCode.NoContent Then
-      glbError.SetErrorWithHelpUrl(utlMsgID.ERR_AGEXPERT_CLOUD_NO_DATA, mgrGXStatic.genmCeresLinks.MobileSync)
+      glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.NoDataUploadedEver, mgrGXStatic.genmCeresLinks.MobileSync)
       Return False
     ElseIf status = Net.HttpStatusCode.Forbidden Then
-      glbError.SetErrorWithHelpUrl(utlMsgID.ERR_AGEXPERT_CLOUD_INVALID_LOGIN, mgrGXStatic.genmCeresLinks.MobileSync)
+      glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.AppImportErrorUsernamePassword, mgrGXStatic.genmCeresLinks.MobileSync)
       Return False
     Else
-      glbError.SetErrorWithHelpUrl(utlMsgID.ERR_AGEXPERT_CLOUD_PULL_STATUS, mgrGXStatic.genmCeresLinks.MobileSync, status.ToString())
+      glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.HTTPError, mgrGXStatic.genmCeresLinks.MobileSync, status.ToString())
       Return False
     End If
 
@@ -152,7 +152,7 @@ Friend Class frmAnalystAppGetData
     glbError.ClearError()
     If mobjImport.DoImport(strECADData) = False Then Return False
 
-    utlMsg.ShowInformation(utlMsgID.MSG_IMPORT_RECORD_COUNT, mobjImport.ImportCount)
+    utlMsg.ShowInformation(utlMsgBase.AnalystAppImport.ImportResults, mobjImport.ImportCount)
 
     ' Cloud records are deleted only after the local import succeeds, so a failed import leaves
     ' them in the cloud to retry. If the delete fails, the count message has already been shown
@@ -160,9 +160,9 @@ Friend Class frmAnalystAppGetData
     status = AgExpert.Cloud.DeleteTransactions(txtUserID.Text.Trim, txtPassword.Text.Trim)
     If status <> Net.HttpStatusCode.OK Then
       If status = Net.HttpStatusCode.Forbidden Then
-        glbError.SetErrorWithHelpUrl(utlMsgID.ERR_AGEXPERT_CLOUD_INVALID_LOGIN, mgrGXStatic.genmCeresLinks.MobileSync)
+        glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.AppImportErrorUsernamePassword, mgrGXStatic.genmCeresLinks.MobileSync)
       Else
-        glbError.SetErrorWithHelpUrl(utlMsgID.ERR_AGEXPERT_CLOUD_PULL_STATUS, mgrGXStatic.genmCeresLinks.MobileSync, status.ToString())
+        glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.HTTPError, mgrGXStatic.genmCeresLinks.MobileSync, status.ToString())
       End If
       Return False
     End If

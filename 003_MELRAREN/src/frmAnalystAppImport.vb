@@ -75,7 +75,7 @@ Friend Class frmAnalystAppImport
 
         ' The heading string is split on commas and indexed 0 to 9, so it needs at least ten
         ' entries in menmCols order.
-        astrHeadings = Split(utlMsg.GetString(genmGXTerms.iTransactionHeader, "", "", ""), ",")
+        astrHeadings = Split(utlMsg.GetString(utlMsgBase.frmAnalystAppImport.flxMain, "", "", ""), ",")
 
         With flxMain
             .agxInitializeGrid()
@@ -184,14 +184,14 @@ Friend Class frmAnalystAppImport
     End Sub
 
     Private Sub SetGuiStrings()
-        Me.Text = utlMsg.GetString(genmGXTerms.iAppImport, "", "", "")
-        Me.hdrReceiptImage.Text = utlMsg.GetString(genmGXTerms.iReceiptImage, "", "", "")
-        Me.hdrNotes.Text = utlMsg.GetString(genmGXTerms.iNotes, "", "", "")
-        Me.hdrReceiptImage.Text = utlMsg.GetString(genmGXTerms.iReceiptImageDoubleClick, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.Title, "", "", "")
+        Me.hdrReceiptImage.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.lblReceiptImage, "", "", "")
+        Me.hdrNotes.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.lblNotes, "", "", "")
+        Me.hdrReceiptImage.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.ReceiptImageDoubleClick, "", "", "")
 
-        Me.btnGetTransactions.Text = utlMsg.GetString(genmGXTerms.iDownloadTransactions, "", "", "")
-        Me.btnSetImageFolder.Text = utlMsg.GetString(genmGXTerms.iSetImagesFolder, "", "", "")
-        Me.btnClose.Text = utlMsg.GetString(genmGXBaseTerms.iClose, "", "", "")
+        Me.btnGetTransactions.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnGetTransactions, "", "", "")
+        Me.btnSetImageFolder.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnSetImageFolder, "", "", "")
+        Me.btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose, "", "", "")
     End Sub
 
     Private Sub btnGetTransactions_Click(sender As Object, e As EventArgs) Handles btnGetTransactions.Click
@@ -231,11 +231,11 @@ Friend Class frmAnalystAppImport
             ' Type "I" gets the add-to-cash/receivable wording; every other type gets the
             ' withdrawal/payable wording.
             If .TransactionDetailType = "I" Then
-                btnImportCash.Text = utlMsg.GetString(genmGXTerms.iAddToCash, "", "", "")
-                btnImportRecPay.Text = utlMsg.GetString(genmGXTerms.iImportAsReceivable, "", "", "")
+                btnImportCash.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnImportDeposit, "", "", "")
+                btnImportRecPay.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnImportReceivable, "", "", "")
             Else
-                btnImportCash.Text = utlMsg.GetString(genmGXTerms.iImportAsWithdrawal, "", "", "")
-                btnImportRecPay.Text = utlMsg.GetString(genmGXTerms.iImportAsPayable, "", "", "")
+                btnImportCash.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnImportWithdrawal, "", "", "")
+                btnImportRecPay.Text = utlMsg.GetString(utlMsgBase.frmAnalystAppImport.btnImportPayable, "", "", "")
             End If
         End With
 
@@ -256,7 +256,7 @@ Friend Class frmAnalystAppImport
                 ' For a database file Farm.ext in folder D, the default becomes D\<receipt images
                 ' text>\Farm.
                 .ImagesFolder = IO.Path.GetDirectoryName(glbConnections.Connection.FileName)
-                .ImagesFolder = IO.Path.Combine(.ImagesFolder, utlMsg.GetString(genmGXTerms.iReceiptImages, "", "", ""))
+                .ImagesFolder = IO.Path.Combine(.ImagesFolder, utlMsg.GetString(utlMsgBase.frmAnalystAppImport.ImagesFolderName, "", "", ""))
                 .ImagesFolder = IO.Path.Combine(.ImagesFolder, IO.Path.GetFileNameWithoutExtension(glbConnections.Connection.FileName))
                 mgrGXPreferences.UpdatePreferences(objPrefs, False)
             End If
@@ -364,7 +364,7 @@ Friend Class frmAnalystAppImport
 
         ' When not activated, the activate request is broadcast and the download stops.
         If mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.NotActivated Then
-            utlMsg.ShowErrorMessage(genmGXAnalystAppErrs.iActivateToUseAnalystApp, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.AnalystAppImport.AppImportErrorNotActivated, "", "")
             'open activate dialog for user
             mgrGXObserver.BroadCast(mgrGXObserver.enmObserverMessages.iActivate)
             Exit Sub
@@ -372,7 +372,7 @@ Friend Class frmAnalystAppImport
 
             'check if they have an email address - then check if they have a service Plan
             If mgrGXActivation.Activation.EmailAddress = String.Empty Then
-                utlMsg.ShowErrorMessage(genmGXAnalystAppErrs.iNoEmailRegistered, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.AnalystAppImport.AppImportErrorNoEmailRegistered, "", "")
                 If Not GetEmail() Then
                     Exit Sub
                 End If
@@ -383,7 +383,7 @@ Friend Class frmAnalystAppImport
                 ' For email-not-found, supplying an email lets the download continue; any other
                 ' error stops it.
                 Select Case glbError.ErrorCode
-                    Case genmGXErrs.iEmailAddressNotFound
+                    Case utlMsgBase.SYTATOWebServiceActivation.Err3EmailRequired
                         'this is the same as no email in the app - if they give an email here and reactivate
                         'it will fail
                         glbError.ShowError()
@@ -447,7 +447,7 @@ Friend Class frmAnalystAppImport
 
         'delete app transaction if Delete Button column clicked
         If colDblClick = menmCols.DeleteButton Then
-            If utlMsg.ShowConfirmation(genmGXAnalystAppErrs.iConfirmAppTransactionDelete, "", "", "") = DialogResult.Yes Then
+            If utlMsg.ShowConfirmation(utlMsgBase.frmAnalystAppImport.ConfirmDelete, "", "", "") = DialogResult.Yes Then
                 GridDeleteRow(rowDblClick)
             End If
         End If

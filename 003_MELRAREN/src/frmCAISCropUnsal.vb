@@ -39,11 +39,11 @@ Friend Class frmCAISCropUnsal
     End Function
 
     Private Sub FillFrenchCaptions()
-        Me.Text = utlMsg.GetString(GRANNY_PartA.H_CAISCROP_UNHARV, "", "", "")
-        btnClose.Text = utlMsg.GetString(GRANNY_All.STR_COMMON_CLOSE_BUTTON, "", "", "")
-        btnAdd.Text = utlMsg.GetString(GRANNY_All.STR_COMMON_ADD_BUTTON, "", "", "")
-        btnEdit.Text = utlMsg.GetString(GRANNY_All.G_STR_EDIT_BUTTON, "", "", "")
-        btnDelete.Text = utlMsg.GetString(GRANNY_All.G_STR_DELETE_BUTTON, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.Title, "", "", "")
+        btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose, "", "", "")
+        btnAdd.Text = utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.btnAdd, "", "", "")
+        btnEdit.Text = utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.btnEdit, "", "", "")
+        btnDelete.Text = utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.btnDelete, "", "", "")
     End Sub
 
     Private malg As Boolean
@@ -179,9 +179,9 @@ Friend Class frmCAISCropUnsal
         mbGridQuiet = True
 
         utlFlex.FlxFmt(cflxMain, 3, 1)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCode, utlMsg.GetString(GRANNY_PartA.H_CODE, "", "", ""), 200, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCommodity, utlMsg.GetString(GRANNY_All.H_COMMODITY, "", "", ""), 350, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iQuantityReadOnly, meCols.iAcres, utlMsg.GetString(GRANNY_All.H_ACRES, "", "", ""), 68, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCode, utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.iCode, "", "", ""), 200, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCommodity, utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.iCommodity, "", "", ""), 350, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iQuantityReadOnly, meCols.iAcres, utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.iAcres, "", "", ""), 68, True)
 
         mbGridQuiet = False
     End Sub

@@ -71,11 +71,11 @@ Friend Class frmCapitalAssetPicker
     End Function
 
     Private Sub SetGUIStrings()
-        Me.Text = utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_2083990714_title, "", "", "")
-        lblFilter.agxText = utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_2041971584_lblFilter, "", "", "")
-        lblGroupBy.agxText = utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_82317376_lblGroupBy, "", "", "")
-        btnSelect.Text = utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_1882883125_btnSelect, "", "", "")
-        btnCancel.Text = utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_227292745_btnCancel, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.Title, "", "", "")
+        lblFilter.agxText = utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.lblFilter, "", "", "")
+        lblGroupBy.agxText = utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.lblGroupBy, "", "", "")
+        btnSelect.Text = utlMsg.GetString(utlMsgBase.Common.ButtonOK, "", "", "")
+        btnCancel.Text = utlMsg.GetString(utlMsgBase.Common.ButtonCancel, "", "", "")
     End Sub
 
     Private Function GetData() As Boolean
@@ -93,10 +93,10 @@ Friend Class frmCapitalAssetPicker
             .AllowMerging = AllowMergingEnum.Nodes
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, String.Empty, 25, True)
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, String.Empty, 10, False)
-            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_170873532_cflxMain_Column_Date, "", "", ""), 100, True)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_638179448_cflxMain_Column_ClassNumber, "", "", ""), mcintDefaultColWidth, True)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_1740072509_cflxMain_Column_Description, "", "", ""), 250, True)
-            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_138922163_cflxMain_Column_Tag, "", "", ""), mcintDefaultColWidth, True)
+            .agxAddCol(agxFlexGrid.meStyle.iDateReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.ColumnHeaderPurchaseDate, "", "", ""), 100, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.ColumnHeaderClassNumber, "", "", ""), mcintDefaultColWidth, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.ColumnHeaderDescription, "", "", ""), 250, True)
+            .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.ColumnHeaderTag, "", "", ""), mcintDefaultColWidth, True)
             .agxAddCol(agxFlexGrid.meStyle.iStringReadOnly, String.Empty, 10, False)
             .agxExtendLastCol = True
             .agxRedrawOn()
@@ -105,13 +105,13 @@ Friend Class frmCapitalAssetPicker
 
     Private Sub LoadCombos()
         Dim lstFilters As New List(Of AEListItemInteger)
-        lstFilters.Add(New AEListItemInteger(menmFilter.InPossession, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_1189228441_menmFilter_InPossession, "", "", "")))
-        lstFilters.Add(New AEListItemInteger(menmFilter.NotInPossession, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_637547806_menmFilter_NotInPossession, "", "", "")))
+        lstFilters.Add(New AEListItemInteger(menmFilter.InPossession, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.FilterInPossession, "", "", "")))
+        lstFilters.Add(New AEListItemInteger(menmFilter.NotInPossession, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.FilterNotInPossession, "", "", "")))
         cboFilter.AESetup(lstFilters, 0)
 
         Dim lstGroupBy As New List(Of AEListItemInteger)
-        lstGroupBy.Add(New AEListItemInteger(menmGroupBy.[Class], utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_661655378_menmGroupBy_ClassNumber, "", "", "")))
-        lstGroupBy.Add(New AEListItemInteger(menmGroupBy.Tag, utlMsg.GetString(GXDocumentKeys.frmCapitalAssetPicker_1082634418_menmGroupBy_Tag, "", "", "")))
+        lstGroupBy.Add(New AEListItemInteger(menmGroupBy.[Class], utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.GroupByClass, "", "", "")))
+        lstGroupBy.Add(New AEListItemInteger(menmGroupBy.Tag, utlMsg.GetString(utlMsgBase.frmCapitalAssetSetup.GroupByTag, "", "", "")))
         cboGroupBy.AESetup(lstGroupBy, 0)
     End Sub
 

@@ -72,7 +72,7 @@ Partial Class frmCashFlow5YearRptDlg
         rptData = utlRptLinq.GetReportData_5YearCashFlow(chkShowCurrentYearProjected.Checked, chkShowZeroBalances.Checked)
 
         If rptData.Count <= 0 Then
-            utlMsg.ShowMessage(CInt(utlMsg.utlMsgID.msg_Report_NoItemsToReport), "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+            utlMsg.ShowMessage(CInt(utlMsgBase.Reports.ErRptNothingtodo), "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
             ' Exit Function leaves the default False, so after the message the caller gets no
             ' report.
             Exit Function

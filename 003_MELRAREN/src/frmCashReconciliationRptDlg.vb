@@ -47,15 +47,15 @@ Partial Class frmCashReconciliationRptDlg
     End Function
 
     Private Sub SetGuiStrings()
-        grpAccountRange.Text = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_Account), "", "", "")
-        optSingle.Text = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_Single), "", "", "")
-        optRange.Text = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_TypeRange), "", "", "")
-        optAll.Text = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_All), "", "", "")
+        grpAccountRange.Text = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.grpAccounts), "", "", "")
+        optSingle.Text = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.optSingle), "", "", "")
+        optRange.Text = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.optRange), "", "", "")
+        optAll.Text = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.optAll), "", "", "")
 
-        lblStartAccount.Text = utlMsg.GetStringAddColon(CInt(utlMsg.utlMsgID.msg_Range_FromAccount), "")
-        lblEndAccount.Text = utlMsg.GetStringAddColon(CInt(utlMsg.utlMsgID.msg_Range_ToAccount), "")
+        lblStartAccount.Text = utlMsg.GetStringAddColon(CInt(utlMsgBase.Reports.RptFrom), "")
+        lblEndAccount.Text = utlMsg.GetStringAddColon(CInt(utlMsgBase.Reports.RptTo), "")
 
-        grpDateRange.Text = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_DateRange_Title), "", "", "")
+        grpDateRange.Text = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.grpDateRange), "", "", "")
 
     End Sub
 
@@ -116,7 +116,7 @@ Partial Class frmCashReconciliationRptDlg
         ' missing input.
         If optSingle.Checked Then
             If bizStartAccount.AEValue = String.Empty Then
-                glbError.SetError(CInt(utlMsg.utlMsgID.msg_Required), "", "", "")
+                glbError.SetError(CInt(utlMsgBase.Accounts.ErAcAcctnotfnd), "", "", "")
                 bizStartAccount.Focus()
                 Return False
             End If
@@ -128,13 +128,13 @@ Partial Class frmCashReconciliationRptDlg
 
         If optRange.Checked Then
             If bizStartAccount.AEValue = String.Empty Then
-                glbError.SetError(CInt(utlMsg.utlMsgID.msg_Required), "", "", "")
+                glbError.SetError(CInt(utlMsgBase.Accounts.ErAcAcctnotfnd), "", "", "")
                 bizStartAccount.Focus()
                 Return False
             End If
 
             If bizEndAccount.AEValue = String.Empty Then
-                glbError.SetError(CInt(utlMsg.utlMsgID.msg_Required), "", "", "")
+                glbError.SetError(CInt(utlMsgBase.Accounts.ErAcAcctnotfnd), "", "", "")
                 bizEndAccount.Focus()
                 Return False
             End If
@@ -148,7 +148,7 @@ Partial Class frmCashReconciliationRptDlg
 
         'check if no transactions were found
         If rptData.Count = 0 Then
-            glbError.SetError(CInt(utlMsg.utlMsgID.msg_Report_NoItemsToReport), "", "", "")
+            glbError.SetError(CInt(utlMsgBase.Reports.ErRptNothingtodo), "", "", "")
             Return False
         End If
 
@@ -156,11 +156,11 @@ Partial Class frmCashReconciliationRptDlg
 
         ' The heading text follows the chosen option; the Else branch covers Range.
         If optAll.Checked Then
-            sAccountRange = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_All), "", "", "")
+            sAccountRange = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.optAll), "", "", "")
         ElseIf optSingle.Checked Then
-            sAccountRange = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_Account), "", "", "") & ": " & Me.bizStartAccount.AEGetAccount().AccountNumberString
+            sAccountRange = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.grpAccounts), "", "", "") & ": " & Me.bizStartAccount.AEGetAccount().AccountNumberString
         Else
-            sAccountRange = utlMsg.GetString(CInt(utlMsg.utlMsgID.msg_Range_Account), "", "", "") & ": " & Me.bizStartAccount.AEGetAccount().AccountNumberString & " - " & Me.bizEndAccount.AEGetAccount().AccountNumberString
+            sAccountRange = utlMsg.GetString(CInt(utlMsgBase.frmReportsCashReconciliationRptDlg.grpAccounts), "", "", "") & ": " & Me.bizStartAccount.AEGetAccount().AccountNumberString & " - " & Me.bizEndAccount.AEGetAccount().AccountNumberString
         End If
 
         mfrmReportViewer.SetGridReport(utlRptGrids.FillGridCashReconciliation(rptData, sDateRange, sAccountRange))

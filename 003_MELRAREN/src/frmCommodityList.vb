@@ -37,18 +37,18 @@ Partial Friend Class frmCommodityList
     End Function
 
     Private Sub SetGuiStrings()
-        Me.Text = utlMsg.GetString(GuiStrEnum.CommodityList, "", "", "")
-        btnAdd.Text = utlMsg.GetString(GuiStrEnum.Add, "", "", "")
-        btnClose.Text = utlMsg.GetString(GuiStrEnum.Close, "", "", "")
-        btnDelete.Text = utlMsg.GetString(GuiStrEnum.Delete_2, "", "", "") & "..."
-        btnEdit.Text = utlMsg.GetString(GuiStrEnum.Edit, "", "", "")
-        btnMerge.Text = utlMsg.GetString(GuiStrEnum.merge, "", "", "") & "..."
+        Me.Text = utlMsg.GetString(utlMsgBase.frmCommodityList.Title, "", "", "")
+        btnAdd.Text = utlMsg.GetString(utlMsgBase.Common.ButtonAdd, "", "", "")
+        btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose, "", "", "")
+        btnDelete.Text = utlMsg.GetString(utlMsgBase.Common.ButtonDelete, "", "", "") & "..."
+        btnEdit.Text = utlMsg.GetString(utlMsgBase.Common.ButtonEdit, "", "", "")
+        btnMerge.Text = utlMsg.GetString(utlMsgBase.Common.ButtonMerge, "", "", "") & "..."
     End Sub
 
     Private Sub FormatGrid()
         ' The heading string must split into at least two entries, or the column lookups below
         ' throw.
-        Dim strHeaders() As String = Split(utlMsg.GetString(GuiStrEnum.CommodityGridHeadings, "", "", ""), ",")
+        Dim strHeaders() As String = Split(utlMsg.GetString(utlMsgBase.frmCommodityList.flxMain, "", "", ""), ",")
 
         With flxMain
             .agxInitializeGrid()

@@ -255,7 +255,7 @@ Partial Friend Class frmEmployeeEdit
         ' The label shows the last RL1 number, followed by a "more" note when there are several.
         ' For example, three numbers show the last one plus a count of 2. With no numbers it shows
         ' the generic RL1 text.
-        lblRL1Numbers.Text = If(mlstRL1Numbers.Any, mlstRL1Numbers.Last.RL1Number, utlMsg.GetString(eMsgID.RL1Numbers, "", "", "")) & If(mlstRL1Numbers.Count > 1, " " & utlMsg.GetString(eMsgID.NumberMore, CStr(mlstRL1Numbers.Count - 1), "", ""), String.Empty)
+        lblRL1Numbers.Text = If(mlstRL1Numbers.Any, mlstRL1Numbers.Last.RL1Number, utlMsg.GetString(utlMsgBase.frmEmployeeEdit.lblRL1Numbers, "", "", "")) & If(mlstRL1Numbers.Count > 1, " " & utlMsg.GetString(utlMsgBase.frmEmployeeEdit.RL1NumbersMore, CStr(mlstRL1Numbers.Count - 1), "", ""), String.Empty)
 
     End Sub
 

@@ -144,7 +144,7 @@ Friend Class frmGXMemorizedSelect
         If cflxName.Rows.Count <= 1 Then Exit Sub
 
         'on demande confirmation
-        If utlMsg.ShowConfirmation(AEMessages.MsgConf_DeleteTransaction, "", "", "") <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(utlMsgBase.Transactions.ConfirmMemorizedDelete, "", "", "") <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
 
         SetMemorized()
 

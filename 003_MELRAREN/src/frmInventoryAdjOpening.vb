@@ -150,15 +150,15 @@ Friend Class frmInventoryAdjOpening
         ' zero quantity or zero unit value is refused.
         If cboDescription.AEValue = String.Empty Then
             cboDescription.Focus()
-            Call utlMsg.ShowErrorMessage(ACSErrors.CPS_INV_ADJ_DESCRIPTION, "", "")
+            Call utlMsg.ShowErrorMessage(utlMsgBase.Transactions.ErDcDesc, "", "")
             Return False
         ElseIf CDec(ctxtInvQty.Value) = 0 Then
             ctxtInvQty.Focus()
-            Call utlMsg.ShowErrorMessage(ACSErrors.EMT_ENTER_XX, "", "")
+            Call utlMsg.ShowErrorMessage(utlMsgBase.Common.ErRequiredField, "", "")
             Return False
         ElseIf CDec(ctxtInvUnitValue.Value) = 0 Then
             ctxtInvUnitValue.Focus()
-            Call utlMsg.ShowErrorMessage(ACSErrors.EMT_ENTER_XX, "", "")
+            Call utlMsg.ShowErrorMessage(utlMsgBase.Common.ErRequiredField, "", "")
             Return False
         End If
         Return True
@@ -214,11 +214,11 @@ Friend Class frmInventoryAdjOpening
         ' glbError.ShowError.
         Select Case glbError.ErrorField
             Case clsGXTransactions.menmFields.TransactionDate
-                Call utlMsg.ShowErrorMessage(ACSErrors.CPS_DATE_IN_CLOSED_FISCAL_YEAR, "", "")
+                Call utlMsg.ShowErrorMessage(utlMsgBase.Common.ErDateNotInFiscal, "", "")
                 txtTransactionDate.Focus()
 
             Case clsGXTransactions.menmFields.Description
-                Call utlMsg.ShowErrorMessage(ACSErrors.CPS_INV_ADJ_DESCRIPTION, "", "")
+                Call utlMsg.ShowErrorMessage(utlMsgBase.Transactions.ErDcDesc, "", "")
                 cboDescription.Focus()
 
             Case clsGXTransactions.menmFields.Reference
@@ -317,7 +317,7 @@ Friend Class frmInventoryAdjOpening
     Private Sub FillFrenchCaptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The reference caption is always replaced here; the other French captions apply only when
         ' the language is not English.
-        Label4.Text = utlMsg.GetString(ACSStrings.TA_REFERENCE_LABEL, "", "", "")
+        Label4.Text = utlMsg.GetString(utlMsgBase.frmInventoryAdjustment.lblTransNo, "", "", "")
 
         If prxLanguage.IsEnglish() = False Then
             Label3.Text = "Date :"

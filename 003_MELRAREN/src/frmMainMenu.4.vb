@@ -8,7 +8,7 @@ Partial Friend Class frmMainMenu
     Private Sub SetStatusBar()
         ' The custom format puts a literal hyphen before the last two digits of the six-digit
         ' number.
-        btnAbout.Caption = utlMsg.GetString(mgrGXStatic.genmMessage.AccountantsEdition) & " " & 202603.ToString("####-##")
+        btnAbout.Caption = utlMsg.GetString(utlMsgBase.AccountantSync.MainMenuTitleAccountant) & " " & 202603.ToString("####-##")
         If utlGXDatabase.IsConnected Then
             ' The fiscal year is read only while connected. When disconnected the button is
             ' blanked and hidden.
@@ -26,10 +26,10 @@ Partial Friend Class frmMainMenu
                 Case Is = mgrGXStatic.genmApplicationMode.Accountant
                     ' In accountant mode the status bar shows the client's dividing date. A client
                     ' with the date set sees the accountant's dividing date.
-                    btnYearEnd.Caption = utlMsg.GetString(genmMessage.ClientDividingDate) & " " & Format(mgrGXSystemSettings.Settings.DividerDate, "d")
+                    btnYearEnd.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.ClientDividingDate) & " " & Format(mgrGXSystemSettings.Settings.DividerDate, "d")
                     btnYearEnd.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
                 Case Is = mgrGXStatic.genmApplicationMode.ClientDividingDateIsSet
-                    btnYearEnd.Caption = utlMsg.GetString(genmMessage.AccountantsDividingDate) & " " & Format(mgrGXSystemSettings.Settings.DividerDate, "d")
+                    btnYearEnd.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.AccountantsDividingDate) & " " & Format(mgrGXSystemSettings.Settings.DividerDate, "d")
                     btnYearEnd.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
                 Case Is = mgrGXStatic.genmApplicationMode.ClientDividingDateIsNotSet
                     btnYearEnd.Caption = String.Empty
@@ -46,7 +46,7 @@ Partial Friend Class frmMainMenu
     ''' hidden with it.
     ''' </summary>
     Public Sub ClearMainTitleBar()
-        Me.Text = utlMsg.GetString(mgrGXStatic.genmMessage.AccountantsEdition)
+        Me.Text = utlMsg.GetString(utlMsgBase.AccountantSync.MainMenuTitleAccountant)
         ClearStatusBar()
     End Sub
 
@@ -289,9 +289,9 @@ Partial Friend Class frmMainMenu
             ' they match the Tax menu captions.
             Select Case True
                 Case eleReport = mgrGXStatic.genmReport.GSTReport
-                    strReport = utlMsg.GetString(genmMessage.GSTReturn) & "..."
+                    strReport = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTxRptGSTReport) & "..."
                 Case eleReport = mgrGXStatic.genmReport.PSTReport
-                    strReport = utlMsg.GetString(genmMessage.PSTReport) & "..."
+                    strReport = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTxRptPSTReport) & "..."
                 Case Else
                     strReport = eleGXReport.Text & "..."
             End Select
@@ -306,14 +306,14 @@ Partial Friend Class frmMainMenu
     Private Sub SetGSTPSTNames()
 
         With Me
-            .mnuTxProcessGSTReturn.Caption = utlMsg.GetString(genmMessage.ProcessGSTReturn)
-            .mnuTxProcessPSTReturn.Caption = utlMsg.GetString(genmMessage.ProcessPSTReturn)
-            .mnuTxRptGST.Caption = utlMsg.GetString(genmMessage.GSTReturn) & "..."
-            .mnuTxRptPST.Caption = utlMsg.GetString(genmMessage.PSTReport) & "..."
+            .mnuTxProcessGSTReturn.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTrProcessGSTReturn)
+            .mnuTxProcessPSTReturn.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTrProcessPSTReturn)
+            .mnuTxRptGST.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTxRptGSTReport) & "..."
+            .mnuTxRptPST.Caption = utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTxRptPSTReport) & "..."
             ' The tooltip drops the menu mnemonic marker and the trailing ellipsis, so "&Process
             ' Return..." becomes "Process Return".
-            .mtlbTrProcessGSTReturn.ToolTipText = Replace(Replace(utlMsg.GetString(genmMessage.ProcessGSTReturn), "&", String.Empty), "...", String.Empty)
-            .mtlbTrProcessPSTReturn.ToolTipText = Replace(Replace(utlMsg.GetString(genmMessage.ProcessPSTReturn), "&", String.Empty), "...", String.Empty)
+            .mtlbTrProcessGSTReturn.ToolTipText = Replace(Replace(utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTrProcessGSTReturn), "&", String.Empty), "...", String.Empty)
+            .mtlbTrProcessPSTReturn.ToolTipText = Replace(Replace(utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTrProcessPSTReturn), "&", String.Empty), "...", String.Empty)
             SetMostRecentReportsMenu()
         End With
     End Sub

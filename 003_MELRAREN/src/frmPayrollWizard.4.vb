@@ -12,7 +12,7 @@ Partial Friend Class frmPayrollWizard
     Private Sub btnPayTypeDelete_Click(sender As Object, e As EventArgs) Handles btnPayTypeDelete.Click
 
         ' Nothing is deleted unless the user answers Yes.
-        If utlMsg.ShowConfirmation(utlMsg.eAEMessage.GX_WIZARD_PayTypeDeleteConfirm, "", "", "") <> DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(utlMsgBase.Payroll.ConfirmPayTypeDelete, "", "", "") <> DialogResult.Yes Then Exit Sub
 
         ' Get the selected PayType from the list
         Dim lobjPayType As clsGXPayTypes = malPayTypes(cflxPayTypes.Row - 1)
@@ -52,7 +52,7 @@ Partial Friend Class frmPayrollWizard
         ' The dialog works on a copy, so a cancelled edit leaves the list item untouched. On OK
         ' the edited copy replaces it.
         lfrmPayType.PayTypeData = lobjPayType.Clone
-        lfrmPayType.Text = utlMsg.GetString(utlMsg.eAEMessage.GX_WIZARD_PayType, "", "", "")
+        lfrmPayType.Text = utlMsg.GetString(utlMsgBase.Payroll.EditPayTypeCaption, "", "", "")
         If lfrmPayType.ShowDialog() = Windows.Forms.DialogResult.OK Then
             malPayTypes(cflxPayTypes.Row - 1) = lfrmPayType.PayTypeData
             SetPayTypeGrid(cflxPayTypes.Row, lfrmPayType.PayTypeData)
@@ -68,7 +68,7 @@ Partial Friend Class frmPayrollWizard
 
     Private Sub btnBenefitAdd_Click(sender As Object, e As EventArgs) Handles btnBenefitAdd.Click
         Dim lfrmBenefit As New frmBenefitEdit
-        lfrmBenefit.Text = utlMsg.GetString(utlMsg.eAEMessage.GX_WIZARD_PayrollBenefitAdd, "", "", "")
+        lfrmBenefit.Text = utlMsg.GetString(utlMsgBase.Payroll.AddBenefitCaption, "", "", "")
         If lfrmBenefit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim lobjBenefit As clsGXBenefits = lfrmBenefit.BenefitsData
             malBenefits.Add(lobjBenefit)
@@ -83,7 +83,7 @@ Partial Friend Class frmPayrollWizard
 
     Private Sub btnBenefitDelete_Click(sender As Object, e As EventArgs) Handles btnBenefitDelete.Click
 
-        If utlMsg.ShowConfirmation(utlMsg.eAEMessage.GX_WIZARD_BenefitDeleteConfirm, "", "", "") <> DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(utlMsgBase.Payroll.ConfirmBenefitDelete, "", "", "") <> DialogResult.Yes Then Exit Sub
 
         ' Get the selected benefit from the list
         Dim lobjBenefit As clsGXBenefits = malBenefits(cflxBenefits.Row - 1)
@@ -120,7 +120,7 @@ Partial Friend Class frmPayrollWizard
         ' Works on a copy so Cancel discards the changes. On OK the copy replaces the list item at
         ' the same index.
         lfrmBenefit.BenefitsData = lobjBenefit.Clone
-        lfrmBenefit.Text = utlMsg.GetString(utlMsg.eAEMessage.GX_WIZARD_Benefit, "", "", "")
+        lfrmBenefit.Text = utlMsg.GetString(utlMsgBase.Payroll.EditBenefitCaption, "", "", "")
         If lfrmBenefit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The grid row is redrawn from the edited data, and its active cell is set from
             ' IsActive.
@@ -138,7 +138,7 @@ Partial Friend Class frmPayrollWizard
 
     Private Sub btnDeductionAdd_Click(sender As Object, e As EventArgs) Handles btnDeductionAdd.Click
         Dim lfrmDeduction As New frmDeductionEdit
-        lfrmDeduction.Text = utlMsg.GetString(utlMsg.eAEMessage.GX_WIZARD_PayrollDeductionAdd, "", "", "")
+        lfrmDeduction.Text = utlMsg.GetString(utlMsgBase.Payroll.AddDeductionCaption, "", "", "")
         If lfrmDeduction.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim lobjDeduction As clsGXDeductions = lfrmDeduction.DeductionData
             malDeductions.Add(lobjDeduction)
@@ -150,7 +150,7 @@ Partial Friend Class frmPayrollWizard
 
     Private Sub btnDeductionDelete_Click(sender As Object, e As EventArgs) Handles btnDeductionDelete.Click
 
-        If utlMsg.ShowConfirmation(utlMsg.eAEMessage.GX_WIZARD_DeductionDeleteConfirm, "", "", "") <> DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(utlMsgBase.Payroll.ConfirmDedctionDelete, "", "", "") <> DialogResult.Yes Then Exit Sub
 
         ' Get the selected deduction from the list
         Dim lobjDeduction As clsGXDeductions = malDeductions(cflxDeductions.Row - 1)
@@ -187,7 +187,7 @@ Partial Friend Class frmPayrollWizard
         ' Works on a copy so Cancel discards the changes. On OK the copy replaces the list item at
         ' the same index.
         lfrmDeduction.DeductionData = lobjDeduction.Clone
-        lfrmDeduction.Text = utlMsg.GetString(utlMsg.eAEMessage.GX_WIZARD_Deduction, "", "", "")
+        lfrmDeduction.Text = utlMsg.GetString(utlMsgBase.Payroll.EditDeductionCaption, "", "", "")
         If lfrmDeduction.ShowDialog() = Windows.Forms.DialogResult.OK Then
             malDeductions(cflxDeductions.Row - 1) = lfrmDeduction.DeductionData
             SetDeductionGrid(cflxDeductions.Row, lfrmDeduction.DeductionData)
@@ -207,7 +207,7 @@ Partial Friend Class frmPayrollWizard
         ' The clone prompt appears only when employees exist. Cancel aborts, No gives a blank
         ' form, and Yes needs a picked employee, or the add is abandoned.
         If mlstEmployees.Count > 0 Then
-            Dim mdiResult As DialogResult = utlMsg.ShowMessage(utlMsg.eAEMessage.GX_WIZARD_EmployeeAddClone, "", "", "", utlMsg.MessageButtons.YesNoCancel, utlMsg.MessageIcons.None)
+            Dim mdiResult As DialogResult = utlMsg.ShowMessage(utlMsgBase.Payroll.CloneEmployee, "", "", "", utlMsg.MessageButtons.YesNoCancel, utlMsg.MessageIcons.None)
             If mdiResult = DialogResult.Cancel Then Exit Sub
             If mdiResult = DialogResult.Yes Then
                 Dim lfrmPicker As New frmPicker
@@ -236,7 +236,7 @@ Partial Friend Class frmPayrollWizard
 
     Private Sub btnEmployeeDelete_Click(sender As Object, e As EventArgs) Handles btnEmployeeDelete.Click
 
-        If utlMsg.ShowConfirmation(utlMsg.eAEMessage.GX_WIZARD_EmployeeDeleteConfirm, "", "", "") <> DialogResult.Yes Then Exit Sub
+        If utlMsg.ShowConfirmation(utlMsgBase.Payroll.ConfirmEmployeeDelete, "", "", "") <> DialogResult.Yes Then Exit Sub
 
         ' Get the selected employee from the grid
         Dim lobjEmployee As clsGXEmployees = mlstEmployees(cflxEmployees.Row - 1)

@@ -57,9 +57,9 @@ Friend Class frmRL1Numbers
     End Sub
 
     Private Sub SetGuiStrings()
-        Me.Text = utlMsg.GetString(eMsgIndicies.iRL1Numbers, "", "", "")
-        btnAdd.Text = utlMsg.GetString(eMsgIndicies.iAddDotDotDot, "", "", "")
-        btnClose.Text = utlMsg.GetString(eMsgIndicies.iClose, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmRL1Numbers.Title, "", "", "")
+        btnAdd.Text = utlMsg.GetString(utlMsgBase.Common.ButtonAdd, "", "", "")
+        btnClose.Text = utlMsg.GetString(utlMsgBase.Common.ButtonClose, "", "", "")
     End Sub
 
     Private Sub FormatGrid()
@@ -160,7 +160,7 @@ Friend Class frmRL1Numbers
             ' fails the nine-character check.
             If strEditorText.Length <> 9 Then
                 e.Cancel = True
-                glbError.SetError(eMsgIndicies.iRL1NumberWrongLength, "", "", "")
+                glbError.SetError(utlMsgBase.frmRL1Numbers.ErrLength, "", "", "")
                 glbError.ShowError()
             Else
                 For i As Integer = .agxFirstRow To .agxLastRow
@@ -169,7 +169,7 @@ Friend Class frmRL1Numbers
                     If i <> e.Row Then
                         If CStr(.Item(i, menmCols.RL1Number)) = strEditorText Then
                             e.Cancel = True
-                            glbError.SetError(eMsgIndicies.iRL1NumberExists, "", "", "")
+                            glbError.SetError(utlMsgBase.frmRL1Numbers.ErrDuplicate, "", "", "")
                             glbError.ShowError()
                             Exit For
                         End If
@@ -197,7 +197,7 @@ Friend Class frmRL1Numbers
         With flxRL1Numbers
 
             If .Col = menmCols.DeleteButton Then
-                If utlMsg.ShowConfirmation(eMsgIndicies.iConfirmDelete, "", "", "") = System.Windows.Forms.DialogResult.Yes Then
+                If utlMsg.ShowConfirmation(utlMsgBase.Common.ConfirmDelete, "", "", "") = System.Windows.Forms.DialogResult.Yes Then
                     GridDeleteRow(.Row)
                 End If
             End If

@@ -55,22 +55,22 @@ Friend Class frmT1163CodeEdit
 
 	Private Sub SetGuiStrings()
 
-		lblReportSection.agxText = utlMsg.GetString(MsgOptions.msgt1163report_section)
-		lblCode.agxText = utlMsg.GetString(MsgOptions.MsgCode)
-		btnCancel.Text = utlMsg.GetString(MsgOptions.MsgButtonCancel)
-		btnSave.Text = utlMsg.GetString(MsgOptions.MsgButtonSave)
-		lblDescription.agxText = utlMsg.GetString(MsgOptions.MsgLabelDescription)
-		lblAccountType.agxText = utlMsg.GetString(MsgOptions.msgt1163account_type)
-		chkShowOnAgriStabilitySupplementary.Text = utlMsg.GetString(MsgOptions.msgt1163showOnAgriSupplementary)
+		lblReportSection.agxText = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.lblReportSection)
+		lblCode.agxText = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.lblCode)
+		btnCancel.Text = utlMsg.GetString(utlMsgBase.Common.ButtonCancel)
+		btnSave.Text = utlMsg.GetString(utlMsgBase.Common.ButtonSave)
+		lblDescription.agxText = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.lblDescription)
+		lblAccountType.agxText = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.lblAccountType)
+		chkShowOnAgriStabilitySupplementary.Text = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.chkShowOnAgriStabilitySupplementary)
 
 	End Sub
 
 	Private Sub SetCaption()
 
 		If mintEditMode = genmEditMode.intNew Then
-			Text = utlMsg.GetString(MsgOptions.msgt1163codeNew)
+			Text = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.AddCaption)
 		Else
-			Text = utlMsg.GetString(MsgOptions.msgt1163code)
+			Text = utlMsg.GetString(utlMsgBase.frmT1163CodeEdit.EditCaption)
 		End If
 
 		If mgrGXAgriStability.IsFederal Then

@@ -29,7 +29,7 @@ Friend Class frmT4Box45
             LoadEmployees()
         Catch ex As Exception
             ' Any setup failure is reported here and returns False instead of throwing.
-            Call SetError(ex, AEErrTypeError.Loading, Me.Name, "", "")
+            Call SetError(ex, utlMsgBase.Exceptions.InitializeForm, Me.Name, "", "")
             Return False
         End Try
         Return True

@@ -34,7 +34,7 @@ Friend Class frmTransactionDescription
             SetControls()
         Catch ex As Exception
             glbError.SetError(ex, _
-                              AEConst.ErrorMessage.ERR_INITIALIZE_FORM_FAILED, _
+                              utlMsgBase.Exceptions.InitializeForm, _
                               Me.Name, "", "")
             Return False
         End Try
@@ -43,12 +43,12 @@ Friend Class frmTransactionDescription
     End Function
 
     Private Sub SetGuiStrings()
-        Me.Text = utlMsg.GetString(AEConst.UiMessage.NU_FORM_CHANGE_MEMORIZED_CAPTION, "", "", "")
-        btnCancel.Text = utlMsg.GetString(AEConst.UiMessage.NU_CANCEL, "", "", "")
-        btnOk.Text = utlMsg.GetString(AEConst.UiMessage.NU_OK, "", "", "")
-        lblInstructions.agxText = utlMsg.GetString(AEConst.UiMessage.NU_CHANGEMEMORIZED_INSTRUCTIONS, "", "", "")
-        lblChangeFrom.agxText = utlMsg.GetString(AEConst.UiMessage.NU_CHANGEMEMORIZED_FROM, "", "", "")
-        lblChangeTo.agxText = utlMsg.GetString(AEConst.UiMessage.NU_CHANGEMEMORIZED_TO, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmTransactionDescription.Title, "", "", "")
+        btnCancel.Text = utlMsg.GetString(utlMsgBase.frmTransactionDescription.btnCancel, "", "", "")
+        btnOk.Text = utlMsg.GetString(utlMsgBase.frmTransactionDescription.btnOk, "", "", "")
+        lblInstructions.agxText = utlMsg.GetString(utlMsgBase.frmTransactionDescription.lblInstructions, "", "", "")
+        lblChangeFrom.agxText = utlMsg.GetString(utlMsgBase.frmTransactionDescription.lblChangeFrom, "", "", "")
+        lblChangeTo.agxText = utlMsg.GetString(utlMsgBase.frmTransactionDescription.lblChangeTo, "", "", "")
     End Sub
 
     Private Sub SetControls()
@@ -82,7 +82,7 @@ Friend Class frmTransactionDescription
             ' Whitespace-only text counts as blank. The check trims, but the stored new value
             ' keeps its spaces.
             If txtChangeTo.agxText.Trim = String.Empty Then
-                utlMsg.ShowErrorMessage(AEConst.ErrorMessage.ERR_INVALID_BLANK_ENTRY, "", "")
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErRequiredField, "", "")
 
                 txtChangeTo.Focus()
                 ' Cancelling the close keeps the dialog open so the user can correct the entry.

@@ -36,16 +36,16 @@ Partial Friend Class frmTrialBalanceRptDlg
     If accountBalances.Count = 0 Then
       ' An empty result shows a message instead of an empty report, and the function then ends
       ' without a Return, so it yields False.
-      utlMsg.ShowMessage(MsgID.No_GL_Transactions, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+      utlMsg.ShowMessage(utlMsgBase.Reports.ErRptNothingtodo, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
     Else
 
       rpt.DataSource = accountBalances
       ' 19 Jan 2017 use AsAtDate
       rpt.AsAtDate = asAtDate
       '01 Feb 2018 use common
-      rpt.AsAtDateTitle = utlMsg.GetString(MsgID.As_At, "", "", "") & " " & utlReport.DateString(asAtDate)
+      rpt.AsAtDateTitle = utlMsg.GetString(utlMsgBase.Reports.RptAsAt, "", "", "") & " " & utlReport.DateString(asAtDate)
 
-      mfrmReportViewer.SetActiveReport(rpt, utlMsg.GetString(MsgID.Trial_Balance_Label, "", "", ""))
+      mfrmReportViewer.SetActiveReport(rpt, utlMsg.GetString(utlMsgBase.rptTrialBalance.Title, "", "", ""))
       ' Success depends on whether the viewer actually holds content after the report is set.
       Return mfrmReportViewer.HasContent
     End If
@@ -53,10 +53,10 @@ Partial Friend Class frmTrialBalanceRptDlg
   End Function
 
   Private Sub SetGuiStrings()
-    grpOptions.Text = utlMsg.GetString(MsgID.Options_Label, "", "", "")
-    chkShowZeroBalance.Text = utlMsg.GetString(MsgID.Show_Zero_Balance_Accounts_Label, "", "", "")
-    grpDate.Text = utlMsg.GetString(MsgID.Dates_Tab, "", "", "")
-    lblAsAtDateLabel.Text = utlMsg.GetString(MsgID.Show_balances_as_at_the_End_of_Label, "", "", "")
+    grpOptions.Text = utlMsg.GetString(utlMsgBase.frmReportsTrialBalanceRptDlg.grpOptions, "", "", "")
+    chkShowZeroBalance.Text = utlMsg.GetString(utlMsgBase.frmReportsTrialBalanceRptDlg.chkShowZeroBalance, "", "", "")
+    grpDate.Text = utlMsg.GetString(utlMsgBase.frmReportsTrialBalanceRptDlg.grpDate, "", "", "")
+    lblAsAtDateLabel.Text = utlMsg.GetString(utlMsgBase.frmReportsTrialBalanceRptDlg.lblAsAtDateLabel, "", "", "")
 
   End Sub
 

@@ -304,7 +304,7 @@ Friend Class mgrGXEmployees
         Catch ex As Exception
             ' The full exception text is reported as the detail, and False is returned rather than
             ' rethrowing.
-            glbError.SetError(AEL.ResFacts.ID.Core_eUnableToComplete, ex.ToString, "", "")
+            glbError.SetError(utlMsgBase.Common.ErDeleteFailed, ex.ToString, "", "")
             Return False
         End Try
 
@@ -380,11 +380,11 @@ Friend Class mgrGXEmployees
             ' Vacation pay is checked only when the payroll settings use it. Advances are checked
             ' whether or not vacation pay is used.
             If mgrGXPayrollSettings.VacationPayUsed And obj.AccruedVacationPay > 0 Then
-                utlMsg.ShowMessage(ResFacts.ID.EP_eVacationPayNotEditable, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+                utlMsg.ShowMessage(utlMsgBase.Payroll.ErPrOutstandingVacationToPay, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
             End If
 
             If obj.AccruedAdvances > 0 Then
-                utlMsg.ShowMessage(ResFacts.ID.EP_eAdvancesNotEditable, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+                utlMsg.ShowMessage(utlMsgBase.Payroll.ErPrOutstandingAdvancesToPayBack, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
             End If
         End If
 
@@ -405,7 +405,7 @@ Friend Class mgrGXEmployees
         If objEmployee.TaxTable <> "QC" Then Return True
         If Not lstRL1Numbers.Any() Then Return True
         If Not RL1NumberUnique(objEmployee.EmployeeID, lstRL1Numbers) Then
-            If utlMsg.ShowConfirmation(ResFacts.ID.EP_eRL1NumberDuplicate, "", "", "") = DialogResult.Yes Then
+            If utlMsg.ShowConfirmation(utlMsgBase.Setup.WarnRL1NumberInUse, "", "", "") = DialogResult.Yes Then
                 Return True
             Else
                 Return False

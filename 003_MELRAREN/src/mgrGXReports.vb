@@ -298,27 +298,27 @@ Friend Class mgrGXReports
         mlstPUCSummary = New List(Of clsLinqBenchmarking_PUC)
 
         objPUCSumI.GroupBy = "I"
-        objPUCSumI.Category = utlMsg.GetString(utlMsg.Msgs.PUCI_Quantity, strQuantityLabel, "", "")
+        objPUCSumI.Category = utlMsg.GetString(utlMsgBase.Reports.PUCI_Quantity, strQuantityLabel, "", "")
         objPUCSumI.GridHeader = strHeader
         objPUCSumI.TotalYears = intCount
         'account name, account category name
         mlstPUCSummary.Add(objPUCSumI)
 
         objPUCSumE.GroupBy = "E"
-        objPUCSumE.Category = utlMsg.GetString(utlMsg.Msgs.PUCE_Quantity, strQuantityLabel, "", "")
+        objPUCSumE.Category = utlMsg.GetString(utlMsgBase.Reports.PUCE_Quantity, strQuantityLabel, "", "")
         objPUCSumE.GridHeader = strHeader
         objPUCSumE.TotalYears = intCount
         mlstPUCSummary.Add(objPUCSumE)
 
         ' The net row is income minus expense for each column. For example, 12.50 income and 9.75
         ' expense per unit give 2.75.
-        Dim objPUCSumN = New clsLinqBenchmarking_PUC("N", utlMsg.GetString(utlMsg.Msgs.PUCN_Quantity, strQuantityLabel, "", ""), objPUCSumI.Balance - objPUCSumE.Balance, objPUCSumI.BalanceMinus1 - objPUCSumE.BalanceMinus1, objPUCSumI.BalanceMinus2 - objPUCSumE.BalanceMinus2, objPUCSumI.BalanceMinus3 - objPUCSumE.BalanceMinus3, objPUCSumI.BalanceMinus4 - objPUCSumE.BalanceMinus4, strHeader, intCount)
+        Dim objPUCSumN = New clsLinqBenchmarking_PUC("N", utlMsg.GetString(utlMsgBase.Reports.PUCN_Quantity, strQuantityLabel, "", ""), objPUCSumI.Balance - objPUCSumE.Balance, objPUCSumI.BalanceMinus1 - objPUCSumE.BalanceMinus1, objPUCSumI.BalanceMinus2 - objPUCSumE.BalanceMinus2, objPUCSumI.BalanceMinus3 - objPUCSumE.BalanceMinus3, objPUCSumI.BalanceMinus4 - objPUCSumE.BalanceMinus4, strHeader, intCount)
         mlstPUCSummary.Add(objPUCSumN)
 
         ' When no report is requested, CurrentDocument and CurrentTitle keep whatever the previous
         ' report left there.
         If blnCreateReport Then
-            mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.PUC_title_summary, "", "", "")
+            mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptProductionUnitCostingSummary, "", "", "")
             Dim rptReport As New ProductionUnitCostingSummaryReport
             rptReport.Quantity = decQuantity.ToString
             rptReport.QuantityLabel = strQuantityLabel
@@ -518,9 +518,9 @@ Friend Class mgrGXReports
             End If
 
             Dim rptReport As New ProductionUnitCostingAccountReport
-            mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.PUC_title_account, "", "", "")
+            mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptProductionUnitCostingByAccount, "", "", "")
 
-            rptReport.Title = utlMsg.GetString(utlMsg.Msgs.PUC_title_account, "", "", "")
+            rptReport.Title = utlMsg.GetString(utlMsgBase.Reports.RptProductionUnitCostingByAccount, "", "", "")
             rptReport.Quantity = decQuantity.ToString
             rptReport.QuantityLabel = strQuantityLabel
             rptReport.AccountingMethod = GetAccountingMethod(blnUseCash)
@@ -529,9 +529,9 @@ Friend Class mgrGXReports
             rptReport.Years = intYears
             rptReport.EndDate = objFY.FiscalYearEnd
             rptReport.DataSource = mlstPUCSummary
-            rptReport.IncomeLabel = utlMsg.GetString(utlMsg.Msgs.PUCI_Quantity, decQuantity.ToString, strQuantityLabel, "")
-            rptReport.ExpenseLabel = utlMsg.GetString(utlMsg.Msgs.PUCE_Quantity, decQuantity.ToString, strQuantityLabel, "")
-            rptReport.NetIncomeLabel = utlMsg.GetString(utlMsg.Msgs.PUCN_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.IncomeLabel = utlMsg.GetString(utlMsgBase.Reports.PUCI_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.ExpenseLabel = utlMsg.GetString(utlMsgBase.Reports.PUCE_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.NetIncomeLabel = utlMsg.GetString(utlMsgBase.Reports.PUCN_Quantity, decQuantity.ToString, strQuantityLabel, "")
             rptReport.Run()
             mobjCurrentDocument = rptReport.Document
         End If
@@ -724,9 +724,9 @@ Friend Class mgrGXReports
 
         If blnCreateReport Then
             Dim rptReport As New ProductionUnitCostingAccountReport
-            mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.PUC_title_enterprise, "", "", "")
+            mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptProductionUnitCostingByEnterprise, "", "", "")
 
-            rptReport.Title = utlMsg.GetString(utlMsg.Msgs.PUC_title_enterprise, "", "", "")
+            rptReport.Title = utlMsg.GetString(utlMsgBase.Reports.RptProductionUnitCostingByEnterprise, "", "", "")
             rptReport.Quantity = decQuantity.ToString
             rptReport.QuantityLabel = strQuantityLabel
             rptReport.AccountingMethod = GetAccountingMethod(blnUseCash)
@@ -736,9 +736,9 @@ Friend Class mgrGXReports
             rptReport.EndDate = objFY.FiscalYearEnd
             ' lstPUCSummary returns the same list that was just sorted into mlstPUCSummary.
             rptReport.DataSource = lstPUCSummary
-            rptReport.IncomeLabel = utlMsg.GetString(utlMsg.Msgs.PUCI_Quantity, decQuantity.ToString, strQuantityLabel, "")
-            rptReport.ExpenseLabel = utlMsg.GetString(utlMsg.Msgs.PUCE_Quantity, decQuantity.ToString, strQuantityLabel, "")
-            rptReport.NetIncomeLabel = utlMsg.GetString(utlMsg.Msgs.PUCN_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.IncomeLabel = utlMsg.GetString(utlMsgBase.Reports.PUCI_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.ExpenseLabel = utlMsg.GetString(utlMsgBase.Reports.PUCE_Quantity, decQuantity.ToString, strQuantityLabel, "")
+            rptReport.NetIncomeLabel = utlMsg.GetString(utlMsgBase.Reports.PUCN_Quantity, decQuantity.ToString, strQuantityLabel, "")
             rptReport.Run()
             mobjCurrentDocument = rptReport.Document
         End If
@@ -905,11 +905,11 @@ Friend Class mgrGXReports
         If blnCreateReport Then
             Dim rptReport = New Sales5YearReport
 
-            mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.ASP_title_summary, "", "", "")
+            mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.ASP_title_summary, "", "", "")
 
             rptReport.CurrentYearReport = Not blnShowFiveYear
             If blnShowFiveYear Then
-                rptReport.DateString = utlMsg.GetString(utlMsg.Msgs.ASP_options_5, "", "", "")
+                rptReport.DateString = utlMsg.GetString(utlMsgBase.Reports.RptFiveYearComparison, "", "", "")
             Else
                 rptReport.DateString = utlReport.DateRange(dtmStartDate, dtmEndDate)
             End If
@@ -1105,17 +1105,17 @@ Friend Class mgrGXReports
             Dim chtGraph As New C1Chart
             If blnShowFiveYear Then
                 SetupEfficiencyMeasuresBarChart(chtGraph, intCount)
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.EM_title_5, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptEfficiencyMeasuresFiveYearReport, "", "", "")
             Else
                 SetupEfficiencyMeasuresPieChart(chtGraph)
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.EM_title_cur, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptEfficiencyMeasuresReport, "", "", "")
             End If
 
             Dim strReportBasis As String
             If blnUseCash Then
-                strReportBasis = utlMsg.GetString(utlMsg.Msgs.EM_CashBasis, "", "", "") & " "
+                strReportBasis = utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodCash, "", "", "") & " "
             Else
-                strReportBasis = utlMsg.GetString(utlMsg.Msgs.EM_AccrualBasis, "", "", "") & " "
+                strReportBasis = utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodAccrual, "", "", "") & " "
             End If
 
             Dim rptEfficiencyMeasuresReport As New EfficiencyMeasuresReport
@@ -1148,7 +1148,7 @@ Friend Class mgrGXReports
         ctl.Reset()
         ctl.Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.Solid
         ctl.Style.BackColor = Color.Transparent
-        ctl.Header.Text = utlMsg.GetString(utlMsg.Msgs.EM_title_cur_graphheader, "", "", "")
+        ctl.Header.Text = utlMsg.GetString(utlMsgBase.Reports.EM_title_cur_graphheader, "", "", "")
         ctl.Header.Style.Font = New Font("Arial", 10.0!, FontStyle.Bold)
         ctl.Header.Visible = False
 
@@ -1258,7 +1258,7 @@ Friend Class mgrGXReports
         ctl.Reset()
         ctl.Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.Solid
         ctl.Style.BackColor = Color.Transparent
-        ctl.Header.Text = utlMsg.GetString(utlMsg.Msgs.EM_title_cur_graphheader, "", "", "")
+        ctl.Header.Text = utlMsg.GetString(utlMsgBase.Reports.EM_title_cur_graphheader, "", "", "")
         ctl.Header.Style.Font = New Font("Arial", 10.0!, FontStyle.Bold)
         ctl.Header.Visible = False
 
@@ -1558,27 +1558,27 @@ Friend Class mgrGXReports
             Dim ctlChart As New C1.Win.C1Chart.C1Chart
             If blnShowFiveYear Then
                 SetupFinancialRatiosBarChart(ctlChart, intCount)
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.FR_title_5, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptFinancialRatiosFiveYearReport, "", "", "")
             Else
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.FR_title, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptFinancialRatiosReport, "", "", "")
             End If
 
             Dim strReportBasis As String
             If blnUseCash Then
-                strReportBasis = utlMsg.GetString(utlMsg.Msgs.EM_CashBasis, "", "", "") & " "
+                strReportBasis = utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodCash, "", "", "") & " "
             Else
-                strReportBasis = utlMsg.GetString(utlMsg.Msgs.EM_AccrualBasis, "", "", "") & " "
+                strReportBasis = utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodAccrual, "", "", "") & " "
             End If
 
             If blnUseBook Then
-                strReportBasis = strReportBasis & utlMsg.GetString(utlMsg.Msgs.FR_BookValue, "", "", "") & " "
+                strReportBasis = strReportBasis & utlMsg.GetString(utlMsgBase.Reports.RptBookValue, "", "", "") & " "
             Else
-                strReportBasis = strReportBasis & utlMsg.GetString(utlMsg.Msgs.FR_FairMarketValue, "", "", "") & " "
+                strReportBasis = strReportBasis & utlMsg.GetString(utlMsgBase.Reports.RptFairMarketValues, "", "", "") & " "
             End If
             If Not blnShowFiveYear Then
                 ' The end date is appended through the default Date-to-String conversion, so its
                 ' format follows the current culture.
-                strReportBasis = strReportBasis & utlMsg.GetString(utlMsg.Msgs.FR_AsAtDate, "", "", "") & " " & dtmEndDate
+                strReportBasis = strReportBasis & utlMsg.GetString(utlMsgBase.Reports.RptAsAt, "", "", "") & " " & dtmEndDate
             End If
 
             If blnShowFiveYear Then
@@ -1796,10 +1796,10 @@ Friend Class mgrGXReports
 
             If blnShowFiveYear Then
                 SetupCostOfProductionBarChart(chtGraph)
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.COP_title_5, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptCostOfProductionFiveYearReport, "", "", "")
             Else
                 SetupCostOfProductionPieChart(chtGraph)
-                mstrCurrentTitle = utlMsg.GetString(utlMsg.Msgs.COP_title, "", "", "")
+                mstrCurrentTitle = utlMsg.GetString(utlMsgBase.Reports.RptCostOfProductionReport, "", "", "")
             End If
 
             rptReport.Title = mstrCurrentTitle
@@ -1832,7 +1832,7 @@ Friend Class mgrGXReports
         ctl.Reset()
         ctl.Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.Solid
         ctl.Style.BackColor = Color.Transparent
-        ctl.Header.Text = utlMsg.GetString(utlMsg.Msgs.COP_title_graphheader, "", "", "")
+        ctl.Header.Text = utlMsg.GetString(utlMsgBase.Reports.COP_title_graphheader, "", "", "")
         ctl.Header.Style.Font = New Font("Arial", 10.0!, FontStyle.Bold)
         ctl.Header.Visible = False
 
@@ -1927,7 +1927,7 @@ Friend Class mgrGXReports
         ctl.Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.Solid
         ctl.Style.BackColor = Color.Transparent
 
-        ctl.Header.Text = utlMsg.GetString(utlMsg.Msgs.COP_title_graphheader, "", "", "")
+        ctl.Header.Text = utlMsg.GetString(utlMsgBase.Reports.COP_title_graphheader, "", "", "")
         ctl.Header.Style.Font = New Font("Arial", 10.0!, FontStyle.Bold)
         ctl.Header.Visible = False
 
@@ -2107,9 +2107,9 @@ Friend Class mgrGXReports
     ''' </summary>
     Public Function GetAccountingMethod(blnIsCash As Boolean) As String
         If blnIsCash Then
-            Return utlMsg.GetString(utlMsg.Msgs.accounting_method_msg_cash, "", "", "")
+            Return utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodCash, "", "", "")
         Else
-            Return utlMsg.GetString(utlMsg.Msgs.accounting_method_msg_accrual, "", "", "")
+            Return utlMsg.GetString(utlMsgBase.Reports.RptAcctMethodAccrual, "", "", "")
         End If
     End Function
 

@@ -793,8 +793,8 @@ Friend Class rptAccountsPayable
     End Sub
 
     Private Sub SetGuiStrings()
-        Me.lblOpen.Text = utlMsg.GetString(GXERes.kOpeningBalance, "", "", "")
-        Me.lblCreditNotes.Text = utlMsg.GetString(GXRes.kCreditNotesPriorYear, "", "", "")
+        Me.lblOpen.Text = utlMsg.GetString(utlMsgBase.rptAccountsPayable.lblOpen, "", "", "")
+        Me.lblCreditNotes.Text = utlMsg.GetString(utlMsgBase.rptAccountsPayable.lblCreditNotes, "", "", "")
 
         ' English keeps the designer captions. Any other language gets the hard-coded French
         ' captions.
@@ -883,7 +883,7 @@ Friend Class rptAccountsPayable
         ' restarts from the supplier's opening balance. DateRange must be set before Run, or
         ' StartDate is read from Nothing.
         mdecRunningBalance = txtOpeningBalance.AsDecimal(0D)
-        lblBalanceAsAt.Text = utlMsg.GetString(GXERes.kBalanceasat, CStr(mobjDateRange.StartDate.ToShortDateString), "", "")
+        lblBalanceAsAt.Text = utlMsg.GetString(utlMsgBase.Reports.BalanceAsAtParam, CStr(mobjDateRange.StartDate.ToShortDateString), "", "")
     End Sub
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
@@ -949,13 +949,13 @@ Friend Class rptAccountsPayable
         ' Links are cleared in the Else branch so a link set on an earlier row is not left on this
         ' one. The link is the drill-down kind, then ";", then the transaction number.
         If txtTransactionNo.Text.Trim.Length > 0 And utlReport.ShowDrillDowns Then
-            txtDate.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtReference.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtDescription.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtCharge.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtCreditNotes.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtPayment.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
-            txtBalance.HyperLink = enmDrillDown.Transaction & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtDate.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtReference.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtDescription.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtCharge.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtCreditNotes.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtPayment.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
+            txtBalance.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & CStr(txtTransactionNo.AsInteger(0))
         Else
             txtDate.HyperLink = String.Empty
             txtReference.HyperLink = String.Empty
@@ -972,31 +972,31 @@ Friend Class rptAccountsPayable
         If txtCardNo.Text IsNot Nothing AndAlso (txtCardNo.Text.Trim.Length > 0 And utlReport.ShowDrillDowns()) Then
             ' Link format is kind;date range XML;card number;show zero balances;show outstanding.
             ' VB string concatenation writes the two flags as True or False.
-            txtFooterCardName.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
-            txtChargeSummary.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
-            txtPaymentSummary.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
-            txtCreditNotesSummary.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
-            txtBalanceSummary.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
-            txtCreditNotesSummary.HyperLink = enmDrillDown.AccountsPayableSummary & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtFooterCardName.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtChargeSummary.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtPaymentSummary.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtCreditNotesSummary.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtBalanceSummary.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
+            txtCreditNotesSummary.HyperLink = glbConstants.genmDrilldownReportType.APDetail & ";" & mobjDateRange.GetXML & ";" & txtCardNo.Text & ";" & mblnShowZeroBalances & ";" & mblnShowOutstanding
         Else
             ' Adjustment lines have no card number. They link to the payables account details, not
             ' to a supplier. If no payables account is configured, the account number part of the
             ' link is empty.
             If mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.AdjustmentsCurrent.ToString() Then
-                txtFooterCardName.HyperLink = enmDrillDown.PayableAccountDetails & ";" & mstrAPAccountNumber & ";" & mobjDateRange.StartDate.ToString & ";" & mobjDateRange.EndDate.ToString
+                txtFooterCardName.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mstrAPAccountNumber & ";" & mobjDateRange.StartDate.ToString & ";" & mobjDateRange.EndDate.ToString
                 txtChargeSummary.HyperLink = String.Empty
                 txtPaymentSummary.HyperLink = String.Empty
                 txtCreditNotesSummary.HyperLink = String.Empty
-                txtBalanceSummary.HyperLink = enmDrillDown.PayableAccountDetails & ";" & mstrAPAccountNumber & ";" & mobjDateRange.StartDate.ToString & ";" & mobjDateRange.EndDate.ToString
+                txtBalanceSummary.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mstrAPAccountNumber & ";" & mobjDateRange.StartDate.ToString & ";" & mobjDateRange.EndDate.ToString
             ElseIf mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.AdjustmentsPast.ToString Then
                 ' Past adjustments link to the payables account as at the day before the fiscal
                 ' year that holds the range end date begins.
                 Dim dteBeforeCurrentFiscalYearStart As Date = mgrGXFiscalYears.GetDayBeforeFiscalYearBegin(mobjDateRange.EndDate)
-                txtFooterCardName.HyperLink = enmDrillDown.LinkPayableAccountPreviousYear & ";" & mstrAPAccountNumber & ";" & dteBeforeCurrentFiscalYearStart.ToString
+                txtFooterCardName.HyperLink = glbConstants.genmDrilldownReportType.GLByDate & ";" & mstrAPAccountNumber & ";" & dteBeforeCurrentFiscalYearStart.ToString
                 txtChargeSummary.HyperLink = String.Empty
                 txtPaymentSummary.HyperLink = String.Empty
                 txtCreditNotesSummary.HyperLink = String.Empty
-                txtBalanceSummary.HyperLink = enmDrillDown.LinkPayableAccountPreviousYear & ";" & mstrAPAccountNumber & ";" & dteBeforeCurrentFiscalYearStart.ToString
+                txtBalanceSummary.HyperLink = glbConstants.genmDrilldownReportType.GLByDate & ";" & mstrAPAccountNumber & ";" & dteBeforeCurrentFiscalYearStart.ToString
             Else
                 txtFooterCardName.HyperLink = String.Empty
                 txtChargeSummary.HyperLink = String.Empty
@@ -1015,7 +1015,7 @@ Friend Class rptAccountsPayable
     ''' </summary>
     Private Sub ReportHeader_Format2(sender As Object, e As EventArgs) Handles ReportHeader.Format
         Dim rptSubReport As New rptCommonHeaderSubReport
-        rptSubReport.ReportName = utlMsg.GetString(GXRes.kAccountsPayable, "", "", "")
+        rptSubReport.ReportName = utlMsg.GetString(utlMsgBase.rptAccountsPayable.Title, "", "", "")
         rptSubReport.PrintWidth = Me.PrintWidth
         rptSubReport.agxDataSource = New clsLinqStringList() {New clsLinqStringList(utlReport.DateRange(mobjDateRange))}
         subHeader.Report = rptSubReport

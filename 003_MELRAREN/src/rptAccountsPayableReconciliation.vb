@@ -129,12 +129,12 @@ Partial Class rptAccountsPayableReconciliation
         If Me.txtTransactionNo.Text.Trim.Length > 0 And utlReport.ShowDrillDowns Then
 
             ' Each link is "<form id>;<audit number>", with 0 used when the number is not numeric.
-            Me.txtDate.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
-            Me.lblOrgDocNo.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtDescription.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtCharge.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtPayment.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtBalance.HyperLink = enmFormQueryStacking.frmGLDebitCredit & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtDate.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.lblOrgDocNo.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtDescription.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtCharge.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtPayment.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtBalance.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
 
         Else
 

@@ -1178,9 +1178,9 @@ Friend Class rptBalance5Year
             ' Only nonzero cells get a link. The current-year cell and the description link to the
             ' balance sheet report type with just the account number.
             If CDec(txtCol5.Value) <> 0 Then
-                lblDescription.HyperLink = CType(clsGXLy.genmReportType.BalanceSheet, String) _
+                lblDescription.HyperLink = CType(glbConstants.genmDrilldownReportType.GL, String) _
                                             & ";" & CType(mtxtAccountNumber.AsInteger(0), String)
-                txtCol5.HyperLink = CType(clsGXLy.genmReportType.BalanceSheet, String) _
+                txtCol5.HyperLink = CType(glbConstants.genmDrilldownReportType.GL, String) _
                                             & ";" & CType(mtxtAccountNumber.AsInteger(0), String)
             Else
                 lblDescription.HyperLink = String.Empty
@@ -1190,7 +1190,7 @@ Friend Class rptBalance5Year
             ' Prior-year cells link to account history. The link adds the current fiscal year end
             ' shifted back one year per column: Col4 is -1 year, down to Col1 at -4 years.
             If CDec(txtCol4.Value) <> 0 Then
-                txtCol4.HyperLink = CType(clsLinqRecords.enmTransactionType.History, String) _
+                txtCol4.HyperLink = CType(glbConstants.genmDrilldownReportType.GLByDate, String) _
                                         & ";" & CType(mtxtAccountNumber.AsInteger(0), String) _
                                         & ";" & mdteCurrentFiscalYearEnd.AddYears(-1).ToString()
             Else
@@ -1198,7 +1198,7 @@ Friend Class rptBalance5Year
             End If
 
             If CDec(txtCol3.Value) <> 0 Then
-                txtCol3.HyperLink = CType(clsLinqRecords.enmTransactionType.History, String) _
+                txtCol3.HyperLink = CType(glbConstants.genmDrilldownReportType.GLByDate, String) _
                                         & ";" & CType(mtxtAccountNumber.AsInteger(0), String) _
                                         & ";" & mdteCurrentFiscalYearEnd.AddYears(-2).ToString()
             Else
@@ -1206,7 +1206,7 @@ Friend Class rptBalance5Year
             End If
 
             If CDec(txtCol2.Value) <> 0 Then
-                txtCol2.HyperLink = CType(clsLinqRecords.enmTransactionType.History, String) _
+                txtCol2.HyperLink = CType(glbConstants.genmDrilldownReportType.GLByDate, String) _
                                         & ";" & CType(mtxtAccountNumber.AsInteger(0), String) _
                                         & ";" & mdteCurrentFiscalYearEnd.AddYears(-3).ToString()
             Else
@@ -1214,7 +1214,7 @@ Friend Class rptBalance5Year
             End If
 
             If CDec(txtCol1.Value) <> 0 Then
-                txtCol1.HyperLink = CType(clsLinqRecords.enmTransactionType.History, String) _
+                txtCol1.HyperLink = CType(glbConstants.genmDrilldownReportType.GLByDate, String) _
                                         & ";" & CType(mtxtAccountNumber.AsInteger(0), String) _
                                         & ";" & mdteCurrentFiscalYearEnd.AddYears(-4).ToString()
             Else

@@ -39,7 +39,7 @@ Partial Friend Class rptIncomeExpense5Year
             If value = String.Empty Then
                 mstrEnterpriseNames = String.Empty
             Else
-                mstrEnterpriseNames = utlMsg.GetString(utlMsg.Index.lbl_AllEnterprise, "", "", "") & value
+                mstrEnterpriseNames = utlMsg.GetString(utlMsgBase.Reports.RptEnterprise, "", "", "") & value
             End If
         End Set
     End Property
@@ -99,9 +99,9 @@ Partial Friend Class rptIncomeExpense5Year
 	Private Sub GroupHeader2_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader2.Format
         If CInt(mtxtAccountCategory.Value) = 4 Then
             ' This replaces the designer's own title expression with a localized string.
-            lblGroupTitle.Text = utlMsg.GetString(utlMsg.Index.lbl_Income, "", "", "")
+            lblGroupTitle.Text = utlMsg.GetString(utlMsgBase.Reports.RptIncomeUpper2, "", "", "")
 		Else
-            lblGroupTitle.Text = utlMsg.GetString(utlMsg.Index.lbl_Expenses, "", "", "")
+            lblGroupTitle.Text = utlMsg.GetString(utlMsgBase.Reports.RptExpenseUpper1, "", "", "")
 		End If
 	End Sub
 
@@ -154,14 +154,14 @@ Partial Friend Class rptIncomeExpense5Year
         ' The sums are reset only at report start, so each footer shows every row of its category
         ' so far. That equals the group total only while each category forms one contiguous group.
         If mintLastCategory = 4 Then
-            lblGroupFooterStr.Text = utlMsg.GetString(utlMsg.Index.lbl_NetIncome, "", "", "")
+            lblGroupFooterStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotalIncome2, "", "", "")
             txtTotal1.Value = mdecSubIncome1
             txtTotal2.Value = mdecSubIncome2
             txtTotal3.Value = mdecSubIncome3
             txtTotal4.Value = mdecSubIncome4
             txtTotal5.Value = mdecSubIncome5
 		Else
-            lblGroupFooterStr.Text = utlMsg.GetString(utlMsg.Index.lbl_NetExpenses, "", "", "")
+            lblGroupFooterStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptTotalExpense, "", "", "")
             txtTotal1.Value = mdecSubExpense1
             txtTotal2.Value = mdecSubExpense2
             txtTotal3.Value = mdecSubExpense3
@@ -190,7 +190,7 @@ Partial Friend Class rptIncomeExpense5Year
 
 		'Need to determine the wording of Depreciation Expense and the values hidden
 		If mdecDepExp <> 0 Then
-            lblDepExpStr.Text = utlMsg.GetString(utlMsg.Index.lbl_LessDepreciationExpense, "", "", "")
+            lblDepExpStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptDepExpNot10_1, "", "", "")
 		Else
             lblDepExpStr.Text = ""
 		End If
@@ -201,7 +201,7 @@ Partial Friend Class rptIncomeExpense5Year
         If mblnIsCashAccounting And mdecDepExp <> 0 Then
             ' The net-after-depreciation line shows only under cash accounting with a non-zero
             ' depreciation; otherwise it is zeroed and hidden.
-            lblNetAfterDepStr.Text = utlMsg.GetString(utlMsg.Index.lbl_NetAfterDepreciationExpense, "", "", "")
+            lblNetAfterDepStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptNetIncDep2, "", "", "")
             txtNetAfterDep5.Value = (mdecSubIncome5 - mdecSubExpense5) - mdecDepExp
         Else
             lblNetAfterDepStr.Text = ""
@@ -213,13 +213,13 @@ Partial Friend Class rptIncomeExpense5Year
         ' The label appears only under cash accounting when any year is non-zero. The five values
         ' are still filled in below either way.
         If mblnIsCashAccounting And (mdecOptInvAdj(0) <> 0 Or mdecOptInvAdj(1) <> 0 Or mdecOptInvAdj(2) <> 0 Or mdecOptInvAdj(3) <> 0 Or mdecOptInvAdj(4) <> 0) Then
-            lblOptInvAdjStr.Text = utlMsg.GetString(utlMsg.Index.lbl_LessOPAdjustment, "", "", "")
+            lblOptInvAdjStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptInvAdjCurrent, "", "", "")
         Else
             lblOptInvAdjStr.Text = ""
         End If
 
         If mblnIsCashAccounting And (mdecMandInvAdj(0) <> 0 Or mdecMandInvAdj(1) <> 0 Or mdecMandInvAdj(2) <> 0 Or mdecMandInvAdj(3) <> 0 Or mdecMandInvAdj(4) <> 0) Then
-            lblMandInvAdjStr.Text = utlMsg.GetString(utlMsg.Index.lbl_LessMandatoryInvestmentAdjustment, "", "", "")
+            lblMandInvAdjStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptMandAdjCurrent, "", "", "")
         Else
             lblMandInvAdjStr.Text = ""
         End If
@@ -425,7 +425,7 @@ Partial Friend Class rptIncomeExpense5Year
 
     Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader.Format
         Dim sr As New rptCommonHeaderSubReport
-        sr.ReportName = utlMsg.GetString(utlMsg.Index.rpt_IncomeExpense5Year, "", "", "")
+        sr.ReportName = utlMsg.GetString(utlMsgBase.rptIncomeExpense5Year.Title, "", "", "")
         sr.PrintWidth = PrintWidth
         ' The common header reads the lines in this order: date, accounting method, enterprise
         ' names.

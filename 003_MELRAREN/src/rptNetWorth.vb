@@ -512,20 +512,20 @@ Friend Class rptNetWorth
                     lngAcctNo -= 100000
                     ' Link text is "command;account;as-at date", and all three cells on the row
                     ' open the same balance.
-                    txtDescription.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                    txtDescription.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                      & lngAcctNo.ToString & ";" & mdteAsAt
-                    txtCol1.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                    txtCol1.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                        & lngAcctNo.ToString & ";" & mdteAsAt
-                    txtCol2.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                    txtCol2.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                        & lngAcctNo.ToString & ";" & mdteAsAt
                 Else
                     'may be a heading
                     If txtAcctNo.Text.Trim.Length > 0 Then
-                        txtDescription.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                        txtDescription.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                            & txtAcctNo.Text & ";" & mdteAsAt
-                        txtCol1.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                        txtCol1.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                            & txtAcctNo.Text & ";" & mdteAsAt
-                        txtCol2.HyperLink = CStr(AEMenu.enuCommand.cmd_ExpndBal) & ";" _
+                        txtCol2.HyperLink = CStr(glbConstants.genmDrilldownReportType.GLByDate) & ";" _
                            & txtAcctNo.Text & ";" & mdteAsAt
                     End If
                 End If

@@ -26,7 +26,7 @@ Partial Class rptQuebecRemittance
 
 	Public WriteOnly Property ReturnNumber() As Integer
 		Set(ByVal value As Integer)
-			mstrReturnNumber = utlMsg.GetString(utlMsg.menmMessages.ReturnNumber_KEY, "", "", "") & " " & value
+			mstrReturnNumber = utlMsg.GetString(utlMsgBase.rptQuebecRemittance.ReturnNumber, "", "", "") & " " & value
 		End Set
 	End Property
 
@@ -171,14 +171,14 @@ Partial Class rptQuebecRemittance
 		Dim mgrXL As New mgrGXRL1()
 		Dim srpt As New rptCommonHeaderSubReport()
 		With srpt
-			.ReportName = utlMsg.GetString(utlMsg.menmMessages.FormTitle_KEY, "", "", "")
+			.ReportName = utlMsg.GetString(utlMsgBase.rptQuebecRemittance.Title, "", "", "")
 			.PrintWidth = Me.PrintWidth
 			' The header subreport shows three lines: the report label, the return number and the
 			' Quebec account.
 			.agxDataSource = New clsLinqStringList() {
 				New clsLinqStringList(mstrReportYear),
 				New clsLinqStringList(mstrReturnNumber),
-				New clsLinqStringList(utlMsg.GetString(utlMsg.menmMessages.RQAccount_KEY, "", "", "") & ": " & mgrGXPayrollSettings.Settings.QuebecAccountNumber)
+				New clsLinqStringList(utlMsg.GetString(utlMsgBase.rptQuebecRemittance.RQAccount, "", "", "") & ": " & mgrGXPayrollSettings.Settings.QuebecAccountNumber)
 				}
 		End With
 		subHeader.Report = srpt

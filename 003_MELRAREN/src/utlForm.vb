@@ -730,7 +730,7 @@ Friend Class utlForm
         Try
           Analyst2012ID = Shell(strPath, AppWinStyle.NormalFocus)
         Catch
-          utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlAnalyst2012NotFound, "", "")
+          utlMsg.ShowErrorMessage(utlMsgBase.AppUtility.ErAnalyst2012NotFound, "", "")
         End Try
       Else
         Try
@@ -739,12 +739,12 @@ Friend Class utlForm
           Try
             Analyst2012ID = Shell(strPath, AppWinStyle.NormalFocus)
           Catch
-            utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlAnalyst2012NotFound, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.AppUtility.ErAnalyst2012NotFound, "", "")
           End Try
         End Try
       End If
     Else
-      utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlAnalyst2012NotFound, "", "")
+      utlMsg.ShowErrorMessage(utlMsgBase.AppUtility.ErAnalyst2012NotFound, "", "")
     End If
   End Sub
 
@@ -802,11 +802,11 @@ Friend Class utlForm
       ' second lookup is made with no topic. The error is shown only if that lookup also returns
       ' nothing.
       If intErr.HasValue Then
-        glbError.SetError(MELRAREN.utlMsg.ErrCode.ctlHelpNotFound, "", "", "")
+        glbError.SetError(utlMsgBase.AppUtility.ErHelpNotFound, "", "", "")
         Call New MivaDex.HelpManager(glbCulture.AppCulture, AddressOf OpenHelpURL2ndAttempt).GetHelpURLDesktop()
       Else
         ' With no error code, the error is shown at once and no retry is made.
-        glbError.SetError(MELRAREN.utlMsg.ErrCode.ctlHelpNotFound, "", "", "")
+        glbError.SetError(utlMsgBase.AppUtility.ErHelpNotFound, "", "", "")
         glbError.ShowError()
       End If
     Else
@@ -939,7 +939,7 @@ Friend Class utlForm
     For j As Integer = 0 To sbadValues.GetUpperBound(0)
       If InStr(sValue, sbadValues(j)) > 0 Then
         If bMsgDisplay Then
-          utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlInvalidCharacters, "", "")
+          utlMsg.ShowErrorMessage(utlMsgBase.Errors.FilenameBadCharacters, "", "")
         End If
         Return False
       End If
@@ -976,7 +976,7 @@ Friend Class utlForm
     Catch
       ' If this fails, then I'm done
       If bMsgDisplay Then
-        utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlInvalidNumber, "", "")
+        utlMsg.ShowErrorMessage(utlMsgBase.Application.NotANumber, "", "")
       End If
       Return False
 
@@ -995,14 +995,14 @@ Friend Class utlForm
       ' Both bounds are inclusive, so dLower and dUpper themselves are valid.
       If (dValue < dLower) Or (dValue > dUpper) Then
         If bMsgDisplay Then
-          utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlInvalidRange, _
+          utlMsg.ShowErrorMessage(utlMsgBase.Application.NumberOutsideLimits, _
           dLower.ToString(), dUpper.ToString())
         End If
         Return False
       End If
     Catch ex As Exception
       If bMsgDisplay Then
-        utlMsg.ShowErrorMessage(MELRAREN.utlMsg.ErrCode.ctlInvalidNumber, "", "")
+        utlMsg.ShowErrorMessage(utlMsgBase.Application.NotANumber, "", "")
       End If
       Return False
     End Try
@@ -1022,7 +1022,7 @@ Friend Class utlForm
     dlgFile.DefaultExt = ".agex"
     dlgFile.InitialDirectory = prxFinance.LastOpenDirectory
     dlgFile.Title = sTitle
-    dlgFile.Filter = MELRAREN.utlMsg.GetString(MELRAREN.utlMsg.icoDialogSave, ".agex", "", "")
+    dlgFile.Filter = MELRAREN.utlMsg.GetString(utlMsgBase.Extensions.AGEXDialogFilter, ".agex", "", "")
     dlgFile.FilterIndex = 1
     dlgFile.AddExtension = True
     dlgFile.RestoreDirectory = True
@@ -1034,7 +1034,7 @@ Friend Class utlForm
     If dlgFile.ShowDialog() = DialogResult.OK Then
       sFile = dlgFile.FileName
       If IO.File.Exists(sFile) Then
-        MELRAREN.utlMsg.ShowMessage(utlMsg.icoFileExists, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+        MELRAREN.utlMsg.ShowMessage(utlMsgBase.AccountantSync.FileExistsCantOverwrite, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
         sFile = String.Empty
         Return False
       End If

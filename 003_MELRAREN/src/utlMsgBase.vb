@@ -130,6 +130,11 @@ Friend Class utlMsgBase
 
     Friend Enum AppUtility
         ErAnalyst2012NotFound = 1118466864
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ErHelpNotFound
     End Enum
 
     ''' <summary>
@@ -1762,6 +1767,30 @@ Friend Class utlMsgBase
         'report selection screen
         RptPurchaseReportShort = 1163964294
         RptSalesReportShort = 629160537
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        PUCI_Quantity
+        PUCE_Quantity
+        PUCN_Quantity
+        ASP_title_summary
+        EM_title_cur_graphheader
+        COP_title_graphheader
+        AssetDescription
+        ReportBank
+        ReportGstAudit
+        ReportTransactionJournalBrief
+        CategoryOnSchedule5
+        CategoryOnSchedule50
+        CategoryOnCorporateSchedule125_1
+        Earnings
+        EndingQuantity
+        EndingFairMarketValue
+        CurrentAssets
+        AssetSales
+        PurchasesAndSales
+        InvoicesPaid
     End Enum
 
     Friend Enum Revenue
@@ -2043,6 +2072,12 @@ Friend Class utlMsgBase
         flxMain = 644579784
 
         ProblemLoadingPictureFile = -624375596
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ReceiptImageDoubleClick
+        ConfirmDelete
     End Enum
 
     Friend Enum frmAssetDepreciation
@@ -3193,6 +3228,11 @@ Friend Class utlMsgBase
 
         None = -1301924761
 
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        RL1NumbersMore
     End Enum
 
     Friend Enum frmEmployeeProfileEdit
@@ -3628,6 +3668,12 @@ Friend Class utlMsgBase
         mnuInInventoryDetail = -990593027
         mnuInInventoryAccounts = 961582864
         btnContextHelpText = -1520226732
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ClientDividingDate
+        AccountantsDividingDate
     End Enum
 
     Friend Enum frmNewDatabase
@@ -4860,6 +4906,11 @@ Friend Class utlMsgBase
     Friend Enum rptAccountsPayable
         Title = 1862987410
         lblOpen = -1777593910
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        lblCreditNotes
     End Enum
 
     Friend Enum rptAccountsPayableAged
@@ -5215,6 +5266,12 @@ Friend Class utlMsgBase
         Title = 975467227
         lblQPP = -764827720
         lblPPIP = -1894554400
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ReturnNumber
+        RQAccount
     End Enum
 
     Friend Enum rptROE

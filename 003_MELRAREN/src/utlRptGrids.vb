@@ -4,7 +4,7 @@ Friend Class utlRptGrids
 
 		Dim frmGrid As New frmReportGrid2
 		Dim strEmployeeInfo As String = String.Empty
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.ReportEarningsAndDeductions)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptEarnDedReport)
 		Dim datTable As New dsReports.dtEarningsDeductionsDataTable
 		Dim datRow As dsReports.dtEarningsDeductionsRow
 		Dim C1Col As DataColumn
@@ -222,11 +222,11 @@ Friend Class utlRptGrids
 		Dim flx As agxXtraGridRptView
 
 		'update title
-		datTable.WCBEligibleWagesColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.WcbEligibleWages, strTitle)
-		datTable.WCBRateColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.WcbRate, strTitle)
-		datTable.WCBAmountColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.WcbAmount, strTitle)
-		datTable.WCBYTDColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.WcbYearToDate, strTitle)
-		datTable.WCBMaxColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.WcbMax, strTitle)
+		datTable.WCBEligibleWagesColumn.Caption = utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBEligiblePay, strTitle)
+		datTable.WCBRateColumn.Caption = utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBRate, strTitle)
+		datTable.WCBAmountColumn.Caption = utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBAmount, strTitle)
+		datTable.WCBYTDColumn.Caption = utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBYTD, strTitle)
+		datTable.WCBMaxColumn.Caption = utlMsg.GetString(utlMsgBase.rptWCBRemit.CaptionWCBMax, strTitle)
 
 		'initialize grid
 		flx = New agxXtraGridRptView(frmGrid.flxReportControl, strReportTitle, datTable)
@@ -280,7 +280,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridChartOfAccounts(lst As List(Of clsLinqChartOfAccounts)) As frmReportGrid2
 		Dim frmGrid As New frmReportGrid2
 		Dim dicEnterprises As New Dictionary(Of String, DataColumn)
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.ReportChartOfAccounts)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptChartAcctReport)
 		Dim datTable As New dsReports.dtChartOfAccountsDataTable
 		Dim datRow As dsReports.dtChartOfAccountsRow
 		Dim C1Col As DataColumn
@@ -374,7 +374,7 @@ Friend Class utlRptGrids
 		dteEnd As Date) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(If(blnPurchases, utlMsgBase.Reports.Purchases, utlMsgBase.Reports.Sales)) + vbNewLine + utlReport.DateRange(dteStart, dteEnd)
+		Dim strReportTitle As String = utlMsg.GetString(If(blnPurchases, utlMsgBase.Reports.RptPurchaseReport, utlMsgBase.Reports.RptSalesReport)) + vbNewLine + utlReport.DateRange(dteStart, dteEnd)
 		Dim datTable As New dsReports.dtPurchasesSalesDataTable(blnPurchases)
 		Dim datRow As dsReports.dtPurchasesSalesRow
 		Dim flx As agxXtraGridRptView
@@ -419,7 +419,7 @@ Friend Class utlRptGrids
 
 		End With
 
-		frmGrid.InitializeForm(utlMsg.GetString(If(blnPurchases, utlMsgBase.Reports.PurchasesByDate, utlMsgBase.Reports.SalesByDate)), flx)
+		frmGrid.InitializeForm(utlMsg.GetString(If(blnPurchases, utlMsgBase.Reports.RptPurchaseReportShort, utlMsgBase.Reports.RptSalesReportShort)), flx)
 
 		Return frmGrid
 
@@ -430,8 +430,8 @@ Friend Class utlRptGrids
 		Dim frmGrid As New frmReportGrid2
 		Dim strReportTitle As String
 		Dim datFY As Date = mgrGXFiscalYears.GetFirstValidFiscalYear.FiscalYearBegin
-		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.ReportLoan) +
-			(" - " + utlMsg.GetString(utlMsgBase.Reports.ukn_Detailed)) +
+		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.RptLoanReport) +
+			(" - " + utlMsg.GetString(utlMsgBase.Reports.RptDetail)) +
 			(vbNewLine + utlReport.DateRange(dteFrom, dteTo)))
 		Dim datTable As New dsReports.dtLoanDataTable
 		Dim datRow As dsReports.dtLoanRow
@@ -448,7 +448,7 @@ Friend Class utlRptGrids
 			.agxSetGroupable(datTable.AccountDescriptionColumn)
 
 			' running balance
-			.agxAddRunningBalance("RunBal", utlMsg.GetString(utlMsgBase.Reports.Total), agxXtraGridRptView.enmStyle.iCurrency, datTable.BalanceColumn)
+			.agxAddRunningBalance("RunBal", utlMsg.GetString(utlMsgBase.Reports.RptTotal), agxXtraGridRptView.enmStyle.iCurrency, datTable.BalanceColumn)
 
 			For Each objLoan As clsLinqLoan In lst
 
@@ -495,8 +495,8 @@ Friend Class utlRptGrids
 
 		Dim frmGrid As New frmReportGrid2
 		Dim strReportTitle As String
-		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.ReportLoan) +
-			(" - " + utlMsg.GetString(utlMsgBase.Reports.ukn_Summary)) +
+		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.RptLoanReport) +
+			(" - " + utlMsg.GetString(utlMsgBase.Reports.RptSummary)) +
 			(vbNewLine + utlReport.DateRange(dteFrom, dteTo)))
 		Dim datTable As New dsReports.dtLoanSummaryDataTable
 		Dim datRow As dsReports.dtLoanSummaryRow
@@ -542,7 +542,7 @@ Friend Class utlRptGrids
 
 		Dim frmGrid As New frmReportGrid2
 		Dim strReportTitle As String
-		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.ReportCashReconciliation) +
+		strReportTitle = (utlMsg.GetString(utlMsgBase.Reports.RptCashRecReport) +
 			   (vbNewLine + (strDateRange + (vbNewLine + strAccountRange))))
 
 		Dim datTable As New dsReports.dtCashReconciliationDataTable
@@ -589,7 +589,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridAdvancedInventory(lstInv As List(Of clsLinqAdvancedInventory)) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strTitle As String = utlMsg.GetString(utlMsgBase.Reports.InventoryDetailReport)
+		Dim strTitle As String = utlMsg.GetString(utlMsgBase.rptInventoryDetailReport.Title)
 		Dim datTable As New dsReports.dtAdvancedInventoryDataTable
 		Dim datRow As dsReports.dtAdvancedInventoryRow
 		Dim flx As agxXtraGridRptView
@@ -673,7 +673,7 @@ Friend Class utlRptGrids
 	   objFilter As clsReportInventoryFilter) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.InventoryReport) + " - " + utlMsg.GetString(utlMsgBase.Reports.ukn_Detailed) + vbNewLine + utlReport.DateRange(dteStart, dteEnd)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptInventoryReport) + " - " + utlMsg.GetString(utlMsgBase.Reports.RptDetail) + vbNewLine + utlReport.DateRange(dteStart, dteEnd)
 		Dim datTable As New dsReports.dtInventoryDataTable
 		Dim datRow As dsReports.dtInventoryRow
 		Dim flx As agxXtraGridRptView
@@ -760,7 +760,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridInventorySummary(lst As List(Of clsLinqInventory), dteEnd As Date) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.InventoryReport) + " - " + utlMsg.GetString(utlMsgBase.Reports.ukn_Summary) + " - " + utlReport.DateAsAt(dteEnd)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptInventoryReport) + " - " + utlMsg.GetString(utlMsgBase.Reports.RptSummary) + " - " + utlReport.DateAsAt(dteEnd)
 		Dim datTable As New dsReports.dtInventorySummaryDataTable
 		Dim datRow As dsReports.dtInventorySummaryRow
 		Dim flx As agxXtraGridRptView
@@ -858,7 +858,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridRetainedEarnings(lst As List(Of clsLinqRetainedEarnings), blnIsNotCorp As Boolean) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RetainedEarnings)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.rptRetainedEarnings.reportName)
 
 		'make new table
 		Dim datTable As New dsReports.dtRetainedEarningsDataTable
@@ -915,7 +915,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridCCASchedule(lstData As List(Of clsLinqCCADepreciation), sRate As String, strFiscalYearID As String, blnIsStandard As Boolean, strTitle As String) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.ReportCcaSchedule) & " - " & strTitle
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptCCASchedReport) & " - " & strTitle
 		Dim datTable As New dsReports.dtCCAScheduleDataTable
 		Dim datRow As dsReports.dtCCAScheduleRow = Nothing
 		Dim objCCADepreciation As clsGXCCADepreciation
@@ -923,7 +923,7 @@ Friend Class utlRptGrids
 
 		'change the col1 caption if need be
 		If blnIsStandard Then
-			datTable.Col1ClassNumberOrAssetDescriptionColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.ClassNumber)
+			datTable.Col1ClassNumberOrAssetDescriptionColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.RptClassNo)
 			datTable.Col1ClassNumberOrAssetDescriptionColumn.SetStyle(agxXtraGridRptView.enmStyle.iDefaultNumericNormalized)
 			datTable.Col1ClassNumberOrAssetDescriptionColumn.DataType = GetType(Decimal)
 		Else
@@ -1028,7 +1028,7 @@ Friend Class utlRptGrids
 		'set up title
 		Select Case intShowAssets
 			Case mgrGXStatic.genmCapitalAssetReportType.All
-				strTitle = utlMsg.GetString(utlMsgBase.Reports.CapitalAssetReportAll)
+				strTitle = utlMsg.GetString(utlMsgBase.Reports.RptCapitalAssets)
 			Case mgrGXStatic.genmCapitalAssetReportType.Current
 				strTitle = utlMsg.GetString(utlMsgBase.Reports.CurrentAssets)
 			Case mgrGXStatic.genmCapitalAssetReportType.Purchases
@@ -1138,7 +1138,7 @@ Friend Class utlRptGrids
 
 		If blnShowLastYear Then dicBalancesCashFlow = mgrGXBalances.GetAccountBalancesCashFlowLastYear(objYear.FiscalYearID)
 
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.Cashflow)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptCashFlow)
 		Dim strGridTitle As String = $"{mgrGXStatic.StText(mgrGXStatic.genmSStatic.CashflowMode, strMode)} { strReportTitle} - { objYear.FiscalYearString}"
 		Dim datTable As New dsReports.dtCashFlowDataTable(blnQuarterly)
 		Dim datRow As dsReports.dtCashFlowRow
@@ -1148,10 +1148,10 @@ Friend Class utlRptGrids
 
 		'Create a column for each month so we can format the grid
 		If blnQuarterly Then
-			Dim strCaptions() As String = {utlMsg.GetString(utlMsgBase.Reports.Jan_Mar),
-				utlMsg.GetString(utlMsgBase.Reports.Apr_Jun),
-				utlMsg.GetString(utlMsgBase.Reports.Jul_Sep),
-				utlMsg.GetString(utlMsgBase.Reports.Oct_Dec) _
+			Dim strCaptions() As String = {utlMsg.GetString(utlMsgBase.Reports.optQ1),
+				utlMsg.GetString(utlMsgBase.Reports.optQ2),
+				utlMsg.GetString(utlMsgBase.Reports.optQ3),
+				utlMsg.GetString(utlMsgBase.Reports.optQ4) _
 				}
 
 			For i = 1 To 4
@@ -1241,7 +1241,7 @@ Friend Class utlRptGrids
 	   blnShowProjected As Boolean) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.Cashflow)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.RptCashFlow)
 		Dim objYear1 As clsGXFiscalYears = mgrGXFiscalYears.GetCurrentFiscalYear
 		Dim objYear2 As clsGXFiscalYears = objYear1
 		Dim strTitle(5) As String
@@ -1320,7 +1320,7 @@ Friend Class utlRptGrids
 			'Add the net change
 			datRow = datTable.Newdt5YearCashFlowRow
 
-			datRow.Section = utlMsg.GetString(utlMsgBase.Reports.Cashflow)
+			datRow.Section = utlMsg.GetString(utlMsgBase.Reports.RptCashFlow)
 			datRow.Year5 = daObject.Year5
 			datRow.Year4 = daObject.Year4
 			datRow.Year3 = daObject.Year3
@@ -1434,7 +1434,7 @@ Friend Class utlRptGrids
 
 
 		If blnHours Then
-			datTable.ROEHoursOrEarningsColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.Hours)
+			datTable.ROEHoursOrEarningsColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.RptHours)
 			datTable.ROEHoursOrEarningsColumn.SetStyle(agxXtraGridRptView.enmStyle.iQuantity)
 		Else
 			datTable.ROEHoursOrEarningsColumn.Caption = utlMsg.GetString(utlMsgBase.Reports.Earnings)
@@ -1484,7 +1484,7 @@ Friend Class utlRptGrids
 	Friend Shared Function FillGridCAISDrillDownInv(lstInv As List(Of clsLinqAdvancedInventory)) As frmReportGrid2
 
 		Dim frmGrid As New frmReportGrid2
-		Dim strTitle As String = utlMsg.GetString(utlMsgBase.Reports.InventoryDetailReport)
+		Dim strTitle As String = utlMsg.GetString(utlMsgBase.rptInventoryDetailReport.Title)
 		Dim datTable As New dsReports.dtCAISDrillDownInvDataTable
 		Dim datRow As dsReports.dtCAISDrillDownInvRow
 		Dim flx As agxXtraGridRptView
@@ -1663,7 +1663,7 @@ Friend Class utlRptGrids
 
 	Friend Shared Function FillGridBudget(lst As List(Of clsLinqBudgetLine), objFY As clsGXFiscalYears) As frmReportGrid2
 
-		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.Reports.Budget)
+		Dim strReportTitle As String = utlMsg.GetString(utlMsgBase.rptBudget.Title)
 		Dim strGridTitle As String = $"{ strReportTitle} - { objFY.FiscalYearString}"
 		Dim datTable As New dsReports.dtBudgetDataTable
 		Dim datRow As dsReports.dtBudgetRow

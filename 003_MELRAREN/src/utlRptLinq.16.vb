@@ -268,7 +268,7 @@ Partial Friend Class utlRptLinq
                     .ClassCode = "T",
                     .TypeCode = "C",
                     .Category = mgrGXStatic.genmAccountCategory.Assets,
-                    .Description = utlMsg.GetString(utlMsgIDs.msgMsgID_Total, "", "", "").ToUpper,
+                    .Description = utlMsg.GetString(utlMsgBase.Reports.RptTotal, "", "", "").ToUpper,
                     .Col1 = 0,
                     .Col2 = decSubTotal})
 

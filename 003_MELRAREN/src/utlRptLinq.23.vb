@@ -22,7 +22,7 @@ Partial Friend Class utlRptLinq
 
 
             ' The totals row is appended last, so it is also moved by the column split.
-            Dim empty = New clsLinqChequeLine With {.DescriptionLeft = utlMsg.GetString(utlMsg.MessageID.InvoicesPaid, "", "", "")}
+            Dim empty = New clsLinqChequeLine With {.DescriptionLeft = utlMsg.GetString(utlMsgBase.Reports.InvoicesPaid, "", "", "")}
             For Each cheque As clsLinqChequeLine In cheques
                 cheque.AmountLeft = GetSubTotalForAmountsAndTaxCode(cheque.AmountLeft, cheque.TaxCodeLeft, cheque.GSTLeft, cheque.PSTLeft)
                 cheque.TotalLeft = cheque.AmountLeft + cheque.GSTLeft + cheque.PSTLeft
