@@ -178,9 +178,9 @@ Friend Class AEPickerLookupAccount
 
     Private Sub RefreshData(ByVal Sender As Object, ByVal Args As ObserverEventArgs) Handles mobjObserver.Refresh
         Try
-            ' The sender carries the message kind, and only Balances triggers a refresh.
+            ' The sender carries the message kind, and only iTransactionRecorded triggers a refresh.
             Select Case CType(Sender, mgrGXObserver.enmObserverMessages)
-                Case mgrGXObserver.enmObserverMessages.Balances
+                Case mgrGXObserver.enmObserverMessages.iTransactionRecorded
                     AEUpdateBalances()
             End Select
         Catch ex As Exception

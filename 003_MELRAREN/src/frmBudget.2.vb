@@ -135,9 +135,9 @@ Partial Friend Class frmBudget
     Private Sub LoadCombos()
         'populate date type
         cboDateType.Properties.DataSource = mgrGXStatic.StIList(mgrGXStatic.genmIStatic.DateType)
-        cboDateType.Properties.ValueMember = clsGXStaticInteger.EnumList.EnumID.ToString
-        cboDateType.Properties.DisplayMember = clsGXStaticInteger.EnumList.EnumDescription.ToString
-        cboDateType.Properties.Columns.Add(New LookUpColumnInfo(clsGXStaticInteger.EnumList.EnumDescription.ToString))
+        cboDateType.Properties.ValueMember = GARDENIA.AEListItemInteger.menmFields.ID.ToString
+        cboDateType.Properties.DisplayMember = GARDENIA.AEListItemInteger.menmFields.Description.ToString
+        cboDateType.Properties.Columns.Add(New LookUpColumnInfo(GARDENIA.AEListItemInteger.menmFields.Description.ToString))
         ' The popup is 20 pixels narrower than the combo it is measured from. A width of 200 gives
         ' a popup of 180.
         cboDateType.Properties.PopupWidth = cboShowColumn.Width - 20
@@ -151,9 +151,9 @@ Partial Friend Class frmBudget
 
         'populate show columntype
         cboShowColumn.Properties.DataSource = mgrGXStatic.StIList(mgrGXStatic.genmIStatic.BudgetShowColumn)
-        cboShowColumn.Properties.ValueMember = clsGXStaticInteger.EnumList.EnumID.ToString
-        cboShowColumn.Properties.DisplayMember = clsGXStaticInteger.EnumList.EnumDescription.ToString
-        cboShowColumn.Properties.Columns.Add(New LookUpColumnInfo(clsGXStaticInteger.EnumList.EnumDescription.ToString))
+        cboShowColumn.Properties.ValueMember = GARDENIA.AEListItemInteger.menmFields.ID.ToString
+        cboShowColumn.Properties.DisplayMember = GARDENIA.AEListItemInteger.menmFields.Description.ToString
+        cboShowColumn.Properties.Columns.Add(New LookUpColumnInfo(GARDENIA.AEListItemInteger.menmFields.Description.ToString))
         cboShowColumn.Properties.PopupWidth = cboShowColumn.Width - 20
         cboShowColumn.Properties.PopupFormMinSize = New System.Drawing.Size(cboShowColumn.Width - 20, 0)
         cboShowColumn.Properties.BestFitMode = BestFitMode.None
@@ -165,9 +165,9 @@ Partial Friend Class frmBudget
 
         'populate account method type
         cboAccountingMethod.Properties.DataSource = mgrGXStatic.StSList(mgrGXStatic.genmSStatic.AccountingMethod)
-        cboAccountingMethod.Properties.ValueMember = clsGXStaticString.EnumList.EnumCode.ToString
-        cboAccountingMethod.Properties.DisplayMember = clsGXStaticString.EnumList.EnumDescription.ToString
-        cboAccountingMethod.Properties.Columns.Add(New LookUpColumnInfo(clsGXStaticString.EnumList.EnumDescription.ToString))
+        cboAccountingMethod.Properties.ValueMember = GARDENIA.AEListItemString.menmFields.ID.ToString
+        cboAccountingMethod.Properties.DisplayMember = GARDENIA.AEListItemString.menmFields.Description.ToString
+        cboAccountingMethod.Properties.Columns.Add(New LookUpColumnInfo(GARDENIA.AEListItemString.menmFields.Description.ToString))
         cboAccountingMethod.Properties.PopupWidth = cboAccountingMethod.Width - 20
         cboAccountingMethod.Properties.PopupFormMinSize = New System.Drawing.Size(cboAccountingMethod.Width - 20, 0)
         cboAccountingMethod.Properties.BestFitMode = BestFitMode.None

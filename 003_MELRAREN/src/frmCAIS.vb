@@ -319,10 +319,10 @@ Friend Class frmCAIS
             'if grouping id is different, create new object
             If objTmp.GroupingId <> strLastGroup Then
                 Select Case objTmp.CommodityType
-                    Case glbConstants.genmCommodityType.CommodityTypeLivestock
+                    Case mgrGXStatic.genmAgriStabilityCommodityType.Livestock
                         objLive = New clsGXAgristabilityReportLive
                         mlstAgristabilityReportLive.Add(objLive)
-                    Case glbConstants.genmCommodityType.CommodityTypeInput
+                    Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
                         objInput = New clsGXAgristabilityReportInput
                         mlstAgristabilityReportInput.Add(objInput)
                     Case Else
@@ -334,9 +334,9 @@ Friend Class frmCAIS
 
 
             Select Case objTmp.CommodityType
-                Case glbConstants.genmCommodityType.CommodityTypeLivestock
+                Case mgrGXStatic.genmAgriStabilityCommodityType.Livestock
                     mgrGXAgriStability.FillReportFromLivestock(objTmp, objLive)
-                Case glbConstants.genmCommodityType.CommodityTypeInput
+                Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
                     mgrGXAgriStability.FillReportFromInput(objTmp, objInput)
                 Case Else
                     mgrGXAgriStability.FillReportFromCrop(objTmp, objCrop, mobjFiscalYear)
@@ -380,8 +380,8 @@ Friend Class frmCAIS
         For Each objData In lstData
             If objData.AgristabilityCommodityID <> strCAISCD Then
                 Select Case objData.CommodityType
-                    Case glbConstants.genmCommodityType.CommodityTypeInput
-                    Case glbConstants.genmCommodityType.CommodityTypeLivestock
+                    Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
+                    Case mgrGXStatic.genmAgriStabilityCommodityType.Livestock
                         objLivestock = New clsGXAgristabilityReportLive
                         lstLive.Add(objLivestock)
                     Case Else
@@ -392,8 +392,8 @@ Friend Class frmCAIS
             End If
 
             Select Case objData.CommodityType
-                Case glbConstants.genmCommodityType.CommodityTypeInput
-                Case glbConstants.genmCommodityType.CommodityTypeLivestock
+                Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
+                Case mgrGXStatic.genmAgriStabilityCommodityType.Livestock
                     mgrGXAgriStability.FillReportFromLivestock(objData, objLivestock)
 
                 Case Else
@@ -416,7 +416,7 @@ Friend Class frmCAIS
             'if account number changes create a new input for the list.
             If objTmp.AccountNumber <> intAcctNo Then
                 Select Case objTmp.CommodityType
-                    Case glbConstants.genmCommodityType.CommodityTypeInput
+                    Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
                         objInput = New clsGXAgristabilityReportInput
                         mlstAgristabilityReportInput.Add(objInput)
 
@@ -425,7 +425,7 @@ Friend Class frmCAIS
                 intAcctNo = objTmp.AccountNumber
             End If
             Select Case objTmp.CommodityType
-                Case glbConstants.genmCommodityType.CommodityTypeInput
+                Case mgrGXStatic.genmAgriStabilityCommodityType.Inputs
                     mgrGXAgriStability.FillReportFromInputPEIInputs(objTmp, objInput)
 
                 Case Else

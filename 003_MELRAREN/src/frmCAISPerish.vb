@@ -74,9 +74,9 @@ Friend Class frmCAISPerish
 
     End Sub
     Private Sub FillFrenchCaptions()
-        lblHeader.Text = utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAuthorization & ":CAIS_CropsDumped_Perish")
-        btnDumped.Text = utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAuthorization & ":CAIS_CropsDumped_Perish")
-        btnRemaining.Text = utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAuthorization & ":CAIS_CropsDumpedRemaining")
+        lblHeader.Text = utlMsg.GetString(utlMsgBase.frmCaisPerish.lblHeader, "", "", "")
+        btnDumped.Text = utlMsg.GetString(utlMsgBase.frmCaisPerish.btnDumped, "", "", "")
+        btnRemaining.Text = utlMsg.GetString(utlMsgBase.frmCaisPerish.btnRemaining, "", "", "")
 
     End Sub
     Private Sub FormatGrid()
@@ -89,15 +89,15 @@ Friend Class frmCAISPerish
         ' Columns 0 and 1 have zero width. They stay hidden but carry the keys used for drilldown
         ' and for writing edits back.
         utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iTransactionDetailID, "", 0, False)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iDescription, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":Description"), 200, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iUnits, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":Units"), 70, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCropYear, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":CropYear"), 60, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iDate, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":SaleDate"), 80, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iPurchaser, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":Purchaser"), 200, False)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iQuantityReadOnly, meCols.iQuantity, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":Quantity"), 100, True)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iHyperlinkCurrency, meCols.iSaleAmount, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":Amount"), 120, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iDescription, utlMsg.GetString(utlMsgBase.frmCaisPerish.iDescription, "", "", ""), 200, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iUnits, utlMsg.GetString(utlMsgBase.frmCaisPerish.iUnits, "", "", ""), 70, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iCropYear, utlMsg.GetString(utlMsgBase.frmCaisPerish.iCropYear, "", "", ""), 60, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iDate, utlMsg.GetString(utlMsgBase.frmCaisPerish.iDate, "", "", ""), 80, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iPurchaser, utlMsg.GetString(utlMsgBase.frmCaisPerish.iPurchaser, "", "", ""), 200, False)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iQuantityReadOnly, meCols.iQuantity, utlMsg.GetString(utlMsgBase.frmCaisPerish.iQuantity, "", "", ""), 100, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iHyperlinkCurrency, meCols.iSaleAmount, utlMsg.GetString(utlMsgBase.frmCaisPerish.iSaleAmount, "", "", ""), 120, True)
         utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iStringReadOnly, meCols.iPaymentReceived, "", 10, False)
-        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iDateReadOnly, meCols.iPaymentDate, utlMsg.GetString(glbConstants.gintMsgLanguage, glbConstants.INTID_CAUTHORIZAION & ":PaymentDate"), 120, True)
+        utlFlex.FlxFmtCol(cflxMain, utlFlex.meStyle.iDateReadOnly, meCols.iPaymentDate, utlMsg.GetString(utlMsgBase.frmCaisPerish.iPaymentDate, "", "", ""), 120, True)
 
     End Sub
     Private Sub cflxMain_BeforeMouseDown(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.BeforeMouseDownEventArgs) Handles cflxMain.BeforeMouseDown

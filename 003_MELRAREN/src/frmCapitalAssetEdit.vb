@@ -176,7 +176,7 @@ Friend Class frmCapitalAssetEdit
 
     Private Sub RefreshAll(ByVal sender As Object, ByVal e As ObserverEventArgs)
         ' The observer passes its message in place of a sender.
-        If CType(sender, mgrGXObserver.enmObserverMessages) = mgrGXObserver.enmObserverMessages.TransactionSaved Then
+        If CType(sender, mgrGXObserver.enmObserverMessages) = mgrGXObserver.enmObserverMessages.iTransactionRecorded Then
             mobjCapitalAsset = mgrGXCapitalAssets.GetByKey(mobjCapitalAsset.CapitalAssetID)
             RefreshForm()
         End If

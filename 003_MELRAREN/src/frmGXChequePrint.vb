@@ -379,7 +379,7 @@ GetOut:
     Private Sub RefreshData(Sender As Object, Args As ObserverEventArgs)
         ' The observer message is carried in Sender, not in Args.
         Select Case CType(Sender, mgrGXObserver.enmObserverMessages)
-            Case mgrGXObserver.enmObserverMessages.RefreshData
+            Case mgrGXObserver.enmObserverMessages.iTransactionRecorded
                 Call ReloadGrid()
         End Select
     End Sub

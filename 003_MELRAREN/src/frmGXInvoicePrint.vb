@@ -513,10 +513,10 @@ Partial Friend Class frmGXInvoicePrint
     End Sub
 
     Public Shadows Sub RefreshData(ByVal Sender As System.Object, ByVal Args As ObserverEventArgs)
-        ' Sender carries the observer message code, not the sending object. Only ReloadCodes
+        ' Sender carries the observer message code, not the sending object. Only iTransactionRecorded
         ' causes a reload.
         Select Case CType(Sender, mgrGXObserver.enmObserverMessages)
-            Case mgrGXObserver.enmObserverMessages.ReloadCodes
+            Case mgrGXObserver.enmObserverMessages.iTransactionRecorded
                 ReloadGrid()
         End Select
     End Sub

@@ -247,8 +247,8 @@ Partial Friend Class frmGXTransactionHistory
         ' to data changes.
         If mblnEditModeNoRefresh Then Exit Sub
         Select Case CType(Sender, mgrGXObserver.enmObserverMessages)
-            Case mgrGXObserver.enmObserverMessages.DataChangeTransactions, _
-                 mgrGXObserver.enmObserverMessages.DataChange
+            Case mgrGXObserver.enmObserverMessages.iTransactionRecorded, _
+                 mgrGXObserver.enmObserverMessages.iTransactionReversed
                 RefreshGrid()
                 ' Reloading the upper bound lets the audit range reach numbers issued by the
                 ' change.

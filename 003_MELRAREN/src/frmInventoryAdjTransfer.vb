@@ -120,13 +120,13 @@ Friend Class frmInventoryAdjTransfer
     Private Function CheckRequired() As Boolean
         If cboDescription.AEValue = String.Empty Then
             cboDescription.Focus()
-            utlMsg.ShowErrorMessage(DescriptionNeeded, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Transactions.ErDcDesc, "", "")
             Return False
         End If
         ' ResetDbNulls runs first, so an empty quantity is rejected here as zero.
         If ctxtInvQty.Value = 0 Then
             ctxtInvQty.Focus()
-            utlMsg.ShowErrorMessage(ZeroUnit, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.Common.ErRequiredField, "", "")
             Return False
         End If
         Return True
@@ -141,15 +141,15 @@ Friend Class frmInventoryAdjTransfer
         ' The grade checks run only on Record, so Recap can preview with an empty or repeated
         ' grade.
         If bizAgristabilityCommodityID1.AEValue = String.Empty Then
-            utlMsg.ShowErrorMessage(GridInventoryTypeNeeded, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.frmInventoryAdjustment.ErGradeRequired, "", "")
             Return False
         End If
         If bizAgristabilityCommodityID2.AEValue = String.Empty Then
-            utlMsg.ShowErrorMessage(GridInventoryTypeNeeded, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.frmInventoryAdjustment.ErGradeRequired, "", "")
             Return False
         End If
         If bizAgristabilityCommodityID1.AEValue = bizAgristabilityCommodityID2.AEValue Then
-            utlMsg.ShowErrorMessage(CannotTransferSameInventoryType, "", "")
+            utlMsg.ShowErrorMessage(utlMsgBase.frmInventoryAdjustment.ErTransferSameGrade, "", "")
             Return False
         End If
         ' The save stops if the user declines any warning.
@@ -176,13 +176,13 @@ Friend Class frmInventoryAdjTransfer
     ''' </summary>
     Private Sub SetErrorFocus()
         Select Case glbError.ErrorField
-            Case AEField.TransactionDate_Field
-                utlMsg.ShowErrorMessage(DateNeeded, "", "")
+            Case clsGXTransactions.menmFields.TransactionDate
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErDateNotInFiscal, "", "")
                 txtTransactionDate.Focus()
-            Case AEField.Description_Field
-                utlMsg.ShowErrorMessage(DescriptionNeeded, "", "")
+            Case clsGXTransactions.menmFields.Description
+                utlMsg.ShowErrorMessage(utlMsgBase.Transactions.ErDcDesc, "", "")
                 cboDescription.Focus()
-            Case AEField.Reference_Field
+            Case clsGXTransactions.menmFields.Reference
                 cboReference.Focus()
         End Select
     End Sub
@@ -269,7 +269,7 @@ Friend Class frmInventoryAdjTransfer
     End Sub
 
     Private Sub FillFrenchCaptions(sender As Object, e As EventArgs) Handles MyBase.Load
-        Label1.Text = utlMsg.GetString(PleaseEnterReference, "", "", "")
+        Label1.Text = utlMsg.GetString(utlMsgBase.frmInventoryAdjustment.lblTransNo, "", "", "")
 
         ' Replaces the designer's English captions. Label1 was already set from the message table
         ' above for both languages.

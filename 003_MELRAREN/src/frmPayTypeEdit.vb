@@ -332,9 +332,9 @@ Partial Friend Class frmPayTypeEdit
             Select Case glbError.ErrorField
                 ' Only name and expense account errors move focus. Any other error field leaves
                 ' focus where it was, and a failed Focus call is ignored.
-                Case empPayTypes.genmFieldEmbedded.intName
+                Case clsGXPayTypes.menmFields.Description
                     ctxtName.Focus()
-                Case empPayTypes.genmFieldEmbedded.intExpenseAccountID
+                Case clsGXPayTypes.menmFields.ExpenseAccountID
                     bizExpenseAccountID.Focus()
             End Select
         Catch

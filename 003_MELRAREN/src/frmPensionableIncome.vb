@@ -183,7 +183,7 @@ Friend Class frmPensionableIncome
         ' list.
         Me.mlstEmployees = mgrGXEmployees.GetListByKeyList(mlstEmployeeIds).OrderBy(Function(emp) emp.LastName).ToList()
 
-        If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+        If mode = genmPensionableIncomeMode.T4 Then
             SetT4Defaults()
         Else
             SetRL1Defaults()
@@ -269,7 +269,7 @@ Friend Class frmPensionableIncome
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub FillGrid()
-        If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+        If mode = genmPensionableIncomeMode.T4 Then
             FillGridT4()
         Else
             FillGridRL1()
@@ -419,7 +419,7 @@ Friend Class frmPensionableIncome
 
             .agxExtendLastCol = True
 
-            If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+            If mode = genmPensionableIncomeMode.T4 Then
                 FormatGridT4()
             Else
                 FormatGridRL1()
@@ -633,7 +633,7 @@ Friend Class frmPensionableIncome
     End Function
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+        If mode = genmPensionableIncomeMode.T4 Then
             SaveT4Adjustments()
         Else
             SaveRL1Adjustments()
@@ -648,7 +648,7 @@ Friend Class frmPensionableIncome
         RemoveHandler flxMain.agxCellChanged, AddressOf flxMain_agxCellChanged
         With flxMain
 
-            If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+            If mode = genmPensionableIncomeMode.T4 Then
                 ' MouseRow 0 is the header row, so clicks on the header's reset column are
                 ' ignored.
                 If .MouseCol = menmT4Cols.intResetLink And .MouseRow > 0 Then
@@ -811,7 +811,7 @@ Friend Class frmPensionableIncome
                 ' event again for the same row.
                 RemoveHandler flxMain.agxCellChanged, AddressOf flxMain_agxCellChanged
 
-                If mode = genmPensionableIncomeMode.Mode_T4_Adjustment Then
+                If mode = genmPensionableIncomeMode.T4 Then
                     ' Typing into a row after a reset cancels the reset, so the typed values are
                     ' saved instead of zeros.
                     flxMain.Item(e.Row, menmT4Cols.intResetFlag) = False

@@ -114,9 +114,9 @@ Friend Class frmTransactionImport
             ' handler is swallowed.
             Dim enmMessage As mgrGXObserver.enmObserverMessages = CInt(Sender)
             Select Case enmMessage
-                Case mgrGXObserver.enmObserverMessages.iTransactionMemorized
+                Case mgrGXObserver.enmObserverMessages.iTransactionRecorded
                     UpdateGrid()
-                    ' This handler acts only on iTransactionMemorized, so broadcasting
+                    ' This handler acts only on iTransactionRecorded, so broadcasting
                     ' iBankStatementRefresh does not re-enter it.
                     mgrGXObserver.BroadCast(mgrGXObserver.enmObserverMessages.iBankStatementRefresh)
             End Select

@@ -186,7 +186,7 @@ Friend Class glbCulture
 
         Catch terException As Exception
 
-            glbError.SetError(terException, utlMsgBase.Alocis.ErrorInvalidLanguage, "", "", "")
+            glbError.SetError(terException, utlMsgBase.Exceptions.Language, "", "", "")
             Return False
 
         End Try
@@ -226,7 +226,7 @@ Friend Class glbCulture
 
         Catch terException As Exception
 
-            glbError.SetError(terException, utlMsgBase.Alocis.ErrorInvalidLanguage, "", "", "")
+            glbError.SetError(terException, utlMsgBase.Exceptions.Language, "", "", "")
             Return False
 
         End Try

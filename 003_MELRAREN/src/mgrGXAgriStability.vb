@@ -1091,22 +1091,22 @@ Friend Class mgrGXAgriStability
 
             Select Case obj.InventoryTransactionType
 
-                Case mgrGXStatic.genmInventoryTransactionType.Opening
+                Case mgrGXStatic.genmInventoryTransactionType.OpeningInventory
                     .Starting += obj.AdjustedQuantity
-                Case mgrGXStatic.genmInventoryTransactionType.Closing
+                Case mgrGXStatic.genmInventoryTransactionType.CropShare
                     .Landlord += obj.AdjustedQuantity * -1
                 Case mgrGXStatic.genmInventoryTransactionType.Production
                     .Produced += obj.AdjustedQuantity
-                Case mgrGXStatic.genmInventoryTransactionType.Purchase
+                Case mgrGXStatic.genmInventoryTransactionType.Purchases
                     .Purchased += obj.AdjustedQuantity
-                ' Livestock rows are counted together with sales.
-                Case mgrGXStatic.genmInventoryTransactionType.Sale, mgrGXStatic.genmInventoryTransactionType.Livestock
+                ' Past-year sales rows are counted together with sales.
+                Case mgrGXStatic.genmInventoryTransactionType.Sales, mgrGXStatic.genmInventoryTransactionType.PastYearSales
                     .Sold += obj.AdjustedQuantity * -1
                 Case mgrGXStatic.genmInventoryTransactionType.Feed
                     .Feed += obj.AdjustedQuantity * -1
-                Case mgrGXStatic.genmInventoryTransactionType.Seeded
+                Case mgrGXStatic.genmInventoryTransactionType.Seed
                     .Seed += obj.AdjustedQuantity * -1
-                Case mgrGXStatic.genmInventoryTransactionType.Unharvested
+                Case mgrGXStatic.genmInventoryTransactionType.Dumped
                     .Dumped += obj.AdjustedQuantity * -1
             End Select
 
@@ -1206,15 +1206,15 @@ Friend Class mgrGXAgriStability
             End If
 
             Select Case objRaw.InventoryTransactionType
-                Case mgrGXStatic.genmInventoryTransactionType.Opening
+                Case mgrGXStatic.genmInventoryTransactionType.OpeningInventory
                     .StartingHead += objRaw.AdjustedQuantity
-                Case mgrGXStatic.genmInventoryTransactionType.Birth
+                Case mgrGXStatic.genmInventoryTransactionType.Births
                     .Births += objRaw.AdjustedQuantity
-                Case mgrGXStatic.genmInventoryTransactionType.Purchase
+                Case mgrGXStatic.genmInventoryTransactionType.Purchases
                     .PurchasesHead += objRaw.AdjustedQuantity
-                Case mgrGXStatic.genmInventoryTransactionType.Sale
+                Case mgrGXStatic.genmInventoryTransactionType.Sales
                     .SalesHead += objRaw.AdjustedQuantity * -1
-                Case mgrGXStatic.genmInventoryTransactionType.Death
+                Case mgrGXStatic.genmInventoryTransactionType.Deaths
                     .Deaths += objRaw.AdjustedQuantity * -1
                 Case mgrGXStatic.genmInventoryTransactionType.TransferIn
                     .TransfersIn += objRaw.AdjustedQuantity
@@ -1288,18 +1288,18 @@ Friend Class mgrGXAgriStability
 
             Select Case obj.InventoryTransactionType
 
-                Case mgrGXStatic.genmInventoryTransactionType.Opening
+                Case mgrGXStatic.genmInventoryTransactionType.OpeningInventory
                     .Starting += obj.AdjustedQuantity
                     .StartingAmount += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.AccrualChange
+                Case mgrGXStatic.genmInventoryTransactionType.ValueChange
                     .ValueChange += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.Purchase
+                Case mgrGXStatic.genmInventoryTransactionType.Purchases
                     .Purchases += obj.AdjustedQuantity
                     .PurchasesAmount += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.Sale
+                Case mgrGXStatic.genmInventoryTransactionType.Sales
                     .Sales += obj.AdjustedQuantity * -1
                     .SalesAmount += obj.AdjustedAmount * -1
-                Case mgrGXStatic.genmInventoryTransactionType.Used
+                Case mgrGXStatic.genmInventoryTransactionType.InputUse
                     .Used += obj.AdjustedQuantity * -1
                     .UsedAmount += obj.AdjustedAmount * -1
 
@@ -1324,18 +1324,18 @@ Friend Class mgrGXAgriStability
 
             Select Case obj.InventoryTransactionType
 
-                Case mgrGXStatic.genmInventoryTransactionType.Opening
+                Case mgrGXStatic.genmInventoryTransactionType.OpeningInventory
                     .Starting += obj.AdjustedQuantity
                     .StartingAmount += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.AccrualChange
+                Case mgrGXStatic.genmInventoryTransactionType.ValueChange
                     .ValueChange += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.Purchase
+                Case mgrGXStatic.genmInventoryTransactionType.Purchases
                     .Purchases += obj.AdjustedQuantity
                     .PurchasesAmount += obj.AdjustedAmount
-                Case mgrGXStatic.genmInventoryTransactionType.Sale
+                Case mgrGXStatic.genmInventoryTransactionType.Sales
                     .Sales += obj.AdjustedQuantity * -1
                     .SalesAmount += obj.AdjustedAmount * -1
-                Case mgrGXStatic.genmInventoryTransactionType.Used
+                Case mgrGXStatic.genmInventoryTransactionType.InputUse
                     .Used += obj.AdjustedQuantity * -1
                     .UsedAmount += obj.AdjustedAmount * -1
 

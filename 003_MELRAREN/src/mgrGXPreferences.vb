@@ -56,7 +56,7 @@ Friend Class mgrGXPreferences
         objFiscal = mgrGXBusinessInformation.Settings.GetCurrentFiscalYear
         Dim dtResult As Date = glbConstants.cndtEmptyDate
 
-        If (Settings.DefaultDate = enumGXPrefDefaultDateType.lastEntered) And strSource <> "PS" Then
+        If (Settings.DefaultDate = mgrGXStatic.genmDefaultDate.UseLastEnteredDate) And strSource <> "PS" Then
             dtResult = prvGXTransactions.GetLastEnteredDate
         End If
 

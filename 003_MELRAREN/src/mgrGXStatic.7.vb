@@ -848,6 +848,7 @@ Partial Friend Class mgrGXStatic
         Inactive = 2
     End Enum
     Friend Enum genmAgriStabilityCommodityType
+        None = 0
         Crops = 1
         Inputs = 2
         Livestock = 3

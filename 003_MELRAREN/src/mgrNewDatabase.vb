@@ -824,8 +824,8 @@ REDONEXT:
         objPayrollSettings.CRARemittanceContactID = mobjCRARemittanceContact.ContactID
         objPayrollSettings.QuebecRemittanceContactID = mobjQuebecRemittanceContact.ContactID
         objPayrollSettings.WCBRemittanceContactID = mobjWCBRemittanceContact.ContactID
-        objPayrollSettings.RemittanceFrequency = EnumGXRemittanceFrequencies.Monthly
-        objPayrollSettings.WCBRemittanceFrequency = EnumGXRemittanceFrequencies.Monthly
+        objPayrollSettings.RemittanceFrequency = mgrGXStatic.genmRemittanceCRA.Monthly
+        objPayrollSettings.WCBRemittanceFrequency = mgrGXStatic.genmRemittanceWCB.Monthly
         objPayrollSettings.PreferredPayCycle = "12"
         objPayrollSettings.ShowEmployeeNumberOnCheque = False
         objPayrollSettings.ShowPayPeriodOnCheque = True

@@ -329,21 +329,21 @@ Partial Friend Class rptIncomeExpenseEnterprise
                 ' Link format is "type;account;min date;max date". The dates use the default
                 ' DateTime.ToString format of the current culture, so whatever parses the link
                 ' must read that same format.
-                Me.txtDescription.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol1.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol2.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol3.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol4.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol5.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtAcctBal.HyperLink = enmAccountType.Cash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtDescription.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol1.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol2.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol3.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol4.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol5.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtAcctBal.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDateCash & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
             Else
-                Me.txtDescription.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol1.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol2.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol3.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol4.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtCol5.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
-                Me.txtAcctBal.HyperLink = enmAccountType.Accrual & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtDescription.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol1.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol2.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol3.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol4.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtCol5.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
+                Me.txtAcctBal.HyperLink = glbConstants.genmDrilldownReportType.GLByMinMaxDate & ";" & mtxtAccountNo.Text & ";" & mdtmMinDate.ToString & ";" & mdtmMaxDate.ToString
             End If
 
         Else

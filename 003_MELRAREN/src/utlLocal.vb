@@ -336,7 +336,7 @@ Friend Class utlLocal
         Dim objPrinterListItems As New Generic.List(Of GARDENIA.AEListItemString)
 
         'add the <none> option
-        objPrinterListItems.Add(New GARDENIA.AEListItemString("", utlMsg.GetString(utlMsg.enmStrEditSelectPrinter, "", "", "")))
+        objPrinterListItems.Add(New GARDENIA.AEListItemString("", utlMsg.GetString(utlMsgBase.Common.WindowsDefaultPrinter, "", "", "")))
 
         For Each strPrinter As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
 

@@ -3444,6 +3444,12 @@ Friend Class utlMsgBase
 
         lblTransNo = 1044225367
 
+        ''' <summary>
+        ''' Texts with no key of their own in the message table; each takes the value after the
+        ''' member before it.
+        ''' </summary>
+        ErGradeRequired
+        ErTransferSameGrade
     End Enum
 
     Friend Enum frmInventoryDetailEdit
