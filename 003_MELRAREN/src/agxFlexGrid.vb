@@ -1004,7 +1004,7 @@ Friend Class agxFlexGrid
     End Function
 
     Public Function agxAddCol(ByVal intStyle As meStyle, ByVal strCaption As String, _
-                              ByVal intWidth As Integer, ByVal blnVisible As Boolean) As Column
+                              ByVal intWidth As Integer, Optional ByVal blnVisible As Boolean = True) As Column
 
         Dim objColumn As Column = Me.Cols.Add
 

@@ -932,7 +932,7 @@ Partial Friend Class agxXtraGridRptView
     Public Sub agxExport()
         ' Export uses the same fixed header heights as printing.
         BeforePrint()
-        OpenInExcel(Me)
+        Me.OpenInExcel()
         AfterPrint()
     End Sub
 

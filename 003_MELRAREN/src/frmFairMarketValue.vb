@@ -316,9 +316,9 @@ Friend Class frmFairMarketValue
                 End Select
             Case mgrGXStatic.genmFairMarketValueView.Monthly
                 If blnShort Then
-                    Return mgrGXStatic.StText(mgrGXStatic.genmSStatic.MonthShort, intMonth)
+                    Return mgrGXStatic.StText(mgrGXStatic.genmSStatic.MonthShort, CStr(intMonth))
                 Else
-                    Return mgrGXStatic.StText(mgrGXStatic.genmSStatic.Month, intMonth)
+                    Return mgrGXStatic.StText(mgrGXStatic.genmSStatic.Month, CStr(intMonth))
                 End If
 
         End Select

@@ -61,21 +61,19 @@ Friend Class rptAccountReference
     End Sub
 
     Private Sub SetDataFields()
-        With utlReport
-            .SetField(txtCol1, clsLinqAccountReference.enmCols.Col1, "")
-            .SetField(txtCol2, clsLinqAccountReference.enmCols.Col2, "")
-            .SetField(txtCol1Detail, clsLinqAccountReference.enmCols.Col1, "")
-            .SetField(txtCol2Detail, clsLinqAccountReference.enmCols.Col2, "")
-            .SetFieldAccountNumber(txtCol3, clsLinqAccountReference.enmCols.AccountNumber)
-            .SetField(txtCol4, clsLinqAccountReference.enmCols.AccountDescription, "")
+            utlReport.SetField(txtCol1, clsLinqAccountReference.enmCols.Col1, "")
+            utlReport.SetField(txtCol2, clsLinqAccountReference.enmCols.Col2, "")
+            utlReport.SetField(txtCol1Detail, clsLinqAccountReference.enmCols.Col1, "")
+            utlReport.SetField(txtCol2Detail, clsLinqAccountReference.enmCols.Col2, "")
+            utlReport.SetFieldAccountNumber(txtCol3, clsLinqAccountReference.enmCols.AccountNumber)
+            utlReport.SetField(txtCol4, clsLinqAccountReference.enmCols.AccountDescription, "")
 
-            .SetGroupHeader(Me.GroupHeader1, clsLinqAccountReference.enmCols.AccountSection)
+            utlReport.SetGroupHeader(Me.GroupHeader1, clsLinqAccountReference.enmCols.AccountSection)
             ' Groups break on section first and then on Col1. The data source must be sorted in
             ' that order, or a section or Col1 group splits and prints its headings again.
-            .SetGroupHeader(Me.GroupHeader2, clsLinqAccountReference.enmCols.Col1)
+            utlReport.SetGroupHeader(Me.GroupHeader2, clsLinqAccountReference.enmCols.Col1)
 
-            mtxtGroupSection = .CreateHiddenField(GroupHeader1, clsLinqAccountReference.enmCols.AccountSection, "")
-        End With
+            mtxtGroupSection = utlReport.CreateHiddenField(GroupHeader1, clsLinqAccountReference.enmCols.AccountSection, "")
     End Sub
 
 

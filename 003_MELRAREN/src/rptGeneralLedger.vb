@@ -64,8 +64,7 @@ Partial Class rptGeneralLedger
     ''' Only non-English languages change the labels. The English text comes from the designer.
     ''' </summary>
     Private Sub SetGuiStrings()
-        With prxLanguage
-            If Not .IsEnglish() Then
+            If Not prxLanguage.IsEnglish() Then
                 lblDocNo.Text = "Référence"
                 lblDate.Text = "Date"
                 lblDescription.Text = "Description"
@@ -75,7 +74,6 @@ Partial Class rptGeneralLedger
                 lblAccountTotal.Text = "Total du compte : "
                 Label2.Text = "Solde"
             End If
-        End With
     End Sub
 
     Private Sub SetDataFields()
@@ -288,12 +286,12 @@ Partial Class rptGeneralLedger
         ' other cells open its detail by number.
         If lngTrans.HasValue AndAlso lngTrans.Value > 0 Then
             txtAuditNo.SetDrillDown(glbConstants.genmDrilldownReportType.TransEdit, True, mtxtTransactionID.AsString)
-            txtReference.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
-            txtDate.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
-            txtJournalDescription.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
-            txtQuantity.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
-            txtDebit.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
-            txtCredit.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value)
+            txtReference.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
+            txtDate.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
+            txtJournalDescription.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
+            txtQuantity.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
+            txtDebit.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
+            txtCredit.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, lngTrans.Value.ToString)
         End If
     End Sub
 

@@ -561,12 +561,12 @@ Class rptInventoryDetailReport
             ' other cells link to the transaction detail by audit number. mtxtTransactionId is set
             ' only in SetDataFields, so ReportStart must run before any detail prints.
             txtAuditNo.SetDrillDown(glbConstants.genmDrilldownReportType.TransEdit, True, mtxtTransactionId.AsString)
-            txtTransDate.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
-            txtDescription.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
-            txtChgQty.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
-            txtChgBal.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
-            txtEndQty.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
-            txtEndBal.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value)
+            txtTransDate.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
+            txtDescription.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
+            txtChgQty.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
+            txtChgBal.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
+            txtEndQty.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
+            txtEndBal.SetDrillDown(glbConstants.genmDrilldownReportType.TransDetail, intAuditNumber.Value.ToString)
         End If
     End Sub
 

@@ -39,7 +39,7 @@ Friend Class rptInvoice03
     End Sub
 
     Private Sub SetPages()
-        infPageNumber.FormatString = utlMsg.GetString(nID:=-1803261056)
+        infPageNumber.FormatString = utlMsg.GetString(-1803261056)
     End Sub
 
     Private Sub MapToReport()
