@@ -38,7 +38,7 @@ Friend Class mgrGXSyncUtils
 		Try
 
 			If Not File.Exists(strDataFileName) Then
-				glbError.SetError(Resources.ERROR_DataFileNotFound, ".agacc", "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.ErFileNotFound, ".agacc", "", "")
 				Return False
 			End If
 
@@ -58,7 +58,7 @@ Friend Class mgrGXSyncUtils
 
 			' An existing export file is never overwritten. The call fails instead.
 			If File.Exists(strExportFilename) Then
-				glbError.SetError(Resources.ERROR_DataFileExists, strExportFilename, "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.FileExistsCantOverwrite, strExportFilename, "", "")
 				Return False
 			End If
 
@@ -69,7 +69,7 @@ Friend Class mgrGXSyncUtils
 			objZipFile.Close()
 
 		Catch ex As Exception
-			glbError.SetError(Resources.ERROR_AccessError, "", "", "")
+			glbError.SetError(utlMsgBase.AccountantSync.ErDataFileExceptionExportClient, "", "", "")
 			Return False
 		Finally
 			If blnReopen Then
@@ -85,12 +85,12 @@ Friend Class mgrGXSyncUtils
 
 		Try
 			If Not File.Exists(strZipFileName) Then
-				glbError.SetError(Resources.ERROR_DataFileNotFound, ".agacctransfer", "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.ErFileNotFound, ".agacctransfer", "", "")
 				Return False
 			End If
 
 			If Not C1ZipFile.IsZipFile(strZipFileName) Then
-				glbError.SetError(Resources.ERROR_FileUnrecognized, ".agextransfer", "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.ErInvalidZip, ".agextransfer", "", "")
 				Return False
 			End If
 
@@ -99,7 +99,7 @@ Friend Class mgrGXSyncUtils
 			' Only the first entry is used. Its name must end in ".agacc", and the match is
 			' case-sensitive.
 			If objZipFile.Entries.Count = 0 OrElse Not objZipFile.Entries(0).FileName.EndsWith(".agacc") Then
-				glbError.SetError(Resources.ERROR_FileUnrecognized, ".agacctransfer", "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.ErInvalidZip, ".agacctransfer", "", "")
 				Return False
 			End If
 
@@ -107,14 +107,14 @@ Friend Class mgrGXSyncUtils
 
 			' Importing never replaces an existing data file.
 			If File.Exists(strExtractedFileName) Then
-				glbError.SetError(Resources.ERROR_DataFileExists, strExtractedFileName, "", "")
+				glbError.SetError(utlMsgBase.AccountantSync.FileExistsCantOverwrite, strExtractedFileName, "", "")
 				Return False
 			End If
 
 			objZipFile.Entries.Extract(0, strExtractedFileName)
 
 		Catch ex As Exception
-			glbError.SetError(Resources.ERROR_ImportAccessError, "", "", "")
+			glbError.SetError(utlMsgBase.AccountantSync.ErDataFileException, "", "", "")
 			Return False
 		End Try
 
@@ -139,7 +139,7 @@ Friend Class mgrGXSyncUtils
 		' A divider date on the latest fiscal year end is rejected, even though the fiscal year
 		' check above accepted it.
 		If dtmDividerDate = objLatestFiscalYear.FiscalYearEnd Then
-			glbError.SetError(Resources.ERROR_DividerDateCloseOfBusinessNotValid, "", "", "")
+			glbError.SetError(utlMsgBase.FiscalYears.DividerDateLastFiscalYearEndDate, "", "", "")
 			Return False
 		End If
 
