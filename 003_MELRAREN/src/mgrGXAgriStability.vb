@@ -801,7 +801,7 @@ Friend Class mgrGXAgriStability
                 'from LoadListAgristability I used commodties.CommodityType so 1=livestock, 2=grain/purchased feed, 3=Cull Livestock and 4=perishable for both active and inactive accounts
                 'Also from LoadListAgristability virtual cheques have the bank as the from account.  For a bank account commodities.CommodityType =1 for livestock
                 'By using this we should only get real virtual cheques and deposits not just the deposit to bank.  Therefore why we only get the virtual KR and KC
-                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.GrainPurchasedFeed Then
+                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Inputs Then
                     'its a grain using uniform add it
                     lstData.Add(row)
                 End If
@@ -834,7 +834,7 @@ Friend Class mgrGXAgriStability
                 'from LoadListAgristability I used commodties.CommodityType so 1=livestock, 2=grain/purchased feed, 3=Cull Livestock and 4=perishable for both active and inactive accounts
                 'Also from LoadListAgristability virtual cheques have the bank as the from account.  For a bank account commodities.CommodityType =1 for livestock
                 'By using this we should only get real virtual cheques and deposits not just the deposit to bank.  Therefore why we only get the virtual KR and KC
-                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.GrainPurchasedFeed Then
+                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Inputs Then
                     'its a grain using uniform add it
                     lstData.Add(row)
                 End If
@@ -867,7 +867,7 @@ Friend Class mgrGXAgriStability
                 'from LoadListAgristability I used commodties.CommodityType so 1=livestock, 2=grain/purchased feed, 3=Cull Livestock and 4=perishable for both active and inactive accounts
                 'Also from LoadListAgristability virtual cheques have the bank as the from account.  For a bank account commodities.CommodityType =1 for livestock
                 'By using this we should only get real virtual cheques and deposits not just the deposit to bank.  Therefore why we only get the virtual KR and KC
-                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.GrainPurchasedFeed Then
+                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Inputs Then
                     'its a grain using uniform add it
                     lst.Add(row)
                 End If
@@ -898,7 +898,7 @@ Friend Class mgrGXAgriStability
                 'from LoadListAgristability I used commodties.CommodityType so 1=livestock, 2=grain/purchased feed, 3=Cull Livestock and 4=perishable for both active and inactive accounts
                 'Also from LoadListAgristability virtual cheques have the bank as the from account.  For a bank account commodities.CommodityType =1 for livestock
                 'By using this we should only get real virtual cheques and deposits not just the deposit to bank.  Therefore why we only get the virtual KR and KC
-                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.GrainPurchasedFeed Then
+                If row.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Inputs Then
                     'its a grain using uniform add it
                     lst.Add(row)
                 End If
