@@ -54,7 +54,7 @@ Friend Class frmChartOfAccountsRptDlg
             glbError.SetError(-9501905, "", "", "")
             Return False
         End If
-        Dim agdChartOfAccounts As C1.Win.C1FlexGrid.C1FlexGrid = utlRptGrids.FillGridChartOfAccounts(objChartOfAccounts)
+        Dim agdChartOfAccounts As frmReportGrid2 = utlRptGrids.FillGridChartOfAccounts(objChartOfAccounts)
         mfrmReportViewer.SetGridReport(agdChartOfAccounts)
         ' Success depends on the viewer actually holding content, not just on the grid being
         ' built.

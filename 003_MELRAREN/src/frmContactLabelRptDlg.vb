@@ -67,7 +67,7 @@ Friend Class frmContactLabelRptDlg
 #Region "   Private Methods"
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        flxCards.agxTurnOnHighlighting(btnAll)
+        flxCards.agxTurnOnHighlighting(btnAll, menmCols.intSelected)
     End Sub
 
     Private Sub SetGUIStrings()

@@ -56,7 +56,7 @@ Partial Class frmEmployeeListingRptDlg
     End Function
 
     Private Sub Form_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Call flxMain.agxTurnOnHighlighting(btnSelectAll)
+        Call flxMain.agxTurnOnHighlighting(btnSelectAll, menmCols.intSelected)
     End Sub
 
     Private Sub SetGUIStrings()

@@ -84,7 +84,7 @@ Partial Friend Class rptChequeQuicken11
     Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader.Format
 
         Dim objBusinessInfo As clsGXBusinessInformation = mgrGXBusinessInformation.Settings()
-        Dim objPayrollPreference As clsGXPayrollSettings = mgrGXPreferences.Settings()
+        Dim objPayrollPreference As clsGXPayrollSettings = mgrGXPayrollSettings.Settings()
         Dim strDateFormat As String
         Dim strDate As String
 
@@ -193,7 +193,7 @@ Partial Friend Class rptChequeQuicken11
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
 
         Dim objBusinessInfo As clsGXBusinessInformation = mgrGXBusinessInformation.Settings()
-        Dim objPayrollPreference As clsGXPayrollSettings = mgrGXPreferences.Settings()
+        Dim objPayrollPreference As clsGXPayrollSettings = mgrGXPayrollSettings.Settings()
         Dim strBusinessName As String
         Dim strPayee As String
         Dim strDate As String

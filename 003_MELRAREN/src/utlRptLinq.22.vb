@@ -206,7 +206,7 @@ Partial Friend Class utlRptLinq
             d2.Description = strDescr2
             lstDetails.Insert(lstDetails.IndexOf(d) + 1, d2)
 
-            Dim clsBals As clsGXPayrollYTDItems = dicEmpBals(d.DeductionId)
+            Dim clsBals As clsGXPayrollYTDItems = dicEmpBals.Details(d.DeductionId)
             Dim clsBals2 As clsGXPayrollYTDItems = clsBals.Clone
             dicEmpBals.Details.Add(strNewDnid, clsBals2)
             ' The cap comes after the clone and before the subtraction. If both start at 4000 with
