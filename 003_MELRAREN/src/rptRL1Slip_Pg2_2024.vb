@@ -882,7 +882,7 @@ Friend Class rptRL1Slip_Pg2_2024
 
         ' This must be set before Detail_Format runs for the same record, because that handler
         ' reads mobjRL1 and not the event arguments.
-        mobjRL1 = CurrentSlip(Me)
+        mobjRL1 = Me.CurrentSlip()
 
         ' The page has four code and amount pairs, so at most four other-income entries can print
         ' here.
