@@ -200,6 +200,17 @@ Friend Class agxFlexGrid
         End Get
     End Property
 
+    ''' <summary>
+    ''' The values of one column over the data rows (agxFirstRow to agxLastRow), in row order.
+    ''' </summary>
+    Public Function ToList(Of T)(ByVal intCol As Integer) As List(Of T)
+        Dim lst As New List(Of T)
+        For intRow As Integer = agxFirstRow To agxLastRow
+            lst.Add(CType(Me.Item(intRow, intCol), T))
+        Next
+        Return lst
+    End Function
+
     Public ReadOnly Property agxRowCount As Integer
         Get
             Return Me.Rows.Count - Me.Rows.Fixed

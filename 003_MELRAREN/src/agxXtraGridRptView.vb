@@ -552,8 +552,8 @@ Partial Friend Class agxXtraGridRptView
     <Browsable(False)>
     Public ReadOnly Property agxGroupableColumns As IList(Of ReportColumn)
         Get
-            Return (From X As ReportColumn In Me.Columns
-                    Where X.GroupSequence IsNot Nothing).ToList(Of ReportColumn)
+            Return (From X As ReportColumn In Me.Columns.Cast(Of ReportColumn)()
+                    Where X.GroupSequence IsNot Nothing).ToList
         End Get
     End Property
 

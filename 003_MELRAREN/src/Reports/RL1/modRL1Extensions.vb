@@ -109,7 +109,7 @@ Module modRL1Extensions
     Public Sub RightAlignSubMoney(section As Section)
         ' Only sub-reports already holding a money report are adjusted; ToList takes them all
         ' before any width changes.
-        Dim aryControls = (From sr In section.Controls.OfType(Of SubReport)() Select SubReport = sr, Report = TryCast(sr.Report, rptRL1Summary_SubMoney) Where Report IsNot Nothing).ToList
+        Dim aryControls = (From sr In section.Controls.OfType(Of SubReport)() Select Report = sr, SubReport = TryCast(sr.Report, rptRL1Summary_SubMoney) Where SubReport IsNot Nothing).ToList
         For Each objControl In aryControls
             ' The right edge stays fixed while the width changes: Left 1 and Width 2 with
             ' TotalWidth 1.5 give Left 1.5.
