@@ -72,7 +72,7 @@ Friend Class frmInventoryAdjTransfer
             lblInvDetail2.Visible = False
             bizAgristabilityCommodityID2.Visible = False
         End If
-        If mobjAccount.AgriStabilityCommodityType = AgristabilityCommodityType.Nursery Then
+        If mobjAccount.AgriStabilityCommodityType = genmAgriStabilityCommodityType.Livestock Then
             lblInventoryType.Visible = False
             cboInventoryType.Visible = False
             ' Shifts the remaining rows up by 24 pixels into the space left by the hidden
@@ -101,9 +101,9 @@ Friend Class frmInventoryAdjTransfer
     End Sub
 
     Private Sub LoadCombos()
-        ' The type list is loaded only for detailed, non-nursery accounts. For nursery accounts
+        ' The type list is loaded only for detailed, non-livestock accounts. For livestock accounts
         ' the type is fixed in MapToObjectsAndConvert.
-        If mblnUseDetail And mobjAccount.AgriStabilityCommodityType <> AgristabilityCommodityType.Nursery Then
+        If mblnUseDetail And mobjAccount.AgriStabilityCommodityType <> genmAgriStabilityCommodityType.Livestock Then
             cboInventoryType.AESetup(mgrGXStatic.StListInventoryTransactionType(mobjAccount.AgriStabilityCommodityType, "Q"), True)
         End If
         bizAgristabilityCommodityID1.AESetup(mobjAccount.AgriStabilityCommodityType, False)
@@ -216,8 +216,8 @@ Friend Class frmInventoryAdjTransfer
         objDetail1Parm.Quantity = ctxtInvQty.Value
         objDetail1Parm.Total = 0.01D
         objDetail1Parm.TransactionDetailType = "V"
-        ' The nursery pair uses fixed types, "T" on the from line and "N" on the to line.
-        If mobjAccount.AgriStabilityCommodityType = AgristabilityCommodityType.Nursery Then
+        ' The livestock pair uses fixed types, "T" on the from line and "N" on the to line.
+        If mobjAccount.AgriStabilityCommodityType = genmAgriStabilityCommodityType.Livestock Then
             objDetail1Parm.InventoryTransactionType = "T"
         Else
             objDetail1Parm.InventoryTransactionType = cboInventoryType.AEValue
@@ -233,7 +233,7 @@ Friend Class frmInventoryAdjTransfer
         Dim objDetail2Parm As clsGXMemorizedTransactionDetails = objDetail1Parm.Clone
         objDetail1Parm.Quantity = -objDetail1Parm.Quantity
         objDetail1Parm.Total = -objDetail1Parm.Total
-        If mobjAccount.AgriStabilityCommodityType = AgristabilityCommodityType.Nursery Then
+        If mobjAccount.AgriStabilityCommodityType = genmAgriStabilityCommodityType.Livestock Then
             objDetail2Parm.InventoryTransactionType = "N"
         Else
             objDetail2Parm.InventoryTransactionType = cboInventoryType.AEValue

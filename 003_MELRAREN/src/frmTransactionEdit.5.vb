@@ -39,13 +39,13 @@ Partial Class frmTransactionEdit
                         If objContact.DefaultExpenseAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultExpenseAccount)
                         End If
-                    Case mgrGXStatic.genmstrCardPurchase
+                    Case mgrGXStatic.genmTransactionDetailType.CreditCard
                         If objContact.DefaultExpenseAccountID.Length > 0 Then
                             DetailSetAccount(objContact.GetDefaultExpenseAccount)
                         End If
                     ' Card payments never take a default account. Any unlisted type falls back to
                     ' the expense account.
-                    Case mgrGXStatic.genmstrCardPayment
+                    Case mgrGXStatic.genmTransactionDetailType.CreditCardPayment
                         ' do nothing
                     Case Else
                         If objContact.DefaultExpenseAccountID.Length > 0 Then
