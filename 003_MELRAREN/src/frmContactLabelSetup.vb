@@ -44,10 +44,12 @@ Friend Class frmContactLabelSetup
     End Property
 
     Private Sub frmContactLabelSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Building the grid moves its current cell, so the position is taken first.
+        Dim intPosition As Integer = mintLabelPosition
         AESetupBase(Me)
         SetGuiStrings()
         FormatGrid()
-        SelectPosition(mintLabelPosition)
+        SelectPosition(intPosition)
     End Sub
 
     Private Sub SetGuiStrings()
@@ -82,6 +84,7 @@ Friend Class frmContactLabelSetup
     End Sub
 
     Private Sub SelectPosition(ByVal intPosition As Integer)
+        mintLabelPosition = intPosition
         cflxLabels.Select((intPosition - 1) \ mintColumns, (intPosition - 1) Mod mintColumns)
         ShowPosition()
     End Sub
