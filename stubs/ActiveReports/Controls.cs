@@ -29,6 +29,8 @@ namespace GrapeCity.ActiveReports.Controls
     public struct CornersRadius
     {
         public CornersRadius(float radius) { Radius = radius; }
+        /// <summary>The designer's form: a default radius, then per-corner radii (the stand-in draws the default).</summary>
+        public CornersRadius(float radius, float? topLeft, float? topRight, float? bottomLeft, float? bottomRight) { Radius = radius; }
         internal float Radius { get; }
     }
 }

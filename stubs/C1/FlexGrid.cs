@@ -80,6 +80,8 @@ namespace C1.Win.C1FlexGrid
         public AllowDraggingEnum AllowDragging { get; set; }
         public AllowResizingEnum AllowResizing { get; set; } = AllowResizingEnum.Columns;
         public AllowMergingEnum AllowMerging { get; set; }
+        public AllowMergingEnum AllowMergingFixed { get; set; }
+        public AllowFreezingEnum AllowFreezing { get; set; }
         public AllowSortingEnum AllowSorting { get; set; } = AllowSortingEnum.SingleColumn;
         public AutoSearchEnum AutoSearch { get; set; } = AutoSearchEnum.None;
         public bool AutoResize { get; set; }

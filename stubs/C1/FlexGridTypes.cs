@@ -17,6 +17,7 @@ namespace C1.Win.C1FlexGrid
     public enum AggregateEnum { None, Clear, Sum }
     public enum AllowDraggingEnum { None }
     public enum AllowMergingEnum { Free = 1, FixedOnly, Spill, Nodes, Custom }
+    public enum AllowFreezingEnum { None, Columns, Rows, Both }
     public enum AllowResizingEnum { None, Columns }
     public enum AllowSortingEnum { None, SingleColumn, MultiColumn, Free }
     public enum AutoSearchEnum { None, FromTop }
@@ -613,6 +614,8 @@ namespace C1.Win.C1FlexGrid
         private int mintWidth = -1;
 
         internal Column(C1FlexGridBase objGrid) : base(objGrid) { }
+
+        public bool AllowMerging { get; set; }
 
         public override int Index => Grid.Cols.IndexOf(this);
 
