@@ -43,7 +43,7 @@ Friend Class frmGSTAuditRptDlg
         Dim filterTran As New clsReportTransactionFilter
         filterTran.FilterByGST(ctlDateRange.agxDateFrom, ctlDateRange.agxDateTo)
 
-        Dim ltran As List(Of clsLinqTransaction) = GetReportData_Transaction(filterTran, True)
+        Dim ltran As List(Of clsLinqTransaction) = utlRptLinq.GetReportData_Transaction(filterTran, True)
         ' Nothing and an empty list both count as no data, so the error is set and False returned
         ' before the viewer is touched.
         If ltran Is Nothing OrElse ltran.Count = 0 Then
