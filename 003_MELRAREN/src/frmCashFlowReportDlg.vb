@@ -63,7 +63,7 @@ Friend Class frmCashFlowReportDlg
     ''' </summary>
     Public Function GenerateReport() As Boolean
         Dim lstData As List(Of clsGXCashFlow)
-        Dim frm As frmGXCashFlowStatementGrid
+        Dim frm As frmReportGrid2
         Dim bShowZero As Boolean
 
         bShowZero = Me.chkOptionsShowZero.Checked
