@@ -401,7 +401,7 @@ Class rptInventorySummaryReport
             ' zero-padded, so the 5th of March gives "...;3;5". The account id comes from the
             ' hidden field created in SetDataFields, which must run at ReportStart before any
             ' detail prints.
-            Dim strHyperLink As String = CStr(enuDrillDown.AccountHistoryReport) & ";" & mtxtAccountId.Text & ";" & mdteAsAtDate.Year & ";" & mdteAsAtDate.Month & ";" & mdteAsAtDate.Day
+            Dim strHyperLink As String = CStr(glbConstants.genmDrilldownReportType.InventoryDetail) & ";" & mtxtAccountId.Text & ";" & mdteAsAtDate.Year & ";" & mdteAsAtDate.Month & ";" & mdteAsAtDate.Day
 
             txtAccountNumber.HyperLink = strHyperLink
             txtDescription.HyperLink = strHyperLink

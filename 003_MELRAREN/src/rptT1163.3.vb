@@ -186,9 +186,9 @@ Partial Friend Class rptT1163
         Dim intSection As Integer
         ' Tells the drill-down target whether the figures are cash or accrual.
         If mblnIsCash Then
-            intSection = HyperLinkEnm.IncomeExpenseCash
+            intSection = glbConstants.genmDrilldownReportType.AccountReferenceCash
         Else
-            intSection = HyperLinkEnm.IncomeExpenseAccrual
+            intSection = glbConstants.genmDrilldownReportType.AccountReference
         End If
         Dim strLineCode As String = txtLineCode.Value.ToString()
         Select Case strLineCode

@@ -129,9 +129,9 @@ Partial Class rptT2042
 
         ' Cash and accrual statements link to different workpapers.
         If mblnIsCash Then
-            intWorkpaper = clsLinqTxxxx.menmCodes.WorkpaperCashT2042
+            intWorkpaper = glbConstants.genmDrilldownReportType.GlByListCash
         Else
-            intWorkpaper = clsLinqTxxxx.menmCodes.WorkpaperAccrualT2042
+            intWorkpaper = glbConstants.genmDrilldownReportType.GLByList
         End If
 
         Dim strLineCode As String = txtLineCode.Value.ToString()
