@@ -119,7 +119,7 @@ Partial Friend Class utlRptLinq
                           Select t, td).ToList
 
         For Each row In lstDetails
-            If Not dicAccounts.ContainsKey(row.td.AccountID) Then Continue For
+            If row.td.AccountID Is Nothing OrElse Not dicAccounts.ContainsKey(row.td.AccountID) Then Continue For
             If row.t.IsOpeningBalance And row.t.TransactionType <> "O" And Not blnIncludeOpeningBalance Then Continue For
             If Not blnAccrual AndAlso strChargeTypes.Contains(row.t.TransactionType) AndAlso strChargeDetailTypes.Contains(row.td.TransactionDetailType) Then Continue For
             lst.Add(NewGeneralLedgerLine(row.t, row.td, row.td.Amount, dicAccounts(row.td.AccountID), dicContacts))
@@ -145,7 +145,7 @@ Partial Friend Class utlRptLinq
 
                 For Each tdLine In lstCharge
                     If Not strChargeDetailTypes.Contains(tdLine.TransactionDetailType) Then Continue For
-                    If Not dicAccounts.ContainsKey(tdLine.AccountID) Then Continue For
+                    If tdLine.AccountID Is Nothing OrElse Not dicAccounts.ContainsKey(tdLine.AccountID) Then Continue For
                     Dim decShare As Decimal = utlCmn.Round(tdLine.Amount * pay.td.Amount / decOwed)
                     lst.Add(NewGeneralLedgerLine(pay.t, tdLine, decShare, dicAccounts(tdLine.AccountID), dicContacts))
                 Next

@@ -127,7 +127,7 @@ Partial Friend Class utlRptLinq
                            Where td.AgriStabilityCommodityID = strAgristabilityCommodityID _
                                  And t.TransactionDate >= dteStart And t.TransactionDate <= dteEnd
                            Select t, td).ToList
-            lst.AddRange(lstRows.Where(Function(x) dicAccounts.ContainsKey(x.td.AccountID)).Select(Function(x) NewAdvancedInventoryLine(x.t, x.td, dicAccounts(x.td.AccountID))))
+            lst.AddRange(lstRows.Where(Function(x) x.td.AccountID IsNot Nothing AndAlso dicAccounts.ContainsKey(x.td.AccountID)).Select(Function(x) NewAdvancedInventoryLine(x.t, x.td, dicAccounts(x.td.AccountID))))
         End Using
 
         Return SortAdvancedInventory(lst)
