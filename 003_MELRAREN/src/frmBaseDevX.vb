@@ -15,6 +15,16 @@ Friend Class frmBaseDevX
     Private mobjResize As utlFormResize
     Private mblnResizeShowMaximized As Boolean = False
 
+    ''' <summary>
+    ''' The back colours of a form that can be edited and of one locked while another edit is open.
+    ''' </summary>
+    Protected mcolEnabled As Color = SystemColors.Control
+    Protected mcolDisabled As Color = ControlPaint.Dark(SystemColors.Control, 0.1!)
+    ''' <summary>
+    ''' The skin colour that marks highlighted rows.
+    ''' </summary>
+    Protected Const mcstrSkinCustomPropertyHighlight As String = "Highlight"
+
 #End Region
 
     Public Sub New()
