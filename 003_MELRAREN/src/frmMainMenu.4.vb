@@ -112,8 +112,8 @@ Partial Friend Class frmMainMenu
             Dim blnCurFyIsValid As Boolean = mgrGXFiscalYears.IsCurrentFirstValid
             Dim bln2HJ As Boolean = mgrGXPreferences.Settings.IsPayrollOn()
 
-            Dim Freq As mgrGXStatic.genmRemittanceCRA = mgrGXPayrollSettings.Settings.RemittanceFrequency
-            Dim FreqWCB As mgrGXStatic.genmRemittanceWCB = mgrGXPayrollSettings.Settings.WCBRemittanceFrequency
+            Dim Freq As mgrGXStatic.genmRemittanceCRA = CType(mgrGXPayrollSettings.Settings.RemittanceFrequency, mgrGXStatic.genmRemittanceCRA)
+            Dim FreqWCB As mgrGXStatic.genmRemittanceWCB = CType(mgrGXPayrollSettings.Settings.WCBRemittanceFrequency, mgrGXStatic.genmRemittanceWCB)
             Dim blnQC As Boolean = mgrGXBusinessInformation.Settings.Province = "QC"
             ' Only a client copy without a dividing date can create an accountant's copy.
             ' Importing and undoing need the dividing date to be set.
