@@ -45,11 +45,11 @@ Friend Class frmT2042CodePicker
     End Function
     Private Sub SetGuiStrings()
 
-        Me.Text = utlMsg.GetString(GetString.SelectT2042, "", "", "")
-        lblHeader.agxText = utlMsg.GetString(GetString.SelectT2042, "", "", "")
-        btnCancel.Text = utlMsg.GetString(GetString.Cancel, "", "", "")
-        btnOk.Text = utlMsg.GetString(GetString.Ok, "", "", "")
-        btnAll.Text = utlMsg.GetString(GetString.All, "", "", "")
+        Me.Text = utlMsg.GetString(utlMsgBase.frmT2042CodePicker.Title, "", "", "")
+        lblHeader.agxText = utlMsg.GetString(utlMsgBase.frmT2042CodePicker.Title, "", "", "")
+        btnCancel.Text = utlMsg.GetString(utlMsgBase.Common.ButtonCancel, "", "", "")
+        btnOk.Text = utlMsg.GetString(utlMsgBase.Common.ButtonOK, "", "", "")
+        btnAll.Text = utlMsg.GetString(utlMsgBase.Common.ButtonAll, "", "", "")
 
     End Sub
 

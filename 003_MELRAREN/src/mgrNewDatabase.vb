@@ -15,6 +15,15 @@ Friend Class mgrNewDatabase
     'This leads to the, second task, which is to apply any existing commodities.
 
 
+    ''' <summary>
+    ''' The pay period frequencies the payroll settings are validated with; as vacation-rate tier
+    ''' counts neither is 1 to 3, so neither asks for vacation tiers (a new file has none).
+    ''' </summary>
+    Private Enum EnumGXPayPeriodFrequencies
+        NotSpecified = -1
+        Monthly = 12
+    End Enum
+
     'The tables are then written to the User Defined Accounts table:
     Dim mlstStartersCompleteList As List(Of clsGXStarterAccounts) = GenStarterAccounts.GetArrayListAll
     ''' <summary>
@@ -523,8 +532,8 @@ REDONEXT:
         If mobjBusinessInformation.Province = "PE" Then
             'PEI AgriStability does not include cows, but there are dairy cows in the list to support Quebec
             '  if this is PEI and dairy cow only (not prev animals), then change to dairy
-            If obj.StarterCategory = "G" And obj.AgriStabilityCommodityType = EnumGXAgriStabilityCommodityType.DairyCows Then
-                objAccounts.AgriStabilityCommodityType = EnumGXAgriStabilityCommodityType.Dairy
+            If obj.StarterCategory = "G" And obj.AgriStabilityCommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Livestock Then
+                objAccounts.AgriStabilityCommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Perishable
             End If
         End If
 
@@ -754,7 +763,7 @@ REDONEXT:
         objPreferences.BackupReminderDays = 7
         objPreferences.ShowReversed = True
         objPreferences.ShowDocumentNumberUsedWarning = True
-        objPreferences.DefaultDate = EnumDefaultDate.FiscalYearEndDate
+        objPreferences.DefaultDate = mgrGXStatic.genmDefaultDate.UseTodaysDate
         objPreferences.AgriStabilityProvince = mobjBusinessInformation.Province
         objPreferences.ShowStartupScreen = True
         objPreferences.ShowTransactionsCommodities = True
@@ -777,10 +786,10 @@ REDONEXT:
         objPreferences.StatementMessage = ""
         objPreferences.ChequePrinterName = ""
         objPreferences.ChequeTemplateID = mobjChequeTemplate.ChequeTemplateID
-        objPreferences.FairMarketValueView = EnumGXFairMarketValueViews.Business
-        objPreferences.InvoiceTemplate = EnumGXInvoiceTemplateType.Modern
-        objPreferences.InvoiceFont = StInvoiceTemplate(EnumGXInvoiceTemplateType.Modern).DefaultFont
-        objPreferences.InvoiceColour = StInvoiceTemplate(EnumGXInvoiceTemplateType.Modern).DefaultColour
+        objPreferences.FairMarketValueView = mgrGXStatic.genmFairMarketValueView.Annually
+        objPreferences.InvoiceTemplate = genmInvoiceTemplate.Template1
+        objPreferences.InvoiceFont = StInvoiceTemplate(genmInvoiceTemplate.Template1).DefaultFont
+        objPreferences.InvoiceColour = StInvoiceTemplate(genmInvoiceTemplate.Template1).DefaultColour
         objPreferences.InvoiceDateFormat = "C"
         objPreferences.InvoiceShowUnitPrice = True
         objPreferences.ShowContactsLastNameFirst = True
