@@ -49,8 +49,14 @@ Partial Friend Class utlRptLinq
                       Join td In dc.TransactionDetails On t.TransactionID Equals td.TransactionID
                       Where astrTypes.Contains(td.TransactionDetailType) And td.ContactID IsNot Nothing _
                             And t.TransactionDate >= dteStart And t.TransactionDate <= dteEnd
-                      Select t, td, PaidOffAudit = (From p In dc.Transactions Where p.TransactionID = td.TransactionIDBeingPaidOff Select CType(p.AuditNumber, Integer?)).FirstOrDefault
+                      Select t, td
             If strContactID.Length > 0 Then qry = qry.Where(Function(x) x.td.ContactID = strContactID)
+
+            ' The audit number of the transaction each line pays off, by line.
+            Dim dicPaidOff As Dictionary(Of String, Integer) = (From x In qry
+                                                               Join p In dc.Transactions On x.td.TransactionIDBeingPaidOff Equals p.TransactionID
+                                                               Select x.td.TransactionDetailID, p.AuditNumber).ToList _
+                                                              .ToDictionary(Function(x) x.TransactionDetailID, Function(x) x.AuditNumber)
 
             For Each row In qry.ToList
                 Dim obj As New clsLinqAccountsPayableReceivable
@@ -63,7 +69,7 @@ Partial Friend Class utlRptLinq
                     .Description = If(String.IsNullOrEmpty(row.td.Description), row.t.Description, row.td.Description)
                     .TransactionDetailType = row.td.TransactionDetailType
                     .Column = row.td.Column
-                    .AuditNumberBeingPaidOff = If(row.PaidOffAudit, row.t.AuditNumber)
+                    .AuditNumberBeingPaidOff = If(dicPaidOff.ContainsKey(row.td.TransactionDetailID), dicPaidOff(row.td.TransactionDetailID), row.t.AuditNumber)
                     .Amount = row.td.Amount
                     .DetailRowOrder = row.td.DetailRowOrder
                     ' Signed as the contact balances sign them (prvGXBalances).

@@ -198,16 +198,23 @@ Partial Friend Class utlRptLinq
             Dim lstRows = (From t In dc.Transactions
                            Join td In dc.TransactionDetails On t.TransactionID Equals td.TransactionID
                            Where astrTypes.Contains(td.TransactionDetailType) And t.TransactionDate >= dteStart And t.TransactionDate <= dteEnd
-                           Select t, td,
-                                  ContactID = (From c In dc.TransactionDetails
-                                               Where c.TransactionID = t.TransactionID And astrContactTypes.Contains(c.TransactionDetailType) And c.ContactID IsNot Nothing
-                                               Select c.ContactID).FirstOrDefault).ToList
+                           Select t, td).ToList
+
+            ' The contact of each transaction's payable/receivable entry, by transaction.
+            Dim dicTransactionContacts As New Dictionary(Of String, String)
+            For Each c In (From t In dc.Transactions
+                           Join td In dc.TransactionDetails On t.TransactionID Equals td.TransactionID
+                           Where astrContactTypes.Contains(td.TransactionDetailType) And td.ContactID IsNot Nothing _
+                                 And t.TransactionDate >= dteStart And t.TransactionDate <= dteEnd
+                           Select td.TransactionID, td.ContactID).ToList
+                If Not dicTransactionContacts.ContainsKey(c.TransactionID) Then dicTransactionContacts.Add(c.TransactionID, c.ContactID)
+            Next
 
             Dim dicAccounts As Dictionary(Of String, clsGXAccounts) = mgrGXAccounts.GetAccountsDictionary
             Dim dicContacts As Dictionary(Of String, clsGXContacts) = dc.Contacts.ToList.ToDictionary(Function(c) c.ContactID)
 
             For Each row In lstRows
-                Dim strContact As String = If(String.IsNullOrEmpty(row.ContactID), row.t.PSAContactID, row.ContactID)
+                Dim strContact As String = If(dicTransactionContacts.ContainsKey(row.t.TransactionID), dicTransactionContacts(row.t.TransactionID), row.t.PSAContactID)
                 If strContact Is Nothing Then strContact = String.Empty
                 If strContactID.Length > 0 AndAlso strContact <> strContactID Then Continue For
 

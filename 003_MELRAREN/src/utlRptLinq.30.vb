@@ -209,17 +209,17 @@ Partial Friend Class utlRptLinq
         Dim lstDetails As List(Of clsGXBankRecDetails)
 
         Using dc As clsDbDataContext = glbConnections.Connection.CreateDataContext
-            Dim lstRows = (From brd In dc.BankRecDetails
-                           Where brd.BankRecID = strBankRecID
-                           Select brd,
-                                  Audit = (From td In dc.TransactionDetails
-                                           Join t In dc.Transactions On td.TransactionID Equals t.TransactionID
-                                           Where td.TransactionDetailID = brd.TransactionDetailID
-                                           Select CType(t.AuditNumber, Integer?)).FirstOrDefault).ToList
-            For Each row In lstRows
-                row.brd.AuditNumber = row.Audit.GetValueOrDefault
+            lstDetails = (From brd In dc.BankRecDetails Where brd.BankRecID = strBankRecID).ToList
+            ' The audit number of each line's transaction, by bank reconciliation line.
+            Dim dicAudits As Dictionary(Of String, Integer) = (From brd In dc.BankRecDetails
+                                                               Join td In dc.TransactionDetails On brd.TransactionDetailID Equals td.TransactionDetailID
+                                                               Join t In dc.Transactions On td.TransactionID Equals t.TransactionID
+                                                               Where brd.BankRecID = strBankRecID
+                                                               Select brd.BankRecDetailID, t.AuditNumber).ToList _
+                                                              .ToDictionary(Function(x) x.BankRecDetailID, Function(x) x.AuditNumber)
+            For Each objDetail As clsGXBankRecDetails In lstDetails
+                If dicAudits.ContainsKey(objDetail.BankRecDetailID) Then objDetail.AuditNumber = dicAudits(objDetail.BankRecDetailID)
             Next
-            lstDetails = lstRows.Select(Function(x) x.brd).ToList
         End Using
 
         Return GetReportData_TempBankRecHistory(lstDetails)
