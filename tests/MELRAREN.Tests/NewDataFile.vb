@@ -10,12 +10,20 @@ Public Class NewDataFile
 
     Public ReadOnly Property FileName As String = Path.Combine(Path.GetTempPath(), "MELRAREN.Tests." & Guid.NewGuid().ToString("N") & ".agex")
 
-    Public Sub New(Optional ByVal strProvince As String = "AB")
+    Public Sub New(Optional ByVal strProvince As String = "AB", Optional ByVal strCategory As String = "A")
         InstallCommonSettings()
+        ' The program's startup (MyApplication_Startup) sets the language before any file is made.
+        Assert.True(glbCulture.SetLanguage("en"), glbError.ErrorMessage)
         Assert.True(AEDB.AEDatabase.Create(FileName, "en", False), "AEDatabase.Create failed")
         Assert.True(utlGXDatabase.OpenDatabase(FileName, False, False), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
-        Assert.True(New mgrNewDatabase().CreateDataFile(New Date(2025, 1, 1), New Date(2025, 12, 31), "Test Farm", strProvince, "S",
-                                                        New ArrayList, New Dictionary(Of String, List(Of String)), New clsGXPreferences),
+        ' The wizard's Save with one starter category checked and all its commodities picked (as its
+        ' test setup picks them); a category with commodities needs at least one selected.
+        Dim objStarter As New mgrNewDatabase
+        Dim dicCommodities As New Dictionary(Of String, List(Of String))
+        Dim lstCommodities As List(Of String) = objStarter.GetStarterCommoditiesForCategory(strCategory)
+        If lstCommodities.Count > 0 Then dicCommodities.Add(strCategory, lstCommodities)
+        Assert.True(objStarter.CreateDataFile(New Date(2025, 1, 1), New Date(2025, 12, 31), "Test Farm", strProvince, "S",
+                                              New ArrayList From {strCategory}, dicCommodities, New clsGXPreferences),
                     glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
