@@ -74,6 +74,15 @@ Friend Class utlMsg
         Return strResult
     End Function
 
+    ''' <summary>
+    ''' frmShowHideFeatures names its texts by a key ("str0119-Setup menu") instead of a number;
+    ''' the key and the culture qualifier are looked up in the same table. The key is typed so that
+    ''' a string takes this form while a number can't, leaving the numeric calls as they bind.
+    ''' </summary>
+    Public Shared Function GetString(strKey As IEnumerable(Of Char), strParam1 As String, strParam2 As String, strParam3 As String) As String
+        Return rman.GetString(CStr(strKey) & glbCulture.MessageQualifier)
+    End Function
+
     Public Shared Function GetStringByLanguage(intIndex As Integer, strLanguage As String, Optional strParam1 As String = "", Optional strParam2 As String = "", Optional strParam3 As String = "") As String
         Dim strResult As String
         ' Only "E" uses the current culture qualifier. Any other value uses the "F" texts.
