@@ -18,7 +18,7 @@ Public Class TransactionsProcessTests
     End Function
 
     ''' <summary>The opening balances screen's save: the balances changed on the startup year's list.</summary>
-    Private Shared Function PostOpening(ByVal ParamArray arrBalances As Object()) As Boolean
+    Friend Shared Function PostOpening(ByVal ParamArray arrBalances As Object()) As Boolean
         Dim dic As Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetOpeningBalances(mgrGXFiscalYears.GetStartupFiscalYear)
         For i As Integer = 0 To arrBalances.Length - 1 Step 3
             With dic(Account(CInt(arrBalances(i))).AccountID)
