@@ -1,0 +1,89 @@
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A new data file with payroll turned on and one bi-weekly salaried Alberta employee who has the
+''' seeded CPP, EI, federal and provincial tax deductions; cheques are made and recorded as the
+''' payroll entry screen makes and records them.
+''' </summary>
+Public Class PayrollFile
+    Implements IDisposable
+
+    ''' <summary>
+    ''' 2025 TD1 basic personal amounts, federal and Alberta.
+    ''' </summary>
+    Public Const TD1Federal As Decimal = 16129D
+    Public Const TD1Alberta As Decimal = 22323D
+
+    Private ReadOnly mobjFile As NewDataFile
+    Public ReadOnly Property EmployeeID As String
+
+    Public Sub New(ByVal decPay As Decimal)
+        mobjFile = New NewDataFile("AB")
+
+        ' The activation state a licensed payroll user starts from, and the payroll feature shown.
+        mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.ActivatedClientMode
+        mgrGXActivation.Activation.PayrollActivationMode = mgrGXStatic.genmPayrollActivationMode.Activated
+        Dim objPreferences As clsGXPreferences = mgrGXPreferences.Settings()
+        objPreferences.ShowPayroll = True
+        Assert.True(mgrGXPreferences.UpdatePreferences(objPreferences), Why())
+        Assert.True(mgrGXPreferences.Settings().IsPayrollOn())
+
+        Dim objEmployee As New clsGXEmployees With {
+            .EmployeeNumber = "1", .Tag = "PAT", .FirstName = "Pat", .LastName = "Field", .Address1 = "1 Farm Road",
+            .City = "Farmville", .Province = "AB", .PostalCode = "T0A 0A0", .SIN = "046454286",
+            .DateOfBirth = New Date(1990, 5, 1), .DateHired = New Date(2020, 1, 6), .Status = "A",
+            .TaxTable = "AB", .PayCycle = "26", .RetainVacationPay = "0",
+            .TD1ClaimFederal = TD1Federal, .TD1ClaimProvincial = TD1Alberta}
+
+        Dim astrTypes As String() = {"C", "E", "F", "P"}
+        Dim lstDeductions As List(Of clsGXEmployeeDeductions) =
+            prvGXDeductions.GetListAll().Where(Function(x) astrTypes.Contains(x.DeductionType) AndAlso Not x.Description.Contains("Non Arm")).
+                                        Select(Function(x) New clsGXEmployeeDeductions("", x.DeductionID, 0D, 0D)).ToList()
+        Dim strSalary As String = prvGXPayTypes.GetListAll().First(Function(x) x.Description = "Salary (Arm's Length)").PayTypeID
+
+        Assert.True(mgrGXEmployees.InsertEmployee(objEmployee, New List(Of clsGXEmployeePayTypes) From {New clsGXEmployeePayTypes("", strSalary, 1D, decPay, "")},
+                                                  New List(Of clsGXEmployeeBenefits), lstDeductions, New List(Of clsGXEmployeeRL1Numbers)), Why())
+        EmployeeID = objEmployee.EmployeeID
+    End Sub
+
+    ''' <summary>
+    ''' Makes a regular cheque for the pay period ending on the cheque date as the payroll entry
+    ''' screen's cheque (frmChequeEditPayroll, add mode) builds it: the employee's pay types, and
+    ''' each deduction with its year-to-date recalculated on the pay (mgrGXPayCheques); records it;
+    ''' returns the amount of each deduction type on it.
+    ''' </summary>
+    Public Function PayCheque(ByVal dteDate As Date) As Dictionary(Of String, Decimal)
+        Dim objCheque As New clsGXPayCheques With {.ChequeType = "R", .ChequeNumber = mgrGXPayCheques.GetNextChequeNumber, .ChequeDate = dteDate,
+                                                   .PayPeriodEndDate = dteDate, .EmployeeID = EmployeeID, .Posted = False}
+        Dim lstDetails As List(Of clsGXPayChequeDetails) = mgrGXEmployees.GetPayTypesList(EmployeeID).
+            Select(Function(x) New clsGXPayChequeDetails With {.DetailType = "P", .PayTypeID = x.PayTypeID, .Quantity = x.Quantity, .Rate = x.Rate, .Amount = x.Quantity * x.Rate}).ToList()
+        Dim lstDeductions As List(Of clsGXPayChequeDetails) = mgrGXEmployees.GetDeductionsList(EmployeeID).
+            Select(Function(x) New clsGXPayChequeDetails With {.DetailType = "D", .DeductionID = x.DeductionID}).ToList()
+        objCheque.GrossAmount = lstDetails.Sum(Function(x) x.Amount)
+
+        mgrGXPayCheques.RecalcDeductions(objCheque, lstDeductions.Select(Function(x) (x, mgrGXPayCheques.GetYTDAmount(objCheque, x))).ToList(),
+                                         mgrGXEmployees.GetByKey(EmployeeID), mgrGXPayCheques.GetYTDPayAmount(objCheque), objCheque.GrossAmount, "R")
+        lstDetails.AddRange(lstDeductions)
+        objCheque.NetAmount = objCheque.GrossAmount - lstDeductions.Sum(Function(x) x.Amount)
+        Assert.True(mgrGXPayCheques.InsertPayChequeAndDetails(objCheque, lstDetails), Why())
+
+        Dim objProcess As New mgrGXTransactionsProcess()
+        Assert.True(objProcess.ProcessPayCheque(mgrGXPayrollSettings.Settings().ChequingAccountID, objCheque, lstDetails), Why())
+        Assert.True(mgrGXTransactions.InsertPayChequeTransaction(objProcess.GetHeader, objProcess.GetDetails, objCheque, lstDetails, objCheque.GetEmployee()), Why())
+        Return lstDeductions.GroupBy(Function(x) x.GetDeduction().DeductionType).ToDictionary(Function(g) g.Key, Function(g) g.Sum(Function(x) x.Amount))
+    End Function
+
+    ''' <summary>
+    ''' The error a failed call left (the message texts are not shipped, so its id and exception).
+    ''' </summary>
+    Public Shared Function Why() As String
+        Return glbError.ErrorCode & " " & glbError.ExceptionMessage
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+End Class
