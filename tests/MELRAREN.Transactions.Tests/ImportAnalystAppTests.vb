@@ -56,15 +56,21 @@ Public Class ImportAnalystAppTests
         End Using
     End Sub
 
+    ''' <summary>The rows are written together: an unreadable document or an invalid row leaves none.</summary>
     <Fact>
-    Public Sub Import_ADocumentThatCannotBeRead_AddsNone()
+    Public Sub Import_AnUnreadableDocumentOrAnInvalidRow_AddsNone()
         Using objFile As New NewDataFile
             Dim objImport As New utlImportAnalystApp
-            Dim strGood As String = AppDocument(New agx.Transaction With {.TransactionType = agx.TransactionTypeEnum.Income,
-                                                                          .TransactionDate = New Date(2025, 5, 1), .Description = "Eggs", .Amount = 3D})
-            Assert.False(objImport.DoImport(New List(Of String) From {strGood, "<Analyst><Transaction>"}))
+            Dim Eggs = Function(decAmount As Decimal) New agx.Transaction With {.TransactionType = agx.TransactionTypeEnum.Income,
+                                                                                 .TransactionDate = New Date(2025, 5, 1), .Description = "Eggs", .Amount = decAmount}
+            Assert.False(objImport.DoImport(New List(Of String) From {AppDocument(Eggs(3D)), "<Analyst><Transaction>"}))
             Assert.NotEqual(0, glbError.ErrorCode)
             Assert.Equal((0, 0), (objImport.ImportCount, prvGXAppTransactions.CountAll()))
+
+            glbError.ClearError()
+            Assert.False(objImport.DoImport(New List(Of String) From {AppDocument(Eggs(3D), Eggs(100000000D))}))
+            Assert.Equal(CInt(clsGXAppTransactions.menmFields.Amount), glbError.ErrorField)
+            Assert.Equal(0, prvGXAppTransactions.CountAll())
         End Using
     End Sub
 
