@@ -201,9 +201,10 @@ Friend Class mgrGXFMPROImport
         decTotal += decIncome
 
         For Each objLine As clsSaleLine In lstLines
-            Dim decLine As Decimal = utlCmn.Round(decNetAmount * objLine.Price)
+            ' A deduction is a negative line of the deposit or charge, so the lines add up to it.
+            Dim decLine As Decimal = utlCmn.Round(decNetAmount * If(objLine.DetailType = "E", -objLine.Price, objLine.Price))
             AddSaleDetail(dicDetails, objLine.AccountID, objLine.DetailType, objLine.Description, 0D, decLine)
-            decTotal += If(objLine.DetailType = "E", -decLine, decLine)
+            decTotal += decLine
         Next
 
         With objHeader
