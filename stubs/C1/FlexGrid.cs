@@ -1129,6 +1129,11 @@ namespace C1.Win.C1FlexGrid
                         int intCaptionCol = Tree.Column >= 0 ? Tree.Column : Math.Max(intGroupFrom, 0);
                         if (intCaptionCol < Cols.Count) objNode.GetCell(ColAt(intCaptionCol), true).Data = string.Format(CultureInfo.CurrentCulture, strCaption, objGroupValue);
                     }
+                    else if (intGroupFrom >= 0 && lstGroup.Count > 0)
+                    {
+                        // Without a caption the node keeps its group's value in the group column.
+                        objNode.GetCell(ColAt(intGroupFrom), true).Data = lstGroup[0].GetCell(ColAt(intGroupFrom), false)?.Data;
+                    }
                 }
                 if (enmFunction == AggregateEnum.Sum && intTotalOn >= 0 && intTotalOn < Cols.Count)
                 {

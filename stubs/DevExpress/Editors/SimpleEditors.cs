@@ -231,6 +231,7 @@ namespace DevExpress.XtraEditors
 
         public ZoomTrackBarControl()
         {
+            SetStyle(ControlStyles.SupportsTransparentBackColor, true);
             mTrack = new TrackBar { TickStyle = TickStyle.None, AutoSize = false, Minimum = 0, Maximum = 10, Value = 5 };
             mTrack.ValueChanged += (s, e) => { if (!mUpdating) { EditValue = mTrack.Value; } };
             SetInnerControl(mTrack);
