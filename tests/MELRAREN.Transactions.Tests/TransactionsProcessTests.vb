@@ -83,6 +83,39 @@ Public Class TransactionsProcessTests
     End Sub
 
     ''' <summary>
+    ''' A GST return (the tax remittance screen's RecordReturn) after a deposit with 5.00 GST
+    ''' collected and a cheque with 2.00 GST paid: the net 3.00 owing is a payable to the
+    ''' government's contact, clearing both tax accounts.
+    ''' </summary>
+    <Fact>
+    Public Sub GSTReturn_PostsTheNetOwingAsAPayable()
+        Using objFile As New NewDataFile
+            For Each objLine As (strType As String, strDetail As String, intAccount As Integer, decTotal As Decimal, decGST As Decimal) In {("D", "I", 441000, 100D, 5D), ("W", "E", 506000, 40D, 2D)}
+                Dim objProcess As New mgrGXTransactionsProcess
+                Assert.True(objProcess.ProcessTransaction(
+                    New clsGXMemorizedTransactions With {.TransactionType = objLine.strType, .ScreenEnteredWith = "EN", .BankAccountID = Account(101000).AccountID,
+                                                         .TransactionDate = New Date(2025, 3, 1), .Description = "Line", .Amount = objLine.decTotal + objLine.decGST},
+                    New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1,
+                        .TransactionDetailType = objLine.strDetail, .AccountID = Account(objLine.intAccount).AccountID, .Description = "Line",
+                        .Amount = objLine.decTotal, .Total = objLine.decTotal, .GSTAmount = objLine.decGST, .GSTUsed = "Y"}}, ""), glbError.ErrorMessage)
+                Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorMessage)
+            Next
+
+            Dim objRemit As New mgrTaxRemit(mgrGXStatic.genmTaxRemittanceType.GST, "")
+            objRemit.Params.StartDate = New Date(2025, 1, 1)
+            objRemit.Params.EndDate = New Date(2025, 3, 31)
+            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
+            Assert.True(objRemit.RecordReturn(objRemit.Params.PaidContactID, ""), glbError.ErrorMessage)
+
+            Dim objReturn As clsGXTransactions = mgrGXTransactions.GetLastTransaction()
+            Assert.Equal(("P", "G", 3D), (objReturn.TransactionType, objReturn.RemittanceType, objReturn.Amount))
+            Assert.Equal({"201000 C 3.00 0", "202000 D 5.00 0", "112000 C 2.00 0"}, Rows(objReturn.TransactionID))
+            Dim dic As Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalances()
+            Assert.Equal((0D, 0D), (dic(Account(202000).AccountID).Balance, dic(Account(112000).AccountID).Balance))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Refused: opening balances that do not balance, a net change without an offset account, an
     ''' unknown transaction type, and an inventory line with no adjustment account to take its
     ''' other side.
