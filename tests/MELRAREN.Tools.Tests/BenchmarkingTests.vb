@@ -31,6 +31,11 @@ Public Class BenchmarkingTests
             Assert.Equal(Ids(mgrGXBenchmarking.CreateNewExpense()), Ids(mgrGXBenchmarking.GetReportFilter_ExpensePUC()))
             Assert.Equal(Ids(mgrGXBenchmarking.CreateNewCashEquivalents()), Ids(mgrGXBenchmarking.GetCashEquivalents()))
             Assert.Equal(mgrGXBenchmarking.CreateNewEnterprises().Count, mgrGXBenchmarking.GetEnterprisesEM().Count)
+
+            ' The next save replaces each list whole.
+            Assert.True(mgrGXBenchmarking.UpdateSetupObject(obj, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing), glbError.ErrorMessage)
+            Assert.Empty(mgrGXBenchmarking.GetReportFilter_IncomeAccountsPUC())
+            Assert.Empty(mgrGXBenchmarking.GetEnterprisesEM())
         End Using
     End Sub
 

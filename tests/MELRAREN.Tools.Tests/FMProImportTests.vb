@@ -142,6 +142,9 @@ Public Class FMProImportTests
             Assert.False(mgrGXFMPROImport.IsSaleMapValid(objMap, mobjSale, mobjPreferences, intErr))
             Assert.Equal(CInt(utlMsgBase.FMPro.ErRequiredAdjustmentAccount), intErr)
             Assert.Empty(mgrGXFMPROImport.GetSalesListByDatabaseId(mstrDatabaseId))
+
+            ' A remembered file that is gone is refused quietly when the form loads.
+            Assert.False(mgrFMPro.OpenConnection(mstrFMProFile & ".gone", True))
         End Using
     End Sub
 
