@@ -46,9 +46,11 @@ Public Class FMProImportTests
         Assert.True(mgrFMPro.OpenConnection(mstrFMProFile, True))
         mstrDatabaseId = mgrFMPro.GetDatabaseId()
         Assert.True(mgrFMPro.GetVersion() >= 200901)
-        Dim lstSales As List(Of clsFMProSales) = mgrFMPro.GetSalesList(mgrGXFiscalYears.GetLeastRecentFiscalYear().FiscalYearBegin,
-                                                                       mgrGXFiscalYears.GetMostRecentFiscalYear().FiscalYearEnd.AddDays(1).AddSeconds(-1))
-        mobjSale = Assert.Single(lstSales)
+        Dim dtmStart As Date = mgrGXFiscalYears.GetLeastRecentFiscalYear().FiscalYearBegin
+        Dim dtmEnd As Date = mgrGXFiscalYears.GetMostRecentFiscalYear().FiscalYearEnd.AddDays(1).AddSeconds(-1)
+        Assert.Equal(5000D, Assert.Single(mgrFMPro.GetHarvestsList(dtmStart, dtmEnd)).Amount)
+        Assert.Equal(-50D, Assert.Single(mgrFMPro.GetAdjustmentsList(dtmStart, dtmEnd)).Amount)
+        mobjSale = Assert.Single(mgrFMPro.GetSalesList(dtmStart, dtmEnd))
         mobjCrop = mgrFMPro.GetCropsDictionary()(mobjSale.CropID)
         mobjPreferences = mgrFMPro.GetPreferences()
     End Sub
@@ -113,7 +115,7 @@ Public Class FMProImportTests
     End Sub
 
     <Fact>
-    Public Sub MapWithoutAnAccountForAPricedPartIsRefused()
+    Public Sub MapNeedsAnAccountForEachNamedPricedPart()
         Using objFile As New NewDataFile
             ReadFMProFile()
             Dim intErr As Integer
@@ -142,6 +144,17 @@ Public Class FMProImportTests
             Assert.False(mgrGXFMPROImport.IsSaleMapValid(objMap, mobjSale, mobjPreferences, intErr))
             Assert.Equal(CInt(utlMsgBase.FMPro.ErRequiredAdjustmentAccount), intErr)
             Assert.Empty(mgrGXFMPROImport.GetSalesListByDatabaseId(mstrDatabaseId))
+
+            ' A deduction the file leaves unnamed needs no account: its price stays in the crop's
+            ' income line, 1175 bu at 7.50 less 0.40.
+            mobjPreferences.SaleDeduction2 = String.Empty
+            objMap = NewMap()
+            objMap.SaleDeduction2AccountID = String.Empty
+            Assert.True(mgrGXFMPROImport.IsSaleMapValid(objMap, mobjSale, mobjPreferences, intErr), CStr(intErr))
+            Dim objPack As mgrGXTransactionPack = mgrGXFMPROImport.CreateSale(mobjSale, mobjSale.NetAmount(), mobjCrop, objMap, mobjPreferences)
+            Assert.Equal(4, objPack.Details.Count)
+            Assert.Equal(8342.5D, objPack.Details(0).Amount)
+            Assert.Equal(8636.25D, objPack.Header.Amount)
 
             ' A remembered file that is gone is refused quietly when the form loads.
             Assert.False(mgrFMPro.OpenConnection(mstrFMProFile & ".gone", True))
