@@ -48,6 +48,8 @@ Public Class AgriStabilityExcelTests
             Dim objCrop As New clsGXAgristabilityReportCrop
             lstData.ForEach(Sub(x) mgrGXAgriStability.FillReportFromCrop(x, objCrop, objYear))
 
+            ' The export form offers a workbook named after the data file.
+            Assert.Equal(Path.GetFileNameWithoutExtension(objFile.FileName) & " AgriStability.xls", Path.GetFileName(mgrGXAgriStabilitySKExcel.GetExportFileName()))
             Dim strFile As String = Path.Combine(Path.GetTempPath(), "MELRAREN.Tools.Tests." & Guid.NewGuid().ToString("N") & ".xls")
             Try
                 Assert.True(mgrGXAgriStabilitySKExcel.Populate(strFile, objYear, True, New List(Of clsGXAgristabilityReportLive), New List(Of clsGXAgristabilityReportCrop) From {objCrop},
