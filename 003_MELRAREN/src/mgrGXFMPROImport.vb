@@ -201,10 +201,9 @@ Friend Class mgrGXFMPROImport
         decTotal += decIncome
 
         For Each objLine As clsSaleLine In lstLines
-            ' A deduction is a negative line of the deposit or charge, so the lines add up to it.
-            Dim decLine As Decimal = utlCmn.Round(decNetAmount * If(objLine.DetailType = "E", -objLine.Price, objLine.Price))
+            Dim decLine As Decimal = utlCmn.Round(decNetAmount * objLine.Price)
             AddSaleDetail(dicDetails, objLine.AccountID, objLine.DetailType, objLine.Description, 0D, decLine)
-            decTotal += decLine
+            decTotal += If(objLine.DetailType = "E", -decLine, decLine)
         Next
 
         With objHeader

@@ -33,7 +33,9 @@ Friend Class mgrGXTransactionsProcess
     ''' <summary>
     ''' Converts a screen-shaped transaction (the memorized-transaction form used by the entry,
     ''' inventory and FMPro screens) into its posting rows. Each screen line is posted on the side
-    ''' opposite the header account, a negative line on the other side. strEditTransactionID is the
+    ''' opposite the header account, unless its type's default column is the header's (an expense on
+    ''' a deposit), which stays on that side and counts against the total as the entry screen
+    ''' balances it; a negative line goes on the other side. strEditTransactionID is the
     ''' transaction being edited; mgrGXTransactions.ReverseInsertTransaction reverses it, so it does
     ''' not change the rows built here.
     ''' </summary>
@@ -65,7 +67,8 @@ Friend Class mgrGXTransactionsProcess
             ' The column a positive amount goes to: opposite the header row, or the line's own.
             Dim strColumn As String
             If blnHasHeaderRow Then
-                strColumn = OtherColumn(objTT.DefaultColumn)
+                Dim objLineType As clsGXTransactionDetailType = mgrGXStatic.StTransactionDetailType(objMem.TransactionDetailType)
+                strColumn = If(objLineType IsNot Nothing AndAlso objLineType.DefaultColumn = objTT.DefaultColumn, objTT.DefaultColumn, OtherColumn(objTT.DefaultColumn))
             ElseIf objMem.OriginalColumn <> String.Empty Then
                 strColumn = objMem.OriginalColumn
             Else
@@ -74,12 +77,13 @@ Friend Class mgrGXTransactionsProcess
                 If strColumn = String.Empty Then strColumn = "D"
             End If
 
+            Dim decSign As Decimal = If(blnHasHeaderRow And strColumn = objTT.DefaultColumn, -1D, 1D)
             If objMem.TransactionDetailType = "H" Or objMem.TransactionDetailType = "Y" Then
-                decTotal += AddPayments(objMem, strColumn)
+                decTotal += decSign * AddPayments(objMem, strColumn)
             Else
                 Dim decLine As Decimal = AddLine(objMem, strColumn, dicOffsets, dicTaxes)
                 If decLine = Decimal.MinValue Then Return False
-                decTotal += decLine
+                decTotal += decSign * decLine
             End If
         Next
 

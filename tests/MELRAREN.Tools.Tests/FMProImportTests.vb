@@ -102,6 +102,8 @@ Public Class FMProImportTests
             Dim objProcess As New mgrGXTransactionsProcess
             Assert.True(objProcess.ProcessTransaction(objPack.Header, objPack.Details, String.Empty), glbError.ErrorCode & " " & glbError.ErrorMessage)
             Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader(), objProcess.GetDetails()), glbError.ErrorCode & " " & glbError.ErrorRow & " " & glbError.ExceptionMessage)
+            ' A deduction is an expense: a debit on its account, as the entry screen balances it.
+            Assert.Equal(58.75D, objProcess.GetDetails().Single(Function(x) x.AccountID = objMap.SaleDeduction1AccountID).Amount)
             Dim objRecord As New clsGXFMPROImportRecords With {.FMPRODatabaseID = mstrDatabaseId, .FMPRORecordType = "S",
                                                                 .FMPRORowID = mobjSale.RowID, .TransactionID = objProcess.GetHeader().TransactionID}
             Assert.Equal(1, prvGXFMPROImportRecords.Insert(objRecord))
