@@ -42,6 +42,8 @@ namespace GrapeCity.ActiveReports
         private readonly List<PageItem> mFlow = new List<PageItem>();
         private float mY, mBodyBottom;
         private bool mblnBodyUsed, mblnPendingNewPage, mblnMorePages;
+        // The report header prints on the first page before its page header (whose texts it may set).
+        private bool mblnHeaderFirst;
         private int mintCol;
         private float mRowTop, mRowHeight;
         private readonly SortedDictionary<int, Laid> mRepeat = new SortedDictionary<int, Laid>();
@@ -97,6 +99,7 @@ namespace GrapeCity.ActiveReports
             mintRows = mData?.Count ?? 1;   // no data source: the detail prints once
             FindGroups();
 
+            mblnHeaderFirst = mblnPaged && mRH != null;
             StartPage();
             if (mData != null)
             {
@@ -104,6 +107,7 @@ namespace GrapeCity.ActiveReports
                 else R.RaiseFetchData(true);
             }
             PrintSection(mRH, mintRows > 0 ? 0 : -1, -1);
+            if (mblnHeaderFirst) { mblnHeaderFirst = false; PrintPageHeader(); }
             int G = mGH.Count;
             for (int r = 0; r < mintRows; r++)
             {
@@ -542,6 +546,14 @@ namespace GrapeCity.ActiveReports
             mY = Mg.Top;
             mintCol = 0;
             mBodyBottom = size.Height - Mg.Bottom - (mPF != null && mPF.Visible ? mPF.Height : 0f);
+            if (!mblnHeaderFirst) PrintPageHeader();
+            foreach (var kv in mRepeat) Place(kv.Value, 0f);
+            foreach (var x in mCross) { x.YStart = mY; x.First = false; }
+            mblnBodyUsed = false;
+        }
+
+        private void PrintPageHeader()
+        {
             if (mPH != null)
             {
                 Bind(mPH, mintCur, -1);
@@ -552,9 +564,6 @@ namespace GrapeCity.ActiveReports
                     Place(Layout(mPH, true), 0f);
                 }
             }
-            foreach (var kv in mRepeat) Place(kv.Value, 0f);
-            foreach (var x in mCross) { x.YStart = mY; x.First = false; }
-            mblnBodyUsed = false;
         }
 
         private void FinishPage(bool blnMore)
