@@ -1,0 +1,79 @@
+''' <summary>
+''' The operational benchmarking reports (jobs J5 to J9) as frmBenchmarking generates them through
+''' mgrGXReports.Gen* with the lists mgrGXBenchmarking gives a new file, over a grain sale of
+''' 1,000.00 for 100 bu, 250.00 of fuel and a 500.00 operating loan recorded in the fiscal year.
+''' </summary>
+Public Class BenchmarkingReportTests
+    Implements IDisposable
+
+    Private ReadOnly mobjFile As New NewDataFile
+    Private ReadOnly mobjReports As New mgrGXReports
+    Private ReadOnly mstrYear As String = mgrGXBusinessInformation.Settings.CurrentFiscalYearID
+
+    Public Sub New()
+        Journal(#3/1/2025#, 101000, 401000, 1000D, 100D)  ' grain sold, into the bank
+        Journal(#4/1/2025#, 506000, 101000, 250D)          ' fuel paid
+        Journal(#5/1/2025#, 101000, LoanAccount().AccountNumber, 500D) ' operating loan
+        mobjReports.InitAll()
+    End Sub
+
+    Private Shared Function LoanAccount() As clsGXAccounts
+        Return mgrGXBenchmarking.CreateNewCurrentLiabilities().First()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FinancialRatiosOfTheYear()
+        Dim intYears As Integer = 0, strHeader As String = ""
+        Assert.True(mobjReports.GenFinancialRatios(False, True, #1/1/2025#, #12/31/2025#, mgrGXBenchmarking.CreateNewCurrentAssets(), mgrGXBenchmarking.CreateNewCurrentLiabilities(),
+                                                   mgrGXBenchmarking.CreateNewCashEquivalents(), False, True, intYears, strHeader))
+        ' Bank 1,250.00 against the 500.00 loan: current ratio 2.5, equity 750 / 1,250.
+        Dim objCurrent = mobjReports.lstFRSummary.Single(Function(x) x.RatioID = mgrGXReports.enmRatios.intRCurrent)
+        Assert.Equal(1250D, objCurrent.Numerator)
+        Assert.Equal(500D, objCurrent.Denominator)
+        Assert.Equal(2.5D, objCurrent.Ratio)
+        Assert.Equal(0.6D, mobjReports.lstFRSummary.Single(Function(x) x.RatioID = mgrGXReports.enmRatios.intREquity).Ratio)
+        Assert.Contains("2.5" & vbLf, PaperText(mobjReports.CurrentDocument))
+    End Sub
+
+    <Fact>
+    Public Sub ProductionUnitCostingPerUnit()
+        ' 50 units: 1,000.00 / 50 = 20.00 income, 250.00 / 50 = 5.00 expense, 15.00 net.
+        Assert.True(mobjReports.GenProductionUnitCostingSummary(mgrGXBenchmarking.CreateNewIncome(), mgrGXBenchmarking.CreateNewExpense(), mgrGXBenchmarking.GetAccountsToExcludePUC(),
+                                                                50D, "head", False, False, True, mstrYear))
+        Assert.Equal({20D, 5D, 15D}, mobjReports.lstPUCSummary.Select(Function(x) x.Balance).ToArray())
+        Assert.Contains("15" & vbLf, PaperText(mobjReports.CurrentDocument))
+    End Sub
+
+    <Fact>
+    Public Sub AverageSalePriceOfTheGrain()
+        Dim intYears As Integer = 0, strHeader As String = ""
+        Assert.True(mobjReports.GenAverageSalePrice(mgrGXBenchmarking.CreateNewIncome(), #1/1/2025#, #12/31/2025#, False, False, True, intYears, strHeader))
+        ' 1,000.00 for 100 bu: 10.00 a unit.
+        Dim objRow = mobjReports.lstASPSummary.Single(Function(x) x.AccountNumber = 401000)
+        Assert.Contains("10.00", objRow.AmountStringYear)
+        Assert.Contains("10.00", PaperText(mobjReports.CurrentDocument))
+    End Sub
+
+    <Fact>
+    Public Sub EfficiencyMeasuresShareOfIncome()
+        ' The fuel account put in the Fuel category, as the account screen does.
+        Dim objFuel = Acct(506000)
+        objFuel.ExpenseCategory = mgrGXStatic.genmExpenseCategory.Fuel
+        Assert.True(mgrGXAccounts.UpdateAccount(objFuel), glbError.ErrorMessage)
+        mobjReports.InitAll()
+        Assert.True(mobjReports.GenEfficiencyMeasures(False, mstrYear, mgrGXBenchmarking.GetExpenseCategoryAccountsEM(), mgrGXBenchmarking.CreateNewEnterprises(), mgrGXEnterprises.GetSplitsAll(),
+                                                      mgrGXStatic.StSList(mgrGXStatic.genmSStatic.ExpenseCategory), False, True))
+        ' The fuel's category alone: 250.00 of 1,000.00 income.
+        Dim objRow = mobjReports.lstEMSummary.Single(Function(x) x.Expense <> 0)
+        Assert.Equal("Fuel", objRow.Category)
+        Assert.Equal(1000D, objRow.Income)
+        Assert.Equal(250D, objRow.Expense)
+        Assert.Equal(0.25D, objRow.Ratio)
+        Assert.Contains(objRow.Category, PaperText(mobjReports.CurrentDocument))
+    End Sub
+
+End Class
