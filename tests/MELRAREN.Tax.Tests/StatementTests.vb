@@ -1,0 +1,98 @@
+Imports System.Reflection
+
+''' <summary>
+''' Taxes › Optional/Mandatory Inventory Adjustments (H6) and the income tax statements T2042
+''' (H7) and T1163/T1273 (H8), built as their report dialogs build them, over a grain sale and a
+''' fuel purchase recorded in the current fiscal year.
+''' </summary>
+Public Class StatementTests
+    Implements IDisposable
+
+    Private ReadOnly mobjFile As New NewDataFile
+
+    Public Sub New()
+        ' The accountant codes the grain sales and fuel accounts for the statements.
+        Code(401000, 9371, 3)
+        Code(506000, 9764, 9764)
+        Record("D", #3/1/2025#, 401000, 1000D)
+        Record("W", #4/1/2025#, 506000, 250D)
+    End Sub
+
+    Private Shared Sub Code(ByVal intAccount As Integer, ByVal intT2042 As Integer, ByVal intT1163 As Integer)
+        Dim obj As clsGXAccounts = Account(intAccount)
+        obj.T2042CodeID = prvGXT2042Codes.GetIDFromStaticByCodeAndInsert(intT2042)
+        obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(intT1163)
+        Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+    Private Shared ReadOnly Property CurrentYear As clsGXFiscalYears
+        Get
+            Return mgrGXFiscalYears.GetCurrentFiscalYear()
+        End Get
+    End Property
+
+    ''' <summary>The adjustments screen lists every fiscal year; amounts typed on a year are saved for it.</summary>
+    <Fact>
+    Public Sub AdjustmentsScreenSavesTheYearsAmounts()
+        Using frm As New frmOptionalMandatoryInventoryAdjustments
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            Assert.Equal(mgrGXFiscalYears.GetFiscalYears().Count, frm.flxAdjustments.agxRowCount)
+            ' Newest year first: the current year.
+            frm.flxAdjustments(frm.flxAdjustments.agxFirstRow, 2) = 1000D
+            frm.flxAdjustments(frm.flxAdjustments.agxFirstRow, 3) = 500D
+            Assert.True(CBool(GetType(frmOptionalMandatoryInventoryAdjustments).GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)), glbError.ErrorMessage)
+        End Using
+        With mgrGXOptionalMandatoryInventoryAdjustments.GetByFiscalYearID(CurrentYear.FiscalYearID)
+            Assert.Equal((1000D, 500D), (.OptionalInventoryAdjustmentAmount, .MandatoryInventoryAdjustmentAmount))
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' T2042, as frmT2042RptDlg builds it: grain sales 1,000 less fuel 250 is 750 (9899); the
+    ''' year's optional 100 and mandatory 20 adjustments give a net income of 870 (9946).
+    ''' </summary>
+    <Fact>
+    Public Sub T2042AddsTheYearsAdjustmentsToTheNetIncome()
+        Assert.True(mgrGXOptionalMandatoryInventoryAdjustments.UpdateAdjustments({New clsGXOptionalMandatoryInventoryAdjustments With {
+            .FiscalYearID = CurrentYear.FiscalYearID, .OptionalInventoryAdjustmentAmount = 100D, .MandatoryInventoryAdjustmentAmount = 20D}}), glbError.ErrorMessage)
+        Dim lst As List(Of clsLinqT2042) = utlRptLinq.GetReportData_T2042(CurrentYear.FiscalYearBegin, CurrentYear.FiscalYearEnd, False)
+        Assert.Equal({"9371 1000", "9764 250"}, lst.Select(Function(x) x.T2042Code & " " & x.Balance.ToString("0")).OrderBy(Function(x) x).ToArray())
+        Dim rpt As New rptT2042 With {.Rate = "N", .IsCash = False, .FiscalYear = CurrentYear, .ReportTitle = "T2042", .DataSource = utlRptLinq.SumT2042List(lst)}
+        rpt.Run()
+        Dim str As String = PaperText(rpt.Document)
+        Assert.Contains("9899" & vbLf & "750", str)
+        Assert.Contains("9946" & vbLf & "870", str)
+    End Sub
+
+    ''' <summary>T1163, as frmT1163RptDlg builds it: the sale and the fuel under their AgriStability codes.</summary>
+    <Fact>
+    Public Sub T1163TotalsTheIncomeAndExpensesByCode()
+        Using dlg As New frmT1163RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            Dim rpt As New rptT1163 With {.IsCash = False, .FiscalYear = CurrentYear, .ReportTitle = "T1163", .DataSource = dlg.GetReportData(CurrentYear, False)}
+            rpt.Run()
+            Dim str As String = PaperText(rpt.Document)
+            Assert.Contains("Barley" & vbLf & "3" & vbLf & "1000", str)
+            Assert.Contains("9959" & vbLf & "1000", str)   ' gross farm income
+            Assert.Contains("9968" & vbLf & "250", str)    ' total expenses
+            Assert.Contains("750" & vbLf & "750", str)     ' net
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The starter chart's other income and expense accounts have no T2042 line or T1163 code:
+    ''' the dialogs' account checks name them (and would ask before going on).
+    ''' </summary>
+    <Fact>
+    Public Sub AccountsWithoutTaxCodesAreNamedBeforeTheStatements()
+        Assert.False(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
+        Assert.Equal(568067559, glbError.ErrorCode)
+        Assert.DoesNotContain(prvGXAccounts.GetAccountListByNoT2042(), Function(a) a.AccountNumber = 401000)
+        Assert.False(mgrGXAccounts.CheckAccountsIncomeExpenseNoT1163())
+    End Sub
+
+End Class

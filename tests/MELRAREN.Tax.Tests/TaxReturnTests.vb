@@ -1,0 +1,105 @@
+''' <summary>
+''' Taxes › Process GST/HST Return and Process PST Return (jobs H4, H5) as frmTransactionsProcessTax
+''' runs them through mgrTaxRemit, and Taxes › Reports › GST (H9): frmTaxRptDlg reprints a
+''' processed return.
+''' </summary>
+Public Class TaxReturnTests
+
+    Private Shared Function NewReturn(ByVal intType As mgrGXStatic.genmTaxRemittanceType) As mgrTaxRemit
+        Dim objRemit As New mgrTaxRemit(intType, "")
+        objRemit.Params.StartDate = New Date(2025, 1, 1)
+        objRemit.Params.EndDate = New Date(2025, 3, 31)
+        Return objRemit
+    End Function
+
+    ''' <summary>
+    ''' A sale with 5.00 GST, a second with 2.50 and a purchase with 2.00 GST paid: the return's
+    ''' lines 101, 105, 108 and 109, its report and return pages, and the posted remittance that
+    ''' leaves nothing more to remit for the period.
+    ''' </summary>
+    <Fact>
+    Public Sub GSTReturnAddsUpTheTaxAndPostsTheRemittance()
+        Using objFile As New NewDataFile
+            Record("D", #2/1/2025#, 441000, 100D, 5D)
+            Record("D", #2/15/2025#, 441000, 50D, 2.5D)
+            Record("W", #3/1/2025#, 506000, 40D, 2D)
+
+            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.GST)
+            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
+            Assert.Equal((150D, 7.5D, 2D, 5.5D), (objRemit.Params.Sales, objRemit.Params.Collected, objRemit.Params.Paid, objRemit.Params.Net))
+            Dim str As String = PaperText(objRemit.GetTaxReport())
+            Assert.Contains("Totals for GST Return" & vbLf & "150" & vbLf & "2" & vbLf & "7.5", str)
+            Assert.Contains("5.50", str)      ' line 109 of the return page
+
+            Assert.True(objRemit.RecordReturn(objRemit.Params.PaidContactID, ""), glbError.ErrorMessage)
+            Dim objReturn As clsGXTransactions = mgrGXTransactions.GetLastTransaction()
+            Assert.Equal(("G", 5.5D), (objReturn.RemittanceType, objReturn.Amount))
+            Assert.Equal(1, mgrGXTaxRemittances.GetLastRemitNumberCurrentFiscal(mgrGXStatic.genmTaxRemittanceType.GST))
+            Assert.False(NewReturn(mgrGXStatic.genmTaxRemittanceType.GST).ProcessTaxData())
+            Assert.Equal(-238397713, glbError.ErrorCode)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' In Saskatchewan a PST return counts only the sales that charged PST, and PST paid on a
+    ''' purchase went into its cost; the net owing is posted as a PST remittance and the GST stays
+    ''' unremitted.
+    ''' </summary>
+    <Fact>
+    Public Sub PSTReturnCountsOnlyTheSalesThatChargedPST()
+        Using objFile As New NewDataFile("SK")
+            Record("D", #2/1/2025#, 441000, 100D, 5D, 6D)
+            Record("D", #2/15/2025#, 441000, 80D, 4D)
+            Record("W", #3/1/2025#, 506000, 50D, 2.5D, 3D)
+
+            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.PST)
+            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
+            Assert.Equal((100D, 6D, 0D, 6D), (objRemit.Params.Sales, objRemit.Params.Collected, objRemit.Params.Paid, objRemit.Params.Net))
+            Assert.True(objRemit.RecordReturn(objRemit.Params.PaidContactID, ""), glbError.ErrorMessage)
+            Assert.Equal(("S", 6D), (mgrGXTransactions.GetLastTransaction().RemittanceType, mgrGXTransactions.GetLastTransaction().Amount))
+            Assert.True(mgrGXTaxRemittances.HasUnremitted(mgrGXStatic.genmTaxRemittanceType.GST, #3/31/2025#))
+            Assert.False(mgrGXTaxRemittances.HasUnremitted(mgrGXStatic.genmTaxRemittanceType.PST, #3/31/2025#))
+        End Using
+    End Sub
+
+    ''' <summary>The GST report dialog lists the processed return and reprints its figures.</summary>
+    <Fact>
+    Public Sub ProcessedReturnIsReprintedWithItsFigures()
+        Using objFile As New NewDataFile
+            Record("D", #2/1/2025#, 441000, 300D, 15D)
+            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.GST)
+            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
+            Assert.True(objRemit.RecordReturn(objRemit.Params.PaidContactID, ""), glbError.ErrorMessage)
+            Record("D", #2/2/2025#, 441000, 700D, 35D)
+
+            Using dlg As New frmTaxRptDlg() With {.TaxType = mgrGXStatic.genmTaxRemittanceType.GST}
+                Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+                Assert.True(dlg.Generate(), glbError.ErrorMessage)
+                Dim str As String = PaperText(dlg)
+                Assert.Contains("300.00", str)
+                Assert.DoesNotContain("700.00", str)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Refused: a period with no tax to report, and a cut-off on or before an accountant's
+    ''' copy's dividing date (or no cut-off at all).
+    ''' </summary>
+    <Fact>
+    Public Sub EmptyPeriodsAndCutOffsOutsideTheFilesModeAreRefused()
+        Using objFile As New NewDataFile
+            Assert.False(NewReturn(mgrGXStatic.genmTaxRemittanceType.GST).ProcessTaxData())
+            Assert.Equal(-238397713, glbError.ErrorCode)
+
+            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.GST)
+            Assert.False(objRemit.ValidateDate(glbConstants.cndtEmptyDate))
+            Assert.Equal(-1958936232, glbError.ErrorCode)
+            mgrGXSystemSettings.Settings.DividerDate = #3/31/2025#
+            Assert.False(objRemit.ValidateDate(#3/31/2025#))
+            Assert.Equal(1053664252, glbError.ErrorCode)
+            Assert.True(objRemit.ValidateDate(#4/1/2025#))
+        End Using
+    End Sub
+
+End Class
