@@ -76,4 +76,28 @@ Public Class BenchmarkingReportTests
         Assert.Contains(objRow.Category, PaperText(mobjReports.CurrentDocument))
     End Sub
 
+    <Fact>
+    Public Sub CostOfProductionPerUnitOfTheCommodity()
+        ' The fuel put in the Fuel category and its 250.00 spent on 2025 wheat (the commodity
+        ' expense screen), then costed over 125 bu: 2.00 a bushel.
+        Dim objFuel = Acct(506000)
+        objFuel.ExpenseCategory = mgrGXStatic.genmExpenseCategory.Fuel
+        Assert.True(mgrGXAccounts.UpdateAccount(objFuel), glbError.ErrorMessage)
+        mobjReports.InitAll()
+        Dim objWheat As New clsGXCommodities With {.Description = "Wheat", .QuantityLabel = "bu"}
+        Assert.True(mgrGXCommodities.InsertCommodity(objWheat), glbError.ErrorMessage)
+        Dim objLine = mgrGXCommoditiesExpense.GetBalanceDictionaryByTransactionID(Journal(#6/1/2025#, 506000, 101000, 250D).TransactionID).Values.Single()
+        Assert.True(mgrGXCommoditiesExpense.InsertUpdateTCE(objLine, New List(Of clsGXTransactionCommoditiesExpense) From {
+            New clsGXTransactionCommoditiesExpense With {.CommodityID = objWheat.CommodityID, .CropYear = 2025, .Amount = 250D}}), glbError.ErrorMessage)
+
+        Assert.True(mobjReports.GenCostOfProduction(objWheat.CommodityID, 2025, 125D, "bu", mgrGXBenchmarking.GetExpenseCategoryAccountsEM(),
+                                                    mgrGXStatic.StSList(mgrGXStatic.genmSStatic.ExpenseCategory), False, True))
+        Assert.Equal(2D, mobjReports.lstCOPSummary.Single(Function(x) x.Category = "Fuel").Expense)
+        Assert.Equal(2D, mobjReports.lstCOPSummary.Sum(Function(x) x.Expense))
+        Assert.Contains("Wheat - 125 bu", PaperText(mobjReports.CurrentDocument))
+        ' Another crop year has none of it.
+        Assert.True(mobjReports.GenCostOfProduction(objWheat.CommodityID, 2024, 125D, "bu", Nothing, mgrGXStatic.StSList(mgrGXStatic.genmSStatic.ExpenseCategory), False, False))
+        Assert.Equal(0D, mobjReports.lstCOPSummary.Sum(Function(x) x.Expense))
+    End Sub
+
 End Class
