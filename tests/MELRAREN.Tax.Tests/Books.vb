@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Entries recorded as the deposit and cheque screens record them, and the pages a report
-''' dialog's Generate left in its viewer.
+''' Entries recorded as the deposit and cheque screens record them, and what a report dialog's
+''' Generate left in its viewer.
 ''' </summary>
 Friend Module Books
 
@@ -10,15 +10,19 @@ Friend Module Books
         Return mgrGXAccounts.GetAccountByAccountNumber(intNumber)
     End Function
 
-    ''' <summary>A deposit (D, income line I) or cheque (W, expense line E) on the bank with its taxes.</summary>
+    ''' <summary>
+    ''' A deposit (D, income line I) or cheque (W, expense line E, or C for a capital asset) on
+    ''' the bank with its taxes.
+    ''' </summary>
     Public Sub Record(ByVal strType As String, ByVal dtmDate As Date, ByVal intAccount As Integer, ByVal decAmount As Decimal,
-                      Optional ByVal decGST As Decimal = 0D, Optional ByVal decPST As Decimal = 0D, Optional ByVal strCapitalAssetID As String = Nothing)
+                      Optional ByVal decGST As Decimal = 0D, Optional ByVal decPST As Decimal = 0D,
+                      Optional ByVal strCapitalAssetID As String = Nothing, Optional ByVal strDetailType As String = Nothing)
         Dim objProcess As New mgrGXTransactionsProcess
         Assert.True(objProcess.ProcessTransaction(
             New clsGXMemorizedTransactions With {.TransactionType = strType, .ScreenEnteredWith = "EN", .BankAccountID = Account(101000).AccountID,
                                                  .TransactionDate = dtmDate, .Description = "Line", .Amount = decAmount + decGST + decPST},
             New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1,
-                .TransactionDetailType = If(strType = "D", "I", "E"), .AccountID = Account(intAccount).AccountID, .Description = "Line",
+                .TransactionDetailType = If(strDetailType, If(strType = "D", "I", "E")), .AccountID = Account(intAccount).AccountID, .Description = "Line",
                 .Amount = decAmount, .Total = decAmount, .GSTAmount = decGST, .GSTUsed = If(decGST <> 0, "Y", "N"),
                 .PSTAmount = decPST, .PSTUsed = If(decPST <> 0, "Y", "N"), .CapitalAssetID = strCapitalAssetID}}, ""), glbError.ErrorMessage)
         Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
@@ -33,6 +37,12 @@ Friend Module Books
     Public Function PaperText(ByVal dlg As agxReportForm) As String
         Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
         Return PaperText(frm.Viewer1.Document)
+    End Function
+
+    ''' <summary>The rows of the grid a grid report dialog's last Generate put in its viewer.</summary>
+    Public Function GridRows(ByVal dlg As agxReportForm) As DataTable
+        Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Return DirectCast(frm.flxReportControl.DataSource, DataTable)
     End Function
 
 End Module
