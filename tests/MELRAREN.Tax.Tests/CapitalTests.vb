@@ -51,13 +51,17 @@ Public Class CapitalTests
     End Sub
 
     <Fact>
-    Public Sub GSTAuditListsEachLineOfTheTaxedCheque()
+    Public Sub GSTAuditListsEachLineOfTheTaxedChequeInTheRange()
         Using dlg As New frmGSTAuditRptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
             dlg.ctlDateRange.agxDateFrom = #1/1/2025#
             dlg.ctlDateRange.agxDateTo = #12/31/2025#
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
             Assert.Equal({"1 Bank  10500", "1 Machinery and Equipment 10000 ", "1 GST Paid 500 "}, Cells(GridRows(dlg), "AuditNo", "AccountName", "Debit", "Credit"))
+            ' A range with no taxed lines has nothing to show.
+            dlg.ctlDateRange.agxDateTo = #5/31/2025#
+            Assert.False(dlg.Generate())
+            Assert.Equal(-9501905, glbError.ErrorCode)
         End Using
     End Sub
 
