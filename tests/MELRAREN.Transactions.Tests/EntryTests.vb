@@ -1,0 +1,59 @@
+''' <summary>
+''' The transaction entry screen's save (jobs D4, D6, D11): its screen-shaped header and lines
+''' through mgrGXTransactionsProcess, then mgrGXTransactions.InsertTransaction, as
+''' frmTransactionEdit.SaveData joins them; the history screen's reversal.
+''' </summary>
+Public Class EntryTests
+
+    Friend Shared Function Account(ByVal intNumber As Integer) As clsGXAccounts
+        Return mgrGXAccounts.GetAccountByAccountNumber(intNumber)
+    End Function
+
+    ''' <summary>The entry screen's save of one header and its lines; the new transaction's ID.</summary>
+    Friend Shared Function Enter(ByVal objHeader As clsGXMemorizedTransactions, ByVal ParamArray arrLines As clsGXMemorizedTransactionDetails()) As String
+        objHeader.ScreenEnteredWith = "EN"
+        objHeader.Description = "Entry"
+        For i As Integer = 0 To arrLines.Length - 1
+            arrLines(i).SortOrder = i + 1
+            arrLines(i).Description = "Entry"
+        Next
+        Dim objProcess As New mgrGXTransactionsProcess
+        Assert.True(objProcess.ProcessTransaction(objHeader, arrLines.ToList(), ""), glbError.ErrorMessage)
+        Assert.True(mgrGXTransactions.TransactionWarnings(objProcess.GetHeader, objProcess.GetDetails, String.Empty, False), glbError.ErrorMessage)
+        Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorMessage)
+        Return objProcess.GetHeader.TransactionID
+    End Function
+
+    Friend Shared Function Balance(ByVal intNumber As Integer) As Decimal
+        Return mgrGXBalances.GetAccountBalances()(Account(intNumber).AccountID).Balance
+    End Function
+
+    ''' <summary>
+    ''' A 200.00 feed bill from a supplier, part paid by a 120.00 cheque applied to it: 80.00 stays
+    ''' open; reversing the cheque reopens the whole bill and puts the bank back.
+    ''' </summary>
+    <Fact>
+    Public Sub SupplierBill_PartPaid_ThenPaymentReversed()
+        Using objFile As New NewDataFile
+            Dim objSupplier As New clsGXContacts With {.CompanyName = "Feed Co", .ChequeDisplayName = "Feed Co", .IsActiveSupplier = True, .Language = "E"}
+            Assert.True(mgrGXContacts.InsertContact(objSupplier), glbError.ErrorCode & " " & glbError.ErrorField)
+            Dim dtm As New Date(2025, 5, 1)
+
+            Dim strBill As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "P", .ContactID = objSupplier.ContactID, .TransactionDate = dtm, .Amount = 200D},
+                                          New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 200D, .Total = 200D})
+            Dim lstOpen As List(Of clsGXChargesAndPayments) = mgrGXChargesAndPayments.GetOpenPayablesForContactIDAsAtDate(objSupplier.ContactID, dtm.AddDays(1))
+            Assert.Equal((strBill, 200D), (lstOpen.Single().TransactionID, lstOpen.Single().Balance))
+
+            lstOpen.Single().NewPaymentAmount = 120D
+            Dim strCheque As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .ContactID = objSupplier.ContactID, .TransactionDate = dtm.AddDays(1), .Amount = 120D},
+                                            New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "Y", .AccountID = Account(201000).AccountID, .ContactID = objSupplier.ContactID, .Payments = lstOpen})
+            Assert.Equal(80D, mgrGXChargesAndPayments.GetOpenPayablesForContactID(objSupplier.ContactID).Single().Balance)
+            Assert.Equal((-120D, 80D), (Balance(101000), Balance(201000)))
+
+            Assert.True(mgrGXTransactions.ReverseTansaction(strCheque), glbError.ErrorMessage)
+            Assert.Equal(200D, mgrGXChargesAndPayments.GetOpenPayablesForContactID(objSupplier.ContactID).Single().Balance)
+            Assert.Equal((0D, 200D), (Balance(101000), Balance(201000)))
+        End Using
+    End Sub
+
+End Class
