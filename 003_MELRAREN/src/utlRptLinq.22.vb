@@ -19,7 +19,7 @@ Partial Friend Class utlRptLinq
             lstDetails.RemoveAll(Function(cf) cf.IsFlowZero And cf.ClassCode <> "H" And cf.ClassCode <> "P")
             ' Must run after the zero pass: an account left with a single line has lost all its
             ' sub lines, so that line is dropped too.
-            lstDetails.RemoveAll(Function(cf) CashFlowPrimaryHasNoSubsLeft(cf.AccountNumber, lstDetails))
+            lstDetails.RemoveAll(Function(cf) cf.ClassCode = "P" AndAlso CashFlowPrimaryHasNoSubsLeft(cf.AccountNumberBase, lstDetails))
         End If
 
         If blnShowInventory = False Then
@@ -30,7 +30,7 @@ Partial Friend Class utlRptLinq
     End Function
 
     Private Shared Function CashFlowPrimaryHasNoSubsLeft(intAccountNumber As Integer, lst As List(Of clsGXCashFlow)) As Boolean
-        Return (lst.FindAll(Function(cf) cf.AccountNumber = intAccountNumber).Count = 1)
+        Return (lst.FindAll(Function(cf) cf.AccountNumberBase = intAccountNumber).Count = 1)
     End Function
 
     Public Shared Function GetReportData_5YearCashFlow(blnIncludeProjection As Boolean, blnShowZeros As Boolean) As List(Of clsLinqCashFlow)
