@@ -1,0 +1,47 @@
+''' <summary>
+''' Management › Cash Flow (job J2): accounts given their sections (frmCashFlowSetup), the year's
+''' actual cash flow, a projection filled from it and raised by a percentage (frmCashFlowFill),
+''' saved (frmCashFlowSelect) and read back, and the rows its report prints (utlRptLinq).
+''' </summary>
+Public Class CashFlowTests
+
+    <Fact>
+    Public Sub ProjectionIsFilledFromTheActualsAndSaved()
+        Using objFile As New NewDataFile
+            Dim objGrain = Acct(401000), objFuel = Acct(506000), objInterest = Acct(513000)
+            objGrain.CashFlowSections = "C"
+            objFuel.CashFlowSections = "M"
+            objInterest.CashFlowSections = "M"
+            Assert.True(mgrGXCashFlow.UpdateCashflowAccounts(New List(Of clsGXAccounts) From {objGrain, objFuel, objInterest}), glbError.ErrorMessage)
+            Journal(#3/1/2025#, 101000, 401000, 1000D)   ' grain sold
+            Journal(#4/1/2025#, 506000, 101000, 250D)    ' fuel paid
+            Dim objYear = mgrGXBusinessInformation.Settings.GetCurrentFiscalYear()
+
+            Dim lstActual = mgrGXCashFlow.GetCashFlow(True, objYear.FiscalYearID)
+            Dim objSale = lstActual.Single(Function(x) x.AccountID = objGrain.AccountID)
+            Assert.Equal({1000D, 1000D}, {objSale.Mar, objSale.Total})
+            Assert.Equal(250D, lstActual.Single(Function(x) x.AccountID = objFuel.AccountID).Apr)
+
+            ' A projection filled from this year's actuals, then 10% more.
+            Assert.False(mgrGXCashFlow.ProjectionExists(objYear.FiscalYearID))
+            Dim lst = mgrGXCashFlow.GetCashFlow(False, objYear.FiscalYearID)
+            Assert.True(mgrGXCashFlow.FillMonths(lst, 1, 12, objYear.FiscalYearID, False, True))
+            Assert.True(mgrGXCashFlow.FillMonths(lst, 1, 12, 10D))
+            Assert.False(mgrGXCashFlow.FillMonths(lst, 1, 12, 0D))
+            Assert.True(mgrGXCashFlow.InsertUpdateProjection(objYear, lst), glbError.ErrorMessage)
+
+            lst = mgrGXCashFlow.GetCashFlow(False, objYear.FiscalYearID)
+            Assert.True(mgrGXCashFlow.ProjectionExists(objYear.FiscalYearID))
+            Assert.Equal(1100D, lst.Single(Function(x) x.AccountID = objGrain.AccountID).Mar)
+            Assert.Equal(275D, lst.Single(Function(x) x.AccountID = objFuel.AccountID).Apr)
+
+            ' The report leaves out the zero lines only.
+            Dim lstReport = utlRptLinq.GetReportData_CashFlow(lst, False, False)
+            Assert.Contains(lstReport, Function(x) x.AccountID = objGrain.AccountID)
+            Assert.Contains(lstReport, Function(x) x.AccountID = objFuel.AccountID)
+            Assert.Contains(lst, Function(x) x.AccountID = objInterest.AccountID)
+            Assert.DoesNotContain(lstReport, Function(x) x.AccountID = objInterest.AccountID)
+        End Using
+    End Sub
+
+End Class
