@@ -62,6 +62,20 @@ Public Class TaxReturnTests
         End Using
     End Sub
 
+    ''' <summary>In Quebec the QST (PST) return also gets the combined GST/QST return page, its QST lines filled.</summary>
+    <Fact>
+    Public Sub QuebecQSTReturnGetsTheCombinedReturnPage()
+        Using objFile As New NewDataFile("QC")
+            Record("D", #2/1/2025#, 441000, 100D, 5D, 9.98D)
+            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.PST)
+            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
+            Dim str As String = PaperText(objRemit.GetTaxReport())
+            ' Lines 103 (GST, none) and 203 (QST 9.98) side by side on the return page.
+            Assert.Contains("QST reporting period:", str)
+            Assert.Contains("100 00" & vbLf & "0 00" & vbLf & "9 98", str)
+        End Using
+    End Sub
+
     ''' <summary>The GST report dialog lists the processed return and reprints its figures.</summary>
     <Fact>
     Public Sub ProcessedReturnIsReprintedWithItsFigures()
