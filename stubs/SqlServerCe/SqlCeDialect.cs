@@ -9,6 +9,7 @@
 //   ? and @name parameters       -> named SQLite parameters
 //   UPDATE [T] SET [T].[Col] = x -> UPDATE [T] SET [Col] = x
 //   SELECT T.[Col] ... ORDER BY Col -> ORDER BY T.[Col] (SQL Server orders by the output column)
+//   OUTER APPLY (SELECT TOP (1) ...) AS [t2] -> a scalar subquery for each [t2].[Col] used
 //   DDL: NVARCHAR/NTEXT/UNIQUEIDENTIFIER columns compare ignoring case, as in SQL Server Compact;
 //   MONEY/NUMERIC columns store real numbers ("MONEY REAL"), so whole amounts do not turn into
 //   integers that divide as integers; INT IDENTITY -> INTEGER row id; ALTER TABLE ADD CONSTRAINT
@@ -75,7 +76,11 @@ namespace System.Data.SqlServerCe
                 if (TranslateAlterConstraint(tokens, words, statement)) return statement;
             }
             if (strFirst == "UPDATE") StripSetQualifiers(tokens);
-            if (strFirst == "SELECT") QualifyOrderByNames(tokens);
+            if (strFirst == "SELECT")
+            {
+                InlineOuterApply(tokens);
+                QualifyOrderByNames(tokens);
+            }
 
             bool blnColumnDefinitions = blnDdl && (strSecond == "TABLE");
             var translator = new Translator(tokens, statement, blnColumnDefinitions);
@@ -107,6 +112,103 @@ namespace System.Data.SqlServerCe
                 if (intEquals < 0 || !tokens[intEquals].Is("=")) continue;
                 tokens.RemoveRange(intTable, 2);
             }
+        }
+
+        /// <summary>
+        /// OUTER APPLY (SELECT TOP (1) [t1].[Col], ... FROM ...) AS [t2], as LINQ to SQL writes a
+        /// FirstOrDefault inside a projection: SQLite has no APPLY. A subquery that gives at most one
+        /// row (TOP 1, or aggregates alone) gives, for each outer row, what one scalar subquery per
+        /// column gives, NULL where it finds no row; so each [t2].[Col] becomes
+        /// (SELECT TOP (1) [t1].[Col] FROM ...) and the clause goes. Other APPLYs stay as written.
+        /// </summary>
+        private static void InlineOuterApply(List<Token> tokens)
+        {
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (!tokens[i].IsWord("OUTER")) continue;
+                int intApply = NextSignificant(tokens, i + 1);
+                if (intApply < 0 || !tokens[intApply].IsWord("APPLY")) continue;
+                int intOpen = NextSignificant(tokens, intApply + 1);
+                if (intOpen < 0 || !tokens[intOpen].Is("(")) continue;
+                int intClose = Match(tokens, intOpen, tokens.Count);
+                int intAlias = NextSignificant(tokens, intClose + 1);
+                if (intAlias >= 0 && tokens[intAlias].IsWord("AS")) intAlias = NextSignificant(tokens, intAlias + 1);
+                if (intAlias < 0 || tokens[intAlias].Kind != Kind.Quoted && tokens[intAlias].Kind != Kind.Word) continue;
+                Dictionary<string, List<Token>> dctColumns = SingleRowColumns(tokens, intOpen + 1, intClose);
+                if (dctColumns == null) continue;
+                string strAlias = Unquote(tokens[intAlias].Text);
+                tokens.RemoveRange(i, intAlias + 1 - i);
+                for (int j = 0; j + 2 < tokens.Count; j++)
+                {
+                    if (tokens[j].Kind != Kind.Quoted && tokens[j].Kind != Kind.Word || !tokens[j + 1].Is(".")) continue;
+                    if (!string.Equals(Unquote(tokens[j].Text), strAlias, StringComparison.OrdinalIgnoreCase)) continue;
+                    if (!dctColumns.TryGetValue(Unquote(tokens[j + 2].Text), out List<Token> subquery)) continue;
+                    tokens.RemoveRange(j, 3);
+                    tokens.InsertRange(j, subquery);
+                    j += subquery.Count - 1;
+                }
+                // Copies of an APPLY nested in this one may now stand before i.
+                i = -1;
+            }
+        }
+
+        /// <summary>
+        /// For the subquery SELECT [DISTINCT] [TOP (1)] items FROM ... in tokens [start, end), when it
+        /// gives at most one row, each output column's name with the scalar subquery that gives that
+        /// column alone, in parentheses; Nothing for any other subquery.
+        /// </summary>
+        private static Dictionary<string, List<Token>> SingleRowColumns(List<Token> tokens, int start, int end)
+        {
+            int intSelect = NextSignificant(tokens, start, end);
+            if (intSelect < 0 || !tokens[intSelect].IsWord("SELECT")) return null;
+            int intItems = NextSignificant(tokens, intSelect + 1, end);
+            if (intItems >= 0 && tokens[intItems].IsWord("DISTINCT")) intItems = NextSignificant(tokens, intItems + 1, end);
+            bool blnTopOne = false;
+            if (intItems >= 0 && tokens[intItems].IsWord("TOP"))
+            {
+                int k = NextSignificant(tokens, intItems + 1, end);
+                if (k < 0) return null;
+                int intAfter = tokens[k].Is("(") ? Match(tokens, k, end) + 1 : k + 1;
+                blnTopOne = Join(tokens.GetRange(k, intAfter - k)).Replace(" ", "").Trim('(', ')') == "1";
+                if (!blnTopOne) return null;
+                intItems = NextSignificant(tokens, intAfter, end);
+            }
+            if (intItems < 0) return null;
+            var items = new List<List<Token>>();
+            var current = new List<Token>();
+            int intDepth = 0, intFrom = -1;
+            for (int i = intItems; i < end; i++)
+            {
+                Token token = tokens[i];
+                if (token.Is("(")) intDepth++;
+                else if (token.Is(")")) intDepth--;
+                else if (intDepth == 0 && intFrom < 0 && token.IsWord("FROM")) intFrom = i;
+                else if (intDepth == 0 && (token.IsWord("UNION") || token.IsWord("EXCEPT") || token.IsWord("INTERSECT"))) return null;
+                else if (intDepth == 0 && !blnTopOne && token.IsWord("GROUP")) return null;
+                if (intFrom >= 0) continue;
+                if (intDepth == 0 && token.Is(",")) { items.Add(current); current = new List<Token>(); }
+                else current.Add(token);
+            }
+            if (intFrom < 0) return null;
+            items.Add(current);
+            var dctColumns = new Dictionary<string, List<Token>>(StringComparer.OrdinalIgnoreCase);
+            foreach (List<Token> item in items)
+            {
+                List<Token> words = item.FindAll(t => t.Kind != Kind.Space);
+                if (words.Count == 0) return null;
+                if (!blnTopOne && !(words.Count > 1 && words[1].Is("(") && mhstAggregates.Contains(words[0].Text))) return null;
+                int intAs = item.FindLastIndex(t => t.IsWord("AS"));
+                Token name = words[words.Count - 1];
+                if (name.Kind != Kind.Quoted && name.Kind != Kind.Word) continue;
+                var subquery = new List<Token> { new Token(Kind.Punct, "(") };
+                subquery.AddRange(tokens.GetRange(intSelect, intItems - intSelect));
+                subquery.AddRange(intAs >= 0 && words[words.Count - 2].IsWord("AS") ? item.GetRange(0, intAs) : item);
+                subquery.Add(new Token(Kind.Space, " "));
+                subquery.AddRange(tokens.GetRange(intFrom, end - intFrom));
+                subquery.Add(new Token(Kind.Punct, ")"));
+                dctColumns[Unquote(name.Text)] = subquery;
+            }
+            return dctColumns;
         }
 
         /// <summary>
@@ -340,6 +442,8 @@ namespace System.Data.SqlServerCe
             { "NVARCHAR", "NTEXT", "UNIQUEIDENTIFIER" };
         private static readonly HashSet<string> mhstDecimalTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
             { "MONEY", "NUMERIC" };
+        private static readonly HashSet<string> mhstAggregates = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+            { "COUNT", "COUNT_BIG", "SUM", "MIN", "MAX", "AVG" };
         private static readonly HashSet<string> mhstIntegerTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
             { "INT", "INTEGER" };
 
