@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 ''' <summary>
 ''' Taxes › Process GST/HST Return and Process PST Return (jobs H4, H5) as frmTransactionsProcessTax
 ''' runs them through mgrTaxRemit, and Taxes › Reports › GST (H9): frmTaxRptDlg reprints a
@@ -12,10 +14,17 @@ Public Class TaxReturnTests
         Return objRemit
     End Function
 
+    ''' <summary>The cut-off typed on the return screen; the screen's return then holds its totals.</summary>
+    Private Shared Function Cutoff(ByVal frm As frmTransactionsProcessTax, ByVal dtmCutoff As Date) As mgrTaxRemit
+        frm.txtCutoffDate.AEValue = dtmCutoff
+        GetType(frmTransactionsProcessTax).GetMethod("GetResults", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+        Return DirectCast(GetType(frmTransactionsProcessTax).GetField("mobjTaxRemit", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), mgrTaxRemit)
+    End Function
+
     ''' <summary>
-    ''' A sale with 5.00 GST, a second with 2.50 and a purchase with 2.00 GST paid: the return's
-    ''' lines 101, 105, 108 and 109, its report and return pages, and the posted remittance that
-    ''' leaves nothing more to remit for the period.
+    ''' On the return screen, a sale with 5.00 GST, a second with 2.50 and a purchase with 2.00
+    ''' GST paid: the return's lines 101, 105, 108 and 109, its report and return pages, and the
+    ''' posted remittance, after which the next return starts the day after the cut-off.
     ''' </summary>
     <Fact>
     Public Sub GSTReturnAddsUpTheTaxAndPostsTheRemittance()
@@ -24,17 +33,24 @@ Public Class TaxReturnTests
             Record("D", #2/15/2025#, 441000, 50D, 2.5D)
             Record("W", #3/1/2025#, 506000, 40D, 2D)
 
-            Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.GST)
-            Assert.True(objRemit.ProcessTaxData(), glbError.ErrorMessage)
-            Assert.Equal((150D, 7.5D, 2D, 5.5D), (objRemit.Params.Sales, objRemit.Params.Collected, objRemit.Params.Paid, objRemit.Params.Net))
-            Dim str As String = PaperText(objRemit.GetTaxReport())
-            Assert.Contains("Totals for GST Return" & vbLf & "150" & vbLf & "2" & vbLf & "7.5", str)
-            Assert.Contains("5.50", str)      ' line 109 of the return page
-
-            Assert.True(objRemit.RecordReturn(objRemit.Params.PaidContactID, ""), glbError.ErrorMessage)
+            Using frm As New frmTransactionsProcessTax
+                Assert.True(frm.InitializeForm(mgrGXStatic.genmTaxRemittanceType.GST))
+                Dim objRemit As mgrTaxRemit = Cutoff(frm, #3/31/2025#)
+                Assert.Equal((150D, 7.5D, 2D, 5.5D), (objRemit.Params.Sales, objRemit.Params.Collected, objRemit.Params.Paid, objRemit.Params.Net))
+                Assert.Equal(5.5D.ToString("c"), frm.lblNetTotal.Text)
+                Dim str As String = PaperText(objRemit.GetTaxReport())
+                Assert.Contains("Totals for GST Return" & vbLf & "150" & vbLf & "2" & vbLf & "7.5", str)
+                Assert.Contains("5.50", str)      ' line 109 of the return page
+                ' The screen's Record, past its confirmation.
+                Assert.True(objRemit.RecordReturn(frm.bizContact.AEValue, ""), glbError.ErrorMessage)
+            End Using
             Dim objReturn As clsGXTransactions = mgrGXTransactions.GetLastTransaction()
             Assert.Equal(("G", 5.5D), (objReturn.RemittanceType, objReturn.Amount))
-            Assert.Equal(1, mgrGXTaxRemittances.GetLastRemitNumberCurrentFiscal(mgrGXStatic.genmTaxRemittanceType.GST))
+
+            Using frm As New frmTransactionsProcessTax
+                Assert.True(frm.InitializeForm(mgrGXStatic.genmTaxRemittanceType.GST))
+                Assert.Equal(("1", #3/31/2025#.ToShortDateString), (frm.lblLastRemitNumber.Text, frm.lblLastRemitDate.Text))
+            End Using
             Assert.False(NewReturn(mgrGXStatic.genmTaxRemittanceType.GST).ProcessTaxData())
             Assert.Equal(-238397713, glbError.ErrorCode)
         End Using
