@@ -56,4 +56,32 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A deposit memorized from the entry screen (frmGXMemorizedAdd's save) under a name: saved
+    ''' again under that name it replaces the first; recalled, it posts as entered.
+    ''' </summary>
+    <Fact>
+    Public Sub MemorizedDeposit_ReplacedByName_AndRecalled()
+        Using objFile As New NewDataFile
+            For Each decAmount As Decimal In {90D, 100D}
+                Dim objHeader As New clsGXMemorizedTransactions With {.TransactionName = "Custom work", .ScreenEnteredWith = "EN", .TransactionType = "D",
+                    .BankAccountID = Account(101000).AccountID, .Description = "Custom", .Amount = decAmount}
+                Assert.Equal(decAmount = 100D, mgrGXMemorizedTransactions.DuplicateExists(objHeader))
+                Assert.True(mgrGXMemorizedTransactions.InsertMemorizedTransaction(objHeader, New List(Of clsGXMemorizedTransactionDetails) From {
+                    New clsGXMemorizedTransactionDetails With {.SortOrder = 1, .TransactionDetailType = "I", .AccountID = Account(441000).AccountID,
+                                                               .Description = "Custom", .Amount = decAmount, .Total = decAmount}}), glbError.ErrorMessage)
+            Next
+            Dim objMemorized As clsGXMemorizedTransactions = mgrGXMemorizedTransactions.GetListByScreenEnteredWith("EN").Single()
+
+            Dim objRecalled As clsGXMemorizedTransactions = mgrGXMemorizedTransactions.GetByKey(objMemorized.MemorizedTransactionID)
+            objRecalled.TransactionDate = New Date(2025, 7, 1)
+            ' The template keeps each line's amount; the screen works its line total out again as it loads it.
+            Dim lstLines As List(Of clsGXMemorizedTransactionDetails) = mgrGXMemorizedTransactions.GetDetailsByKey(objMemorized.MemorizedTransactionID)
+            lstLines.ForEach(Sub(x) x.Total = x.Amount)
+            Dim strID As String = Enter(objRecalled, lstLines.ToArray())
+            Assert.Equal(("D", 100D), (mgrGXTransactions.GetByKey(strID).TransactionType, mgrGXTransactions.GetByKey(strID).Amount))
+            Assert.Equal((100D, 100D), (Balance(101000), Balance(441000)))
+        End Using
+    End Sub
+
 End Class
