@@ -52,20 +52,27 @@ Public Class StatementTests
     End Sub
 
     ''' <summary>
-    ''' T2042, as frmT2042RptDlg builds it: grain sales 1,000 less fuel 250 is 750 (9899); the
-    ''' year's optional 100 and mandatory 20 adjustments give a net income of 870 (9946).
+    ''' T2042 from its dialog, once every income and expense account has its line: grain sales
+    ''' 1,000 less fuel 250 is 750 (9899); the year's optional 100 and mandatory 20 adjustments
+    ''' give a net income of 870 (9946).
     ''' </summary>
     <Fact>
     Public Sub T2042AddsTheYearsAdjustmentsToTheNetIncome()
         Assert.True(mgrGXOptionalMandatoryInventoryAdjustments.UpdateAdjustments({New clsGXOptionalMandatoryInventoryAdjustments With {
             .FiscalYearID = CurrentYear.FiscalYearID, .OptionalInventoryAdjustmentAmount = 100D, .MandatoryInventoryAdjustmentAmount = 20D}}), glbError.ErrorMessage)
-        Dim lst As List(Of clsLinqT2042) = utlRptLinq.GetReportData_T2042(CurrentYear.FiscalYearBegin, CurrentYear.FiscalYearEnd, False)
-        Assert.Equal({"9371 1000", "9764 250"}, lst.Select(Function(x) x.T2042Code & " " & x.Balance.ToString("0")).OrderBy(Function(x) x).ToArray())
-        Dim rpt As New rptT2042 With {.Rate = "N", .IsCash = False, .FiscalYear = CurrentYear, .ReportTitle = "T2042", .DataSource = utlRptLinq.SumT2042List(lst)}
-        rpt.Run()
-        Dim str As String = PaperText(rpt.Document)
-        Assert.Contains("9899" & vbLf & "750", str)
-        Assert.Contains("9946" & vbLf & "870", str)
+        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT2042()
+            obj.T2042CodeID = prvGXT2042Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9790))
+            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+        Next
+        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
+        Using dlg As New frmT2042RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Dim str As String = PaperText(dlg)
+            Assert.Contains("Wheat" & vbLf & "9371" & vbLf & "1000", str)
+            Assert.Contains("9899" & vbLf & "750", str)
+            Assert.Contains("9946" & vbLf & "870", str)
+        End Using
     End Sub
 
     ''' <summary>T1163, as frmT1163RptDlg builds it: the sale and the fuel under their AgriStability codes.</summary>
