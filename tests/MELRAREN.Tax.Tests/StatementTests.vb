@@ -75,14 +75,21 @@ Public Class StatementTests
         End Using
     End Sub
 
-    ''' <summary>T1163, as frmT1163RptDlg builds it: the sale and the fuel under their AgriStability codes.</summary>
+    ''' <summary>
+    ''' T1163 from its dialog, once every income and expense account has its code: the sale and
+    ''' the fuel under their AgriStability codes, gross income 1,000, expenses 250, net 750.
+    ''' </summary>
     <Fact>
     Public Sub T1163TotalsTheIncomeAndExpensesByCode()
+        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT1163()
+            obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9896))
+            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+        Next
+        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT1163())
         Using dlg As New frmT1163RptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
-            Dim rpt As New rptT1163 With {.IsCash = False, .FiscalYear = CurrentYear, .ReportTitle = "T1163", .DataSource = dlg.GetReportData(CurrentYear, False)}
-            rpt.Run()
-            Dim str As String = PaperText(rpt.Document)
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Dim str As String = PaperText(dlg)
             Assert.Contains("Barley" & vbLf & "3" & vbLf & "1000", str)
             Assert.Contains("9959" & vbLf & "1000", str)   ' gross farm income
             Assert.Contains("9968" & vbLf & "250", str)    ' total expenses
