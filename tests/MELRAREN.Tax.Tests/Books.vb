@@ -28,6 +28,15 @@ Friend Module Books
         Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
+    ''' <summary>Every uncoded income and expense account gets the T2042 line for other income or expenses.</summary>
+    Public Sub CodeOtherAccountsForT2042()
+        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT2042()
+            obj.T2042CodeID = prvGXT2042Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9790))
+            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+        Next
+        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
+    End Sub
+
     ''' <summary>The texts of a document's pages, one a line.</summary>
     Public Function PaperText(ByVal doc As GrapeCity.ActiveReports.Document.SectionDocument) As String
         Return String.Join(vbLf, doc.Pages.Cast(Of Object).Select(Function(p) p.ToString()))

@@ -19,6 +19,13 @@ Public Class CapitalTests
         mobjFile.Dispose()
     End Sub
 
+    ''' <summary>The year's CCA setup gives every class its row for the year (the CCA dialog opens it first otherwise).</summary>
+    Private Shared Sub SetUpTheYear()
+        Using frm As New frmCapitalCostAllowanceSetup
+            Assert.True(frm.InitializeForm(mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID), glbError.ErrorMessage)
+        End Using
+    End Sub
+
     Private Shared Function Cells(ByVal tbl As DataTable, ByVal ParamArray arrColumns As String()) As String()
         Return tbl.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", arrColumns.Select(Function(c) r(c).ToString()))).ToArray()
     End Function
@@ -38,15 +45,30 @@ Public Class CapitalTests
     ''' </summary>
     <Fact>
     Public Sub CCAScheduleClaimsTheClassRateOnHalfTheYearsPurchase()
-        ' The year's setup gives every class its row for the year (the dialog opens it first otherwise).
-        Using frm As New frmCapitalCostAllowanceSetup
-            Assert.True(frm.InitializeForm(mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID), glbError.ErrorMessage)
-        End Using
+        SetUpTheYear()
         Using dlg As New frmCCAScheduleRptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
             Dim row As DataRow = GridRows(dlg).Rows.Cast(Of DataRow).Single(Function(r) CDec(r("Col1ClassNumberOrAssetDescription")) = 8D)
             Assert.Equal((10000D, 5000D, 20D, 1000D, 9000D), (CDec(row("Col3Purchase")), CDec(row("Col16HalfOf")), CDec(row("Col18RateCCA")), CDec(row("Col19ClaimCCA")), CDec(row("Col20UCCEndOfYear"))))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' T2042 with the maximum CCA chosen: the year's class 8 claim (1,000) is the capital cost
+    ''' allowance line 9936, and comes off the net income.
+    ''' </summary>
+    <Fact>
+    Public Sub T2042ClaimsTheYearsMaximumCCAOnItsLine()
+        SetUpTheYear()
+        CodeOtherAccountsForT2042()
+        Using dlg As New frmT2042RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            dlg.optMaximum.Checked = True
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Dim str As String = PaperText(dlg)
+            Assert.Contains("9936" & vbLf & "1000", str)
+            Assert.Contains("9946" & vbLf & "-1000", str)
         End Using
     End Sub
 

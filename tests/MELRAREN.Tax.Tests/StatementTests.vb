@@ -60,11 +60,7 @@ Public Class StatementTests
     Public Sub T2042AddsTheYearsAdjustmentsToTheNetIncome()
         Assert.True(mgrGXOptionalMandatoryInventoryAdjustments.UpdateAdjustments({New clsGXOptionalMandatoryInventoryAdjustments With {
             .FiscalYearID = CurrentYear.FiscalYearID, .OptionalInventoryAdjustmentAmount = 100D, .MandatoryInventoryAdjustmentAmount = 20D}}), glbError.ErrorMessage)
-        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT2042()
-            obj.T2042CodeID = prvGXT2042Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9790))
-            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
-        Next
-        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
+        CodeOtherAccountsForT2042()
         Using dlg As New frmT2042RptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
