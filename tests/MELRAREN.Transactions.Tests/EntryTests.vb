@@ -19,8 +19,8 @@ Public Class EntryTests
         Next
         Dim objProcess As New mgrGXTransactionsProcess
         Assert.True(objProcess.ProcessTransaction(objHeader, arrLines.ToList(), ""), glbError.ErrorMessage)
-        Assert.True(mgrGXTransactions.TransactionWarnings(objProcess.GetHeader, objProcess.GetDetails, String.Empty, False), glbError.ErrorMessage)
-        Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorMessage)
+        Assert.True(mgrGXTransactions.TransactionWarnings(objProcess.GetHeader, objProcess.GetDetails, String.Empty, False), glbError.ErrorCode & " " & glbError.ErrorMessage)
+        Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorCode & " " & glbError.ErrorField & " " & glbError.ErrorMessage)
         Return objProcess.GetHeader.TransactionID
     End Function
 
