@@ -46,6 +46,9 @@ Public Class BenchmarkingReportTests
                                                                 50D, "head", False, False, True, mstrYear))
         Assert.Equal({20D, 5D, 15D}, mobjReports.lstPUCSummary.Select(Function(x) x.Balance).ToArray())
         Assert.Contains("15" & vbLf, PaperText(mobjReports.CurrentDocument))
+        ' No quantity: every figure is nothing rather than a division by zero.
+        Assert.True(mobjReports.GenProductionUnitCostingSummary(mgrGXBenchmarking.CreateNewIncome(), mgrGXBenchmarking.CreateNewExpense(), Nothing, 0D, "head", False, False, False, mstrYear))
+        Assert.All(mobjReports.lstPUCSummary, Sub(x) Assert.Equal(0D, x.Balance))
     End Sub
 
     <Fact>
@@ -53,7 +56,9 @@ Public Class BenchmarkingReportTests
         Dim intYears As Integer = 0, strHeader As String = ""
         Assert.True(mobjReports.GenAverageSalePrice(mgrGXBenchmarking.CreateNewIncome(), #1/1/2025#, #12/31/2025#, False, False, True, intYears, strHeader))
         ' 1,000.00 for 100 bu: 10.00 a unit.
-        Dim objRow = mobjReports.lstASPSummary.Single(Function(x) x.AccountNumber = 401000)
+        ' Income accounts with no sales are left out.
+        Dim objRow = mobjReports.lstASPSummary.Single()
+        Assert.Equal(401000, objRow.AccountNumber)
         Assert.Contains("10.00", objRow.AmountStringYear)
         Assert.Contains("10.00", PaperText(mobjReports.CurrentDocument))
     End Sub
