@@ -11,7 +11,7 @@ Public Class AgriStabilityTests
         Return New clsGXAgriStabilityCommodities With {.CommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Crops, .AgriStabilityCode = strCode, .Description = strDescription}
     End Function
 
-    ''' <summary>500 bu of a commodity harvested into the grain inventory, on the crop tab.</summary>
+    ''' <summary>500 bu of a commodity harvested into the grain inventory, on the crop tab and its printed schedule.</summary>
     <Fact>
     Public Sub CropScheduleShowsTheHarvestAndKeepsTheAcresPlanted()
         Using objFile As New NewDataFile
@@ -36,6 +36,13 @@ Public Class AgriStabilityTests
                     GetType(frmCAISCrop).GetMethod("cflxMain_AfterEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.mfrmCaisCrop, {Nothing, New C1.Win.C1FlexGrid.RowColEventArgs(1, 4)})
                 End With
                 Assert.True(CBool(GetType(frmCAIS).GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)))
+                ' The schedule printed as the screen prints it.
+                Dim rpt As New rptCAISCrop With {.DataMember = "Table", .FiscalYear = mgrGXFiscalYears.GetCurrentFiscalYear(),
+                    .DataSource = mgrGXAgriStability.GetDataViewCrop(GetType(frmCAIS).GetField("mlstAgristabilityReportCrop", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID)}
+                rpt.Run()
+                Dim str As String = PaperText(rpt.Document)
+                Assert.Contains("Test wheat" & vbLf & "bu" & vbLf & "250", str)   ' acres planted
+                Assert.Contains(vbLf & "2" & vbLf & "500", str)                  ' yield 2 bu an acre; 500 bu produced
             End Using
             Assert.Equal(250D, mgrGXAgriStability.GetCAISCrop(objWheat.AgriStabilityCommodityID, mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID).Acres)
         End Using
