@@ -129,6 +129,11 @@ Public Class TaxReturnTests
             Assert.False(objRemit.ValidateDate(#3/31/2025#))
             Assert.Equal(1053664252, glbError.ErrorCode)
             Assert.True(objRemit.ValidateDate(#4/1/2025#))
+            ' An accountant's copy works up to the dividing date only.
+            mgrGXSystemSettings.Settings.IsAccountantCopy = True
+            Assert.False(objRemit.ValidateDate(#4/1/2025#))
+            Assert.Equal(1273659847, glbError.ErrorCode)
+            Assert.True(objRemit.ValidateDate(#3/31/2025#))
         End Using
     End Sub
 
