@@ -176,4 +176,25 @@ Public Class DataFileJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Sample_IsCopiedFromTheCommonFolderAndOpens()
+        Using objFile As New NewDataFile
+            Assert.True(utlGXDatabase.CloseDatabase())
+            ' The installed sample sits in the common settings folder until first opened.
+            Dim strCommon As String = CStr(GetType(utlLocal).GetMethod("GetCommonSamplePath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing))
+            Directory.CreateDirectory(Path.GetDirectoryName(strCommon))
+            File.Copy(objFile.FileName, strCommon, True)
+            Dim strSample As String = String.Empty
+            Try
+                strSample = utlLocal.GetLocalSamplePath()
+                Assert.True(utlGXDatabase.OpenDatabase(strSample, True, True), glbError.ErrorMessage)
+                Assert.Equal("Test Farm", mgrGXBusinessInformation.Settings.CompanyName)
+            Finally
+                utlGXDatabase.CloseDatabase()
+                File.Delete(strCommon)
+                If strSample <> String.Empty Then File.Delete(strSample)
+            End Try
+        End Using
+    End Sub
+
 End Class
