@@ -185,6 +185,20 @@ namespace System.Data.SqlServerCe
 
         public override IEnumerator GetEnumerator() => new DbEnumerator(this, (menmBehavior & CommandBehavior.CloseConnection) != 0);
 
-        public override DataTable GetSchemaTable() => mobjInner.GetSchemaTable();
+        /// <summary>
+        /// The engine's description of the columns, each declared column's DataType being the type
+        /// this reader gives its values back in (money: Decimal, not the engine's Double), as
+        /// DataTable.Load makes its columns from it.
+        /// </summary>
+        public override DataTable GetSchemaTable()
+        {
+            DataTable table = mobjInner.GetSchemaTable();
+            foreach (DataRow row in table.Rows)
+            {
+                Type type = SqlCeValues.TypeOfDeclared(mastrDeclared[Convert.ToInt32(row[SchemaTableColumn.ColumnOrdinal], CultureInfo.InvariantCulture)]);
+                if (type != null) row[SchemaTableColumn.DataType] = type;
+            }
+            return table;
+        }
     }
 }
