@@ -1,0 +1,92 @@
+''' <summary>
+''' Jobs I1-I3 (payroll setup): the payroll wizard's save (mgrGXPayrollSettings), the employee
+''' screen's insert/update (mgrGXEmployees) and the pay type screen's save/delete (mgrGXPayTypes),
+''' with the rules they refuse on.
+''' </summary>
+Public Class PayrollSetupTests
+
+    <Fact>
+    Public Sub WizardSaveKeepsRemittanceAndVacationSettings()
+        Using objFile As New PayrollFile(2000D)
+            Dim objSettings As clsGXPayrollSettings = mgrGXPayrollSettings.Settings().Clone()
+            objSettings.AccountNumber = "123456789RP0001"
+            objSettings.RemittanceFrequency = mgrGXStatic.genmRemittanceCRA.Quarterly
+            objSettings.VacationRate1 = 0.04D
+            objSettings.VacationStart1 = 0
+            Assert.True(mgrGXPayrollSettings.UpdatePayrollSettings(objSettings, 1), PayrollFile.Why())
+
+            Dim objSaved As clsGXPayrollSettings = mgrGXPayrollSettings.Settings()
+            Assert.Equal("123456789RP0001", objSaved.AccountNumber)
+            Assert.Equal(CInt(mgrGXStatic.genmRemittanceCRA.Quarterly), objSaved.RemittanceFrequency)
+            Assert.Equal(0.04D, objSaved.VacationRate1)
+            Assert.True(mgrGXPayrollSettings.VacationPayUsed())
+
+            ' Refused: a business number not of the form 9 digits, RP, 4 digits; a second vacation
+            ' tier not above the first; a cheque account that is no bank account.
+            Dim fnRefused = Sub(objBad As clsGXPayrollSettings, intRates As Integer, intError As Integer)
+                                glbError.ClearError()
+                                Assert.False(mgrGXPayrollSettings.UpdatePayrollSettings(objBad, intRates))
+                                Assert.Equal(intError, glbError.ErrorCode)
+                            End Sub
+            Dim objBad1 As clsGXPayrollSettings = objSaved.Clone() : objBad1.AccountNumber = "123456789rp0001"
+            fnRefused(objBad1, 1, -1079655898)
+            Dim objBad2 As clsGXPayrollSettings = objSaved.Clone() : objBad2.VacationRate2 = 0.04D : objBad2.VacationStart2 = 5
+            fnRefused(objBad2, 2, 2030397064)
+            Dim objBad3 As clsGXPayrollSettings = objSaved.Clone()
+            objBad3.ChequingAccountID = mgrGXAccounts.GetAccountsByType("E", True).First().AccountID
+            fnRefused(objBad3, 1, 1296435713)
+            Assert.Equal("123456789RP0001", mgrGXPayrollSettings.Settings().AccountNumber)
+            glbError.ClearError()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeUpdateIsSavedAndNumberAndSinAreChecked()
+        Using objFile As New PayrollFile(2000D)
+            Dim objEmployee As clsGXEmployees = mgrGXEmployees.GetByKey(objFile.EmployeeID).Clone()
+            objEmployee.City = "Newtown"
+            objEmployee.TD1ClaimFederal = 20000D
+            Assert.True(mgrGXEmployees.UpdateEmployee(objEmployee, mgrGXEmployees.GetPayTypesList(objFile.EmployeeID), New List(Of clsGXEmployeeBenefits),
+                                                      mgrGXEmployees.GetDeductionsList(objFile.EmployeeID), New List(Of clsGXEmployeeRL1Numbers)), PayrollFile.Why())
+            Assert.Equal("Newtown", mgrGXEmployees.GetByKey(objFile.EmployeeID).City)
+            Assert.Equal(20000D, mgrGXEmployees.GetByKey(objFile.EmployeeID).TD1ClaimFederal)
+
+            ' A second employee under the same number, then one with a SIN that fails the check digit.
+            Dim fnInsert = Function(strNumber As String, strSIN As String) mgrGXEmployees.InsertEmployee(
+                New clsGXEmployees With {.EmployeeNumber = strNumber, .Tag = "T" & strNumber, .FirstName = "Lee", .LastName = "Hand", .Address1 = "2 Farm Road",
+                                         .City = "Farmville", .Province = "AB", .PostalCode = "T0A 0A0", .SIN = strSIN, .DateOfBirth = New Date(1991, 1, 1),
+                                         .DateHired = New Date(2021, 1, 4), .Status = "A", .TaxTable = "AB", .PayCycle = "26", .RetainVacationPay = "0"},
+                mgrGXEmployees.GetPayTypesList(objFile.EmployeeID).Select(Function(x) New clsGXEmployeePayTypes("", x.PayTypeID, 1D, 100D, "")).ToList(),
+                New List(Of clsGXEmployeeBenefits), New List(Of clsGXEmployeeDeductions), New List(Of clsGXEmployeeRL1Numbers))
+            glbError.ClearError()
+            Assert.False(fnInsert("1", "130692544"))
+            Assert.Equal(CInt(utlMsgBase.Payroll.EmployeeNumberMustBeUnique), glbError.ErrorCode)
+            glbError.ClearError()
+            Assert.False(fnInsert("2", "130692545"))
+            Assert.Equal(CInt(utlMsgBase.Payroll.ErPrSin), glbError.ErrorCode)
+            Assert.True(fnInsert("2", "130692544"), PayrollFile.Why())
+            glbError.ClearError()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PayTypeIsSavedAndCannotBeDeletedWhileAnEmployeeHasIt()
+        Using objFile As New PayrollFile(2000D)
+            Dim objSalary As clsGXPayTypes = prvGXPayTypes.GetListAll().First(Function(x) x.Description = "Salary (Arm's Length)")
+            Dim objBonus As clsGXPayTypes = objSalary.Clone()
+            objBonus.PayTypeID = "" : objBonus.RowID = "" : objBonus.Description = "Harvest bonus"
+            Assert.True(mgrGXPayTypes.InsertPayType(objBonus), PayrollFile.Why())
+            Assert.Contains(mgrGXPayTypes.GetListActive(), Function(x) x.Description = "Harvest bonus" AndAlso x.ExpenseAccountID = objSalary.ExpenseAccountID)
+            Assert.True(mgrGXPayTypes.DeletePayType(objBonus), PayrollFile.Why())
+
+            glbError.ClearError()
+            Assert.False(mgrGXPayTypes.DeletePayType(objSalary))          ' the employee is paid a salary
+            Assert.Equal(-505307653, glbError.ErrorCode)
+            Dim objNoName As clsGXPayTypes = objSalary.Clone() : objNoName.PayTypeID = "" : objNoName.RowID = "" : objNoName.Description = ""
+            Assert.False(mgrGXPayTypes.InsertPayType(objNoName))
+            Assert.Equal(356532538, glbError.ErrorCode)
+            glbError.ClearError()
+        End Using
+    End Sub
+
+End Class
