@@ -68,7 +68,7 @@ Public Class DataFileJobTests
     End Sub
 
     <Fact>
-    Public Sub Restore_RefusesABackupThatHoldsNoDataFile_AndAnAccountantsBackupOutsideTheAccountantEdition()
+    Public Sub Restore_RefusesABackupThatHoldsNoDataFile_ListsAndTakesAnAccountantsBackupInTheAccountantEditionOnly()
         Dim strBackups As String = NewFolder()
         Using objFile As New NewDataFile
             Dim objSettings As clsGXSystemSettings = mgrGXSystemSettings.Settings.Clone
@@ -86,18 +86,22 @@ Public Class DataFileJobTests
             zip = New C1.C1Zip.C1ZipFile
             zip.Create(Path.Combine(strBackups, "c.agaccbackup")) : zip.Entries.Add(strCopy) : zip.Close()
 
-            For Each enmMode In {mgrGXStatic.genmActivationMode.NotActivated, mgrGXStatic.genmActivationMode.ActivatedAccountantMode}
-                mgrGXActivation.Activation.ActivationMode = enmMode
+            ' Which backups are listed and which can be restored follow the edition.
+            Dim dicValid As New Dictionary(Of mgrGXStatic.genmActivationMode, Boolean()) From {
+                {mgrGXStatic.genmActivationMode.NotActivated, {False, False, False}},
+                {mgrGXStatic.genmActivationMode.ActivatedClientMode, {False, False}},
+                {mgrGXStatic.genmActivationMode.ActivatedAccountantMode, {False, False, True}}}
+            For Each kvp In dicValid
+                mgrGXActivation.Activation.ActivationMode = kvp.Key
                 Try
                     Using frm As frmDbRestoreFile = ShowRestore()
-                        Assert.Equal(3, frm.lstSourceFiles.Items.Count)
                         frm.dirRestoreTo.AEValue = NewFolder()
                         Dim lstValid As New List(Of Boolean)
-                        For intIndex As Integer = 0 To 2
+                        For intIndex As Integer = 0 To frm.lstSourceFiles.Items.Count - 1
                             Answering(Sub() frm.lstSourceFiles.SelectedIndex = intIndex)
                             lstValid.Add(frm.btnRestore.Enabled)
                         Next
-                        Assert.Equal({False, False, enmMode = mgrGXStatic.genmActivationMode.ActivatedAccountantMode}, lstValid)
+                        Assert.Equal(kvp.Value, lstValid)
                     End Using
                 Finally
                     mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.NotActivated
