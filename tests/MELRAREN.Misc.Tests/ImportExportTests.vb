@@ -1,0 +1,72 @@
+Imports System.IO
+
+''' <summary>
+''' Import and export jobs (O3, O5) through the managers their wizards and dialogs call, on a new file.
+''' </summary>
+Public Class ImportExportTests
+    Implements IDisposable
+
+    Private ReadOnly mobjFile As New NewDataFile
+    Private ReadOnly mstrTemp As String = Path.Combine(Path.GetTempPath(), "MELRAREN.Misc." & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(mstrTemp)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+        Directory.Delete(mstrTemp, True)
+    End Sub
+
+    ''' <summary>O3: a Google CSV read as frmEmailContactsWizard reads it, then inserted as its SaveData inserts.</summary>
+    <Fact>
+    Public Sub EmailCsvContactsImport()
+        Dim strCsv As String = Path.Combine(mstrTemp, "google.csv")
+        File.WriteAllText(strCsv, "Given Name,Family Name,Organization 1 - Name,E-mail 1 - Value,Phone 1 - Type,Phone 1 - Value,Address 1 - Street,Address 1 - City" & vbCrLf &
+                                  "Ann,Lee,,ann@example.com,Mobile,306-555-0101,""12 Main St" & vbLf & "Unit 4"",Regina" & vbCrLf &
+                                  ",,Acme Seeds,,Work,306-555-0199,,Saskatoon" & vbCrLf)
+        Dim objImport As IAEDataExternal(Of clsGXContacts) = New mgrEmailCsvContacts
+        Dim lst = objImport.GetList(strCsv)
+        Assert.NotNull(lst)
+        Assert.Equal(2, lst.Count)
+        With lst(0)
+            Assert.Equal({"Ann", "Lee", "ann@example.com", "12 Main St", "Unit 4", "Regina"}, {.FirstName, .LastName, .EMail, .Address1, .Address2, .City})
+            Assert.NotEqual("", .CellPhoneNumber)
+        End With
+        Assert.Equal("Acme Seeds", lst(1).CompanyName)
+        For Each objContact In lst
+            Assert.True(mgrGXContacts.InsertContact(objContact), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+        Next
+        Assert.Equal("Acme Seeds", mgrGXContacts.GetContact(lst(1).ContactID).CompanyName)
+
+        ' A header-only file has no valid records; a missing file cannot be read.
+        File.WriteAllText(strCsv, "Given Name,Family Name" & vbCrLf)
+        objImport = New mgrEmailCsvContacts
+        Assert.Null(objImport.GetList(strCsv))
+        Assert.Equal(-1934570152, objImport.intError)
+    End Sub
+
+    ''' <summary>O5: fuel of 250.00 in a farm-plan section, exported as frmFMProFixedCostExport exports.</summary>
+    <Fact>
+    Public Sub FMProFixedCostExport()
+        Dim objFuel = mgrGXAccounts.GetAccountByAccountNumber(506000)
+        objFuel.FMPROFarmPlanSection = 3
+        Assert.True(mgrGXAccounts.UpdateAccount(objFuel), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+        Dim objT = mgrGXTransactions.GetGeneralJournalHeader(#4/1/2025#, "R1", "Fuel", "", False)
+        Dim lstDetails = mgrGXTransactions.GetGeneralJournalDetails(1, objFuel.AccountID, "Fuel", 0, 250D, 0)
+        lstDetails.AddRange(mgrGXTransactions.GetGeneralJournalDetails(2, mgrGXAccounts.GetAccountByAccountNumber(101000).AccountID, "Fuel", 0, 0, 250D))
+        Assert.True(mgrGXTransactions.InsertTransaction(objT, lstDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+
+        Dim strOut As String = Path.Combine(mstrTemp, "farm.fme")
+        Assert.True(mgrGXExport.ExportFMProFixedCosts(strOut, mgrGXAccounts.GetAccountsByType("E", False), #1/1/2025#, #12/31/2025#, False), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+        Dim strLines = File.ReadAllLines(strOut)
+        Assert.Equal("VERSION=2", strLines(0))
+        Assert.Matches("^3\t.*\t250\.00$", strLines.Single(Function(x) x.StartsWith("3" & vbTab)))
+        Assert.DoesNotContain(strLines, Function(x) x.StartsWith("0" & vbTab))
+
+        ' A file that cannot be written sets the export error.
+        Assert.False(mgrGXExport.ExportFMProFixedCosts(mstrTemp, mgrGXAccounts.GetAccountsByType("E", False), #1/1/2025#, #12/31/2025#, False))
+        Assert.Equal(42126764, glbError.ErrorCode)
+    End Sub
+
+End Class
