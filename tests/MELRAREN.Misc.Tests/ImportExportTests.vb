@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Import and export jobs (O3, O5) through the managers their wizards and dialogs call, on a new file.
+''' Import and export jobs (O3, O5, O6) through the managers their wizards and dialogs call, on a new file.
 ''' </summary>
 Public Class ImportExportTests
     Implements IDisposable
@@ -16,6 +16,14 @@ Public Class ImportExportTests
     Public Sub Dispose() Implements IDisposable.Dispose
         mobjFile.Dispose()
         Directory.Delete(mstrTemp, True)
+    End Sub
+
+    ''' <summary>Fuel of 250.00 paid from the bank, as the General Journal records it.</summary>
+    Private Shared Sub FuelPaid()
+        Dim objT = mgrGXTransactions.GetGeneralJournalHeader(#4/1/2025#, "R1", "Fuel", "", False)
+        Dim lstDetails = mgrGXTransactions.GetGeneralJournalDetails(1, mgrGXAccounts.GetAccountByAccountNumber(506000).AccountID, "Fuel", 0, 250D, 0)
+        lstDetails.AddRange(mgrGXTransactions.GetGeneralJournalDetails(2, mgrGXAccounts.GetAccountByAccountNumber(101000).AccountID, "Fuel", 0, 0, 250D))
+        Assert.True(mgrGXTransactions.InsertTransaction(objT, lstDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
     ''' <summary>O3: a Google CSV read as frmEmailContactsWizard reads it, then inserted as its SaveData inserts.</summary>
@@ -52,10 +60,7 @@ Public Class ImportExportTests
         Dim objFuel = mgrGXAccounts.GetAccountByAccountNumber(506000)
         objFuel.FMPROFarmPlanSection = 3
         Assert.True(mgrGXAccounts.UpdateAccount(objFuel), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
-        Dim objT = mgrGXTransactions.GetGeneralJournalHeader(#4/1/2025#, "R1", "Fuel", "", False)
-        Dim lstDetails = mgrGXTransactions.GetGeneralJournalDetails(1, objFuel.AccountID, "Fuel", 0, 250D, 0)
-        lstDetails.AddRange(mgrGXTransactions.GetGeneralJournalDetails(2, mgrGXAccounts.GetAccountByAccountNumber(101000).AccountID, "Fuel", 0, 0, 250D))
-        Assert.True(mgrGXTransactions.InsertTransaction(objT, lstDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+        FuelPaid()
 
         Dim strOut As String = Path.Combine(mstrTemp, "farm.fme")
         Assert.True(mgrGXExport.ExportFMProFixedCosts(strOut, mgrGXAccounts.GetAccountsByType("E", False), #1/1/2025#, #12/31/2025#, False), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
@@ -67,6 +72,40 @@ Public Class ImportExportTests
         ' A file that cannot be written sets the export error.
         Assert.False(mgrGXExport.ExportFMProFixedCosts(mstrTemp, mgrGXAccounts.GetAccountsByType("E", False), #1/1/2025#, #12/31/2025#, False))
         Assert.Equal(42126764, glbError.ErrorCode)
+    End Sub
+
+    ''' <summary>
+    ''' O6: the CaseWare file as frmCaseWareExport's Export button writes it (its StartExport, on a form
+    ''' that is made but never shown): balances only, then balances and transactions.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseWareExport()
+        FuelPaid()
+        Dim strOut As String = Path.Combine(mstrTemp, "farm.cwe")
+        Dim objYear = mgrGXFiscalYears.GetFiscalYears(mgrGXBusinessInformation.Settings.CurrentFiscalYearID)
+        Using frm As New frmCaseWareExport
+            Dim objField = GetType(frmCaseWareExport).GetField("msExportFilename", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim objStart = GetType(frmCaseWareExport).GetMethod("StartExport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            objField.SetValue(frm, strOut)
+            Assert.True(CBool(objStart.Invoke(frm, {"A", "A", "", objYear})), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+            Dim strLines = File.ReadAllLines(strOut)
+            Assert.StartsWith("C1,", strLines(0))
+            Assert.Matches("^CA,101000,"".*"",-250\.00,1,DR,", strLines.Single(Function(x) x.StartsWith("CA,101000,")))
+            Assert.Matches("^CA,506000,"".*"",250\.00,6,DR,", strLines.Single(Function(x) x.StartsWith("CA,506000,")))
+            Assert.DoesNotContain(strLines, Function(x) x.StartsWith("JE,"))
+
+            ' With transactions: the opening balances (none) on the CA lines, then one JE line a detail.
+            Assert.True(CBool(objStart.Invoke(frm, {"A", "T", "", objYear})), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+            strLines = File.ReadAllLines(strOut)
+            Assert.Matches("^CA,506000,"".*"",0\.00,", strLines.Single(Function(x) x.StartsWith("CA,506000,")))
+            Assert.Equal(2, strLines.Count(Function(x) x.StartsWith("JE,")))
+
+            ' A file that cannot be written fails with the exception's error.
+            glbError.ClearError()
+            objField.SetValue(frm, mstrTemp)
+            Assert.False(CBool(objStart.Invoke(frm, {"A", "A", "", objYear})))
+            Assert.True(glbError.HasError)
+        End Using
     End Sub
 
 End Class
