@@ -49,25 +49,23 @@ Public Class PayrollFile
     End Sub
 
     ''' <summary>
-    ''' Makes a regular cheque for the pay period ending on the cheque date as the payroll entry
-    ''' screen's cheque (frmChequeEditPayroll, add mode) builds it: the employee's pay types, and
-    ''' each deduction with its year-to-date recalculated on the pay (mgrGXPayCheques); records it;
-    ''' returns the amount of each deduction type on it.
+    ''' Makes and records a regular cheque for the pay period ending on the cheque date as the
+    ''' payroll entry screen does in automatic mode: frmChequeEditPayroll.CreateDefaultCheque builds
+    ''' and saves it (pay types, deductions recalculated on the year to date), then RecordCheques
+    ''' adds the employer's shares (ProcessEmployee) and posts it; returns the amount of each
+    ''' deduction type on it.
     ''' </summary>
     Public Function PayCheque(ByVal dteDate As Date) As Dictionary(Of String, Decimal)
-        Dim objCheque As New clsGXPayCheques With {.ChequeType = "R", .ChequeNumber = mgrGXPayCheques.GetNextChequeNumber, .ChequeDate = dteDate,
-                                                   .PayPeriodEndDate = dteDate, .EmployeeID = EmployeeID, .Posted = False}
-        Dim lstDetails As List(Of clsGXPayChequeDetails) = mgrGXEmployees.GetPayTypesList(EmployeeID).
-            Select(Function(x) New clsGXPayChequeDetails With {.DetailType = "P", .PayTypeID = x.PayTypeID, .Quantity = x.Quantity, .Rate = x.Rate, .Amount = x.Quantity * x.Rate}).ToList()
-        Dim lstDeductions As List(Of clsGXPayChequeDetails) = mgrGXEmployees.GetDeductionsList(EmployeeID).
-            Select(Function(x) New clsGXPayChequeDetails With {.DetailType = "D", .DeductionID = x.DeductionID}).ToList()
-        objCheque.GrossAmount = lstDetails.Sum(Function(x) x.Amount)
-
-        mgrGXPayCheques.RecalcDeductions(objCheque, lstDeductions.Select(Function(x) (x, mgrGXPayCheques.GetYTDAmount(objCheque, x))).ToList(),
-                                         mgrGXEmployees.GetByKey(EmployeeID), mgrGXPayCheques.GetYTDPayAmount(objCheque), objCheque.GrossAmount, "R")
-        lstDetails.AddRange(lstDeductions)
-        objCheque.NetAmount = objCheque.GrossAmount - lstDeductions.Sum(Function(x) x.Amount)
-        Assert.True(mgrGXPayCheques.InsertPayChequeAndDetails(objCheque, lstDetails), Why())
+        Dim objCheque As clsGXPayCheques
+        Using frm As New frmChequeEditPayroll
+            Assert.True(frm.CreateDefaultCheque(dteDate, dteDate, mgrGXEmployees.GetByKey(EmployeeID)), Why())
+            objCheque = frm.GetCheque()
+        End Using
+        Dim lstDetails As List(Of clsGXPayChequeDetails) = mgrGXPayCheques.GetDetailsListByPayChequeID(objCheque.PayChequeID)
+        Dim lstDeductions As List(Of clsGXPayChequeDetails) = lstDetails.Where(Function(x) x.DetailType = "D").ToList()
+        For Each objDetail As clsGXPayChequeDetails In lstDeductions.Where(Function(x) x.GetDeduction().EmployerShareExpenseAccountID.Length > 0)
+            objDetail.EmployerDeductionAmount = PayChequeTests.Round(objDetail.GetDeduction().EmployerShareRate * objDetail.Amount)
+        Next
 
         Dim objProcess As New mgrGXTransactionsProcess()
         Assert.True(objProcess.ProcessPayCheque(mgrGXPayrollSettings.Settings().ChequingAccountID, objCheque, lstDetails), Why())

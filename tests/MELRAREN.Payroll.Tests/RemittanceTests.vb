@@ -1,0 +1,50 @@
+''' <summary>
+''' Jobs I6 and I14 (remit payroll deductions, remittance report): a month's unremitted period
+''' adds up its cheques' deductions and the employer's CPP (1x) and EI (1.4x) shares, as the
+''' remittance screen (frmPayrollRemit) generates, reports and records it.
+''' </summary>
+Public Class RemittanceTests
+
+    <Fact>
+    Public Sub MonthsRemittanceAddsDeductionsAndEmployerSharesAndIsRecorded()
+        Using objFile As New PayrollFile(2000D)
+            Dim objSettings As clsGXPayrollSettings = mgrGXPayrollSettings.Settings().Clone()
+            objSettings.RemittanceFrequency = mgrGXStatic.genmRemittanceCRA.Monthly
+            Assert.True(mgrGXPayrollSettings.UpdatePayrollSettings(objSettings, -1), PayrollFile.Why())
+            Dim lstMarch As New List(Of Dictionary(Of String, Decimal)) From {objFile.PayCheque(New Date(2025, 3, 14)), objFile.PayCheque(New Date(2025, 3, 28))}
+            objFile.PayCheque(New Date(2025, 4, 11))
+            Dim decExpected As Decimal = lstMarch.Sum(Function(x) 2 * x("C") + x("E") + PayChequeTests.Round(1.4D * x("E")) + x("F") + x("P"))
+
+            Dim objFY As clsGXFiscalYears = mgrGXFiscalYears.GetFiscalYearByAsAtDate(New Date(2025, 3, 31))
+            Dim fnPeriods = Function() mgrGXPayrollRemit.LoadUnremittedCombo(mgrGXStatic.genmPayrollRemittanceType.CRA, objFY).Cast(Of clsGXRemitPeriod).ToList()
+            Dim objPeriod As clsGXRemitPeriod = fnPeriods().Single(Function(x) x.StopDate = New Date(2025, 3, 31))
+            Assert.Equal(New Date(2025, 3, 1), objPeriod.StartDate)
+
+            ' GenerateRemit and GenerateRemitCRA of the remittance screen.
+            Dim objRemit As New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.CRA, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate,
+                .PayrollRemittanceNumber = mgrGXPayrollRemit.GetNextRemitNumber(mgrGXStatic.genmPayrollRemittanceType.CRA, objPeriod.StopDate)}
+            Dim objReport As New frmRemittanceRptDlg
+            Dim objResult As clsRemittanceResult = objReport.GenerateReport(objRemit)
+            Assert.True(objResult.Success, PayrollFile.Why())
+            Assert.Equal(decExpected, objResult.TotalPayment)
+            Assert.Equal(2, objResult.PayCheques.Count)
+            Assert.Contains(decExpected.ToString("N2"), String.Join(vbLf, objReport.GetCRADocument.Pages.Cast(Of Object).Select(Function(p) p.ToString())))
+
+            ' Recording it (RecordRemit): a payable to the remittance contact of the total.
+            Dim objContact As clsGXContacts = prvGXContacts.GetByKey(mgrGXPayrollSettings.Settings().CRARemittanceContactID)
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessPayrollRemittance(objRemit, objResult.PayCheques, objResult.PayChequeDetails, objContact, objResult.TotalPayment, ""), PayrollFile.Why())
+            Assert.Equal(decExpected, objProcess.GetHeader.Amount)
+            Assert.True(mgrGXTransactions.InsertPayrollRemittanceTransaction(objProcess.GetHeader, objProcess.GetDetails, objRemit, objResult.PayCheques, objResult.PayChequeDetails), PayrollFile.Why())
+            Assert.DoesNotContain(fnPeriods(), Function(x) x.StopDate = New Date(2025, 3, 31))
+            Assert.Contains(fnPeriods(), Function(x) x.StopDate = New Date(2025, 4, 30))
+
+            ' Nothing left to remit in March.
+            glbError.ClearError()
+            Assert.False(New frmRemittanceRptDlg().GenerateReport(objRemit).Success)
+            Assert.Equal(CInt(utlMsgBase.Reports.ErRptNothingtodo), glbError.ErrorCode)
+            glbError.ClearError()
+        End Using
+    End Sub
+
+End Class
