@@ -29,7 +29,7 @@ Friend Class frmTips
         Dim strMsg as string = mgrGXTip.GetTipText(iTipNo, mstrParameter1, mstrParameter2)
 
         ' Text beginning with "{" is loaded as RTF; anything else is shown as plain text.
-        If strMsg.Substring(0, 1) = "{" Then
+        If strMsg.StartsWith("{") Then
             rtbTip.Rtf = strMsg
         Else
             rtbTip.Text = strMsg

@@ -20,3 +20,47 @@ Friend Module ModalDialog
     End Function
 
 End Module
+
+''' <summary>
+''' Answers every modal form of type T that opens while it lives (a program message box,
+''' frmMessageAutoSize, or another dialog a screen opens itself), counting them, so the
+''' screen's confirmations, errors and dialogs close themselves.
+''' </summary>
+Friend Class FormAnswer(Of T As Form)
+    Implements IDisposable
+
+    Private WithEvents mtmrAnswer As New Timer With {.Interval = 50}
+    Private ReadOnly msubAnswer As Action(Of T)
+    Friend Property Count As Integer
+
+    Friend Sub New(ByVal subAnswer As Action(Of T))
+        msubAnswer = subAnswer
+        mtmrAnswer.Start()
+    End Sub
+
+    Private Sub mtmrAnswer_Tick(sender As Object, e As EventArgs) Handles mtmrAnswer.Tick
+        For Each frm As T In Application.OpenForms.OfType(Of T)().ToList()
+            If frm.Visible AndAlso frm.Modal AndAlso frm.DialogResult = DialogResult.None Then
+                Count += 1
+                msubAnswer(frm)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mtmrAnswer.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' Answers the program's message boxes with enmAnswer.
+''' </summary>
+Friend Class MessageAnswer
+    Inherits FormAnswer(Of frmMessageAutoSize)
+
+    Friend Sub New(ByVal enmAnswer As DialogResult)
+        MyBase.New(Sub(frm) frm.DialogResult = enmAnswer)
+    End Sub
+
+End Class

@@ -1,0 +1,49 @@
+''' <summary>
+''' Setup, Preferences (job C9) through mgrGXPreferences.UpdatePreferences, and its Optional
+''' Features tab (job C10): frmShowHideFeatures maps its tree onto the Show* flags.
+''' </summary>
+Public Class PreferenceTests
+
+    <Fact>
+    Public Sub PreferencesAreSavedAndAPasswordOver8CharactersRefused()
+        Using objFile As New NewDataFile
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.Password = "farm2025"
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorCode & " " & glbError.ExceptionMessage)
+            mgrGXPreferences.Refresh()
+            Assert.Equal("farm2025", mgrGXPreferences.Settings.Password)
+
+            objPref = mgrGXPreferences.Settings.Clone()
+            objPref.Password = "farm20251"
+            Assert.False(mgrGXPreferences.UpdatePreferences(objPref))
+            Assert.Equal(utlMsgBase.DatagenNew.StringTooLargeForField, glbError.ErrorCode)
+            mgrGXPreferences.Refresh()
+            Assert.Equal("farm2025", mgrGXPreferences.Settings.Password)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionalFeaturesTreeSetsTheShowFlagsButPayrollOnlyWhenActivated()
+        Using objFile As New NewDataFile
+            Using frm As New frmShowHideFeatures
+                Assert.True(frm.InitializeForm(), CStr(glbError.ErrorCode))
+                frm.Show()
+                For Each blnOn As Boolean In {True, False}
+                    For Each objNode As TreeNode In frm.trvShowHideFeatures.Nodes
+                        objNode.Checked = blnOn
+                        For Each objChild As TreeNode In objNode.Nodes
+                            objChild.Checked = blnOn
+                        Next
+                    Next
+                    Dim objPref As clsGXPreferences = frm.MapToObject(New clsGXPreferences With {.ShowPayroll = True})
+                    Assert.All({objPref.ShowEnterprises, objPref.ShowCapitalAssets, objPref.ShowBankRec, objPref.ShowCheques, objPref.ShowBudget, objPref.ShowCashflow, objPref.ShowDataImport, objPref.ShowDataExport},
+                               Sub(x) Assert.Equal(blnOn, x))
+                    ' Payroll is not activated: its flag is left as it was.
+                    Assert.True(objPref.ShowPayroll)
+                Next
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
+End Class
