@@ -1,0 +1,77 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Toolbar customisation (P1), the EAGLE upload model (O8) and the hidden activation file view (R4),
+''' on a new file.
+''' </summary>
+Public Class SettingsTests
+    Implements IDisposable
+
+    Private Const mcintPrivate As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private ReadOnly mobjFile As New NewDataFile
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' P1: frmToolBarEdit's save writes the slots' buttons in slot order and the hide choice to
+    ''' Finance.xml, where the main menu's toolbar load reads them back.
+    ''' </summary>
+    <Fact>
+    Public Sub ToolbarCustomisationRoundTrip()
+        Dim strButtons As String = prxFinance.ToolbarButtons, blnHidden As Boolean = prxFinance.ToolbarHidden
+        Try
+            Using frm As New frmToolBarEdit
+                frm.lblDropInto0.Tag = "6"
+                frm.lblDropInto2.Tag = "1"
+                frm.optHide.Checked = True
+                Assert.True(CBool(GetType(frmToolBarEdit).GetMethod("SaveToolbarDisplay", mcintPrivate).Invoke(frm, Nothing)))
+            End Using
+            Assert.Equal("6,1", prxFinance.ToolbarButtons)
+            Assert.True(prxFinance.ToolbarHidden)
+            Dim xeToolbar = XDocument.Load(utlLocal.GetLocalSettingsPath("Finance.xml", True)).Descendants("Toolbar").Single()
+            Assert.Equal({"6,1", "Y"}, {xeToolbar.Element("Displayed").Value, xeToolbar.Element("Hide").Value})
+            Assert.Equal({"6", "1"}, CType(GetType(frmMainMenu).GetMethod("ToolBarSettings", mcintPrivate).Invoke(New frmMainMenu, Nothing), String()))
+        Finally
+            prxFinance.ToolbarButtons = strButtons
+            prxFinance.ToolbarHidden = blnHidden
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' O8: the VellaRia model utlExportEagle.Export serializes and posts (the server cannot be had:
+    ''' the XML it would send is checked): the business and each year's account balances.
+    ''' </summary>
+    <Fact>
+    Public Sub EagleUploadModel()
+        Dim objT = mgrGXTransactions.GetGeneralJournalHeader(#4/1/2025#, "R1", "Fuel", "", False)
+        Dim lstDetails = mgrGXTransactions.GetGeneralJournalDetails(1, mgrGXAccounts.GetAccountByAccountNumber(506000).AccountID, "Fuel", 0, 250D, 0)
+        lstDetails.AddRange(mgrGXTransactions.GetGeneralJournalDetails(2, mgrGXAccounts.GetAccountByAccountNumber(101000).AccountID, "Fuel", 0, 0, 250D))
+        Assert.True(mgrGXTransactions.InsertTransaction(objT, lstDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+
+        Dim objModel = GetType(utlExportEagle).GetMethod("GetModel", mcintPrivate).Invoke(Nothing, Nothing)
+        Dim sw As New StringWriter
+        Call New Xml.Serialization.XmlSerializer(GetType(VellaRia.AnalystAccounts)).Serialize(sw, objModel)
+        Dim xd = XDocument.Parse(sw.ToString())
+        Assert.Equal("Test Farm", xd.Descendants("Company").Single().Value)
+        Assert.Equal("AB", xd.Descendants("Province").Single().Value)
+        ' Accounts go by their base number (506000 is 5060); the fuel is in the year it was paid.
+        Dim lstFuel = xd.Descendants("FiscalYear").Select(Function(y) CDec(y.Descendants("Detail").Single(Function(x) CStr(x.Element("Number")) = "5060").Element("Balance"))).ToList()
+        Assert.Contains(250D, lstFuel)
+        Assert.Equal(250D, lstFuel.Sum())
+    End Sub
+
+    ''' <summary>R4: the activation file's XML (Ctrl+Shift+Alt+A) reads back as the same activation.</summary>
+    <Fact>
+    Public Sub ActivationXmlReadsBack()
+        Dim strXml As String = mgrGXActivation.Activation.GetXML()
+        Dim objBack = clsActivation.Create(strXml)
+        Assert.Equal(mgrGXActivation.Activation.SerialNumber, objBack.SerialNumber)
+        Assert.Equal(mgrGXActivation.Activation.ActivationMode, objBack.ActivationMode)
+        Assert.Equal(mgrGXActivation.Activation.HardDriveSerialNumber, objBack.HardDriveSerialNumber)
+        Assert.ThrowsAny(Of Exception)(Function() clsActivation.Create(""))
+    End Sub
+
+End Class
