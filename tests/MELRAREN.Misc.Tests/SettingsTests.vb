@@ -74,4 +74,28 @@ Public Class SettingsTests
         Assert.ThrowsAny(Of Exception)(Function() clsActivation.Create(""))
     End Sub
 
+    ''' <summary>
+    ''' Q6: Help > About fills its labels on load (version, open file, payroll module, file status)
+    ''' and the system tab from mgrGXSystemInfo.
+    ''' </summary>
+    <Fact>
+    Public Sub AboutInformation()
+        Using frm As New frmAbout
+            GetType(frmAbout).GetMethod("About_Load", mcintPrivate).Invoke(frm, {frm, EventArgs.Empty})
+            Assert.Equal("2026-03", frm.lblVersion.Text)
+            Assert.Equal(mobjFile.FileName, frm.lblCurrDataFile.Text)
+            Assert.Equal(mgrGXStatic.StText(mgrGXStatic.genmSStatic.YesNo, "N"), frm.lblPayrollModule.Text)
+            Assert.Equal("", frm.lblGuid.Text)
+            GetType(frmAbout).GetMethod("PopulateSystemTab", mcintPrivate).Invoke(frm, Nothing)
+            Assert.NotEqual("", frm.lblCPU.Text)
+            Assert.Contains(", ", frm.lblWindows.Text)
+        End Using
+    End Sub
+
+    ''' <summary>P3: with no Analyst 2012 install in the registry (as under Mono) the path is empty, the not-found case.</summary>
+    <Fact>
+    Public Sub Analyst2012NotInstalled()
+        Assert.Equal("", utlForm.GetAnalyst2012Path())
+    End Sub
+
 End Class
