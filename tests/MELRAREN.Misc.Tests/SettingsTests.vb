@@ -33,7 +33,14 @@ Public Class SettingsTests
             Assert.True(prxFinance.ToolbarHidden)
             Dim xeToolbar = XDocument.Load(utlLocal.GetLocalSettingsPath("Finance.xml", True)).Descendants("Toolbar").Single()
             Assert.Equal({"6,1", "Y"}, {xeToolbar.Element("Displayed").Value, xeToolbar.Element("Hide").Value})
-            Assert.Equal({"6", "1"}, CType(GetType(frmMainMenu).GetMethod("ToolBarSettings", mcintPrivate).Invoke(New frmMainMenu, Nothing), String()))
+            Dim frmMain As New frmMainMenu
+            Assert.Equal({"6", "1"}, CType(GetType(frmMainMenu).GetMethod("ToolBarSettings", mcintPrivate).Invoke(frmMain, Nothing), String()))
+            ' The editor opened again (as the menu opens it, with the main image list) shows the saved layout.
+            Using frm As New frmToolBarEdit With {.imgToolBar = frmMain.imgMain}
+                GetType(frmToolBarEdit).GetMethod("ToolBarEdit_Load", mcintPrivate).Invoke(frm, {frm, EventArgs.Empty})
+                Assert.Equal({6, 1, Nothing}, {frm.lblDropInto0.Tag, frm.lblDropInto1.Tag, frm.lblDropInto2.Tag})
+                Assert.True(frm.optHide.Checked)
+            End Using
         Finally
             prxFinance.ToolbarButtons = strButtons
             prxFinance.ToolbarHidden = blnHidden
