@@ -23,9 +23,9 @@ Public Class PreferenceTests
     End Sub
 
     <Fact>
-    Public Sub OptionalFeaturesTreeSetsTheShowFlagsButPayrollOnlyWhenActivated()
+    Public Sub OptionalFeaturesSetTheShowFlagsAndTheMenusButPayrollOnlyWhenActivated()
         Using objFile As New NewDataFile
-            Using frm As New frmShowHideFeatures
+            Using frm As New frmShowHideFeatures, frmMain As New frmMainMenu
                 Assert.True(frm.InitializeForm(), CStr(glbError.ErrorCode))
                 frm.Show()
                 For Each blnOn As Boolean In {True, False}
@@ -35,11 +35,18 @@ Public Class PreferenceTests
                             objChild.Checked = blnOn
                         Next
                     Next
-                    Dim objPref As clsGXPreferences = frm.MapToObject(New clsGXPreferences With {.ShowPayroll = True})
+                    Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+                    objPref.ShowPayroll = True
+                    frm.MapToObject(objPref)
                     Assert.All({objPref.ShowEnterprises, objPref.ShowCapitalAssets, objPref.ShowBankRec, objPref.ShowCheques, objPref.ShowBudget, objPref.ShowCashflow, objPref.ShowDataImport, objPref.ShowDataExport},
                                Sub(x) Assert.Equal(blnOn, x))
-                    ' Payroll is not activated: its flag is left as it was.
+                    ' Payroll is not activated: its flag is left as it was, and its menu stays hidden.
                     Assert.True(objPref.ShowPayroll)
+
+                    ' Saved, the flags show or hide the menus (iPreferencesChanged runs MenuEnable).
+                    Assert.True(mgrGXPreferences.UpdatePreferences(objPref), CStr(glbError.ErrorCode))
+                    frmMain.MenuEnable()
+                    Assert.Equal({blnOn, blnOn, blnOn, False}, {frmMain.mnuSeEnterprises.Links(0).Visible, frmMain.mnuMgBudget.Links(0).Visible, frmMain.mnuTxRptCCA.Links(0).Visible, frmMain.subPayroll.Links(0).Visible})
                 Next
                 frm.Close()
             End Using
