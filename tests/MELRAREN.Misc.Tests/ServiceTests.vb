@@ -61,11 +61,33 @@ Public Class ServiceTests
     End Function
 
     ''' <summary>
-    ''' Q8: the main menu's update worker (run only when activated) asks mgrGXActivation.CheckForUpdate:
-    ''' no newer version, no action; a newer one with a download is offered; without one, announced.
+    ''' Q8: the main menu's startup update worker asks mgrGXActivation.CheckForUpdate only when the
+    ''' program is activated; a newer version with a download is then offered.
     ''' </summary>
     <Fact>
     Public Sub UpdateCheck()
+        mobjService.AddVersion(glbConstants.cniDbVersion + 2, "http://127.0.0.1/setup.exe")
+        Dim objMode = mgrGXActivation.Activation.ActivationMode
+        Dim objWorker = GetType(frmMainMenu).GetMethod("CheckforUpdatesGo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim objResult = GetType(frmMainMenu).GetField("mobjCeresUpdate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            Dim frmMain As New frmMainMenu
+            mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.NotActivated
+            objWorker.Invoke(frmMain, Nothing)
+            Assert.Null(objResult.GetValue(frmMain))
+            mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.ActivatedClientMode
+            objWorker.Invoke(frmMain, Nothing)
+            Dim objOffer = CType(objResult.GetValue(frmMain), clsCeresUpdate)
+            Assert.Equal(clsCeresUpdate.menmCeresUpdateAction.OfferUpdate, objOffer.Action)
+            Assert.Equal("http://127.0.0.1/setup.exe", objOffer.FreeUpdateDownloadURI)
+        Finally
+            mgrGXActivation.Activation.ActivationMode = objMode
+        End Try
+    End Sub
+
+    ''' <summary>Q8 answers: no newer version, no action; a newer one without a download is announced.</summary>
+    <Fact>
+    Public Sub UpdateCheckAnswers()
         mobjService.AddVersion(glbConstants.cniDbVersion, "")
         Assert.Equal(clsCeresUpdate.menmCeresUpdateAction.NoAction, mgrGXActivation.CheckForUpdate().Action)
 
@@ -73,11 +95,6 @@ Public Class ServiceTests
         Dim objUpdate = mgrGXActivation.CheckForUpdate()
         Assert.Equal(clsCeresUpdate.menmCeresUpdateAction.InformNewVersion, objUpdate.Action)
         Assert.Equal(CStr(glbConstants.cniDbVersion + 1), objUpdate.LatestUpdateVersion)
-
-        mobjService.AddVersion(glbConstants.cniDbVersion + 2, "http://127.0.0.1/setup.exe")
-        objUpdate = mgrGXActivation.CheckForUpdate()
-        Assert.Equal(clsCeresUpdate.menmCeresUpdateAction.OfferUpdate, objUpdate.Action)
-        Assert.Equal("http://127.0.0.1/setup.exe", objUpdate.FreeUpdateDownloadURI)
     End Sub
 
 End Class
