@@ -961,6 +961,13 @@ Friend Class mgrGXRL1
     End Function
 
     ''' <summary>
+    ''' The first intLength characters of the text (all of it when shorter).
+    ''' </summary>
+    Private Shared Function Truncate(strValue As String, intLength As Integer) As String
+        Return Left(strValue, intLength)
+    End Function
+
+    ''' <summary>
     ''' Builds the fixed-layout data string encoded in the slip's DataMatrix code. Field order and
     ''' widths define the layout, so adding, removing or resizing any field shifts every field after
     ''' it. RL1NumberXML, Box A, Box BA and Box BB must already be set when this runs.

@@ -5,6 +5,11 @@ Partial Class rptRL1Slip_Pg1_2025
 
     Private mobjRL1 As clsLinqRL1
 
+    Sub New()
+        MyBase.New()
+        Me.InitializeComponent()
+    End Sub
+
     Public ReadOnly Property Report As GrapeCity.ActiveReports.SectionReport Implements IRL1SlipReport.Report
         Get
             ' Callers using IRL1SlipReport get this same report instance.
