@@ -63,7 +63,7 @@ Public Class CompetitorImportTests
     End Sub
 
     <Fact>
-    Public Sub QuickbooksVendors()
+    Public Sub QuickbooksVendorsAndEmployees()
         Dim strRow As String() = Enumerable.Repeat("", 23).ToArray()
         strRow(1) = "Ann" : strRow(3) = "Lee" : strRow(5) = "Regina" : strRow(6) = "SK" : strRow(11) = "Ann Lee" : strRow(12) = "12 Main St."
         File.WriteAllText(mstrFile, "Salutation" & vbTab & "First Name" & vbCrLf & String.Join(vbTab, strRow) & vbCrLf)
@@ -82,6 +82,23 @@ Public Class CompetitorImportTests
         objContacts = New mgrQuickbooksContacts
         Assert.Null(objContacts.GetList(mstrFile, mgrGXStatic.genmContactType.Customer))
         Assert.Equal(347186562, objContacts.intError)
+
+        ' Employees: an EMP line, completed by the QBP EMPLOYEE line of the same name.
+        Dim strEmp As String() = Enumerable.Repeat("", 42).ToArray(), strQbp As String() = Enumerable.Repeat("", 31).ToArray()
+        strEmp(0) = "EMP" : strEmp(1) = "Doe, Jane" : strEmp(5) = "1 Farm Rd" : strEmp(10) = "Regina" : strEmp(11) = "SK" : strEmp(14) = "046 454 286" : strEmp(21) = "Jane" : strEmp(23) = "Doe"
+        strQbp(0) = "QBP EMPLOYEE" : strQbp(1) = "Doe, Jane" : strQbp(4) = "Monthly" : strQbp(6) = "SK" : strQbp(16) = "1980-03-15" : strQbp(17) = "2024-04-01" : strQbp(19) = "16129"
+        File.WriteAllText(mstrFile, "!EMP" & vbCrLf & String.Join(vbTab, strEmp) & vbCrLf & String.Join(vbTab, strQbp) & vbCrLf)
+        Dim objEmployees As IAEDataExternal(Of clsGXEmployees) = New mgrQuickbooksEmployees
+        With objEmployees.GetList(mstrFile).Single()
+            Assert.Equal({"Jane", "Doe", "046454286", "1 Farm Rd", "12"}, {.FirstName, .LastName, .SIN, .Address1, .PayCycle})
+            Assert.Equal(#3/15/1980#, .DateOfBirth)
+            Assert.Equal(16129D, .TD1ClaimFederal)
+        End With
+        ' A file with no EMP line holds no employees.
+        File.WriteAllText(mstrFile, "!EMP" & vbCrLf)
+        objEmployees = New mgrQuickbooksEmployees
+        Assert.Null(objEmployees.GetList(mstrFile))
+        Assert.Equal(136734025, objEmployees.intError)
     End Sub
 
 End Class
