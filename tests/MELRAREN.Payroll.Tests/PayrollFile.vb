@@ -11,16 +11,17 @@ Public Class PayrollFile
     Implements IDisposable
 
     ''' <summary>
-    ''' 2025 TD1 basic personal amounts, federal and Alberta.
+    ''' 2025 TD1 basic personal amounts, federal and Alberta, and Quebec's TP-1015.3 amount.
     ''' </summary>
     Public Const TD1Federal As Decimal = 16129D
     Public Const TD1Alberta As Decimal = 22323D
+    Public Const TP1015Quebec As Decimal = 18571D
 
     Private ReadOnly mobjFile As NewDataFile
     Public ReadOnly Property EmployeeID As String
 
-    Public Sub New(ByVal decPay As Decimal)
-        mobjFile = New NewDataFile("AB")
+    Public Sub New(ByVal decPay As Decimal, Optional ByVal strProvince As String = "AB")
+        mobjFile = New NewDataFile(strProvince)
 
         ' The activation state a licensed payroll user starts from, and the payroll feature shown.
         mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.ActivatedClientMode
@@ -32,12 +33,13 @@ Public Class PayrollFile
 
         Dim objEmployee As New clsGXEmployees With {
             .EmployeeNumber = "1", .Tag = "PAT", .FirstName = "Pat", .LastName = "Field", .Address1 = "1 Farm Road",
-            .City = "Farmville", .Province = "AB", .PostalCode = "T0A 0A0", .SIN = "046454286",
+            .City = "Farmville", .Province = strProvince, .PostalCode = "T0A 0A0", .SIN = "046454286",
             .DateOfBirth = New Date(1990, 5, 1), .DateHired = New Date(2020, 1, 6), .Status = "A",
-            .TaxTable = "AB", .PayCycle = "26", .RetainVacationPay = "0",
-            .TD1ClaimFederal = TD1Federal, .TD1ClaimProvincial = TD1Alberta}
+            .TaxTable = strProvince, .PayCycle = "26", .RetainVacationPay = "0",
+            .TD1ClaimFederal = TD1Federal, .TD1ClaimProvincial = If(strProvince = "QC", TP1015Quebec, TD1Alberta)}
 
-        Dim astrTypes As String() = {"C", "E", "F", "P"}
+        ' Quebec: QPP, QPIP and Quebec tax in place of CPP and provincial tax.
+        Dim astrTypes As String() = If(strProvince = "QC", {"D", "E", "F", "G", "Q"}, {"C", "E", "F", "P"})
         Dim lstDeductions As List(Of clsGXEmployeeDeductions) =
             prvGXDeductions.GetListAll().Where(Function(x) astrTypes.Contains(x.DeductionType) AndAlso Not x.Description.Contains("Non Arm")).
                                         Select(Function(x) New clsGXEmployeeDeductions("", x.DeductionID, 0D, 0D)).ToList()

@@ -1,0 +1,40 @@
+''' <summary>
+''' Job I9 (RL-1): the RL-1 slip of a Quebec employee paid two bi-weekly cheques, as the RL-1
+''' dialog (frmRL1RptDlg) generates it through mgrGXRL1.TryGenerate.
+''' </summary>
+Public Class RL1Tests
+
+    <Fact>
+    Public Sub RL1SlipAddsUpTheQuebecCheques()
+        Using objFile As New PayrollFile(2000D, "QC")
+            Dim lstCheques As New List(Of Dictionary(Of String, Decimal)) From {objFile.PayCheque(New Date(2025, 3, 14)), objFile.PayCheque(New Date(2025, 3, 28))}
+            Dim fnTotal = Function(strType As String) lstCheques.Sum(Function(x) x(strType))
+            Dim lstEmployees As New List(Of String) From {objFile.EmployeeID}
+
+            ' The slip needs the employer's address, which the new file does not have yet.
+            Dim objRL1 As New mgrGXRL1
+            With objRL1.GetRL1Settings()                    ' the dialog's contact fields
+                .ContactName = "Pat Field" : .ContactAreaCode = "450" : .ContactTelephoneNumber = "5550100"
+            End With
+            glbError.ClearError()
+            Assert.False(objRL1.TryGenerate(lstEmployees, 2025, "R", True, False, False, Function() IO.Path.GetTempPath(), False).Item1)
+            Assert.Equal(975839008, glbError.ErrorCode)
+
+            Dim objInfo As clsGXBusinessInformation = mgrGXBusinessInformation.Settings.Clone()
+            objInfo.City = "Farmville" : objInfo.PostalCode = "J0A 1A0"
+            Assert.True(mgrGXBusinessInformation.UpdateBusinessInformation(objInfo), PayrollFile.Why())
+            Dim objSettings As clsGXPayrollSettings = mgrGXPayrollSettings.Settings().Clone()
+            objSettings.QuebecAccountNumber = "1234567892RS0001"
+            Assert.True(mgrGXPayrollSettings.UpdatePayrollSettings(objSettings, -1), PayrollFile.Why())
+            glbError.ClearError()
+            Dim objResult = objRL1.TryGenerate(lstEmployees, 2025, "R", True, False, False, Function() IO.Path.GetTempPath(), False)
+            Assert.True(objResult.Item1, PayrollFile.Why())
+            Dim str As String = String.Join(vbLf, objResult.Item2.Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+            ' Boxes A (income), B (QPP), C (EI), E (Quebec tax), G (QPP earnings), H (QPIP), I (QPIP earnings).
+            Dim fnBox = Function(decAmount As Decimal) Math.Truncate(decAmount).ToString("#,0") & "   " & ((decAmount Mod 1D) * 100D).ToString("00")
+            Dim astrBoxes As String() = {fnBox(4000D), fnBox(fnTotal("D")), fnBox(fnTotal("E")), fnBox(fnTotal("Q")), fnBox(4000D), fnBox(fnTotal("G")), fnBox(4000D)}
+            Assert.Equal(astrBoxes, str.Split(ChrW(10)).Skip(2).Take(7))
+        End Using
+    End Sub
+
+End Class
