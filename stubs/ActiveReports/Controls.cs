@@ -66,7 +66,11 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     /// part it has.</summary>
     public abstract class ARControl : ISupportInitialize
     {
-        public string Name { get; set; }
+        // A control made in code without a name (a hidden data field) gets one of its own, as the
+        // report keys its controls by name (utlInvoice.SetSizes).
+        private static int snUnnamed;
+        private string mName;
+        public string Name { get => mName ?? (mName = GetType().Name + System.Threading.Interlocked.Increment(ref snUnnamed)); set => mName = value; }
         public virtual float Left { get; set; }
         public virtual float Top { get; set; }
         public virtual float Width { get; set; }

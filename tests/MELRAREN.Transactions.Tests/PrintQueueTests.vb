@@ -35,4 +35,30 @@ Public Class PrintQueueTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A customer's 300.00 invoice in March and 100.00 paid on it in April: April's statement
+    ''' (utlStatements, as frmGXStatementPrint builds it for each customer in its queue) carries
+    ''' 300.00 forward, shows the payment and closes at 200.00.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomerStatement_CarriesTheBalanceForward_LessThePayment()
+        Using objFile As New NewDataFile
+            Dim objCustomer As New clsGXContacts With {.CompanyName = "Hay Buyer", .ChequeDisplayName = "Hay Buyer", .IsActiveCustomer = True, .Language = "E", .CreditLimit = 1000D}
+            Assert.True(mgrGXContacts.InsertContact(objCustomer), glbError.ErrorCode & " " & glbError.ErrorField)
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "R", .ContactID = objCustomer.ContactID, .TransactionDate = New Date(2025, 3, 10), .Amount = 300D, .Reference = "INV1"},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "I", .AccountID = EntryTests.Account(441000).AccountID, .Amount = 300D, .Total = 300D})
+            Dim lstOpen As List(Of clsGXChargesAndPayments) = mgrGXChargesAndPayments.GetOpenReceivablesForContactID(objCustomer.ContactID)
+            lstOpen.Single().NewPaymentAmount = 100D
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "D", .BankAccountID = EntryTests.Account(101000).AccountID, .ContactID = objCustomer.ContactID, .TransactionDate = New Date(2025, 4, 5), .Amount = 100D},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "H", .AccountID = mgrGXMandatoryAccountSettings.Settings.AccountsReceivableAccountID, .ContactID = objCustomer.ContactID, .Payments = lstOpen})
+
+            Dim objQueued As clsGXContacts = mgrGXContacts.GetActiveListByContactType(mgrGXStatic.genmContactType.Customer).Single(Function(x) x.ContactID = objCustomer.ContactID)
+            ' The queue's balances as at the statement's end date (frmGXStatementPrint's grid).
+            mgrGXBalances.GetContactBalances(New Date(2025, 4, 30)).TryGetValue(objQueued.ContactID, objQueued.BalanceReport)
+            Dim strPaper As String = String.Join(vbLf, utlStatements.GetDocument(objQueued, 1, New Date(2025, 4, 1), New Date(2025, 4, 30)).Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+            Assert.Contains("Hay Buyer" & vbLf & vbLf & "300" & vbLf & "2025-04-05" & vbLf & "INV1" & vbLf & "Entry" & vbLf & "(100.00)", strPaper)
+            Assert.EndsWith(vbLf & "200", strPaper)
+        End Using
+    End Sub
+
 End Class
