@@ -27,7 +27,7 @@ Friend Class utlFloatError2
   Public Shared Function FixMathError() As Integer
     Try
       _controlfp(&H8001F, &H10)
-    Catch ex As System.DllNotFoundException
+    Catch ex As System.TypeLoadException ' no msvcrt.dll, or (Mono's libc for it) no _controlfp
     End Try
   End Function
 End Class

@@ -24,10 +24,10 @@ Partial Friend Class utlRptLinq
                 lstAccountBalances = mgrGXBalances.GetIncomeExpenseBalances(dteStart, dteEnd, lstInvAdjustAccountIDs, blnIsCash, True)
             End If
 
-            ' Only classes I, E, M, D and S with account numbers below 300000 are reported.
+            ' Only types I, E, M, D and S with account numbers from 300000 up (past the balance sheet) are reported.
             Dim qryBalances = From bal In lstAccountBalances.Values _
-                              Where (bal.ClassCode = "I" Or bal.ClassCode = "E" Or bal.ClassCode = "M" Or bal.ClassCode = "D" Or bal.ClassCode = "S") _
-                                    And (bal.AccountNumber < 300000)
+                              Where (bal.TypeCode = "I" Or bal.TypeCode = "E" Or bal.TypeCode = "M" Or bal.TypeCode = "D" Or bal.TypeCode = "S") _
+                                    And (bal.AccountNumber >= 300000)
 
             ' Summary output drops S rows; detail output keeps them.
             If blnIsDetail = False Then

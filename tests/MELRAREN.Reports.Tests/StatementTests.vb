@@ -1,0 +1,87 @@
+''' <summary>
+''' The financial statements (K2 income and expense, K3 balance sheet, K4 net worth, K5 trial
+''' balance) over a sale and two expenses recorded in the current fiscal year.
+''' </summary>
+Public Class StatementTests
+    Implements IDisposable
+
+    Private ReadOnly mobjFile As New NewDataFile
+
+    Public Sub New()
+        Journal(#3/1/2025#, "101000", "401000", 1000D)   ' grain sold, into the bank
+        Journal(#4/1/2025#, "506000", "101000", 250D)    ' fuel paid
+        Journal(#5/1/2025#, "513000", "101000", 40D)     ' interest paid
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceListsEachAccountsBalanceAndEqualTotals()
+        Dim dlg As New frmTrialBalanceRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.txtAsAtDate.AEValue = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PaperText(dlg)
+        Assert.Contains("Bank" & vbLf & "710", str)
+        Assert.Contains("Fuel" & vbLf & "250", str)
+        Assert.Contains("1000" & vbLf & "1000", str)      ' debits = credits
+    End Sub
+
+    <Fact>
+    Public Sub IncomeStatementNetsTheSaleAgainstTheExpenses()
+        Dim dlg As New frmIncExpRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.AgxDateRange1.agxDateFrom = #1/1/2025#
+        dlg.AgxDateRange1.agxDateTo = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PaperText(dlg)
+        Assert.Contains("Grain Sales" & vbLf & "1,000.00", str)
+        Assert.Contains("Total Expenses" & vbLf & "290.00", str)
+        Assert.Contains("Total Expenses" & vbLf & "290" & vbLf & "710", str)   ' net income
+    End Sub
+
+    <Fact>
+    Public Sub BalanceSheetShowsTheBankAndTheYearsEarnings()
+        Dim dlg As New frmBalanceRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.txtAsAtDate.AEValue = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PaperText(dlg)
+        Assert.Contains("Bank", str)
+        Assert.Contains("710.00", str)
+    End Sub
+
+    <Fact>
+    Public Sub NetWorthIsAssetsLessLiabilities()
+        Dim dlg As New frmNetWorthRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.txtEndDate.AEValue = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Assert.Contains("NET WORTH" & vbLf & "710", PaperText(dlg))
+    End Sub
+
+    <Fact>
+    Public Sub GeneralLedgerRunsEachAccountsEntriesToItsBalance()
+        Dim dlg As New frmGeneralLedgerRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.ctlDateRange.agxDateFrom = #1/1/2025#
+        dlg.ctlDateRange.agxDateTo = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PaperText(dlg)
+        Assert.Contains("Fuel", str)
+        Assert.Contains("710.00", str)
+    End Sub
+
+    <Fact>
+    Public Sub TransactionReportListsEachEntryWithItsLines()
+        Dim dlg As New frmTransactionRptDlg
+        Assert.True(dlg.InitializeForm())
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PaperText(dlg)
+        Assert.Contains("Grain Sales", str)
+        Assert.Contains("250.00", str)
+    End Sub
+
+End Class
