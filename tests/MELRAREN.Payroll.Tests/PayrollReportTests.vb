@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs I10-I12 (employee listing, earnings and deductions, employee year-to-date): each report
+''' Jobs I10-I13 (employee listing, earnings and deductions, employee year-to-date, payroll setup details): each report
 ''' dialog's Generate over two bi-weekly cheques of 2,000.00, read from the pages it laid out.
 ''' </summary>
 Public Class PayrollReportTests
@@ -70,6 +70,20 @@ Public Class PayrollReportTests
         Assert.Equal({4000D, fnTotal("C"), 0D, fnTotal("E"), fnTotal("F"), fnTotal("P"), 4000D, fnTotal("C") + fnTotal("E") + fnTotal("F") + fnTotal("P")},
                      lstFigures.Skip(3).Take(8))
         Assert.Equal(4000D - lstFigures(10), lstFigures.Last())                  ' net income
+    End Sub
+
+    <Fact>
+    Public Sub SetupDetailsListEachPayTypeAndDeductionWithItsAccount()
+        Dim dlg As New frmPayrollSetupRptDlg
+        Assert.True(dlg.InitializeForm())
+        Assert.True(dlg.Generate(), PayrollFile.Why())
+        Dim lstLines As List(Of String) = PaperText(dlg).Split(ChrW(10)).ToList()
+        For Each objPayType As clsGXPayTypes In prvGXPayTypes.GetListAll()
+            Dim intLine As Integer = lstLines.IndexOf(objPayType.Description)
+            Assert.True(intLine >= 0, objPayType.Description)
+            Assert.Equal(mgrGXAccounts.GetFormattedAccountNumber(prvGXAccounts.GetByKey(objPayType.ExpenseAccountID).AccountNumber), lstLines(intLine + 1))
+        Next
+        Assert.All(mgrGXDeductions.GetListAll(), Sub(x) Assert.Contains(x.Description, lstLines))
     End Sub
 
 End Class
