@@ -84,4 +84,28 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Refused, nothing stored: a cheque to print with no payee, and a transaction memorized
+    ''' without a name.
+    ''' </summary>
+    <Fact>
+    Public Sub ErrorPaths_ChequeWithoutPayee_MemorizedWithoutName()
+        Using objFile As New NewDataFile
+            Dim intAudit As Integer = mgrGXTransactions.GetMaxAuditNumber()
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessTransaction(New clsGXMemorizedTransactions With {.TransactionType = "W", .ScreenEnteredWith = "EN", .BankAccountID = Account(101000).AccountID,
+                .TransactionDate = New Date(2025, 4, 1), .Description = "Fuel", .Amount = 50D, .PrintChecked = True},
+                New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1, .TransactionDetailType = "E",
+                    .AccountID = Account(506000).AccountID, .Description = "Fuel", .Amount = 50D, .Total = 50D}}, ""), glbError.ErrorMessage)
+            Assert.False(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails))
+            Assert.Equal(utlMsgBase.Transactions.ErNameAddBad, glbError.ErrorCode)
+            Assert.Equal(intAudit, mgrGXTransactions.GetMaxAuditNumber())
+
+            Assert.False(mgrGXMemorizedTransactions.InsertMemorizedTransaction(New clsGXMemorizedTransactions With {.TransactionName = "", .ScreenEnteredWith = "EN", .TransactionType = "W"},
+                                                                               New List(Of clsGXMemorizedTransactionDetails)))
+            Assert.Equal(utlMsgBase.Transactions.ErDcMemNameRequired, glbError.ErrorCode)
+            Assert.Empty(mgrGXMemorizedTransactions.GetListByScreenEnteredWith("EN"))
+        End Using
+    End Sub
+
 End Class
