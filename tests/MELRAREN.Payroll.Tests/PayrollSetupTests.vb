@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Jobs I1-I3 (payroll setup): the payroll wizard's save (mgrGXPayrollSettings), the employee
-''' screen's insert/update (mgrGXEmployees) and the pay type screen's save/delete (mgrGXPayTypes),
+''' screen's insert/update (mgrGXEmployees), the pay type and deduction screens' saves (mgrGXPayTypes,
+''' mgrGXDeductions),
 ''' with the rules they refuse on.
 ''' </summary>
 Public Class PayrollSetupTests
@@ -85,6 +86,35 @@ Public Class PayrollSetupTests
             Dim objNoName As clsGXPayTypes = objSalary.Clone() : objNoName.PayTypeID = "" : objNoName.RowID = "" : objNoName.Description = ""
             Assert.False(mgrGXPayTypes.InsertPayType(objNoName))
             Assert.Equal(356532538, glbError.ErrorCode)
+            glbError.ClearError()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemittedDeductionNeedsItsLiabilityAndEmployerShareAccounts()
+        Using objFile As New PayrollFile(2000D)
+            Dim objCPP As clsGXDeductions = mgrGXDeductions.GetListAll().First(Function(x) x.DeductionType = "C" AndAlso Not x.Description.Contains("Non Arm"))
+            Dim fnNew = Function() As clsGXDeductions
+                            Dim obj As clsGXDeductions = objCPP.Clone()
+                            obj.DeductionID = "" : obj.RowID = "" : obj.DeductionType = "N" : obj.Description = "Union dues" : obj.EmployerShareRate = 0.5D
+                            Return obj
+                        End Function
+            Dim objUnion As clsGXDeductions = fnNew()
+            Assert.True(mgrGXDeductions.InsertDeduction(objUnion, True, False, False), PayrollFile.Why())
+            Assert.Contains(mgrGXDeductions.GetListAll(), Function(x) x.Description = "Union dues" AndAlso x.EmployerShareRate = 0.5D AndAlso x.LiabilityAccountID = objCPP.LiabilityAccountID)
+
+            Dim fnRefused = Sub(subChange As Action(Of clsGXDeductions), intError As Integer)
+                                Dim obj As clsGXDeductions = fnNew()
+                                obj.Description = "Pension plan"
+                                subChange(obj)
+                                glbError.ClearError()
+                                Assert.False(mgrGXDeductions.InsertDeduction(obj, True, False, False))
+                                Assert.Equal(intError, glbError.ErrorCode)
+                            End Sub
+            fnRefused(Sub(x) x.LiabilityAccountID = "", -1927030564)
+            fnRefused(Sub(x) x.EmployerShareExpenseAccountID = "", -772298945)
+            fnRefused(Sub(x) x.Description = "Union dues", -175649086)
+            Assert.False(mgrGXDeductions.GetListAll().Any(Function(x) x.Description = "Pension plan"))
             glbError.ClearError()
         End Using
     End Sub
