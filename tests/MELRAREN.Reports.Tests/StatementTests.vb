@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The financial statements (K2 income and expense, K3 balance sheet, K4 net worth, K5 trial
-''' balance) over a sale and two expenses recorded in the current fiscal year.
+''' balance; K10 transactions, K11 general ledger, K15 bank) over a sale and two expenses recorded in the current fiscal year.
 ''' </summary>
 Public Class StatementTests
     Implements IDisposable
@@ -82,6 +82,19 @@ Public Class StatementTests
         Dim str = PaperText(dlg)
         Assert.Contains("Grain Sales", str)
         Assert.Contains("250.00", str)
+    End Sub
+
+    <Fact>
+    Public Sub BankReportListsEachBankEntryOnItsSide()
+        Dim dlg As New frmBankRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.bizBankAccount.AEValue = Acct("101000")
+        dlg.agxDateRange.agxDateFrom = #1/1/2025#
+        dlg.agxDateRange.agxDateTo = #12/31/2025#
+        Assert.True(dlg.GenerateGrid(), glbError.ErrorMessage)
+        Dim str = GridText(dlg)
+        Assert.Contains("D" & vbTab & "1000", str)
+        Assert.Contains("C" & vbTab & "250", str)
     End Sub
 
 End Class
