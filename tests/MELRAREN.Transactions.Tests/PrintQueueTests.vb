@@ -61,4 +61,29 @@ Public Class PrintQueueTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A point-of-sale invoice of 2 x 50.00 custom work with 5.00 GST is queued; its invoice
+    ''' (frmGXInvoicePrint's GetInvoice, on the template the preferences choose) prints the
+    ''' 105.00 total.
+    ''' </summary>
+    <Fact>
+    Public Sub QueuedInvoice_PrintsItsTotal()
+        Using objFile As New NewDataFile
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessTransaction(New clsGXMemorizedTransactions With {.TransactionType = "D", .ScreenEnteredWith = "PS", .IsCash = True,
+                .BankAccountID = EntryTests.Account(101000).AccountID, .PSAContactID = mgrGXPreferences.Settings.POSCashContactID, .Reference = "1",
+                .TransactionDate = New Date(2025, 6, 1), .Description = "Sale", .Amount = 105D},
+                New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1, .TransactionDetailType = "I",
+                    .AccountID = EntryTests.Account(441000).AccountID, .Description = "Custom work", .Quantity = 2D, .Amount = 50D, .Total = 100D, .GSTAmount = 5D, .GSTUsed = "Y"}}, ""), glbError.ErrorMessage)
+            Assert.True(mgrGXTransactions.InsertTransaction(objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorCode & " " & glbError.ErrorMessage)
+
+            Dim objPrefs As clsGXPreferences = mgrGXPreferences.Settings
+            Dim dlg As New frmInvoicePrintRptDlg With {.Transaction = mgrGXTransactions.GetInvoices(New Date(2025, 1, 1), New Date(2025, 12, 31), False).Single(),
+                .NumberCopies = 1, .PrinterName = objPrefs.GetInvoicePrinterOrDefault, .InvoiceTemplate = objPrefs.InvoiceTemplate}
+            Dim strPaper As String = String.Join(vbLf, dlg.GetDocument().Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+            Assert.Contains("Custom work", strPaper)
+            Assert.EndsWith(vbLf & "$5.00" & vbLf & "$105.00", strPaper)
+        End Using
+    End Sub
+
 End Class
