@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The financial statements (K2 income and expense, K3 balance sheet, K4 net worth, K5 trial
-''' balance; K10 transactions, K11 general ledger, K15 bank) over a sale and two expenses recorded in the current fiscal year.
+''' balance; K10 transactions, K11 general ledger, K15 bank, K19 cash
+''' reconciliation) over a sale and two expenses recorded in the current fiscal year.
 ''' </summary>
 Public Class StatementTests
     Implements IDisposable
@@ -95,6 +96,18 @@ Public Class StatementTests
         Dim str = GridText(dlg)
         Assert.Contains("D" & vbTab & "1000", str)
         Assert.Contains("C" & vbTab & "250", str)
+    End Sub
+
+    <Fact>
+    Public Sub CashReconciliationListsTheIncomeAndExpenseAccounts()
+        Dim dlg As New frmCashReconciliationRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.AgxDateRange.agxDateFrom = #1/1/2025#
+        dlg.AgxDateRange.agxDateTo = #12/31/2025#
+        Assert.True(dlg.GenerateGrid(), glbError.ErrorMessage)
+        Dim str = GridText(dlg)
+        Assert.Contains("Grain Sales" & vbTab & "1000", str)
+        Assert.Contains("Total Expenses" & vbTab & "290", str)
     End Sub
 
 End Class
