@@ -47,4 +47,38 @@ Public Class RemittanceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The WCB remittance prices each unremitted cheque's wages at the employee's WCB rate, and
+    ''' recording it remits the period.
+    ''' </summary>
+    <Fact>
+    Public Sub WcbRemittancePricesTheWagesAtTheEmployeesRate()
+        Using objFile As New PayrollFile(2000D)
+            Dim objEmployee As clsGXEmployees = mgrGXEmployees.GetByKey(objFile.EmployeeID).Clone()
+            objEmployee.WCBRate = 0.0125D
+            Assert.True(mgrGXEmployees.UpdateEmployee(objEmployee), PayrollFile.Why())
+            objFile.PayCheque(New Date(2025, 3, 14))
+            objFile.PayCheque(New Date(2025, 3, 28))
+
+            Dim objFY As clsGXFiscalYears = mgrGXFiscalYears.GetFiscalYearByAsAtDate(New Date(2025, 3, 31))
+            Dim objPeriod As clsGXRemitPeriodWCB = mgrGXPayrollRemit.LoadUnremittedWCBCombo(objFY).Cast(Of clsGXRemitPeriodWCB).Single()
+            Assert.Equal("AB", objPeriod.Province)
+
+            ' GenerateRemitWCB and RecordRemit of the remittance screen.
+            Dim dicYTD As Dictionary(Of String, Decimal) = Nothing
+            Dim lstCheques As ICollection(Of clsGXPayCheques) = mgrGXPayrollRemit.GetPayChequesWCBAndYTD(objPeriod.Province, objPeriod.StartDate, objPeriod.StopDate, dicYTD)
+            Assert.Equal(2, lstCheques.Count)
+            Assert.Equal(2 * 25D, lstCheques.Sum(Function(x) x.WCBAmount))                ' 2,000.00 x 1.25 % a cheque
+            Assert.Equal(50D, dicYTD(objFile.EmployeeID))
+
+            Dim objRemit As New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.WCB, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate,
+                .PayrollRemittanceNumber = mgrGXPayrollRemit.GetNextRemitNumber(mgrGXStatic.genmPayrollRemittanceType.WCB, objPeriod.StopDate)}
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessPayrollRemittanceWCB(objRemit, lstCheques, prvGXContacts.GetByKey(mgrGXPayrollSettings.Settings().WCBRemittanceContactID), 50D, ""), PayrollFile.Why())
+            Assert.Equal(50D, objProcess.GetHeader.Amount)
+            Assert.True(mgrGXTransactions.InsertPayrollRemittanceWCBTransaction(objProcess.GetHeader, objProcess.GetDetails, objRemit, lstCheques), PayrollFile.Why())
+            Assert.Empty(mgrGXPayrollRemit.LoadUnremittedWCBCombo(objFY))
+        End Using
+    End Sub
+
 End Class
