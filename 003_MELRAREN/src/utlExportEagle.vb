@@ -131,6 +131,8 @@ Friend Class utlExportEagle
 
         Dim objReq As HttpWebRequest
 
+        ' The setting EAGLE_SERVICE_URL, when set, stands for the service's address ahead of both paths.
+        If Environment.GetEnvironmentVariable("EAGLE_SERVICE_URL") IsNot Nothing Then strURL = strURL.Replace("https://app.backswath.com/eagle/services/agexpert", Environment.GetEnvironmentVariable("EAGLE_SERVICE_URL"))
         objReq = CType(WebRequest.Create(strURL), HttpWebRequest)
         objReq.Accept = "text/html, application/xhtml+xml, */*"
         objReq.UserAgent = "Mozilla/5.0 (Windows NT 6.1; WOW64; Trident/7.0; EIE10;ENCAWOL; rv:11.0) like Gecko"
