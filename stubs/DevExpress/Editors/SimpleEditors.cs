@@ -20,6 +20,7 @@ namespace DevExpress.XtraEditors
 
         public CheckEdit()
         {
+            SetStyle(ControlStyles.SupportsTransparentBackColor, true);
             mBox = new CheckBox { AutoSize = false, TextAlign = ContentAlignment.MiddleLeft, AutoCheck = true };
             mBox.CheckStateChanged += Box_CheckStateChanged;
             SetInnerControl(mBox);
