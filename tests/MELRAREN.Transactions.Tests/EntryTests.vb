@@ -85,6 +85,28 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' A 100.00 deposit edited on the entry screen to 150.00 (SaveData in edit mode): the old one
+    ''' is reversed and the new one posted, so the bank holds 150.00.
+    ''' </summary>
+    <Fact>
+    Public Sub EditedDeposit_ReplacesTheOriginal()
+        Using objFile As New NewDataFile
+            Dim Deposit = Function(decAmount As Decimal) New clsGXMemorizedTransactions With {.TransactionType = "D", .ScreenEnteredWith = "EN", .Description = "Custom",
+                              .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = decAmount}
+            Dim Line = Function(decAmount As Decimal) New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1,
+                           .TransactionDetailType = "I", .AccountID = Account(441000).AccountID, .Description = "Custom", .Amount = decAmount, .Total = decAmount}}
+            Dim strOriginal As String = Enter(Deposit(100D), Line(100D).ToArray())
+
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessTransaction(Deposit(150D), Line(150D), strOriginal), glbError.ErrorMessage)
+            Assert.True(mgrGXTransactions.TransactionWarnings(objProcess.GetHeader, objProcess.GetDetails, strOriginal, False), glbError.ErrorMessage)
+            Assert.True(mgrGXTransactions.ReverseInsertTransaction(strOriginal, objProcess.GetHeader, objProcess.GetDetails), glbError.ErrorCode & " " & glbError.ErrorMessage)
+            Assert.Equal((150D, 150D), (Balance(101000), Balance(441000)))
+            Assert.Equal(150D, mgrGXTransactions.GetLastTransaction().Amount)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Refused, nothing stored: a cheque to print with no payee, and a transaction memorized
     ''' without a name.
     ''' </summary>
