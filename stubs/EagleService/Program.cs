@@ -1,10 +1,9 @@
 // Runs the accounts service stand-in (EagleServer) from the command line:
-//   mono EagleService.exe URL [NAMES]
+//   mono EagleService.exe URL
 // URL, e.g. http://127.0.0.1:8767/eagle, is what the program's environment variable
-// EAGLE_SERVICE_URL names. NAMES is a text file of the names (e-mail addresses) that hold a
-// subscription, one a line; without it every name is refused.
+// EAGLE_SERVICE_URL names. It is a paid service: run this way it holds no subscription, so every
+// name is refused; only a test's own call (EagleServer.AddSubscription) sets one up.
 using System;
-using System.IO;
 using System.Threading;
 
 namespace EagleService
@@ -15,15 +14,10 @@ namespace EagleService
         {
             if (args.Length < 1)
             {
-                Console.Error.WriteLine("usage: EagleService.exe URL [NAMES]");
+                Console.Error.WriteLine("usage: EagleService.exe URL");
                 return 2;
             }
             EagleServer objServer = new EagleServer(args[0]);
-            if (args.Length > 1)
-            {
-                foreach (string strLine in File.ReadAllLines(args[1]))
-                    if (strLine.Trim().Length > 0) objServer.AddSubscription(strLine.Trim());
-            }
             objServer.Start();
             Console.WriteLine("Accounts service stand-in listening at " + args[0]);
             Thread.Sleep(Timeout.Infinite);
