@@ -34,6 +34,17 @@ Public Class RL1Tests
             Dim fnBox = Function(decAmount As Decimal) Math.Truncate(decAmount).ToString("#,0") & "   " & ((decAmount Mod 1D) * 100D).ToString("00")
             Dim astrBoxes As String() = {fnBox(4000D), fnBox(fnTotal("D")), fnBox(fnTotal("E")), fnBox(fnTotal("Q")), fnBox(4000D), fnBox(fnTotal("G")), fnBox(4000D)}
             Assert.Equal(astrBoxes, str.Split(ChrW(10)).Skip(2).Take(7))
+
+            ' The summary and the Revenu Quebec XML return, written to the folder the dialog asks for.
+            Dim strFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "rl1-" & Guid.NewGuid().ToString("N"))
+            IO.Directory.CreateDirectory(strFolder)
+            objResult = objRL1.TryGenerate(lstEmployees, 2025, "R", False, True, True, Function() strFolder, False)
+            Assert.True(objResult.Item1, PayrollFile.Why())
+            Dim xdoc As XDocument = XDocument.Load(IO.Directory.GetFiles(strFolder, "*.xml").Single())
+            Dim fnXml = Function(strName As String) Decimal.Parse(xdoc.Descendants().First(Function(x) x.Name.LocalName = strName).Value, Globalization.CultureInfo.InvariantCulture)
+            Assert.Equal(4000D, fnXml("A_RevenuEmploi"))
+            Assert.Equal(fnTotal("Q"), fnXml("E_ImpotQue"))
+            IO.Directory.Delete(strFolder, True)
         End Using
     End Sub
 
