@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Jobs I1-I3 (payroll setup): the payroll wizard's save (mgrGXPayrollSettings), the employee
-''' screen's insert/update (mgrGXEmployees), the pay type and deduction screens' saves (mgrGXPayTypes,
-''' mgrGXDeductions),
+''' screen's insert/update (mgrGXEmployees), the pay type, deduction and benefit screens' saves
+''' (mgrGXPayTypes, mgrGXDeductions, mgrGXBenefits),
 ''' with the rules they refuse on.
 ''' </summary>
 Public Class PayrollSetupTests
@@ -115,6 +115,27 @@ Public Class PayrollSetupTests
             fnRefused(Sub(x) x.EmployerShareExpenseAccountID = "", -772298945)
             fnRefused(Sub(x) x.Description = "Union dues", -175649086)
             Assert.False(mgrGXDeductions.GetListAll().Any(Function(x) x.Description = "Pension plan"))
+            glbError.ClearError()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TaxableBenefitIsSavedAndANonTaxableOneTakesNoBox()
+        Using objFile As New PayrollFile(2000D)
+            Dim strExpense As String = prvGXPayTypes.GetListAll().First(Function(x) x.Description = "Salary (Arm's Length)").ExpenseAccountID
+            Dim fnNew = Function(strName As String) New clsGXBenefits With {.Description = strName, .ExpenseAccountID = strExpense, .IsTaxable = True, .T4Box = "40", .IsActive = True}
+            Assert.True(mgrGXBenefits.InsertBenefit(fnNew("Farm housing"), True), PayrollFile.Why())
+            Assert.Contains(mgrGXBenefits.GetListActive(), Function(x) x.Description = "Farm housing" AndAlso x.T4Box = "40")
+
+            glbError.ClearError()
+            Dim objNonTaxable As clsGXBenefits = fnNew("Board") : objNonTaxable.IsTaxable = False
+            Assert.False(mgrGXBenefits.InsertBenefit(objNonTaxable, False))
+            Assert.Equal(CInt(utlMsgBase.Payroll.ErPrNonTaxableBenefitTaxCode), glbError.ErrorCode)
+            Dim objNoAccount As clsGXBenefits = fnNew("Board") : objNoAccount.ExpenseAccountID = ""
+            Assert.False(mgrGXBenefits.InsertBenefit(objNoAccount, True))           ' a cash benefit
+            Assert.Equal(CInt(utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired), glbError.ErrorCode)
+            Assert.False(mgrGXBenefits.InsertBenefit(fnNew("Farm housing"), True))
+            Assert.Equal(CInt(utlMsgBase.Payroll.BenefitNameMustBeUnique), glbError.ErrorCode)
             glbError.ClearError()
         End Using
     End Sub
