@@ -144,8 +144,8 @@ Partial Friend Class utlRptLinq
 
     Using db As clsDbDataContext = glbConnections.Connection.CreateDataContext()
 
-      ' Concat keeps every row from both tables, including identical ones. Employee rows get no
-      ' company name and only the employee active flag.
+      ' Concat keeps every row from both tables, including identical ones. Both parts set the same
+      ' members: employee rows get an empty company name and only the employee active flag.
       Dim lstReportData_Labels As List(Of clsLinqLabels) =
         (From objContact In db.Contacts
          Select New clsLinqLabels With {.ID = objContact.ContactID,
@@ -159,9 +159,11 @@ Partial Friend Class utlRptLinq
                                          .PostalCode = objContact.PostalCode,
                                          .IsActiveCustomer = objContact.IsActiveCustomer,
                                          .IsActiveSupplier = objContact.IsActiveSupplier,
-                                         .IsActivePersonal = objContact.IsActivePersonal}).Concat _
+                                         .IsActivePersonal = objContact.IsActivePersonal,
+                                         .IsActiveEmployee = False}).Concat _
               (From objEmployee In db.Employees
                Select New clsLinqLabels With {.ID = objEmployee.EmployeeID,
+                                               .CompanyName = "",
                                                .FirstName = objEmployee.FirstName,
                                                .LastName = objEmployee.LastName,
                                                .Address1 = objEmployee.Address1,
@@ -169,6 +171,9 @@ Partial Friend Class utlRptLinq
                                                .City = objEmployee.City,
                                                .Province = objEmployee.Province,
                                                .PostalCode = objEmployee.PostalCode,
+                                               .IsActiveCustomer = False,
+                                               .IsActiveSupplier = False,
+                                               .IsActivePersonal = False,
                                                .IsActiveEmployee = True}).ToList
 
       ' Name is filled in after the query has run, so sorting by it happens in memory.
