@@ -81,4 +81,25 @@ Public Class RemittanceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Revenu Quebec's remittance adds up the QPP, QPIP and Quebec tax with the employer's shares,
+    ''' and the health services fund on the wages at the rate the screen shows.
+    ''' </summary>
+    <Fact>
+    Public Sub QuebecRemittanceAddsTheHealthServicesFund()
+        Using objFile As New PayrollFile(2000D, "QC")
+            Dim lstCheques As New List(Of Dictionary(Of String, Decimal)) From {objFile.PayCheque(New Date(2025, 3, 14)), objFile.PayCheque(New Date(2025, 3, 28))}
+            Dim dicShare As Dictionary(Of String, Decimal) = mgrGXDeductions.GetListAll().Where(Function(x) Not x.Description.Contains("Non Arm")).
+                GroupBy(Function(x) x.DeductionType).ToDictionary(Function(g) g.Key, Function(g) g.First().EmployerShareRate)
+            Dim decExpected As Decimal = lstCheques.Sum(Function(x) {"D", "G", "Q"}.Sum(Function(t) x(t) + PayChequeTests.Round(dicShare(t) * x(t))) + PayChequeTests.Round(2000D * 0.0165D))
+
+            Dim objPeriod As clsGXRemitPeriod = mgrGXPayrollRemit.LoadUnremittedCombo(mgrGXStatic.genmPayrollRemittanceType.Quebec, mgrGXFiscalYears.GetFiscalYearByAsAtDate(New Date(2025, 3, 31))).
+                Cast(Of clsGXRemitPeriod).Single(Function(x) x.StopDate = New Date(2025, 3, 31))
+            Dim objRemit As New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.Quebec, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate, .HSFRate = 0.0165D}
+            Dim objResult As clsRemittanceResult = New frmRemittanceRptDlg().GenerateReport(objRemit)
+            Assert.True(objResult.Success, PayrollFile.Why())
+            Assert.Equal(decExpected, objResult.TotalPayment)
+        End Using
+    End Sub
+
 End Class
