@@ -1,5 +1,5 @@
 ''' <summary>
-''' K17 receivables and K18 payables, detail and aged: a 300.00 charge dated 2025-03-10, 100.00
+''' K17 receivables and K18 payables, detail and aged, and K20 sales analysis: a 300.00 charge dated 2025-03-10, 100.00
 ''' of it paid on 2025-04-05; as at 2025-05-31 the 200.00 left is 82 days old (the 61-90 bucket).
 ''' </summary>
 Public Class ReceivablePayableTests
@@ -48,6 +48,18 @@ Public Class ReceivablePayableTests
         dlg.optAged.Checked = True
         Assert.True(dlg.Generate(), glbError.ErrorMessage)
         Assert.Contains("Hay Buyer" & vbLf & "200.00" & vbLf & "0.00" & vbLf & "0.00" & vbLf & "200.00" & vbLf & "0.00", PaperText(dlg))   ' total, then 61-90 days
+    End Sub
+
+    <Fact>
+    Public Sub SalesAnalysisListsTheChargeUnderItsCustomer()
+        ChargeAndPartPay(True)
+        Dim dlg As New frmPurchasesSalesRptDlg With {.IsPurchases = False}
+        Assert.True(dlg.InitializeForm())
+        dlg.optAllContacts.Checked = True
+        dlg.ctlDateRange.agxDateFrom = #1/1/2025#
+        dlg.ctlDateRange.agxDateTo = #12/31/2025#
+        Assert.True(dlg.GenerateGrid(), glbError.ErrorMessage)
+        Assert.Contains("INV1" & vbTab & "4410" & vbTab & "Hay Buyer" & vbTab & "I" & vbTab & "Entry" & vbTab & "300", GridText(dlg))
     End Sub
 
     <Fact>
