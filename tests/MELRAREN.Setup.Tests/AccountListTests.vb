@@ -26,6 +26,9 @@ Public Class AccountListTests
                 Assert.Equal(objNew.AccountID, CStr(frm.flxMain(frm.flxMain.Row, 0)))
                 Assert.Equal("5987", CStr(frm.flxMain(frm.flxMain.Row, 5)))
                 Assert.Equal("Test expense renamed", CStr(frm.flxMain(frm.flxMain.Row, 6)))
+                ' Closed as the program closes it, so its resize timer stops with it.
+                frm.Show()
+                frm.Close()
             End Using
         End Using
     End Sub

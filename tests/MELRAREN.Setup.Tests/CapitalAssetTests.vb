@@ -31,6 +31,9 @@ Public Class CapitalAssetTests
                 ' Grouped by class: a node row names class 8.
                 Assert.Contains(Enumerable.Range(0, frm.cflxMain.Rows.Count), Function(r) frm.cflxMain.Rows(r).IsNode AndAlso CStr(frm.cflxMain(r, 0)) = "8")
                 Assert.True(frm.btnEdit.Enabled)
+                ' Closed as the program closes it, so its resize timer stops with it.
+                frm.Show()
+                frm.Close()
             End Using
         End Using
     End Sub
@@ -76,6 +79,9 @@ Public Class CapitalAssetTests
                 Dim intRow As Integer = RowOf(frm.flxMain, 0, objNew.CCAScheduleID)
                 Assert.Equal("43", CStr(frm.flxMain(intRow, 1)))
                 Assert.Equal(2500D, CDec(frm.flxMain(intRow, 2)))
+                ' Closed as the program closes it, so its resize timer stops with it.
+                frm.Show()
+                frm.Close()
             End Using
         End Using
     End Sub

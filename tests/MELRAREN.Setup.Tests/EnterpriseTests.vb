@@ -32,6 +32,9 @@ Public Class EnterpriseTests
                 Dim intRow As Integer = RowOf(frm.flxMain, 0, objAdded.EnterpriseID)
                 Assert.True(intRow > 0)
                 Assert.Equal("Cow-calf herd", CStr(frm.flxMain(intRow, 1)))
+                ' Closed as the program closes it, so its resize timer stops with it.
+                frm.Show()
+                frm.Close()
             End Using
         End Using
     End Sub
