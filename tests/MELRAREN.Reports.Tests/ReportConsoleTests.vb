@@ -1,0 +1,26 @@
+''' <summary>
+''' K1 report console: a report picked from its menu opens its dialog in the console; Generate
+''' Grid runs it, and it joins the recent reports.
+''' </summary>
+Public Class ReportConsoleTests
+    Implements IDisposable
+
+    Private ReadOnly mobjFile As New NewDataFile
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjFile.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PickedReportRunsAndJoinsTheRecentReports()
+        Using frm As New frmReportConsole
+            Assert.True(CType(frm, IAEForm).InitializeForm())
+            frm.Show()
+            frm.ShowReport(mgrGXStatic.genmReport.ChartofAccounts)
+            Assert.Equal("frmChartOfAccountsRptDlg", frm.AEGetReportFormName())
+            frm.btnGenerateGrid.PerformClick()
+            Assert.Contains(mgrGXStatic.genmReport.ChartofAccounts, prxFinance.GetMostRecentlyUsedReports())
+        End Using
+    End Sub
+
+End Class
