@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The accountant's copy round trip (B1-B6): the client makes the copy, the accountant (the
+''' The accountant's copy round trip (B1-B6, K14): the client makes the copy, the accountant (the
 ''' Accountant edition) imports it, enters a transaction and notes and exports it, the client
 ''' imports the accountant's changes and undoes the copy.
 ''' </summary>
@@ -51,6 +51,12 @@ Public Class AccountantCopyTests
             End Try
 
             Assert.True(utlGXDatabase.OpenDatabase(objFile.FileName, True, True), glbError.ErrorMessage)
+            ' K14 with no report kept yet: nothing to choose, refused.
+            Using frm As New frmAccountantChangesImportedRptDlg
+                Assert.True(frm.InitializeReport(), glbError.ErrorMessage)
+                Assert.False(frm.Generate())
+                Assert.Equal(-9501905, glbError.ErrorCode)
+            End Using
             ' File > Import Accountant's Copy: the merge, then its report kept in the file as a PDF.
             Using frm As New frmGXSyncAccountantCopy
                 Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
@@ -61,6 +67,14 @@ Public Class AccountantCopyTests
             Dim lstReports As List(Of GARDENIA.AEListItemString) = mgrGXSynchronizationReports.GetReportsAsListItems()
             Assert.Single(lstReports)
             Assert.StartsWith("%PDF", Text.Encoding.ASCII.GetString(mgrGXSynchronizationReports.GetByKey(lstReports(0).ID).ReportData, 0, 4))
+            ' K14, the imported changes report: the first kept report is chosen; its PDF is written out to open.
+            Using frm As New frmAccountantChangesImportedRptDlg
+                Assert.True(frm.InitializeReport(), glbError.ErrorMessage)
+                Dim astrBefore As String() = Directory.GetFiles(Path.GetTempPath(), "*.pdf")
+                Assert.True(frm.Generate())
+                Dim astrNew = Directory.GetFiles(Path.GetTempPath(), "*.pdf").Except(astrBefore).ToList()
+                Assert.Equal(mgrGXSynchronizationReports.GetByKey(lstReports(0).ID).ReportData, File.ReadAllBytes(Assert.Single(astrNew)))
+            End Using
             Assert.Equal(1, TransactionCount())
             Assert.Equal(New Date(2025, 5, 1), prvGXTransactions.GetListAll()(0).TransactionDate)
             Assert.Equal("Check the fuel receipts", mgrGXSystemSettings.Settings.AccountantNotes)

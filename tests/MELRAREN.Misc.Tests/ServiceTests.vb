@@ -28,12 +28,12 @@ Public Class ServiceTests
     End Sub
 
     ''' <summary>
-    ''' Q1 to Q4 share utlForm.ShowHelp's lookup: each menu's topic (Search, Community, Support,
-    ''' WhatsNew) answers its address; with no topic (utlForm's second attempt) the home address.
+    ''' Q1 to Q4 and B7 share utlForm.ShowHelp's lookup: each menu's topic (Search, Community, Support,
+    ''' WhatsNew, the accountant's partner program login) answers its address; with no topic (utlForm's second attempt) the home address.
     ''' </summary>
     <Fact>
     Public Sub HelpMenuLinksAreLookedUp()
-        Dim astrTopics As String() = {"Search", mgrGXStatic.genmCeresLinks.Community.ToString(), mgrGXStatic.genmCeresLinks.Support.ToString(), mgrGXStatic.genmCeresLinks.WhatsNew.ToString()}
+        Dim astrTopics As String() = {"Search", mgrGXStatic.genmCeresLinks.Community.ToString(), mgrGXStatic.genmCeresLinks.Support.ToString(), mgrGXStatic.genmCeresLinks.WhatsNew.ToString(), mgrGXStatic.genmCeresLinks.PartnerProgramResourceCentre.ToString()}
         For Each strTopic In astrTopics
             mobjService.Add("1", strTopic, "https://help.example/en/" & strTopic, "https://help.example/fr/" & strTopic)
         Next
