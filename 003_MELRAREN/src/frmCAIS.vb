@@ -94,6 +94,10 @@ Friend Class frmCAIS
         For Each p As TabPage In Me.tabMain.TabPages
             p.Show()
         Next
+        ' Under Mono the tab control hides only the page it leaves, so only the selected page stays shown.
+        For Each p As TabPage In Me.tabMain.TabPages
+            If p IsNot Me.tabMain.SelectedTab Then p.Hide()
+        Next
 
         mfrmCaisLive.LoadForm()
         mfrmCaisCrop.LoadForm()
