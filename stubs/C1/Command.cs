@@ -206,7 +206,13 @@ namespace C1.Win.C1Command
             get
             {
                 if (mobjItem != null || mobjCommand == null) return mobjItem;
-                if (mobjCommand is C1CommandControl cmc && cmc.Control != null) mobjItem = new ToolStripControlHost(cmc.Control);
+                if (mobjCommand is C1CommandControl cmc && cmc.Control != null)
+                {
+                    // Mono's host disposes its control from the finalizer too, when the display may be gone;
+                    // it is disposed with its tool strip instead.
+                    mobjItem = new ToolStripControlHost(cmc.Control);
+                    GC.SuppressFinalize(mobjItem);
+                }
                 else
                 {
                     var btn = new ToolStripButton();

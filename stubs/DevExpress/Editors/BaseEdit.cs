@@ -458,6 +458,8 @@ namespace DevExpress.XtraEditors.Popup
             DropShadowEnabled = false;
             content.Margin = Padding.Empty;
             mHost = new ToolStripControlHost(content) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false };
+            // As the C1 tool bar's host: disposed with this drop-down, not from Mono's finalizer.
+            GC.SuppressFinalize(mHost);
             Items.Add(mHost);
         }
         /// <summary>The hosted control.</summary>
