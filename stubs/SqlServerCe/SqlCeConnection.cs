@@ -83,6 +83,9 @@ namespace System.Data.SqlServerCe
             if (mobjInner == null) return;
             if (mobjTransaction != null) mobjTransaction.Dispose();
             mobjTransaction = null;
+            // Readers the program left open are finalized first, not on the finalizer thread while SQLite closes.
+            GC.Collect();
+            GC.WaitForPendingFinalizers();
             mobjInner.Dispose();
             mobjInner = null;
             OnStateChange(new StateChangeEventArgs(ConnectionState.Open, ConnectionState.Closed));

@@ -611,7 +611,8 @@ namespace System.Data.SqlServerCe
                         int intComma = FindTopLevelComma(open, close);
                         if (intComma < 0) return null;
                         string strPart = Join(mlstTokens.GetRange(open + 1, intComma - open - 1)).Trim();
-                        return "sqlce_datepart(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, close)).Trim() + ")";
+                        // As an INTEGER expression, so that DATEPART(year, x) = '2025' compares as a number, as SQL CE does.
+                        return "CAST(sqlce_datepart(" + PartName(strPart) + ", " + Join(Rewrite(intComma + 1, close)).Trim() + ") AS INTEGER)";
                     }
                     case "LEN":
                         args = Arguments(open, close);

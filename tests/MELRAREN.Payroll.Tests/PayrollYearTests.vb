@@ -39,7 +39,9 @@ Public Class PayrollYearTests
 
     <Fact>
     Public Sub T4AddsUpTheYearsCheques()
-        Dim lstEmployees As New List(Of String) From {mobjYear.File.EmployeeID}
+        ' The T4 dialog's list: the employees with cheques posted in the year.
+        Dim lstEmployees As List(Of String) = mgrGXEmployees.GetArrayListByYearTaxTableWithPostedCheques("2025", "").Cast(Of clsGXEmployees)().Select(Function(x) x.EmployeeID).ToList()
+        Assert.Equal({mobjYear.File.EmployeeID}, lstEmployees)
         Assert.True(mgrGXT4.Generate(lstEmployees, 2025, "O", False), PayrollFile.Why())
 
         Dim flxSlips As New C1.Win.C1FlexGrid.C1FlexGrid, flxSummary As New C1.Win.C1FlexGrid.C1FlexGrid
