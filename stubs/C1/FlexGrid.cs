@@ -648,6 +648,19 @@ namespace C1.Win.C1FlexGrid
             g.ResetClip();
         }
 
+        private static Rectangle ContentRect(CellStyle objStyle, Rectangle rc)
+        {
+            System.Drawing.Printing.Margins objMargins = objStyle.Margins;
+            return new Rectangle(rc.Left + objMargins.Left, rc.Top + objMargins.Top,
+                Math.Max(0, rc.Width - objMargins.Left - objMargins.Right - 1), Math.Max(0, rc.Height - objMargins.Top - objMargins.Bottom - 1));
+        }
+
+        private static Rectangle CheckRect(CellStyle objStyle, Rectangle rcContent)
+        {
+            int cx = objStyle.ImageAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : rcContent.Left + (rcContent.Width - mcintCheckSize) / 2;
+            return new Rectangle(cx, rcContent.Top + (rcContent.Height - mcintCheckSize) / 2, mcintCheckSize, mcintCheckSize);
+        }
+
         private void PaintCell(Graphics g, int intRow, int intCol, Rectangle rc)
         {
             CellStyle objStyle = DisplayStyle(intRow, intCol);
@@ -665,9 +678,7 @@ namespace C1.Win.C1FlexGrid
                 g.DrawLine(pen, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1);
             }
 
-            System.Drawing.Printing.Margins objMargins = objStyle.Margins;
-            var rcContent = new Rectangle(rc.Left + objMargins.Left, rc.Top + objMargins.Top,
-                Math.Max(0, rc.Width - objMargins.Left - objMargins.Right - 1), Math.Max(0, rc.Height - objMargins.Top - objMargins.Bottom - 1));
+            var rcContent = ContentRect(objStyle, rc);
 
             CheckEnum enmCheck = blnFixed ? CheckEnum.None : GetCellCheck(intRow, intCol);
             Image objImage = ImageOf(intRow, intCol, out ImageAlignEnum enmImageAlign, out bool blnText);
@@ -675,9 +686,7 @@ namespace C1.Win.C1FlexGrid
 
             if (enmCheck != CheckEnum.None)
             {
-                ImageAlignEnum enmAlign = objStyle.ImageAlign;
-                int cx = enmAlign == ImageAlignEnum.LeftCenter ? rcContent.Left : rcContent.Left + (rcContent.Width - mcintCheckSize) / 2;
-                var rcCheck = new Rectangle(cx, rcContent.Top + (rcContent.Height - mcintCheckSize) / 2, mcintCheckSize, mcintCheckSize);
+                var rcCheck = CheckRect(objStyle, rcContent);
                 ControlPaint.DrawCheckBox(g, rcCheck, ButtonState.Flat | (enmCheck == CheckEnum.Checked ? ButtonState.Checked : ButtonState.Normal));
                 if (DataTypeOf(intRow, intCol) == typeof(bool) || this[intRow, intCol] is bool) return;
                 rcContent = new Rectangle(rcCheck.Right + 2, rcContent.Top, Math.Max(0, rcContent.Right - rcCheck.Right - 2), rcContent.Height);
@@ -1564,7 +1573,9 @@ namespace C1.Win.C1FlexGrid
                     return;
                 }
             }
-            if (CanEdit(objHit.Row, intCol) && (DataTypeOf(objHit.Row, intCol) == typeof(bool) || GetCellCheck(objHit.Row, intCol) != CheckEnum.None))
+            // A bool cell toggles anywhere; a check beside text only on its box (a click on the text is the program's).
+            if (CanEdit(objHit.Row, intCol) && (DataTypeOf(objHit.Row, intCol) == typeof(bool)
+                || GetCellCheck(objHit.Row, intCol) != CheckEnum.None && CheckRect(DisplayStyle(objHit.Row, intCol), ContentRect(DisplayStyle(objHit.Row, intCol), CellRect(objHit.Row, intCol))).Contains(e.Location)))
                 ToggleCheck(objHit.Row, intCol);
             else if (blnWasCurrent && CanEdit(objHit.Row, intCol))
                 StartEditing();
