@@ -36,6 +36,7 @@ namespace C1.Win.C1FlexGrid
         private int mintUpdating;
         private Control mctlEditor;
         private bool mblnEditing;
+        private Point? mobjBoxClicked;
         private bool mblnInStartEdit;
         private int mintEditRow = -1, mintEditCol = -1;
         private int mintSortCol = -1;
@@ -1573,10 +1574,13 @@ namespace C1.Win.C1FlexGrid
                     return;
                 }
             }
-            // A bool cell toggles anywhere; a check beside text only on its box (a click on the text is the program's).
-            if (CanEdit(objHit.Row, intCol) && (DataTypeOf(objHit.Row, intCol) == typeof(bool)
-                || GetCellCheck(objHit.Row, intCol) != CheckEnum.None && CheckRect(DisplayStyle(objHit.Row, intCol), ContentRect(DisplayStyle(objHit.Row, intCol), CellRect(objHit.Row, intCol))).Contains(e.Location)))
+            // A bool cell toggles anywhere; a check beside text only on its box, and after the Click
+            // handlers (OnClick), unless they toggled it themselves, as the program's pickers do on any click.
+            if (CanEdit(objHit.Row, intCol) && DataTypeOf(objHit.Row, intCol) == typeof(bool))
                 ToggleCheck(objHit.Row, intCol);
+            else if (CanEdit(objHit.Row, intCol) && GetCellCheck(objHit.Row, intCol) != CheckEnum.None
+                && CheckRect(DisplayStyle(objHit.Row, intCol), ContentRect(DisplayStyle(objHit.Row, intCol), CellRect(objHit.Row, intCol))).Contains(e.Location))
+                mobjBoxClicked = new Point(intCol, objHit.Row);
             else if (blnWasCurrent && CanEdit(objHit.Row, intCol))
                 StartEditing();
         }
@@ -1632,6 +1636,16 @@ namespace C1.Win.C1FlexGrid
                 if (mintHoverRow >= 0 && mintHoverCol >= 0) MouseEnterCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
             }
             base.OnMouseMove(e);
+        }
+
+        protected override void OnClick(EventArgs e)
+        {
+            Point? objBox = mobjBoxClicked;
+            mobjBoxClicked = null;
+            CheckEnum enmBefore = objBox.HasValue ? GetCellCheck(objBox.Value.Y, objBox.Value.X) : CheckEnum.None;
+            base.OnClick(e);
+            if (objBox.HasValue && objBox.Value.Y < Rows.Count && objBox.Value.X < Cols.Count
+                && GetCellCheck(objBox.Value.Y, objBox.Value.X) == enmBefore) ToggleCheck(objBox.Value.Y, objBox.Value.X);
         }
 
         protected override void OnMouseUp(MouseEventArgs e)
