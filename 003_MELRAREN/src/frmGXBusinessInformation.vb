@@ -359,10 +359,10 @@ Friend Class frmGXBusinessInformation
 
     ''' <summary>
     ''' Closing the whole application is always refused while this dialog is open. On a first run
-    ''' the close must save successfully. Otherwise unsaved edits prompt the user. The Closing event
+    ''' the close must save successfully. Otherwise unsaved edits prompt the user. The FormClosing event
     ''' passes a FormClosingEventArgs, which is why the cast holds.
     ''' </summary>
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
         ' Closing the full application
         If CType(e, FormClosingEventArgs).CloseReason = CloseReason.MdiFormClosing Then
             e.Cancel = True

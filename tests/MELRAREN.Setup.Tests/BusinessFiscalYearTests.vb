@@ -30,6 +30,16 @@ Public Class BusinessFiscalYearTests
             Refused(Sub(x) x.GSTName = "HSTAX", utlMsgBase.DatagenNew.StringTooLargeForField)
             Refused(Sub(x) x.GSTRegistrationNumber = "123456789RT000123", utlMsgBase.DatagenNew.StringTooLargeForField)
             Assert.Equal("Prairie Farm Ltd", mgrGXBusinessInformation.Settings.CompanyName)
+
+            ' The screen saves, then closes without asking again.
+            Using frm As New frmGXBusinessInformation
+                frm.Show()
+                frm.txtCompanyName.agxText = "Walk Farm"
+                frm.btnSave.PerformClick()
+                frm.Close()
+                Assert.False(frm.Visible)
+            End Using
+            Assert.Equal("Walk Farm", mgrGXBusinessInformation.Settings.CompanyName)
         End Using
     End Sub
 
