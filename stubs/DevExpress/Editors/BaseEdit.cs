@@ -344,7 +344,6 @@ namespace DevExpress.XtraEditors
 
         internal override void OnPropertiesChanged()
         {
-            TextBox.Visible = Properties.TextEditStyle != TextEditStyles.HideTextEditor;
             RebuildButtons();
             base.OnPropertiesChanged();
         }
@@ -467,7 +466,10 @@ namespace DevExpress.XtraEditors.Popup
         protected override void OnSizeChanged(EventArgs e)
         {
             base.OnSizeChanged(e);
-            if (mHost != null) mHost.Size = new Size(Math.Max(0, ClientSize.Width - 2), Math.Max(0, ClientSize.Height - 2));
+            if (mHost == null) return;
+            mHost.Size = new Size(Math.Max(0, ClientSize.Width - 2), Math.Max(0, ClientSize.Height - 2));
+            // Mono's host centres the control on a height of its own, so a short drop-down showed it below its bottom edge.
+            mHost.Control.Location = Point.Empty;
         }
     }
 }
@@ -552,7 +554,7 @@ namespace DevExpress.XtraEditors
         protected override void OnMouseUp(MouseEventArgs e)
         {
             base.OnMouseUp(e);
-            if (e.Button == MouseButtons.Left && Properties.TextEditStyle == TextEditStyles.DisableTextEditor && InnerControl.Bounds.Contains(e.Location))
+            if (e.Button == MouseButtons.Left && Properties.TextEditStyle != TextEditStyles.Standard && InnerControl.Bounds.Contains(e.Location))
                 SwitchPopupState();
         }
 
