@@ -388,8 +388,13 @@ namespace DevExpress.XtraEditors.Repository
         DateTime mMin = DateTime.MinValue, mMax = DateTime.MaxValue;
         /// <summary>Settings of the time part of the calendar.</summary>
         public RepositoryItemTimeEdit CalendarTimeProperties => mCalendarTime;
-        public DateTime MinValue { get => mMin; set { mMin = value; OnPropertiesChanged(); } }
-        public DateTime MaxValue { get => mMax; set { mMax = value; OnPropertiesChanged(); } }
+        public DateTime MinValue { get => mMin; set { mMin = value; KeepInRange(); OnPropertiesChanged(); } }
+        public DateTime MaxValue { get => mMax; set { mMax = value; KeepInRange(); OnPropertiesChanged(); } }
+        /// <summary>A date the editor holds outside a newly set range moves to the range's nearer end (its callers read it as a date of the range).</summary>
+        void KeepInRange()
+        {
+            if (OwnerEdit is DateEdit e && e.EditValue is DateTime d && mMax > mMin && (d < mMin || d > mMax)) e.EditValue = d < mMin ? mMin : mMax;
+        }
         public bool ShowToday { get; set; } = true;
         public bool ShowClear { get; set; } = true;
         public DefaultBoolean AllowNullInput { get; set; } = DefaultBoolean.Default;
