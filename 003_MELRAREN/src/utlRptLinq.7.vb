@@ -87,8 +87,9 @@ Partial Friend Class utlRptLinq
 
             strClass = objBal.ClassCode
 
-            ' "H" and "T" rows keep their values and only switch the flag. Any other class code is
-            ' left as is.
+            ' "H" rows only switch the flag; a "T" row switches it back and, like a row outside a
+            ' group, takes its total to Col2, which the group and report totals add. Any other class
+            ' code is left as is.
             Select Case strClass
                 Case "H"
                     blnBetweenTotAndDetail = True
@@ -96,6 +97,8 @@ Partial Friend Class utlRptLinq
 
                 Case "T"
                     blnBetweenTotAndDetail = False
+                    objBal.Col2 = objBal.Col1
+                    objBal.Col1 = 0
                     Continue For
 
                 Case "D"

@@ -47,11 +47,13 @@ Public Class StatementTests
     Public Sub BalanceSheetShowsTheBankAndTheYearsEarnings()
         Dim dlg As New frmBalanceRptDlg
         Assert.True(dlg.InitializeForm())
+        Assert.InRange(dlg.txtAsAtDate.AEValue, #1/1/2025#, #12/31/2025#)   ' the date offered lies in a fiscal year
         dlg.txtAsAtDate.AEValue = #12/31/2025#
         Assert.True(dlg.Generate(), glbError.ErrorMessage)
         Dim str = PaperText(dlg)
         Assert.Contains("Bank", str)
         Assert.Contains("710.00", str)
+        Assert.Contains("TOTAL LIABILITIES AND EQUITY" & vbLf & "710.00", str)   ' the group totals are added
     End Sub
 
     <Fact>
