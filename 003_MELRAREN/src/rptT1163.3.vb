@@ -85,7 +85,7 @@ Partial Friend Class rptT1163
         txtSubTotal1.Value = txtAmount9969.Value
 
         'ADD LINE 9940
-        txtAmount9940.Value = 0
+        txtAmount9940.Value = 0D
         txtSubtotal2.Value = txtSubTotal1.AsDecimal - txtAmount9940.AsDecimal
 
         ' Each calc looks up the adjustment record for the fiscal year on its own. If there is
@@ -98,7 +98,7 @@ Partial Friend Class rptT1163
         ' optional + 500 mandatory gives 24,000.
         txtSubtotalA.Value = txtSubtotal2.AsDecimal + txtSubtotal4.AsDecimal
 
-        txtAmount9934.Value = 0
+        txtAmount9934.Value = 0D
 
         txtAmount9944.Value = txtSubtotalA.Value
         txtAmount9946.Value = txtAmount9944.AsDecimal + txtAmount9934.AsDecimal

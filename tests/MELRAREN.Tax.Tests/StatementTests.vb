@@ -90,6 +90,7 @@ Public Class StatementTests
             Assert.Contains("9959" & vbLf & "1000", str)   ' gross farm income
             Assert.Contains("9968" & vbLf & "250", str)    ' total expenses
             Assert.Contains("750" & vbLf & "750", str)     ' net
+            Assert.Contains("9946" & vbLf & "=" & vbLf & "750", str)   ' net after adjustments
         End Using
     End Sub
 
