@@ -142,6 +142,9 @@ Friend Class mgrGXTransactionsProcess
                 .PSTDetail = objMem.PSTDetail
             End If
             If objMem.IsOpeningBalance Then .IsOpeningBalance = True
+            ' Entered on a screen of this version, so the history screen's full edit can reopen it
+            ' (as the conversion marks entries, an opening balance is not).
+            .IsFullyEditable = Not .IsOpeningBalance
             .NameAndAddress = objMem.NameAndAddress
             .Memo = objMem.Memo
             .PSAContactID = objMem.PSAContactID

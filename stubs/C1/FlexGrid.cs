@@ -1025,6 +1025,8 @@ namespace C1.Win.C1FlexGrid
         public void Sort(SortFlags enmOrder, int intCol1, int intCol2)
         {
             if (Rows.Count <= Rows.Fixed || intCol1 < 0 || intCol2 >= Cols.Count) return;
+            // Neither order (flags 0, as a grid not yet sorted by the user passes) leaves the rows as they are.
+            if ((enmOrder & (SortFlags.Ascending | SortFlags.Descending)) == 0) return;
             FinishEditing(false);
             Row objCurrent = mintRow >= Rows.Fixed && mintRow < Rows.Count ? RowAt(mintRow) : null;
             List<Row> lstData = Rows.List.GetRange(Rows.Fixed, Rows.Count - Rows.Fixed);

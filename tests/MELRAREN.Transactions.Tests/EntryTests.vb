@@ -49,10 +49,39 @@ Public Class EntryTests
                                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "Y", .AccountID = Account(201000).AccountID, .ContactID = objSupplier.ContactID, .Payments = lstOpen})
             Assert.Equal(80D, mgrGXChargesAndPayments.GetOpenPayablesForContactID(objSupplier.ContactID).Single().Balance)
             Assert.Equal((-120D, 80D), (Balance(101000), Balance(201000)))
+            ' Entered on the screen, the cheque reopens there from the history screen's full edit.
+            Assert.True(mgrGXTransactions.GetByKey(strCheque).IsFullyEditable)
 
             Assert.True(mgrGXTransactions.ReverseTansaction(strCheque), glbError.ErrorMessage)
             Assert.Equal(200D, mgrGXChargesAndPayments.GetOpenPayablesForContactID(objSupplier.ContactID).Single().Balance)
             Assert.Equal((0D, 200D), (Balance(101000), Balance(201000)))
+
+            ' The history screen lists the newest first.
+            Dim frmHistory As New frmGXTransactionHistory
+            Assert.True(frmHistory.InitializeForm(), glbError.ErrorMessage)
+            frmHistory.Show()
+            Assert.Equal({3, 2, 1}, Enumerable.Range(1, frmHistory.cflxMain.Rows.Count - 1).Select(Function(i) CInt(frmHistory.cflxMain(i, frmGXTransactionHistory.menmCols.AuditNumber))))
+            frmHistory.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The entry screen's bank account picker, set up as LoadBankAccountsCombo sets it: it shows the
+    ''' chosen account and lists it in its drop-down.
+    ''' </summary>
+    <Fact>
+    Public Sub BankAccountPicker_ShowsTheChosenAccount_AndListsIt()
+        Using objFile As New NewDataFile, frm As New Form
+            Dim objPicker As New AEPickerLookupAccount With {.Width = 337}
+            frm.Controls.Add(objPicker)
+            frm.Show()
+            objPicker.AESetup(mgrGXStatic.genmAccountSearchType.UserPostableBankAndCreditCard, False)
+            objPicker.AESelectFirst()
+            Assert.True(objPicker.Controls.OfType(Of TextBox).Single().Visible)
+            objPicker.ShowPopup()
+            Dim lvwList As ListView = CType(objPicker.PopupForm.Content, ListView)
+            Assert.Equal(("1010 Bank", 0), (lvwList.Items.Cast(Of ListViewItem).Single().Text, lvwList.Top))
+            objPicker.ClosePopup()
         End Using
     End Sub
 
