@@ -7,7 +7,8 @@ Partial Friend Class utlRptLinq
     ''' same range in each of the four years before it (a year outside every fiscal year gives
     ''' nothing), one row per account with Year1 (the range) to Year5 (four years back): the cash
     ''' figure on the cash basis, else the balance. Accounts with a figure in any year are listed,
-    ''' in category and number order.
+    ''' in category and number order; header (H) and total (T) rows are left out, as the report
+    ''' titles and adds up each category itself.
     ''' </summary>
     Friend Shared Function GetReportData_IncomeExpense5Year(ByVal dteStart As Date, ByVal dteEnd As Date, ByVal blnIsDetail As Boolean, ByVal blnIsCash As Boolean,
                                                             ByVal lstEnterpriseIDs As List(Of String), ByVal lstInvAdjustAccountIDs As List(Of String)) As List(Of clsLinqIncExp5Year)
@@ -21,6 +22,7 @@ Partial Friend Class utlRptLinq
                     mgrGXFiscalYears.IsValidDateAnyFiscalIncludeHistoricalYear(dteEndOffset, False)) Then Continue For
 
             For Each bal As clsGXAccountBalance In GetReportData_IncomeExpenseGeneral(dteStartOffset, dteEndOffset, blnIsDetail, blnIsCash, lstEnterpriseIDs, lstInvAdjustAccountIDs)
+                If bal.ClassCode = "H" OrElse bal.ClassCode = "T" Then Continue For
                 If Not dic.ContainsKey(bal.AccountID) Then
                     dic.Add(bal.AccountID, New clsLinqIncExp5Year With {.AccountId = bal.AccountID,
                                                                         .AccountNumber = bal.AccountNumber,
@@ -49,7 +51,8 @@ Partial Friend Class utlRptLinq
     ''' <summary>
     ''' The income statement accounts of GetReportData_IncomeExpenseGeneral for the selected
     ''' enterprises together (Balance) and for each of the first five on its own (Enterprise One to
-    ''' Five), the cash figure on the cash basis, else the balance; in category and number order.
+    ''' Five), the cash figure on the cash basis, else the balance; in category and number order,
+    ''' without the header (H) and total (T) rows, as the report titles and adds up each category itself.
     ''' </summary>
     Friend Shared Function GetReportData_IncomeExpenseEnterprises(ByVal dteStart As Date, ByVal dteEnd As Date, ByVal blnIsDetail As Boolean, ByVal blnIsCash As Boolean,
                                                                   ByVal lstEnterpriseIDs As List(Of String), ByVal lstInvAdjustAccountIDs As List(Of String)) As List(Of clsLinqIncExpEnterprise)
@@ -57,6 +60,7 @@ Partial Friend Class utlRptLinq
         Dim dic As New Dictionary(Of String, clsLinqIncExpEnterprise)
 
         For Each bal As clsGXAccountBalance In GetReportData_IncomeExpenseGeneral(dteStart, dteEnd, blnIsDetail, blnIsCash, lstEnterpriseIDs, lstInvAdjustAccountIDs)
+            If bal.ClassCode = "H" OrElse bal.ClassCode = "T" Then Continue For
             Dim obj As New clsLinqIncExpEnterprise With {.Category = bal.AccountCategory,
                                                          .AccountNumber = bal.AccountNumber,
                                                          .AccountId = bal.AccountID,

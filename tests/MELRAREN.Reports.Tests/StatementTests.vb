@@ -41,6 +41,9 @@ Public Class StatementTests
         Assert.Contains("Grain Sales" & vbLf & "1,000.00", str)
         Assert.Contains("Total Expenses" & vbLf & "290.00", str)
         Assert.Contains("Total Expenses" & vbLf & "290" & vbLf & "710", str)   ' net income
+        dlg.cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.FiveYear
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Assert.Contains("NET INCOME (LOSS)" & vbLf & "710", PaperText(dlg))   ' five-year: each account added once
     End Sub
 
     <Fact>
