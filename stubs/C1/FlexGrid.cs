@@ -1232,7 +1232,8 @@ namespace C1.Win.C1FlexGrid
 
             IDictionary objMap = DataMapOf(intRow, intCol);
             string strCombo = ColAt(intCol).ComboList;
-            mctlEditor = objMap != null || (!string.IsNullOrEmpty(strCombo) && strCombo != "...") ? (Control)mcboDefaultEditor : mtxtDefaultEditor;
+            // "..." and "|..." (the same button on a cell that takes typing) edit as text; other lists drop down.
+            mctlEditor = objMap != null || (!string.IsNullOrEmpty(strCombo) && strCombo.TrimStart('|') != "...") ? (Control)mcboDefaultEditor : mtxtDefaultEditor;
             mblnInStartEdit = true;
             try
             {
@@ -1567,7 +1568,7 @@ namespace C1.Win.C1FlexGrid
                 Select(objHit.Row, intCol);
             if (mintRow != objHit.Row || mintCol != intCol || objHit.Type != HitTestTypeEnum.Cell) return;
 
-            if (ColAt(intCol).ComboList == "..." && (ShowButtons == ShowButtonsEnum.Always || blnWasCurrent))
+            if (ColAt(intCol).ComboList?.TrimStart('|') == "..." && (ShowButtons == ShowButtonsEnum.Always || blnWasCurrent))
             {
                 Rectangle rc = CellRect(objHit.Row, intCol);
                 if (e.X >= rc.Right - 16)

@@ -86,6 +86,24 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' The general journal screen's account cell takes a typed account number, its button (or Space)
+    ''' opening the account list, as its "|..." combo list asks.
+    ''' </summary>
+    <Fact>
+    Public Sub GeneralJournal_AccountCellIsTyped()
+        Using objFile As New NewDataFile
+            Dim frm As New frmGXGeneralJournal
+            Assert.True(frm.InitializeForm())
+            frm.Show()
+            frm.cflxGrid.Select(1, frmGXGeneralJournal.menmCols.Account)
+            frm.cflxGrid.StartEditing()
+            Assert.IsType(Of TextBox)(frm.cflxGrid.Editor)
+            frm.cflxGrid.FinishEditing()
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A deposit memorized from the entry screen (frmGXMemorizedAdd's save) under a name: saved
     ''' again under that name it replaces the first; recalled, it posts as entered.
     ''' </summary>
