@@ -1269,7 +1269,8 @@ namespace C1.Win.C1FlexGrid
             if (mctlEditor.Parent != this) Controls.Add(mctlEditor);
             mctlEditor.Visible = true;
             SetupEditor?.Invoke(this, new RowColEventArgs(intRow, intCol));
-            mctlEditor.Focus();
+            mblnFocusingEditor = true;
+            try { mctlEditor.Focus(); } finally { mblnFocusingEditor = false; }
             if (mctlEditor is TextBoxBase txt)
             {
                 if (chrFirst.HasValue) txt.SelectionStart = txt.TextLength;
@@ -1663,6 +1664,15 @@ namespace C1.Win.C1FlexGrid
                 MouseLeaveCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
             mintHoverRow = mintHoverCol = -1;
             base.OnMouseLeave(e);
+        }
+
+        private bool mblnFocusingEditor;
+
+        /// <summary>Focus passing from the grid to its own editor is no entry into the grid (Mono raised Enter for it,
+        /// and the journal's Enter handler sent each newly edited cell back to the account column).</summary>
+        protected override void OnEnter(EventArgs e)
+        {
+            if (!mblnFocusingEditor) base.OnEnter(e);
         }
 
         protected override void OnGotFocus(EventArgs e)

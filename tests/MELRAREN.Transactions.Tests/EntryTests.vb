@@ -1,7 +1,10 @@
+Imports System.Reflection
+
 ''' <summary>
 ''' The transaction entry screen's save (jobs D4, D6, D11): its screen-shaped header and lines
 ''' through mgrGXTransactionsProcess, then mgrGXTransactions.InsertTransaction, as
-''' frmTransactionEdit.SaveData joins them; the history screen's reversal.
+''' frmTransactionEdit.SaveData joins them; the history screen's reversal and order; the entry
+''' screen's bank account picker (D1) and the journal screen's account cell (D12).
 ''' </summary>
 Public Class EntryTests
 
@@ -86,18 +89,25 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
-    ''' The general journal screen's account cell takes a typed account number, its button (or Space)
-    ''' opening the account list, as its "|..." combo list asks.
+    ''' The general journal screen (D12), active: an account number typed in the account cell (a
+    ''' text cell, its button or Space opening the account list, as its "|..." combo list asks) is
+    ''' completed by Tab, which moves on to the description.
     ''' </summary>
     <Fact>
-    Public Sub GeneralJournal_AccountCellIsTyped()
+    Public Sub GeneralJournal_AccountIsTyped_AndTabMovesOn()
         Using objFile As New NewDataFile
             Dim frm As New frmGXGeneralJournal
             Assert.True(frm.InitializeForm())
             frm.Show()
+            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+            frm.cflxGrid.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
             frm.cflxGrid.Select(1, frmGXGeneralJournal.menmCols.Account)
             frm.cflxGrid.StartEditing()
             Assert.IsType(Of TextBox)(frm.cflxGrid.Editor)
+            frm.cflxGrid.Editor.Text = "5060"
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid.Editor, {New KeyEventArgs(Keys.Tab)})
+            Assert.Equal(("5060 Fuel", frmGXGeneralJournal.menmCols.Description), (CStr(frm.cflxGrid(1, frmGXGeneralJournal.menmCols.Account)), CType(frm.cflxGrid.Col, frmGXGeneralJournal.menmCols)))
             frm.cflxGrid.FinishEditing()
             frm.Dispose()
         End Using
