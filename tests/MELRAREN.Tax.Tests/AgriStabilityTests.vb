@@ -79,4 +79,19 @@ Public Class AgriStabilityTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Inventory › Inventory Adjustment (G1) first asks for the inventory account: Select on the
+    ''' picker (as utlControlCmn.SelectAccount shows it) returns the highlighted account.
+    ''' </summary>
+    <Fact>
+    Public Sub InventoryAccountPickerReturnsTheAccountChosenWithSelect()
+        Using objFile As New NewDataFile
+            Using frm As New frmGXAccountSelect
+                AddHandler frm.Shown, Sub() frm.btnSelect.PerformClick()
+                Assert.Equal(DialogResult.OK, frm.ShowDialog("V", mgrGXStatic.genmPostable.Postable))
+                Assert.Equal(120000, frm.Account.AccountNumber)
+            End Using
+        End Using
+    End Sub
+
 End Class
