@@ -409,12 +409,11 @@ Partial Friend Class frmToolBarEdit
         ' If every slot is empty, an empty string is stored.
         prxFinance.ToolbarButtons = sb.ToString
         prxFinance.ToolbarHidden = optHide.Checked
-        ' When the form is shown modally, setting DialogResult closes it after this handler
-        ' returns. By then mblnDirty has been cleared, so saving through btnSave does not bring up
-        ' the save prompt. On the Yes path in the Closing handler, this also leaves DialogResult
-        ' as OK.
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        ' When the form is shown modally, setting DialogResult closes it (under Mono at once). By
+        ' then mblnDirty has been cleared, so saving through btnSave does not bring up the save
+        ' prompt. On the Yes path in the Closing handler, this also leaves DialogResult as OK.
         mblnDirty = False
+        Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Return True
 

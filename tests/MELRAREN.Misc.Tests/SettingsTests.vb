@@ -41,6 +41,14 @@ Public Class SettingsTests
                 Assert.Equal({6, 1, Nothing}, {frm.lblDropInto0.Tag, frm.lblDropInto1.Tag, frm.lblDropInto2.Tag})
                 Assert.True(frm.optHide.Checked)
             End Using
+            ' Saved from the editor shown as the menu shows it, a changed layout closes it without asking again.
+            Using frm As New frmToolBarEdit With {.imgToolBar = frmMain.imgMain}, objAnswer As New MessageAnswer(DialogResult.No)
+                Assert.Equal(DialogResult.OK, ShowAndClose(frm, AddressOf frm.ShowDialog, Sub()
+                                                                                              GetType(frmToolBarEdit).GetField("mblnDirty", mcintPrivate).SetValue(frm, True)
+                                                                                              frm.btnSave.PerformClick()
+                                                                                          End Sub))
+                Assert.Equal(0, objAnswer.Count)
+            End Using
         Finally
             prxFinance.ToolbarButtons = strButtons
             prxFinance.ToolbarHidden = blnHidden
