@@ -186,7 +186,7 @@ Friend Class frmBenefitEdit
     End Sub
 
 
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
 
         ' Refuse to close when the MDI parent is closing.
         If DirectCast(e, FormClosingEventArgs).CloseReason = CloseReason.MdiFormClosing Then

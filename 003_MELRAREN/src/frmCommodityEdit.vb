@@ -201,7 +201,7 @@ Friend Class frmCommodityEdit
 #End Region
 
 #Region "Event Procedures"
-    Private Sub Form_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
 
         ' A close started by the MDI parent is cancelled here so that only the parent's own
         ' shutdown handles its child forms.

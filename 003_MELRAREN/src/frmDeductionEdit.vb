@@ -358,7 +358,7 @@ Friend Class frmDeductionEdit
         End If
     End Sub
 
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
         ' Closing from the MDI parent is refused for this form.
         If CType(e, FormClosingEventArgs).CloseReason = CloseReason.MdiFormClosing Then
             e.Cancel = True

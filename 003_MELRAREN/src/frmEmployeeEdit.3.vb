@@ -421,7 +421,7 @@ Partial Friend Class frmEmployeeEdit
 
     End Sub
 
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
 
         Select Case CType(e, System.Windows.Forms.FormClosingEventArgs).CloseReason
 

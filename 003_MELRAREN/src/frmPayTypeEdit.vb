@@ -242,11 +242,11 @@ Partial Friend Class frmPayTypeEdit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
 
         Dim intSave As DialogResult
 
-        ' WinForms raises Closing with a FormClosingEventArgs, so this cast holds. While the MDI
+        ' WinForms raises FormClosing with a FormClosingEventArgs, so this cast holds. While the MDI
         ' parent is closing, this form refuses to close and no save prompt is shown.
         If CType(e, FormClosingEventArgs).CloseReason = CloseReason.MdiFormClosing Then
             e.Cancel = True
