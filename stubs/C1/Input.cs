@@ -189,8 +189,10 @@ namespace C1.Win.C1Input
             }
         }
 
-        /// <summary>True while the box has the focus and its text is being edited.</summary>
-        public bool EditMode => Focused;
+        /// <summary>True while the box has the focus and its text is being edited (no longer while it is left: the
+        /// program's ValueChanged handlers skip changes made in edit mode, and Mono still reports the focus then).</summary>
+        public bool EditMode => Focused && !mblnLeaving;
+        private bool mblnLeaving;
 
         public object Value
         {
@@ -346,7 +348,7 @@ namespace C1.Win.C1Input
             mblnSettingText = true;
             try
             {
-                base.Text = ValueText(Focused);
+                base.Text = ValueText(EditMode);
             }
             finally
             {
@@ -364,10 +366,18 @@ namespace C1.Win.C1Input
 
         protected override void OnLeave(EventArgs e)
         {
-            if (!TextDetached)
+            mblnLeaving = true;
+            try
             {
-                UpdateValueWithCurrentText();
-                ShowValue();
+                if (!TextDetached)
+                {
+                    UpdateValueWithCurrentText();
+                    ShowValue();
+                }
+            }
+            finally
+            {
+                mblnLeaving = false;
             }
             base.OnLeave(e);
         }

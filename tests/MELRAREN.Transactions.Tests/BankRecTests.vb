@@ -43,4 +43,25 @@ Public Class BankRecTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' On the reconciliation screen, active, a statement balance typed in its box counts once the box
+    ''' is left: the difference follows it.
+    ''' </summary>
+    <Fact>
+    Public Sub StatementBalance_Typed_CountsInTheDifference()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim frm As New frmGXBankReconcilliation With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            frmMain.Show()
+            frm.Show()
+            frm.ctxtBankBalance.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            frm.ctxtBankBalance.Text = "380"
+            frm.flxMain.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal((380D, -380D), (CDec(frm.ctxtBankBalance.Value), CDec(frm.ctxtDifference.Value)))
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class
