@@ -23,6 +23,9 @@ Public Class CapitalTests
     Private Shared Sub SetUpTheYear()
         Using frm As New frmCapitalCostAllowanceSetup
             Assert.True(frm.InitializeForm(mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID), glbError.ErrorMessage)
+            ' Shown and closed as the dialog does, so its resize timer stops with it.
+            frm.Show()
+            frm.Close()
         End Using
     End Sub
 
