@@ -1580,12 +1580,16 @@ namespace C1.Win.C1FlexGrid
             }
             // A bool cell toggles anywhere; a check beside text only on its box, and after the Click
             // handlers (OnClick), unless they toggled it themselves, as the program's pickers do on any click.
-            if (CanEdit(objHit.Row, intCol) && DataTypeOf(objHit.Row, intCol) == typeof(bool))
+            if (!CanEdit(objHit.Row, intCol)) return;
+            if (DataTypeOf(objHit.Row, intCol) == typeof(bool))
                 ToggleCheck(objHit.Row, intCol);
-            else if (CanEdit(objHit.Row, intCol) && GetCellCheck(objHit.Row, intCol) != CheckEnum.None
-                && CheckRect(DisplayStyle(objHit.Row, intCol), ContentRect(DisplayStyle(objHit.Row, intCol), CellRect(objHit.Row, intCol))).Contains(e.Location))
-                mobjBoxClicked = new Point(intCol, objHit.Row);
-            else if (blnWasCurrent && CanEdit(objHit.Row, intCol))
+            else if (GetCellCheck(objHit.Row, intCol) != CheckEnum.None)
+            {
+                CellStyle objStyle = DisplayStyle(objHit.Row, intCol);
+                if (CheckRect(objStyle, ContentRect(objStyle, CellRect(objHit.Row, intCol))).Contains(e.Location))
+                    mobjBoxClicked = new Point(intCol, objHit.Row);
+            }
+            else if (blnWasCurrent)
                 StartEditing();
         }
 
