@@ -54,6 +54,7 @@ Friend Class mgrGXT4
         If objSettings Is Nothing Then
             objSettings = New clsGXT4Settings
             objSettings.TransmitterNumber = "MM555555"
+            objSettings.LanguageOfCommunication = If(glbCulture.IsFrench, "F", "E")
         End If
         Return objSettings
     End Function

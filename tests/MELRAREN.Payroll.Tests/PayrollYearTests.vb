@@ -42,6 +42,10 @@ Public Class PayrollYearTests
         ' The T4 dialog's list: the employees with cheques posted in the year.
         Dim lstEmployees As List(Of String) = mgrGXEmployees.GetArrayListByYearTaxTableWithPostedCheques("2025", "").Cast(Of clsGXEmployees)().Select(Function(x) x.EmployeeID).ToList()
         Assert.Equal({mobjYear.File.EmployeeID}, lstEmployees)
+        ' The dialog without the XML return saves the settings it starts from with the contact typed in.
+        Dim objT4Info As clsGXT4Settings = mgrGXT4.Settings()
+        objT4Info.ContactName = "Pat Field" : objT4Info.ContactAreaCode = "403" : objT4Info.ContactTelephoneNumber = "5550100"
+        Assert.True(mgrGXT4.InsertUpdateT4Info(objT4Info), PayrollFile.Why())
         Assert.True(mgrGXT4.Generate(lstEmployees, 2025, "O", False), PayrollFile.Why())
 
         Dim flxSlips As New C1.Win.C1FlexGrid.C1FlexGrid, flxSummary As New C1.Win.C1FlexGrid.C1FlexGrid
