@@ -33,6 +33,7 @@ namespace C1.Win.C1FlexGrid
         private const int mcintResizeZone = 3;
 
         private int mintRow = -1, mintCol = -1, mintRowSel = -1, mintColSel = -1;
+        private bool mblnCursorMoved;
         private int mintUpdating;
         private Control mctlEditor;
         private bool mblnEditing;
@@ -215,7 +216,16 @@ namespace C1.Win.C1FlexGrid
 
         internal void LayoutChanged()
         {
-            if (mintUpdating > 0 || Rows == null || Cols == null) return;
+            if (Rows == null || Cols == null) return;
+            // Until it is moved, and when its cells are gone, the cursor sits on the first scrollable cell there is.
+            if (mintRow >= Rows.Count || mintCol >= Cols.Count || mintRowSel >= Rows.Count || mintColSel >= Cols.Count) mblnCursorMoved = false;
+            if (!mblnCursorMoved)
+            {
+                bool blnCells = Rows.Count > Rows.Fixed && Cols.Count > Cols.Fixed;
+                mintRow = mintRowSel = blnCells ? Rows.Fixed : -1;
+                mintCol = mintColSel = blnCells ? Cols.Fixed : -1;
+            }
+            if (mintUpdating > 0) return;
             int intWidth = 0, intHeight = 0;
             foreach (Column objCol in Cols.List) intWidth += objCol.WidthDisplay;
             foreach (Row objRow in Rows.List) intHeight += objRow.HeightDisplay;
@@ -981,6 +991,7 @@ namespace C1.Win.C1FlexGrid
         {
             if (intRow >= Rows.Count || intCol >= Cols.Count) return;
             if (intRow < 0 || intCol < 0) intRow = intCol = intRowSel = intColSel = -1;
+            mblnCursorMoved = true;
             if (intRow == mintRow && intCol == mintCol && intRowSel == mintRowSel && intColSel == mintColSel)
             {
                 if (blnShow) ShowCell(intRow, intCol);

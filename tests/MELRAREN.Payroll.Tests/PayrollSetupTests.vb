@@ -9,6 +9,8 @@ Public Class PayrollSetupTests
     <Fact>
     Public Sub WizardSaveKeepsRemittanceAndVacationSettings()
         Using objFile As New PayrollFile(2000D)
+            ' The wizard opens again once an employee exists (I7), its employee grid's cursor on the first.
+            Using frm As New frmPayrollWizard : Assert.True(frm.InitializeForm(), PayrollFile.Why()) : End Using
             Dim objSettings As clsGXPayrollSettings = mgrGXPayrollSettings.Settings().Clone()
             objSettings.AccountNumber = "123456789RP0001"
             objSettings.RemittanceFrequency = mgrGXStatic.genmRemittanceCRA.Quarterly
