@@ -1287,6 +1287,8 @@ namespace C1.Win.C1FlexGrid
                 if (chrFirst.HasValue) txt.SelectionStart = txt.TextLength;
                 else txt.SelectAll();
             }
+            // A DataMap cell edits with the map's values dropped down.
+            else if (objMap != null && mctlEditor is ComboBox cboMap) cboMap.DroppedDown = true;
             return true;
         }
 
@@ -1443,12 +1445,14 @@ namespace C1.Win.C1FlexGrid
                     else MoveCursor(0, Cols.Count, e.Shift);
                     break;
                 case Keys.Enter:
-                    DoKeyAction(KeyActionEnter, false);
+                    if (KeyActionEnter == KeyActionEnum.None) StartEditing();
+                    else DoKeyAction(KeyActionEnter, false);
                     break;
                 case Keys.Tab:
                     DoKeyAction(KeyActionTab, e.Shift);
                     break;
                 case Keys.F2:
+                case Keys.F4:
                     StartEditing();
                     break;
                 case Keys.Space:

@@ -74,6 +74,23 @@ Public Class ImportExportTests
         Assert.Equal(42126764, glbError.ErrorCode)
     End Sub
 
+    ''' <summary>O5 on its screen: F4 on Fuel's farm-plan section cell drops the sections down, and the one picked is the cell's.</summary>
+    <Fact>
+    Public Sub FMProFixedCostExport_SectionIsPickedFromItsList()
+        glbSettings.GridPeek = New agxLabel
+        Using frm As New frmFMProFixedCostExport
+            frm.Show()
+            Dim intFuel As Integer = Enumerable.Range(1, frm.flxMain.Rows.Count - 1).First(Function(i) CStr(frm.flxMain(i, 1)).StartsWith("5060"))
+            frm.flxMain.Select(intFuel, 2)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxMain, {New KeyEventArgs(Keys.F4)})
+            Dim cbo As ComboBox = CType(frm.flxMain.Editor, ComboBox)
+            Assert.True(cbo.DroppedDown)
+            cbo.SelectedIndex = cbo.FindStringExact("Fuel & Lubricants")
+            frm.flxMain.FinishEditing()
+            Assert.Equal(19, CInt(frm.flxMain(intFuel, 2)))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' O6: the CaseWare file as frmCaseWareExport's Export button writes it (its StartExport, on a form
     ''' that is made but never shown): balances only, then balances and transactions.
