@@ -36,11 +36,15 @@ Public Class AgriStabilityTests
                     GetType(frmCAISCrop).GetMethod("cflxMain_AfterEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.mfrmCaisCrop, {Nothing, New C1.Win.C1FlexGrid.RowColEventArgs(1, 4)})
                 End With
                 Assert.True(CBool(GetType(frmCAIS).GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)))
-                ' The schedule printed as the screen prints it.
-                Dim rpt As New rptCAISCrop With {.DataMember = "Table", .FiscalYear = mgrGXFiscalYears.GetCurrentFiscalYear(),
-                    .DataSource = mgrGXAgriStability.GetDataViewCrop(GetType(frmCAIS).GetField("mlstAgristabilityReportCrop", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearID)}
-                rpt.Run()
-                Dim str As String = PaperText(rpt.Document)
+                ' Generate report: the schedule shows in the screen's viewer (an error message it shows is answered).
+                Using tmr As New Timer With {.Interval = 50}
+                    AddHandler tmr.Tick, Sub() Application.OpenForms.OfType(Of frmMessageAutoSize)().ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
+                    tmr.Start()
+                    GetType(frmCAIS).GetMethod("btnGenerateReport_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+                End Using
+                Dim frmViewer As frmReportViewer = GetType(frmCAIS).GetProperty("mrptv", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+                Dim str As String = PaperText(frmViewer.Viewer1.Document)
+                frmViewer.Close()
                 Assert.Contains("Test wheat" & vbLf & "bu" & vbLf & "250", str)   ' acres planted
                 Assert.Contains(vbLf & "2" & vbLf & "500", str)                  ' yield 2 bu an acre; 500 bu produced
             End Using
