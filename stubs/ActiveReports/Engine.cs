@@ -2,7 +2,8 @@
 // events in the order the program relies on (ReportStart, DataInitialize, FetchData for the
 // first record, the report header, then for each record its group headers and detail, group
 // footers where the group's DataField changes, FetchData at EOF, the report footer; each section
-// raises Format, then BeforePrint when it is printed), binds controls to the record by DataField,
+// raises Format when it is laid out, and BeforePrint once the page it sits on has been laid out,
+// with its controls as its own Format left them), binds controls to the record by DataField,
 // computes the totals (SubTotal, GrandTotal, running, page number and page count) from the data,
 // runs subreports when their section is laid out, and lays the sections out plainly on pages.
 // Written from the program's calls only. Sizes are in inches.
@@ -49,6 +50,7 @@ namespace GrapeCity.ActiveReports
         private readonly SortedDictionary<int, Laid> mRepeat = new SortedDictionary<int, Laid>();
         private readonly List<Cross> mCross = new List<Cross>();
         private readonly List<PageItem> mDeferred = new List<PageItem>();
+        private readonly List<Pending> mPending = new List<Pending>();
 
         private sealed class Laid
         {
@@ -57,6 +59,17 @@ namespace GrapeCity.ActiveReports
             internal readonly List<float> Breaks = new List<float>();
             internal float Height;
             internal float TopAbs;
+            internal readonly Dictionary<ARControl, (List<PageItem> Items, float Height)> Ran = new Dictionary<ARControl, (List<PageItem>, float)>();
+        }
+
+        /// <summary>A section placed on a page and not yet printed: its controls' state after its
+        /// Format and the places its items go.</summary>
+        private sealed class Pending
+        {
+            internal Section S;
+            internal Laid Laid;
+            internal List<(object Target, object[] Values)> State;
+            internal readonly List<(List<PageItem> To, PageItem Slot, float Dx, float Dy, float Seg, float Cut)> Slots = new List<(List<PageItem>, PageItem, float, float, float, float)>();
         }
 
         private sealed class Cross
@@ -328,30 +341,19 @@ namespace GrapeCity.ActiveReports
                 if ((!blnColumns || mintCol == 0) && mY + est > mBodyBottom + 0.001f && mblnBodyUsed) NextPage();
                 if (s is ReportFooter rf && rf.PrintAtBottom && mY < mBodyBottom - est) mY = mBodyBottom - est;
             }
-            // Boxes that grow with their text are taller by BeforePrint (the code reads their
-            // Height there); the engine's growth is undone once the section is placed.
-            var grown = new List<(ARControl Control, float Design, float Grown)>();
-            foreach (var c in s.Controls.Items)
-            {
-                if (!c.Visible || !(c.GrowsWithText || c is RichTextBox)) continue;
-                float need = TextHeight(c);
-                if (need > c.Height) { grown.Add((c, c.Height, need)); c.Height = need; }
-            }
-            s.RaiseBeforePrint();
             var laid = Layout(s, true);
-            foreach (var (c, design, g) in grown) if (c.Height == g) c.Height = design;
             if (blnColumns)
             {
                 int n = mDetail.ColumnCount;
                 float w = (R.PrintWidth - (n - 1) * mDetail.ColumnSpacing) / n;
                 if (mintCol == 0) { mRowTop = mY; mRowHeight = 0f; }
                 mY = mRowTop;
-                Place(laid, mintCol * (w + mDetail.ColumnSpacing));
+                Place(laid, mintCol * (w + mDetail.ColumnSpacing), s);
                 mRowHeight = Math.Max(mRowHeight, laid.Height);
                 mintCol = (mintCol + 1) % n;
                 mY = mintCol != 0 ? mRowTop : mRowTop + mRowHeight;
             }
-            else Place(laid, 0f);
+            else Place(laid, 0f, s);
             mblnBodyUsed = true;
             if (s.NewPage == NewPage.After) mblnPendingNewPage = true;
             return laid;
@@ -359,7 +361,7 @@ namespace GrapeCity.ActiveReports
 
         /// <summary>Lays a section's visible controls out (growing text, subreports); positions are
         /// relative to the section.</summary>
-        private Laid Layout(Section s, bool blnFinal)
+        private Laid Layout(Section s, bool blnFinal, Laid ran = null)
         {
             var laid = new Laid();
             var ctls = s.Controls.Items.Where(c => c.Visible).OrderBy(c => c.Top).ToList();
@@ -381,7 +383,8 @@ namespace GrapeCity.ActiveReports
                 }
                 else if (blnFinal && c is SubReport sr && sr.Report != null)
                 {
-                    var (items, subHeight) = RunSub(sr.Report, R);
+                    var (items, subHeight) = ran != null && ran.Ran.TryGetValue(c, out var r) ? r : RunSub(sr.Report, R);
+                    laid.Ran[c] = (items, subHeight);
                     subs[c] = items;
                     ch = sr.CanShrink ? subHeight : Math.Max(ch, subHeight);
                 }
@@ -507,25 +510,103 @@ namespace GrapeCity.ActiveReports
         #region Pages
 
         /// <summary>Puts a laid-out section at the current position (splitting it at its page
-        /// breaks) and moves the position below it.</summary>
-        private void Place(Laid laid, float xOff)
+        /// breaks) and moves the position below it. A section's items wait for its BeforePrint,
+        /// raised when its page has been laid out (Flush); repeated items go in at once.</summary>
+        private void Place(Laid laid, float xOff, Section s = null)
         {
             float seg = 0f;
             var cuts = mblnPaged ? laid.Breaks.Where(b => b > 0f && b < laid.Height).ToList() : new List<float>();
             cuts.Add(float.MaxValue);
             laid.TopAbs = mY;
+            var p = new Pending { S = s, Laid = laid, State = s == null ? null : Snap(s) };
             foreach (var cut in cuts)
             {
                 float dy = mY - seg;
-                foreach (var it in laid.Items)
-                {
-                    float y = it.Kind == PageItem.Kinds.Line ? Math.Min(it.Y, it.Y2) : it.Y;
-                    if (y >= seg && (y < cut || cut == float.MaxValue)) Add(it.Moved(MarginLeft + xOff, dy));
-                }
+                var slot = new PageItem();
+                Add(slot);
+                p.Slots.Add((mblnPaged ? mPage.Items : mFlow, slot, MarginLeft + xOff, dy, seg, cut));
+                if (s == null) Fill(p);
                 if (cut == float.MaxValue) { mY = dy + laid.Height; break; }
                 mY = dy + cut;
                 NextPage();
                 seg = cut;
+            }
+            if (s != null) mPending.Add(p);
+        }
+
+        /// <summary>Puts the section's items in the places kept for them.</summary>
+        private void Fill(Pending p)
+        {
+            foreach (var (to, slot, dx, dy, seg, cut) in p.Slots)
+            {
+                int i = to.IndexOf(slot);
+                if (i < 0) continue;
+                to.RemoveAt(i);
+                foreach (var it in p.Laid.Items)
+                {
+                    float y = it.Kind == PageItem.Kinds.Line ? Math.Min(it.Y, it.Y2) : it.Y;
+                    if (y < seg || (y >= cut && cut != float.MaxValue)) continue;
+                    var m = it.Moved(dx, dy);
+                    to.Insert(i++, m);
+                    if (m.PageCountText != null && mblnPaged) mDeferred.Add(m);
+                }
+            }
+        }
+
+        /// <summary>The page has been laid out: each section on it gets back its controls' state
+        /// from its own Format, raises BeforePrint and is printed into its places; then the
+        /// sections keep the state they had. What a BeforePrint changes in the sections printed
+        /// after it stays (an invoice's inner footer moves the outer footer's boxes).</summary>
+        private void Flush()
+        {
+            var now = mPending.Select(p => p.S).Distinct().Select(Snap).ToList();
+            var kept = new List<(object Target, int Field, object Value)>();
+            for (int k = 0; k < mPending.Count; k++)
+            {
+                var p = mPending[k];
+                Restore(p.State);
+                Keep(kept);
+                // Boxes that grow with their text are taller by BeforePrint (the code reads their Height there).
+                foreach (var c in p.S.Controls.Items)
+                    if (c.Visible && (c.GrowsWithText || c is RichTextBox)) c.Height = Math.Max(c.Height, TextHeight(c));
+                var later = mPending.Skip(k + 1).Select(q => q.S).Where(x => x != p.S).Distinct().SelectMany(Snap).ToList();
+                p.S.RaiseBeforePrint();
+                foreach (var (o, v) in later)
+                {
+                    var fs = FieldsOf(o.GetType());
+                    for (int i = 0; i < fs.Length; i++)
+                        if (!Equals(fs[i].GetValue(o), v[i])) kept.Add((o, i, fs[i].GetValue(o)));
+                }
+                var laid = Layout(p.S, true, p.Laid);
+                p.Laid.Items.Clear();
+                p.Laid.Items.AddRange(laid.Items);
+                Fill(p);
+            }
+            mPending.Clear();
+            now.ForEach(Restore);
+            Keep(kept);
+        }
+
+        private static void Keep(List<(object Target, int Field, object Value)> kept)
+        {
+            foreach (var (o, i, v) in kept) FieldsOf(o.GetType())[i].SetValue(o, v);
+        }
+
+        private static readonly System.Collections.Concurrent.ConcurrentDictionary<Type, System.Reflection.FieldInfo[]> sFields = new System.Collections.Concurrent.ConcurrentDictionary<Type, System.Reflection.FieldInfo[]>();
+
+        private static System.Reflection.FieldInfo[] FieldsOf(Type t) => sFields.GetOrAdd(t, x => x == typeof(object) ? new System.Reflection.FieldInfo[0]
+            : x.GetFields(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.DeclaredOnly).Concat(FieldsOf(x.BaseType)).ToArray());
+
+        /// <summary>The state of a section and its controls.</summary>
+        private static List<(object Target, object[] Values)> Snap(Section s)
+            => new object[] { s }.Concat(s.Controls.Items).Select(o => (o, FieldsOf(o.GetType()).Select(f => f.GetValue(o)).ToArray())).ToList();
+
+        private static void Restore(List<(object Target, object[] Values)> state)
+        {
+            foreach (var (o, v) in state)
+            {
+                var fs = FieldsOf(o.GetType());
+                for (int i = 0; i < fs.Length; i++) fs[i].SetValue(o, v[i]);
             }
         }
 
@@ -558,16 +639,13 @@ namespace GrapeCity.ActiveReports
             {
                 Bind(mPH, mintCur, -1);
                 mPH.RaiseFormat();
-                if (mPH.Visible)
-                {
-                    mPH.RaiseBeforePrint();
-                    Place(Layout(mPH, true), 0f);
-                }
+                if (mPH.Visible) Place(Layout(mPH, true), 0f, mPH);
             }
         }
 
         private void FinishPage(bool blnMore)
         {
+            Flush();
             if (!mblnPaged) return;
             foreach (var x in mCross) CrossSegment(x, mBodyBottom, false);
             mblnMorePages = blnMore;

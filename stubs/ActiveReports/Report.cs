@@ -184,7 +184,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     }
 
     /// <summary>A band of the report. Format is raised before it is laid out (controls already
-    /// bound), BeforePrint just before it is placed on the page.</summary>
+    /// bound), BeforePrint once the page it sits on has been laid out.</summary>
     public abstract class Section
     {
         public event EventHandler Format;

@@ -18,10 +18,14 @@ Public Class PayrollFile
     Public Const TP1015Quebec As Decimal = 18571D
 
     Private ReadOnly mobjFile As NewDataFile
+    Private ReadOnly mdecPay As Decimal
+    Private ReadOnly mstrProvince As String
     Public ReadOnly Property EmployeeID As String
 
     Public Sub New(ByVal decPay As Decimal, Optional ByVal strProvince As String = "AB")
         mobjFile = New NewDataFile(strProvince)
+        mdecPay = decPay
+        mstrProvince = strProvince
 
         ' The activation state a licensed payroll user starts from, and the payroll feature shown.
         mgrGXActivation.Activation.ActivationMode = mgrGXStatic.genmActivationMode.ActivatedClientMode
@@ -30,10 +34,15 @@ Public Class PayrollFile
         objPreferences.ShowPayroll = True
         Assert.True(mgrGXPreferences.UpdatePreferences(objPreferences), Why())
         Assert.True(mgrGXPreferences.Settings().IsPayrollOn())
+        EmployeeID = AddEmployee("1", "Pat", "046454286")
+    End Sub
 
+    ''' <summary>Adds another such employee; returns its id.</summary>
+    Public Function AddEmployee(ByVal strNumber As String, ByVal strFirstName As String, ByVal strSIN As String) As String
+        Dim strProvince As String = mstrProvince
         Dim objEmployee As New clsGXEmployees With {
-            .EmployeeNumber = "1", .Tag = "PAT", .FirstName = "Pat", .LastName = "Field", .Address1 = "1 Farm Road",
-            .City = "Farmville", .Province = strProvince, .PostalCode = "T0A 0A0", .SIN = "046454286",
+            .EmployeeNumber = strNumber, .Tag = strFirstName.ToUpper(), .FirstName = strFirstName, .LastName = "Field", .Address1 = "1 Farm Road",
+            .City = "Farmville", .Province = strProvince, .PostalCode = "T0A 0A0", .SIN = strSIN,
             .DateOfBirth = New Date(1990, 5, 1), .DateHired = New Date(2020, 1, 6), .Status = "A",
             .TaxTable = strProvince, .PayCycle = "26", .RetainVacationPay = "0",
             .TD1ClaimFederal = TD1Federal, .TD1ClaimProvincial = If(strProvince = "QC", TP1015Quebec, TD1Alberta)}
@@ -45,10 +54,10 @@ Public Class PayrollFile
                                         Select(Function(x) New clsGXEmployeeDeductions("", x.DeductionID, 0D, 0D)).ToList()
         Dim strSalary As String = prvGXPayTypes.GetListAll().First(Function(x) x.Description = "Salary (Arm's Length)").PayTypeID
 
-        Assert.True(mgrGXEmployees.InsertEmployee(objEmployee, New List(Of clsGXEmployeePayTypes) From {New clsGXEmployeePayTypes("", strSalary, 1D, decPay, "")},
+        Assert.True(mgrGXEmployees.InsertEmployee(objEmployee, New List(Of clsGXEmployeePayTypes) From {New clsGXEmployeePayTypes("", strSalary, 1D, mdecPay, "")},
                                                   New List(Of clsGXEmployeeBenefits), lstDeductions, New List(Of clsGXEmployeeRL1Numbers)), Why())
-        EmployeeID = objEmployee.EmployeeID
-    End Sub
+        Return objEmployee.EmployeeID
+    End Function
 
     ''' <summary>
     ''' Makes and records a regular cheque for the pay period ending on the cheque date as the
@@ -57,10 +66,10 @@ Public Class PayrollFile
     ''' adds the employer's shares (ProcessEmployee) and posts it; returns the amount of each
     ''' deduction type on it.
     ''' </summary>
-    Public Function PayCheque(ByVal dteDate As Date) As Dictionary(Of String, Decimal)
+    Public Function PayCheque(ByVal dteDate As Date, Optional ByVal strEmployeeID As String = Nothing) As Dictionary(Of String, Decimal)
         Dim objCheque As clsGXPayCheques
         Using frm As New frmChequeEditPayroll
-            Assert.True(frm.CreateDefaultCheque(dteDate, dteDate, mgrGXEmployees.GetByKey(EmployeeID)), Why())
+            Assert.True(frm.CreateDefaultCheque(dteDate, dteDate, mgrGXEmployees.GetByKey(If(strEmployeeID, EmployeeID))), Why())
             objCheque = frm.GetCheque()
         End Using
         Dim lstDetails As List(Of clsGXPayChequeDetails) = mgrGXPayCheques.GetDetailsListByPayChequeID(objCheque.PayChequeID)

@@ -47,6 +47,23 @@ Public Class RemittanceTests
         End Using
     End Sub
 
+    ''' <summary>The remittance summary counts each employee paid in the period once (FetchData gathers them before the header prints).</summary>
+    <Fact>
+    Public Sub RemittanceSummaryCountsTheEmployeesPaid()
+        Using objFile As New PayrollFile(2000D)
+            objFile.PayCheque(New Date(2025, 3, 14))
+            objFile.PayCheque(New Date(2025, 3, 28))
+            objFile.PayCheque(New Date(2025, 3, 28), objFile.AddEmployee("2", "Lee", "130692544"))
+            Dim objPeriod As clsGXRemitPeriod = mgrGXPayrollRemit.LoadUnremittedCombo(mgrGXStatic.genmPayrollRemittanceType.CRA, mgrGXFiscalYears.GetFiscalYearByAsAtDate(New Date(2025, 3, 31))).Cast(Of clsGXRemitPeriod).First()
+            ' The dialog's summary (GenerateRegularReport with summary on): the header's gross pay, then the employees.
+            Dim objReport As New frmRemittanceRptDlg
+            Dim objResult As clsRemittanceResult = GetType(frmRemittanceRptDlg).GetMethod("GenerateRegularReport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(objReport, {New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.CRA, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate}, True})
+            Assert.True(objResult.Success, PayrollFile.Why())
+            Assert.Contains((3 * 2000D).ToString("N2") & vbLf & "2" & vbLf, String.Join(vbLf, objReport.GetCRADocument.Pages.Cast(Of Object).Select(Function(p) p.ToString())))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The WCB remittance prices each unremitted cheque's wages at the employee's WCB rate, and
     ''' recording it remits the period.
