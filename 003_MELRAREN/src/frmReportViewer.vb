@@ -48,6 +48,86 @@ Friend Class frmReportViewer
         End If
     End Sub
 
+    ''' <summary>
+    ''' Follows a report line's link, "kind;values..." as the reports write it (the kind as its
+    ''' genmDrilldownReportType number, dates in the current culture), to the detail behind it.
+    ''' Kinds that no dialog can show (payroll slips and summaries, AgriStability) do nothing.
+    ''' </summary>
+    Private Sub Viewer1_HyperLink(sender As Object, e As GrapeCity.ActiveReports.Viewer.Win.HyperLinkEventArgs) Handles Viewer1.HyperLink
+        Dim strValues As String() = e.HyperLink.Split(";"c)
+        Dim frmToShow As agxReportViewer = Nothing
+
+        Select Case CType(CInt(strValues(0)), glbConstants.genmDrilldownReportType)
+            Case glbConstants.genmDrilldownReportType.GL
+                Dim frmDlg As New frmGeneralLedgerRptDlg
+                frmDlg.ShowReportQuiet(AccountNumber(strValues(1)), True)
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.GLByDate
+                Dim frmDlg As New frmGeneralLedgerRptDlg
+                frmDlg.ShowReportQuiet(AccountNumber(strValues(1)), True, CDate(strValues(2)))
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.GLByMinMaxDate, glbConstants.genmDrilldownReportType.GLByMinMaxDateCash
+                Dim intAcctNo As Integer = AccountNumber(strValues(1))
+                Dim frmDlg As New frmGeneralLedgerRptDlg
+                frmDlg.ShowReportQuiet(intAcctNo, intAcctNo, CInt(strValues(0)) = glbConstants.genmDrilldownReportType.GLByMinMaxDate, CDate(strValues(2)), CDate(strValues(3)))
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.GLByList, glbConstants.genmDrilldownReportType.GlByListCash
+                ' The accounts come as a comma list of account numbers, then the fiscal year.
+                Dim lstAccounts As List(Of Integer) = strValues(1).Split({","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) CInt(s)).ToList()
+                Dim frmDlg As New frmGeneralLedgerRptDlg
+                frmDlg.ShowReportQuiet(lstAccounts, strValues(2), CInt(strValues(0)) = glbConstants.genmDrilldownReportType.GLByList)
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.TransDetail
+                Dim frmDlg As New frmTransactionRptDlg
+                frmDlg.ShowReportQuiet(CInt(strValues(1)), True)
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.TransEdit
+                ' The transaction opens in its own edit dialog, by its ID.
+                glbError.ClearError()
+                If Not mgrGXTransactions.EditTransaction(strValues(1)) AndAlso glbError.HasError Then glbError.ShowError()
+
+            Case glbConstants.genmDrilldownReportType.APDetail
+                Dim frmDlg As New frmAccountsPayableRptDlg
+                frmDlg.ShowReportQuiet(GARDENIA.AEDateRange.Create(strValues(1)), strValues(2), CBool(strValues(3)), CBool(strValues(4)))
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.ARDetail
+                Dim frmDlg As New frmAccountsReceivableRptDlg
+                frmDlg.ShowReportQuiet(GARDENIA.AEDateRange.Create(strValues(1)), strValues(2), CBool(strValues(3)), CBool(strValues(4)))
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.InventoryDetail
+                ' The account ID, then the as-at date's year, month and day.
+                Dim frmDlg As New frmInventoryRptDlg
+                frmDlg.ShowReportQuiet(strValues(1), New Date(CInt(strValues(2)), CInt(strValues(3)), CInt(strValues(4))))
+                frmToShow = frmDlg.ReportViewer
+
+            Case glbConstants.genmDrilldownReportType.AccountReference, glbConstants.genmDrilldownReportType.AccountReferenceCash
+                ' The T1163 line code, then the fiscal year.
+                Dim frmDlg As New frmAccountReferenceRptDlg
+                frmDlg.ShowReportQuiet(CInt(strValues(0)) = glbConstants.genmDrilldownReportType.AccountReferenceCash, CInt(strValues(1)), strValues(2))
+                frmToShow = frmDlg.ReportViewer
+
+        End Select
+
+        If frmToShow IsNot Nothing AndAlso frmToShow.HasContent Then frmToShow.Show()
+    End Sub
+
+    ''' <summary>
+    ''' An account number as the links carry it: the number (501000), as printed with its
+    ''' sub-account ("5010-00"), or as printed without one ("5010", a multiple of 100).
+    ''' </summary>
+    Private Shared Function AccountNumber(strText As String) As Integer
+        If strText.Contains("-") Then Return CInt(strText.Replace("-", ""))
+        If strText.Length <= 4 Then Return CInt(strText) * 100
+        Return CInt(strText)
+    End Function
+
     Private Sub frmReportViewer_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         RaiseEvent Unloading()
     End Sub

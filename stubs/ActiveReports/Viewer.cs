@@ -1,5 +1,6 @@
 // A replacement of the ActiveReports section-report engine: the WinForms viewer control, which
-// shows a document's pages one under another (scrolling) and prints them.
+// shows a document's pages one under another (scrolling), prints them, and raises HyperLink when
+// a laid-out item that carries a link is clicked.
 // Written from the program's calls only.
 using System;
 using System.Drawing;
@@ -9,6 +10,15 @@ using GrapeCity.ActiveReports.Document.Section;
 
 namespace GrapeCity.ActiveReports.Viewer.Win
 {
+    public class HyperLinkEventArgs : EventArgs
+    {
+        internal HyperLinkEventArgs(string link) { HyperLink = link; }
+        /// <summary>The clicked item's link text.</summary>
+        public string HyperLink { get; }
+    }
+
+    public delegate void HyperLinkEventHandler(object sender, HyperLinkEventArgs e);
+
     public class Viewer : UserControl
     {
         private const float Gap = 0.25f;          // inches between pages
@@ -38,6 +48,9 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             base.OnVisibleChanged(e);
             if (Visible) mcvs.Relayout();
         }
+
+        /// <summary>Raised when a laid-out item that carries a link is clicked.</summary>
+        public event HyperLinkEventHandler HyperLink;
 
         /// <summary>Prints the document shown; False when there is none or the user cancels.</summary>
         public bool Print(bool showPrintDialog, bool showPrintProgressDialog)
@@ -75,6 +88,29 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                     foreach (var p in doc.Pages) { w = Math.Max(w, p.Width); h += p.Height + Gap; }
                 Size = new Size((int)((w + 2 * Gap) * Dpi), (int)(h * Dpi));
                 Invalidate();
+            }
+
+            /// <summary>The topmost item with a link under the point (pixels), or null.</summary>
+            private PageItem LinkAt(Point pt)
+            {
+                var doc = mvwr.mdoc;
+                if (doc == null) return null;
+                float x = pt.X / Dpi - Gap, y = pt.Y / Dpi - Gap;
+                foreach (var p in doc.Pages)
+                {
+                    if (y < p.Height)
+                        return y < 0 || x < 0 || x > p.Width ? null
+                            : p.Items.FindLast(i => !string.IsNullOrEmpty(i.HyperLink) && x >= i.X && x < i.X + i.W && y >= i.Y && y < i.Y + i.H);
+                    y -= p.Height + Gap;
+                }
+                return null;
+            }
+
+            protected override void OnMouseClick(MouseEventArgs e)
+            {
+                base.OnMouseClick(e);
+                var it = e.Button == MouseButtons.Left ? LinkAt(e.Location) : null;
+                if (it != null) mvwr.HyperLink?.Invoke(mvwr, new HyperLinkEventArgs(it.HyperLink));
             }
 
             protected override void OnPaint(PaintEventArgs e)

@@ -33,4 +33,36 @@ Friend Module Books
         Return String.Join(vbLf, dt.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(vbTab, r.ItemArray)))
     End Function
 
+    ''' <summary>A left click on the text laid out on the first page of the dialog's last Generate.</summary>
+    Public Sub ClickPaper(dlg As agxReportForm, strText As String)
+        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Dim ctlPages As Control = frm.Viewer1.Controls.OfType(Of Panel)().First().Controls(0)
+        Dim objPage = frm.Viewer1.Document.Pages(0)
+        Dim lstItems As IEnumerable = objPage.GetType().GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objPage)
+        Dim objItem = lstItems.Cast(Of Object)().First(Function(i) CStr(i.GetType().GetField("Text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(i)) = strText)
+        Dim sngAt = Function(strField As String) CSng(objItem.GetType().GetField(strField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objItem))
+        Dim sngDpi As Single = ctlPages.CreateGraphics().DpiY
+        Dim pt As New Point(CInt((0.25F + sngAt("X") + sngAt("W") / 2) * sngDpi), CInt((0.25F + sngAt("Y") + sngAt("H") / 2) * sngDpi))   ' pages start a quarter inch in
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctlPages, {New MouseEventArgs(MouseButtons.Left, 1, pt.X, pt.Y, 0)})
+    End Sub
+
+    ''' <summary>A left click on the cell of the field that shows the text, in the grid the dialog's last GenerateGrid filled.</summary>
+    Public Sub ClickGrid(dlg As agxReportForm, strField As String, strText As String)
+        Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        frm.Show()
+        Dim ctlGrid As DataGridView = frm.flxReportControl.Controls.OfType(Of DataGridView)().First()
+        Dim intCol As Integer = ctlGrid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) TypeOf c.Tag Is DevExpress.XtraGrid.Columns.GridColumn AndAlso CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = strField).Index
+        Dim intRow As Integer = Enumerable.Range(0, ctlGrid.RowCount).First(Function(r) Convert.ToString(ctlGrid(intCol, r).Value) = strText)
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctlGrid, {New DataGridViewCellMouseEventArgs(intCol, intRow, 2, 2, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))})
+        frm.Close()
+    End Sub
+
+    ''' <summary>The texts of the report viewer a drill-down showed, which is then closed.</summary>
+    Public Function ShownPaperText() As String
+        Dim frm = Application.OpenForms.OfType(Of frmReportViewer)().Last()
+        Dim str = String.Join(vbLf, frm.Viewer1.Document.Pages.Select(Function(p) p.ToString()))
+        frm.Close()
+        Return str
+    End Function
+
 End Module

@@ -47,6 +47,19 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub IncomeStatementLineOpensItsAccountsLedgerForTheDates()
+        Dim dlg As New frmIncExpRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.AgxDateRange1.agxDateFrom = #4/1/2025#
+        dlg.AgxDateRange1.agxDateTo = #4/30/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        ClickPaper(dlg, "Fuel")
+        Dim str = ShownPaperText()
+        Assert.StartsWith("Test Farm" & vbLf & "2025-04-01 - 2025-04-30" & vbLf & "5060  5060", str)   ' the ledger of Fuel alone, for the report's dates
+        Assert.Contains("Entry" & vbLf & "250.00", str)
+    End Sub
+
+    <Fact>
     Public Sub BalanceSheetShowsTheBankAndTheYearsEarnings()
         Dim dlg As New frmBalanceRptDlg
         Assert.True(dlg.InitializeForm())
