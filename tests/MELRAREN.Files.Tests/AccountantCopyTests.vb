@@ -84,6 +84,23 @@ Public Class AccountantCopyTests
         End Using
     End Sub
 
+    ''' <summary>B1 on its screen: the divider date typed in its box (which has no range) is kept when the box is left, and Save writes the copy.</summary>
+    <Fact>
+    Public Sub CreateScreen_KeepsTheTypedDividerDate_AndWritesTheCopy()
+        Using objFile As New NewDataFile, frm As New frmGXCreateAccountantCopy
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            frm.dirExtractTo.AEValue = NewFolder()
+            frm.Show()
+            frm.txtDividerDate.Focus()
+            frm.txtDividerDate.SelectionLength = frm.txtDividerDate.Text.Length
+            frm.txtDividerDate.SelectedText = "2025-06-30"
+            frm.btnSave.Focus()
+            Answering(Sub() frm.btnSave.PerformClick())
+            Assert.Equal(mdtmDivider, mgrGXSystemSettings.Settings.DividerDate)
+            Assert.Single(Directory.GetFiles(frm.dirExtractTo.AEValue, "*.agacctransfer"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AccountantsCopy_DividerAtTheLastYearEnd_AnAccountantsFileOutsideItsEdition_AndAnotherCopysChangesRefused()
         Using objFile As New NewDataFile

@@ -408,8 +408,8 @@ namespace DevExpress.XtraEditors
             }
             else if (DateTime.TryParse(t, CultureInfo.CurrentCulture, DateTimeStyles.None, out var d))
             {
-                if (d < Properties.MinValue) d = Properties.MinValue;
-                if (d > Properties.MaxValue) d = Properties.MaxValue;
+                if (Properties.MaxValue > Properties.MinValue && d < Properties.MinValue) d = Properties.MinValue;
+                if (Properties.MaxValue > Properties.MinValue && d > Properties.MaxValue) d = Properties.MaxValue;
                 EditValue = d;
             }
             UpdateDisplay();
