@@ -116,6 +116,27 @@ Public Class FMProImportTests
         End Using
     End Sub
 
+    ''' <summary>O4 on its screen: a start date typed over the highlighted one replaces it, and the list keeps the file's records from that day on.</summary>
+    <Fact>
+    Public Sub ScreenListsTheRecordsFromAStartDateTypedOverTheShownOne()
+        Using objFile As New NewDataFile, frm As New frmFMPro
+            frm.Show()
+            frm.filImport.AEValue = mstrFMProFile
+            Assert.Equal(3, frm.agxFlxMain.agxRowCount)
+            Dim txt As TextBox = frm.txtStartDate.Controls.OfType(Of TextBox)().Single()
+            txt.Focus()
+            txt.SelectAll()
+            For Each chr As Char In "2025-09-01"   ' each key as the message loop hands it on: key down, then its character
+                Dim msg As Message = Message.Create(txt.Handle, &H100, New IntPtr(If(chr = "-"c, &HBD, AscW(chr))), IntPtr.Zero)
+                txt.PreProcessControlMessage(msg)
+                msg = Message.Create(txt.Handle, &H102, New IntPtr(AscW(chr)), IntPtr.Zero)
+                txt.WindowTarget.OnMessage(msg)
+            Next
+            frm.txtEndDate.Focus()
+            Assert.Equal((#9/1/2025#, 2), (frm.txtStartDate.AEValue, frm.agxFlxMain.agxRowCount))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MapNeedsAnAccountForEachNamedPricedPart()
         Using objFile As New NewDataFile

@@ -374,6 +374,16 @@ namespace DevExpress.XtraEditors
         public DateEdit()
         {
             TextBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) CommitTypedText(); };
+            TextBox.KeyPress += (s, e) => { if (mAllSelected && !char.IsControl(e.KeyChar)) TextBox.SelectAll(); };
+        }
+
+        bool mAllSelected;
+
+        /// <summary>A key typed over the whole highlighted date replaces all of it, as in a text box, though a PreviewKeyDown handler narrows the selection to a part.</summary>
+        protected override void OnPreviewKeyDown(PreviewKeyDownEventArgs e)
+        {
+            mAllSelected = TextBox.SelectionLength > 0 && TextBox.SelectionLength == TextBox.TextLength;
+            base.OnPreviewKeyDown(e);
         }
 
         private protected override void OnEditorLeave() => CommitTypedText();
