@@ -81,6 +81,43 @@ Public Class InventoryDetailTests
         Assert.Equal(GARDENIA.AEGrid.menmRowStatus.OK, objRow.RowStatus)
     End Sub
 
+    ''' <summary>Hands a key to a control as its window gets it.</summary>
+    Private Shared Sub Key(ctl As Control, enmKey As Keys)
+        ctl.WindowTarget.OnMessage(Message.Create(ctl.Handle, &H100, New IntPtr(enmKey), IntPtr.Zero))
+    End Sub
+
+    ''' <summary>
+    ''' G4: a commodity type picked from a cell's drop-down is kept, and once that cell's editor has
+    ''' closed, a click in the next modal loop (another row's cell, a menu) does not end on its drop-down.
+    ''' </summary>
+    <Fact>
+    Public Sub ManagerTakesATypeFromTheCellsDropDown_AndTheNextClickGoesOn()
+        Using frm As New frmInventorySetup
+            Assert.True(frm.InitializeForm())
+            frm.Show()
+            Dim grd As DataGridView = frm.grdAccounts.Controls.OfType(Of DataGridView)().Single()
+            Dim intCol As Integer = grd.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) TypeOf c.Tag Is DevExpress.XtraGrid.Columns.GridColumn AndAlso c.Tag.FieldName = "AgriStabilityCommodityType").Index
+            grd.CurrentCell = grd(intCol, 0)
+            Key(grd, Keys.F2)
+            Dim ed As DevExpress.XtraEditors.LookUpEdit = frm.grdAccounts.Controls.OfType(Of DevExpress.XtraEditors.LookUpEdit)().Single()
+            ed.ShowPopup()
+            Dim lv As ListView = CType(ed.PopupForm.Content, ListView)
+            lv.Items(1).Selected = True
+            Key(lv, Keys.Enter)
+            grd.CurrentCell = grd(intCol + 1, 0)
+            Using frmModal As New Form
+                AddHandler frmModal.Shown, Sub()   ' a mouse press queued as the display queues it, then the close
+                                               Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+                                               GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {frmModal.Handle, [Enum].ToObject(tMsg, &H201), IntPtr.Zero, IntPtr.Zero})
+                                               frmModal.BeginInvoke(New Action(AddressOf frmModal.Close))
+                                           End Sub
+                frmModal.ShowDialog()
+            End Using
+            Dim objRow As Object = CType(frm.grdAccounts.DataSource, IEnumerable).Cast(Of Object)().First(Function(r) r.AccountID = mobjGrain.AccountID)
+            Assert.Equal(mgrGXStatic.genmAgriStabilityCommodityType.Crops, CType(objRow.AgriStabilityCommodityType, mgrGXStatic.genmAgriStabilityCommodityType))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' K23: 500 harvested on 2025-08-15 and 200 sold on 2025-10-01, reported from 2025-09-01:
     ''' the commodity opens at 500, then the sale. With no account ticked there is no report.

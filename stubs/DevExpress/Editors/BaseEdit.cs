@@ -463,6 +463,12 @@ namespace DevExpress.XtraEditors.Popup
         }
         /// <summary>The hosted control.</summary>
         public Control Content => mHost.Control;
+        /// <summary>Closed, it hands the keyboard back: Mono's drop-down keeps it after Close, so typed keys went to it and the next click reached it disposed.</summary>
+        protected override void OnClosed(ToolStripDropDownClosedEventArgs e)
+        {
+            typeof(ToolStrip).GetProperty("KeyboardActive", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.SetValue(this, false);
+            base.OnClosed(e);
+        }
         protected override void OnSizeChanged(EventArgs e)
         {
             base.OnSizeChanged(e);
