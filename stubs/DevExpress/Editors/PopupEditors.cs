@@ -374,6 +374,16 @@ namespace DevExpress.XtraEditors
         public DateEdit()
         {
             TextBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) CommitTypedText(); };
+            TextBox.KeyPress += (s, e) => { if (mAllSelected && !char.IsControl(e.KeyChar)) TextBox.SelectAll(); };
+        }
+
+        bool mAllSelected;
+
+        /// <summary>A key typed over the whole highlighted date replaces all of it, as in a text box, though a PreviewKeyDown handler narrows the selection to a part.</summary>
+        protected override void OnPreviewKeyDown(PreviewKeyDownEventArgs e)
+        {
+            mAllSelected = TextBox.SelectionLength > 0 && TextBox.SelectionLength == TextBox.TextLength;
+            base.OnPreviewKeyDown(e);
         }
 
         private protected override void OnEditorLeave() => CommitTypedText();
@@ -408,8 +418,8 @@ namespace DevExpress.XtraEditors
             }
             else if (DateTime.TryParse(t, CultureInfo.CurrentCulture, DateTimeStyles.None, out var d))
             {
-                if (d < Properties.MinValue) d = Properties.MinValue;
-                if (d > Properties.MaxValue) d = Properties.MaxValue;
+                if (Properties.MaxValue > Properties.MinValue && d < Properties.MinValue) d = Properties.MinValue;
+                if (Properties.MaxValue > Properties.MinValue && d > Properties.MaxValue) d = Properties.MaxValue;
                 EditValue = d;
             }
             UpdateDisplay();
