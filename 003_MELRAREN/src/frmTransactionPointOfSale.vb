@@ -287,7 +287,8 @@ Friend Class frmTransactionPointOfSale
 #Region " Record "
 
     ''' <summary>
-    ''' Builds the sale from the screen: lines without an account and amount are left out.
+    ''' Builds the sale from the screen: lines without an account and amount are left out, and a sale
+    ''' with no line left is refused as an empty transaction.
     ''' </summary>
     Friend Function MapToObjects() As Boolean
 
@@ -371,6 +372,10 @@ Friend Class frmTransactionPointOfSale
             decTotal += decAmount + decGST + decPST
             intSortOrder += 1
         Next
+        If lstDetails.Count = 0 Then
+            glbError.SetError(utlMsgBase.Transactions.ErNoTransGen, "", "", "")
+            Return False
+        End If
         objHeader.Amount = decTotal
 
         Dim objProcess As New mgrGXTransactionsProcess

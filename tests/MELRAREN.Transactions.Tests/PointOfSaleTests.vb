@@ -72,4 +72,14 @@ Public Class PointOfSaleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Sale_WithNoLines_IsRefused()
+        Using objFile As New NewDataFile
+            Using frm As frmTransactionPointOfSale = SaleForm()
+                Assert.False(frm.MapToObjects())
+                Assert.Equal(CInt(utlMsgBase.Transactions.ErNoTransGen), glbError.ErrorCode)
+            End Using
+        End Using
+    End Sub
+
 End Class
