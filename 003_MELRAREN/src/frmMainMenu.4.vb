@@ -296,9 +296,9 @@ Partial Friend Class frmMainMenu
                     strReport = eleGXReport.Text & "..."
             End Select
             mnuRpRecentReportsList.Strings.Add(strReport)
-            ' The caption is the key for finding the report when an entry is picked, so every
-            ' caption added must be unique.
-            mdicRecentReports.Add(strReport, eleReport)
+            ' The caption is the key for finding the report when an entry is picked; a repeated
+            ' caption maps to the last report listed with it.
+            mdicRecentReports(strReport) = eleReport
         Next
 
     End Sub

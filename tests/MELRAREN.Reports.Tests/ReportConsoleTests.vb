@@ -23,4 +23,23 @@ Public Class ReportConsoleTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The GST report and the GST audit have the same recent-report caption while the message
+    ''' texts are empty; the main menu still lists them.
+    ''' </summary>
+    <Fact>
+    Public Sub RecentReportsWithTheSameCaption_LeaveTheMainMenuRefreshing()
+        prxFinance.AddMostRecentlyUsedReport(mgrGXStatic.genmReport.GSTReport)
+        prxFinance.AddMostRecentlyUsedReport(mgrGXStatic.genmReport.GSTAuditReport)
+        Try
+            Using frmMain As New frmMainMenu
+                frmMain.MenuEnable()
+                Assert.Equal(utlMsg.GetString(utlMsgBase.frmMainMenu.mnuTxRptGSTReport) & "...", frmMain.mnuRpRecentReportsList.Strings(1))
+            End Using
+        Finally
+            ' The recent list is kept in the settings file, which later starts read.
+            prxFinance.RemoveSection("MOSTRECENTREPORTS")
+        End Try
+    End Sub
+
 End Class
