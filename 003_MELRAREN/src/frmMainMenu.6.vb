@@ -113,9 +113,9 @@ Partial Friend Class frmMainMenu
         If e.KeyValue = 19 Then mbNoBalanceCheck = True
 
         ' The shortcuts below only fire with Ctrl, Shift and Alt all held together.
-        If e.Control And e.Shift And e.Alt And e.KeyValue = 83 Then
+        If e.Control And e.Shift And e.Alt And e.KeyCode = Keys.S Then
             frmSupport.ShowSupportOptions()
-        ElseIf e.Control And e.Shift And e.Alt And e.KeyValue = 76 Then
+        ElseIf e.Control And e.Shift And e.Alt And e.KeyCode = Keys.L Then
             ' Switching language rebuilds captions, tooltips and tax names, and swaps the toolbar
             ' image list to match the new culture.
             If glbCulture.IsEnglish Then
@@ -139,11 +139,11 @@ Partial Friend Class frmMainMenu
                     Me.GXShowStartup()
                 End If
             End If
-        ElseIf e.Control And e.Shift And e.Alt And e.KeyValue = 67 Then     ' C
+        ElseIf e.Control And e.Shift And e.Alt And e.KeyCode = Keys.C Then     ' C
             MassConvert()
-        ElseIf e.Control And e.Shift And e.Alt And e.KeyValue = 85 Then   'u for update
+        ElseIf e.Control And e.Shift And e.Alt And e.KeyCode = Keys.U Then   'u for update
             MassUpgrade()
-        ElseIf e.Control And e.Shift And e.Alt And e.KeyValue = 65 Then   ' a for ActivationInfoFile
+        ElseIf e.Control And e.Shift And e.Alt And e.KeyCode = Keys.A Then   ' a for ActivationInfoFile
             Try
                 ' Explorer is opened on the common application data folder, and the activation XML
                 ' is then shown. Any exception from either step goes through glbError rather than

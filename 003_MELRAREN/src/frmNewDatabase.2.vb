@@ -9,7 +9,7 @@ Partial Friend Class frmNewDatabase
     ''' </summary>
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
-        If e.Control And e.Shift And e.Alt And e.KeyValue = System.Windows.Forms.Keys.T Then '  Test data setup
+        If e.Control And e.Shift And e.Alt And e.KeyCode = System.Windows.Forms.Keys.T Then '  Test data setup
             TestingSetup()
         End If
 

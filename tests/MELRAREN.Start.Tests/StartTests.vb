@@ -115,4 +115,21 @@ Public Class StartTests
         End Using
     End Sub
 
+    ''' <summary>Ctrl+Shift+Alt+S on the main menu asks the support password (closed unanswered).</summary>
+    <Fact>
+    Public Sub CtrlShiftAltS_AsksTheSupportPassword()
+        Dim intAsked As Integer = 0
+        Using frmMain As New frmMainMenu, tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmAsk As frmGetText In Application.OpenForms.OfType(Of frmGetText)().Where(Function(f) f.Visible).ToList()
+                                         intAsked += 1
+                                         frmAsk.Close()
+                                     Next
+                                 End Sub
+            tmr.Start()
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmMain, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.Alt Or Keys.S)})
+        End Using
+        Assert.Equal(1, intAsked)
+    End Sub
+
 End Class
