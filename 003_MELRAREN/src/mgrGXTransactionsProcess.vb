@@ -482,7 +482,8 @@ Friend Class mgrGXTransactionsProcess
     ''' <summary>
     ''' A payroll remittance owed to the contact (type P, remittance P): the deductions of the
     ''' remitted cheque lines, employee and employer shares, come off their liability accounts; for a
-    ''' Quebec remittance the rest of the total is the health services fund.
+    ''' Quebec remittance each cheque keeps its health services fund (what its remittance payment
+    ''' adds to its deductions, at the remittance's rate), and the fund is posted as their sum.
     ''' </summary>
     Public Function ProcessPayrollRemittance(ByVal objRemit As clsGXPayrollRemittances, ByVal lstPayCheques As IEnumerable(Of clsGXPayCheques),
                                              ByVal lstPayChequeDetails As IEnumerable(Of clsGXPayChequeDetails), ByVal objContact As clsGXContacts,
@@ -511,9 +512,15 @@ Friend Class mgrGXTransactionsProcess
             End If
         Next
 
-        If objRemit.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.Quebec And decTotal - decPosted <> 0 Then
-            AddPayrollRow(mgrGXPayrollSettings.Settings().HSFAccountID, mobjHeader.Description, decTotal - decPosted, "P", intGroup)
-            decPosted = decTotal
+        If objRemit.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.Quebec Then
+            Dim decHSF As Decimal = 0D
+            For Each objPC As clsGXPayChequeWithRemittance In lstPayCheques
+                objPC.HSFRate = objRemit.HSFRate
+                objPC.HSFAmount = objPC.Payment - objPC.EmployeeAmount - objPC.EmployerAmount
+                decHSF += objPC.HSFAmount
+            Next
+            AddPayrollRow(mgrGXPayrollSettings.Settings().HSFAccountID, mobjHeader.Description, decHSF, "P", intGroup)
+            decPosted += decHSF
         End If
 
         Return FinishRemittance(decPosted, objContact)

@@ -95,10 +95,21 @@ Public Class RemittanceTests
 
             Dim objPeriod As clsGXRemitPeriod = mgrGXPayrollRemit.LoadUnremittedCombo(mgrGXStatic.genmPayrollRemittanceType.Quebec, mgrGXFiscalYears.GetFiscalYearByAsAtDate(New Date(2025, 3, 31))).
                 Cast(Of clsGXRemitPeriod).Single(Function(x) x.StopDate = New Date(2025, 3, 31))
-            Dim objRemit As New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.Quebec, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate, .HSFRate = 0.0165D}
+            Dim objRemit As New clsGXPayrollRemittances With {.RemittanceType = mgrGXStatic.genmPayrollRemittanceType.Quebec, .StartDate = objPeriod.StartDate, .StopDate = objPeriod.StopDate, .HSFRate = 0.0165D,
+                .PayrollRemittanceNumber = mgrGXPayrollRemit.GetNextRemitNumber(mgrGXStatic.genmPayrollRemittanceType.Quebec, objPeriod.StopDate)}
             Dim objResult As clsRemittanceResult = New frmRemittanceRptDlg().GenerateReport(objRemit)
             Assert.True(objResult.Success, PayrollFile.Why())
             Assert.Equal(decExpected, objResult.TotalPayment)
+
+            ' Recorded (RecordRemit), the saved remittance's report shows the fund the cheques keep.
+            Dim objProcess As New mgrGXTransactionsProcess
+            Assert.True(objProcess.ProcessPayrollRemittance(objRemit, objResult.PayCheques, objResult.PayChequeDetails, prvGXContacts.GetByKey(mgrGXPayrollSettings.Settings().CRARemittanceContactID), objResult.TotalPayment, ""), PayrollFile.Why())
+            Assert.True(mgrGXTransactions.InsertPayrollRemittanceTransaction(objProcess.GetHeader, objProcess.GetDetails, objRemit, objResult.PayCheques, objResult.PayChequeDetails), PayrollFile.Why())
+            Dim objReport As New frmRemittanceRptDlg
+            Assert.True(objReport.GenerateReport(prvGXPayrollRemittances.GetLastByTypeBeforeDate(mgrGXStatic.genmPayrollRemittanceType.Quebec, objPeriod.StopDate)).Success, PayrollFile.Why())
+            Dim strPaper As String = String.Join(vbLf, objReport.GetCRADocument.Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+            Assert.Contains(vbLf & "1.650" & vbLf & "66.00" & vbLf, strPaper)             ' the fund: 2 x 2,000.00 at 1.65 %
+            Assert.Contains(vbLf & decExpected.ToString("N2") & vbLf, strPaper)           ' and the payment with it
         End Using
     End Sub
 
