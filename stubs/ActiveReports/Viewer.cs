@@ -15,7 +15,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
         private readonly Panel mpnlScroll = new Panel { Dock = DockStyle.Fill, AutoScroll = true, BackColor = SystemColors.AppWorkspace };
         private readonly PagesCanvas mcvs;
         private readonly ToolStrip mtls = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden };
-        private SectionDocument mdoc;
+        private SectionDocument mdoc = new SectionDocument();   // a new viewer shows an empty document its callers add pages to
 
         public Viewer()
         {

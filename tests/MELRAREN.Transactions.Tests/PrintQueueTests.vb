@@ -62,6 +62,38 @@ Public Class PrintQueueTests
     End Sub
 
     ''' <summary>
+    ''' A customer's 1,050.00 invoice in the statement queue's range, ticked and previewed as Print
+    ''' Preview does: the preview shows the charge and the balance.
+    ''' </summary>
+    <Fact>
+    Public Sub StatementPreview_ShowsTheChargeAndTheBalance()
+        Using objFile As New NewDataFile
+            Dim objCustomer As New clsGXContacts With {.CompanyName = "Hay Buyer", .ChequeDisplayName = "Hay Buyer", .IsActiveCustomer = True, .Language = "E", .CreditLimit = 2000D}
+            Assert.True(mgrGXContacts.InsertContact(objCustomer), glbError.ErrorCode & " " & glbError.ErrorField)
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "R", .ContactID = objCustomer.ContactID, .TransactionDate = New Date(2025, 4, 10), .Amount = 1050D, .Reference = "INV1"},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "I", .AccountID = EntryTests.Account(441000).AccountID, .Amount = 1050D, .Total = 1050D})
+            Dim strPaper As String = Nothing
+            Using frm As New frmGXStatementPrint, tmr As New Timer With {.Interval = 50}
+                Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+                frm.Show()
+                For intRow As Integer = 1 To frm.flxMain.Rows.Count - 1
+                    If CStr(frm.flxMain.Item(intRow, frmGXStatementPrint.meCols.iContactNo)) = objCustomer.ContactID Then frm.flxMain.SetCellCheck(intRow, frmGXStatementPrint.meCols.iSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                Next
+                AddHandler tmr.Tick, Sub()
+                                         For Each frmView As frmReportViewer In Application.OpenForms.OfType(Of frmReportViewer)().Where(Function(f) f.Visible).ToList()
+                                             strPaper = String.Join(vbLf, frmView.Viewer1.Document.Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+                                             frmView.Close()
+                                         Next
+                                     End Sub
+                tmr.Start()
+                frm.btnPreview.PerformClick()
+            End Using
+            Assert.Contains("INV1" & vbLf & "Entry" & vbLf & "1,050.00", strPaper)
+            Assert.EndsWith(vbLf & "1050", strPaper)                  ' the balance
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A point-of-sale invoice of 2 x 50.00 custom work with 5.00 GST is queued; its invoice
     ''' (frmGXInvoicePrint's GetInvoice, on the template the preferences choose) prints the
     ''' 105.00 total.
