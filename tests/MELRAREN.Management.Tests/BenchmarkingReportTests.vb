@@ -65,11 +65,7 @@ Public Class BenchmarkingReportTests
 
     <Fact>
     Public Sub EfficiencyMeasuresShareOfIncome()
-        ' The fuel account put in the Fuel category, as the account screen does.
-        Dim objFuel = Acct(506000)
-        objFuel.ExpenseCategory = mgrGXStatic.genmExpenseCategory.Fuel
-        Assert.True(mgrGXAccounts.UpdateAccount(objFuel), glbError.ErrorMessage)
-        mobjReports.InitAll()
+        ' The new file's fuel account is in the Fuel category from the starter chart.
         Assert.True(mobjReports.GenEfficiencyMeasures(False, mstrYear, mgrGXBenchmarking.GetExpenseCategoryAccountsEM(), mgrGXBenchmarking.CreateNewEnterprises(), mgrGXEnterprises.GetSplitsAll(),
                                                       mgrGXStatic.StSList(mgrGXStatic.genmSStatic.ExpenseCategory), False, True))
         ' The fuel's category alone: 250.00 of 1,000.00 income.
