@@ -58,7 +58,7 @@ Friend Class frmCAIS
             LoadSubForms()
             Me.Tag = "<LOADED>"
             ' The resale button appears only for PE. Export appears only for SK, and only when
-            ' Excel is installed.
+            ' its workbook can be written here.
             btnResale.Visible = mgrGXAgriStability.GetAgriStabilityProvince = "PE"
             btnExport.Visible = (mgrGXAgriStability.GetAgriStabilityProvince = "SK") AndAlso MELRAREN.utlGXLocal.ExcelInstalled = True
             mbFormLoaded = True

@@ -25,16 +25,11 @@ Friend Class utlGXLocal
     End Function
 
     ''' <summary>
-    ''' Whether Excel is registered on this machine, for the exports that fill an Excel workbook.
+    ''' Whether the exports that fill an Excel workbook can write it here: they write it with NPOI,
+    ''' which needs no Excel, from the template beside the program.
     ''' </summary>
     Public Shared Function ExcelInstalled() As Boolean
-        Try
-            Using objKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Excel.Application")
-                Return objKey IsNot Nothing
-            End Using
-        Catch ex As Exception
-            Return False
-        End Try
+        Return File.Exists(Path.Combine(utlLocal.GetAgriStabilityTemplatePath(), mgrGXAgriStabilitySKExcel.mcstrTemplateFileName))
     End Function
 
     ''' <summary>

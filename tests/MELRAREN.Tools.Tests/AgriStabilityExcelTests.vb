@@ -23,6 +23,13 @@ Public Class AgriStabilityExcelTests
     Public Sub WorkbookHoldsTheCropFiguresOfTheYear()
         InstallTemplate()
         Using objFile As New NewDataFile("SK")
+            ' The worksheet (frmCAIS) of an SK file offers its Export button: the workbook can be written here.
+            Using frm As New frmCAIS
+                Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+                frm.Show()
+                Assert.True(frm.btnExport.Visible)
+                frm.Close()
+            End Using
             ' A Saskatchewan crop commodity picked from the built-in list, the grain inventory
             ' account marked as crops, and 500 bu harvested into it (as the inventory quantity
             ' adjustment posts it).
