@@ -159,7 +159,7 @@ Partial Class frmReportConsole
         Me.flwButtons.Location = New System.Drawing.Point(566, 516)
         Me.flwButtons.Margin = New System.Windows.Forms.Padding(0)
         Me.flwButtons.Name = "flwButtons"
-        Me.flwButtons.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.flwButtons.FlowDirection = System.Windows.Forms.FlowDirection.RightToLeft
         Me.flwButtons.Size = New System.Drawing.Size(389, 30)
         Me.flwButtons.TabIndex = 130
         '

@@ -23,4 +23,19 @@ Public Class ReportConsoleTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The button row ends with Close, as on Windows, so for the bank reconciliation history (Generate and Close only) the button
+    ''' before Close generates.
+    ''' </summary>
+    <Fact>
+    Public Sub CloseIsTheLastButtonOfTheRow()
+        mgrGXPreferences.Settings.ShowBankRec = True
+        Using frm As New frmReportConsole
+            Assert.True(CType(frm, IAEForm).InitializeForm())
+            frm.Show()
+            frm.ShowReport(mgrGXStatic.genmReport.BankRecHistory)
+            Assert.True(frm.btnGenerate.Right <= frm.btnClose.Left)
+        End Using
+    End Sub
+
 End Class
