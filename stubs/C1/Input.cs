@@ -193,6 +193,7 @@ namespace C1.Win.C1Input
         /// program's ValueChanged handlers skip changes made in edit mode, and Mono still reports the focus then).</summary>
         public bool EditMode => Focused && !mblnLeaving;
         private bool mblnLeaving;
+        private bool mblnPosting;
 
         public object Value
         {
@@ -206,7 +207,7 @@ namespace C1.Win.C1Input
                 bool blnChanged = !Equals(mobjValue, objNew);
                 mobjValue = objNew;
                 ShowValue();
-                if (blnChanged) OnValueChanged(EventArgs.Empty);
+                if (blnChanged && !mblnPosting) OnValueChanged(EventArgs.Empty);
             }
         }
 
@@ -252,8 +253,13 @@ namespace C1.Win.C1Input
                 if (!blnInside) return Fail(strText);
             }
 
-            Value = objNew;
+            // The checked value is posted before its change is raised, so the program's PostValidated
+            // handlers run ahead of its ValueChanged handlers.
+            object objOld = mobjValue;
+            mblnPosting = true;
+            try { Value = objNew; } finally { mblnPosting = false; }
             PostValidated?.Invoke(this, new PostValidationEventArgs(objNew));
+            if (!Equals(objOld, mobjValue)) OnValueChanged(EventArgs.Empty);
             return true;
         }
 

@@ -187,4 +187,32 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The entry screen, active, editing a fuel line taxed by code N (GST added): a GST of 0 typed over
+    ''' the line's 5.00 stays, as the GST box's check makes the line's code "U" before its change is worked.
+    ''' </summary>
+    <Fact>
+    Public Sub TypedGSTOfZero_StaysOnTheLine()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
+                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
+                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 5D, .GSTPrecise = 5D})
+            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+            frmMain.Show()
+            frm.Show()
+            Dim objRow = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
+            Dim usrLine As usrTransactionEditLine = objRow.usrLine
+            Assert.Equal(5D, CDec(usrLine.ctxtTdGST.Value))
+            usrLine.ctxtTdGST.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            usrLine.ctxtTdGST.Text = "0"
+            usrLine.txtTdDescription.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal((0D, "U"), (CDec(usrLine.ctxtTdGST.Value), CStr(objRow.TaxCode)))
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class
