@@ -64,12 +64,11 @@ Friend Class frmChequePrintRptDlg
         lblDate.Text = mobjTransaction.TransactionDate.ToString(If(prxLanguage.IsEnglish(), "MMMM d, yyyy", "d MMMM yyyy"))
 
         ' An unset name (Nothing) also equals String.Empty in VB, so it falls back to the cheque
-        ' printer from preferences too.
-        If mstrPrinterName <> String.Empty Then
-            lblPrinter.Text = mstrPrinterName
-        Else
-            lblPrinter.Text = mgrGXPreferences.Settings().GetChequePrinterOrDefault()
+        ' printer from preferences too; the report prints to the printer shown.
+        If mstrPrinterName = String.Empty Then
+            mstrPrinterName = mgrGXPreferences.Settings().GetChequePrinterOrDefault()
         End If
+        lblPrinter.Text = mstrPrinterName
 
         ' The icon is replaced only when the form already has one.
         If Me.Icon IsNot Nothing Then

@@ -147,25 +147,26 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             base.OnPrintPage(e);
             if (mintNext >= mdoc.Pages.Count) { e.HasMorePages = false; return; }
+            // In points: Mono's printer graphics drops text laid out in pixels of the printer's resolution.
             var g = e.Graphics;
-            g.PageUnit = GraphicsUnit.Pixel;
-            g.TranslateTransform(-e.PageSettings.HardMarginX / 100f * g.DpiX, -e.PageSettings.HardMarginY / 100f * g.DpiY);
-            PageDrawing.Draw(g, mdoc.Pages[mintNext]);
+            g.PageUnit = GraphicsUnit.Point;
+            g.TranslateTransform(-e.PageSettings.HardMarginX / 100f * 72f, -e.PageSettings.HardMarginY / 100f * 72f);
+            PageDrawing.Draw(g, mdoc.Pages[mintNext], true);
             mintNext++;
             e.HasMorePages = mintNext < mdoc.Pages.Count;
         }
     }
 
-    /// <summary>Draws laid-out pages on a Graphics in pixels (inches times the device's dpi;
-    /// the Graphics' transform places the page).</summary>
+    /// <summary>Draws laid-out pages on a Graphics in pixels (inches times the device's dpi), or in
+    /// points (the Graphics' transform places the page).</summary>
     internal static class PageDrawing
     {
-        internal static void Draw(Graphics g, Page page)
+        internal static void Draw(Graphics g, Page page, bool blnPoints = false)
         {
-            g.PageUnit = GraphicsUnit.Pixel;
+            g.PageUnit = blnPoints ? GraphicsUnit.Point : GraphicsUnit.Pixel;
             g.SmoothingMode = SmoothingMode.AntiAlias;
             g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias;
-            float kx = g.DpiX, ky = g.DpiY;
+            float kx = blnPoints ? 72f : g.DpiX, ky = blnPoints ? 72f : g.DpiY;
             RectangleF R(float x, float y, float w, float h) => new RectangleF(x * kx, y * ky, w * kx, h * ky);
             if (page.Watermark != null)
                 DrawImage(g, page.Watermark, R(0, 0, page.Width, page.Height), SizeModes.Zoom, page.WatermarkAlign, kx, ky);

@@ -43,4 +43,18 @@ Public Class ChequeTemplateTests
         End Using
     End Sub
 
+    ''' <summary>The test print's Print button puts the test cheque on the printer.</summary>
+    <Fact>
+    Public Sub TestChequePrintsOnThePrinter()
+        Using objFile As New NewDataFile
+            Using frm As New frmGXChequeTemplate
+                frm.InitializeForm("", String.Empty)
+                frm.Show()
+                Using objAnswer As New FormAnswer(Of frmChequePrintRptDlg)(Sub(dlg) dlg.btnPrint.PerformClick()), objMessage As New MessageAnswer(DialogResult.OK)
+                    Assert.Contains("****1,650.00", PrintedPdf.TextOf(Sub() frm.btnPrintTest.PerformClick()))
+                End Using
+            End Using
+        End Using
+    End Sub
+
 End Class
