@@ -20,4 +20,23 @@ Public Class AccountListTests
         Assert.Contains("Machinery Repairs", str)
     End Sub
 
+    ''' <summary>The grid report's Print shows the printer's pages in a preview, whose Print puts them on the printer.</summary>
+    <Fact>
+    Public Sub ChartOfAccountsGridPrintsOnThePrinter()
+        Dim dlg As New frmChartOfAccountsRptDlg
+        Assert.True(dlg.InitializeForm())
+        Assert.True(dlg.GenerateGrid(), glbError.ErrorMessage)
+        Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
+                                         frmPreview.Document.Print()   ' what the preview's Print button does
+                                         frmPreview.Close()
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Assert.Contains("Machinery Repairs", PrintedPdf.TextOf(Sub() CType(frm.flxReportControl.MainView, agxXtraGridRptView).agxPrint()))
+        End Using
+    End Sub
+
 End Class
