@@ -30,7 +30,9 @@ Public Class AccountListTests
         Using tmr As New Timer With {.Interval = 50}
             AddHandler tmr.Tick, Sub()
                                      For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
-                                         frmPreview.Document.Print()   ' what the preview's Print button does
+                                         frmPreview.Refresh()   ' the pages are shown, then the toolbar's Print is pressed
+                                         Dim bar = frmPreview.Controls.OfType(Of ToolBar)().First()
+                                         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
                                          frmPreview.Close()
                                      Next
                                  End Sub
