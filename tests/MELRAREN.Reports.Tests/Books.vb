@@ -26,6 +26,14 @@ Friend Module Books
         Return str
     End Function
 
+    ''' <summary>The first picture laid out on the first page of the dialog's last Generate.</summary>
+    Public Function PaperImage(dlg As agxReportForm) As Bitmap
+        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Dim objPage = frm.Viewer1.Document.Pages(0)
+        Dim lstItems As IEnumerable = objPage.GetType().GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objPage)
+        Return lstItems.Cast(Of Object)().Select(Function(i) i.GetType().GetField("Image", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(i)).OfType(Of Bitmap)().First()
+    End Function
+
     ''' <summary>The rows of the grid the dialog's last GenerateGrid filled, one a line, cells tab-separated.</summary>
     Public Function GridText(dlg As agxReportForm) As String
         Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)

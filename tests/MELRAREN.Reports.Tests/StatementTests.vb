@@ -82,6 +82,16 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub NetWorthChartByMonthShowsThePageBehindItsPlot()
+        Journal(#6/1/2025#, "506000", "201000", 3000D)   ' fuel on account: net worth below zero
+        Dim dlg As New frmNetWorthRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.optChartCurrentYear.Checked = True
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Assert.Equal(0, CInt(PaperImage(dlg).GetPixel(60, 40).A))   ' an empty spot of the plot, where the axis text and grid show on the page
+    End Sub
+
+    <Fact>
     Public Sub GeneralLedgerRunsEachAccountsEntriesToItsBalance()
         Dim dlg As New frmGeneralLedgerRptDlg
         Assert.True(dlg.InitializeForm())
