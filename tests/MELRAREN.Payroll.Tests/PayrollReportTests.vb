@@ -47,6 +47,15 @@ Public Class PayrollReportTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeListingDetailCarriesTheDateTerminated()
+        Dim objEmployee As clsGXEmployees = mgrGXEmployees.GetByKey(mobjFile.EmployeeID)
+        objEmployee.Status = "T"
+        objEmployee.DateTerminated = New Date(2025, 12, 31)
+        Assert.True(mgrGXEmployees.UpdateEmployee(objEmployee), PayrollFile.Why())
+        Assert.Equal(Of Date?)(New Date(2025, 12, 31), utlRptLinq.GetReportData_EmployeeListingDetail(New List(Of String) From {mobjFile.EmployeeID}).First().DateTerminated)
+    End Sub
+
+    <Fact>
     Public Sub EarningsAndDeductionsAddUpTheCheques()
         Dim dlg As New frmEarningsDeductionsRptDlg
         Assert.True(dlg.InitializeForm())
