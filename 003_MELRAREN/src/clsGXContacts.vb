@@ -667,12 +667,12 @@ Partial Friend Class clsGXContacts
             ' The cheque display name is always the first line, even when it is empty. The city
             ' line has no trailing line break. With only City "Town" set, that line reads "Town,
             ' ".
-            strBuildAddress.AppendLine(LTrim(ChequeDisplayName))
+            strBuildAddress.Append(LTrim(ChequeDisplayName)).Append(vbCrLf)
             If Address1 <> String.Empty Then
-                strBuildAddress.AppendLine(Address1)
+                strBuildAddress.Append(Address1).Append(vbCrLf)
             End If
             If Address2 <> String.Empty Then
-                strBuildAddress.AppendLine(Address2)
+                strBuildAddress.Append(Address2).Append(vbCrLf)
             End If
             ' The city/province/postal line is left out only when all three are empty.
             If City = String.Empty And Province = String.Empty And PostalCode = String.Empty Then

@@ -36,6 +36,26 @@ Public Class PrintQueueTests
     End Sub
 
     ''' <summary>
+    ''' A queued cheque to a supplier with an address, its name and address the supplier's block as
+    ''' the entry screen fills it (ShipTo): the stub's payee line, after the date, is the supplier's
+    ''' name.
+    ''' </summary>
+    <Fact>
+    Public Sub QueuedCheque_StubShowsThePayeesName()
+        Using objFile As New NewDataFile
+            Dim objSupplier As New clsGXContacts With {.CompanyName = "Feed Co", .ChequeDisplayName = "Feed Co", .Address1 = "12 Depot Road", .City = "Outlook", .Province = "SK", .PostalCode = "S0L 2N0",
+                .IsActiveSupplier = True, .Language = "E"}
+            Assert.True(mgrGXContacts.InsertContact(objSupplier), glbError.ErrorCode & " " & glbError.ErrorField)
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = EntryTests.Account(101000).AccountID, .PSAContactID = objSupplier.ContactID,
+                                                                  .TransactionDate = New Date(2025, 4, 1), .Amount = 120D, .Reference = "7", .PrintChecked = True, .NameAndAddress = objSupplier.ShipTo},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = EntryTests.Account(506000).AccountID, .Amount = 120D, .Total = 120D})
+            Dim objCheque As clsGXTransactions = mgrGXTransactions.GetCheques(New Date(2025, 1, 1), New Date(2025, 12, 31), False).Single()
+            Dim dlg As New frmChequePrintRptDlg With {.PrinterName = mgrGXPreferences.Settings.GetChequePrinterOrDefault, .Transaction = objCheque, .ChequeNumber = objCheque.Reference}
+            Assert.Contains("01-04-2025" & vbLf & "Feed Co" & vbLf & "Memo", String.Join(vbLf, dlg.GetDocument().Pages.Cast(Of Object).Select(Function(p) p.ToString())))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A customer's 300.00 invoice in March and 100.00 paid on it in April: April's statement
     ''' (utlStatements, as frmGXStatementPrint builds it for each customer in its queue) carries
     ''' 300.00 forward, shows the payment and closes at 200.00.
@@ -56,7 +76,7 @@ Public Class PrintQueueTests
             ' The queue's balances as at the statement's end date (frmGXStatementPrint's grid).
             mgrGXBalances.GetContactBalances(New Date(2025, 4, 30)).TryGetValue(objQueued.ContactID, objQueued.BalanceReport)
             Dim strPaper As String = String.Join(vbLf, utlStatements.GetDocument(objQueued, 1, New Date(2025, 4, 1), New Date(2025, 4, 30)).Pages.Cast(Of Object).Select(Function(p) p.ToString()))
-            Assert.Contains("Hay Buyer" & vbLf & vbLf & "300" & vbLf & "2025-04-05" & vbLf & "INV1" & vbLf & "Entry" & vbLf & "(100.00)", strPaper)
+            Assert.Contains("Hay Buyer" & vbCrLf & vbLf & "300" & vbLf & "2025-04-05" & vbLf & "INV1" & vbLf & "Entry" & vbLf & "(100.00)", strPaper)
             Assert.EndsWith(vbLf & "200", strPaper)
         End Using
     End Sub
