@@ -319,7 +319,7 @@ Friend Class frmTransactionPointOfSale
                     .Description = mgrGXStatic.StText(mgrGXStatic.genmSStatic.TransactionScreen, "PS")
                 End If
             End If
-            If objContact IsNot Nothing Then .NameAndAddress = utlCmn.TrimString(objContact.FullName & vbCrLf & objContact.FullAddress, 240)
+            If objContact IsNot Nothing Then .NameAndAddress = utlCmn.TrimString(objContact.ShipTo, 240)
             .IsCash = optCash.Checked
             .IsCheque = optCheque.Checked
             .IsCreditCard = optCreditCard.Checked

@@ -62,6 +62,26 @@ Public Class PointOfSaleTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A sale on account to a customer with an address, its invoice printed on saving: the
+    ''' invoice (on the printer, CUPS-PDF) shows the customer's city line.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleOnAccount_PrintsTheCustomersCityLine()
+        Using objFile As New NewDataFile
+            Dim objCustomer As New clsGXContacts With {.CompanyName = "Hay Buyer", .ChequeDisplayName = "Hay Buyer", .Address1 = "12 Depot Road", .City = "Outlook", .Province = "SK", .PostalCode = "S0L 2N0",
+                .IsActiveCustomer = True, .Language = "E", .CreditLimit = 1000D}
+            Assert.True(mgrGXContacts.InsertContact(objCustomer), glbError.ErrorCode & " " & glbError.ErrorField)
+            Using frm As frmTransactionPointOfSale = SaleForm(441000, 2D, 50D)
+                frm.bizContact.AEValue = objCustomer.ContactID
+                frm.optCharge.Checked = True
+                frm.chkPrint.Checked = True
+                Assert.True(frm.MapToObjects(), glbError.ErrorMessage)
+                Assert.Contains("Outlook, SK S0L 2N0", PrintedPdf.TextOf(Sub() Assert.True(frm.SaveData(), glbError.ErrorMessage)))
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Sale_ALineWithAnAmountAndNoAccount_IsRefused()
         Using objFile As New NewDataFile
