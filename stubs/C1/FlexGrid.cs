@@ -40,6 +40,7 @@ namespace C1.Win.C1FlexGrid
         private Point? mobjBoxClicked;
         private bool mblnInStartEdit;
         private int mintEditRow = -1, mintEditCol = -1;
+        private int mintScrollY;
         private int mintSortCol = -1;
         private SortFlags menmSortOrder;
         private int mintHoverRow = -1, mintHoverCol = -1;
@@ -131,10 +132,10 @@ namespace C1.Win.C1FlexGrid
         /// <summary>How far the grid is scrolled: offsets of 0 or less, as AutoScrollPosition gives them.</summary>
         public Point ScrollPosition
         {
-            get => AutoScrollPosition;
+            get => ScrollOffset;
             set
             {
-                AutoScrollPosition = new Point(-value.X, -value.Y);
+                ScrollOffset = new Point(-value.X, -value.Y);
                 Invalidate();
             }
         }
@@ -232,6 +233,7 @@ namespace C1.Win.C1FlexGrid
             bool blnH = menmScrollBars == System.Windows.Forms.ScrollBars.Both || menmScrollBars == System.Windows.Forms.ScrollBars.Horizontal;
             bool blnV = menmScrollBars == System.Windows.Forms.ScrollBars.Both || menmScrollBars == System.Windows.Forms.ScrollBars.Vertical;
             AutoScrollMinSize = new Size(blnH ? intWidth : 0, blnV ? intHeight : 0);
+            if (!VScroll) ScrollOffset = new Point(-AutoScrollPosition.X, mintScrollY);
             if (mblnEditing) PlaceEditor();
             Invalidate();
         }
@@ -555,7 +557,7 @@ namespace C1.Win.C1FlexGrid
         {
             int y = 0;
             for (int r = 0; r < intRow; r++) y += Rows.List[r].HeightDisplay;
-            return intRow >= Rows.Fixed + Rows.Frozen ? y + AutoScrollPosition.Y : y;
+            return intRow >= Rows.Fixed + Rows.Frozen ? y + ScrollOffset.Y : y;
         }
 
         private int ColWidthShown(int intCol)
@@ -823,7 +825,7 @@ namespace C1.Win.C1FlexGrid
                 if (value < 0 || value >= Rows.Count) return;
                 int y = 0;
                 for (int r = Rows.Fixed + Rows.Frozen; r < value; r++) y += Rows.List[r].HeightDisplay;
-                AutoScrollPosition = new Point(-AutoScrollPosition.X, y);
+                ScrollOffset = new Point(-AutoScrollPosition.X, y);
                 base.Invalidate();
             }
         }
@@ -832,22 +834,38 @@ namespace C1.Win.C1FlexGrid
         public void ShowCell(int intRow, int intCol)
         {
             if (intRow < 0 || intRow >= Rows.Count || intCol < 0 || intCol >= Cols.Count) return;
-            int intX = -AutoScrollPosition.X, intY = -AutoScrollPosition.Y;
+            int intX = -AutoScrollPosition.X, intY = -ScrollOffset.Y;
             Rectangle rc = CellRect(intRow, intCol);
             int intFixedW = FixedWidth(), intFixedH = FixedHeight();
             if (intRow >= Rows.Fixed + Rows.Frozen)
             {
                 if (rc.Top < intFixedH) intY -= intFixedH - rc.Top;
-                else if (rc.Bottom > ClientSize.Height) intY += Math.Min(rc.Bottom - ClientSize.Height, rc.Top - intFixedH);
+                else if (rc.Bottom > ViewHeight) intY += Math.Min(rc.Bottom - ViewHeight, rc.Top - intFixedH);
             }
             if (intCol >= Cols.Fixed + Cols.Frozen)
             {
                 if (rc.Left < intFixedW) intX -= intFixedW - rc.Left;
                 else if (rc.Right > ClientSize.Width) intX += Math.Min(rc.Right - ClientSize.Width, rc.Left - intFixedW);
             }
-            AutoScrollPosition = new Point(Math.Max(0, intX), Math.Max(0, intY));
+            ScrollOffset = new Point(Math.Max(0, intX), Math.Max(0, intY));
             base.Invalidate();
         }
+
+        /// <summary>AutoScrollPosition, but with no vertical scroll bar shown the grid keeps the vertical offset itself, so it still scrolls to the rows it is sent to.</summary>
+        private Point ScrollOffset
+        {
+            get => VScroll ? AutoScrollPosition : new Point(AutoScrollPosition.X, -mintScrollY);
+            set
+            {
+                AutoScrollPosition = value;
+                int intHeight = -ViewHeight;
+                foreach (Row objRow in Rows.List) intHeight += objRow.HeightDisplay;
+                mintScrollY = Math.Max(0, Math.Min(value.Y, intHeight));
+            }
+        }
+
+        /// <summary>The client height less the horizontal scroll bar shown over it.</summary>
+        private int ViewHeight => ClientSize.Height - (HScroll ? SystemInformation.HorizontalScrollBarHeight : 0);
 
         /// <summary>Sets each column's width to fit its widest text.</summary>
         public void AutoSizeCols()
@@ -1259,6 +1277,8 @@ namespace C1.Win.C1FlexGrid
 
             mintEditRow = intRow;
             mintEditCol = intCol;
+            // Added before it takes the cell's text or the key typed: an editor may reset its value when first added (InitLayout).
+            if (mctlEditor.Parent != this) Controls.Add(mctlEditor);
             object objValue = this[intRow, intCol];
             CellStyle objStyle = DisplayStyle(intRow, intCol);
             mctlEditor.Font = objStyle.Font;
@@ -1277,7 +1297,6 @@ namespace C1.Win.C1FlexGrid
 
             mblnEditing = true;
             PlaceEditor();
-            if (mctlEditor.Parent != this) Controls.Add(mctlEditor);
             mctlEditor.Visible = true;
             SetupEditor?.Invoke(this, new RowColEventArgs(intRow, intCol));
             mblnFocusingEditor = true;

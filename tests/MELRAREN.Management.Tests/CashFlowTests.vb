@@ -44,4 +44,21 @@ Public Class CashFlowTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The label grid moved to its last row, as its Down key moves it: the month and total grids,
+    ''' which show no vertical scroll bar, are sent to its row and scroll with it, row for row.
+    ''' </summary>
+    <Fact>
+    Public Sub MonthAndTotalGridsScrollWithTheLabels()
+        Using objFile As New NewDataFile
+            Using frm As New frmCashFlowSelect
+                Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+                frm.Show()
+                frm.agxGridLeft.Row = frm.agxGridLeft.Rows.Count - 1
+                Assert.Equal({frm.agxGridLeft.ScrollPosition.Y, frm.agxGridLeft.ScrollPosition.Y}, {frm.agxGridCenter.ScrollPosition.Y, frm.agxGridRight.ScrollPosition.Y})
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
 End Class

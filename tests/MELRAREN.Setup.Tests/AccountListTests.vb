@@ -61,4 +61,26 @@ Public Class AccountListTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' An account's enterprise split (frmGXAccountEdit): the key typed on a split % cell starts the
+    ''' edit as the cell's first character, so 6 then 0 give 60.
+    ''' </summary>
+    <Fact>
+    Public Sub SplitCellKeepsTheFirstKeyTyped()
+        Using objFile As New NewDataFile
+            Dim objEnterprise As New clsGXEnterprises("Grain", "", True)
+            Assert.True(mgrGXEnterprises.InsertEnterprise(objEnterprise), glbError.ErrorMessage)
+            Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
+            Assert.True(mgrGXAccounts.UpdateAccount(objAccount, New List(Of clsGXEnterpriseSplits) From {New clsGXEnterpriseSplits With {.EnterpriseID = objEnterprise.EnterpriseID, .Percent = 100D}}), glbError.ErrorMessage)
+            Using frm As New frmGXAccountEdit
+                frm.Account = objAccount
+                frm.Show()
+                frm.flxEnterprises.Select(1, frmGXAccountEdit.menmColsEnt.Percent)
+                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxEnterprises, {New KeyPressEventArgs("6"c)})
+                Assert.Equal("6", frm.flxEnterprises.Editor.Text)
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
 End Class
