@@ -140,6 +140,7 @@ namespace GrapeCity.ActiveReports.Document.Section
         protected override void OnBeginPrint(PrintEventArgs e)
         {
             mintNext = 0;
+            if (mdoc.Pages.Count > 0) DefaultPageSettings.Landscape = mdoc.Pages[0].Width > mdoc.Pages[0].Height;
             base.OnBeginPrint(e);
         }
 
@@ -147,10 +148,12 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             base.OnPrintPage(e);
             if (mintNext >= mdoc.Pages.Count) { e.HasMorePages = false; return; }
-            // In points: Mono's printer graphics drops text laid out in pixels of the printer's resolution.
+            // In points scaled to 96ths of an inch: Mono's printer graphics drops text laid out in pixels of
+            // the printer's resolution, and draws a font in points at 96/72 of its size.
             var g = e.Graphics;
             g.PageUnit = GraphicsUnit.Point;
             g.TranslateTransform(-e.PageSettings.HardMarginX / 100f * 72f, -e.PageSettings.HardMarginY / 100f * 72f);
+            g.ScaleTransform(72f / 96f, 72f / 96f);
             PageDrawing.Draw(g, mdoc.Pages[mintNext], true);
             mintNext++;
             e.HasMorePages = mintNext < mdoc.Pages.Count;
@@ -158,7 +161,7 @@ namespace GrapeCity.ActiveReports.Document.Section
     }
 
     /// <summary>Draws laid-out pages on a Graphics in pixels (inches times the device's dpi), or in
-    /// points (the Graphics' transform places the page).</summary>
+    /// points scaled to 96ths of an inch (the Graphics' transform places and scales the page).</summary>
     internal static class PageDrawing
     {
         internal static void Draw(Graphics g, Page page, bool blnPoints = false)
@@ -166,7 +169,7 @@ namespace GrapeCity.ActiveReports.Document.Section
             g.PageUnit = blnPoints ? GraphicsUnit.Point : GraphicsUnit.Pixel;
             g.SmoothingMode = SmoothingMode.AntiAlias;
             g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias;
-            float kx = blnPoints ? 72f : g.DpiX, ky = blnPoints ? 72f : g.DpiY;
+            float kx = blnPoints ? 96f : g.DpiX, ky = blnPoints ? 96f : g.DpiY;
             RectangleF R(float x, float y, float w, float h) => new RectangleF(x * kx, y * ky, w * kx, h * ky);
             if (page.Watermark != null)
                 DrawImage(g, page.Watermark, R(0, 0, page.Width, page.Height), SizeModes.Zoom, page.WatermarkAlign, kx, ky);

@@ -26,6 +26,22 @@ Friend Module Books
         Return str
     End Function
 
+    ''' <summary>The viewer's Print pressed on the dialog's last Generate, and the print dialog's Print (the default printer).</summary>
+    Public Sub PrintPaper(dlg As agxReportForm)
+        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmPrint In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList()
+                                         frmPrint.AcceptButton.PerformClick()
+                                     Next
+                                 End Sub
+            tmr.Start()
+            frm.Show()
+            frm.btnPrint.PerformClick()
+            frm.Close()
+        End Using
+    End Sub
+
     ''' <summary>The rows of the grid the dialog's last GenerateGrid filled, one a line, cells tab-separated.</summary>
     Public Function GridText(dlg As agxReportForm) As String
         Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)

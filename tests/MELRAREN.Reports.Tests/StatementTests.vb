@@ -91,6 +91,7 @@ Public Class StatementTests
         Dim str = PaperText(dlg)
         Assert.Contains("Fuel", str)
         Assert.Contains("710.00", str)
+        Assert.Contains("2025-04-01", PrintedPdf.TextOf(Sub() PrintPaper(dlg)))   ' the date prints on its line
     End Sub
 
     <Fact>
@@ -101,6 +102,7 @@ Public Class StatementTests
         Dim str = PaperText(dlg)
         Assert.Contains("Grain Sales", str)
         Assert.Contains("250.00", str)
+        Assert.Contains("250.00", PrintedPdf.TextOf(Sub() PrintPaper(dlg)))   ' landscape: the Debit and Credit columns print
     End Sub
 
     <Fact>
