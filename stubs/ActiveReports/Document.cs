@@ -5,6 +5,7 @@
 using System;
 using System.Collections;
 using System.Collections.Generic;
+using System.Linq;
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Drawing.Printing;
@@ -140,7 +141,14 @@ namespace GrapeCity.ActiveReports.Document.Section
         protected override void OnBeginPrint(PrintEventArgs e)
         {
             mintNext = 0;
-            if (mdoc.Pages.Count > 0) DefaultPageSettings.Landscape = mdoc.Pages[0].Width > mdoc.Pages[0].Height;
+            if (mdoc.Pages.Count > 0)
+            {
+                Page page = mdoc.Pages[0];
+                DefaultPageSettings.Landscape = page.Width > page.Height;
+                // The printer's paper of the page's size, where it has one (a Letter page on A4 lost its edge).
+                PaperSize objPaper = PrinterSettings.PaperSizes.Cast<PaperSize>().FirstOrDefault(p => Math.Abs(p.Width - Math.Min(page.Width, page.Height) * 100) < 2 && Math.Abs(p.Height - Math.Max(page.Width, page.Height) * 100) < 2);
+                if (objPaper != null) DefaultPageSettings.PaperSize = objPaper;
+            }
             base.OnBeginPrint(e);
         }
 

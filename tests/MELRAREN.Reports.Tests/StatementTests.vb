@@ -89,6 +89,7 @@ Public Class StatementTests
         dlg.optChartCurrentYear.Checked = True
         Assert.True(dlg.Generate(), glbError.ErrorMessage)
         Assert.Equal(0, CInt(PaperImage(dlg).GetPixel(60, 40).A))   ' an empty spot of the plot, where the axis text and grid show on the page
+        Assert.Contains(Date.Today.ToString("yyyy-MM-dd"), PrintedPdf.TextOf(Sub() PrintPaper(dlg)))   ' the footer's print date, at the foot of the landscape Letter page
     End Sub
 
     <Fact>
