@@ -19,24 +19,34 @@ Friend Module Books
         Assert.True(mgrGXTransactions.InsertTransaction(objT, lst), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
+    ''' <summary>The report viewer the dialog's last Generate filled.</summary>
+    Private Function PaperViewer(dlg As agxReportForm) As frmReportViewer
+        Return GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+    End Function
+
+    ''' <summary>The items laid out on the viewer's first page.</summary>
+    Private Function FirstPageItems(frm As frmReportViewer) As IEnumerable
+        Dim objPage = frm.Viewer1.Document.Pages(0)
+        Return objPage.GetType().GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objPage)
+    End Function
+
     ''' <summary>The texts of the pages the dialog's last Generate laid out, one a line.</summary>
     Public Function PaperText(dlg As agxReportForm) As String
-        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Dim frm As frmReportViewer = PaperViewer(dlg)
         Dim str = String.Join(vbLf, frm.Viewer1.Document.Pages.Select(Function(p) p.ToString()))
         Return str
     End Function
 
     ''' <summary>The first picture laid out on the first page of the dialog's last Generate.</summary>
     Public Function PaperImage(dlg As agxReportForm) As Bitmap
-        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
-        Dim objPage = frm.Viewer1.Document.Pages(0)
-        Dim lstItems As IEnumerable = objPage.GetType().GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objPage)
+        Dim frm As frmReportViewer = PaperViewer(dlg)
+        Dim lstItems As IEnumerable = FirstPageItems(frm)
         Return lstItems.Cast(Of Object)().Select(Function(i) i.GetType().GetField("Image", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(i)).OfType(Of Bitmap)().First()
     End Function
 
     ''' <summary>The viewer's Print pressed on the dialog's last Generate, and the print dialog's Print (the default printer).</summary>
     Public Sub PrintPaper(dlg As agxReportForm)
-        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Dim frm As frmReportViewer = PaperViewer(dlg)
         Using tmr As New Timer With {.Interval = 50}
             AddHandler tmr.Tick, Sub()
                                      For Each frmPrint In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList()
@@ -59,10 +69,9 @@ Friend Module Books
 
     ''' <summary>A left click on the text laid out on the first page of the dialog's last Generate.</summary>
     Public Sub ClickPaper(dlg As agxReportForm, strText As String)
-        Dim frm As frmReportViewer = GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)
+        Dim frm As frmReportViewer = PaperViewer(dlg)
         Dim ctlPages As Control = frm.Viewer1.Controls.OfType(Of Panel)().First().Controls(0)
-        Dim objPage = frm.Viewer1.Document.Pages(0)
-        Dim lstItems As IEnumerable = objPage.GetType().GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objPage)
+        Dim lstItems As IEnumerable = FirstPageItems(frm)
         Dim objItem = lstItems.Cast(Of Object)().First(Function(i) CStr(i.GetType().GetField("Text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(i)) = strText)
         Dim sngAt = Function(strField As String) CSng(objItem.GetType().GetField(strField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objItem))
         Dim sngDpi As Single = ctlPages.CreateGraphics().DpiY
