@@ -1383,7 +1383,7 @@ namespace C1.Win.C1FlexGrid
                     break;
                 case Keys.Enter:
                     e.Handled = e.SuppressKeyPress = true;
-                    if (FinishEditing(false)) DoKeyAction(KeyActionEnter, false);
+                    if (FinishEditing(false)) DoKeyAction(KeyActionEnter == KeyActionEnum.MoveAcrossOut ? KeyActionEnum.MoveAcross : KeyActionEnter, false);
                     break;
                 case Keys.Tab:
                     e.Handled = e.SuppressKeyPress = true;
@@ -1465,7 +1465,7 @@ namespace C1.Win.C1FlexGrid
                     break;
                 case Keys.Enter:
                     if (KeyActionEnter == KeyActionEnum.None) StartEditing();
-                    else DoKeyAction(KeyActionEnter, false);
+                    else DoKeyAction(KeyActionEnter == KeyActionEnum.MoveAcrossOut ? KeyActionEnum.MoveAcross : KeyActionEnter, false);
                     break;
                 case Keys.Tab:
                     DoKeyAction(KeyActionTab, e.Shift);

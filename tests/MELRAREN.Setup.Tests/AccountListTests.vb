@@ -83,4 +83,30 @@ Public Class AccountListTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Enter in the split grid's last cell (KeyActionEnter MoveAcrossOut, which only Tab takes out of
+    ''' the grid) keeps the focus in the grid, so no button after it gets the Enter.
+    ''' </summary>
+    <Fact>
+    Public Sub EnterInTheLastSplitCellKeepsTheFocusInTheGrid()
+        Using objFile As New NewDataFile
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.ShowEnterprises = True
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
+            Dim objEnterprise As New clsGXEnterprises("Grain", "", True)
+            Assert.True(mgrGXEnterprises.InsertEnterprise(objEnterprise), glbError.ErrorMessage)
+            Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
+            Assert.True(mgrGXAccounts.UpdateAccount(objAccount, New List(Of clsGXEnterpriseSplits) From {New clsGXEnterpriseSplits With {.EnterpriseID = objEnterprise.EnterpriseID, .Percent = 100D}}), glbError.ErrorMessage)
+            Using frm As New frmGXAccountEdit
+                frm.Account = objAccount
+                frm.Show()
+                frm.flxEnterprises.Select(1, frmGXAccountEdit.menmColsEnt.Percent)
+                frm.ActiveControl = frm.flxEnterprises
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Enter)})
+                Assert.Same(frm.flxEnterprises, frm.ActiveControl)
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
 End Class
