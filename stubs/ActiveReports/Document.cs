@@ -144,10 +144,11 @@ namespace GrapeCity.ActiveReports.Document.Section
             if (mdoc.Pages.Count > 0)
             {
                 Page page = mdoc.Pages[0];
-                DefaultPageSettings.Landscape = page.Width > page.Height;
-                // The printer's paper of the page's size, where it has one (a Letter page on A4 lost its edge).
+                // The printer's paper of the page's size, where it has one (a Letter page on A4 lost its edge), laid
+                // across for a landscape page: Mono draws it across, and CUPS's landscape option turned each sheet after the first.
                 PaperSize objPaper = PrinterSettings.PaperSizes.Cast<PaperSize>().FirstOrDefault(p => Math.Abs(p.Width - Math.Min(page.Width, page.Height) * 100) < 2 && Math.Abs(p.Height - Math.Max(page.Width, page.Height) * 100) < 2);
-                if (objPaper != null) DefaultPageSettings.PaperSize = objPaper;
+                DefaultPageSettings.Landscape = page.Width > page.Height && objPaper == null;
+                if (objPaper != null) DefaultPageSettings.PaperSize = page.Width > page.Height ? new PaperSize(objPaper.PaperName, objPaper.Height, objPaper.Width) : objPaper;
             }
             base.OnBeginPrint(e);
         }
@@ -159,10 +160,12 @@ namespace GrapeCity.ActiveReports.Document.Section
             // In points scaled to 96ths of an inch: Mono's printer graphics drops text laid out in pixels of
             // the printer's resolution, and draws a font in points at 96/72 of its size.
             var g = e.Graphics;
+            var state = g.Save();   // Mono hands each page the same Graphics: each page starts from the first's transform
             g.PageUnit = GraphicsUnit.Point;
             g.TranslateTransform(-e.PageSettings.HardMarginX / 100f * 72f, -e.PageSettings.HardMarginY / 100f * 72f);
             g.ScaleTransform(72f / 96f, 72f / 96f);
             PageDrawing.Draw(g, mdoc.Pages[mintNext], true);
+            g.Restore(state);
             mintNext++;
             e.HasMorePages = mintNext < mdoc.Pages.Count;
         }

@@ -117,6 +117,20 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub TransactionReportPrintsEachPageAtTheFirstsSize()
+        For intDay As Integer = 1 To 10
+            Journal(#6/1/2025#.AddDays(intDay), "506000", "101000", 10D)
+        Next
+        Dim dlg As New frmTransactionRptDlg
+        Assert.True(dlg.InitializeForm())
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PrintedPdf.TextOf(Sub() PrintPaper(dlg), "-bbox")
+        Dim lstCredit = Text.RegularExpressions.Regex.Matches(str, "<word xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)"".*>Credit<").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value & " " & m.Groups(2).Value).ToList()
+        Assert.Equal(2, lstCredit.Count)             ' the heading's Credit on each of the two pages
+        Assert.Equal(lstCredit(0), lstCredit(1))     ' in the same place on page 2 as on page 1
+    End Sub
+
+    <Fact>
     Public Sub BankReportListsEachBankEntryOnItsSide()
         Dim dlg As New frmBankRptDlg
         Assert.True(dlg.InitializeForm())

@@ -3,11 +3,11 @@ Imports System.IO
 ''' <summary>
 ''' What a print job put on paper: the default printer is CUPS-PDF (README's install step), which
 ''' writes each job as a PDF into the printing user's ~/PDF. Returns the text (pdftotext) of the
-''' PDF that the job wrote.
+''' PDF that the job wrote (laid out, or with -bbox each word with its place in points).
 ''' </summary>
 Public Module PrintedPdf
 
-    Public Function TextOf(ByVal subPrint As Action) As String
+    Public Function TextOf(ByVal subPrint As Action, Optional ByVal strOptions As String = "-layout") As String
         Dim strFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim datStart As Date = Date.Now.AddSeconds(-1)
         subPrint()
@@ -16,7 +16,7 @@ Public Module PrintedPdf
             Threading.Thread.Sleep(500)
             Dim objPdf As FileInfo = If(Directory.Exists(strFolder), New DirectoryInfo(strFolder).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= datStart).OrderBy(Function(f) f.LastWriteTime).LastOrDefault(), Nothing)
             If objPdf IsNot Nothing AndAlso objPdf.Length > 0 AndAlso objPdf.Length = lngLength Then
-                Using objText As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & objPdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Using objText As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", strOptions & " """ & objPdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Return objText.StandardOutput.ReadToEnd()
                 End Using
             End If
