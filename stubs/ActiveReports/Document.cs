@@ -204,7 +204,9 @@ namespace GrapeCity.ActiveReports.Document.Section
                         if (it.BackColor.A > 0) using (var br = new SolidBrush(it.BackColor)) g.FillRectangle(br, rc);
                         if (!string.IsNullOrEmpty(it.Text))
                         {
-                            var inner = R(it.X + it.PadLeft, it.Y + it.PadTop,
+                            // On paper the font's capitals start at the box's top (its ascent is its cap height), a pixel above
+                            // where the screen's font, rounded to whole pixels, shows them: a ruled line over the text ran into it.
+                            var inner = R(it.X + it.PadLeft, it.Y + it.PadTop + (blnPoints ? 1f / 96f : 0f),
                                 Math.Max(it.W - it.PadLeft - it.PadRight, 0.01f), Math.Max(it.H - it.PadTop - it.PadBottom, 0.01f));
                             using (var sf = NewFormat(it))
                             using (var br = new SolidBrush(it.ForeColor))

@@ -31,6 +31,17 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub TrialBalancePrintsItsFirstRowClearOfTheHeadingsLine()
+        Dim dlg As New frmTrialBalanceRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.txtAsAtDate.AEValue = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PrintedPdf.TextOf(Sub() PrintPaper(dlg), "-bbox")
+        Dim dblTop = Val(Text.RegularExpressions.Regex.Match(str, "yMin=""([\d.]+)""[^>]*>Bank<").Groups(1).Value)
+        Assert.True(dblTop - 2.377 * 72 >= 0.75, dblTop.ToString())   ' the heading's ruled line, 2.377 in down the page, over the first row's top
+    End Sub
+
+    <Fact>
     Public Sub IncomeStatementNetsTheSaleAgainstTheExpenses()
         Dim dlg As New frmIncExpRptDlg
         Assert.True(dlg.InitializeForm())
