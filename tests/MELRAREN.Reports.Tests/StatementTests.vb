@@ -31,6 +31,17 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub TrialBalancePrintsItsFirstRowClearOfTheHeadingsLine()
+        Dim dlg As New frmTrialBalanceRptDlg
+        Assert.True(dlg.InitializeForm())
+        dlg.txtAsAtDate.AEValue = #12/31/2025#
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PrintedPdf.TextOf(Sub() PrintPaper(dlg), "-bbox")
+        Dim dblTop = Val(Text.RegularExpressions.Regex.Match(str, "yMin=""([\d.]+)""[^>]*>Bank<").Groups(1).Value)
+        Assert.True(dblTop - 2.377 * 72 >= 0.75, dblTop.ToString())   ' the heading's ruled line, 2.377 in down the page, over the first row's top
+    End Sub
+
+    <Fact>
     Public Sub IncomeStatementNetsTheSaleAgainstTheExpenses()
         Dim dlg As New frmIncExpRptDlg
         Assert.True(dlg.InitializeForm())
@@ -114,6 +125,20 @@ Public Class StatementTests
         Assert.Contains("Grain Sales", str)
         Assert.Contains("250.00", str)
         Assert.Contains("250.00", PrintedPdf.TextOf(Sub() PrintPaper(dlg)))   ' landscape: the Debit and Credit columns print
+    End Sub
+
+    <Fact>
+    Public Sub TransactionReportPrintsEachPageAtTheFirstsSize()
+        For intDay As Integer = 1 To 10
+            Journal(#6/1/2025#.AddDays(intDay), "506000", "101000", 10D)
+        Next
+        Dim dlg As New frmTransactionRptDlg
+        Assert.True(dlg.InitializeForm())
+        Assert.True(dlg.Generate(), glbError.ErrorMessage)
+        Dim str = PrintedPdf.TextOf(Sub() PrintPaper(dlg), "-bbox")
+        Dim lstCredit = Text.RegularExpressions.Regex.Matches(str, "<word xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)"".*>Credit<").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value & " " & m.Groups(2).Value).ToList()
+        Assert.Equal(2, lstCredit.Count)             ' the heading's Credit on each of the two pages
+        Assert.Equal(lstCredit(0), lstCredit(1))     ' in the same place on page 2 as on page 1
     End Sub
 
     <Fact>
