@@ -68,10 +68,7 @@ Public Class AccountListTests
     <Fact>
     Public Sub SplitCellKeepsTheFirstKeyTyped()
         Using objFile As New NewDataFile
-            Dim objEnterprise As New clsGXEnterprises("Grain", "", True)
-            Assert.True(mgrGXEnterprises.InsertEnterprise(objEnterprise), glbError.ErrorMessage)
-            Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
-            Assert.True(mgrGXAccounts.UpdateAccount(objAccount, New List(Of clsGXEnterpriseSplits) From {New clsGXEnterpriseSplits With {.EnterpriseID = objEnterprise.EnterpriseID, .Percent = 100D}}), glbError.ErrorMessage)
+            Dim objAccount As clsGXAccounts = FuelSplitToGrain()
             Using frm As New frmGXAccountEdit
                 frm.Account = objAccount
                 frm.Show()
@@ -93,10 +90,7 @@ Public Class AccountListTests
             Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
             objPref.ShowEnterprises = True
             Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
-            Dim objEnterprise As New clsGXEnterprises("Grain", "", True)
-            Assert.True(mgrGXEnterprises.InsertEnterprise(objEnterprise), glbError.ErrorMessage)
-            Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
-            Assert.True(mgrGXAccounts.UpdateAccount(objAccount, New List(Of clsGXEnterpriseSplits) From {New clsGXEnterpriseSplits With {.EnterpriseID = objEnterprise.EnterpriseID, .Percent = 100D}}), glbError.ErrorMessage)
+            Dim objAccount As clsGXAccounts = FuelSplitToGrain()
             Using frm As New frmGXAccountEdit
                 frm.Account = objAccount
                 frm.Show()
@@ -108,5 +102,16 @@ Public Class AccountListTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Fuel (5060) split 100% to a new Grain enterprise, as the split grid's tests start from.
+    ''' </summary>
+    Private Shared Function FuelSplitToGrain() As clsGXAccounts
+        Dim objEnterprise As New clsGXEnterprises("Grain", "", True)
+        Assert.True(mgrGXEnterprises.InsertEnterprise(objEnterprise), glbError.ErrorMessage)
+        Dim objAccount As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
+        Assert.True(mgrGXAccounts.UpdateAccount(objAccount, New List(Of clsGXEnterpriseSplits) From {New clsGXEnterpriseSplits With {.EnterpriseID = objEnterprise.EnterpriseID, .Percent = 100D}}), glbError.ErrorMessage)
+        Return objAccount
+    End Function
 
 End Class
