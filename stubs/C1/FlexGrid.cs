@@ -1383,7 +1383,7 @@ namespace C1.Win.C1FlexGrid
                     break;
                 case Keys.Enter:
                     e.Handled = e.SuppressKeyPress = true;
-                    if (FinishEditing(false)) DoKeyAction(KeyActionEnter == KeyActionEnum.MoveAcrossOut ? KeyActionEnum.MoveAcross : KeyActionEnter, false);
+                    if (FinishEditing(false)) DoKeyAction(EnterAction, false);
                     break;
                 case Keys.Tab:
                     e.Handled = e.SuppressKeyPress = true;
@@ -1465,7 +1465,7 @@ namespace C1.Win.C1FlexGrid
                     break;
                 case Keys.Enter:
                     if (KeyActionEnter == KeyActionEnum.None) StartEditing();
-                    else DoKeyAction(KeyActionEnter == KeyActionEnum.MoveAcrossOut ? KeyActionEnum.MoveAcross : KeyActionEnter, false);
+                    else DoKeyAction(EnterAction, false);
                     break;
                 case Keys.Tab:
                     DoKeyAction(KeyActionTab, e.Shift);
@@ -1540,6 +1540,9 @@ namespace C1.Win.C1FlexGrid
             }
             return intResult;
         }
+
+        /// <summary>Enter's key action: MoveAcrossOut leaves the grid on Tab alone; on Enter it moves across.</summary>
+        private KeyActionEnum EnterAction => KeyActionEnter == KeyActionEnum.MoveAcrossOut ? KeyActionEnum.MoveAcross : KeyActionEnter;
 
         private void DoKeyAction(KeyActionEnum enmAction, bool blnBack)
         {
