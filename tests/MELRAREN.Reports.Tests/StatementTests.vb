@@ -141,6 +141,30 @@ Public Class StatementTests
         Assert.Equal(lstCredit(0), lstCredit(1))     ' in the same place on page 2 as on page 1
     End Sub
 
+    ''' <summary>
+    ''' K10's period list, opened as Alt+Down opens it on the fiscal year: Down and Return, queued as
+    ''' the display queues keys for the list that has the focus, pick the next period (the year's
+    ''' first quarter), and the from/to dates follow.
+    ''' </summary>
+    <Fact>
+    Public Sub TransactionReportsPeriodListTakesDownAndReturn()
+        Dim dlg As New frmTransactionRptDlg
+        Assert.True(dlg.InitializeForm())
+        AddHandler dlg.Shown, Sub()
+                                  dlg.chkDate.Checked = True
+                                  dlg.ctlDateRange.cboDateRange.Focus()
+                                  dlg.ctlDateRange.cboDateRange.ShowPopup()
+                                  Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+                                  Dim objPost = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+                                  For Each enmKey In {Keys.Down, Keys.Enter}
+                                      objPost.Invoke(Nothing, {dlg.ctlDateRange.cboDateRange.PopupForm.Content.Handle, [Enum].ToObject(tMsg, &H100), New IntPtr(enmKey), IntPtr.Zero})
+                                  Next
+                                  dlg.BeginInvoke(New Action(AddressOf dlg.Close))
+                              End Sub
+        dlg.ShowDialog()
+        Assert.Equal({#1/1/2025#, #3/31/2025#}, {dlg.ctlDateRange.agxDateFrom, dlg.ctlDateRange.agxDateTo})
+    End Sub
+
     <Fact>
     Public Sub BankReportListsEachBankEntryOnItsSide()
         Dim dlg As New frmBankRptDlg

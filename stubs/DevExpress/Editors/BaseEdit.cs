@@ -463,6 +463,8 @@ namespace DevExpress.XtraEditors.Popup
         }
         /// <summary>The hosted control.</summary>
         public Control Content => mHost.Control;
+        /// <summary>Leaves every key but Escape (which closes it) to the hosted control: Mono's drop-down holds the keyboard while open and moved among its own items on Up and Down and took Return, so the list never had them.</summary>
+        protected override bool ProcessDialogKey(Keys keyData) => keyData == Keys.Escape && base.ProcessDialogKey(keyData);
         /// <summary>Closed, it hands the keyboard back: Mono's drop-down keeps it after Close, so typed keys went to it and the next click reached it disposed.</summary>
         protected override void OnClosed(ToolStripDropDownClosedEventArgs e)
         {
@@ -506,7 +508,7 @@ namespace DevExpress.XtraEditors
                 if (mPopup == null)
                 {
                     mPopup = new PopupBaseForm(CreatePopupControl());
-                    mPopup.Closed += (s, e) => { OnPopupClosed(); Closed?.Invoke(this, EventArgs.Empty); };
+                    mPopup.Closed += (s, e) => { if (mPopup.Content.ContainsFocus) Focus(); OnPopupClosed(); Closed?.Invoke(this, EventArgs.Empty); };
                 }
                 return mPopup;
             }
