@@ -218,13 +218,15 @@ namespace C1.Win.C1FlexGrid
         internal void LayoutChanged()
         {
             if (Rows == null || Cols == null) return;
-            // Until it is moved, and when its cells are gone, the cursor sits on the first scrollable cell there is.
+            // Until it is moved, and when its cells are gone, the cursor sits on the first scrollable cell there is;
+            // removing rows leaves its column where it was.
             if (mintRow >= Rows.Count || mintCol >= Cols.Count || mintRowSel >= Rows.Count || mintColSel >= Cols.Count) mblnCursorMoved = false;
             if (!mblnCursorMoved)
             {
                 bool blnCells = Rows.Count > Rows.Fixed && Cols.Count > Cols.Fixed;
                 mintRow = mintRowSel = blnCells ? Rows.Fixed : -1;
-                mintCol = mintColSel = blnCells ? Cols.Fixed : -1;
+                if (mintCol < Cols.Fixed || mintCol >= Cols.Count) mintCol = blnCells ? Cols.Fixed : -1;
+                mintColSel = mintCol;
             }
             if (mintUpdating > 0) return;
             int intWidth = 0, intHeight = 0;

@@ -61,4 +61,29 @@ Public Class CashFlowTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A projected income row, months typed with Return from the second: each Return moves on to the
+    ''' next month, though the screen refills its grids after each edit and puts the row back.
+    ''' </summary>
+    <Fact>
+    Public Sub ReturnAfterEachMonthTypedMovesToTheNext()
+        Using objFile As New NewDataFile
+            Dim objGrain = Acct(401000)
+            objGrain.CashFlowSections = "C"
+            Assert.True(mgrGXCashFlow.UpdateCashflowAccounts(New List(Of clsGXAccounts) From {objGrain}), glbError.ErrorMessage)
+            Using frm As New frmCashFlowSelect
+                Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+                frm.Show()
+                Dim objGrid = frm.agxGridCenter
+                Dim intRow As Integer = Enumerable.Range(1, objGrid.Rows.Count - 1).Single(Function(r) CType(objGrid.Rows(r).UserData, clsGXCashFlow).AccountID = objGrain.AccountID)
+                objGrid.Select(intRow, 1)
+                For Each strValue As String In {"2500", "312"}
+                    objGrid.Editor.Text = strValue
+                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(objGrid.Editor, {New KeyEventArgs(Keys.Enter)})
+                Next
+                Assert.Equal({2500D, 312D}, {CDec(objGrid.GetData(intRow, 1)), CDec(objGrid.GetData(intRow, 2))})
+            End Using
+        End Using
+    End Sub
+
 End Class
