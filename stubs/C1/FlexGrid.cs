@@ -1564,7 +1564,7 @@ namespace C1.Win.C1FlexGrid
                         Select(intNextRow, NextVisible(blnBack ? Cols.Count : Cols.Fixed - 1, blnBack ? -1 : 1, false));
                         return;
                     }
-                    if (enmAction == KeyActionEnum.MoveAcrossOut) Parent?.SelectNextControl(this, !blnBack, true, true, true);
+                    if (enmAction == KeyActionEnum.MoveAcrossOut) FindForm()?.SelectNextControl(this, !blnBack, true, true, true);
                     break;
             }
         }

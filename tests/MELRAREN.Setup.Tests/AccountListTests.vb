@@ -104,6 +104,29 @@ Public Class AccountListTests
     End Sub
 
     ''' <summary>
+    ''' Tab in the split grid's last cell (KeyActionTab MoveAcrossOut) goes on to the screen's next
+    ''' control, the active check box's own box, not round the split panel to its add-enterprise button.
+    ''' </summary>
+    <Fact>
+    Public Sub TabInTheLastSplitCellGoesToTheScreensNextControl()
+        Using objFile As New NewDataFile
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.ShowEnterprises = True
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
+            Dim objAccount As clsGXAccounts = FuelSplitToGrain()
+            Using frm As New frmGXAccountEdit
+                frm.Account = objAccount
+                frm.Show()
+                frm.flxEnterprises.Select(1, frmGXAccountEdit.menmColsEnt.Percent)
+                frm.ActiveControl = frm.flxEnterprises
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Tab)})
+                Assert.Same(frm.chkIsActive, frm.ActiveControl.Parent)
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Fuel (5060) split 100% to a new Grain enterprise, as the split grid's tests start from.
     ''' </summary>
     Private Shared Function FuelSplitToGrain() As clsGXAccounts
