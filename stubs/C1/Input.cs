@@ -129,7 +129,7 @@ namespace C1.Win.C1Input
 
     /// <summary>
     /// A text box with a typed Value. Text is parsed into Value (as DataType) by
-    /// UpdateValueWithCurrentText, and on leaving the box unless TextDetached. Value is shown through
+    /// UpdateValueWithCurrentText, and on leaving the box with its text edited unless TextDetached. Value is shown through
     /// CustomFormat while editing and DisplayFormat otherwise; a null value shows NullText.
     /// </summary>
     public class C1TextBox : TextBox, ISupportInitialize
@@ -194,6 +194,7 @@ namespace C1.Win.C1Input
         public bool EditMode => Focused && !mblnLeaving;
         private bool mblnLeaving;
         private bool mblnPosting;
+        private string mstrEnteredText;
 
         public object Value
         {
@@ -366,6 +367,7 @@ namespace C1.Win.C1Input
         {
             if (!TextDetached) ShowValue();
             base.OnEnter(e);
+            mstrEnteredText = Text;
             if (InitialSelection == InitialSelectionEnum.CaretAtStart) Select(0, 0);
             else SelectAll();
         }
@@ -377,7 +379,7 @@ namespace C1.Win.C1Input
             {
                 if (!TextDetached)
                 {
-                    UpdateValueWithCurrentText();
+                    if (Text != mstrEnteredText) UpdateValueWithCurrentText();
                     ShowValue();
                 }
             }

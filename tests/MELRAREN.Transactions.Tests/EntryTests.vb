@@ -215,4 +215,30 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The entry screen, active, editing a custom-work deposit line taxed by code N (GST 47.25 added): the
+    ''' GST box entered and left without typing keeps the line's code N, so the GST stays added.
+    ''' </summary>
+    <Fact>
+    Public Sub GSTBoxPassedWithoutTyping_KeepsTheTaxCode()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "D", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 992.25D},
+                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "I", .AccountID = Account(441000).AccountID, .Amount = 945D, .Total = 945D,
+                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 47.25D, .GSTPrecise = 47.25D})
+            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+            frmMain.Show()
+            frm.Show()
+            Dim objRow = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
+            Dim usrLine As usrTransactionEditLine = objRow.usrLine
+            For Each ctl As Control In {usrLine.ctxtTdGST, usrLine.txtTdDescription}
+                ctl.Focus()
+                For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Next
+            Assert.Equal((47.25D, "N"), (CDec(usrLine.ctxtTdGST.Value), CStr(objRow.TaxCode)))
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class
