@@ -107,8 +107,7 @@ Public Class InventoryDetailTests
             grd.CurrentCell = grd(intCol + 1, 0)
             Using frmModal As New Form
                 AddHandler frmModal.Shown, Sub()   ' a mouse press queued as the display queues it, then the close
-                                               Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-                                               GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {frmModal.Handle, [Enum].ToObject(tMsg, &H201), IntPtr.Zero, IntPtr.Zero})
+                                               PostMessage(frmModal.Handle, &H201, IntPtr.Zero)
                                                frmModal.BeginInvoke(New Action(AddressOf frmModal.Close))
                                            End Sub
                 frmModal.ShowDialog()

@@ -154,10 +154,8 @@ Public Class StatementTests
                                   dlg.chkDate.Checked = True
                                   dlg.ctlDateRange.cboDateRange.Focus()
                                   dlg.ctlDateRange.cboDateRange.ShowPopup()
-                                  Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-                                  Dim objPost = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
                                   For Each enmKey In {Keys.Down, Keys.Enter}
-                                      objPost.Invoke(Nothing, {dlg.ctlDateRange.cboDateRange.PopupForm.Content.Handle, [Enum].ToObject(tMsg, &H100), New IntPtr(enmKey), IntPtr.Zero})
+                                      PostMessage(dlg.ctlDateRange.cboDateRange.PopupForm.Content.Handle, &H100, New IntPtr(enmKey))
                                   Next
                                   dlg.BeginInvoke(New Action(AddressOf dlg.Close))
                               End Sub

@@ -81,11 +81,13 @@ Public Class AccountListTests
     End Sub
 
     ''' <summary>
-    ''' Enter in the split grid's last cell (KeyActionEnter MoveAcrossOut, which only Tab takes out of
-    ''' the grid) keeps the focus in the grid, so no button after it gets the Enter.
+    ''' The split grid's last cell: Enter (KeyActionEnter MoveAcrossOut, which only Tab takes out of the
+    ''' grid) keeps the focus in the grid, so no button after it gets the Enter; Tab (KeyActionTab
+    ''' MoveAcrossOut) then goes on to the screen's next control, the active check box's own box, not
+    ''' round the split panel to its add-enterprise button.
     ''' </summary>
     <Fact>
-    Public Sub EnterInTheLastSplitCellKeepsTheFocusInTheGrid()
+    Public Sub EnterInTheLastSplitCellStaysInTheGridAndTabGoesOn()
         Using objFile As New NewDataFile
             Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
             objPref.ShowEnterprises = True
@@ -96,30 +98,10 @@ Public Class AccountListTests
                 frm.Show()
                 frm.flxEnterprises.Select(1, frmGXAccountEdit.menmColsEnt.Percent)
                 frm.ActiveControl = frm.flxEnterprises
-                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Enter)})
+                Dim objKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                objKeyDown.Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Enter)})
                 Assert.Same(frm.flxEnterprises, frm.ActiveControl)
-                frm.Close()
-            End Using
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' Tab in the split grid's last cell (KeyActionTab MoveAcrossOut) goes on to the screen's next
-    ''' control, the active check box's own box, not round the split panel to its add-enterprise button.
-    ''' </summary>
-    <Fact>
-    Public Sub TabInTheLastSplitCellGoesToTheScreensNextControl()
-        Using objFile As New NewDataFile
-            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
-            objPref.ShowEnterprises = True
-            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
-            Dim objAccount As clsGXAccounts = FuelSplitToGrain()
-            Using frm As New frmGXAccountEdit
-                frm.Account = objAccount
-                frm.Show()
-                frm.flxEnterprises.Select(1, frmGXAccountEdit.menmColsEnt.Percent)
-                frm.ActiveControl = frm.flxEnterprises
-                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Tab)})
+                objKeyDown.Invoke(frm.flxEnterprises, {New KeyEventArgs(Keys.Tab)})
                 Assert.Same(frm.chkIsActive, frm.ActiveControl.Parent)
                 frm.Close()
             End Using

@@ -188,11 +188,12 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
-    ''' The entry screen, active, editing a fuel line taxed by code N (GST added): a GST of 0 typed over
-    ''' the line's 5.00 stays, as the GST box's check makes the line's code "U" before its change is worked.
+    ''' The entry screen, active, editing a fuel line taxed by code N (GST added): the GST box entered and
+    ''' left without typing keeps the line's code N; a GST of 0 then typed over the line's 5.00 stays, as
+    ''' the GST box's check makes the line's code "U" before its change is worked.
     ''' </summary>
     <Fact>
-    Public Sub TypedGSTOfZero_StaysOnTheLine()
+    Public Sub GSTBoxLeftAsItWasKeepsTheCode_TypedGSTOfZeroStays()
         Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
             Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
                                         New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
@@ -204,39 +205,17 @@ Public Class EntryTests
             frm.Show()
             Dim objRow = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
             Dim usrLine As usrTransactionEditLine = objRow.usrLine
-            Assert.Equal(5D, CDec(usrLine.ctxtTdGST.Value))
-            usrLine.ctxtTdGST.Focus()
-            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-            usrLine.ctxtTdGST.Text = "0"
-            usrLine.txtTdDescription.Focus()
-            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Dim PassThroughGST = Sub(strTyped As String)
+                                     usrLine.ctxtTdGST.Focus()
+                                     For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                                     If strTyped IsNot Nothing Then usrLine.ctxtTdGST.Text = strTyped
+                                     usrLine.txtTdDescription.Focus()
+                                     For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                                 End Sub
+            PassThroughGST(Nothing)
+            Assert.Equal((5D, "N"), (CDec(usrLine.ctxtTdGST.Value), CStr(objRow.TaxCode)))
+            PassThroughGST("0")
             Assert.Equal((0D, "U"), (CDec(usrLine.ctxtTdGST.Value), CStr(objRow.TaxCode)))
-            frm.Dispose()
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' The entry screen, active, editing a custom-work deposit line taxed by code N (GST 47.25 added): the
-    ''' GST box entered and left without typing keeps the line's code N, so the GST stays added.
-    ''' </summary>
-    <Fact>
-    Public Sub GSTBoxPassedWithoutTyping_KeepsTheTaxCode()
-        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
-            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "D", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 992.25D},
-                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "I", .AccountID = Account(441000).AccountID, .Amount = 945D, .Total = 945D,
-                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 47.25D, .GSTPrecise = 47.25D})
-            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)
-            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
-            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
-            frmMain.Show()
-            frm.Show()
-            Dim objRow = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
-            Dim usrLine As usrTransactionEditLine = objRow.usrLine
-            For Each ctl As Control In {usrLine.ctxtTdGST, usrLine.txtTdDescription}
-                ctl.Focus()
-                For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-            Next
-            Assert.Equal((47.25D, "N"), (CDec(usrLine.ctxtTdGST.Value), CStr(objRow.TaxCode)))
             frm.Dispose()
         End Using
     End Sub
