@@ -220,4 +220,43 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The entry screen's first line: the tax code list, opened by the tax box's own Enter handler as
+    ''' the box is entered, then as Alt+Down opens it, and each time closed by an Escape queued as the
+    ''' display queues keys, stays closed: its closing does not enter the box again.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxCodeListClosedByEscapeStaysClosed()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
+                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
+                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 5D, .GSTPrecise = 5D})
+            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+            Dim usrLine As usrTransactionEditLine = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0).usrLine
+            Dim lstOpen As New List(Of Boolean)
+            Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+            Dim Escape = Sub(objThen As Action)
+                             lstOpen.Add(usrLine.cboTdTax.PopupForm.Visible)
+                             GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {usrLine.cboTdTax.Handle, [Enum].ToObject(tMsg, &H100), New IntPtr(Keys.Escape), IntPtr.Zero})
+                             frmMain.BeginInvoke(Sub()
+                                                     lstOpen.Add(usrLine.cboTdTax.PopupForm.Visible)
+                                                     objThen()
+                                                 End Sub)
+                         End Sub
+            AddHandler frmMain.Shown, Sub()
+                                          frm.Show()
+                                          usrLine.cboTdTax.Focus()                  ' opens the list, as Tab into the box does
+                                          Escape(Sub()
+                                                     usrLine.cboTdTax.ShowPopup()   ' as Alt+Down opens it
+                                                     Escape(AddressOf frmMain.Close)
+                                                 End Sub)
+                                      End Sub
+            frmMain.ShowDialog()
+            Assert.Equal({True, False, True, False}, lstOpen)
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class

@@ -463,8 +463,16 @@ namespace DevExpress.XtraEditors.Popup
         }
         /// <summary>The hosted control.</summary>
         public Control Content => mHost.Control;
-        /// <summary>Leaves every key but Escape (which closes it) to the hosted control: Mono's drop-down holds the keyboard while open and moved among its own items on Up and Down and took Return, so the list never had them.</summary>
+        /// <summary>Takes only Escape (which closes it), leaving the rest to the hosted control: Mono's drop-down moved among its own items on Up and Down and took Return.</summary>
         protected override bool ProcessDialogKey(Keys keyData) => keyData == Keys.Escape && base.ProcessDialogKey(keyData);
+        /// <summary>The editor keeps the focus while the list is open; its keys come to this drop-down, which holds the keyboard while open (Mono's), and each but Escape goes on to the list as if typed there.</summary>
+        protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+        {
+            if (msg.HWnd != Handle || keyData == Keys.Escape) return base.ProcessCmdKey(ref msg, keyData);
+            msg.HWnd = Content.Handle;
+            if (Content.PreProcessControlMessage(ref msg) != PreProcessControlState.MessageProcessed) Content.WindowTarget.OnMessage(ref msg);
+            return true;
+        }
         /// <summary>Closed, it hands the keyboard back: Mono's drop-down keeps it after Close, so typed keys went to it and the next click reached it disposed.</summary>
         protected override void OnClosed(ToolStripDropDownClosedEventArgs e)
         {
@@ -508,7 +516,7 @@ namespace DevExpress.XtraEditors
                 if (mPopup == null)
                 {
                     mPopup = new PopupBaseForm(CreatePopupControl());
-                    mPopup.Closed += (s, e) => { if (mPopup.Content.ContainsFocus) Focus(); OnPopupClosed(); Closed?.Invoke(this, EventArgs.Empty); };
+                    mPopup.Closed += (s, e) => { OnPopupClosed(); Closed?.Invoke(this, EventArgs.Empty); };
                 }
                 return mPopup;
             }
@@ -537,7 +545,6 @@ namespace DevExpress.XtraEditors
             sz = new Size(Math.Max(sz.Width, min.Width), Math.Max(sz.Height, min.Height));
             f.Size = sz;
             f.Show(this, new Point(0, Height));
-            f.Content.Focus();
             Popup?.Invoke(this, EventArgs.Empty);
         }
 
