@@ -188,6 +188,20 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' The entry screen, in the MDI parent, editing a new 100.00 fuel cheque taxed by code N (GST 5.00
+    ''' added); its first line's row.
+    ''' </summary>
+    Private Shared Function FuelLineOnScreen(frmMain As Form, ByRef frm As frmTransactionEdit) As Object
+        Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
+                                    New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
+                                                                               .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 5D, .GSTPrecise = 5D})
+        mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
+        frm = New frmTransactionEdit With {.MdiParent = frmMain}
+        Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+        Return CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
+    End Function
+
+    ''' <summary>
     ''' The entry screen, active, editing a fuel line taxed by code N (GST added): the GST box entered and
     ''' left without typing keeps the line's code N; a GST of 0 then typed over the line's 5.00 stays, as
     ''' the GST box's check makes the line's code "U" before its change is worked.
@@ -195,15 +209,10 @@ Public Class EntryTests
     <Fact>
     Public Sub GSTBoxLeftAsItWasKeepsTheCode_TypedGSTOfZeroStays()
         Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
-            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
-                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
-                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 5D, .GSTPrecise = 5D})
-            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
-            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
-            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+            Dim frm As frmTransactionEdit = Nothing
+            Dim objRow = FuelLineOnScreen(frmMain, frm)
             frmMain.Show()
             frm.Show()
-            Dim objRow = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
             Dim usrLine As usrTransactionEditLine = objRow.usrLine
             Dim PassThroughGST = Sub(strTyped As String)
                                      usrLine.ctxtTdGST.Focus()
@@ -228,13 +237,8 @@ Public Class EntryTests
     <Fact>
     Public Sub TaxCodeListClosedByEscapeStaysClosed()
         Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
-            Dim strID As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 105D},
-                                        New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "E", .AccountID = Account(506000).AccountID, .Amount = 100D, .Total = 100D,
-                                                                                   .TaxCode = "N", .GSTUsed = "Y", .GSTAmount = 5D, .GSTPrecise = 5D})
-            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
-            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
-            Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
-            Dim usrLine As usrTransactionEditLine = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0).usrLine
+            Dim frm As frmTransactionEdit = Nothing
+            Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
             Dim lstOpen As New List(Of Boolean)
             Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
             Dim Escape = Sub(objThen As Action)
