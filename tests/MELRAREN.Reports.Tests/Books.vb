@@ -19,12 +19,6 @@ Friend Module Books
         Assert.True(mgrGXTransactions.InsertTransaction(objT, lst), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
-    ''' <summary>A window message queued for the window as the display queues it (Mono's XplatUI).</summary>
-    Public Sub PostMessage(hWnd As IntPtr, intMsg As Integer, wParam As IntPtr)
-        Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {hWnd, [Enum].ToObject(tMsg, intMsg), wParam, IntPtr.Zero})
-    End Sub
-
     ''' <summary>The report viewer the dialog's last Generate filled.</summary>
     Private Function PaperViewer(dlg As agxReportForm) As frmReportViewer
         Return GetType(agxReportViewer).GetProperty("mfrmReportAR", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg.ReportViewer)

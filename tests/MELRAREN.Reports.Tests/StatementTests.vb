@@ -143,8 +143,8 @@ Public Class StatementTests
 
     ''' <summary>
     ''' K10's period list, opened as Alt+Down opens it on the fiscal year: Down and Return, queued as
-    ''' the display queues keys for the list that has the focus, pick the next period (the year's
-    ''' first quarter), and the from/to dates follow.
+    ''' the display queues keys for the editor, which keeps the focus while its list is open, pick the
+    ''' next period (the year's first quarter), and the from/to dates follow.
     ''' </summary>
     <Fact>
     Public Sub TransactionReportsPeriodListTakesDownAndReturn()
@@ -155,7 +155,7 @@ Public Class StatementTests
                                   dlg.ctlDateRange.cboDateRange.Focus()
                                   dlg.ctlDateRange.cboDateRange.ShowPopup()
                                   For Each enmKey In {Keys.Down, Keys.Enter}
-                                      PostMessage(dlg.ctlDateRange.cboDateRange.PopupForm.Content.Handle, &H100, New IntPtr(enmKey))
+                                      PostMessage(dlg.ctlDateRange.cboDateRange.Handle, &H100, New IntPtr(enmKey))
                                   Next
                                   dlg.BeginInvoke(New Action(AddressOf dlg.Close))
                               End Sub

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Opens a screen the way its caller does (ShowDialog), runs the test's steps once it shows, and
-''' closes it if the steps left it open, so no modal window stays behind.
+''' closes it if the steps left it open, so no modal window stays behind; queues a message as the
+''' display does, for a modal loop to take.
 ''' </summary>
 Friend Module ModalDialog
 
@@ -18,6 +19,12 @@ Friend Module ModalDialog
         If exFailed IsNot Nothing Then System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exFailed).Throw()
         Return dlgResult
     End Function
+
+    ''' <summary>A window message queued for the window as the display queues it (Mono's XplatUI).</summary>
+    Friend Sub PostMessage(ByVal hWnd As IntPtr, ByVal intMsg As Integer, ByVal wParam As IntPtr)
+        Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {hWnd, [Enum].ToObject(tMsg, intMsg), wParam, IntPtr.Zero})
+    End Sub
 
 End Module
 

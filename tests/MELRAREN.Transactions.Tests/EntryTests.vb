@@ -240,10 +240,9 @@ Public Class EntryTests
             Dim frm As frmTransactionEdit = Nothing
             Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
             Dim lstOpen As New List(Of Boolean)
-            Dim tMsg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
             Dim Escape = Sub(objThen As Action)
                              lstOpen.Add(usrLine.cboTdTax.PopupForm.Visible)
-                             GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {usrLine.cboTdTax.Handle, [Enum].ToObject(tMsg, &H100), New IntPtr(Keys.Escape), IntPtr.Zero})
+                             PostMessage(usrLine.cboTdTax.Handle, &H100, New IntPtr(Keys.Escape))
                              frmMain.BeginInvoke(Sub()
                                                      lstOpen.Add(usrLine.cboTdTax.PopupForm.Visible)
                                                      objThen()
