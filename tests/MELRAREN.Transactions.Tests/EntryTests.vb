@@ -113,6 +113,55 @@ Public Class EntryTests
         End Using
     End Sub
 
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XOpenDisplay(ByVal strName As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XInternAtom(ByVal hDisplay As IntPtr, ByVal strName As String, ByVal blnOnlyIfExists As Boolean) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XDefaultRootWindow(ByVal hDisplay As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XChangeProperty(ByVal hDisplay As IntPtr, ByVal hWindow As IntPtr, ByVal atmProperty As IntPtr, ByVal atmType As IntPtr, ByVal intFormat As Integer, ByVal intMode As Integer, ByRef hData As IntPtr, ByVal intCount As Integer) As Integer
+    End Function
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XCloseDisplay(ByVal hDisplay As IntPtr) As Integer
+    End Function
+
+    ''' <summary>
+    ''' Names the display's active window (the root window's _NET_ACTIVE_WINDOW, of type WINDOW) as a
+    ''' window manager does; Mono's SendKeys types into that window, and with none it drops the keys.
+    ''' </summary>
+    Private Shared Sub SetActiveWindow(ByVal hWnd As IntPtr)
+        Dim hDisplay As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XChangeProperty(hDisplay, XDefaultRootWindow(hDisplay), XInternAtom(hDisplay, "_NET_ACTIVE_WINDOW", False), New IntPtr(33), 32, 0, hWnd, 1)
+        XCloseDisplay(hDisplay)
+    End Sub
+
+    ''' <summary>
+    ''' The general journal's account list (frmGXAccountSelect, as its account cell opens it), the active
+    ''' window: 50 typed in its filter box, then Return typed there as the display queues keys, goes
+    ''' through the box's KeyDown to the list, which picks the first account shown (1580) and closes.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountListReturnTypedInTheFilterBoxPicks()
+        Using objFile As New NewDataFile, frm As New frmGXAccountSelect
+            AddHandler frm.Shown, Sub()
+                                      SetActiveWindow(frm.Handle)
+                                      frm.txtFilter.Text = "50"
+                                      PostMessage(frm.txtFilter.Controls.OfType(Of TextBox)().Single().Handle, &H100, New IntPtr(Keys.Return))
+                                      frm.BeginInvoke(Sub() If frm.DialogResult = DialogResult.None Then frm.Close())
+                                  End Sub
+            Try
+                Assert.Equal(DialogResult.OK, frm.ShowDialog(mgrGXStatic.genmPostable.PostableNotCurrent))
+            Finally
+                SetActiveWindow(IntPtr.Zero)
+            End Try
+            Assert.Equal(158000, frm.Account.AccountNumber)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A deposit memorized from the entry screen (frmGXMemorizedAdd's save) under a name: saved
     ''' again under that name it replaces the first; recalled, it posts as entered.

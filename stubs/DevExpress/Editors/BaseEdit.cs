@@ -111,14 +111,16 @@ namespace DevExpress.XtraEditors
             ApplyAppearance();
         }
 
-        /// <summary>Enter moves the focus to the next control.</summary>
+        /// <summary>Enter moves the focus to the next control, unless a KeyDown handler takes it.</summary>
         public bool EnterMoveNextControl { get => mEnterMoveNext; set => mEnterMoveNext = value; }
 
         protected override bool ProcessDialogKey(Keys keyData)
         {
             if (mEnterMoveNext && keyData == Keys.Enter)
             {
-                MoveToNextControl();
+                var e = new KeyEventArgs(keyData);
+                OnKeyDown(e);
+                if (!e.Handled) MoveToNextControl();
                 return true;
             }
             return base.ProcessDialogKey(keyData);
