@@ -556,7 +556,10 @@ Friend Class utlFormResize
                                 Dim tb As TabControl
                                 tb = c
                                 If tb.TabPages.Count > 0 Then
-                                    objControl.objTag = (System.Windows.Forms.TextRenderer.MeasureText(tb.TabPages(0).Text, c.Font).Height / CDbl(tb.ItemSize.Height))
+                                    ' ItemSize is 0 x 0 while the tab control has no window yet (set up from
+                                    ' InitializeForm); its header is then the text with Padding above and below.
+                                    Dim intTextHeight As Integer = System.Windows.Forms.TextRenderer.MeasureText(tb.TabPages(0).Text, c.Font).Height
+                                    objControl.objTag = (intTextHeight / CDbl(If(tb.ItemSize.Height > 0, tb.ItemSize.Height, intTextHeight + 2 * tb.Padding.Y)))
                                 End If
                             End If
 

@@ -53,4 +53,26 @@ Public Class PreferenceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Preferences keeps its tab strip when laid out larger before it is shown (issue 42), as when
+    ''' it is reopened at a saved size: its InitializeForm sets up the resizing (AESetupResize) and
+    ''' the program's resize pass sets the headers' height from the ratio recorded there. Without a
+    ''' header height to record (no window yet), the strip came out 0 high under Mono and Optional
+    ''' Features could not be reached.
+    ''' </summary>
+    <Fact>
+    Public Sub TabStripKeepsItsHeadersWhenResizedBeforeShown()
+        Using objFile As New NewDataFile
+            Using frm As New frmGXPreferences
+                Assert.True(frm.InitializeForm(), CStr(glbError.ErrorCode))
+                frm.Size = frm.MinimumSize + New Size(100, 100)
+                frm.AEFormDoResize()
+                frm.Show()
+                Application.DoEvents()
+                Assert.InRange(frm.tabMain.GetTabRect(0).Height, 10, 40)
+                frm.Close()
+            End Using
+        End Using
+    End Sub
+
 End Class
