@@ -54,7 +54,7 @@ Public Class PreferenceTests
     End Sub
 
     ''' <summary>
-    ''' Preferences keeps its tab strip when laid out larger before it is shown (issue 42), as when
+    ''' Preferences keeps its tab strip when laid out larger before it is shown, as when
     ''' it is reopened at a saved size: its InitializeForm sets up the resizing (AESetupResize) and
     ''' the program's resize pass sets the headers' height from the ratio recorded there. Without a
     ''' header height to record (no window yet), the strip came out 0 high under Mono and Optional
