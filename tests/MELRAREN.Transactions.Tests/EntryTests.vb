@@ -262,4 +262,78 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The entry screen's first line: the tax code list, opened by entering the tax box and then three
+    ''' times as Alt+Down opens it, lies at its frame's left each time (each second opening was drawn
+    ''' about 80 px to the right, cut at the frame).
+    ''' </summary>
+    <Fact>
+    Public Sub TaxCodeListOpensAtItsFramesLeftEachTime()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim frm As frmTransactionEdit = Nothing
+            Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
+            frmMain.Show()
+            frm.Show()
+            Dim lstLeft As New List(Of Integer)
+            For intOpening As Integer = 1 To 4
+                If intOpening = 1 Then usrLine.cboTdTax.Focus() Else usrLine.cboTdTax.ShowPopup()
+                For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                lstLeft.Add(usrLine.cboTdTax.PopupForm.Content.Left)
+                usrLine.cboTdTax.ClosePopup()
+            Next
+            Assert.Equal({0, 0, 0, 0}, lstLeft)
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The entry screen's first line: the tax code list, widened by the program as it opens, shows each
+    ''' code's description whole (its columns kept the box's narrow width: N's read "No Ta").
+    ''' </summary>
+    <Fact>
+    Public Sub TaxCodeListShowsEachDescriptionWhole()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim frm As frmTransactionEdit = Nothing
+            Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
+            frmMain.Show()
+            frm.Show()
+            usrLine.cboTdTax.Focus()
+            Dim lv As ListView = usrLine.cboTdTax.PopupForm.Content
+            For Each objItem As ListViewItem In lv.Items
+                Assert.InRange(TextRenderer.MeasureText(objItem.SubItems(1).Text, lv.Font).Width, 1, lv.Columns(1).Width)
+            Next
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The entry screen's first line with no tax code (as the program leaves a new line): entering the
+    ''' tax box opens the list, and a Down then a Return queued as the display queues keys pick the first
+    ''' code, N (the first Down went to the second row, G).
+    ''' </summary>
+    <Fact>
+    Public Sub TaxCodeListWithNoCodeTakesTheFirstRowOnDown()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim frm As frmTransactionEdit = Nothing
+            Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
+            Dim tplPicked = (strCode:="", blnOpen:=True)
+            AddHandler frmMain.Shown, Sub()
+                                          frm.Show()
+                                          usrLine.cboTdTax.AESelectNothing()
+                                          usrLine.cboTdTax.Focus()          ' opens the list, as Tab into the box does
+                                          PostMessage(usrLine.cboTdTax.Handle, &H100, New IntPtr(Keys.Down))
+                                          PostMessage(usrLine.cboTdTax.Handle, &H100, New IntPtr(Keys.Enter))
+                                          frmMain.BeginInvoke(Sub()
+                                                                  tplPicked = (CStr(usrLine.cboTdTax.EditValue), usrLine.cboTdTax.PopupForm.Visible)
+                                                                  frmMain.Close()
+                                                              End Sub)
+                                      End Sub
+            Using New MessageAnswer(DialogResult.No)    ' the screen's question whether to save the changed line
+                frmMain.ShowDialog()
+            End Using
+            Assert.Equal(("N", False), tplPicked)
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class

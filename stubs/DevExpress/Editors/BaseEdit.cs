@@ -456,7 +456,8 @@ namespace DevExpress.XtraEditors.Popup
             Margin = Padding.Empty;
             DropShadowEnabled = false;
             content.Margin = Padding.Empty;
-            mHost = new ToolStripControlHost(content) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false };
+            // The list at the host's top left: Mono's default centres it on each resize against the host's old size, and each opening resizes it twice, so each second one showed it shifted.
+            mHost = new ToolStripControlHost(content) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false, ControlAlign = ContentAlignment.TopLeft };
             // As the C1 tool bar's host: disposed with this drop-down, not from Mono's finalizer.
             GC.SuppressFinalize(mHost);
             Items.Add(mHost);
@@ -484,8 +485,6 @@ namespace DevExpress.XtraEditors.Popup
             base.OnSizeChanged(e);
             if (mHost == null) return;
             mHost.Size = new Size(Math.Max(0, ClientSize.Width - 2), Math.Max(0, ClientSize.Height - 2));
-            // Mono's host centres the control on a height of its own, so a short drop-down showed it below its bottom edge.
-            mHost.Control.Location = Point.Empty;
         }
     }
 }

@@ -116,6 +116,19 @@ namespace DevExpress.XtraEditors
                 if (e.KeyCode == Keys.Enter) { PickFromList(lv); e.Handled = true; }
                 else if (e.KeyCode == Keys.Escape) { ClosePopup(); e.Handled = true; }
             };
+            // With no value no row is current: the first Down or Up makes the first row current (Mono's own moved on from it).
+            lv.PreviewKeyDown += (s, e) =>
+            {
+                if ((e.KeyCode == Keys.Down || e.KeyCode == Keys.Up) && lv.SelectedIndices.Count == 0 && lv.Items.Count > 0)
+                { lv.Items[0].Selected = lv.Items[0].Focused = true; e.IsInputKey = true; }
+            };
+            // When the list's width changes (the program widens it as it opens), its columns share it in the proportion of their widths, as when they are made.
+            lv.SizeChanged += (s, e) =>
+            {
+                int total = 0;
+                foreach (ColumnHeader h in lv.Columns) total += (int)h.Tag;
+                foreach (ColumnHeader h in lv.Columns) h.Width = Math.Max(20, Math.Max(lv.Width - 20, 40) * (int)h.Tag / total);
+            };
             return lv;
         }
 
@@ -143,6 +156,7 @@ namespace DevExpress.XtraEditors
             foreach (var c in cols)
             {
                 var h = lv.Columns.Add(c.Caption ?? c.FieldName, Math.Max(20, avail * Math.Max(c.Width, 1) / total));
+                h.Tag = Math.Max(c.Width, 1);
                 h.TextAlign = c.Alignment == HorzAlignment.Far ? HorizontalAlignment.Right : c.Alignment == HorzAlignment.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
             }
             var list = rp.GetList();
