@@ -313,11 +313,11 @@ Public Class EntryTests
 
     ''' <summary>
     ''' The entry screen's first line: the tax code list, opened by entering the tax box and then three
-    ''' times as Alt+Down opens it, lies at its frame's left each time (each second opening was drawn
-    ''' about 80 px to the right, cut at the frame).
+    ''' times as Alt+Down opens it, widened by the program as it opens, lies at its frame's left each time
+    ''' and shows each code's description whole.
     ''' </summary>
     <Fact>
-    Public Sub TaxCodeListOpensAtItsFramesLeftEachTime()
+    Public Sub TaxCodeListOpensAtItsFramesLeftEachTimeWithEachDescriptionWhole()
         Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
             Dim frm As frmTransactionEdit = Nothing
             Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
@@ -327,30 +327,14 @@ Public Class EntryTests
             For intOpening As Integer = 1 To 4
                 If intOpening = 1 Then usrLine.cboTdTax.Focus() Else usrLine.cboTdTax.ShowPopup()
                 For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-                lstLeft.Add(usrLine.cboTdTax.PopupForm.Content.Left)
+                Dim lv As ListView = usrLine.cboTdTax.PopupForm.Content
+                lstLeft.Add(lv.Left)
+                For Each objItem As ListViewItem In lv.Items
+                    Assert.InRange(TextRenderer.MeasureText(objItem.SubItems(1).Text, lv.Font).Width, 1, lv.Columns(1).Width)
+                Next
                 usrLine.cboTdTax.ClosePopup()
             Next
             Assert.Equal({0, 0, 0, 0}, lstLeft)
-            frm.Dispose()
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' The entry screen's first line: the tax code list, widened by the program as it opens, shows each
-    ''' code's description whole (its columns kept the box's narrow width: N's read "No Ta").
-    ''' </summary>
-    <Fact>
-    Public Sub TaxCodeListShowsEachDescriptionWhole()
-        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
-            Dim frm As frmTransactionEdit = Nothing
-            Dim usrLine As usrTransactionEditLine = FuelLineOnScreen(frmMain, frm).usrLine
-            frmMain.Show()
-            frm.Show()
-            usrLine.cboTdTax.Focus()
-            Dim lv As ListView = usrLine.cboTdTax.PopupForm.Content
-            For Each objItem As ListViewItem In lv.Items
-                Assert.InRange(TextRenderer.MeasureText(objItem.SubItems(1).Text, lv.Font).Width, 1, lv.Columns(1).Width)
-            Next
             frm.Dispose()
         End Using
     End Sub
