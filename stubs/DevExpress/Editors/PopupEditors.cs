@@ -122,14 +122,17 @@ namespace DevExpress.XtraEditors
                 if ((e.KeyCode == Keys.Down || e.KeyCode == Keys.Up) && lv.SelectedIndices.Count == 0 && lv.Items.Count > 0)
                 { lv.Items[0].Selected = lv.Items[0].Focused = true; e.IsInputKey = true; }
             };
-            // When the list's width changes (the program widens it as it opens), its columns share it in the proportion of their widths, as when they are made.
-            lv.SizeChanged += (s, e) =>
-            {
-                int total = 0;
-                foreach (ColumnHeader h in lv.Columns) total += (int)h.Tag;
-                foreach (ColumnHeader h in lv.Columns) h.Width = Math.Max(20, Math.Max(lv.Width - 20, 40) * (int)h.Tag / total);
-            };
+            // When the list's width changes (the program widens it as it opens), its columns share it anew.
+            lv.SizeChanged += (s, e) => FitColumns(lv);
             return lv;
+        }
+
+        /// <summary>Shares the list's width among its columns in the proportion of their set widths (Tag).</summary>
+        static void FitColumns(ListView lv)
+        {
+            int total = 0;
+            foreach (ColumnHeader h in lv.Columns) total += (int)h.Tag;
+            foreach (ColumnHeader h in lv.Columns) h.Width = Math.Max(20, Math.Max(lv.Width - 20, 40) * (int)h.Tag / total);
         }
 
         void PickFromList(ListView lv)
@@ -150,15 +153,13 @@ namespace DevExpress.XtraEditors
             var cols = new List<LookUpColumnInfo>();
             foreach (var c in rp.Columns) if (c.Visible) cols.Add(c);
             if (cols.Count == 0) cols.Add(new LookUpColumnInfo(rp.DisplayMember, Math.Max(Width - 4, 40)));
-            int total = 0;
-            foreach (var c in cols) total += Math.Max(c.Width, 1);
-            int avail = Math.Max((rp.PopupWidth > 0 ? rp.PopupWidth : Width) - 22, 40);
             foreach (var c in cols)
             {
-                var h = lv.Columns.Add(c.Caption ?? c.FieldName, Math.Max(20, avail * Math.Max(c.Width, 1) / total));
+                var h = lv.Columns.Add(c.Caption ?? c.FieldName);
                 h.Tag = Math.Max(c.Width, 1);
                 h.TextAlign = c.Alignment == HorzAlignment.Far ? HorizontalAlignment.Right : c.Alignment == HorzAlignment.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
             }
+            FitColumns(lv);
             var list = rp.GetList();
             int sel = rp.GetIndexByKeyValue(EditValue);
             if (list != null)
