@@ -1410,7 +1410,7 @@ namespace C1.Win.C1FlexGrid
 
         private void Editor_Leave(object sender, EventArgs e)
         {
-            if (mblnEditing && ReferenceEquals(sender, mctlEditor)) FinishEditing(false);
+            if (mblnEditing && ReferenceEquals(sender, mctlEditor) && !FocusKept()) FinishEditing(false);
         }
 
         private void ToggleCheck(int intRow, int intCol)
@@ -1716,6 +1716,20 @@ namespace C1.Win.C1FlexGrid
         protected override void OnEnter(EventArgs e)
         {
             if (!mblnFocusingEditor) base.OnEnter(e);
+        }
+
+        /// <summary>Mono raises Leave on the grid and its editor when their window is activated again (after a modal dialog),
+        /// though the focus stays in the grid; a real leave first makes another control active in a container up to the form.</summary>
+        private bool FocusKept()
+        {
+            for (Control ctl = Parent; ctl != null; ctl = ctl is Form ? null : ctl.Parent)
+                if (ctl is ContainerControl ctn && ctn.ActiveControl != this && (ctn.ActiveControl == null || ctn.ActiveControl != mctlEditor)) return false;
+            return true;
+        }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            if (!FocusKept()) base.OnLeave(e);
         }
 
         protected override void OnGotFocus(EventArgs e)

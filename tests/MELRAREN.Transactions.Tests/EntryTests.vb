@@ -113,6 +113,33 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The general journal screen in the MDI parent, its account cell editing: the account list opened
+    ''' by Space and cancelled, then the main window activated again as the window manager activates it
+    ''' when the list closes, the grid keeps the account cell editing, so Space opens the list again.
+    ''' </summary>
+    <Fact>
+    Public Sub GeneralJournal_AccountListCancelled_KeepsTheAccountCellEditing()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(Sub(frmList) frmList.DialogResult = DialogResult.Cancel)
+            Dim frm As New frmGXGeneralJournal With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm())
+            Dim objAfter As Object = Nothing
+            AddHandler frmMain.Shown, Sub()
+                                          frm.Show()
+                                          frm.cflxGrid.Focus()
+                                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid.Editor, {New KeyEventArgs(Keys.Space)})
+                                          PostMessage(frmMain.Handle, &H6, New IntPtr(1))     ' WM_ACTIVATE, active
+                                          frmMain.BeginInvoke(Sub()
+                                                                  objAfter = (objCancel.Count, CType(frm.cflxGrid.Col, frmGXGeneralJournal.menmCols), frm.cflxGrid.Editor IsNot Nothing)
+                                                                  frmMain.Close()
+                                                              End Sub)
+                                      End Sub
+            frmMain.ShowDialog()
+            Assert.Equal((1, frmGXGeneralJournal.menmCols.Account, True), objAfter)
+            frm.Dispose()
+        End Using
+    End Sub
+
     <Runtime.InteropServices.DllImport("libX11")>
     Private Shared Function XOpenDisplay(ByVal strName As IntPtr) As IntPtr
     End Function
