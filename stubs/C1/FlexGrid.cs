@@ -1574,13 +1574,13 @@ namespace C1.Win.C1FlexGrid
             var objArgs = new BeforeMouseDownEventArgs(e);
             BeforeMouseDown?.Invoke(this, objArgs);
             if (objArgs.Cancel) return;
-            base.OnMouseDown(e);
             if (!Focused && !ContainsFocus) Focus();
-            if (e.Button != MouseButtons.Left) return;
+            if (e.Button != MouseButtons.Left) { base.OnMouseDown(e); return; }
 
             int intResizeCol = ResizeColAt(e.Location);
             if (intResizeCol >= 0)
             {
+                base.OnMouseDown(e);
                 mintResizeCol = intResizeCol;
                 mintResizeStartX = e.X;
                 mintResizeStartWidth = ColAt(intResizeCol).WidthDisplay;
@@ -1588,6 +1588,7 @@ namespace C1.Win.C1FlexGrid
             }
 
             HitTestInfo objHit = HitTest(e.X, e.Y);
+            if (objHit.Type != HitTestTypeEnum.Cell && objHit.Type != HitTestTypeEnum.RowHeader) base.OnMouseDown(e);
             if (objHit.Type == HitTestTypeEnum.ColumnHeader)
             {
                 if (AllowSorting != AllowSortingEnum.None && objHit.Column >= Cols.Fixed) SortFromHeader(objHit.Column);
@@ -1606,6 +1607,8 @@ namespace C1.Win.C1FlexGrid
                 Select(mintRow, mintCol, objHit.Row, intCol, false);
             else
                 Select(objHit.Row, intCol);
+            // MouseDown once the clicked cell is current: its handlers read Row and Col as the cell clicked.
+            base.OnMouseDown(e);
             if (mintRow != objHit.Row || mintCol != intCol || objHit.Type != HitTestTypeEnum.Cell) return;
 
             if (ColAt(intCol).ComboList?.TrimStart('|') == "..." && (ShowButtons == ShowButtonsEnum.Always || blnWasCurrent))

@@ -369,4 +369,27 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The general journal, active, its one row filled and the cursor in its debit: one click on the
+    ''' row's Add cell adds a row, and the new row's account cell stays current.
+    ''' </summary>
+    <Fact>
+    Public Sub GeneralJournal_OneClickOnAddAddsARowWithItsAccountCurrent()
+        Using objFile As New NewDataFile
+            Dim frm As New frmGXGeneralJournal
+            Assert.True(frm.InitializeForm())
+            frm.Show()
+            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+            frm.cflxGrid.Focus()
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            frm.cflxGrid.Editor.Text = "1010"
+            frm.cflxGrid.Select(1, frmGXGeneralJournal.menmCols.Debit)
+            frm.cflxGrid(1, frmGXGeneralJournal.menmCols.Description) = "Entry"
+            Dim x As Integer = Enumerable.Range(0, frmGXGeneralJournal.menmCols.Add).Sum(Function(c) frm.cflxGrid.Cols(c).WidthDisplay) + 4
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, x, frm.cflxGrid.Rows(0).HeightDisplay + 4, 0)})
+            Assert.Equal((3, 2, frmGXGeneralJournal.menmCols.Account), (frm.cflxGrid.Rows.Count, frm.cflxGrid.Row, CType(frm.cflxGrid.Col, frmGXGeneralJournal.menmCols)))
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class
