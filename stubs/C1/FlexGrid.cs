@@ -1680,7 +1680,7 @@ namespace C1.Win.C1FlexGrid
             HitTestInfo objHit = HitTest(e.X, e.Y);
             if (objHit.Row != mintHoverRow || objHit.Column != mintHoverCol)
             {
-                if (mintHoverRow >= 0 && mintHoverCol >= 0) MouseLeaveCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
+                if (mintHoverRow >= 0 && mintHoverCol >= 0 && mintHoverRow < Rows.Count && mintHoverCol < Cols.Count) MouseLeaveCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
                 mintHoverRow = objHit.Row;
                 mintHoverCol = objHit.Column;
                 if (mintHoverRow >= 0 && mintHoverCol >= 0) MouseEnterCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));

@@ -398,11 +398,12 @@ Public Class EntryTests
 
     ''' <summary>
     ''' The general journal, active, its one row filled and the cursor in its debit: one click on the
-    ''' row's Add cell adds a row, and the new row's account cell stays current.
+    ''' row's Add cell adds a row, and the new row's account cell stays current; the mouse on that last
+    ''' row's Delete cell, one click and Yes remove it, and the mouse moves on over the grid.
     ''' </summary>
     <Fact>
-    Public Sub GeneralJournal_OneClickOnAddAddsARowWithItsAccountCurrent()
-        Using objFile As New NewDataFile
+    Public Sub GeneralJournal_OneClickOnAddAddsARowWithItsAccountCurrent_AndOneOnItsDeleteRemovesIt()
+        Using objFile As New NewDataFile, objYes As New MessageAnswer(DialogResult.Yes)
             Dim frm As New frmGXGeneralJournal
             Assert.True(frm.InitializeForm())
             frm.Show()
@@ -415,6 +416,12 @@ Public Class EntryTests
             Dim x As Integer = Enumerable.Range(0, frmGXGeneralJournal.menmCols.Add).Sum(Function(c) frm.cflxGrid.Cols(c).WidthDisplay) + 4
             GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, x, frm.cflxGrid.Rows(0).HeightDisplay + 4, 0)})
             Assert.Equal((3, 2, frmGXGeneralJournal.menmCols.Account), (frm.cflxGrid.Rows.Count, frm.cflxGrid.Row, CType(frm.cflxGrid.Col, frmGXGeneralJournal.menmCols)))
+            x -= frm.cflxGrid.Cols(frmGXGeneralJournal.menmCols.Delete).WidthDisplay
+            Dim y As Integer = frm.cflxGrid.Rows(0).HeightDisplay + frm.cflxGrid.Rows(1).HeightDisplay + 4
+            GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.None, 0, x, y, 0)})
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+            GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.None, 0, x, 4, 0)})
+            Assert.Equal((1, 2), (objYes.Count, frm.cflxGrid.Rows.Count))
             frm.Dispose()
         End Using
     End Sub
