@@ -88,6 +88,17 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>The general journal screen shown and activated, its grid focused, as the program opens it.</summary>
+    Private Shared Function ShowGeneralJournal() As frmGXGeneralJournal
+        Dim frm As New frmGXGeneralJournal
+        Assert.True(frm.InitializeForm())
+        frm.Show()
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+        frm.cflxGrid.Focus()
+        For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+        Return frm
+    End Function
+
     ''' <summary>
     ''' The general journal screen (D12), active: an account number typed in the account cell (a
     ''' text cell, its button or Space opening the account list, as its "|..." combo list asks) is
@@ -96,12 +107,7 @@ Public Class EntryTests
     <Fact>
     Public Sub GeneralJournal_AccountIsTyped_AndTabMovesOn()
         Using objFile As New NewDataFile
-            Dim frm As New frmGXGeneralJournal
-            Assert.True(frm.InitializeForm())
-            frm.Show()
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
-            frm.cflxGrid.Focus()
-            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Dim frm As frmGXGeneralJournal = ShowGeneralJournal()
             frm.cflxGrid.Select(1, frmGXGeneralJournal.menmCols.Account)
             frm.cflxGrid.StartEditing()
             Assert.IsType(Of TextBox)(frm.cflxGrid.Editor)
@@ -404,23 +410,19 @@ Public Class EntryTests
     <Fact>
     Public Sub GeneralJournal_OneClickOnAddAddsARowWithItsAccountCurrent_AndOneOnItsDeleteRemovesIt()
         Using objFile As New NewDataFile, objYes As New MessageAnswer(DialogResult.Yes)
-            Dim frm As New frmGXGeneralJournal
-            Assert.True(frm.InitializeForm())
-            frm.Show()
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
-            frm.cflxGrid.Focus()
-            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Dim frm As frmGXGeneralJournal = ShowGeneralJournal()
             frm.cflxGrid.Editor.Text = "1010"
             frm.cflxGrid.Select(1, frmGXGeneralJournal.menmCols.Debit)
             frm.cflxGrid(1, frmGXGeneralJournal.menmCols.Description) = "Entry"
+            Dim subMouse = Sub(strEvent As String, intX As Integer, intY As Integer) GetType(Control).GetMethod(strEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, intX, intY, 0)})
             Dim x As Integer = Enumerable.Range(0, frmGXGeneralJournal.menmCols.Add).Sum(Function(c) frm.cflxGrid.Cols(c).WidthDisplay) + 4
-            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, x, frm.cflxGrid.Rows(0).HeightDisplay + 4, 0)})
+            subMouse("OnMouseDown", x, frm.cflxGrid.Rows(0).HeightDisplay + 4)
             Assert.Equal((3, 2, frmGXGeneralJournal.menmCols.Account), (frm.cflxGrid.Rows.Count, frm.cflxGrid.Row, CType(frm.cflxGrid.Col, frmGXGeneralJournal.menmCols)))
             x -= frm.cflxGrid.Cols(frmGXGeneralJournal.menmCols.Delete).WidthDisplay
             Dim y As Integer = frm.cflxGrid.Rows(0).HeightDisplay + frm.cflxGrid.Rows(1).HeightDisplay + 4
-            GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.None, 0, x, y, 0)})
-            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-            GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.cflxGrid, {New MouseEventArgs(MouseButtons.None, 0, x, 4, 0)})
+            subMouse("OnMouseMove", x, y)
+            subMouse("OnMouseDown", x, y)
+            subMouse("OnMouseMove", x, 4)
             Assert.Equal((1, 2), (objYes.Count, frm.cflxGrid.Rows.Count))
             frm.Dispose()
         End Using
