@@ -1575,20 +1575,21 @@ namespace C1.Win.C1FlexGrid
             BeforeMouseDown?.Invoke(this, objArgs);
             if (objArgs.Cancel) return;
             if (!Focused && !ContainsFocus) Focus();
-            if (e.Button != MouseButtons.Left) { base.OnMouseDown(e); return; }
-
             int intResizeCol = ResizeColAt(e.Location);
+            HitTestInfo objHit = HitTest(e.X, e.Y);
+            // A left click on a cell raises MouseDown once that cell is current: its handlers read Row and Col as the cell clicked.
+            bool blnCellClick = e.Button == MouseButtons.Left && intResizeCol < 0 && (objHit.Type == HitTestTypeEnum.Cell || objHit.Type == HitTestTypeEnum.RowHeader);
+            if (!blnCellClick) base.OnMouseDown(e);
+            if (e.Button != MouseButtons.Left) return;
+
             if (intResizeCol >= 0)
             {
-                base.OnMouseDown(e);
                 mintResizeCol = intResizeCol;
                 mintResizeStartX = e.X;
                 mintResizeStartWidth = ColAt(intResizeCol).WidthDisplay;
                 return;
             }
 
-            HitTestInfo objHit = HitTest(e.X, e.Y);
-            if (objHit.Type != HitTestTypeEnum.Cell && objHit.Type != HitTestTypeEnum.RowHeader) base.OnMouseDown(e);
             if (objHit.Type == HitTestTypeEnum.ColumnHeader)
             {
                 if (AllowSorting != AllowSortingEnum.None && objHit.Column >= Cols.Fixed) SortFromHeader(objHit.Column);
@@ -1607,7 +1608,6 @@ namespace C1.Win.C1FlexGrid
                 Select(mintRow, mintCol, objHit.Row, intCol, false);
             else
                 Select(objHit.Row, intCol);
-            // MouseDown once the clicked cell is current: its handlers read Row and Col as the cell clicked.
             base.OnMouseDown(e);
             if (mintRow != objHit.Row || mintCol != intCol || objHit.Type != HitTestTypeEnum.Cell) return;
 
@@ -1680,7 +1680,7 @@ namespace C1.Win.C1FlexGrid
             HitTestInfo objHit = HitTest(e.X, e.Y);
             if (objHit.Row != mintHoverRow || objHit.Column != mintHoverCol)
             {
-                if (mintHoverRow >= 0 && mintHoverCol >= 0 && mintHoverRow < Rows.Count && mintHoverCol < Cols.Count) MouseLeaveCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
+                LeaveHoverCell();
                 mintHoverRow = objHit.Row;
                 mintHoverCol = objHit.Column;
                 if (mintHoverRow >= 0 && mintHoverCol >= 0) MouseEnterCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
@@ -1704,10 +1704,16 @@ namespace C1.Win.C1FlexGrid
             base.OnMouseUp(e);
         }
 
-        protected override void OnMouseLeave(EventArgs e)
+        /// <summary>MouseLeaveCell for the cell the mouse was over, if that cell is still in the grid (a delete may have removed its row).</summary>
+        private void LeaveHoverCell()
         {
             if (mintHoverRow >= 0 && mintHoverCol >= 0 && mintHoverRow < Rows.Count && mintHoverCol < Cols.Count)
                 MouseLeaveCell?.Invoke(this, new RowColEventArgs(mintHoverRow, mintHoverCol));
+        }
+
+        protected override void OnMouseLeave(EventArgs e)
+        {
+            LeaveHoverCell();
             mintHoverRow = mintHoverCol = -1;
             base.OnMouseLeave(e);
         }
