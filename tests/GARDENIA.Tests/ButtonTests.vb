@@ -1,6 +1,9 @@
 Imports GARDENIA
 Imports Xunit
 
+' The controls are built on one thread at a time: Mono's GDI+ font handling is not safe across threads.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The program's buttons: captions in the user's language, grey while disabled.
 ''' </summary>
