@@ -370,7 +370,7 @@ Partial Friend Class frmTransactionEdit
         Select Case utlMsg.ShowMessageCustom(glbError.ErrorMessage, utlMsg.GetString(501520436, "", "", ""), _
             utlMsg.MessageIcons.Error, utlMsg.GetString(1882883125, "", "", ""), utlMsg.GetString(2093118328, "", "", ""))
 
-            Case 1 'Yes
+            Case 0 'Yes
                 frmInv = New frmInventoryAdj
                 frmInv.AEDialog = True
                 frmInv.Account = objAccount
@@ -380,7 +380,7 @@ Partial Friend Class frmTransactionEdit
                 End If
                 frmInv.ShowDialog()
 
-            Case 2 'No
+            Case 1 'No
 
         End Select
 

@@ -428,4 +428,59 @@ Public Class EntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The entry screen (new, in the MDI parent) on a file with detailed inventory, 4010 linked to
+    ''' 1200 set as crops: a deposit on 4010 for 200 units and 1,000.00 (given in the line's inventory
+    ''' dialog) with none on hand, Done: the not-enough-inventory prompt's first button opens Inventory
+    ''' Adjustment for 1200, and nothing is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleBeyondTheGrainOnHand_PromptsFirstButtonOpensInventoryAdjustment()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.ShowDetailedInventory = True
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
+            Dim objGrain As clsGXAccounts = Account(120000)
+            objGrain.AgriStabilityCommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Crops
+            Assert.True(mgrGXAccounts.UpdateAccount(objGrain), glbError.ErrorMessage)
+            Dim objSales As clsGXAccounts = Account(401000)
+            objSales.InventoryAccountID = objGrain.AccountID
+            Assert.True(mgrGXAccounts.UpdateAccount(objSales), glbError.ErrorMessage)
+            Dim intAudit As Integer = mgrGXTransactions.GetMaxAuditNumber()
+            glbSettings.GridPeek = New agxLabel     ' the main window's status label, which the inventory dialog writes to
+            mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipInvQuantity)   ' Inventory Adjustment's tip's own "don't show again"
+
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            frmMain.Show()
+            frm.Show()
+            frm.cboTransactionType.AEValue = "D"
+            Application.DoEvents()      ' the type's set-up, which the screen queues
+            frm.txtTransactionDate.AEValue = New Date(2025, 6, 1)
+            frm.cboDescription.Text = "Grain"
+            Dim intOpenedFor As Integer = 0
+            ' The line's inventory dialog gets its quantity and amount (columns 3 and 4), its total and OK; the prompt its first button.
+            Using objDetails As New FormAnswer(Of frmInventoryDetailTrans)(Sub(f)
+                                                                                f.cflxMain(1, 3) = 200D
+                                                                                f.cflxMain(1, 4) = 1000D
+                                                                                f.ctxtAmount.Value = 1000D
+                                                                                f.btnOk.PerformClick()
+                                                                            End Sub),
+                  objPrompt As New FormAnswer(Of frmMessageAutoSize)(Sub(f) f.AcceptButton.PerformClick()),
+                  objAdjustment As New FormAnswer(Of frmInventoryAdj)(Sub(f)
+                                                                          intOpenedFor = f.Account.AccountNumber
+                                                                          f.Close()
+                                                                      End Sub)
+                Dim usrLine As usrTransactionEditLine = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0).usrLine
+                usrLine.txtTdAccount.Focus()
+                usrLine.txtTdAccount.Text = "4010"
+                usrLine.txtTdDescription.Focus()
+                usrLine.txtTdDescription.Text = "Grain"
+                frm.btnDone.PerformClick()
+                Assert.Equal((1, 120000, intAudit), (objPrompt.Count, intOpenedFor, mgrGXTransactions.GetMaxAuditNumber()))
+            End Using
+            frm.Dispose()
+        End Using
+    End Sub
+
 End Class
