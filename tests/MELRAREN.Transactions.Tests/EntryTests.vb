@@ -280,6 +280,11 @@ Public Class EntryTests
         mgrGXTip.SetTipShow(False, utlMsgBase.Tips.TipEditTransaction)   ' the edit tip's own "don't show again"
         frm = New frmTransactionEdit With {.MdiParent = frmMain}
         Assert.True(frm.InitializeForm(strID), glbError.ErrorMessage)
+        Return FirstRow(frm)
+    End Function
+
+    ''' <summary>The entry screen's first line's row (its usrLine the line's boxes).</summary>
+    Private Shared Function FirstRow(frm As frmTransactionEdit) As Object
         Return CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0)
     End Function
 
@@ -471,7 +476,7 @@ Public Class EntryTests
                                                                           intOpenedFor = f.Account.AccountNumber
                                                                           f.Close()
                                                                       End Sub)
-                Dim usrLine As usrTransactionEditLine = CType(GetType(frmTransactionEdit).GetField("mlstRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), IList)(0).usrLine
+                Dim usrLine As usrTransactionEditLine = FirstRow(frm).usrLine
                 usrLine.txtTdAccount.Focus()
                 usrLine.txtTdAccount.Text = "4010"
                 usrLine.txtTdDescription.Focus()
