@@ -85,6 +85,12 @@ Friend Class frmInventoryAdj
         For Each Tab In Me.tabMain.TabPages
             Tab.Show()
         Next
+        ' Shown as a dialog, the modal loop has disabled the page forms with the forms behind it, also
+        ' those of pages not added yet (quantity and value after a first Record on the opening page).
+        mfrmInventoryOpeningNew.Enabled = True
+        mfrmInventoryQuantityNew.Enabled = True
+        mfrmInventoryValueNew.Enabled = True
+        mfrmInventoryTransferNew.Enabled = True
     End Sub
 
     Private Sub bizAccount_AEItemSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles bizAccount.AEItemSelected

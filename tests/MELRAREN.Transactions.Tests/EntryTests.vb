@@ -464,6 +464,7 @@ Public Class EntryTests
             frm.txtTransactionDate.AEValue = New Date(2025, 6, 1)
             frm.cboDescription.Text = "Grain"
             Dim intOpenedFor As Integer = 0
+            Dim blnPageEnabled As Boolean = False
             ' The line's inventory dialog gets its quantity and amount (columns 3 and 4), its total and OK; the prompt its first button.
             Using objDetails As New FormAnswer(Of frmInventoryDetailTrans)(Sub(f)
                                                                                 f.cflxMain(1, 3) = 200D
@@ -474,6 +475,7 @@ Public Class EntryTests
                   objPrompt As New FormAnswer(Of frmMessageAutoSize)(Sub(f) f.AcceptButton.PerformClick()),
                   objAdjustment As New FormAnswer(Of frmInventoryAdj)(Sub(f)
                                                                           intOpenedFor = f.Account.AccountNumber
+                                                                          blnPageEnabled = f.mfrmInventoryOpeningNew.ctxtInvQty.Enabled   ' the Adjust Balance page's quantity
                                                                           f.Close()
                                                                       End Sub)
                 Dim usrLine As usrTransactionEditLine = FirstRow(frm).usrLine
@@ -482,7 +484,7 @@ Public Class EntryTests
                 usrLine.txtTdDescription.Focus()
                 usrLine.txtTdDescription.Text = "Grain"
                 frm.btnDone.PerformClick()
-                Assert.Equal((1, 120000, intAudit), (objPrompt.Count, intOpenedFor, mgrGXTransactions.GetMaxAuditNumber()))
+                Assert.Equal((1, 120000, True, intAudit), (objPrompt.Count, intOpenedFor, blnPageEnabled, mgrGXTransactions.GetMaxAuditNumber()))
             End Using
             frm.Dispose()
         End Using
