@@ -14,6 +14,8 @@ Partial Friend Class frmGXPreferences
         End Get
         Set(value As DevExpress.XtraTab.XtraTabPage)
             mtabFocusTab = value
+            ' The callers set it after InitializeForm, so the page is selected here as well.
+            tabMain.SelectedTabPage = value
         End Set
     End Property
 
@@ -113,6 +115,9 @@ Partial Friend Class frmGXPreferences
 
     ' When we show the form, enable it, add handlers and set the dirty bit to false
     Private Sub PreferencesSetup_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' The features form sits in its tab as a form (TopLevel False), so Mono's modal loop disables
+        ' it with the windows behind when Preferences is shown as a dialog.
+        mfrmShowHide.Enabled = True
         Enable()
 
         ' Added only once the form is shown, so setting the checkboxes in MapToForm does not call

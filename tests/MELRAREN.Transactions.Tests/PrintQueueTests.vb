@@ -138,4 +138,27 @@ Public Class PrintQueueTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Print Queued Cheques' Preferences button opens Preferences as a dialog on its cheque printing
+    ''' page, and the features page (a form embedded in the tab) is enabled while the dialog is up.
+    ''' </summary>
+    <Fact>
+    Public Sub ChequePrintPreferences_OpensOnTheChequePage_WithTheFeaturesEnabled()
+        Using objFile As New NewDataFile, frm As New frmGXChequePrint
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.ShowCheques = True      ' the optional feature that shows the cheque print queue
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), glbError.ErrorMessage)
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            frm.Show()
+            Dim objSeen As (Page As String, Enabled As Boolean)
+            Using objPrefs As New FormAnswer(Of frmGXPreferences)(Sub(f)
+                                                                      objSeen = (f.tabMain.SelectedTabPage.Name, f.pnlShowHide.Controls(0).Enabled)
+                                                                      f.btnCancel.PerformClick()
+                                                                  End Sub)
+                frm.btnPreferences.PerformClick()
+            End Using
+            Assert.Equal(("tabCheques", True), objSeen)
+        End Using
+    End Sub
+
 End Class
