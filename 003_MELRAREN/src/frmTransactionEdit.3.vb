@@ -146,7 +146,8 @@ Partial Class frmTransactionEdit
             DetailSetAccount(objAccounts.Account)
             mtxtTdDescription.Focus()
         Else
-            mtxtTdAccount.Focus()
+            ' Refocused once the pending focus change (the Tab that left the box) is over; within it the box was left again.
+            BeginInvoke(New MethodInvoker(AddressOf mtxtTdAccount.Focus))
         End If
     End Sub
     Private Sub DetailSelectContact()

@@ -1727,14 +1727,8 @@ namespace C1.Win.C1FlexGrid
             if (!mblnFocusingEditor) base.OnEnter(e);
         }
 
-        /// <summary>Mono raises Leave on the grid and its editor when their window is activated again (after a modal dialog),
-        /// though the focus stays in the grid; a real leave first makes another control active in a container up to the form.</summary>
-        private bool FocusKept()
-        {
-            for (Control ctl = Parent; ctl != null; ctl = ctl is Form ? null : ctl.Parent)
-                if (ctl is ContainerControl ctn && ctn.ActiveControl != this && (ctn.ActiveControl == null || ctn.ActiveControl != mctlEditor)) return false;
-            return true;
-        }
+        /// <summary>Mono's Leave on re-activation (see C1Input.MonoLeave): the focus stays in the grid or its editor.</summary>
+        private bool FocusKept() => C1Input.MonoLeave.FocusKept(this, mctlEditor);
 
         protected override void OnLeave(EventArgs e)
         {

@@ -6,6 +6,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Diagnostics;
 using System.Globalization;
 using System.Media;
 using System.Windows.Forms;
@@ -127,6 +128,21 @@ namespace C1.Win.C1Input
         public ValueIntervalCollection Intervals { get; } = new ValueIntervalCollection();
     }
 
+    /// <summary>Mono raises Leave on the focused control of an MDI child when the main window is activated again after a modal
+    /// dialog (Form.WmActivate or Form.Activate, MdiClient.SendFocusToActiveChild), though the focus stays there.</summary>
+    internal static class MonoLeave
+    {
+        /// <summary>Raised while the MDI parent sends the focus back to its active child, every container up to ctl's form still
+        /// having ctl, a control holding it, or ctl's editor as its active control (a real leave first makes another control active).</summary>
+        internal static bool FocusKept(Control ctl, Control ctlEditor)
+        {
+            if (!Array.Exists(new StackTrace().GetFrames(), f => f.GetMethod().Name == "SendFocusToActiveChild" && f.GetMethod().DeclaringType == typeof(MdiClient))) return false;
+            for (Control ctn = ctl.Parent; ctn != null; ctn = ctn is Form ? null : ctn.Parent)
+                if (ctn is ContainerControl objContainer && objContainer.ActiveControl != ctl && (objContainer.ActiveControl == null || objContainer.ActiveControl != ctlEditor && !objContainer.ActiveControl.Contains(ctl))) return false;
+            return true;
+        }
+    }
+
     /// <summary>
     /// A text box with a typed Value. Text is parsed into Value (as DataType) by
     /// UpdateValueWithCurrentText, and on leaving the box with its text edited unless TextDetached. Value is shown through
@@ -193,6 +209,7 @@ namespace C1.Win.C1Input
         /// program's ValueChanged handlers skip changes made in edit mode, and Mono still reports the focus then).</summary>
         public bool EditMode => Focused && !mblnLeaving;
         private bool mblnLeaving;
+        private bool mblnFocusKept;
         private bool mblnPosting;
         private string mstrEnteredText;
 
@@ -372,8 +389,11 @@ namespace C1.Win.C1Input
             else SelectAll();
         }
 
+        /// <summary>Mono's Leave on re-activation is not raised (MonoLeave).</summary>
         protected override void OnLeave(EventArgs e)
         {
+            mblnFocusKept = MonoLeave.FocusKept(this, null);
+            if (mblnFocusKept) return;
             mblnLeaving = true;
             try
             {
@@ -388,6 +408,14 @@ namespace C1.Win.C1Input
                 mblnLeaving = false;
             }
             base.OnLeave(e);
+        }
+
+        /// <summary>After that Leave Mono clears the active control of a user control holding the box, which would then send the
+        /// focus on to its first control; once the box is validated it is made that control's active control again.</summary>
+        protected override void OnValidated(EventArgs e)
+        {
+            base.OnValidated(e);
+            if (mblnFocusKept && GetContainerControl() is ContainerControl objContainer && objContainer.ActiveControl == null) objContainer.ActiveControl = this;
         }
 
         protected override void OnKeyDown(KeyEventArgs e)

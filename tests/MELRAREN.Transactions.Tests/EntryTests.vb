@@ -408,6 +408,31 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' The new entry screen in the MDI parent, its first line's account box: 4999 (no such account) left by
+    ''' Tab (the box's dialog key) opens the account selector; cancelled, and the main window then activated
+    ''' again as the window manager activates it once the selector has closed, the selector has opened once
+    ''' and the focus is back in the account box, holding 4999.
+    ''' </summary>
+    <Fact>
+    Public Sub UnknownAccountLeftByTab_SelectorCancelled_OpensOnceFocusBackInTheBox()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(Sub(f) f.DialogResult = DialogResult.Cancel)
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            Dim txtAccount As TextBox = CType(FirstRow(frm).usrLine, usrTransactionEditLine).txtTdAccount
+            frmMain.Show()
+            frm.Show()
+            txtAccount.Focus()
+            txtAccount.Text = "4999"
+            GetType(Control).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txtAccount, {Keys.Tab})
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            PostMessage(frmMain.Handle, &H6, New IntPtr(1))     ' WM_ACTIVATE, active
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal((1, True, "4999"), (objCancel.Count, txtAccount.Focused, txtAccount.Text))
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The general journal, active, its one row filled and the cursor in its debit: one click on the
     ''' row's Add cell adds a row, and the new row's account cell stays current; the mouse on that last
     ''' row's Delete cell, one click and Yes remove it, and the mouse moves on over the grid.
