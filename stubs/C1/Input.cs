@@ -136,10 +136,9 @@ namespace C1.Win.C1Input
         /// having ctl, a control holding it, or ctl's editor as its active control (a real leave first makes another control active).</summary>
         internal static bool FocusKept(Control ctl, Control ctlEditor)
         {
-            if (!Array.Exists(new StackTrace().GetFrames(), f => f.GetMethod().Name == "SendFocusToActiveChild" && f.GetMethod().DeclaringType == typeof(MdiClient))) return false;
             for (Control ctn = ctl.Parent; ctn != null; ctn = ctn is Form ? null : ctn.Parent)
                 if (ctn is ContainerControl objContainer && objContainer.ActiveControl != ctl && (objContainer.ActiveControl == null || objContainer.ActiveControl != ctlEditor && !objContainer.ActiveControl.Contains(ctl))) return false;
-            return true;
+            return Array.Exists(new StackTrace().GetFrames(), f => f.GetMethod().Name == "SendFocusToActiveChild" && f.GetMethod().DeclaringType == typeof(MdiClient));
         }
     }
 
