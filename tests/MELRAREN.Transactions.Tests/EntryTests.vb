@@ -433,6 +433,40 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' The new entry screen in the MDI parent, its first line's account box holding 4999 (no such account): a left
+    ''' press on the line's description box (a C1 text box) or on Done, queued as the display queues it, opens the
+    ''' account selector inside the press (its button-up is lost while the selector is up); cancelled, a later press
+    ''' on the account box, given as the display gives a press to the window holding the pointer grab (Mono's mouse
+    ''' capture) if any, opens no selector and leaves the focus in the account box.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub UnknownAccountLeftByAPress_SelectorCancelled_ALaterPressOpensNone(ByVal blnOnDone As Boolean)
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(Sub(f) f.DialogResult = DialogResult.Cancel)
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            Dim usrLine As usrTransactionEditLine = FirstRow(frm).usrLine
+            frmMain.Show()
+            frm.Show()
+            usrLine.txtTdAccount.Focus()
+            usrLine.txtTdAccount.Text = "4999"
+            Dim Press = Sub(hWnd As IntPtr, intMsg As Integer)
+                            PostMessage(hWnd, intMsg, New IntPtr(If(intMsg = &H201, 1, 0)))    ' WM_LBUTTONDOWN with MK_LBUTTON, or WM_LBUTTONUP
+                            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                        End Sub
+            Press(If(blnOnDone, frm.btnDone.Handle, usrLine.txtTdDescription.Handle), &H201)
+            Dim arrGrab As Object() = {IntPtr.Zero, False, Rectangle.Empty}
+            GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GrabInfo", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, arrGrab)
+            Dim hPressed As IntPtr = If(CType(arrGrab(0), IntPtr) <> IntPtr.Zero, CType(arrGrab(0), IntPtr), usrLine.txtTdAccount.Handle)
+            Press(hPressed, &H201)
+            Press(hPressed, &H202)
+            Assert.Equal((1, True), (objCancel.Count, usrLine.txtTdAccount.Focused))
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The general journal, active, its one row filled and the cursor in its debit: one click on the
     ''' row's Add cell adds a row, and the new row's account cell stays current; the mouse on that last
     ''' row's Delete cell, one click and Yes remove it, and the mouse moves on over the grid.
