@@ -146,9 +146,26 @@ Partial Class frmTransactionEdit
             DetailSetAccount(objAccounts.Account)
             mtxtTdDescription.Focus()
         Else
-            ' Refocused once the pending focus change (the Tab that left the box) is over; within it the box was left again.
-            BeginInvoke(New MethodInvoker(AddressOf mtxtTdAccount.Focus))
+            ' Refocused once the pending focus change (the Tab or press that left the box) is over; within it the box can
+            ' be left again (a press on the line leaves it twice), and such a Leave opens no second selector.
+            mblnRefocusing = True
+            BeginInvoke(New MethodInvoker(Sub()
+                                              mblnRefocusing = False
+                                              mtxtTdAccount.Focus()
+                                          End Sub))
         End If
+        ' A press that left the box came up while the selector was up, and the pressed control then took the mouse
+        ' capture; once the press is handled, a capture held with the left button up is dropped.
+        BeginInvoke(New Action(Of Control)(AddressOf DropCapture), Me)
+    End Sub
+    ''' <summary>
+    ''' Drops the mouse capture of the control and of each control in it while the left button is up.
+    ''' </summary>
+    Private Sub DropCapture(ByVal ctl As Control)
+        If (MouseButtons And MouseButtons.Left) = 0 Then ctl.Capture = False
+        For Each ctlChild As Control In ctl.Controls
+            DropCapture(ctlChild)
+        Next
     End Sub
     Private Sub DetailSelectContact()
         Do

@@ -200,7 +200,7 @@ Partial Class frmTransactionEdit
     End Sub
 
     Private Sub mtxtTdAccount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtxtTdAccount.Leave
-        If mblnClosing Then Exit Sub
+        If mblnClosing Or mblnRefocusing Then Exit Sub
 
         Dim strTextAccount As String = Trim(mtxtTdAccount.Text)
         ' Nothing is done when both the text and the account are empty.

@@ -91,6 +91,7 @@ Partial Friend Class frmTransactionEdit
     Private mintCurrentRow As Integer
     Private mblnDirty As Boolean
     Private mblnClosing As Boolean
+    Private mblnRefocusing As Boolean                     'a cancelled account selector's refocus of the account box is pending
     Private mblnLoadingCombos As Boolean = False          'We are loadcombos being loaded
     Private mblnDisplayDrop As Boolean = False            'flag used to determine whether to open drop downs or not (special case is when Enter key is pressed to open the Name and Address drop down)
     Private mblnRecPayNav As Boolean = False

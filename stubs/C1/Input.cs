@@ -417,14 +417,6 @@ namespace C1.Win.C1Input
             if (mblnFocusKept && GetContainerControl() is ContainerControl objContainer && objContainer.ActiveControl == null) objContainer.ActiveControl = this;
         }
 
-        /// <summary>Mono moves the focus for a left press and then takes the mouse capture; a Leave that shows a modal dialog
-        /// inside the press lets the button come up there, so a capture taken with the button up is dropped.</summary>
-        protected override void WndProc(ref Message m)
-        {
-            base.WndProc(ref m);
-            if (m.Msg == 0x201 && (MouseButtons & MouseButtons.Left) == 0) Capture = false;
-        }
-
         protected override void OnKeyDown(KeyEventArgs e)
         {
             if (e.KeyCode == Keys.Escape && AcceptsEscape && !TextDetached)

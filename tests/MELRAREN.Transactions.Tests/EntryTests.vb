@@ -434,15 +434,19 @@ Public Class EntryTests
 
     ''' <summary>
     ''' The new entry screen in the MDI parent, its first line's account box holding 4999 (no such account): a left
-    ''' press on the line's description box (a C1 text box) or on Done, queued as the display queues it, opens the
-    ''' account selector inside the press (its button-up is lost while the selector is up); cancelled, a later press
-    ''' on the account box, given as the display gives a press to the window holding the pointer grab (Mono's mouse
-    ''' capture) if any, opens no selector and leaves the focus in the account box.
+    ''' press on the line's description box (a C1 text box), on Done, on the date box, on the fresh line's disabled
+    ''' tax code box (which the display gives to the line) or on the screen's bare area, queued as the display queues
+    ''' it, opens the account selector once, inside the press (its button-up is lost while the selector is up);
+    ''' cancelled, a later press on the account box, given as the display gives a press to the window holding the
+    ''' pointer grab (Mono's mouse capture) if any, opens no selector and leaves the focus in the account box.
     ''' </summary>
     <Theory>
-    <InlineData(False)>
-    <InlineData(True)>
-    Public Sub UnknownAccountLeftByAPress_SelectorCancelled_ALaterPressOpensNone(ByVal blnOnDone As Boolean)
+    <InlineData("Description")>
+    <InlineData("Done")>
+    <InlineData("Date")>
+    <InlineData("TaxCode")>
+    <InlineData("BareArea")>
+    Public Sub UnknownAccountLeftByAPress_SelectorCancelled_ALaterPressOpensNone(ByVal strPressed As String)
         Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(Sub(f) f.DialogResult = DialogResult.Cancel)
             Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
             Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
@@ -455,7 +459,9 @@ Public Class EntryTests
                             PostMessage(hWnd, intMsg, New IntPtr(If(intMsg = &H201, 1, 0)))    ' WM_LBUTTONDOWN with MK_LBUTTON, or WM_LBUTTONUP
                             For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
                         End Sub
-            Press(If(blnOnDone, frm.btnDone.Handle, usrLine.txtTdDescription.Handle), &H201)
+            Dim dicPressed As New Dictionary(Of String, Control) From {{"Description", usrLine.txtTdDescription}, {"Done", frm.btnDone},
+                {"Date", frm.txtTransactionDate.Controls.OfType(Of TextBox)().Single()}, {"TaxCode", usrLine}, {"BareArea", frm}}
+            Press(dicPressed(strPressed).Handle, &H201)
             Dim arrGrab As Object() = {IntPtr.Zero, False, Rectangle.Empty}
             GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GrabInfo", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, arrGrab)
             Dim hPressed As IntPtr = If(CType(arrGrab(0), IntPtr) <> IntPtr.Zero, CType(arrGrab(0), IntPtr), usrLine.txtTdAccount.Handle)
