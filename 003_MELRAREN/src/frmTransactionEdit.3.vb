@@ -154,18 +154,6 @@ Partial Class frmTransactionEdit
                                               mtxtTdAccount.Focus()
                                           End Sub))
         End If
-        ' A press that left the box came up while the selector was up, and the pressed control then took the mouse
-        ' capture; once the press is handled, a capture held with the left button up is dropped.
-        BeginInvoke(New Action(Of Control)(AddressOf DropCapture), Me)
-    End Sub
-    ''' <summary>
-    ''' Drops the mouse capture of the control and of each control in it while the left button is up.
-    ''' </summary>
-    Private Sub DropCapture(ByVal ctl As Control)
-        If (MouseButtons And MouseButtons.Left) = 0 Then ctl.Capture = False
-        For Each ctlChild As Control In ctl.Controls
-            DropCapture(ctlChild)
-        Next
     End Sub
     Private Sub DetailSelectContact()
         Do

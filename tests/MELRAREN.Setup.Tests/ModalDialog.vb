@@ -26,6 +26,20 @@ Friend Module ModalDialog
         GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {hWnd, [Enum].ToObject(tMsg, intMsg), wParam, IntPtr.Zero})
     End Sub
 
+    ''' <summary>
+    ''' A left press (and with blnUp its button's up) given as the display gives it, to the window
+    ''' holding Mono's pointer grab if any, then the message loop's idle once its queue is empty.
+    ''' </summary>
+    Friend Sub Click(ByVal hWnd As IntPtr, ByVal blnUp As Boolean)
+        Dim arrGrab As Object() = {IntPtr.Zero, False, Rectangle.Empty}
+        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GrabInfo", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, arrGrab)
+        If CType(arrGrab(0), IntPtr) <> IntPtr.Zero Then hWnd = CType(arrGrab(0), IntPtr)
+        PostMessage(hWnd, &H201, New IntPtr(1))     ' WM_LBUTTONDOWN with MK_LBUTTON
+        If blnUp Then PostMessage(hWnd, &H202, IntPtr.Zero)
+        For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+        Application.RaiseIdle(EventArgs.Empty)
+    End Sub
+
 End Module
 
 ''' <summary>

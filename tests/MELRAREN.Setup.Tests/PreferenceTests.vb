@@ -54,6 +54,40 @@ Public Class PreferenceTests
     End Sub
 
     ''' <summary>
+    ''' Preferences in the main window, 500 (beyond its range) in the backup-days box, then a left press
+    ''' on Save, on the Password box (a C1 text box) or on the "Show next audit #" tick box: the press
+    ''' moves the focus, the days box shows its range error, and the button comes up while the error is
+    ''' up (on the main window, as the display gives it). After OK, the next click, on the Hide radio,
+    ''' goes there: Save is not clicked and nothing is saved.
+    ''' </summary>
+    <Theory>
+    <InlineData("Save")>
+    <InlineData("Password")>
+    <InlineData("TickBox")>
+    Public Sub BadValueLeftByAPress_TheNextClickGoesWhereAimed(ByVal strPressed As String)
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            utlPressCapture.Start()     ' as the program's start does
+            Dim frm As New frmGXPreferences With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), CStr(glbError.ErrorCode))
+            frmMain.Show()
+            frm.Show()
+            frm.chkUsePassword.AEValue = True
+            Dim intDays As Integer = mgrGXPreferences.Settings.BackupReminderDays
+            Dim lstShown As New HashSet(Of Form)
+            Using objOk As New FormAnswer(Of Form)(Sub(f) If lstShown.Add(f) Then PostMessage(frmMain.Handle, &H202, IntPtr.Zero) Else f.DialogResult = DialogResult.OK)
+                frm.ctxtBackupReminderDays.Focus()
+                frm.ctxtBackupReminderDays.Text = "500"
+                Dim dicPressed As New Dictionary(Of String, Control) From {{"Save", frm.btnSave}, {"Password", frm.ctxtPassword},
+                    {"TickBox", frm.chkShowNextTransactionNumber.Controls.OfType(Of CheckBox)().Single()}}
+                Click(dicPressed(strPressed).Handle, False)
+                Click(frm.optShowReversedFalse.Handle, True)
+            End Using
+            Assert.Equal((False, True, intDays), (frm.IsDisposed, frm.optShowReversedFalse.Checked, mgrGXPreferences.Settings.BackupReminderDays))
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Preferences keeps its tab strip when laid out larger before it is shown, as when
     ''' it is reopened at a saved size: its InitializeForm sets up the resizing (AESetupResize) and
     ''' the program's resize pass sets the headers' height from the ratio recorded there. Without a

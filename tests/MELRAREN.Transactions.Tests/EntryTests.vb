@@ -436,7 +436,7 @@ Public Class EntryTests
     ''' The new entry screen in the MDI parent, its first line's account box holding 4999 (no such account): a left
     ''' press on the line's description box (a C1 text box), on Done, on the date box, on the fresh line's disabled
     ''' tax code box (which the display gives to the line) or on the screen's bare area, queued as the display queues
-    ''' it, opens the account selector once, inside the press (its button-up is lost while the selector is up);
+    ''' it, opens the account selector once, inside the press (its button comes up while the selector is up);
     ''' cancelled, a later press on the account box, given as the display gives a press to the window holding the
     ''' pointer grab (Mono's mouse capture) if any, opens no selector and leaves the focus in the account box.
     ''' </summary>
@@ -447,7 +447,11 @@ Public Class EntryTests
     <InlineData("TaxCode")>
     <InlineData("BareArea")>
     Public Sub UnknownAccountLeftByAPress_SelectorCancelled_ALaterPressOpensNone(ByVal strPressed As String)
-        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(Sub(f) f.DialogResult = DialogResult.Cancel)
+        Dim lstOpened As New HashSet(Of Form)
+        ' The press's button comes up while the selector is up (on the main window, as the display gives it), then Cancel.
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}, objCancel As New FormAnswer(Of frmGXAccountSelect)(
+                Sub(f) If lstOpened.Add(f) Then PostMessage(frmMain.Handle, &H202, IntPtr.Zero) Else f.DialogResult = DialogResult.Cancel)
+            utlPressCapture.Start()     ' as the program's start does
             Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
             Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
             Dim usrLine As usrTransactionEditLine = FirstRow(frm).usrLine
@@ -455,19 +459,11 @@ Public Class EntryTests
             frm.Show()
             usrLine.txtTdAccount.Focus()
             usrLine.txtTdAccount.Text = "4999"
-            Dim Press = Sub(hWnd As IntPtr, intMsg As Integer)
-                            PostMessage(hWnd, intMsg, New IntPtr(If(intMsg = &H201, 1, 0)))    ' WM_LBUTTONDOWN with MK_LBUTTON, or WM_LBUTTONUP
-                            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-                        End Sub
             Dim dicPressed As New Dictionary(Of String, Control) From {{"Description", usrLine.txtTdDescription}, {"Done", frm.btnDone},
                 {"Date", frm.txtTransactionDate.Controls.OfType(Of TextBox)().Single()}, {"TaxCode", usrLine}, {"BareArea", frm}}
-            Press(dicPressed(strPressed).Handle, &H201)
-            Dim arrGrab As Object() = {IntPtr.Zero, False, Rectangle.Empty}
-            GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GrabInfo", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, arrGrab)
-            Dim hPressed As IntPtr = If(CType(arrGrab(0), IntPtr) <> IntPtr.Zero, CType(arrGrab(0), IntPtr), usrLine.txtTdAccount.Handle)
-            Press(hPressed, &H201)
-            Press(hPressed, &H202)
-            Assert.Equal((1, True), (objCancel.Count, usrLine.txtTdAccount.Focused))
+            Click(dicPressed(strPressed).Handle, False)
+            Click(usrLine.txtTdAccount.Handle, True)
+            Assert.Equal((1, True), (lstOpened.Count, usrLine.txtTdAccount.Focused))
             frm.Dispose()
         End Using
     End Sub

@@ -16,6 +16,8 @@ Namespace My
             ' Turns off the InvalidOperationException raised under the debugger when a control is
             ' touched from a thread other than the one that created it.
             Control.CheckForIllegalCrossThreadCalls = False
+            ' A press whose focus move shows a modal form leaves no capture behind (utlPressCapture).
+            Global.MELRAREN.utlPressCapture.Start()
 
             ' Index 0 is the program path, so only a first real argument counts; any further
             ' arguments are ignored.
