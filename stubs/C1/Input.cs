@@ -150,6 +150,7 @@ namespace C1.Win.C1Input
     public class C1TextBox : TextBox, ISupportInitialize
     {
         private const int mcintSetValueOnError = 2;
+        private const int mcintWmLButtonDown = 0x201;
         private object mobjValue = DBNull.Value;
         private bool mblnSettingText;
         private string mstrEditMask = string.Empty;
@@ -210,6 +211,7 @@ namespace C1.Win.C1Input
         private bool mblnLeaving;
         private bool mblnFocusKept;
         private bool mblnPosting;
+        private bool mblnPressEntered;
         private string mstrEnteredText;
 
         public object Value
@@ -384,8 +386,29 @@ namespace C1.Win.C1Input
             if (!TextDetached) ShowValue();
             base.OnEnter(e);
             mstrEnteredText = Text;
+            SelectInitial();
+        }
+
+        private void SelectInitial()
+        {
             if (InitialSelection == InitialSelectionEnum.CaretAtStart) Select(0, 0);
             else SelectAll();
+        }
+
+        /// <summary>Mono's left press moves the focus (Enter) before the box's own press handling puts the caret at the pressed
+        /// point; a press that gives the box the focus ends, when it dragged no selection, with InitialSelection as Tab leaves it.</summary>
+        protected override void WndProc(ref Message m)
+        {
+            bool blnEntering = m.Msg == mcintWmLButtonDown && !Focused;
+            base.WndProc(ref m);
+            if (m.Msg == mcintWmLButtonDown) mblnPressEntered = blnEntering && Focused;
+        }
+
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (mblnPressEntered && SelectionLength == 0) SelectInitial();
+            mblnPressEntered = false;
         }
 
         /// <summary>Mono's Leave on re-activation is not raised (MonoLeave).</summary>

@@ -469,6 +469,34 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' The new entry screen in the MDI parent, its first line on 5070 and the focus in its description box: a left
+    ''' press on the line's amount box (showing .00) at its left, queued as the display queues it, gives the box the
+    ''' focus with its text selected, as Tab does, so 17.50 then typed is the line's amount.
+    ''' </summary>
+    <Fact>
+    Public Sub AmountBoxEnteredByAPress_TypedAmountReplacesItsText()
+        Using objFile As New NewDataFile, frmMain As New Form With {.IsMdiContainer = True}
+            Dim frm As New frmTransactionEdit With {.MdiParent = frmMain}
+            Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
+            Dim usrLine As usrTransactionEditLine = FirstRow(frm).usrLine
+            frmMain.Show()
+            frm.Show()
+            usrLine.txtTdAccount.Focus()
+            usrLine.txtTdAccount.Text = "5070"
+            usrLine.txtTdDescription.Focus()
+            Threading.Thread.Sleep(SystemInformation.DoubleClickTime)     ' Mono takes a press at (0, 0) sooner after the box's making for a double click
+            PostMessage(usrLine.ctxtTdAmount.Handle, &H201, New IntPtr(1))    ' WM_LBUTTONDOWN with MK_LBUTTON
+            PostMessage(usrLine.ctxtTdAmount.Handle, &H202, IntPtr.Zero)      ' WM_LBUTTONUP
+            For Each ch As Char In "17.50"
+                PostMessage(usrLine.ctxtTdAmount.Handle, &H102, New IntPtr(AscW(ch)))    ' WM_CHAR
+            Next
+            For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal("17.50", usrLine.ctxtTdAmount.Text)
+            frm.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The general journal, active, its one row filled and the cursor in its debit: one click on the
     ''' row's Add cell adds a row, and the new row's account cell stays current; the mouse on that last
     ''' row's Delete cell, one click and Yes remove it, and the mouse moves on over the grid.
