@@ -485,8 +485,7 @@ Public Class EntryTests
             usrLine.txtTdAccount.Text = "5070"
             usrLine.txtTdDescription.Focus()
             Threading.Thread.Sleep(SystemInformation.DoubleClickTime)     ' Mono takes a press at (0, 0) sooner after the box's making for a double click
-            PostMessage(usrLine.ctxtTdAmount.Handle, &H201, New IntPtr(1))    ' WM_LBUTTONDOWN with MK_LBUTTON
-            PostMessage(usrLine.ctxtTdAmount.Handle, &H202, IntPtr.Zero)      ' WM_LBUTTONUP
+            Click(usrLine.ctxtTdAmount.Handle, True)
             For Each ch As Char In "17.50"
                 PostMessage(usrLine.ctxtTdAmount.Handle, &H102, New IntPtr(AscW(ch)))    ' WM_CHAR
             Next
