@@ -152,8 +152,12 @@ namespace MivaDex
                 {
                     mfncHelpUrlFound(strURL, enmError);
                 }
-                // Closing in finally releases the connection even when the callback throws.
-                response.Close();
+                // Closing in finally releases the connection even when the callback throws; a
+                // failure with no response at all (network error) leaves nothing to close.
+                if (response != null)
+                {
+                    response.Close();
+                }
             }
         }
         #endregion

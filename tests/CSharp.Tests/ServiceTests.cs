@@ -36,6 +36,22 @@ namespace CSharp.Tests
         }
 
         [Fact]
+        public void HelpManager_ServiceAnswersAnErrorStatus_ReportsException()
+        {
+            // The cloud stand-in answers a request without its login with 403, as a help server in trouble answers with an error.
+            string strHelpUrl = Environment.GetEnvironmentVariable("MIVADEX_WEBSERVICE_ENDPOINT");
+            Environment.SetEnvironmentVariable("MIVADEX_WEBSERVICE_ENDPOINT", Environment.GetEnvironmentVariable("AGEXPERT_CLOUDSERVICE_URL"));
+            try
+            {
+                Assert.Equal(("", HelpManager.ErrorCode.Exception), LookupDesktop("en-CA", "Invoices"));
+            }
+            finally
+            {
+                Environment.SetEnvironmentVariable("MIVADEX_WEBSERVICE_ENDPOINT", strHelpUrl);
+            }
+        }
+
+        [Fact]
         public void WebServiceManager_CallWebServiceAndWait_ReturnsAnswer_ThrowsOnErrorStatus()
         {
             string strOutput = null;

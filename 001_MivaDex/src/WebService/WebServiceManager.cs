@@ -50,9 +50,18 @@ namespace MivaDex.WebService
         private static void ResponseCallback(IAsyncResult result)
         {
             WebRequestState webrequest = result.AsyncState as WebRequestState;
-            // EndGetResponse throws on HTTP or network failures; that exception is raised here on
-            // the worker thread and the callback is never called.
-            webrequest.callback(webrequest.request.EndGetResponse(result) as HttpWebResponse);            
+            // EndGetResponse throws on HTTP or network failures; the error response, or null when
+            // there is none, is then passed to the callback.
+            HttpWebResponse response;
+            try
+            {
+                response = webrequest.request.EndGetResponse(result) as HttpWebResponse;
+            }
+            catch (WebException ex)
+            {
+                response = ex.Response as HttpWebResponse;
+            }
+            webrequest.callback(response);
         }
 
         public static bool CallWebServiceAndWait(string strXMLInput, ref string strXMLOutput)
