@@ -1,6 +1,7 @@
 using System;
 using System.Globalization;
 using System.Linq;
+using System.Reflection;
 using System.Net;
 using System.Threading.Tasks;
 using System.Xml.Linq;
@@ -80,6 +81,23 @@ namespace CSharp.Tests
 
             Assert.Equal(HttpStatusCode.OK, Cloud.DeleteTransactions(StandIns.User, StandIns.Password));
             Assert.Equal(HttpStatusCode.NoContent, Cloud.GetTransactions(StandIns.User, StandIns.Password, ref strXml));
+        }
+
+        [Fact]
+        public void Cloud_NoServer_IsServiceUnavailable()
+        {
+            // A closed port on this machine stands for a machine without a network.
+            var fldUrl = typeof(Cloud).Assembly.GetType("AgExpert.LorlemexCloudServices").GetField("webservice_d", BindingFlags.NonPublic | BindingFlags.Static);
+            string strUrl = (string)fldUrl.GetValue(null), strXml = null;
+            fldUrl.SetValue(null, "http://127.0.0.1:1/cloudas/rplus?a=m&u={0}&p={1}&pr={2}");
+            try
+            {
+                Assert.Equal(HttpStatusCode.ServiceUnavailable, Cloud.GetTransactions(StandIns.User, StandIns.Password, ref strXml));
+            }
+            finally
+            {
+                fldUrl.SetValue(null, strUrl);
+            }
         }
 
         [Fact]

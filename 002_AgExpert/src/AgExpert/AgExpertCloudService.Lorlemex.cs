@@ -67,11 +67,14 @@ namespace AgExpert {
                     if (XMLData == "")
                         return HttpStatusCode.NoContent;
                 }
+                HttpStatusCode status = hwr.StatusCode;
                 hwr.Close();
 
-                return hwr.StatusCode;
+                return status;
             }
             catch (WebException wex) {
+                if (wex.Response == null)
+                    return HttpStatusCode.ServiceUnavailable;
                 return ((HttpWebResponse)wex.Response).StatusCode;
             }
         }
@@ -100,11 +103,14 @@ namespace AgExpert {
                 HttpWebResponse hwr = (HttpWebResponse)wr.GetResponse();
                 StreamReader sr = new StreamReader(hwr.GetResponseStream());
                 string response = sr.ReadToEnd();
+                HttpStatusCode status = hwr.StatusCode;
                 hwr.Close();
 
-                return hwr.StatusCode;
+                return status;
             }
             catch (WebException wex) {
+                if (wex.Response == null)
+                    return HttpStatusCode.ServiceUnavailable;
                 return ((HttpWebResponse)wex.Response).StatusCode;
             }
         }
