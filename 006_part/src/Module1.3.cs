@@ -774,7 +774,7 @@ unsafe partial class Module1
     internal static bool Parsing_doctypeSysIdOpen(ai* parsing)
     {
         int result;
-        if ((*(int*)parsing & 2048) != 0)
+        if ((*(int*)parsing & 1024) != 0)
         {
             result = 1;
         }
