@@ -528,7 +528,7 @@ internal partial class Module1
 	internal static unsafe int Get_Original_Space_Occupancy(Globals_Struct* gl)
 	{
 		Object_Data_Area.State* state = (Object_Data_Area.State*)((nint)gl + 2332);
-		Column_Item* first, last, end, column;
+		Column_Item* first, last, column;
 		Object_Data_Area.Spread_Mode mode;
 		int right_limit;
 		int edge;
@@ -558,7 +558,6 @@ internal partial class Module1
 
 		first = (Column_Item*)(*(int*)((nint)gl + 2284));
 		last = (Column_Item*)(*(int*)((nint)gl + 2288));
-		end = (Column_Item*)((nint)last + 52);
 
 		if (Columns_Distributed())
 		{
@@ -644,7 +643,7 @@ internal partial class Module1
 					{
 						extra += excess;
 					}
-				} while (column != end);
+				} while (column != last);
 
 				*(int*)((nint)gl + 2308) = *(int*)first + extra;
 				*(int*)((nint)gl + 2312) = *(int*)((nint)gl + 2308);
