@@ -192,7 +192,10 @@ internal partial class Module1
 		switch (*(ushort*)(fields + 4))
 		{
 			case 564:
-				SelectHandle(record, *(int*)((byte*)handles + *(ushort*)(fields + 6) * 4), 1);
+				if (*(ushort*)(fields + 6) < objectCount)
+				{
+					SelectHandle(record, *(int*)((byte*)handles + *(ushort*)(fields + 6) * 4), 1);
+				}
 				break;
 			case 38:
 			case 1062:
@@ -468,7 +471,7 @@ internal partial class Module1
 		bool foundEnd = false;
 		byte* data = *(byte**)(conn + 176);
 		uint size = (uint)(*(int*)(data + 6) * 2);
-		if (size < (uint)*(int*)(conn + 180))
+		if (size > (uint)*(int*)(conn + 180))
 		{
 			size = (uint)*(int*)(conn + 180);
 		}
