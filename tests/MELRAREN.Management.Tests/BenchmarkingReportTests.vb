@@ -1,5 +1,5 @@
 ''' <summary>
-''' The operational benchmarking reports (jobs J5 to J9) as frmBenchmarking generates them through
+''' The operational benchmarking reports as frmBenchmarking generates them through
 ''' mgrGXReports.Gen* with the lists mgrGXBenchmarking gives a new file, over a grain sale of
 ''' 1,000.00 for 100 bu, 250.00 of fuel and a 500.00 operating loan recorded in the fiscal year.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Management › Budget (job J1): a budget entered as frmBudgetValues saves it (mgrGXBudget) and
+''' Management › Budget: a budget entered as frmBudgetValues saves it (mgrGXBudget) and
 ''' compared by frmBudget with the year's actuals (clsLinqBudgetLine), as its trees, headers and
 ''' rptBudget show them.
 ''' </summary>

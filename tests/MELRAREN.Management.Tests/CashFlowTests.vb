@@ -1,5 +1,5 @@
 ''' <summary>
-''' Management › Cash Flow (job J2): accounts given their sections (frmCashFlowSetup), the year's
+''' Management › Cash Flow: accounts given their sections (frmCashFlowSetup), the year's
 ''' actual cash flow, a projection filled from it and raised by a percentage (frmCashFlowFill),
 ''' saved (frmCashFlowSelect) and read back, and the rows its report prints (utlRptLinq).
 ''' </summary>

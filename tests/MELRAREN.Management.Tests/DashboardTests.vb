@@ -1,5 +1,5 @@
 ''' <summary>
-''' Window › Dashboard (job J11): glbController.TlDashboard refreshes frmDashboard with the bank
+''' Window › Dashboard: glbController.TlDashboard refreshes frmDashboard with the bank
 ''' balances and the five latest transactions.
 ''' </summary>
 Public Class DashboardTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Management › Asset Depreciation (job J3): frmAssetDepreciation's schedules of the capital
+''' Management › Asset Depreciation: frmAssetDepreciation's schedules of the capital
 ''' assets through mgrGXCapitalAssets.GetDepToolArrayList* for all assets and by CCA class.
 ''' </summary>
 Public Class DepreciationTests

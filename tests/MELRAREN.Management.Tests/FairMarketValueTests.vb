@@ -1,5 +1,5 @@
 ''' <summary>
-''' Management › Fair Market Value (job J4): frmFairMarketValue saves the values of its general
+''' Management › Fair Market Value: frmFairMarketValue saves the values of its general
 ''' assets through mgrGXFairMarketValues; the market-value financial ratios take them in place of
 ''' the booked balance.
 ''' </summary>

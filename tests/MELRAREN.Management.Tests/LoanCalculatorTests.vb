@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Threading
 
 ''' <summary>
-''' Tools › Loan Calculator (job J10): utlForm.ShowHelp(genmCeresLinks.LoanCalculators) looks the
+''' Tools › Loan Calculator: utlForm.ShowHelp(genmCeresLinks.LoanCalculators) looks the
 ''' topic up through MivaDex.HelpManager on the help web service (the stand-in stubs/HelpService
 ''' on loopback) and opens the address it answers. The lookup is called here with a delegate that
 ''' keeps the address instead of opening it.

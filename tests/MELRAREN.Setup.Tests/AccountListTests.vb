@@ -1,5 +1,5 @@
 ''' <summary>
-''' Setup, Chart of Accounts (job C4): frmGXAccountList lists the accounts and shows what
+''' Setup, Chart of Accounts: frmGXAccountList lists the accounts and shows what
 ''' frmGXAccountEdit and frmAccountRenumber save through mgrGXAccounts.
 ''' </summary>
 Public Class AccountListTests

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Setup, Business Setup (job C1) through mgrGXBusinessInformation, and Setup, Fiscal Years
-''' (job C2) through frmGXFiscalYears's buttons, whose new year and year end need an activated program.
+''' Setup, Business Setup through mgrGXBusinessInformation, and Setup, Fiscal Years
+''' through frmGXFiscalYears's buttons, whose new year and year end need an activated program.
 ''' </summary>
 Public Class BusinessFiscalYearTests
 

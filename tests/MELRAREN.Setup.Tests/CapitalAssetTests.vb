@@ -1,5 +1,5 @@
 ''' <summary>
-''' Setup, Capital Assets (job C7) and Setup, CCA Schedule (job C8): frmCapitalAssetSetup and
+''' Setup, Capital Assets and Setup, CCA Schedule: frmCapitalAssetSetup and
 ''' frmCapitalCostAllowanceSetup list what frmCapitalAssetEdit and frmCapitalCostAllowanceEdit
 ''' save through mgrGXCapitalAssets and mgrGXCCASchedule.
 ''' </summary>

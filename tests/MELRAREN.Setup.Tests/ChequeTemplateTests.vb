@@ -1,7 +1,7 @@
 Imports GrapeCity.ActiveReports.Document
 
 ''' <summary>
-''' Preferences, Cheques (job C11): frmGXChequeTemplate saves a layout through
+''' Preferences, Cheques: frmGXChequeTemplate saves a layout through
 ''' mgrGXChequeTemplate, and its test print previews a cheque through frmChequePrintRptDlg.
 ''' </summary>
 Public Class ChequeTemplateTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Setup, Contacts (job C5): mgrGXContacts inserts, updates, merges and deletes contacts, as
+''' Setup, Contacts: mgrGXContacts inserts, updates, merges and deletes contacts, as
 ''' frmContactEdit and frmContactMerge call it.
 ''' </summary>
 Public Class ContactTests

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The small dialogs of issue 16: the starting label of a contact label sheet
-''' (frmContactLabelSetup, job K21) and the date range dialog (frmDateSelectRange).
+''' The small dialogs: the starting label of a contact label sheet
+''' (frmContactLabelSetup) and the date range dialog (frmDateSelectRange).
 ''' </summary>
 Public Class DialogTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Setup, Enterprises (job C3): frmGXEnterpriseList and frmGXEnterpriseEdit over
+''' Setup, Enterprises: frmGXEnterpriseList and frmGXEnterpriseEdit over
 ''' mgrGXEnterprises; frmEnterpriseSelectMulti picks among the active ones.
 ''' </summary>
 Public Class EnterpriseTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Setup › Opening Balances (job C6), opened as its menu item opens it.
+''' Setup › Opening Balances, opened as its menu item opens it.
 ''' </summary>
 Public Class OpeningBalanceTests
 

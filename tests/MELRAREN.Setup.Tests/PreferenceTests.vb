@@ -1,6 +1,6 @@
 ''' <summary>
-''' Setup, Preferences (job C9) through mgrGXPreferences.UpdatePreferences, and its Optional
-''' Features tab (job C10): frmShowHideFeatures maps its tree onto the Show* flags.
+''' Setup, Preferences through mgrGXPreferences.UpdatePreferences, and its Optional
+''' Features tab: frmShowHideFeatures maps its tree onto the Show* flags.
 ''' </summary>
 Public Class PreferenceTests
 

@@ -1,7 +1,7 @@
 Imports GrapeCity.ActiveReports.SectionReportModel
 
 ''' <summary>
-''' The reports of issue 16: Avery 8160 contact labels, the accountant's copy import report and
+''' The reports: Avery 8160 contact labels, the accountant's copy import report and
 ''' the one-digit-per-box amounts of the RL-1 summary and Quebec deductions forms.
 ''' </summary>
 Public Class ReportTests

@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The start path and the licence (issue 12) through the program's own classes: the file open at
+''' The start path and the licence through the program's own classes: the file open at
 ''' exit reopens at the next start, a protected file asks its password, the trial stops at its
 ''' transaction limit, and the activation is refused by the licence service.
 ''' </summary>

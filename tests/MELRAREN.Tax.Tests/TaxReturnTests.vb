@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Taxes › Process GST/HST Return and Process PST Return (jobs H4, H5) as frmTransactionsProcessTax
+''' Taxes › Process GST/HST Return and Process PST Return as frmTransactionsProcessTax
 ''' runs them through mgrTaxRemit, and Taxes › Reports › GST (H9): frmTaxRptDlg reprints a
 ''' processed return.
 ''' </summary>

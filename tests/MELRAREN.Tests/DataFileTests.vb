@@ -3,7 +3,7 @@ Imports System.IO
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The data layer at schema 202603 (issue 11) through the program's managers, on a file made as
+''' The data layer at schema 202603 through the program's managers, on a file made as
 ''' File > New makes it: accounts, fiscal years, journal entries and their reversal, balances, the
 ''' LINQ to SQL transaction report and the report grid's typed DataSet.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' File > New (job A1): the new file is at the program's schema version and holds what the wizard
+''' File > New: the new file is at the program's schema version and holds what the wizard
 ''' seeds.
 ''' </summary>
 Public Class NewDataFileTests

@@ -2,7 +2,7 @@ Imports System.IO
 Imports NPOI.HSSF.UserModel
 
 ''' <summary>
-''' The AgriStability export to Excel (job H2, Saskatchewan): frmCAIS builds the crop figures of the
+''' The AgriStability export to Excel (Saskatchewan): frmCAIS builds the crop figures of the
 ''' year through mgrGXAgriStability and frmCAISExport writes them with
 ''' mgrGXAgriStabilitySKExcel.Populate into a copy of the template beside the program.
 ''' </summary>

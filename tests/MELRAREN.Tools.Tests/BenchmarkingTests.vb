@@ -1,5 +1,5 @@
 ''' <summary>
-''' The benchmarking settings (jobs J5 to J9): frmBenchmarking starts a new file from the defaults
+''' The benchmarking settings: frmBenchmarking starts a new file from the defaults
 ''' and saves them with its lists through mgrGXBenchmarking; the next time it reads them back.
 ''' </summary>
 Public Class BenchmarkingTests

@@ -2,7 +2,7 @@ Imports System.Data.SqlServerCe
 Imports System.IO
 
 ''' <summary>
-''' The Field Manager PRO import (job O4): frmFMPro reads the other program's file through mgrFMPro,
+''' The Field Manager PRO import: frmFMPro reads the other program's file through mgrFMPro,
 ''' frmFMProSaleMap checks and saves the crop's sale map, mgrGXFMPROImport.CreateSale builds the
 ''' transaction the transaction form posts (through mgrGXTransactionsProcess), and the import is
 ''' recorded so the record is not offered again. The file is made from stubs/FMPro/FMProDesktop.sql.

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' A bank statement (QFX) imported (job D14) as frmTransactionImport imports it: read by
+''' A bank statement (QFX) imported as frmTransactionImport imports it: read by
 ''' utlOFX.ReadFile, matched against the bank account's entries by MatchTransactions, and a line
 ''' with no entry entered as its LaunchTransaction hands it to the entry screen (bank-import mode:
 ''' the statement's FITID goes with the new transaction).

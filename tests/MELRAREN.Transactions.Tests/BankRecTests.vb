@@ -1,5 +1,5 @@
 ''' <summary>
-''' Reconciling a bank account (job F1) through mgrGXBankRec as frmGXBankReconcilliation saves it:
+''' Reconciling a bank account through mgrGXBankRec as frmGXBankReconcilliation saves it:
 ''' the unreconciled lines of the account, the ones on the statement ticked, saved for later and
 ''' then finalised.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' A capital asset bought and sold inside a transaction (job D7): the asset as frmCapitalAssetEdit
+''' A capital asset bought and sold inside a transaction: the asset as frmCapitalAssetEdit
 ''' builds it from the purchase line (checked by mgrGXCapitalAssets.CheckCapitalAssetForTransaction),
 ''' saved with its "C" line; the sale line ("F") on the asset frmGXCapitalAssetSelect lists.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Commodity quantities after a transaction (job D10), as the commodity detail screen records
+''' Commodity quantities after a transaction, as the commodity detail screen records
 ''' them: the production line of a transaction read as clsTransactionCommoditiesBalance, its
 ''' quantity stored for a benchmarking commodity (mgrGXCommodities) and crop year.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The transaction entry screen's save (jobs D4, D6, D11): its screen-shaped header and lines
+''' The transaction entry screen's save: its screen-shaped header and lines
 ''' through mgrGXTransactionsProcess, then mgrGXTransactions.InsertTransaction, as
 ''' frmTransactionEdit.SaveData joins them; the history screen's reversal and order; the entry
 ''' screen's bank account picker (D1) and the journal screen's account cell (D12).

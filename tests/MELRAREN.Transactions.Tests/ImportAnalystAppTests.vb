@@ -1,7 +1,7 @@
 Imports System.Net
 
 ''' <summary>
-''' Transactions from the mobile app (job D15) as frmAnalystAppGetData brings them: downloaded by
+''' Transactions from the mobile app as frmAnalystAppGetData brings them: downloaded by
 ''' AgExpert.Cloud from the cloud service stand-in (stubs/CloudService, started here on loopback),
 ''' imported by utlImportAnalystApp into the AppTransactions table, then cleared in the cloud. The
 ''' activation, e-mail and service plan gates of frmAnalystAppImport come before this and are not

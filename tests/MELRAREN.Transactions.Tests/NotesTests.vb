@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Notes, descriptions and receipt images on a transaction (job D9): the notes typed in
+''' Notes, descriptions and receipt images on a transaction: the notes typed in
 ''' frmTransactionNotes (opened by the entry screen's notes button), a description renamed on
 ''' every transaction as frmTransactionDescription renames it (mgrGXTransactions.UpdateDescriptions),
 ''' and the receipt image the entry screen finds for a transaction (mgrGXTransactions.HasReceiptImage).

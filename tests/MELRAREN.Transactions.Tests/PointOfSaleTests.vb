@@ -1,5 +1,5 @@
 ''' <summary>
-''' A point-of-sale sale (job D13) through frmTransactionPointOfSale as the FM Pro import fills it
+''' A point-of-sale sale through frmTransactionPointOfSale as the FM Pro import fills it
 ''' (InitializeFormFMProSale), recorded by its MapToObjects and SaveData without showing it.
 ''' </summary>
 Public Class PointOfSaleTests

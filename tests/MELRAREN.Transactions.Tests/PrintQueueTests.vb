@@ -1,5 +1,5 @@
 ''' <summary>
-''' The print queues (job E1) as frmGXChequePrint runs them: the queued cheques
+''' The print queues as frmGXChequePrint runs them: the queued cheques
 ''' (mgrGXTransactions.GetCheques), each one's document as its GetCheque builds it through
 ''' frmChequePrintRptDlg and the cheque report, and the printed mark that drops it from the queue.
 ''' </summary>

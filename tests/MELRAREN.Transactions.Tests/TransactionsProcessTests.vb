@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' mgrGXTransactionsProcess (issue 13) as the opening balance and inventory screens join it:
+''' mgrGXTransactionsProcess as the opening balance and inventory screens join it:
 ''' the rows each builds, posted through mgrGXTransactions.InsertTransaction, and the errors the
 ''' build and the insert check.
 ''' </summary>

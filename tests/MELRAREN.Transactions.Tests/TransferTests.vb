@@ -1,5 +1,5 @@
 ''' <summary>
-''' Moving money between bank accounts (job D3): the entry screen's type B, the account the money
+''' Moving money between bank accounts: the entry screen's type B, the account the money
 ''' leaves on the header and a "B" line on the account it goes to, saved as EntryTests.Enter saves
 ''' it.
 ''' </summary>
