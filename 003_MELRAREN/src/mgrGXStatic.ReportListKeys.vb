@@ -1,7 +1,7 @@
 Partial Friend Class mgrGXStatic
 
     ''' <summary>
-    ''' Message keys of report list texts (mgrGXStatic.6.vb), under the names the code gives them.
+    ''' Message keys of report list texts (mgrGXStatic.InitFinancialRatioToReport.vb), under the names the code gives them.
     ''' Their numbers are not in the program's files; each takes the value after the member before
     ''' it.
     ''' </summary>
