@@ -111,12 +111,15 @@ End Function
 Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
     GetHashTable = New Hashtable
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
+    Try
     Do While rdr.Read
         Dim obj As clsGXCommodities = MapToObject(rdr)
         ' Add throws on a repeated GetListKey, so rows with equal keys stop the load.
         GetHashTable.Add(obj.GetListKey, obj)
     Loop
+    Finally
     rdr.Close()
+    End Try
 End Function
 
 Public Shared Function GetArrayList(ByVal strWhere As String, ByVal strOrderBy As String) As ArrayList
@@ -154,12 +157,15 @@ End Function
 Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXCommodities)
     GetDictionary = New Dictionary(Of String, clsGXCommodities)
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
+    Try
     Do While rdr.Read
         Dim obj As clsGXCommodities = MapToObject(rdr)
         ' Add throws on a repeated GetListKey, so rows with equal keys stop the load.
         GetDictionary.Add(obj.GetListKey, obj)
     Loop
+    Finally
     rdr.Close()
+    End Try
 End Function
 
 Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXCommodities)
