@@ -80,7 +80,7 @@ Friend Class AEPickerLabelCapitalAsset
     End Sub
 
     Private Sub SelectCapitalAsset()
-        Dim forCA As New frmCapitalAssetPicker
+        Using forCA As New frmCapitalAssetPicker
 
         ' initialise
         If Not forCA.InitializeForm Then
@@ -96,6 +96,7 @@ Friend Class AEPickerLabelCapitalAsset
             ' event
             AEOnSelected(New GARDENIA.AEEventArgs("AEPickerLabelCapitalAsset item selected."))
         End If
+        End Using
     End Sub
 
     Private Sub Enable()
