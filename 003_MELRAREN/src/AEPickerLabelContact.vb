@@ -109,6 +109,7 @@ Friend Class AEPickerLabelContact
             ' event
             AEOnSelected(New GARDENIA.AEEventArgs("AEPickerLabelContact item selected."))
         End If
+        forContact.Dispose()
     End Sub
 
     Private Sub Enable()
