@@ -87,7 +87,7 @@ Friend Class AEPickerLabelT1163
             Exit Sub
         End If
 
-        Dim T1163CodeDialogue As New frmT1163CodeList
+        Using T1163CodeDialogue As New frmT1163CodeList
 
         ' The value and the Selected event change only on OK.
         If T1163CodeDialogue.ShowDialog(mstrAccountType) = DialogResult.OK Then
@@ -96,6 +96,7 @@ Friend Class AEPickerLabelT1163
             ' event
             AEOnSelected(New GARDENIA.AEEventArgs("AEPickerLabelT1163Code item selected."))
         End If
+        End Using
     End Sub
 
     Private Sub Enable()
