@@ -87,15 +87,16 @@ Friend Class AEPickerLabelT2042
             Exit Sub
         End If
 
-        Dim T2042CodeDialogue As New frmT2042CodeList
+        Using T2042CodeDialogue As New frmT2042CodeList
 
-        ' The value and the Selected event change only on OK.
-        If T2042CodeDialogue.ShowDialog(mstrAccountType) = DialogResult.OK Then
-            AEValue = T2042CodeDialogue.T2042Code.T2042CodeID
+            ' The value and the Selected event change only on OK.
+            If T2042CodeDialogue.ShowDialog(mstrAccountType) = DialogResult.OK Then
+                AEValue = T2042CodeDialogue.T2042Code.T2042CodeID
 
-            ' event
-            AEOnSelected(New GARDENIA.AEEventArgs("AEPickerLabelT2042Code item selected."))
-        End If
+                ' event
+                AEOnSelected(New GARDENIA.AEEventArgs("AEPickerLabelT2042Code item selected."))
+            End If
+        End Using
     End Sub
 
     Private Sub Enable()
