@@ -35,7 +35,6 @@ Friend Class AEPickerLookupAccount
                 Else
                     EditValue = value
                 End If
-                AEOnModified(New AEEventArgs("AEPickerDropAccount modified."))
             End If
         End Set
     End Property
