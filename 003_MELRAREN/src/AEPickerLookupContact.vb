@@ -37,7 +37,6 @@ Friend Class AEPickerLookupContact
                 Else
                     EditValue = value
                 End If
-                AEOnModified(New AEEventArgs("AEPickerLookupContact modified."))
             End If
         End Set
     End Property
@@ -161,7 +160,7 @@ Friend Class AEPickerLookupContact
         If mintContactType = genmContactType.None Then
             MsgBox("Contact type not set.")
         Else
-            Dim objF As New frmContactEdit
+            Using objF As New frmContactEdit
             If Not objF.InitializeForm Then
                 glbError.ShowError()
             Else
@@ -176,6 +175,7 @@ Friend Class AEPickerLookupContact
                     End If
                 End If
             End If
+            End Using
         End If
     End Sub
 
