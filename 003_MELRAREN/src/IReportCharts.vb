@@ -165,10 +165,9 @@ Friend Class utlRptCharts
         'data
         xyDataSeries1.Label = utlMsg.GetString(-680756832, "", "", "") 'now
         xyDataSeries2.Label = utlMsg.GetString(-2039942541, "", "", "")  'y-1
-        xyDataSeries2.Label = utlMsg.GetString(1851740228, "", "", "") 'y-2
-        xyDataSeries3.Label = utlMsg.GetString(-877143127, "", "", "")  'y-3
-        xyDataSeries4.Label = utlMsg.GetString(-1636658014, "", "", "")  'y-4
-        xyDataSeries5.Label = utlMsg.GetString(-70574073, "", "", "")  'y-5
+        xyDataSeries3.Label = utlMsg.GetString(1851740228, "", "", "") 'y-2
+        xyDataSeries4.Label = utlMsg.GetString(-877143127, "", "", "")  'y-3
+        xyDataSeries5.Label = utlMsg.GetString(-1636658014, "", "", "")  'y-4
 
         tmpData.SeriesList(0).X.CopyDataIn(x)
         tmpData.SeriesList(0).Y.CopyDataIn(y1)
