@@ -39,6 +39,8 @@ Friend Class ProductionUnitCostingAccountReport
     ''' and Y-2, and hides the Y-3 and Y-4 columns.
     ''' </summary>
     Private mintYears As Integer
+    Private mfntBold As New Font("Arial", 10, FontStyle.Bold)
+    Private mfntRegular As New Font("Arial", 10, FontStyle.Regular)
 #End Region
 
 #Region "Properties"
@@ -181,11 +183,11 @@ Friend Class ProductionUnitCostingAccountReport
             End If
             If sT = "P" Then
                 'bold font 
-                txtAcctNo.Font = New Font("Arial", 10, FontStyle.Bold)
-                txtDescription.Font = New Font("Arial", 10, FontStyle.Bold)
+                txtAcctNo.Font = mfntBold
+                txtDescription.Font = mfntBold
             Else
-                txtAcctNo.Font = New Font("Arial", 10, FontStyle.Regular)
-                txtDescription.Font = New Font("Arial", 10, FontStyle.Regular)
+                txtAcctNo.Font = mfntRegular
+                txtDescription.Font = mfntRegular
             End If
 
         Else
