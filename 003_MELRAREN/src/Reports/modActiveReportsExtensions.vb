@@ -104,7 +104,10 @@ Module modActiveReportsExtensions
             ' link style as the one to restore.
             If txt.Tag Is Nothing Then txt.Tag = txt.Style
             ' A property passed ByRef is written back, so the appended style lands on txt.Style.
-            If blnChangeStyle Then Call SetDrillDownStyle(txt.Style)
+            If blnChangeStyle Then
+                If TypeOf txt.Tag Is String Then txt.Style = CStr(txt.Tag)
+                Call SetDrillDownStyle(txt.Style)
+            End If
             txt.HyperLink = GetDrillDown(intType, strParams)
         Else
             ' With drill-downs off, the style saved in Tag is restored and the link removed.
@@ -153,7 +156,7 @@ Module modActiveReportsExtensions
 
     <Extension()> Public Sub SetFieldQuantityFlexDecimal(txt As TextBox, strField As String, Optional blnKeepWholeZero As Boolean = False)
         ' Up to three decimals, trailing zeros dropped: 1.5 prints "1.5", 0.25 prints ".25".
-        Call SetField(txt, strField, If(blnKeepWholeZero, "##,###,###.###;(##,###,###.###)", "##,###,###.###;(##,###,###.###);#"))
+        Call SetField(txt, strField, If(blnKeepWholeZero, "##,###,##0.###;(##,###,##0.###)", "##,###,###.###;(##,###,###.###);#"))
     End Sub
 
     <Extension()> Public Sub SetFieldCurrency(txt As TextBox, strField As String, Optional blnKeepWholeZero As Boolean = True, Optional blnZeroIsBlank As Boolean = True)
