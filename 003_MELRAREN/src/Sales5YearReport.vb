@@ -482,8 +482,8 @@ Friend Class Sales5YearReport
         lblPrintDateTime.Text = utlReport.ReportDate
     End Sub
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
-        Dim fontNormal As System.Drawing.Font = New Font("Arial", 9, FontStyle.Regular)
-        Dim fontBold As System.Drawing.Font = New Font("Arial", 9, FontStyle.Bold)
+        Static fontNormal As System.Drawing.Font = New Font("Arial", 9, FontStyle.Regular)
+        Static fontBold As System.Drawing.Font = New Font("Arial", 9, FontStyle.Bold)
 
         ' DataSource must be a List(Of clsLinqBenchmarking_ASP) or this cast throws. An empty list
         ' leaves the detail controls as the designer set them.
