@@ -21,11 +21,12 @@ Module XtraGridExtensions
         ' The file opens with the shell's default handler only if the export created it.
         ' ErrorDialog shows the Windows error if no handler exists.
         If File.Exists(strFileName) Then
-            Dim p As New Process
-            p.StartInfo = New ProcessStartInfo(strFileName)
-            p.StartInfo.UseShellExecute = True
-            p.StartInfo.ErrorDialog = True
-            p.Start()
+            Using p As New Process
+                p.StartInfo = New ProcessStartInfo(strFileName)
+                p.StartInfo.UseShellExecute = True
+                p.StartInfo.ErrorDialog = True
+                p.Start()
+            End Using
         End If
     End Sub
 End Module
