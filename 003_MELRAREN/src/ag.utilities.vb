@@ -500,9 +500,9 @@ Friend Class utlCmn
             ' The fraction times 100 is written as two digits, e.g. 12.34 gives "and 34/100".
             ' Words are prepended to this string as digits are processed, so it ends up holding
             ' the full result.
-            sCent = "and " & Format((CDec(dcValue) - Int(dcValue)) * 100, "00") & "/100"
+            sCent = "and " & Format(Math.Abs(CDec(dcValue) - Fix(dcValue)) * 100, "00") & "/100"
 
-            sTemp = Math.Abs(Int(dcValue))
+            sTemp = Math.Abs(Fix(dcValue))
 
             For iIndex = Len(sTemp) To 1 Step -1
                 iDigit = CInt(Mid(sTemp, iIndex, 1))
@@ -956,7 +956,7 @@ Friend Class utlCmn
 
                             End If
 
-                            If place >= 11 Then
+                            If place > 11 Then
 
                                 centaines = CInt(result.Substring(result.Length - 12, 1))
 
@@ -1013,7 +1013,7 @@ Friend Class utlCmn
     Public Shared Function DbfString(ByVal s As String, ByVal iMaxChars As Integer) As String
         ' s must not be Nothing.
         If s.Length > iMaxChars Then
-            s = s.Substring(0, iMaxChars - 1)
+            s = s.Substring(0, iMaxChars)
         End If
 
         Return "'" & Replace(s, "'", "''") & "'"
