@@ -63,7 +63,7 @@ Friend Class agxButtonText
     ''' Both fonts are created once per button and swapped on hover rather than rebuilt on each
     ''' mouse event.
     ''' </summary>
-    Private mfntTextNormal As Font = New Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular)
+    Private mfntTextNormal As Font = New Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Private mfntTextHighlight As Font = New Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Underline)
 
     ''' <summary>
@@ -78,6 +78,10 @@ Friend Class agxButtonText
         CType(sender, C1.Win.C1Input.C1Button).ForeColor = mcolTextNormal
         CType(sender, C1.Win.C1Input.C1Button).Font = mfntTextNormal
         Me.Cursor = Cursors.Default
+    End Sub
+    Private Sub Me_DisposedFonts(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        mfntTextNormal.Dispose()
+        mfntTextHighlight.Dispose()
     End Sub
 
 #End Region '/ Mouse Events
@@ -100,9 +104,9 @@ Friend Class agxButtonText
         MyBase.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         ' Replaces the FlatStyle.System set in the constructor once the button is laid out.
         MyBase.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        ' Matches mfntTextNormal in face, size and style, so the font before the first hover
+        ' Uses mfntTextNormal, so the font before the first hover
         ' equals the font restored on mouse leave.
-        MyBase.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        MyBase.Font = mfntTextNormal
         MyBase.ForeColor = System.Drawing.Color.FromArgb(CType(CType(45, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(48, Byte), Integer))
         MyBase.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         MyBase.ImageIndex = 0
