@@ -45,6 +45,7 @@ Friend Class agxGroupBox
     ''' that point is replaced.
     ''' </summary>
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         FlatStyle = System.Windows.Forms.FlatStyle.Flat
     End Sub
@@ -134,6 +135,7 @@ Friend Class agxLabel
     ''' A font assigned before the label is added to a container is replaced here.
     ''' </summary>
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         Font = New System.Drawing.Font("Tahoma", 8.0!,
                System.Drawing.FontStyle.Regular)
     End Sub
@@ -206,14 +208,14 @@ Public Class agxLabelAutoSize
 
     ''' <summary>
     ''' The text is inset by Margin and then by Padding. With Margin 3 and Padding 2 on every side,
-    ''' it starts at (5, 5) and is 10 pixels narrower than the clip area. WordBreak wraps lines to
+    ''' it starts at (5, 5) and is 10 pixels narrower than the client area. WordBreak wraps lines to
     ''' that width.
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim rcClient As New Rectangle(
             Margin.Left, Margin.Top,
-            (e.ClipRectangle.Width - Margin.Left) - Margin.Right,
-            (e.ClipRectangle.Height - Margin.Top) - Margin.Bottom)
+            (ClientRectangle.Width - Margin.Left) - Margin.Right,
+            (ClientRectangle.Height - Margin.Top) - Margin.Bottom)
         Dim rcText As New Rectangle(
             rcClient.Left + Me.Padding.Left, rcClient.Top + Me.Padding.Top,
             rcClient.Width - Me.Padding.Left - Me.Padding.Right,
@@ -375,6 +377,7 @@ Friend Class agxPictureBox
     ''' here.
     ''' </summary>
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         BackColor = System.Drawing.Color.Transparent
     End Sub
