@@ -340,14 +340,14 @@ Private mblnShowHiddenYear As Boolean = True
             datFromValues = objFiscalYear.FiscalYearBegin
             datToValues = datFromValues.AddMonths(3).AddDays(-1)
           Case menmDateRanges.LastFiscalQ2
-            datFromValues = objFiscalYear.FiscalYearBegin
+            datFromValues = objFiscalYear.FiscalYearBegin.AddMonths(3)
             datToValues = datFromValues.AddMonths(3).AddDays(-1)
           Case menmDateRanges.LastFiscalQ3
-            datFromValues = objFiscalYear.FiscalYearBegin
+            datFromValues = objFiscalYear.FiscalYearBegin.AddMonths(6)
             datToValues = datFromValues.AddMonths(3).AddDays(-1)
           Case menmDateRanges.LastFiscalQ4
-            datFromValues = objFiscalYear.FiscalYearBegin
-            datToValues = datFromValues.AddMonths(3).AddDays(-1)
+            datFromValues = objFiscalYear.FiscalYearBegin.AddMonths(9)
+            datToValues = objFiscalYear.FiscalYearEnd
         End Select
       ' These presets leave objFiscalYear as Nothing, so the containment check below does not
       ' apply to them.
