@@ -362,9 +362,11 @@ Friend Class agxFlexGrid
 
         ' Typing in any editor marks the grid dirty, on top of the CellChanged route once the edit
         ' is committed.
+        RemoveHandler ctlEditor.TextChanged, AddressOf agxEditorTextChanged
         AddHandler ctlEditor.TextChanged, AddressOf agxEditorTextChanged
 
         If ctlEditor.GetType.IsSubclassOf(GetType(ComboBox)) Then
+            RemoveHandler CType(ctlEditor, System.Windows.Forms.ComboBox).SelectedValueChanged, AddressOf agxEditorValueMemberChanged
             AddHandler CType(ctlEditor, System.Windows.Forms.ComboBox).SelectedValueChanged, AddressOf agxEditorValueMemberChanged
         End If
 
@@ -620,6 +622,8 @@ Friend Class agxFlexGrid
     End Sub
 
     Protected Overrides Sub InitLayout()
+
+        MyBase.InitLayout()
 
         mintStartHeight = Me.Height
         mintStartWidth = Me.Width
@@ -1603,7 +1607,7 @@ Friend Class agxFlexGrid
         End If
 
         ' find the filter anywhere matching. its lowercase allows us only to search on upper case parameters but user assumed case insensitive
-        If LCase(Me.Item(intRow, mintFilterColAnywhere).ToString).Contains(mtxtFilterBox.AEValue) Then
+        If LCase(Convert.ToString(Me.Item(intRow, mintFilterColAnywhere))).Contains(mtxtFilterBox.AEValue) Then
             Return True
         End If
 
