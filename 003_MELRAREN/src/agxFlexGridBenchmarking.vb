@@ -298,7 +298,7 @@ Friend Class agxFlexGridBenchmarking : Inherits C1.Win.C1FlexGrid.C1FlexGrid
             .ForeColor = System.Drawing.Color.Black
         End With
 
-        With Me.Styles(C1.Win.C1FlexGrid.CellStyleEnum.Subtotal0)
+        With Me.Styles(C1.Win.C1FlexGrid.CellStyleEnum.Subtotal1)
             .BackColor = System.Drawing.Color.Maroon
             .Font = New Font("Tahoma", 8.0!, FontStyle.Bold)
             .ForeColor = System.Drawing.Color.Black

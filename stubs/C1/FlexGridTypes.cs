@@ -23,7 +23,7 @@ namespace C1.Win.C1FlexGrid
     public enum AutoSearchEnum { None, FromTop }
     [Flags] public enum AutoSizeFlags { None = 0 }
     public enum BorderStyleEnum { None, Flat }
-    public enum CellStyleEnum { Normal, Alternate, Fixed, Highlight, Frozen, EmptyArea, GrandTotal, Subtotal0 }
+    public enum CellStyleEnum { Normal, Alternate, Fixed, Highlight, Frozen, EmptyArea, GrandTotal, Subtotal0, Subtotal1 }
     public enum CheckEnum { None, Checked, Unchecked }
     [Flags] public enum ClearFlags { All = 7 }
     /// <summary>0 (the default): text and images; None: nothing; Stack: text under the image.</summary>
