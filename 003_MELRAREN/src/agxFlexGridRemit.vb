@@ -93,12 +93,13 @@ Friend Class agxFlexGridRemit
 		Return Cols.Count
 	End Function
 	''' <summary>
-	''' The list of numeric columns is not cleared here.
+	''' The list of numeric columns is cleared here as well.
 	''' </summary>
 	Public Sub agxReset()
 		Rows.Count = 0
 		Cols.Count = 0
 		mhshColPercents = New Hashtable
+		mlstNumberCols.Clear()
 		mintPercentTotal = 0
 	End Sub
 
@@ -206,6 +207,7 @@ Friend Class agxFlexGridRemit
 	''' </summary>
 	Public Sub agxInitializeGrid()
 		mhshColPercents.Clear()
+		mlstNumberCols.Clear()
 		mintPercentTotal = 0
 
 		With Me
@@ -259,7 +261,7 @@ Friend Class agxFlexGridRemit
 				.Font = New Font("Tahoma", 8, FontStyle.Bold)
 				.ForeColor = Color.Black
 			End With
-			With .Styles(CellStyleEnum.Subtotal0)
+			With .Styles(CellStyleEnum.Subtotal1)
 				.BackColor = Color.Maroon
 				.Font = New Font("Tahoma", 8, FontStyle.Bold)
 				.ForeColor = Color.Black
