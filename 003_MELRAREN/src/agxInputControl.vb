@@ -99,6 +99,7 @@ Friend Class agxTextBox
         ' With TextDetached on, Text is kept apart from Value until UpdateValueWithCurrentText
         ' runs in agxCommitChange.
         TextDetached = True
+        MyBase.InitLayout()
     End Sub
 
     Private Const WM_PASTE As Integer = 770
@@ -270,7 +271,7 @@ Friend Class agxTextBoxNumeric
             ' An empty box over a stored value that rounds to zero is left alone. Text that
             ' Decimal.Parse cannot read throws and ends in the Catch.
             If (Text = String.Empty) Then
-                If (utlCmn.Round(CType(Value, Decimal), mintDec) <> Decimal.Zero) Then
+                If (utlCmn.Round(agxValue, mintDec) <> Decimal.Zero) Then
                     ' We are changing from value to null
                     UpdateValueWithCurrentText()
                 End If
@@ -297,6 +298,7 @@ Friend Class agxTextBoxNumeric
         ' point.
         Value = mdcMinimum
         VisibleButtons = CType(0, C1.Win.C1Input.DropDownControlButtonFlags)
+        MyBase.InitLayout()
     End Sub
 
     ' *********************************************************************************
