@@ -56,7 +56,7 @@ Friend Class agxLinkLabel
         End Set
     End Property
 
-    <System.ComponentModel.DefaultValue(GetType(System.Drawing.Color), "Transparent")> Public Property agxForeColor() As System.Drawing.Color
+    <System.ComponentModel.DefaultValue(GetType(System.Drawing.Color), "ControlText")> Public Property agxForeColor() As System.Drawing.Color
         Get
             Return MyBase.ForeColor
         End Get
@@ -67,12 +67,15 @@ Friend Class agxLinkLabel
 #End Region '/ Properties - LinkLabel
 
 #Region " Other Stuff "
+    Private Shared ReadOnly mfntDefault As New System.Drawing.Font("Tahoma", 8, System.Drawing.FontStyle.Regular)
+
     ''' <summary>
     ''' Applied when the label is added to a container, replacing any font the designer assigned
     ''' earlier.
     ''' </summary>
     Protected Overrides Sub InitLayout()
-        MyBase.Font = New System.Drawing.Font("Tahoma", 8, System.Drawing.FontStyle.Regular)
+        MyBase.InitLayout()
+        MyBase.Font = mfntDefault
     End Sub
 
     ''' <summary>
