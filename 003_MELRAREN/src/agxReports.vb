@@ -100,10 +100,16 @@ Friend Class agxReportViewer
     ''' </summary>
     Public Function ShowDialog() As System.Windows.Forms.DialogResult
         If Not mfrmReportAR Is Nothing Then
-            Return mfrmReportAR.ShowDialog()
+            Dim frmAR As frmReportViewer = mfrmReportAR
+            Dim resAR As System.Windows.Forms.DialogResult = frmAR.ShowDialog()
+            If mfrmReportAR IsNot frmAR Then frmAR.Dispose()
+            Return resAR
 
         ElseIf Not mfrmReportGrid Is Nothing Then
-            Return mfrmReportGrid.ShowDialog()
+            Dim frmGrid As frmReportGrid2 = mfrmReportGrid
+            Dim resGrid As System.Windows.Forms.DialogResult = frmGrid.ShowDialog()
+            If mfrmReportGrid IsNot frmGrid Then frmGrid.Dispose()
+            Return resGrid
 
         Else
             Return System.Windows.Forms.DialogResult.None
@@ -443,8 +449,8 @@ Public Class agxReportSettings
 
         ' Controls inside a date range, as its child or grandchild, are skipped. The range is
         ' saved as a whole through AEValueList.
-        If TypeOf (c.Parent) Is agxDateRange Or
-            TypeOf (c.Parent.Parent) Is agxDateRange Then
+        If TypeOf (c.Parent) Is agxDateRange OrElse
+            (c.Parent IsNot Nothing AndAlso TypeOf (c.Parent.Parent) Is agxDateRange) Then
             ' Do Nothing
         ElseIf TypeOf (c) Is GARDENIA.IAEValueControlDate Or _
             TypeOf (c) Is GARDENIA.IAEValueControlDecimal Or _
@@ -618,6 +624,7 @@ Public Class agxReportSettings
 
         For Each kvp As KeyValuePair(Of System.Windows.Forms.Control, StateofControl) In GridState
             objGrid = kvp.Key
+            objLst.Clear()
             For Each objPair In kvp.Value 'Get the value of grid from this list .. then search the grid for that value.
                 ' If a saved value is not a StateofControl, the cast throws. The error reaches
                 ' LoadState, which shows it.
