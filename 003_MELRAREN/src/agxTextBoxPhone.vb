@@ -52,6 +52,7 @@ Friend Class agxTextBoxPhone : Inherits C1.Win.C1Input.C1TextBox : Implements ME
             Value = Value.Replace("(", "")
             Value = Value.Replace(")", "")
             Value = Value.Replace("-", "")
+            Value = Value.Replace(" ", "")
             Me.Value = Value
         End Set
     End Property
