@@ -5,6 +5,7 @@ Imports System.Data.SqlServerCe
 Imports GARDENIA
 Imports System.ComponentModel
 Imports System.IO
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' Thin wrapper over a text SqlCeCommand, used where a byte array has to be passed as a parameter.
@@ -25,9 +26,9 @@ Friend Class clsDbCommand
 	
 	Public Sub AddParameter(ByVal sParameterName As String, ByVal byValue() As Byte)
 		
-		' Every occurrence of the name becomes a ? marker, including inside longer names. For
-		' example, "@p1" turns "@p1, @p10" into "?, ?0".
-		mobjCommand.CommandText = Replace(mobjCommand.CommandText, sParameterName, "?")
+		' Every whole occurrence of the name becomes a ? marker; longer names are left alone. For
+		' example, "@p1" turns "@p1, @p10" into "?, @p10".
+		mobjCommand.CommandText = Regex.Replace(mobjCommand.CommandText, Regex.Escape(sParameterName) & "(?!\w)", "?")
 		
 		' Nothing is stored as NULL. Other values are passed as Image (binary) data.
 		Dim obj As SqlCeParameter = mobjCommand.Parameters.Add(sParameterName, SqlDbType.Image)
@@ -117,6 +118,7 @@ Friend Class clsDbHelper
         ' afterwards.
         Dim obj As New SqlCeEngine(mcstrConnectString & sFileName)
         obj.CreateDatabase()
+        obj.Dispose()
     End Sub
 
     ''' <summary>
@@ -351,6 +353,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -392,6 +395,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -406,7 +410,7 @@ Friend Class clsDbHelper
 
         strSql = "SELECT DISTINCT " & strFieldName & " "
         strSql = strSql & "FROM " & strTableName & " "
-        strSql = strSql & "WHERE " & strFieldName & " <> '' "
+        strSql = strSql & "WHERE " & strFieldName & " IS NOT NULL "
         strSql = strSql & "ORDER BY " & strFieldName
 
         If Not IsInTransaction() Then
@@ -427,6 +431,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -460,6 +465,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -492,6 +498,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -535,6 +542,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -728,6 +736,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return list
 
@@ -763,6 +772,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return lst
 
@@ -806,6 +816,7 @@ Friend Class clsDbHelper
         Loop
 
         rdr.Close()
+        cmd.Dispose()
 
         Return d
 
