@@ -71,7 +71,7 @@ Friend Class clsDbReader
             ' ''//assign the value if it is not null
             intValue = mobjDataReader.GetInt32(intIndex)
         Else
-            intValue = 0
+            intValue = Nothing
         End If
 
     End Sub
