@@ -1088,7 +1088,7 @@ Friend Class clsGXAccounts
                     Call glbError.SetError(-134089802,
                                            menmFields.PersonalAccountID)
                     Return False
-                Else
+                ElseIf GetPersonalAccount() IsNot Nothing Then
                     Dim strPersonalType As String = GetPersonalAccount.TypeCode
                     ' The category comes from the account number band, not from TypeCode. An
                     ' income-band account needs a personal account of type "P", and an
@@ -1183,7 +1183,7 @@ Friend Class clsGXAccounts
             Return False
         ElseIf (TypeCode = "E" And IsPostable = True And PSTUsed <> String.Empty) = False _
             And (TypeCode = "I" And IsPostable = True And PSTUsed <> String.Empty) = False _
-            And (TypeCode = "C" And IsPostable = True And GSTUsed <> String.Empty) = False _
+            And (TypeCode = "C" And IsPostable = True And PSTUsed <> String.Empty) = False _
             And PSTUsed <> "N" Then
             Call glbError.SetError(-2010531468,
                                    menmFields.PSTUsed,
@@ -1235,7 +1235,7 @@ Friend Class clsGXAccounts
                                    menmFields.AgriStabilityCommodityType,
                                    "CommodityType")
             Return False
-        ElseIf ClassCode = "S" AndAlso TypeCode <> GetParent.TypeCode Then
+        ElseIf ClassCode = "S" AndAlso (GetParent() Is Nothing OrElse TypeCode <> GetParent.TypeCode) Then
             Call glbError.SetError(-2010531468,
                                    12,
                                    "Sub TypeCode")
