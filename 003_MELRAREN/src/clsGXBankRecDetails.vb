@@ -197,7 +197,7 @@ Friend Class clsGXBankRecDetails
             glbError.SetError(-272612277, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString) '-272612277 Number should be from {1} to {2}
             IsValidForInsertUpdateGen = False
         ElseIf utlCmn.CheckDecimals(mdecAmount, 2) = False Then
-            glbError.SetError(112174595, menmFields.Amount, "Amount", mcdecAmountMinValue.ToString, mcdecAmountMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
+            glbError.SetError(112174595, menmFields.Amount, "Amount", "2")  '112174595  The number {0} cannot contain more than {1} significant decimals
             IsValidForInsertUpdateGen = False
         Else
             IsValidForInsertUpdateGen = True
