@@ -162,25 +162,25 @@ Friend Class clsGXBankRecs
                 glbError.SetError(-272612277, menmFields.BankBalance, "BankBalance", mcdecBankBalanceMinValue.ToString, mcdecBankBalanceMaxValue.ToString) '-272612277 Number should be from {1} to {2}
                 IsValidForInsertUpdateGen = False
             ElseIf CheckDecimals(mdecBankBalance, 2) = False Then
-                glbError.SetError(112174595, menmFields.BankBalance, "BankBalance", mcdecBankBalanceMinValue.ToString, mcdecBankBalanceMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
+                glbError.SetError(112174595, menmFields.BankBalance, "BankBalance", "2")  '112174595  The number {0} cannot contain more than {1} significant decimals
                 IsValidForInsertUpdateGen = False
             ElseIf (mdecAccountBalance < mcdecAccountBalanceMinValue) Or (mdecAccountBalance > mcdecAccountBalanceMaxValue) Then
                 glbError.SetError(-272612277, menmFields.AccountBalance, "AccountBalance", mcdecAccountBalanceMinValue.ToString, mcdecAccountBalanceMaxValue.ToString) '-272612277 Number should be from {1} to {2}
                 IsValidForInsertUpdateGen = False
             ElseIf CheckDecimals(mdecAccountBalance, 2) = False Then
-                glbError.SetError(112174595, menmFields.AccountBalance, "AccountBalance", mcdecAccountBalanceMinValue.ToString, mcdecAccountBalanceMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
+                glbError.SetError(112174595, menmFields.AccountBalance, "AccountBalance", "2")  '112174595  The number {0} cannot contain more than {1} significant decimals
                 IsValidForInsertUpdateGen = False
             ElseIf (mdecDeposits < mcdecDepositsMinValue) Or (mdecDeposits > mcdecDepositsMaxValue) Then
                 glbError.SetError(-272612277, menmFields.Deposits, "Deposits", mcdecDepositsMinValue.ToString, mcdecDepositsMaxValue.ToString) '-272612277 Number should be from {1} to {2}
                 IsValidForInsertUpdateGen = False
             ElseIf CheckDecimals(mdecDeposits, 2) = False Then
-                glbError.SetError(112174595, menmFields.Deposits, "Deposits", mcdecDepositsMinValue.ToString, mcdecDepositsMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
+                glbError.SetError(112174595, menmFields.Deposits, "Deposits", "2")  '112174595  The number {0} cannot contain more than {1} significant decimals
                 IsValidForInsertUpdateGen = False
             ElseIf (mdecWithdrawals < mcdecWithdrawalsMinValue) Or (mdecWithdrawals > mcdecWithdrawalsMaxValue) Then
                 glbError.SetError(-272612277, menmFields.Withdrawals, "Withdrawals", mcdecWithdrawalsMinValue.ToString, mcdecWithdrawalsMaxValue.ToString) '-272612277 Number should be from {1} to {2}
                 IsValidForInsertUpdateGen = False
             ElseIf CheckDecimals(mdecWithdrawals, 2) = False Then
-                glbError.SetError(112174595, menmFields.Withdrawals, "Withdrawals", mcdecWithdrawalsMinValue.ToString, mcdecWithdrawalsMaxValue.ToString)  '112174595  The number {0} cannot contain more than {1} significant decimals
+                glbError.SetError(112174595, menmFields.Withdrawals, "Withdrawals", "2")  '112174595  The number {0} cannot contain more than {1} significant decimals
                 IsValidForInsertUpdateGen = False
             Else
                 IsValidForInsertUpdateGen = True
