@@ -233,12 +233,14 @@ Friend Class prvGXBudget
 
     rdr = GetDataReader(strWhere, strOrderBy)
 
-    While rdr.Read()
-      Dim obj = MapToObject(rdr)
-      hshTemp.Add(obj.GetListKey, obj)
-    End While
-
-    rdr.Close()
+    Try
+      While rdr.Read()
+        Dim obj = MapToObject(rdr)
+        hshTemp.Add(obj.GetListKey, obj)
+      End While
+    Finally
+      rdr.Close()
+    End Try
 
     GetHashTable = hshTemp
 
@@ -315,12 +317,14 @@ Friend Class prvGXBudget
 
     rdr = GetDataReader(strWhere, strOrderBy)
 
-    While rdr.Read()
-      Dim obj = MapToObject(rdr)
-      dicTemp.Add(obj.GetListKey, obj)
-    End While
-
-    rdr.Close()
+    Try
+      While rdr.Read()
+        Dim obj = MapToObject(rdr)
+        dicTemp.Add(obj.GetListKey, obj)
+      End While
+    Finally
+      rdr.Close()
+    End Try
 
     GetDictionary = dicTemp
 
@@ -521,12 +525,14 @@ Friend Class prvGXBudget
 
     rdr = GetDataReader(strWhere, strOrderBy)
 
-    While rdr.Read()
-      Dim obj = MapToObject(rdr)
-      dicTemp.Add(obj.GetAlternateListKey, obj)
-    End While
-
-    rdr.Close()
+    Try
+      While rdr.Read()
+        Dim obj = MapToObject(rdr)
+        dicTemp.Add(obj.GetAlternateListKey, obj)
+      End While
+    Finally
+      rdr.Close()
+    End Try
 
     GetAlternateDictionary = dicTemp
 
