@@ -311,6 +311,12 @@ Friend Class clsGXCCASchedule
 	Public Function IsValidForUpdate(blnTenPointOne As Boolean) As Boolean
 		If Not IsValidForInsertUpdateGen() Then Return False
 		If Not IsValidForInsertUpdate(blnTenPointOne) Then Return False
+		If mstrClassNumber <> "10.1" Then
+			If prvGXCCASchedule.CountByClassNumberExcludeID(mstrClassNumber, mstrCCAScheduleID) > 0 Then
+				glbError.SetError(utlMsgBase.CapitalAssets.ErCCAClassdup, menmFields.ClassNumber)
+				Return False
+			End If
+		End If
 		Return True
 	End Function
 
