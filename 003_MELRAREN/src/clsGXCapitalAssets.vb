@@ -636,7 +636,7 @@ Friend Class clsGXCapitalAssets
 
         ' Any business share under 100 needs a drawing account. At 60 with an account this
         ' check passes, at 60 without one it fails, and at 100 no account is needed.
-        If mdecBusinessPercent < 100 AndAlso mstrPersonalDrawingAccountID.Length = 0 Then
+        If mdecBusinessPercent < 100 AndAlso Len(mstrPersonalDrawingAccountID) = 0 Then
             glbError.SetError(-1855177663, menmFields.BusinessPercent, "", "", "")
             Return False
         End If
