@@ -844,7 +844,7 @@ Friend Class clsGXCashFlow
         ' ArgumentException.
         If cfsOther Is Nothing Then Throw New ArgumentException("Object is not clsGXCashFlow")
 
-        CompareTo = Me.mstrSection.CompareTo(cfsOther.Section)
+        CompareTo = String.Compare(Me.mstrSection, cfsOther.Section)
         If CompareTo = 0 Then CompareTo = Me.AccountNumber.CompareTo(cfsOther.AccountNumber)
 
     End Function
