@@ -2,11 +2,15 @@ Friend Class clsGXEmployeeRL1Numbers
 
     '  constructors
     Public Sub New(ByVal strEmployeeID As String, ByVal intIndex As Integer, ByVal strRL1Number As String)
-        ' Assigns fields directly, skipping the setters' trimming and their mapping of Nothing to
-        ' an empty string.
+        ' Assigns fields directly, skipping the setters' trimming; only a Nothing RL1 number is
+        ' mapped to an empty string.
         mstrEmployeeID = strEmployeeID
         mintIndex = intIndex
-        mstrRL1Number = strRL1Number
+        If strRL1Number Is Nothing Then
+            mstrRL1Number = String.Empty
+        Else
+            mstrRL1Number = strRL1Number
+        End If
     End Sub
 
     Public Sub New()
