@@ -1290,7 +1290,7 @@ Class clsGXPayrollSettings
 
     ''' <summary>
     ''' An empty Quebec account number is accepted. Otherwise it must be exactly 16 characters: ten
-    ''' characters that pass IsNumeric, the letters "RS" at positions 10 and 11, then four more that
+    ''' digits, the letters "RS" at positions 10 and 11, then four more that
     ''' pass IsNumeric. The tenth character must also equal the check digit computed from the first
     ''' nine.
     ''' </summary>
@@ -1303,7 +1303,7 @@ Class clsGXPayrollSettings
                 glbError.SetError(-831607781, CInt(menmFields.QuebecAccountNumber), "", "", "")
                 Return False
             End If
-            If Not IsNumeric(QuebecAccountNumber.Substring(0, 10)) Then
+            If Not QuebecAccountNumber.Substring(0, 10) Like "##########" Then
                 glbError.SetError(-831607781, CInt(menmFields.QuebecAccountNumber), "", "", "")
                 Return False
             End If
@@ -1317,7 +1317,7 @@ Class clsGXPayrollSettings
                 Return False
             End If
             ' The check digit is compared only after the format checks pass, so the character at
-            ' position 9 has already been through IsNumeric as part of the first ten characters. A
+            ' position 9 has already been checked as a digit with the rest of the first ten. A
             ' mismatch reports its own error code, separate from the format error code used above.
             If GetQuebecChecksum(QuebecAccountNumber.Substring(0, 9)) <> CInt(QuebecAccountNumber.Substring(9, 1)) Then
                 glbError.SetError(-343230515, CInt(menmFields.QuebecAccountNumber), "", "", "")
