@@ -254,7 +254,7 @@ Friend Class prvGXPayrollYTD
             ' Employees with no posted rows get no entry when blnPostedOnly is set.
             If blnPostedOnly And Not blnPosted Then Continue Do
             If Not dicAccountsBalancesEmployees.ContainsKey(strEmployeeID) Then
-                dicAccountsBalancesEmployees.Add(strEmployeeID, New clsGXPayrollYTD)
+                dicAccountsBalancesEmployees.Add(strEmployeeID, New clsGXPayrollYTD With {.EmployeeID = strEmployeeID})
             End If
 
             If Not dicAccountsBalancesEmployees(strEmployeeID).Details.ContainsKey(strDetailID) Then
