@@ -1725,10 +1725,10 @@ Friend Class clsGXPreferences
         ' monthly". With only Terms2 set, the result is just Terms2 with no leading line break.
         ' With both empty, the result is String.Empty. The Trim here only decides whether a line
         ' is used; the text appended is the stored value.
-        If Me.InvoiceTerms1.Trim <> String.Empty Then
+        If Trim(Me.InvoiceTerms1) <> String.Empty Then
             strInvoiceTerms = Me.InvoiceTerms1
         End If
-        If Me.InvoiceTerms2.Trim <> String.Empty Then
+        If Trim(Me.InvoiceTerms2) <> String.Empty Then
             ' The line break is added only when Terms1 was used, so a blank first line never
             ' produces a leading CR LF.
             If strInvoiceTerms.Length > 0 Then strInvoiceTerms += vbCrLf
