@@ -406,19 +406,20 @@ Friend Class clsGXT4Settings
     End Function
 
     Private Function CheckRequired() As Boolean
-        ' These comparisons go through the properties, which return the trimmed stored values.
+        ' These comparisons trim the values returned by the properties, since values set through
+        ' the parameterised constructor are stored untrimmed.
         ' Language, contact name, area code and telephone number must be non-empty, while the
         ' extension and email may stay empty.
-        If LanguageOfCommunication = String.Empty Then
+        If Trim(LanguageOfCommunication) = String.Empty Then
             glbError.SetError(-1515912925, menmFields.LanguageOfCommunication, "", "", "")
             Return False
-        ElseIf ContactName = String.Empty Then
+        ElseIf Trim(ContactName) = String.Empty Then
             glbError.SetError(-1515912925, menmFields.ContactName, "", "", "")
             Return False
-        ElseIf ContactAreaCode = String.Empty Then
+        ElseIf Trim(ContactAreaCode) = String.Empty Then
             glbError.SetError(-1515912925, menmFields.ContactAreaCode, "", "", "")
             Return False
-        ElseIf ContactTelephoneNumber = String.Empty Then
+        ElseIf Trim(ContactTelephoneNumber) = String.Empty Then
             glbError.SetError(-1515912925, menmFields.ContactTelephoneNumber, "", "", "")
             Return False
         ElseIf Proprietor1SIN = String.Empty AndAlso Proprietor2SIN <> String.Empty Then
