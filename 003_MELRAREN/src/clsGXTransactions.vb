@@ -974,7 +974,7 @@ Friend Class clsGXTransactions
 		' Perform additional validation
 		If blnIgnoreDetails = False Then
 			' There must be at least 2 detail to encapsulate the amount
-			If lstDetails Is Nothing OrElse lstDetails.Count = 0 Then
+			If lstDetails Is Nothing OrElse lstDetails.Count < 2 Then
 				glbError.SetError(utlMsgBase.Transactions.ErNoTransGen, "", "", "")
 				Return False
 			Else
