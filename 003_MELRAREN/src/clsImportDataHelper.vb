@@ -137,14 +137,16 @@ Friend Class clsImportDataHelper
             Throw ole
         End Try
 
-        objDR.Read()
-        If IsDBNull(objDR.Item(0)) Then
-            GetSequence = 1
-        Else
-            GetSequence = objDR.GetInt32(0) + 1
-        End If
-
-        objDR.Close()
+        Try
+            objDR.Read()
+            If IsDBNull(objDR.Item(0)) Then
+                GetSequence = 1
+            Else
+                GetSequence = objDR.GetInt32(0) + 1
+            End If
+        Finally
+            objDR.Close()
+        End Try
 
 
     End Function
@@ -170,22 +172,25 @@ Friend Class clsImportDataHelper
     Public Function GetItemInteger(sSql As String) As Integer
         Dim objDr As System.Data.OleDb.OleDbDataReader
         objDr = GetDataReader(sSql)
-        If objDr.Read Then
-            If IsDBNull(objDr.Item(0)) Then
-                GetItemInteger = 0
+        Try
+            If objDr.Read Then
+                If IsDBNull(objDr.Item(0)) Then
+                    GetItemInteger = 0
+                Else
+                    ' Int32 is tried first and Int16 on failure, so both long and short integer
+                    ' columns can be read. Any other type makes GetInt16 throw.
+                    Try
+                        GetItemInteger = objDr.GetInt32(0)
+                    Catch ex As Exception
+                        GetItemInteger = objDr.GetInt16(0)
+                    End Try
+                End If
             Else
-                ' Int32 is tried first and Int16 on failure, so both long and short integer
-                ' columns can be read. Any other type makes GetInt16 throw.
-                Try
-                    GetItemInteger = objDr.GetInt32(0)
-                Catch ex As Exception
-                    GetItemInteger = objDr.GetInt16(0)
-                End Try
+                GetItemInteger = 0
             End If
-        Else
-            GetItemInteger = 0
-        End If
-        objDr.Close()
+        Finally
+            objDr.Close()
+        End Try
     End Function
 
     ''' <summary>
