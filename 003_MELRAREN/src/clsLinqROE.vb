@@ -235,7 +235,7 @@ Friend Class clsLinqROE
                     ' After a 16th-to-month-end period the next date is the 15th. After a
                     ' 1st-to-15th period it is the previous month's last day, which falls to
                     ' the second half.
-                    If dtmDate.Day = 15 Then
+                    If dtmDate.Day <= 15 Then
                         objPeriod.PayPeriodStart = New Date(dtmDate.Year, dtmDate.Month, 1)
                         objPeriod.PayPeriodEnd = New Date(dtmDate.Year, dtmDate.Month, 15)
                     Else
