@@ -437,7 +437,7 @@ Partial Class dsReports
 
             ' These two captions are fixed text rather than looked up.
             Me.columnAccountNumberString.Caption = "AccountNo"
-            Me.columnAmount.Caption = "ChgQty"
+            Me.columnQuantity.Caption = "ChgQty"
 
         End Sub
 
