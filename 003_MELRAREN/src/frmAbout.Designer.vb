@@ -578,7 +578,7 @@ Partial Class frmAbout
         Me.lblDividerDateLabel.Name = "lblDividerDateLabel"
         Me.lblDividerDateLabel.Size = New System.Drawing.Size(187, 16)
         Me.lblDividerDateLabel.TabIndex = 29
-        Me.lblDividerDateLabel.Text = "État du fichier de données :"
+        Me.lblDividerDateLabel.Text = "Date de division :"
         '
         'tbpSystem
         '
