@@ -82,8 +82,7 @@ Friend Class frmAdvancedInventoryDetailRptDlg
                    .Item(marIndex, menmCols.intAccountNumber) = mobjAcct.AccountNumber
                    .Item(marIndex, menmCols.intAccountDescription) = mobjAcct.ToString()
 				' Only accounts recorded by the last GetSelectedAccounts call are ticked
-				' again, so ticks survive a status change only once a report has been
-				' generated.
+				' again; a status change records the current ticks before refilling.
 				If mlstSelectedAccountNumbers.Contains(mobjAcct.AccountNumber) Then
 					.agxSetCellCheck(marIndex, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
 				Else
@@ -145,6 +144,7 @@ Friend Class frmAdvancedInventoryDetailRptDlg
        End Function
 
 	Private Sub cboStatus_AEModified(sender As Object, e As EventArgs) Handles cboStatus.AEModified
+		GetSelectedAccounts()
 		FillGrid()
 	End Sub
 
