@@ -259,6 +259,8 @@ Partial Friend Class frmAgriStabilityCommodityEdit : Inherits MELRAREN.frmBase :
                 Case DialogResult.Yes
                     If Not SaveData() Then
                         e.Cancel = True
+                    Else
+                        Me.DialogResult = Windows.Forms.DialogResult.OK
                     End If
                 Case DialogResult.No
                     ' Do nothing
