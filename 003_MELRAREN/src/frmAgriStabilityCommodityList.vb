@@ -329,6 +329,8 @@ Friend Class frmAgriStabilityCommodityList
 
             ' If an edit window for the record is open among the MDI children, the delete stops
             ' and that window is brought to the front.
+            Me.SetAgriStabilityCommodity()
+
             If Me.MdiParent IsNot Nothing Then
 
                 For Each frmForm In Me.MdiParent.MdiChildren
