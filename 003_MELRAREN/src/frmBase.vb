@@ -101,7 +101,7 @@ Friend Class frmBase
                 End If
             End If
 
-            controlParent = DirectCast(ctl, Control)
+            controlParent = DirectCast(controlChild, Control)
             If TypeOf controlParent Is Label Then
                 DirectCast(controlParent, Label).UseMnemonic = False
             End If
@@ -209,6 +209,7 @@ Friend Class frmBase
     Public Overridable Sub Form_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
 
         utlForm.ShowHelp(Me, AEGetHelpParam())
+        e.Cancel = True
 
     End Sub
 
@@ -298,6 +299,7 @@ Friend Class frmBase
                 mobjResize.GetInitialControlSizesBase(Me)
 
                 AddHandler Me.Closing, AddressOf Resize_Closing
+                AddHandler Me.FormClosed, AddressOf Resize_Closed
                 AddHandler Me.Resize, AddressOf Resize_Resize
                 AddHandler mtimResize.Tick, AddressOf Resize_Timer
                 mblnResizeEnabled = True
@@ -341,10 +343,15 @@ Friend Class frmBase
             utlForm.SetPosition(Me)
         End If
 
+    End Sub
+
+    Private Sub Resize_Closed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+
         If Not mobjResize Is Nothing Then
 
             Try
                 RemoveHandler Me.Closing, AddressOf Resize_Closing
+                RemoveHandler Me.FormClosed, AddressOf Resize_Closed
                 RemoveHandler Me.Resize, AddressOf Resize_Resize
                 RemoveHandler mtimResize.Tick, AddressOf Resize_Timer
             Catch
@@ -353,13 +360,22 @@ Friend Class frmBase
 
         End If
 
-        ' Resize_Closing is only attached after mobjResize is created, so mobjResize is set
+        ' Resize_Closed is only attached after mobjResize is created, so mobjResize is set
         ' whenever this runs.
         mobjResize.Dispose()
 
         mobjResize = Nothing
         mtimResize = Nothing
 
+    End Sub
+
+    Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+        MyBase.OnFormClosing(e)
+
+        ' A cancelled close leaves the form open, so resizing goes on.
+        If e.Cancel AndAlso mobjResize IsNot Nothing Then
+            Me.mblnResizeEnabled = True
+        End If
     End Sub
 
     Private Sub Resize_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
