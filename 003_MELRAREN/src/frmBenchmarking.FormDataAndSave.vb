@@ -380,6 +380,7 @@ Partial Class frmBenchmarking
       End If
 
       chkShowFiveYearFR.Checked = mobjBenchmarking.FinancialRatiosShowFiveYear
+      txtEndDateFR.AEValue = mobjBenchmarking.FinancialRatiosEndDate
 
 
       'Cost of Production Screen
