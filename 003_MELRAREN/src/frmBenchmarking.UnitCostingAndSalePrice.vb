@@ -88,6 +88,7 @@ Partial Class frmBenchmarking
             mobjDirtyHelper.IsDirty = True
             GenerateReportPUC()
         End If
+        frmSelect.Dispose()
     End Sub
 
     Private Sub lnkExpenseAccountsPUC_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkExpenseAccountsPUC.LinkClicked
@@ -98,6 +99,7 @@ Partial Class frmBenchmarking
             mobjDirtyHelper.IsDirty = True
             GenerateReportPUC()
         End If
+        frmSelect.Dispose()
     End Sub
 
     Private Sub lnkEnterprisesPUC_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkEnterprisesPUC.LinkClicked
@@ -123,6 +125,7 @@ Partial Class frmBenchmarking
             mobjDirtyHelper.IsDirty = True
             GenerateReportPUC()
         End If
+        frmSelect.Dispose()
     End Sub
 
     Private Sub GenerateReportPUC(Optional ByVal blnCreateReport As Boolean = False)
@@ -139,10 +142,9 @@ Partial Class frmBenchmarking
             Return
         End If
 
-        ' CInt rounds to the nearest integer with ties to even, so 0.4 and 0.5 both count as 0 and
-        ' are rejected here, while 1.5 counts as 2 for this test only. The report calls below
-        ' still receive the exact value through CDec.
-        If (CInt(ctxtQuantityPUC.Value) = 0) Then
+        ' The exact value is tested, so only a true zero is rejected here. The report calls below
+        ' also receive the exact value through CDec.
+        If (CDec(ctxtQuantityPUC.Value) = 0) Then
             utlMsg.ShowMessage(530468632) 'Target unit cannot be 0.
             ctxtQuantityPUC.Focus()
             Return
@@ -540,6 +542,7 @@ Partial Class frmBenchmarking
             mobjDirtyHelper.IsDirty = True
             GenerateReportASP()
         End If
+        frmSelect.Dispose()
 
     End Sub
 
