@@ -239,10 +239,10 @@ Partial Class frmBenchmarking
         Dim intColours() As Integer = mgrGXReports.GetColours(14)
         Dim intTotalYears As Integer = 0
         Dim objLinq As clsLinqBenchmarking_EM = New clsLinqBenchmarking_EM
-        If mobjReports.lstEMSummary IsNot Nothing Then
+        If mobjReports.lstEMSummary IsNot Nothing AndAlso mobjReports.lstEMSummary.Count > 0 Then
             objLinq = mobjReports.lstEMSummary(0)
             ' TotalYears and GridHeader are read from the first summary row and used for every
-            ' row. When the list is Nothing, intTotalYears stays 0 and one year column is still
+            ' row. When the list is Nothing or empty, intTotalYears stays 0 and one year column is still
             ' added.
             intTotalYears = objLinq.TotalYears - 1
         End If
