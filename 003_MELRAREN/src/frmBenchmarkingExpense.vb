@@ -115,7 +115,7 @@ Friend Class frmBenchmarkingExpense
     ''' There is probably a prettier way to do this, but i can't find it.
     ''' </summary>
     Private Sub SetGridBold(intRow As Integer)
-        If flxMain(intRow, meCols.iCategory).ToString = "" Then
+        If flxMain(intRow, meCols.iCategory).ToString = "" OrElse flxMain(intRow, meCols.iCategory).ToString = "-1" Then
             flxMain.agxSetCellStyle(intRow, meCols.iCategory, agxFlexGrid.meStyle.iString)
         Else
             flxMain.agxSetCellStyle(intRow, meCols.iCategory, agxFlexGrid.meStyle.iStringBold)
