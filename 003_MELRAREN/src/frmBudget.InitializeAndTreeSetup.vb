@@ -140,8 +140,8 @@ Partial Friend Class frmBudget
         cboDateType.Properties.Columns.Add(New LookUpColumnInfo(GARDENIA.AEListItemInteger.menmFields.Description.ToString))
         ' The popup is 20 pixels narrower than the combo it is measured from. A width of 200 gives
         ' a popup of 180.
-        cboDateType.Properties.PopupWidth = cboShowColumn.Width - 20
-        cboDateType.Properties.PopupFormMinSize = New System.Drawing.Size(cboShowColumn.Width - 20, 0)
+        cboDateType.Properties.PopupWidth = cboDateType.Width - 20
+        cboDateType.Properties.PopupFormMinSize = New System.Drawing.Size(cboDateType.Width - 20, 0)
         cboDateType.Properties.BestFitMode = BestFitMode.None
         cboDateType.Properties.ShowHeader = False
         cboDateType.Properties.ShowFooter = False
