@@ -110,15 +110,17 @@ Partial Friend Class frmBudget
         End If
 
         'Get Color
-        If obj.TypeCode = "I" And obj.BudgetPercent >= 1D _
-            Or obj.TypeCode = "E" And obj.BudgetPercent < 1D Then
+        If obj IsNot Nothing AndAlso (obj.TypeCode = "I" And obj.BudgetPercent >= 1D _
+            Or obj.TypeCode = "E" And obj.BudgetPercent < 1D) Then
             col = mcolPastelGreen
         Else
             col = mcolPastelRed
         End If
 
         'Draw rectangle
-        CType(e, CustomDrawEventArgs).Graphics.FillRectangle(New SolidBrush(col), New Rectangle(e.Bounds.X + 1, e.Bounds.Y + 1, intWidth - 2, e.Bounds.Height - 2))
+        Using br As New SolidBrush(col)
+            CType(e, CustomDrawEventArgs).Graphics.FillRectangle(br, New Rectangle(e.Bounds.X + 1, e.Bounds.Y + 1, intWidth - 2, e.Bounds.Height - 2))
+        End Using
     End Sub
 
     Private Sub tre_NodeCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.GetCustomNodeCellStyleEventArgs)
@@ -319,13 +321,14 @@ Partial Friend Class frmBudget
         Me.AEDarkness = True
 
         'open form
-        Dim frm As New frmBudgetValues
-        frm.InitializeForm(objNew)
-        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            'No need to show update to the node because we will be refreshing
-            obj.SetBudget(frm.GetBudget)
-            Me.UpdateTotals()
-        End If
+        Using frm As New frmBudgetValues
+            frm.InitializeForm(objNew)
+            If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                'No need to show update to the node because we will be refreshing
+                obj.SetBudget(frm.GetBudget)
+                Me.UpdateTotals()
+            End If
+        End Using
 
         'Set status color
         Me.AEDarkness = False
@@ -336,15 +339,16 @@ Partial Friend Class frmBudget
         Me.AEDarkness = True
 
         'Open form
-        Dim frm As New frmBudgetValues
-        ' The dialog receives the result of Clone, not the line's own budget. The line is only
-        ' updated through SetBudget on OK.
-        frm.InitializeForm(obj.GetBudget.Clone)
-        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            'No need to show update to the node because we will be refreshing
-            obj.SetBudget(frm.GetBudget)
-            Me.UpdateTotals()
-        End If
+        Using frm As New frmBudgetValues
+            ' The dialog receives the result of Clone, not the line's own budget. The line is only
+            ' updated through SetBudget on OK.
+            frm.InitializeForm(obj.GetBudget.Clone)
+            If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                'No need to show update to the node because we will be refreshing
+                obj.SetBudget(frm.GetBudget)
+                Me.UpdateTotals()
+            End If
+        End Using
 
         'Set status color
         Me.AEDarkness = False
