@@ -460,6 +460,10 @@ Partial Class frmBudget
             glbError.SetError(ex, -1, "", "", "")
             glbError.ShowError()
 
+        Finally
+            frm.Dispose()
+            rpt.Dispose()
+
         End Try
 
     End Sub
