@@ -141,7 +141,12 @@ Friend Class frmBudgetValues
       Case 1
         ' While the type is 1, setting txtAmount1 copies this value into every month box through
         ' txtAmount1_EditValueChanged.
-        Me.txtAmount1.EditValue = Me.mobjBudget.Jan
+        For intCount As Integer = 1 To 12
+          If Me.mdicTextBoxes.ContainsKey(intCount) Then
+            Me.txtAmount1.EditValue = Me.mobjBudget(intCount)
+            Exit For
+          End If
+        Next
 
       Case Else
         For intCount As Integer = 1 To 12
@@ -222,7 +227,7 @@ Friend Class frmBudgetValues
 
   Private Sub SetYearly()
 
-    Me.lblAmount2.Visible = True
+    Me.lblAmount1.Visible = True
     Me.lblAmount2.Visible = False
     Me.lblAmount3.Visible = False
     Me.lblAmount4.Visible = False
