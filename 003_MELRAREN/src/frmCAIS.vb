@@ -467,9 +467,9 @@ Friend Class frmCAIS
             If mrptv Is Nothing _
                 Then
                 mrptv = New frmReportViewer
-                'Need to reset the local viewer variable since it creates a new object above.
-                frmReportViewer.Viewer1.Document = New GrapeCity.ActiveReports.Document.SectionDocument
             End If
+            'Need to reset the viewer's document so pages from an earlier run are not kept.
+            mrptv.Viewer1.Document = New GrapeCity.ActiveReports.Document.SectionDocument
             mrptv.Text = utlMsg.GetString(244679601, "", "", "")
             Dim iCopies As Integer
             If mlstAgristabilityReportLive.Count > 0 Then
