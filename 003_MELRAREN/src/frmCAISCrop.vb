@@ -60,6 +60,7 @@ Friend Class frmCAISCrop
         ' instead.
         If strStatus = "AB" OrElse strStatus = "ON" OrElse strStatus = "PE" Then
             cflxMain.Cols(1).WidthDisplay = 0
+            cflxMain.Sort(SortFlags.Ascending, 2)
             cflxMain.Size = New System.Drawing.Size(cflxMain.Width, cflxMain.Height + 33)
             lblUnharvestedLabel.Visible = False
             lblUnsalvageableAcres.Visible = False
@@ -201,10 +202,12 @@ Friend Class frmCAISCrop
 		' If initialization fails, the error is shown and the dialog never opens.
 		If Not objfrmCAISCropunsal.InitializeForm(mobjFiscalYear) Then
             Call glbError.ShowError()
+            objfrmCAISCropunsal.Dispose()
             Exit Sub
 		End If
 		
 		objfrmCAISCropunsal.ShowDialog()
+		objfrmCAISCropunsal.Dispose()
 		' The total is re-read from the manager whenever the dialog closes, whatever its result.
 		SetTotal()
 	End Sub
