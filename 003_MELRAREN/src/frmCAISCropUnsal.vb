@@ -131,6 +131,7 @@ Friend Class frmCAISCropUnsal
             cflxMain.Select(cflxMain.Row, 0, cflxMain.Row, meCols.iAcres)
             cflxMain.Clip = GetRow(i)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub Add()
@@ -144,6 +145,7 @@ Friend Class frmCAISCropUnsal
             cflxMain.Select(cflxMain.Rows.Count - 1, 0)
             Enable()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub Delete()
