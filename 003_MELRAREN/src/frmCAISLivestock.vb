@@ -39,9 +39,9 @@ Friend Class frmCAISLivestock
         FillFrenchCaptions()
 
         FormatGrid()
-        LoadGrid()
-
         Customize()
+
+        LoadGrid()
 
         mbLoaded = True
 
