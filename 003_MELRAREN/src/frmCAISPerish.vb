@@ -276,6 +276,7 @@ Friend Class frmCAISPerish
         lfrmCAISPerishRemaning.CAISReportPerishRemaining = mslCAISReportPerishRemaining
 
         lfrmCAISPerishRemaning.ShowDialog()
+        lfrmCAISPerishRemaning.Dispose()
     End Sub
     Private Sub btnDumped_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDumped.Click
         Dim lfrmCAISPerishDumped As New MELRAREN.frmCAISPerishDumped
@@ -283,6 +284,7 @@ Friend Class frmCAISPerish
         lfrmCAISPerishDumped.CAISReportPerishDumped = mslCAISReportPerishDumped
 
         lfrmCAISPerishDumped.ShowDialog()
+        lfrmCAISPerishDumped.Dispose()
     End Sub
 
 End Class
