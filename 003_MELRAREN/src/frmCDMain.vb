@@ -418,7 +418,6 @@ Friend Class frmCDMain
 		Dim oItem As ValuePair
 		
 		If Not IsMediaPresent Then Exit Sub
-		If Not CheckWriteDisc() Then Exit Sub
 		
 		mobjDevice.Refresh(False)
 		' The disc's existing session is imported before AddItem, so the new file joins what is
@@ -427,6 +426,7 @@ Friend Class frmCDMain
 		mobjDataImage.GetVolumeInfo.VolumeID = txtVolIdentifier.Text
 		' The leading separator places the file in the disc's root.
 		mobjFileLayout.AddItem(msFileName, System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileName(msFileName))
+		If Not CheckWriteDisc() Then Exit Sub
 		
 		' allow the user to modify this volume ID.
 		txtVolIdentifier.Text = mobjDataImage.GetVolumeInfo().VolumeID
