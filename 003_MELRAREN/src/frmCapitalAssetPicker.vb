@@ -118,6 +118,7 @@ Friend Class frmCapitalAssetPicker
     Private Sub FillGrid()
         With cflxMain
             Dim strCapitalAssetID As String = String.Empty
+            Dim blnReselected As Boolean = False
             ' Remember the selected asset before the rows are cleared so the same asset can be
             ' reselected after refilling. Rows above agxFirstRow are headers and are skipped.
             If .agxRowCount > 0 AndAlso cflxMain.Row >= .agxFirstRow() Then
@@ -143,6 +144,7 @@ Friend Class frmCapitalAssetPicker
                         (cboFilter.AEValue = menmFilter.NotInPossession And Not blnIsCapitalAssetInPossession) Then
                         ' Regrouping is left off here because GroupGrid runs once after all rows
                         ' are added.
+                        If objCapitalAsset.CapitalAssetID = strCapitalAssetID Then blnReselected = True
                         AddToGrid(objCapitalAsset, objCapitalAsset.CapitalAssetID = strCapitalAssetID, False)
                     End If
                 Next
@@ -151,7 +153,7 @@ Friend Class frmCapitalAssetPicker
             GroupGrid()
 
             'if row is not selected then select the first row
-            If String.IsNullOrEmpty(strCapitalAssetID) And .agxRowCount > 0 Then
+            If (String.IsNullOrEmpty(strCapitalAssetID) Or Not blnReselected) And .agxRowCount > 0 Then
                 .agxSelect(.agxFirstRow, 0, True)
             End If
 
