@@ -207,7 +207,7 @@ Friend Class frmCapitalCostAllowanceEdit
         glbError.ClearError()
         ' Trap the "10.1" code and display the error
         ' This class should only be created through CIF maintenance
-        If mobjCCASchedule.ClassNumber = "10.1" Then
+        If mobjCCASchedule.CCAScheduleID.Length = 0 AndAlso mobjCCASchedule.ClassNumber = "10.1" Then
             ' display error indicating the user can not create 10.1 class
             glbError.SetError(utlMsgBase.CapitalAssets.ErCCANo101Class)
             Return False
