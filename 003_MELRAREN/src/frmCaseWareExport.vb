@@ -107,6 +107,7 @@ Friend Class frmCaseWareExport
 
         ' While this is True, btnDone_Click sets mbCancel instead of closing the form mid-export.
         mbExporting = True
+        btnExport.Enabled = False
 
         ' An empty enterprise ID means DoCOA applies no split.
         Dim bSuccess As Boolean = StartExport(strAccountingMethod, strExportType, cboEnterprise.AEValue, objFiscalYear)
@@ -137,6 +138,13 @@ Friend Class frmCaseWareExport
         Me.Close()
     End Sub
 
+    Private Sub frmCaseWareExport_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If mbExporting Then
+            mbCancel = True
+            e.Cancel = True
+        End If
+    End Sub
+
     Private Function LoadEnterprises() As Boolean
 
         Dim objList As List(Of GARDENIA.AEListItemString)
@@ -164,7 +172,7 @@ Friend Class frmCaseWareExport
             cboEnterprise.Enabled = True
         End If
 
-        btnExport.Enabled = True
+        btnExport.Enabled = Not mbExporting
         cboYear.AESetup()
 
     End Sub
@@ -246,6 +254,10 @@ Friend Class frmCaseWareExport
                     ' Inventory adjustment accounts are exported only under the accrual method.
                     If Not bIsInvAdjustmentAcct Or sAccountingMethod = "A" Then
                         strLine = DoCOA(objAccount, sExportType, strEnterpriseID, sAccountingMethod, dictBalances)
+                        If strLine Is Nothing Then
+                            sw.Close()
+                            Return False
+                        End If
                         sw.WriteLine(strLine)
 
                         Me.barProgress.Increment(1)
@@ -291,6 +303,10 @@ Friend Class frmCaseWareExport
 
                         For Each objDetails In lstDetails
                             strLine = DoTransaction(objTrans, objDetails)
+                            If strLine Is Nothing Then
+                                sw.Close()
+                                Return False
+                            End If
                             sw.WriteLine(strLine)
                         Next
 
@@ -355,7 +371,7 @@ Friend Class frmCaseWareExport
             ' Embedded quotes are doubled for the quoted field; the 30-character cut is applied
             ' after doubling.
             sName = objAcct.Description.Replace("""", """""") ' Strip illegal characters from description
-            If sName.Length > 30 Then sName = sName.Substring(0, 30)
+            If sName.Length > 30 Then sName = TrimSplitQuote(sName.Substring(0, 30))
             If Len(sName) > 0 Then sbOutputLine.AppendFormat("""{0:30}""", sName)
             sbOutputLine.Append(",")
 
@@ -498,6 +514,7 @@ Friend Class frmCaseWareExport
 
         Catch excError As Exception
             Call utlMsg.ShowMessage(excError.Message, "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None, "", "", "", mgrGXStatic.genmCeresLinks.None)
+            Return Nothing
         End Try
 
         Return ""
@@ -517,18 +534,18 @@ Friend Class frmCaseWareExport
                 ' Header fields in order: C1, name, two address lines, the city line, two empty
                 ' fields, phone, an empty field, 12, then month, day and year as three fields.
                 strCompanyInfo = "C1,"
-                strTemp = .CompanyName
-                If strTemp.Length > 40 Then strTemp = strTemp.Substring(0, 40)
+                strTemp = .CompanyName.Replace("""", """""")
+                If strTemp.Length > 40 Then strTemp = TrimSplitQuote(strTemp.Substring(0, 40))
                 If Len(strTemp) > 0 Then strCompanyInfo = strCompanyInfo & """" & strTemp & """"
 
                 strCompanyInfo = strCompanyInfo & ","
-                strTemp = .Address1
-                If strTemp.Length > 40 Then strTemp = strTemp.Substring(0, 40)
+                strTemp = .Address1.Replace("""", """""")
+                If strTemp.Length > 40 Then strTemp = TrimSplitQuote(strTemp.Substring(0, 40))
                 If Len(strTemp) > 0 Then strCompanyInfo = strCompanyInfo & """" & strTemp & """"
 
                 strCompanyInfo = strCompanyInfo & ","
-                strTemp = .Address2
-                If strTemp.Length > 40 Then strTemp = strTemp.Substring(0, 40)
+                strTemp = .Address2.Replace("""", """""")
+                If strTemp.Length > 40 Then strTemp = TrimSplitQuote(strTemp.Substring(0, 40))
                 If Len(strTemp) > 0 Then strCompanyInfo = strCompanyInfo & """" & strTemp & """"
 
                 strCompanyInfo = strCompanyInfo & ","
@@ -548,7 +565,8 @@ Friend Class frmCaseWareExport
                 If Len(strTemp) > 0 Then strCityProvPostal = strCityProvPostal & " " & strTemp
 
                 If Len(strCityProvPostal) > 0 Then
-                    If strCityProvPostal.Length > 40 Then strCityProvPostal = strCityProvPostal.Substring(0, 40)
+                    strCityProvPostal = strCityProvPostal.Replace("""", """""")
+                    If strCityProvPostal.Length > 40 Then strCityProvPostal = TrimSplitQuote(strCityProvPostal.Substring(0, 40))
                     strCompanyInfo = strCompanyInfo & """" & strCityProvPostal & """"
                 End If
 
@@ -649,7 +667,7 @@ Friend Class frmCaseWareExport
             strTemp = objDetails.Description.Replace(vbNewLine, " ").Replace("""", """""")
             ' Line breaks become spaces so each detail stays on one output line. Quotes are
             ' doubled, then the text is cut to 60 characters.
-            If strTemp.Length > 60 Then strTemp = strTemp.Substring(0, 60)
+            If strTemp.Length > 60 Then strTemp = TrimSplitQuote(strTemp.Substring(0, 60))
             ' Description
             strTransType = strTransType & """" & strTemp & """"
             strTransType = strTransType & ","
@@ -698,6 +716,7 @@ Friend Class frmCaseWareExport
 
         Catch excError As Exception
             Call utlMsg.ShowMessage(excError.Message, "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None, "", "", "", mgrGXStatic.genmCeresLinks.None)
+            Return Nothing
         End Try
 
         Return ""
@@ -715,6 +734,12 @@ Friend Class frmCaseWareExport
         lblProgressStatus.Text = utlMsg.GetString(-322664744, "", "", "")
 
     End Sub
+
+    Private Function TrimSplitQuote(ByVal strValue As String) As String
+        Dim intQuotes As Integer = strValue.Length - strValue.TrimEnd(""""c).Length
+        If intQuotes Mod 2 = 1 Then Return strValue.Substring(0, strValue.Length - 1)
+        Return strValue
+    End Function
 
     ''' <summary>
     ''' Sets dcSplitValue to the Percent of the split matching strEnterpriseID, taking the last one
