@@ -134,7 +134,8 @@ Friend Class frmCashFlowFill
                 End If
             Case rdbRow3.Checked
                 If Not ctxtRowAmt3.ValueIsDbNull Then
-                    mgrGXCashFlow.FillRow(mlst, mintRow, CDec(ctxtRowAmt3.Value), CDec(ctxtRowInc3.Value), False, mdteStartMonth)
+                    Dim decIncrement As Decimal = If(ctxtRowInc3.ValueIsDbNull, 0, CDec(ctxtRowInc3.Value))
+                    mgrGXCashFlow.FillRow(mlst, mintRow, CDec(ctxtRowAmt3.Value), decIncrement, False, mdteStartMonth)
                 End If
             Case rdbRow4.Checked
                 If Not ctxtRowPct4.ValueIsDbNull Then
