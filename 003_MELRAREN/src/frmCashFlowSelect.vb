@@ -168,6 +168,12 @@ Friend Class frmCashFlowSelect
         Return Nothing
     End Function
 
+    Private Function GetListIndex(ByVal intRow As Integer) As Integer
+        ' Hidden inventory rows are not in the grid, so the row's cash flow object gives the list index.
+        If intRow < 1 Then Return intRow - 1
+        Return mlstCurrent.IndexOf(CType(agxGridCenter.Rows(intRow).UserData, clsGXCashFlow))
+    End Function
+
     Private Sub SetMonthValue(ByVal intRow As Integer, ByVal intMonth As Integer, ByVal decValue As Decimal)
         'Find the column
         Dim objColumn As C1.Win.C1FlexGrid.Column = GetMonthColumn(intMonth)
@@ -454,9 +460,9 @@ Friend Class frmCashFlowSelect
             If objCashFlow.Month(intMonth) <> decValue Then
                 mblnIsDirty = True
                 objCashFlow.Month(intMonth) = decValue
-                ' Recalculates the totals after the change. The list index passed is the grid row
-                ' minus the fixed header row.
-                mgrGXCashFlow.CalculateTotals(mlstProjected, e.Row - 1)
+                ' Recalculates the totals after the change. The list index passed is the position
+                ' of the row's cash flow object in the list.
+                mgrGXCashFlow.CalculateTotals(mlstProjected, mlstProjected.IndexOf(objCashFlow))
 
                 'Refill the grid
                 Dim lngRow As Integer = e.Row
@@ -485,9 +491,9 @@ Friend Class frmCashFlowSelect
 
     Private Sub agxGridCenter_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles agxGridCenter.AfterRowColChange
         If mblnIsLoadComplete And mstrMode = "P" AndAlso agxGridCenter.Row > 0 And agxGridCenter.Col >= 0 Then
-            ' Turns the grid row into a list index by removing the one fixed header row. Row 0 is
-            ' the header and is excluded by the check above.
-            Dim objCashFlow As clsGXCashFlow = mlstCurrent.Item(agxGridCenter.Row - 1)
+            ' Reads the cash flow object kept on the grid row. Row 0 is the header and is
+            ' excluded by the check above.
+            Dim objCashFlow As clsGXCashFlow = CType(agxGridCenter.Rows(agxGridCenter.Row).UserData, clsGXCashFlow)
             Select Case objCashFlow.ClassCode
                 Case "D", "S"
                     agxGridCenter.StartEditing()
@@ -575,9 +581,9 @@ Friend Class frmCashFlowSelect
 
         frm.mlst = mlstCurrent
         frm.mobjYear = mobjFiscalYear
-        ' The selected grid row minus the header row gives the list index. The selected column's
+        ' The selected grid row's cash flow object gives the list index. The selected column's
         ' UserData gives the calendar month.
-        frm.mintRow = agxGridCenter.RowSel - 1
+        frm.mintRow = GetListIndex(agxGridCenter.RowSel)
         frm.mintMonth = CInt(agxGridCenter.Cols(agxGridCenter.ColSel).UserData)
         frm.mdteStartMonth = mobjFiscalYear.FiscalYearBegin
 
@@ -593,7 +599,7 @@ Friend Class frmCashFlowSelect
         Dim frm As New frmCashFlowClear
 
         frm.mlst = mlstCurrent
-        frm.mintRow = agxGridCenter.RowSel - 1
+        frm.mintRow = GetListIndex(agxGridCenter.RowSel)
         ' Same row and month mapping as Auto fill.
         frm.mintMonth = CInt(agxGridCenter.Cols(agxGridCenter.ColSel).UserData)
 
