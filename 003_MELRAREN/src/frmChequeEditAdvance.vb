@@ -37,10 +37,14 @@ Partial Friend Class frmChequeEditAdvance
 
         ' Get the pay cheque details
         Dim objPayChequeDetailsList As List(Of clsGXPayChequeDetails) = mgrGXPayCheques.GetDetailsListByPayChequeIDAndDetailType(mobjPayCheque.PayChequeID, "A")
-        ' Only the first detail of type "A" is edited and saved back; if none exists, the field
-        ' keeps its prior value.
+        ' Only the first detail of type "A" is edited and saved back; if none exists, a new
+        ' detail of that type stands in, so the cheque itself can still be saved.
         If objPayChequeDetailsList.Count > 0 Then
             mobjPayChequeDetails = objPayChequeDetailsList.Item(0)
+        Else
+            mobjPayChequeDetails = New clsGXPayChequeDetails()
+            mobjPayChequeDetails.PayChequeID = mobjPayCheque.PayChequeID
+            mobjPayChequeDetails.DetailType = "A"
         End If
 
         objPayChequeDetailsList = Nothing
