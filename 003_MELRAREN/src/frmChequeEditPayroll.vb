@@ -842,7 +842,7 @@ Friend Class frmChequeEditPayroll
         Close()
     End Sub
 
-    Private Sub Dirty() Handles ctxtVacRetAmt.agxMadeDirty, ctxtChequeNumber.agxMadeDirty, ctxtAdvRep.agxMadeDirty
+    Private Sub Dirty() Handles ctxtVacRetAmt.agxMadeDirty, ctxtChequeNumber.agxMadeDirty, ctxtAdvRep.agxMadeDirty, txtMemo.agxMadeDirty
         mblnDirty = True
     End Sub
 
