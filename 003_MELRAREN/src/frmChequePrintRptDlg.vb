@@ -190,6 +190,8 @@ Friend Class frmChequePrintRptDlg
                     Else
                         GrapeCity.ActiveReports.PrintExtension.Print(rpt.Document, False, False)
                     End If
+                    rpt.Dispose()
+                    rpt = Nothing
                 Else
                     ' The caller owns this document and must dispose it.
                     Return rpt.Document
@@ -199,6 +201,9 @@ Friend Class frmChequePrintRptDlg
         Catch ex As Exception
             ' This exception text gets its own message. Any other exception shows its raw message.
             ' Both then fall through to return Nothing.
+            If rpt IsNot Nothing Then
+                rpt.Dispose()
+            End If
             If InStr(ex.Message, "System error number: 5") > 0 Then
                 utlMsg.ShowErrorMessage(-79158728, "", "")
             Else
