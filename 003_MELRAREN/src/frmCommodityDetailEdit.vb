@@ -275,9 +275,9 @@ Friend Class frmCommodityDetailEdit
             lblRemainingPercent.Visible = False
         Else
             lblTotalAmount.Visible = True
-            lblTotalPercent.Visible = True
+            lblTotalPercent.Visible = flxExpense.Rows.Selected.Count <= 1
             lblRemainingAmount.Visible = True
-            lblRemainingPercent.Visible = True
+            lblRemainingPercent.Visible = flxExpense.Rows.Selected.Count <= 1
         End If
 
     End Sub
@@ -312,6 +312,7 @@ Friend Class frmCommodityDetailEdit
     ''' </summary>
     Private Sub cboFiscalYearExpense_AEModified(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFiscalYearExpense.AEModified
         If mblnLoading Or mblnMapping Then Exit Sub
+        If Not CheckSaveMulti() Then Exit Sub
         mblnLoading = True
         LoadCropYearCombo()
         RefreshGridExpense()
@@ -335,6 +336,7 @@ Friend Class frmCommodityDetailEdit
 
     Private Sub cboTransType_agxSelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTransType.AEModified
         If mblnLoading Or mblnMapping Then Exit Sub
+        If Not CheckSaveMulti() Then Exit Sub
         RefreshGridExpense()
     End Sub
 
