@@ -888,7 +888,7 @@ Friend Class frmCompetitorWizard
                     ' no employee file selected OR rows selected on the Employees grid
 
                     mintStepMax = menmStep.intEmployeeSettings
-                    If filImportCustomers.AEValue = String.Empty OrElse Not (mgrGXPayrollSettings.VacationPayUsed And bizVacExpAcct.AEValue = String.Empty) Then
+                    If filImportEmployees.AEValue = String.Empty OrElse Not (mgrGXPayrollSettings.VacationPayUsed And bizVacExpAcct.AEValue = String.Empty) Then
 
                         mintStepMax = menmStep.intFinish
                     End If
