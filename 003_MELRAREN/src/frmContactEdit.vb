@@ -40,7 +40,7 @@ Friend Class frmContactEdit
         Return InitializeForm("")
     End Function
 
-    Public Overloads Function InitializeForm(Optional ByVal strContactId As String = "") As Boolean
+    Public Overloads Function InitializeForm(ByVal strContactId As String) As Boolean
         Try
             AESetupBase(Me)
 
