@@ -175,7 +175,7 @@ Friend Class frmContactLabelRptDlg
             Next
 
             For intRow = .agxFirstRow To .agxLastRow
-                If .GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
+                If .GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked AndAlso Not mlstSelected.Contains(CStr(.Item(intRow, menmCols.intID))) Then
                     .SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
                 End If
             Next
@@ -323,6 +323,7 @@ Friend Class frmContactLabelRptDlg
     End Sub
 
     Private Sub cboContactFilter_AEModified(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboContactFilter.AEModified
+        GetSelectedContacts()
         FillGrid()
     End Sub
 
