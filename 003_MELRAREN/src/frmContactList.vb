@@ -278,7 +278,7 @@ Friend Class frmContactList
             End If
         Else
             For Each objForm In MdiParent.MdiChildren
-                If objForm.Name = "ContactEdit" Then
+                If objForm.Name = "frmContactEdit" Then
                     ' Tag holds the contact ID, set when the edit window is opened, so a second
                     ' edit of the same contact brings the open window forward.
                     If CStr(objForm.Tag) = mobjContact.ContactID.ToString Then
@@ -355,7 +355,7 @@ Friend Class frmContactList
         Text = utlMsg.GetString(1773862409, "", "", "")
         chkShowContactsLastNameFirst.Text = utlMsg.GetString(-530230468, "", "", "")
         btnAdd.Text = utlMsg.GetString(-1795630370, "", "", "")
-        btnEdit.Text = utlMsg.GetString(-1348542515, "", "", "")
+        btnEdit.Text = If(mblnYERestrict, utlMsg.GetString(-1906544130, "", "", ""), utlMsg.GetString(-1348542515, "", "", ""))
         btnDelete.Text = utlMsg.GetString(-637737872, "", "", "")
         btnMerge.Text = utlMsg.GetString(-862097563, "", "", "")
         btnClose.Text = utlMsg.GetString(-78056245, "", "", "")
@@ -363,6 +363,7 @@ Friend Class frmContactList
     End Sub
 
     Private Sub btnMerge_Click(sender As System.Object, e As System.EventArgs) Handles btnMerge.Click
+        If flxMain.agxGetFilterRows = 0 Then Exit Sub
         Dim objFrm As New frmContactMerge
         objFrm.MergeFromContact = SetContact()
         ' Any result other than Cancel is treated as a completed merge.
