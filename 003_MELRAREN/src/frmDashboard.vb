@@ -69,7 +69,7 @@ Friend Class frmDashboard
 
     ''' <summary>
     ''' Sender carries the message code, not the raising object. Any exception, from CInt or from a
-    ''' Load step, is discarded, which can leave the display partly refreshed.
+    ''' Load step, is shown to the user, since it can leave the display partly refreshed.
     ''' </summary>
     Private Sub RefreshData(ByVal Sender As Object, ByVal Args As ObserverEventArgs)
 
@@ -95,7 +95,7 @@ Friend Class frmDashboard
             End Select
 
         Catch Ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(Ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
