@@ -118,9 +118,12 @@ Friend Class frmDbBackupFile
             Dim zipBackupDb As New C1.C1Zip.C1ZipFile
             zipBackupDb.Create(strCompressedFile)
 
-            ''Add the current data file to the list
-            zipBackupDb.Entries.Add(mcstrCurrentDataFile)
-            zipBackupDb.Close()
+            Try
+                ''Add the current data file to the list
+                zipBackupDb.Entries.Add(mcstrCurrentDataFile)
+            Finally
+                zipBackupDb.Close()
+            End Try
             blnSuccess = True
         Catch ex As Exception
             blnSuccess = False
@@ -137,13 +140,14 @@ Friend Class frmDbBackupFile
             Return False
         End If
         Try
-            Dim frm As New frmCDMain
-            If Not frm.InitializeForm(strCompressedFile, utlMsg.GetString(1673407217, "", "", ""), glbCulture.Language, utlMsg.GetString(501520436, "", "", ""), Nothing) Then Return False
+            Using frm As New frmCDMain
+                If Not frm.InitializeForm(strCompressedFile, utlMsg.GetString(1673407217, "", "", ""), glbCulture.Language, utlMsg.GetString(501520436, "", "", ""), Nothing) Then Return False
 
-            Dim drsDialog As DialogResult = frm.ShowDialog()
+                Dim drsDialog As DialogResult = frm.ShowDialog()
 
-            ' Cancel leaves the saved last-backup info unchanged.
-            If drsDialog = Windows.Forms.DialogResult.Cancel Then Return False
+                ' Cancel leaves the saved last-backup info unchanged.
+                If drsDialog = Windows.Forms.DialogResult.Cancel Then Return False
+            End Using
 
         Catch ex As Exception
             utlMsg.ShowErrorMessage(utlMsg.GetString(622498614, "", "", "") & ControlChars.NewLine & ex.Message)
@@ -199,8 +203,11 @@ Friend Class frmDbBackupFile
         Try
             Dim zipBackupDb As New C1.C1Zip.C1ZipFile
             zipBackupDb.Create(strCompressedFile)
-            zipBackupDb.Entries.Add(mcstrCurrentDataFile)
-            zipBackupDb.Close()
+            Try
+                zipBackupDb.Entries.Add(mcstrCurrentDataFile)
+            Finally
+                zipBackupDb.Close()
+            End Try
             blnSuccess = True
         Catch ex As Exception
             blnSuccess = False
