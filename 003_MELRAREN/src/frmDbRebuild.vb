@@ -79,6 +79,8 @@ Friend Class frmDbRebuild
         ' rebuild.
         If utlGXDatabase.CloseDatabase() = False Then
             glbError.ShowError()
+            btnRebuild.Enabled = True
+            btnCancel.Enabled = True
             Return False
         End If
         ' Lets the form repaint the disabled buttons before the blocking rebuild starts.
@@ -122,8 +124,9 @@ Friend Class frmDbRebuild
             File.Delete(strRepairFile)
             File.Copy(strFileName, strRepairFile)
 
-            Dim SqlCeEng As SqlCeEngine = New SqlCeEngine(strConnInfo)
-            SqlCeEng.Compact(strConnInfo)
+            Using SqlCeEng As SqlCeEngine = New SqlCeEngine(strConnInfo)
+                SqlCeEng.Compact(strConnInfo)
+            End Using
 
             ' The temp copy is left behind and is removed at the start of the next run.
             File.Copy(strRepairFile, strFileName, True)
