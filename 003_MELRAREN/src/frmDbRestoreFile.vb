@@ -33,6 +33,7 @@ Friend Class frmDbRestoreFile
 
     Private mblnSourceValid As Boolean = False
     Private mblnSourceTooNew As Boolean = False
+    Private mblnRescanPending As Boolean = False
 
     'Search
     Private Enum menmSearchStatus
@@ -128,6 +129,11 @@ Friend Class frmDbRestoreFile
 
 #Region "Scanning"
     Private Sub ScanBegin()
+        If objFileSearchWorker.IsBusy Then
+            ScanCancel()
+            mblnRescanPending = True
+            Exit Sub
+        End If
         'Prepare for scan
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
         ' Old results are cleared before the list is rebound, so rows from a previous scan don't
@@ -152,6 +158,7 @@ Friend Class frmDbRestoreFile
     End Sub
 
     Private Sub ScanCancel()
+        mblnRescanPending = False
         objFileSearchWorker.CancelAsync()
     End Sub
 
@@ -247,7 +254,11 @@ Friend Class frmDbRestoreFile
             lblFileSize.agxText = utlCmn.FormatFileSize(objFileInfo.Length, utlCmn.enmFileSizeSuffix.Closest)
 
             'Update the data file version.
-            intVersion = utlGXDatabase.GetDatabaseVersion(strDefaultFilePath)
+            Try
+                intVersion = utlGXDatabase.GetDatabaseVersion(strDefaultFilePath)
+            Finally
+                IO.File.Delete(strDefaultFilePath)
+            End Try
             lblFileVersion.agxText = mgrGXSystemSettings.GetVersionString(intVersion)
 
             'Check that we can never restore a database file that is newer than what the restoring user is capable of
@@ -279,7 +290,7 @@ Friend Class frmDbRestoreFile
         Dim strSource As String
         Dim strDestinationDir As String = String.Empty
         Dim strDestination As String
-        Dim strTempFile As String
+        Dim strTempFile As String = String.Empty
         Dim objZipFile As C1.C1Zip.C1ZipFile
         Dim blnRestored As Boolean = False
         Dim blnReopenDb As Boolean = False
@@ -387,9 +398,6 @@ Friend Class frmDbRestoreFile
             ' failed copy.
             blnRestored = True
 
-            'clean up temp file
-            IO.File.Delete(strTempFile)
-
         Catch ex As Exception
             glbError.SetError(ex)
             glbError.ShowError()
@@ -399,6 +407,8 @@ Friend Class frmDbRestoreFile
                 utlGXDatabase.OpenDatabase(mcstrCurrentDataFile, False, True)
             End If
             Me.Cursor = Cursors.Default
+            'clean up temp file
+            If strTempFile <> String.Empty Then IO.File.Delete(strTempFile)
         End Try
 
         ' The message is shown after Finally, so the previous data file has already been reopened.
@@ -528,6 +538,10 @@ Friend Class frmDbRestoreFile
 
     Private Sub objFileSearchWorker_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles objFileSearchWorker.RunWorkerCompleted
         ScanEnd()
+        If mblnRescanPending Then
+            mblnRescanPending = False
+            ScanBegin()
+        End If
     End Sub
 #End Region
 
