@@ -32,7 +32,9 @@ Friend Class frmDownloadUpdate
 		SetGUIStrings()
 
 		Try
-            mstrTempFile = Path.ChangeExtension(Path.GetTempFileName(), "exe")
+            Dim strTempName As String = Path.GetTempFileName()
+            mstrTempFile = Path.ChangeExtension(strTempName, "exe")
+            File.Delete(strTempName)
         Catch exIO As IOException
             Return False
         End Try
@@ -144,7 +146,11 @@ Friend Class frmDownloadUpdate
 					utlMsg.ShowInformation(ex.Message)
 				End If
             Finally
-                System.Windows.Forms.Application.Exit()
+                If e.Error Is Nothing Then
+                    System.Windows.Forms.Application.Exit()
+                Else
+                    Me.Close()
+                End If
 			End Try
 		End If
 	End Sub
@@ -183,6 +189,7 @@ Friend Class frmDownloadUpdate
 	End Sub
 
 	Private Sub frmDownloadUpdate_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+		RemoveHandler My.Computer.Network.NetworkAvailabilityChanged, AddressOf IsNetworkAvailable
 		objWebClient.CancelAsync()
 		objWebClient.Dispose()
 	End Sub
