@@ -147,6 +147,9 @@ Partial Friend Class frmDrillExport
                 Case 53 ' File not found.
                     utlMsg.ShowErrorMessage(1056727796, sSource, oExc.Message)
                     Exit Sub
+                Case Else
+                    utlMsg.ShowErrorMessage(1387132362, msExportFolder, oExc.Message)
+                    Exit Sub
             End Select
         End Try
 
