@@ -553,9 +553,8 @@ Friend Class frmEarningsDeductionsRptDlg
 
                 Case "V"
                     decPay += rpt.Amount
-                    ' Assigned, not added: only the last V line of a cheque is kept here, while
-                    ' Pay includes every V line.
-                    decVacPayDispatched = rpt.Amount
+                    ' Added, so every V line of a cheque is kept here, as in Pay.
+                    decVacPayDispatched += rpt.Amount
 
             End Select
 
