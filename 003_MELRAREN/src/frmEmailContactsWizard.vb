@@ -220,10 +220,12 @@ Friend Class frmEmailContactsWizard
         ' restore sort
         mblnCustomerNextClickIsSelectAll = False
         ' Both grids are sorted by the contacts grid's last sort, because only flxContacts records
-        ' AfterSort.
+        ' AfterSort. The duplicates grid is sorted only when it has that column.
         If mintCustomerLastSort <> -1 Then
             flxContacts.Sort(mintCustomerLastSortDirection, mintCustomerLastSort)
-            flxDuplicates.Sort(mintCustomerLastSortDirection, mintCustomerLastSort)
+            If mintCustomerLastSort < flxDuplicates.Cols.Count Then
+                flxDuplicates.Sort(mintCustomerLastSortDirection, mintCustomerLastSort)
+            End If
         End If
 
         flxContacts.EndUpdate()
