@@ -203,7 +203,7 @@ Partial Friend Class frmEmployeeEdit
         If cboRetainVacationPay.AEValue = "0" Then
             bizVacExpAcct.Enabled = False
             chkVacationOnVacationPay.Enabled = False
-        Else
+        ElseIf mgrGXPayrollSettings.VacationPayUsed Then
             bizVacExpAcct.Enabled = True
             chkVacationOnVacationPay.Enabled = True
         End If
