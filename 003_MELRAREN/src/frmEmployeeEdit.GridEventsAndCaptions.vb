@@ -283,7 +283,9 @@ Partial Friend Class frmEmployeeEdit
         If mgrGXEmployees.IsEmployeeTemp(ctxtSIN.agxValue) Then
             lblSINExpiryDate.Visible = True
             txtSINExpiryDate.Visible = True
-            txtSINExpiryDate.AEValue = DateAdd(DateInterval.Year, 1, Now.Date)
+            If txtSINExpiryDate.AEValue = glbConstants.cndtEmptyDate Then
+                txtSINExpiryDate.AEValue = DateAdd(DateInterval.Year, 1, Now.Date)
+            End If
         Else
             lblSINExpiryDate.Visible = False
             txtSINExpiryDate.Visible = False
@@ -339,10 +341,12 @@ Partial Friend Class frmEmployeeEdit
         MapFromForm()
         If Not frm.InitializeForm(mobjEmployee) Then
             glbError.ShowError()
+            frm.Dispose()
             Exit Sub
         End If
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub lblRL1Number_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblRL1Number.LinkClicked
@@ -352,6 +356,7 @@ Partial Friend Class frmEmployeeEdit
         ' the form is marked dirty only when the dialog reports changes.
         If Not frm.InitializeForm(mlstRL1Numbers) Then
             glbError.ShowError()
+            frm.Dispose()
             Exit Sub
         End If
         frm.ShowDialog()
@@ -359,6 +364,7 @@ Partial Friend Class frmEmployeeEdit
         If frm.IsDirty Then
             mobjDirtyHelper.IsDirty = True
         End If
+        frm.Dispose()
         frm = Nothing
 
         ' The form is refreshed so it shows what the RL-1 dialog changed.
