@@ -258,7 +258,7 @@ Partial Class frmEmployeeListingRptDlg
     End Sub
     ''' <summary>
     ''' Skips the status and selection checks and always uses the detail layout. The result is
-    ''' discarded, so errors are shown here directly. The Finally block always restores the cursor.
+    ''' checked, and errors are shown here directly. The Finally block always restores the cursor.
     ''' </summary>
     Public Sub ShowReportQuiet(strEmployeeID As String)
         Dim lstEmpIDs As New List(Of String)
@@ -266,7 +266,9 @@ Partial Class frmEmployeeListingRptDlg
         Try
             Cursor.Current = Cursors.WaitCursor
             lstEmpIDs.Add(strEmployeeID)
-            GenerateDetailReport(lstEmpIDs)
+            If Not GenerateDetailReport(lstEmpIDs) Then
+                glbError.ShowError()
+            End If
         Catch Exc As Exception
             glbError.SetError(Exc)
             glbError.ShowError()
