@@ -181,6 +181,7 @@ Partial Class frmFMPro
             ' and False is returned, so mblnDataFound becomes False.
             If mgrFMPro.GetVersion() < 200901 Then
                 utlMsg.ShowErrorMessage(-1220478774, "2009-01", "")
+                mstrDatabaseId = String.Empty
                 filImport.BackColor = ccolError
                 agxFlxMain.agxSetRowCount(0)
                 Return False
@@ -219,6 +220,7 @@ Partial Class frmFMPro
             If Not mblnLoading Then
                 filImport.BackColor = ccolError
             End If
+            mstrDatabaseId = String.Empty
             agxFlxMain.agxSetRowCount(0)
             Return False
         Finally
@@ -385,7 +387,7 @@ Partial Class frmFMPro
                     ' Both date bounds are inclusive. Amounts that round to zero at 3 decimals are
                     ' skipped, so 0.0004 is hidden. Negative amounts still show because of
                     ' Math.Abs.
-                    If ((lobjHarvest.DateStarted >= ldtStartDate) And (lobjHarvest.DateStarted <= ldtEndDate)) And (Math.Abs(utlCmn.Round(lobjHarvest.Amount, 3)) > 0) Then
+                    If ((lobjHarvest.DateStarted >= ldtStartDate) And (lobjHarvest.DateStarted < ldtEndDate.Date.AddDays(1))) And (Math.Abs(utlCmn.Round(lobjHarvest.Amount, 3)) > 0) Then
                         lintRow = .agxAddRow()
                         .SetData(lintRow, meCols.iNo, lobjHarvest.RowID)
                         .SetData(lintRow, meCols.iTableId, "H")
@@ -879,6 +881,7 @@ Partial Class frmFMPro
                     dAmount = lfrm.Amount
                 End If
             Catch
+                Return False
             Finally
                 mgrFMPro.CloseConnection()
             End Try
