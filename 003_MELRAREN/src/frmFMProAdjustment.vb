@@ -56,11 +56,14 @@ Friend Class frmFMProAdjustment
         msType = sType
         Try
             ' SetControls sets the account search type before SetDefaults assigns and resolves the
-            ' account. Errors in either are discarded and True is still returned.
+            ' account. Errors in either are shown and make this return False.
             SetControls()
             SetDefaults()
         Catch ex As Exception
-
+            glbError.SetError(ex, -1, "", "", "")
+            glbError.ShowError()
+            mbLoading = False
+            Return False
         End Try
 
         mbLoading = False
@@ -78,7 +81,7 @@ Friend Class frmFMProAdjustment
 
         dicBalances = mgrGXBalances.GetAccountBalances(mdtDate)
         ' Balances are read at the date passed in, not the date in the control. The indexer throws
-        ' if the account has no entry; SetDefaults discards that error.
+        ' if the account has no entry; SetDefaults passes that error on.
         mobjAccountBalance = dicBalances(mobjAccount.AccountID)
 
         mbUseDetail = mobjAccount.UsesInventoryDetail
@@ -129,6 +132,7 @@ Friend Class frmFMProAdjustment
             ctxtDescription.Value = msCrop
 
         Catch
+            Throw
 
         End Try
 
@@ -293,7 +297,9 @@ Friend Class frmFMProAdjustment
 
         If CheckRequired() Then
             MapToObjectAndConvert()
-            If mgrGXTransactions.TransactionWarnings(mobjHeader, mlstDetails, String.Empty, False) Then
+            If mobjHeader Is Nothing Then
+                glbError.ShowError()
+            ElseIf mgrGXTransactions.TransactionWarnings(mobjHeader, mlstDetails, String.Empty, False) Then
                 If Not mgrGXTransactions.InsertTransaction(mobjHeader, mlstDetails, False) Then
                     glbError.ShowError()
                 Else
@@ -311,8 +317,13 @@ Friend Class frmFMProAdjustment
 
         If CheckRequired() Then
             MapToObjectAndConvert()
-            frmRecap.ShowDialog(mobjHeader, mlstDetails)
+            If mobjHeader Is Nothing Then
+                glbError.ShowError()
+            Else
+                frmRecap.ShowDialog(mobjHeader, mlstDetails)
+            End If
         End If
+        frmRecap.Dispose()
 
     End Sub
     Private Sub MapToObjectAndConvert()
@@ -369,10 +380,13 @@ Friend Class frmFMProAdjustment
 
         objTrans = New mgrGXTransactionsProcess
 
-        ' If processing fails, the previous header and details are kept.
+        ' If processing fails, the header and details are cleared.
         If objTrans.ProcessTransaction(objHeader, lstDetails, String.Empty) Then
             mobjHeader = objTrans.GetHeader
             mlstDetails = objTrans.GetDetails
+        Else
+            mobjHeader = Nothing
+            mlstDetails = Nothing
         End If
 
     End Sub
