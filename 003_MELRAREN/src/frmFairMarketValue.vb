@@ -711,8 +711,10 @@ Friend Class frmFairMarketValue
                                 (objAccountFMV.Quantity <> cur Or _
                                 objAccountFMV.UnitValue <> dec) Then
 
-                                ' The grid's own object is updated in place before it is added. An
-                                ' empty RowID marks a record that has not been stored yet.
+                                ' A copy of the grid's object is updated and added, so a failed save
+                                ' leaves the grid's record as stored. An empty RowID marks a record
+                                ' that has not been stored yet.
+                                objAccountFMV = objAccountFMV.Clone
                                 objAccountFMV.Quantity = cur
                                 objAccountFMV.UnitValue = dec
                                 lstAccountFMV.Add(objAccountFMV)
@@ -742,6 +744,7 @@ Friend Class frmFairMarketValue
                                     If objAccountFMV Is Nothing Then
                                         objAccountFMV = New clsGXAccountFairMarketValues
                                     End If
+                                    objAccountFMV = objAccountFMV.Clone
                                     objAccountFMV.AccountID = strAccountID
                                     objAccountFMV.Year = cboYear.AEValue
                                     objAccountFMV.Month = intMonth - i
@@ -1117,8 +1120,8 @@ Friend Class frmFairMarketValue
     Private Function Save(ByVal intView As Integer) As Boolean
 
         'save
-        If Not mgrGXFairMarketValues.UpdateAccountFairMarketValuesList(GetChangedAccountFairMarketValues) OrElse _
-            Not mgrGXFairMarketValues.UpdateCapitalAssetFairMarketValuesList(GetChangedCapitalAssetFairMarketValues) Then
+        If Not mgrGXFairMarketValues.UpdateAccountFairMarketValuesList(If(tabMain.SelectedTab Is tbpGeneralAssets, GetChangedAccountFairMarketValues, New List(Of clsGXAccountFairMarketValues))) OrElse _
+            Not mgrGXFairMarketValues.UpdateCapitalAssetFairMarketValuesList(If(tabMain.SelectedTab Is tbpCapitalAssets, GetChangedCapitalAssetFairMarketValues, New List(Of clsGXCapitalAssetFairMarketValues))) Then
             glbError.ShowError()
             Return False
         End If
