@@ -250,15 +250,16 @@ Friend Class frmGXAccountNumber
         Dim intFromAccount As Integer
         Dim intToAccount As Integer
 
-        ' The next account is read from the row below, so the offered gap is only correct while
-        ' the grid rows are in the sorted order FillGrid added them in.
+        ' The next account is read from the number list FillGrid built in sorted order, so the
+        ' offered gap does not depend on how the grid rows are currently ordered.
         intFromAccount = flxMain(flxMain.Row, menmCols.AccountNumber)
-        ' The last row has no upper neighbour, so the range is made empty and no number is offered
-        ' after the highest account.
-        If flxMain.Row = flxMain.agxLastRow Then
+        Dim intIndex As Integer = mlstAccountNumbers.IndexOf(intFromAccount)
+        ' The highest account has no upper neighbour, so the range is made empty and no number is
+        ' offered after it.
+        If intIndex = mlstAccountNumbers.Count - 1 Then
             intToAccount = intFromAccount
         Else
-            intToAccount = flxMain(flxMain.Row + 1, menmCols.AccountNumber)
+            intToAccount = mlstAccountNumbers(intIndex + 1)
         End If
 
         ' Free numbers are the whole hundreds strictly between the selected account and the next
