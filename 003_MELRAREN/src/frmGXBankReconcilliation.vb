@@ -400,7 +400,7 @@ Friend Class frmGXBankReconcilliation
         txtBankDate.AEValue = objOFX.StatementEndDate
         mobjBankRecSettings.BankDate = objOFX.StatementEndDate
         mobjBankRecSettings.BankAccountID = bankAcct
-        mobjBankRecSettings.BankBalance = objOFX.StatementBalance
+        mobjBankRecSettings.BankBalance = CDec(ctxtBankBalance.Value)
 
         MakeDirty()
     End Sub
@@ -412,7 +412,7 @@ Friend Class frmGXBankReconcilliation
         Dim selectedID As String = Nothing
 
         If flxMain.Row >= 0 Then
-            selectedID = flxMain.Item(flxMain.Row, menmCols.RowId).ToString()
+            selectedID = flxMain.Item(flxMain.Row, menmCols.InternalTransNo).ToString()
         End If
 
         'Save away the current state of the grid and then reload it.
@@ -478,7 +478,10 @@ Friend Class frmGXBankReconcilliation
             End Select
 
         Catch ex As Exception
-
+            'A form disposed without closing still hears the observer; it has nothing left to show.
+            If IsDisposed Then Exit Sub
+            glbError.SetError(ex, -1, "", "", "")
+            glbError.ShowError()
         End Try
 
     End Sub
@@ -556,6 +559,8 @@ Friend Class frmGXBankReconcilliation
                 glbError.ShowError()
             End If
         End If
+
+        mblnEditModeNoRefresh = False
 
     End Sub
 
@@ -768,7 +773,7 @@ Friend Class frmGXBankReconcilliation
 
     Private Sub agxFlxMain_KeyPress(sender As Object,
                                     e As KeyPressEventArgs) Handles flxMain.KeyPress
-        If flxMain.MouseRow < flxMain.agxFirstRow Then Exit Sub
+        If flxMain.Row < flxMain.agxFirstRow Then Exit Sub
 
         Select Case e.KeyChar
             Case Chr(Keys.Enter), Chr(Keys.Space)
