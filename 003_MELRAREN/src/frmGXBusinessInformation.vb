@@ -27,7 +27,9 @@ Friend Class frmGXBusinessInformation
         ctxtPSTRegistrationNo.TextChanged, _
         ctxtGSTRegistrationNo.TextChanged, _
         ctxtGSTRate.TextChanged, _
-        ctxtPSTRate.TextChanged
+        ctxtPSTRate.TextChanged, _
+        ctxtWebAddress.TextChanged, _
+        ctxtQuebecEnterpriseNo.TextChanged
         mblnDirty = True
     End Sub
 
@@ -375,8 +377,8 @@ Friend Class frmGXBusinessInformation
                 e.Cancel = True
             End If
 
-        ElseIf mblnDirty Then
-            ' Check for any changes which need to be saved
+        ElseIf mblnDirty AndAlso btnSave.Enabled Then
+            ' Check for any changes which need to be saved; with Save disabled they are not kept
             Dim eResponse As DialogResult
             Me.BringToFront()
             eResponse = utlMsg.ShowSaveConfirmation
