@@ -47,7 +47,15 @@ Friend Class frmGXCapitalAssetSelect
         ByVal Args As ObserverEventArgs)
         ' Sender carries the name of the changed data, so only capital asset changes trigger a
         ' refill.
-        If CStr(Sender) = "CapitalAsset" Then FillGrid()
+        If CStr(Sender) = "CapitalAsset" Then
+            If mstrAccountID Is Nothing Then
+                mlstCapitalAssets = mgrGXCapitalAssets.GetListAll()
+            Else
+                mlstCapitalAssets = mgrGXCapitalAssets.GetAvailableForSaleByAccountID(mstrAccountID)
+            End If
+            cflxMain.Rows.Count = 1
+            FillGrid()
+        End If
     End Sub
 
     Public Shadows Function ShowDialog() As DialogResult
