@@ -219,6 +219,7 @@ Partial Friend Class frmGXChequePrint
         Dim strPrinter = mgrGXPreferences.Settings.GetChequePrinterOrDefault
         If strPrinter Is Nothing OrElse strPrinter.Length = 0 Then
             Call utlMsg.ShowErrorMessage(-894508324, "", "")
+            Call frmViewer.Dispose()
             Exit Sub
         End If
 
@@ -227,6 +228,7 @@ Partial Friend Class frmGXChequePrint
         Dim cTrans As clsGXTransactions = mgrGXTransactions.GetByKey(strTransactionID)
         Dim objChequeDoc As GrapeCity.ActiveReports.Document.SectionDocument = GetCheque(cTrans)
         If objChequeDoc Is Nothing Then
+            Call frmViewer.Dispose()
             Exit Sub
         End If
 
@@ -237,6 +239,7 @@ Partial Friend Class frmGXChequePrint
 
         If frmViewer.Viewer1.Document.Pages.Count = 0 Then
             Call glbError.ShowError()
+            Call frmViewer.Dispose()
             Exit Sub
         End If
         Cursor.Current = Cursors.Default
@@ -258,6 +261,7 @@ Partial Friend Class frmGXChequePrint
         If strPrinter Is Nothing OrElse strPrinter.Length = 0 Then
             Call utlMsg.ShowErrorMessage(-894508324, "", "")
             Call OpenPreferences()
+            Call frmViewer.Dispose()
             Exit Sub
         End If
 
@@ -291,6 +295,7 @@ Partial Friend Class frmGXChequePrint
 
         If frmViewer.Viewer1.Document.Pages.Count = 0 Then
             Call glbError.ShowError()
+            Call frmViewer.Dispose()
             Exit Sub
         End If
         Cursor.Current = Cursors.Default
@@ -315,11 +320,13 @@ Partial Friend Class frmGXChequePrint
                 Catch ex As System.Drawing.Printing.InvalidPrinterException
                     Call utlMsg.ShowErrorMessage(-894508324, "", "")
                     Call OpenPreferences()
+                    Call frmViewer.Dispose()
                     Exit Sub
                 End Try
             Else
                 Call utlMsg.ShowErrorMessage(-894508324, "", "")
                 Call OpenPreferences()
+                Call frmViewer.Dispose()
                 Exit Sub
             End If
             ' Reached only after Print returns without InvalidPrinterException; an invalid printer
@@ -328,6 +335,7 @@ Partial Friend Class frmGXChequePrint
         End If
 
 GetOut:
+        Call frmViewer.Dispose()
         Exit Sub
     End Sub
     Private Sub MarkAsPrinted()
