@@ -285,8 +285,10 @@ Partial Friend Class frmGXChequeTemplate
   End Sub
 
   Private Sub SetLogo(ByRef img As Image)
+    Dim imgOld As Image = picChCompanyLogo.Image
     If img Is Nothing Then
       picChCompanyLogo.Image = Nothing
+      If imgOld IsNot Nothing Then imgOld.Dispose()
       Exit Sub
     End If
     ' The original size is recorded before the image is set. ScaleLogo scales from these values
@@ -296,6 +298,7 @@ Partial Friend Class frmGXChequeTemplate
     picChCompanyLogo.Height = img.Height
     picChCompanyLogo.Width = img.Width
     picChCompanyLogo.Image = img
+    If imgOld IsNot Nothing AndAlso imgOld IsNot img Then imgOld.Dispose()
     txtScaleLogo.Value = 100
   End Sub
 
@@ -426,6 +429,8 @@ Partial Friend Class frmGXChequeTemplate
 
     g.DrawImage(img, 0, 0, imgPhoto.Width + 1, imgPhoto.Height + 1)
     mobjChequeTemplate.CompanyLogo = utlCmn.GetByteArrayFromImage(imgPhoto)
+    g.Dispose()
+    imgPhoto.Dispose()
   End Sub
 #End Region
 
@@ -521,7 +526,9 @@ Partial Friend Class frmGXChequeTemplate
     dlg.Filter = utlMsg.GetString(-280295196, "", "", "")
     If dlg.ShowDialog = DialogResult.OK Then
       Try
-        img = Drawing.Image.FromFile(dlg.FileName)
+        Using imgFile As Image = Drawing.Image.FromFile(dlg.FileName)
+          img = New Bitmap(imgFile)
+        End Using
         SetLogo(img)
         Enable()
         mobjDirty.IsDirty = True
