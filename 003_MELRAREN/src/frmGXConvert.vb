@@ -117,6 +117,10 @@ Friend Class frmGXConvert
                 End If
 
             Catch excep As Exception
+                If mfrmProgress IsNot Nothing Then
+                    Call mfrmProgress.Close()
+                    mfrmProgress = Nothing
+                End If
                 Call glbError.SetError(excep, -1, "", "", "")
                 Call glbError.ShowError()
             Finally
@@ -181,6 +185,9 @@ Friend Class frmGXConvert
         Catch excep As Exception
             Call glbError.SetError(excep, -1, "", "", "")
             Call glbError.ShowError()
+        Finally
+            frmViewer.Dispose()
+            objReport.Dispose()
         End Try
 
     End Sub
