@@ -222,15 +222,17 @@ Friend Class frmGXEnterprisePicker
     End Sub
 
     Private Sub Add()
-        Dim objForm As New frmGXEnterpriseEdit
-        ' The list holds only active enterprises, so an inactive new one is not added.
-        If objForm.ShowDialog = DialogResult.OK AndAlso objForm.Enterprise.IsActive Then
-            mlstEnterprises.Add(objForm.Enterprise)
-            FillGrid()
-            ' The new enterprise is appended after the existing ones, so the last row is taken to
-            ' be the one just added.
-            flxList.Select(flxList.Rows.Count - 1, 0)
-        End If
+        Using objForm As New frmGXEnterpriseEdit
+            ' The list holds only active enterprises, so an inactive new one is not added.
+            If objForm.ShowDialog = DialogResult.OK AndAlso objForm.Enterprise.IsActive Then
+                mlstEnterprises.Add(objForm.Enterprise)
+                UpdateSelectedItems()
+                FillGrid()
+                ' The new enterprise is appended after the existing ones, so the last row is taken to
+                ' be the one just added.
+                flxList.Select(flxList.Rows.Count - 1, 0)
+            End If
+        End Using
     End Sub
 
 #End Region
