@@ -121,7 +121,7 @@ Friend Class frmGXEnterprisePickerMerge
 	Private Sub frmEnterprisePicker_FormClosing(ByVal sender As Object, _
 		ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-		If (Me.DialogResult = Windows.Forms.DialogResult.OK) Then
+		If (Me.DialogResult = Windows.Forms.DialogResult.OK AndAlso flxList.agxRowCount > 0) Then
 			' The ID is read from the current grid row at close time, so OK, Enter and
 			' double-click all return through here; every other close yields an empty ID.
 			mstrEnterpriseID = CStr(flxList.Item(flxList.Row, menmCols.intID))
