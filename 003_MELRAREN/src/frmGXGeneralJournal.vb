@@ -580,12 +580,14 @@ Friend Class frmGXGeneralJournal
 				' Removing the only data row leaves one blank default row in its place.
 				If objSender.Rows.Count < 2 Then
 					objSender.AddItem("")
+					objSender.Row = objSender.Rows.Count - 1
 					GridDefaultRow(objSender.Row)
 				End If
 				objSender.Col = menmCols.Account
 				objSender.StartEditing()
 				AddHandlers()
 				SetGridAddButton()
+				SetTotals()
 			End If
 		End If
 
@@ -980,7 +982,7 @@ Friend Class frmGXGeneralJournal
     End Sub
 
     Private Sub AuditNumber_Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If txtAuditNumber.Visible Then RemoveHandler mgrGXObserver.GetObserver().Refresh, New clsObserver.RefreshEventHandler(AddressOf AuditNumberRefresh)
+        If txtAuditNumber.Visible AndAlso Not e.Cancel Then RemoveHandler mgrGXObserver.GetObserver().Refresh, New clsObserver.RefreshEventHandler(AddressOf AuditNumberRefresh)
     End Sub
 
 	Private Sub FillFrenchCaptions()
