@@ -240,7 +240,7 @@ Partial Friend Class frmGXInvoicePrint
 
     Private Sub OpenPreferences()
 
-        Dim frmPrefs As New frmGXPreferences
+        Using frmPrefs As New frmGXPreferences
 
         frmPrefs.AEDialog = True
 
@@ -254,6 +254,8 @@ Partial Friend Class frmGXInvoicePrint
 
         ' Open the form
         frmPrefs.ShowDialog()
+
+        End Using
 
     End Sub
 
@@ -299,7 +301,7 @@ Partial Friend Class frmGXInvoicePrint
         Dim objTrans As clsGXTransactions
         Dim objInvoice As SectionDocument
         Dim nPage As Section.Page
-        Dim frmRptVwr As New frmReportViewer
+        Using frmRptVwr As New frmReportViewer
         Dim sPrinter As String
         Dim iNumCopies As Integer
 
@@ -388,6 +390,8 @@ Partial Friend Class frmGXInvoicePrint
             ' were valid; every exit path above leaves the invoices unmarked.
             MarkAsPrinted()
         End If
+
+        End Using
 
     End Sub
 
@@ -481,7 +485,7 @@ Partial Friend Class frmGXInvoicePrint
 
         rptObj.NumberCopies = mgrGXPreferences.Settings.InvoiceCopiesToPrint
 
-        rptObj.InvoiceTemplate = mgrGXPreferences.Settings.InvoiceTemplate
+        rptObj.InvoiceTemplate = mintInvoiceTemplate
 
         If msPrinterName <> String.Empty Then
             rptObj.PrinterName = msPrinterName
