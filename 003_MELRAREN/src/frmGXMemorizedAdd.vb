@@ -67,7 +67,7 @@ Friend Class frmGXMemorizedAdd
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         'Get the screen values into the object
-        If ctxtName.ValueIsDbNull = False Then
+        If ctxtName.ValueIsDbNull = False AndAlso CStr(ctxtName.Value).Trim <> "" Then
             mobjHeader.TransactionName = CStr(ctxtName.Value).Trim
         Else
             utlMsg.ShowErrorMessage(-1385766268, "", "")
@@ -85,13 +85,9 @@ Friend Class frmGXMemorizedAdd
 
         'save the transaction
         If mgrGXMemorizedTransactions.InsertMemorizedTransaction(mobjHeader, mlstDetails) = False Then
-            ' Only this error code is shown. Any other failure sets Cancel, which closes the modal
-            ' dialog without a message.
-            If glbError.ErrorCode = -1385766268 Then
-                glbError.ShowError()
-            Else
-                DialogResult = DialogResult.Cancel
-            End If
+            ' Every failure is shown, and the modal dialog stays open so the save can be
+            ' retried.
+            glbError.ShowError()
             Exit Sub
 
         End If
