@@ -90,6 +90,8 @@ Friend Class frmGXMemorizedSelect
 
     Private Sub SelectMemorized(sender As Object, e As EventArgs) Handles cflxName.DoubleClick, btnSelect.Click
 
+        If cflxName.Rows.Count <= 1 Then Exit Sub
+
         SetMemorized()
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -116,6 +118,7 @@ Friend Class frmGXMemorizedSelect
                 FormatBtn()
             End If
         End With
+        frmMemorizedEdit.Dispose()
 
 
     End Sub
