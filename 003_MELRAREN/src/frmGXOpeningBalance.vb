@@ -245,7 +245,7 @@ Friend Class frmGXOpeningBalance
     ''' </summary>
     Private Function Recap() As Boolean
 
-        Dim blnIsMidYear As Boolean = True
+        Dim blnIsMidYear As Boolean = False
         Dim dictOpBals As New Dictionary(Of String, clsGXAccountBalance)
         Dim objTransactionsProcess As mgrGXTransactionsProcess = New mgrGXTransactionsProcess
 
@@ -264,8 +264,12 @@ Friend Class frmGXOpeningBalance
             Return False
         End If
 
+        ' Dated as Save dates the entry it inserts.
+        objTransactionsProcess.GetHeader.TransactionDate = mgrGXFiscalYears.GetCurrentFiscalYear.FiscalYearBegin
+
         Dim objRecap As New frmTransactionRecap
         objRecap.ShowDialog(objTransactionsProcess.GetHeader, objTransactionsProcess.GetDetails)
+        objRecap.Dispose()
 
         Return True
 
