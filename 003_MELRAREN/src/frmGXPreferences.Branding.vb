@@ -31,6 +31,7 @@ Partial Friend Class frmGXPreferences
 
     Private Sub btnInvoiceLogoClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvoiceLogoClear.Click
         SetLogo(picInvoiceLogo, Nothing)
+        mobjDirtyHelper.IsDirty = True
     End Sub
 
     Private Sub btnInvoiceLogoBrowse_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInvoiceLogoBrowse.MouseHover
@@ -49,6 +50,7 @@ Partial Friend Class frmGXPreferences
         Dim dlg As New frmInvoicePicker()
         If Not dlg.InitializeForm(mintInvoiceTemplateTemp) Then
             glbError.ShowError()
+            dlg.Dispose()
             Return
         End If
         Try
@@ -62,6 +64,8 @@ Partial Friend Class frmGXPreferences
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            dlg.Dispose()
         End Try
     End Sub
 
