@@ -281,7 +281,7 @@ Friend Class frmGXStatementPrint
 
     Private Sub PrintSelectedStatements(ByVal blnPreview As Boolean)
 
-        Dim objfrmPrintPreview As New frmReportViewer
+        Using objfrmPrintPreview As New frmReportViewer
         Dim strStatementPrinter As String = mgrGXPreferences.Settings.GetStatementPrinterOfDefault
 
         'first check that all the checked items have a print number > 0,
@@ -309,7 +309,7 @@ Friend Class frmGXStatementPrint
                 Dim objStatement As SectionDocument = Me.GetStatement(Me.mlstStatementQueue(intIndex), CInt(Me.flxMain.Item(iRow, meCols.iNumCopies)), Me.ctlDateRange.agxDateFrom, Me.ctlDateRange.agxDateTo)
 
                 ' Customers whose statement has no document are skipped and add no pages.
-                If Not objStatement.Self Is Nothing Then
+                If objStatement IsNot Nothing AndAlso Not objStatement.Self Is Nothing Then
 
                     ' Pages are appended once per copy. For example, 2 copies of a 3-page
                     ' statement add 6 pages.
@@ -361,6 +361,8 @@ Friend Class frmGXStatementPrint
                 Me.OpenPreferences()
             End If
         End If
+
+        End Using
 
     End Sub
 
