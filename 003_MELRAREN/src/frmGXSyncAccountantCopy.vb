@@ -142,9 +142,11 @@ Friend Class frmGXSyncAccountantCopy
         Dim fleGXSynchronizationReport As New FileInfo(strExportPath)
 
         Dim lngReportLength As Long = fleGXSynchronizationReport.Length
-        Dim flsSyncReportFileStream As New FileStream(strExportPath, FileMode.Open, FileAccess.Read)
-        ' CInt throws an OverflowException for a file longer than Integer.MaxValue bytes.
-        Dim bytReportFileContents As Byte() = (New BinaryReader(flsSyncReportFileStream)).ReadBytes(CInt(lngReportLength))
+        Dim bytReportFileContents As Byte()
+        Using flsSyncReportFileStream As New FileStream(strExportPath, FileMode.Open, FileAccess.Read), brdSyncReportReader As New BinaryReader(flsSyncReportFileStream)
+            ' CInt throws an OverflowException for a file longer than Integer.MaxValue bytes.
+            bytReportFileContents = brdSyncReportReader.ReadBytes(CInt(lngReportLength))
+        End Using
 
         Dim objSynchronizationReport As New clsGXSynchronizationReports With {.DateCreated = Now, .ReportData = bytReportFileContents}
 
