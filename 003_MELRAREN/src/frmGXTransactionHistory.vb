@@ -229,7 +229,11 @@ Partial Friend Class frmGXTransactionHistory
         ' Descending audit number is the base order; the user's last chosen sort is then reapplied
         ' on top of it.
         cflxMain.Sort(SortFlags.Descending, CInt(menmCols.AuditNumber))
-        cflxMain.Sort(menmLastSortType, mintLastSortCol)
+        If mintLastSortCol = CInt(menmCols.TransactionDate) Then
+            cflxMain.Sort(menmLastSortType, CInt(menmCols.TransactionDateSort))
+        Else
+            cflxMain.Sort(menmLastSortType, mintLastSortCol)
+        End If
         cflxMain.ShowSortAt(menmLastSortType, mintLastSortCol)
 
         cflxMain.agxApplyFilter()
