@@ -246,6 +246,10 @@ Friend Class frmIncExpRptDlg
             ' For free date ranges, the fiscal year is the one containing the end date, not the
             ' current one. Inventory adjustments and depreciation are read from that year.
             objCurrentYear = mgrGXFiscalYears.GetFiscalYearByAsAtDate(dteEndDate)
+            If objCurrentYear Is Nothing AndAlso Not cboReportStyle.AEValue = mgrGXStatic.genmIncExpReportStyle.Enterprise Then
+                utlMsg.ShowMessage(-9501905, "", "", "", utlMsg.MessageButtons.OK, utlMsg.MessageIcons.None)
+                Return False
+            End If
 
         End If
         'check enterprises and generate
@@ -332,7 +336,7 @@ Friend Class frmIncExpRptDlg
             Return True
         End If
 
-        Dim objMessage As New frmMessage
+        Using objMessage As New frmMessage
 
         objMessage.AESetupFromError()
         objMessage.AEAddButtonOK()
@@ -347,6 +351,7 @@ Friend Class frmIncExpRptDlg
             objMessage.AEFireLink()
             Return False
         End If
+        End Using
 
 
     End Function
