@@ -271,13 +271,14 @@ Friend Class frmInventoryAdj
 #End Region
 
     Private Sub btnEditDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditDetails.Click
-        Dim frmInvDetail As New frmInventoryDetailEdit
+        Using frmInvDetail As New frmInventoryDetailEdit
         ' If the detail form fails to initialize, the stored error is shown instead of the dialog.
         If Not frmInvDetail.InitializeForm(mobjAccount.AccountID) Then
             glbError.ShowError()
             Exit Sub
         End If
         frmInvDetail.ShowDialog()
+        End Using
     End Sub
 
 #Region "Tip Handling"
@@ -399,7 +400,7 @@ Friend Class frmInventoryAdj
                 sNotes = mfrmInventoryValueNew.InternalNotes
         End Select
 
-        Dim frmNotes As New frmTransactionNotes
+        Using frmNotes As New frmTransactionNotes
         ' The notes form starts from the selected subform's current notes.
         If Not frmNotes.InitializeForm(sNotes, "IN", False) Then
             glbError.ShowError()
@@ -423,6 +424,7 @@ Friend Class frmInventoryAdj
                     mfrmInventoryValueNew.mobjDirtyHelper.IsDirty = True
             End Select
         End If
+        End Using
     End Sub
 
     Private Sub btnRecap_Click(sender As Object, e As EventArgs) Handles btnRecap.Click
