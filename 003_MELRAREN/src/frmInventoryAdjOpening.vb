@@ -304,14 +304,15 @@ Friend Class frmInventoryAdjOpening
     End Sub
 
     Private Sub DescriptionEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDescription.AEEditButtonClicked
-        Dim dlg As New frmTransactionDescription
+        Using dlg As New frmTransactionDescription
 
-        If Not dlg.InitializeForm(cboDescription, cboDescription.AEValue) Then
-            Call glbError.ShowError()
-            Exit Sub
-        End If
+            If Not dlg.InitializeForm(cboDescription, cboDescription.AEValue) Then
+                Call glbError.ShowError()
+                Exit Sub
+            End If
 
-        If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then LoadDescriptionCombo()
+            If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then LoadDescriptionCombo()
+        End Using
     End Sub
 
     Private Sub FillFrenchCaptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
