@@ -379,7 +379,9 @@ Friend Class frmInventoryDetailEdit
     End Sub
 
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
-        Save()
+        If Not Save() Then
+            Exit Sub
+        End If
 
         grdAccounts.AERefreshDataSource()
 
@@ -418,23 +420,26 @@ Friend Class frmInventoryDetailEdit
     End Sub
 
     Private Sub btnEditGrades_Click(sender As Object, e As EventArgs) Handles btnEditGrades.Click
-        Dim frm As New frmAgriStabilityCommodityList
-        frm.AEDialog = True
-        If bizAccount.AEValue = String.Empty Then
-            If Not frm.InitializeForm() Then
-                glbError.ShowError()
-                Exit Sub
+        Using frm As New frmAgriStabilityCommodityList
+            frm.AEDialog = True
+            If bizAccount.AEValue = String.Empty Then
+                If Not frm.InitializeForm() Then
+                    glbError.ShowError()
+                    Exit Sub
+                End If
+            Else
+                If Not frm.InitializeForm(bizAccount.AEGetAccount().AgriStabilityCommodityType) Then
+                    glbError.ShowError()
+                    Exit Sub
+                End If
             End If
-        Else
-            If Not frm.InitializeForm(bizAccount.AEGetAccount().AgriStabilityCommodityType) Then
-                glbError.ShowError()
-                Exit Sub
-            End If
-        End If
 
-        frm.ShowDialog()
+            frm.ShowDialog()
+        End Using
         ' Refreshes the commodity lookup so it matches whatever the grades dialog changed.
-        LoadCommoditiesDropdown()
+        If bizAccount.AEValue <> String.Empty Then
+            LoadCommoditiesDropdown()
+        End If
     End Sub
 
 #End Region
