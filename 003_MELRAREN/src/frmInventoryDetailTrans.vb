@@ -20,7 +20,7 @@ Friend Class frmInventoryDetailTrans
 #Region " Properties "
     ''' <summary>
     ''' Until OK succeeds, this is the object passed to InitializeForm. Each MapToObjects run
-    ''' replaces it with a new instance built from the grid.
+    ''' that validates every row replaces it with a new instance built from the grid.
     ''' </summary>
     Public ReadOnly Property InventoryDetails() As clsGXInventoryDetails
         Get
@@ -252,8 +252,8 @@ Friend Class frmInventoryDetailTrans
 
 	Private Function MapToObjects() As Boolean
         '---Produce objInventoryDetails from the grid.
-        mobjInventoryDetails = New clsGXInventoryDetails
-        mobjInventoryDetails.Details = New List(Of clsGXInventoryDetail)
+        Dim objInventoryDetails As New clsGXInventoryDetails
+        objInventoryDetails.Details = New List(Of clsGXInventoryDetail)
 
         ' The first invalid row shows its message and stops the save. Rows after it are not
         ' checked.
@@ -275,9 +275,10 @@ Friend Class frmInventoryDetailTrans
                 objDetail.AgriStabilityCommodityID = CStr(cflxMain(iRow, menmCols.AgriStabilityCommodityID))
                 objDetail.Quantity = CDec(cflxMain(iRow, menmCols.Quantity))
                 objDetail.Amount = CDec(cflxMain(iRow, menmCols.Amount))
-                mobjInventoryDetails.Details.Add(objDetail)
+                objInventoryDetails.Details.Add(objDetail)
             End If
         Next iRow
+        mobjInventoryDetails = objInventoryDetails
 
         Return (True)
 	End Function
@@ -347,7 +348,11 @@ Friend Class frmInventoryDetailTrans
         ' 600.00 gives the new row 400.00, and Remaining drops to 0.
         If cflxMain.Col = menmCols.Last Then
             If cflxMain.Row < cflxMain.Rows.Count - 1 Then
-                cflxMain.Select(cflxMain.Row + 1, menmCols.Year, True)
+                If mblnShowYear Then
+                    cflxMain.Select(cflxMain.Row + 1, menmCols.Year, True)
+                Else
+                    cflxMain.Select(cflxMain.Row + 1, menmCols.AgriStabilityCommodityID, True)
+                End If
             Else
                 If IsRowEmpty(cflxMain.Row) Then
                     If mblnShowYear Then
@@ -708,6 +713,7 @@ Friend Class frmInventoryDetailTrans
             Next
 
         End If
+        frmAgriStabilityCommodityList.Dispose()
 
     End Sub
 
