@@ -344,12 +344,13 @@ Partial Friend Class frmInventorySetup
         Dim gridItem = mlstAccounts(intIndex)
         If gridItem Is Nothing Then Exit Sub
 
-        Dim frm As New frmInventoryDetailEdit
-        If Not frm.InitializeForm(gridItem.AccountID) Then
-            glbError.ShowError()
-            Exit Sub
-        End If
-        frm.ShowDialog()
+        Using frm As New frmInventoryDetailEdit
+            If Not frm.InitializeForm(gridItem.AccountID) Then
+                glbError.ShowError()
+                Exit Sub
+            End If
+            frm.ShowDialog()
+        End Using
 
         ' The count is re-read however the editor was closed, since details may have been saved
         ' inside it.
