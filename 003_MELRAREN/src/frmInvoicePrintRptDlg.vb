@@ -241,6 +241,7 @@ Friend Class frmInvoicePrintRptDlg
 
             Case Else
                 MsgBox("Not done yet.")
+                Return Nothing
         End Select
 
         ' A supplied list skips the database lookup and the empty-data check.
