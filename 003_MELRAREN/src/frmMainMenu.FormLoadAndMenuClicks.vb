@@ -415,7 +415,7 @@ Partial Friend Class frmMainMenu
     ''' </summary>
     Private Sub mnuTlCustomizeToolbar_ItemClick(sender As System.Object, e As ItemClickEventArgs) Handles mnuTlCustomizeToolbar.ItemClick
 
-        Dim frmToolbar As New frmToolBarEdit
+        Using frmToolbar As New frmToolBarEdit
 
         If prxLanguage.IsEnglish Then
             frmToolbar.imgToolBar = imgMain
@@ -429,6 +429,7 @@ Partial Friend Class frmMainMenu
             MenuEnable()
 
         End If
+        End Using
 
     End Sub
 
