@@ -547,9 +547,9 @@ Partial Friend Class frmMainMenu
         sToolBarButtons = Nothing
         sDetails = prxFinance.ToolbarButtons
         For intIndex As Integer = 1 To 30
-            ' Only the last pass counts. It splits with a count of 30, so a list of more than 30
-            ' entries keeps the rest, commas included, in the 30th element.
-            sToolBarButtons = sDetails.Split(cDelimiters, intIndex)
+            ' Only the last pass counts. It splits on every comma, so each entry gets its own
+            ' element.
+            sToolBarButtons = sDetails.Split(cDelimiters)
         Next intIndex
         Return sToolBarButtons
     End Function
@@ -563,6 +563,7 @@ Partial Friend Class frmMainMenu
         If frmDbRestoreFile.InitializeForm() Then
 
             frmDbRestoreFile.ShowDialog()
+            frmDbRestoreFile.Dispose()
 
         Else
             frmDbRestoreFile = Nothing
