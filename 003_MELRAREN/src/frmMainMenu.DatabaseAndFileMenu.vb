@@ -194,7 +194,7 @@ Partial Friend Class frmMainMenu
         If blnCloseDatabase Then
             ' The backup reminder must run before this close, because GXCheckBackup exits at once
             ' when no database is connected.
-            If GXCloseDatabase() = False Then glbError.ShowError() : Return True
+            If GXCloseDatabase() = False Then glbError.ShowError() : Return False
         End If
 
         SetDbStuff("", True)
@@ -380,7 +380,7 @@ Partial Friend Class frmMainMenu
         mobjController.CloseAllForms(True)
 
         Do
-            Dim objStartup As frmStartup = New frmStartup
+            Using objStartup As frmStartup = New frmStartup
 
             If objStartup.InitializeForm = False Then
                 glbError.ShowError()
@@ -414,6 +414,7 @@ Partial Friend Class frmMainMenu
                     Me.Close()
                     Return
             End Select
+            End Using
         Loop
     End Sub
 
