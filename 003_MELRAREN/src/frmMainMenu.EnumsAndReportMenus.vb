@@ -251,9 +251,10 @@ Partial Friend Class frmMainMenu
             ' is changed.
             If Not mobjController.CloseAllForms(True) Then Exit Sub
             ' A three-letter extension pattern also matches files whose extension only begins with
-            ' aga, such as .agacc.
+            ' aga, such as .agacc, so those are skipped below.
             Dim strFiles As String() = IO.Directory.GetFiles(dlgSource.SelectedPath, "*.aga")
             For Each file In strFiles
+                If Not IO.Path.GetExtension(file).Equals(".aga", StringComparison.OrdinalIgnoreCase) Then Continue For
                 'Set the year end status to done:
                 Dim usStatus As String = "Provider=Microsoft.Jet.OLEDB.4.0;Mode=Share Exclusive;Jet OLEDB:Database Password=<db-password>;Data Source=|DBFILE|;Jet OLEDB:System Database=|WKGRPFILE|"
                 usStatus = usStatus.Replace("|DBFILE|", file)
@@ -261,11 +262,14 @@ Partial Friend Class frmMainMenu
                 ' mdw extension.
                 usStatus = usStatus.Replace("|WKGRPFILE|", utlCmn.ChangeExtension(file, "mdw"))
                 Dim imp As New clsImportDataHelper
-                ' Share Exclusive fails if the file is open anywhere else. There is no Try in this
-                ' loop, so an exception stops it and later files are left unprocessed.
+                ' Share Exclusive fails if the file is open anywhere else. An exception stops this
+                ' loop and later files are left unprocessed.
                 imp.OpenConnection(usStatus)
-                imp.Execute("UPDATE Year_End_Control SET Mode = 'NORMAL'")
-                imp.CloseConnection()
+                Try
+                    imp.Execute("UPDATE Year_End_Control SET Mode = 'NORMAL'")
+                Finally
+                    imp.CloseConnection()
+                End Try
 
                 ' For example, C:\In\farm.aga with output folder D:\Out gives D:\Out\farm.agex.
                 Dim strOut As String = IO.Path.GetFullPath(dlgOutput.SelectedPath) & "\" & IO.Path.GetFileName(file)
