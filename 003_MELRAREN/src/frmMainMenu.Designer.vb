@@ -941,7 +941,7 @@ Partial Class frmMainMenu
         '
         'mnuPaPayrollSetupDetailsReport
         '
-        Me.mnuPaPayrollSetupDetailsReport.Caption = "||P&ayroll Setup Details Report!!"
+        Me.mnuPaPayrollSetupDetailsReport.Caption = "!!P&ayroll Setup Details Report!!"
         Me.mnuPaPayrollSetupDetailsReport.CategoryGuid = New System.Guid("f8bd451f-3ffa-41dc-accb-0dca359b9b2f")
         Me.mnuPaPayrollSetupDetailsReport.Id = 79
         Me.mnuPaPayrollSetupDetailsReport.Name = "mnuPaPayrollSetupDetailsReport"
