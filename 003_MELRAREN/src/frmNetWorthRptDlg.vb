@@ -103,7 +103,9 @@ Partial Friend Class frmNetWorthRptDlg
             .DateStr = utlReport.DateRange(objData.FiveYearStartDate, objData.ReportDate)
             ' The chart is rendered to a 900 x 450 bitmap and embedded in the report as an image,
             ' not as a live chart.
-            .Image = Me.GenNetWorthFiveYearBarChart(objData).GetImage(System.Drawing.Imaging.ImageFormat.Bmp, New System.Drawing.Size(900, 450))
+            Using objChart As C1Chart = Me.GenNetWorthFiveYearBarChart(objData)
+                .Image = objChart.GetImage(System.Drawing.Imaging.ImageFormat.Bmp, New System.Drawing.Size(900, 450))
+            End Using
         End With
 
         Return rpt
@@ -290,6 +292,11 @@ Partial Friend Class frmNetWorthRptDlg
         intOOM = Len(CStr(decInterval)) - 1
         decInterval = Math.Round(decInterval / CDec(10 ^ intOOM), 0) * CDec(10 ^ intOOM) / 2
         objChart.ChartArea.AxisY.UnitMajor = CDbl(decInterval)
+        If decInterval = 0 Then objChart.ChartArea.AxisY.AutoMajor = True
+        If decMax = decMin Then
+            objChart.ChartArea.AxisY.AutoMin = True
+            objChart.ChartArea.AxisY.AutoMax = True
+        End If
 
         objChart.ChartArea.AxisY.GridMajor.Visible = True
         objChart.ChartArea.AxisY.GridMajor.Thickness = 1
@@ -331,7 +338,9 @@ Partial Friend Class frmNetWorthRptDlg
 
         With rpt
             .DateStr = utlReport.DateRange(objFY.FiscalYearBegin, objFY.FiscalYearEnd)
-            .Image = Me.GenNetWorthByMonthBarChart(lstData).GetImage(System.Drawing.Imaging.ImageFormat.Bmp, New System.Drawing.Size(900, 450))
+            Using objChart As C1Chart = Me.GenNetWorthByMonthBarChart(lstData)
+                .Image = objChart.GetImage(System.Drawing.Imaging.ImageFormat.Bmp, New System.Drawing.Size(900, 450))
+            End Using
         End With
 
         Return rpt
@@ -501,6 +510,11 @@ Partial Friend Class frmNetWorthRptDlg
         intOOM = Len(CStr(decInterval)) - 1
         decInterval = Math.Round(decInterval / CDec(10 ^ intOOM), 0) * CDec(10 ^ intOOM) / 2
         objChart.ChartArea.AxisY.UnitMajor = CDbl(decInterval)
+        If decInterval = 0 Then objChart.ChartArea.AxisY.AutoMajor = True
+        If decMax = decMin Then
+            objChart.ChartArea.AxisY.AutoMin = True
+            objChart.ChartArea.AxisY.AutoMax = True
+        End If
 
         objChart.ChartArea.AxisY.GridMajor.Visible = True
         objChart.ChartArea.AxisY.GridMajor.Thickness = 1
