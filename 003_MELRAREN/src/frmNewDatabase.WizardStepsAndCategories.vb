@@ -208,6 +208,9 @@ Partial Friend Class frmNewDatabase
 		Catch ex As Exception
 			glbError.SetError(ex, -1, "", "", "")
 			glbError.ShowError()
+		Finally
+			lfrmViewer.Dispose()
+			lrptChecklist.Dispose()
 		End Try
 	End Sub
 #End Region
@@ -294,6 +297,7 @@ Partial Friend Class frmNewDatabase
 			obj.SelectedCommodities = frm.SelectedCommodities
 			obj.SetLinkCaption()
 		End If
+		frm.Dispose()
 		' A category with no commodity selected ends up unchecked, even after Cancel.
 		If obj.SelectedCommodities.Count = 0 Then
 			obj.CheckBox.Checked = False
