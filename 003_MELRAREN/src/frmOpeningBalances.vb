@@ -237,6 +237,11 @@ Friend Class frmOpeningBalances
                     End If
                 End If
             End If
+        Else
+            'show a helpful message on inventory rows
+            If CStr(cflxOpen(cflxOpen.Row, menmCols.TypeCode)) = "V" Then 'variable must use inventory
+                lblMessage.Text = utlMsg.GetString(444789955, "", "", "")
+            End If
         End If
     End Sub
 
@@ -509,7 +514,7 @@ Friend Class frmOpeningBalances
         ElseIf iCol = menmCols.Balance Then
             iChange = CDec(cflxOpen.Item(iRow, iCol)) - mdecOldBal
             'adjust Assets Liabilities Equity or label
-            Select Case mdicBalances(CStr(cflxOpen.Item(iRow, menmCols.AccountID))).AccountCategory
+            Select Case FindAccount(CStr(cflxOpen.Item(iRow, menmCols.AccountID))).AccountCategory
                 Case Is = mgrGXStatic.genmAccountCategory.Assets
                     mdecAssetsSum += iChange
                 Case Is = mgrGXStatic.genmAccountCategory.Liabilities
@@ -529,6 +534,13 @@ Friend Class frmOpeningBalances
         ShowBalance()
     End Sub
 
+    Private Function FindAccount(ByVal strAccountID As String) As clsGXAccounts
+        For Each obj As clsGXAccounts In mlstAccounts
+            If obj.AccountID = strAccountID Then Return obj
+        Next
+        Return Nothing
+    End Function
+
     Private Function Save() As Boolean
         ' With nothing changed, nothing is posted, and True lets the form close.
         If mblnDirty = False Then
@@ -537,7 +549,7 @@ Friend Class frmOpeningBalances
         'load grid data into object so validation is consistent
         MapToObject()
         'if everything balances then create record
-        If mdecOutOfBalance <> 0 Then
+        If Math.Abs(mdecOutOfBalance) >= 0.01 Then
             glbError.SetError(2125705318, "", "", "") '"Out of Balance"
             glbError.ShowError()
             Return False
@@ -665,6 +677,7 @@ Friend Class frmOpeningBalances
             Exit Sub
         End If
         frmInv.ShowDialog()
+        frmInv.Dispose()
 
     End Sub
 
