@@ -725,10 +725,12 @@ Friend Class frmPayrollEntry
         If flxCheques.agxRowCount > 0 And curTab Is tbpRecord Then
             fntBold = New Font(tabMain.Font.Name, tabMain.Font.Size, FontStyle.Bold)
             g.DrawString(curTab.Text, fntBold, brsText, tabRect, fmtCenter)
+            fntBold.Dispose()
         Else
             g.DrawString(curTab.Text, e.Font, brsText, tabRect, fmtCenter)
         End If
         brsText.Dispose()
+        fmtCenter.Dispose()
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
