@@ -493,6 +493,7 @@ Partial Friend Class frmPayrollWizard
             Me.cflxPayTypes.Select(Me.cflxPayTypes.Rows.Count - 1, 0)
             EnableGridButtons()
         End If
+        frm.Dispose()
     End Sub
 
 End Class
