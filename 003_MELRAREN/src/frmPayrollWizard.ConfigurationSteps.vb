@@ -37,7 +37,7 @@ Partial Friend Class frmPayrollWizard
         Call PayTypeEdit()
     End Sub
 
-    Private Sub cflxPayTypes_DoubleClick(sender As Object, e As EventArgs) Handles btnPayTypeDelete.DoubleClick
+    Private Sub cflxPayTypes_DoubleClick(sender As Object, e As EventArgs) Handles cflxPayTypes.DoubleClick
 
         ' Editing is only offered when the grid has at least one data row below the header.
         If cflxPayTypes.Rows.Count <> 1 Then
