@@ -84,10 +84,10 @@ Partial Class frmPayrollWizard
                 lblRate3.Text = utlMsg.GetString(-513153561, "", "", "")
             Else
                 ' Weeks to percent, kept to two decimals. For example, 2 weeks gives 2 / 52 * 100
-                ' = 3.846..., which is formatted as 3.85.
-                If Not ctxtRate1.ValueIsDbNull Then d1 = Val(Format(((CDec(ctxtRate1.Value) / 52) * 100), "###.##"))
-                If Not ctxtRate2.ValueIsDbNull Then d2 = Val(Format(((CDec(ctxtRate2.Value) / 52) * 100), "###.##"))
-                If Not ctxtRate3.ValueIsDbNull Then d3 = Val(Format(((CDec(ctxtRate3.Value) / 52) * 100), "###.##"))
+                ' = 3.846..., which is rounded to 3.85.
+                If Not ctxtRate1.ValueIsDbNull Then d1 = Math.Round(((CDec(ctxtRate1.Value) / 52) * 100), 2, MidpointRounding.AwayFromZero)
+                If Not ctxtRate2.ValueIsDbNull Then d2 = Math.Round(((CDec(ctxtRate2.Value) / 52) * 100), 2, MidpointRounding.AwayFromZero)
+                If Not ctxtRate3.ValueIsDbNull Then d3 = Math.Round(((CDec(ctxtRate3.Value) / 52) * 100), 2, MidpointRounding.AwayFromZero)
                 ' Percent allows two decimals, from 0.01 to 99.99.
                 ctxtRate1.agxNumberFmt(2, 2, 0.01D, 99.99D, "0")
                 ctxtRate2.agxNumberFmt(2, 2, 0.01D, 99.99D, "0")
