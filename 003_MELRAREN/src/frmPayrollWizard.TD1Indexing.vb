@@ -111,6 +111,9 @@ Partial Class frmPayrollWizard
                     decTotal = ctxtNU_F.Value
                     decAmount = ctxtNU_A.Value
 
+                Case Else
+                    blnUpdate = False
+
             End Select
 
             ' Federal indexing below sits inside this check, so an employee's federal claim
@@ -340,6 +343,7 @@ ctxtNU_A.ValueChanged, ctxtFD_A.ValueChanged, ctxtBC_A.ValueChanged
 
         ' Any edit re-enables Save.
         TD1SetButtons(False)
+        blnSkipChange = False
 
     End Sub
 
