@@ -260,7 +260,7 @@ Partial Friend Class frmPicker
         End If
     End Sub
     Private Sub AddEnterprise()
-        Dim frmAdd As New frmGXEnterpriseEdit()
+        Using frmAdd As New frmGXEnterpriseEdit()
 
         Dim dgrResult As DialogResult = frmAdd.ShowDialog()
         If dgrResult = DialogResult.OK Then
@@ -274,6 +274,7 @@ Partial Friend Class frmPicker
         Else
 
         End If
+        End Using
     End Sub
 
     Private Sub txtFilter_AEModified(ByVal sender As Object, ByVal e As EventArgs) Handles txtFilter.AEModified
