@@ -189,6 +189,17 @@ Friend Class frmRL1Numbers
             Exit Sub
         End If
 
+        With flxRL1Numbers
+            For i As Integer = .agxFirstRow To .agxLastRow
+                If String.IsNullOrWhiteSpace(CStr(.Item(i, menmCols.RL1Number))) Then
+                    e.Cancel = True
+                    glbError.SetError(utlMsgBase.frmRL1Numbers.ErrLength, "", "", "")
+                    glbError.ShowError()
+                    Exit Sub
+                End If
+            Next
+        End With
+
         MapFromGrid()
     End Sub
 
