@@ -395,7 +395,15 @@ Friend Class frmReportConsole
     Private Sub AddRecentToMenu()
         If msrtFlows.ContainsKey(mcintRecent) Then
             Dim infFlow As ReportFlowLayoutPanel = msrtFlows(mcintRecent)
+            For intIndex As Integer = infFlow.Controls.Count - 1 To 0 Step -1
+                Dim ctlOld As Control = infFlow.Controls(intIndex)
+                Dim fntOld As Font = ctlOld.Font
+                ctlOld.Dispose()
+                fntOld.Dispose()
+            Next
             infFlow.Controls.Clear()
+            mlstSubMenus.RemoveAll(Function(a) a.Report.Section = mcintRecent)
+            mintLastRecentIndex = 0
             infFlow.Height = 6
             For Each eReport As mgrGXStatic.genmReport In prxFinance.GetMostRecentlyUsedReports()
                 If mdicReports.ContainsKey(eReport) Then
