@@ -75,8 +75,8 @@ Friend Class frmReportGrid2
 
     Public Sub EnableToolbar()
 
-        ' Expand/collapse only applies to grouped rows. This is checked only here, so it is
-        ' not rechecked when grouping changes later.
+        ' Expand/collapse only applies to grouped rows. This is checked here and again
+        ' whenever grouping changes.
         cmdTreeAction.Visible = (flxReport.GroupedColumns.Count > 0)
 
         With cboGroupBy
@@ -158,17 +158,20 @@ Friend Class frmReportGrid2
         ' TryCast gives Nothing instead of throwing when the selected item is not a
         ' ReportColumn.
         flxReport.agxGroupOn(TryCast(cboGroupBy.SelectedItem, agxXtraGridRptView.ReportColumn))
+        cmdTreeAction.Visible = (flxReport.GroupedColumns.Count > 0)
         flxReport.BestFitColumns()
         flxReport.Focus()
     End Sub
 
     Private Sub flxReport_EndGrouping(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flxReport.EndGrouping
-        ' Grouping changed on the grid itself only syncs the combo here. With the handler
+        ' Grouping changed on the grid itself syncs the combo and the expand/collapse
+        ' command here. With the handler
         ' attached, this assignment would call agxGroupOn again and loop back into
         ' EndGrouping.
         RemoveHandler cboGroupBy.SelectedValueChanged, AddressOf cboGroupBy_SelectedValueChanged
         cboGroupBy.SelectedItem = flxReport.agxGroupColumn
         AddHandler cboGroupBy.SelectedValueChanged, AddressOf cboGroupBy_SelectedValueChanged
+        cmdTreeAction.Visible = (flxReport.GroupedColumns.Count > 0)
     End Sub
 
 
