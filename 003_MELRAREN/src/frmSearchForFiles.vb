@@ -141,6 +141,9 @@ Friend NotInheritable Class frmSearchForFiles
             End Try
 
         End If
+        ' A connection that failed to open stays set but closed, so later extensions get no rows
+        ' without a second message.
+        If mconnectionWDS.State <> ConnectionState.Open Then Return
 
         '-------------------------------------------------------------------------
         'In the word dialect an asteriske * is used as a wildcared as well as %
@@ -201,13 +204,15 @@ Friend NotInheritable Class frmSearchForFiles
                             objProperties.strFileName = strValue
                     End Select
                 Catch ex As Exception
-                    ex.InnerException.ToString()
+                    ex.ToString()
                 End Try
             Next
             ' A result is added even if some of its fields failed, so its row still appears with
             ' those cells blank.
             mlstFoundFiles.Add(objProperties)
         Loop
+        objDataReader.Close()
+        CMD.Dispose()
         '-----------------------------------------------------------------------------
     End Sub
 
@@ -249,6 +254,10 @@ Friend NotInheritable Class frmSearchForFiles
         mlstFoundFiles.Clear()
         PerformSearch(".aga")
         MapToGrid((".aga"))
+        If ISConnectedWDS Then
+            mconnectionWDS.Close()
+            mconnectionWDS = Nothing
+        End If
         '------------------------------------------------------------
         flxAgexFiles.AutoSizeCols()
         flxAgexBackupFiles.AutoSizeCols()
@@ -626,13 +635,15 @@ Friend NotInheritable Class frmSearchForFiles
                         Dim str As String = obj(intRow, 1).ToString
                         Me.Cursor = Cursors.WaitCursor
                         ' The cell holds a folder path, so the shell opens that folder in
-                        ' Explorer. Any failure is dropped silently by the Catch below.
+                        ' Explorer. Any failure is reported by the Catch below.
                         Process.Start(str)
                         Me.Cursor = Cursors.Default
                     End If
                 End If
             End With
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
