@@ -310,7 +310,10 @@ Friend Class frmSupport
                                     End If
                                 End If
 
-                                mgrGXTransactions.CreateHistoricalOffsetPrivate(tra, mgrGXTransactions.GetDetailsListForTransactionID(tra.TransactionID))
+                                If Not mgrGXTransactions.CreateHistoricalOffsetPrivate(tra, mgrGXTransactions.GetDetailsListForTransactionID(tra.TransactionID)) Then
+                                    glbError.ShowError()
+                                    Exit Sub
+                                End If
 
                                 ' Subscribers are told of each fix before the commit after the
                                 ' loop.
