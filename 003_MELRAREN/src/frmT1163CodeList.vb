@@ -283,6 +283,8 @@ Friend Class frmT1163CodeList
             FillGrid(flxMain.Row, mobjT1163Code)
         End If
 
+        frmT1163CodeEdit.Dispose()
+
     End Sub
 
     Private Sub Add()
@@ -349,6 +351,8 @@ Friend Class frmT1163CodeList
 
         End If
 
+        frmT1163CodePicker.Dispose()
+
     End Sub
 
     Private Sub Delete()
@@ -361,6 +365,7 @@ Friend Class frmT1163CodeList
 
             Dim frmActiveForm As New System.Windows.Forms.Form
 
+            SetT1163Code()
             If Not (Me.MdiParent Is Nothing) Then
                 For Each frmActiveForm In Me.MdiParent.MdiChildren
                     If frmActiveForm.Name = "frmT1163CodeEdit" Then
