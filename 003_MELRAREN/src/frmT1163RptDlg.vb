@@ -112,7 +112,7 @@ Friend Class frmT1163RptDlg
             Return True
         End If
 
-        Dim dlg As New frmMessage
+        Using dlg As New frmMessage
         dlg.AESetupFromError()
         dlg.AEAddButtonOK()
         dlg.AEAddButtonCancel()
@@ -125,6 +125,7 @@ Friend Class frmT1163RptDlg
             dlg.AEFireLink()
             Return False
         End If
+        End Using
 
     End Function
 
