@@ -370,7 +370,7 @@ Friend Class frmT4RptDlg
         ' The Box 45 dialog only matters for slips or XML. Cancelling it aborts before anything is
         ' saved.
         If Me.chkCreateXML.Checked Or Me.chkT4Slip.Checked Then
-            Dim frmT4Box45 As New frmT4Box45
+            Using frmT4Box45 As New frmT4Box45
 
             If frmT4Box45.GetUnsetEmployeeCount(arlSelectedEmployees) > 0 Then
                 If Not frmT4Box45.InitializeForm Then
@@ -382,6 +382,7 @@ Friend Class frmT4RptDlg
                     Return False
                 End If
             End If
+            End Using
         End If
 
         ' Settings are saved before generation, so they stay saved even if generation, export or
