@@ -63,7 +63,7 @@ Partial Friend Class frmTextValue
 
     Private Sub SetControls()
         ' MaxLength limits typing only, so a longer value passed in is still shown in full.
-        txtNotes.MaxLength = 500
+        txtNotes.MaxLength = mintMaxLength
         txtNotes.Multiline = True
     End Sub
 
