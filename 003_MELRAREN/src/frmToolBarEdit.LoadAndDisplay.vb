@@ -302,6 +302,7 @@ Partial Friend Class frmToolBarEdit
 
         If mgrGXBusinessInformation.Settings.Province = "QC" Then
             strAllItems = strAllItems.Replace("49,", "")
+            strAllItems = strAllItems.Replace("," & 49, "")
         End If
 
         Dim objPreferences As clsGXPreferences = mgrGXPreferences.Settings
@@ -379,6 +380,11 @@ Partial Friend Class frmToolBarEdit
         If objPreferences.ShowBenchmarking = False Then
             strAllItems = strAllItems.Replace(18 & ",", "")
             strAllItems = strAllItems.Replace("," & 18, "")
+        End If
+
+        If mgrGXBusinessInformation.Settings.PSTRate = 0 Then
+            strAllItems = strAllItems.Replace(11 & ",", "")
+            strAllItems = strAllItems.Replace("," & 11, "")
         End If
 
         ' 9 and 8 are single digits, so a plain Replace of "9," would also cut into "49,". That is
