@@ -206,6 +206,7 @@ Friend Class frmTransactionARAP
                 End If
             End If
         Catch exc As Exception
+            MessageBox.Show(exc.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
