@@ -401,7 +401,7 @@ Partial Class frmTransactionEdit
             'So only the last row is evaluated.
             If DirectCast(mlstRows, List(Of clsTd)).IndexOf(l1Row) = mlstRows.Count - 1 Then
                 'If its the last row then check the amount because we dont want to add a row with an amount 0.
-                If l1Row.Account IsNot Nothing And (l1Row.usrLine.ctxtTdAmount.ValueIsDbNull OrElse CDec(mctxtTdAmount.Value) <> 0) Then
+                If l1Row.Account IsNot Nothing And (l1Row.usrLine.ctxtTdAmount.ValueIsDbNull OrElse CDec(l1Row.usrLine.ctxtTdAmount.Value) <> 0) Then
                     l1Row.usrLine.btnTdAdd.Visible = True
                 Else
                     l1Row.usrLine.btnTdAdd.Visible = False
@@ -495,6 +495,18 @@ Partial Class frmTransactionEdit
         For L As Integer = lngTemp To mlstRows.Count - 1
             mlstRows(L).usrLine.Top = mlstRows(L).usrLine.Top - intLineHeight + 1
             mlstRows(L).usrLine.SetTabOrder(-10)
+            mlstRows(L).usrLine.cboTdTransType.Tag = L
+            mlstRows(L).usrLine.txtTdAccount.Tag = L
+            mlstRows(L).usrLine.txtTdDescription.Tag = L
+            mlstRows(L).usrLine.ctxtTdQuantity.Tag = L
+            mlstRows(L).usrLine.ctxtTdAmount.Tag = L
+            mlstRows(L).usrLine.cboTdTax.Tag = L
+            mlstRows(L).usrLine.ctxtTdGST.Tag = L
+            mlstRows(L).usrLine.ctxtTdPST.Tag = L
+            mlstRows(L).usrLine.ctxtTdTotal.Tag = L
+            mlstRows(L).usrLine.btnTdEdit.Tag = L
+            mlstRows(L).usrLine.btnTdDelete.Tag = L
+            mlstRows(L).usrLine.btnTdAdd.Tag = L
         Next
 
         'If we deleted the first/last row then we have to add one.
@@ -620,6 +632,7 @@ Partial Class frmTransactionEdit
         If objResult = Windows.Forms.DialogResult.OK Then
             UpdateNameAddress(objform.Contact)
         End If
+        objform.Dispose()
     End Sub
 
     Private Sub btn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click, btnRecap.Click, btnMemorizeLoad.Click
