@@ -429,7 +429,7 @@ Partial Class frmTransactionEdit
                 Exit Sub
             End If
         End If
-        Dim f As New frmGXMemorizedSelect
+        Using f As New frmGXMemorizedSelect
         f.ShowDialog("EN")
         If f.DialogResult = DialogResult.OK Then
             Dim objT As New mgrGXTransactionPack
@@ -447,6 +447,7 @@ Partial Class frmTransactionEdit
             LoadDetails(objT, False)
             txtTransactionDate.Focus()
         End If
+        End Using
     End Sub
 
     Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.Click
