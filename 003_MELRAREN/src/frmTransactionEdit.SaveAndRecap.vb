@@ -168,20 +168,21 @@ Partial Friend Class frmTransactionEdit
     End Sub
 
     Private Sub btnEditNotes_Click(sender As Object, e As EventArgs) Handles btnEditNotes.Click
-        Dim frmNotes As New frmTransactionNotes
+        Using frmNotes As New frmTransactionNotes
 
-        If Not frmNotes.InitializeForm(mstrInternalNotes, "", False) Then
-            glbError.ShowError()
-            Exit Sub
-        End If
+            If Not frmNotes.InitializeForm(mstrInternalNotes, "", False) Then
+                glbError.ShowError()
+                Exit Sub
+            End If
 
-        If frmNotes.ShowDialog = DialogResult.OK Then
-            mstrInternalNotes = frmNotes.InternalNotes
-            ' Both the form flag and the dirty helper are set, so the buttons refresh through
-            ' Dirtied.
-            mblnDirty = True
-            mobjEditDirty.IsDirty = True
-        End If
+            If frmNotes.ShowDialog = DialogResult.OK Then
+                mstrInternalNotes = frmNotes.InternalNotes
+                ' Both the form flag and the dirty helper are set, so the buttons refresh through
+                ' Dirtied.
+                mblnDirty = True
+                mobjEditDirty.IsDirty = True
+            End If
+        End Using
     End Sub
 
 
@@ -213,6 +214,7 @@ Partial Friend Class frmTransactionEdit
         frmAdd.Header = mobjHeader
         frmAdd.Details = mlstDetails
         frmAdd.ShowDialog()
+        frmAdd.Dispose()
     End Sub
 
 #Region " Save and recap "
