@@ -244,6 +244,7 @@ Friend Class frmTransactionImport
         Dim intFirstRow As Integer
         Dim intLastRow As Integer
 
+        If mobjOFX Is Nothing Then Exit Sub
         mobjOFX.MatchTransactions(bizBankAccount.AEValue)
         flxTransactions.agxRedrawOff()
         intFirstRow = flxTransactions.agxFirstRow
@@ -253,6 +254,7 @@ Friend Class frmTransactionImport
             ' Rows are found again by Fitid, because sorting has changed their order. If two lines
             ' share a Fitid, both rows take the first transaction found.
             Dim objTrans As clsOFXTransaction = mobjOFX.Transactions.Find(Function(x) x.Fitid = strFitid)
+            If objTrans Is Nothing Then Continue For
 
             If Not objTrans.ActualTransaction Is Nothing Then
                 If CStr(flxTransactions.Item(intRow, menmCols.iActualTransID)) <> objTrans.ActualTransaction.TransactionID Then
@@ -394,8 +396,8 @@ Friend Class frmTransactionImport
 
         If objRptTrans.ReportViewer.HasContent Then
             objRptTrans.ReportViewer.Show()
-            Me.Cursor = Cursors.Default
         End If
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub LaunchTransaction(ByVal intRow As Integer)
