@@ -151,6 +151,9 @@ Friend Class frmTransactionsProcessTax : Inherits frmBase
         ' Set an ignore flag
         mblnIgnoreNoData = True
 
+        ' Clear the internal notes for the next remittance
+        mstrInternalNotes = String.Empty
+
         ' Fill the form with default data
         Call SetDefaults()
         ' SetDefaults only resets the date, so results are recomputed here under the ignore flag.
@@ -235,6 +238,8 @@ Friend Class frmTransactionsProcessTax : Inherits frmBase
         ' dependingo on what form it is being called from)
         If Not frmNotes.InitializeForm(mstrInternalNotes, "", False) Then
             Call glbError.ShowError()
+            frmNotes.Dispose()
+            AddHandler Me.btnCancel.Click, AddressOf btnCancel_Click
             Exit Sub
         Else
             ' The user may make changes to the data, but most escape by
@@ -251,6 +256,7 @@ Friend Class frmTransactionsProcessTax : Inherits frmBase
         End If
 
         ' All done
+        frmNotes.Dispose()
         AddHandler Me.btnCancel.Click, AddressOf btnCancel_Click
     End Sub
 
@@ -676,9 +682,9 @@ Friend Class frmTransactionsProcessTax : Inherits frmBase
 
 
         ' Release the observer
-        If Me.txtAuditNumber.Visible Then
+        If Not e.Cancel AndAlso Me.txtAuditNumber.Visible Then
             ' The removal is guarded by Visible, matching the condition under which the handler
-            ' was added in Load.
+            ' was added in Load, and is skipped when the close is cancelled.
             RemoveHandler mgrGXObserver.GetObserver().Refresh, AddressOf AuditNumberRefresh
         End If
 
