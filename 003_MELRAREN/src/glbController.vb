@@ -650,6 +650,7 @@ Friend Class glbController
             glbError.ShowError()
         Else
             CType(frm, Form).ShowDialog()
+            CType(frm, Form).Dispose()
         End If
 
     End Sub
@@ -701,11 +702,11 @@ Friend Class glbController
             ' These cases compare against frmNewChild.Name, so a tip appears only when the Name
             ' equals one of these strings.
             Select Case frmNewChild.Name
-                Case "TransactionEdit"
+                Case "frmTransactionEdit"
                     mgrGXTip.Show(utlMsgBase.Tips.TipMultTran, "")
                 Case "TransactionPointOfSale"
                     mgrGXTip.Show(utlMsgBase.Tips.TipMultPOS, "")
-                Case "GeneralJournal"
+                Case "frmGXGeneralJournal"
                     mgrGXTip.Show(utlMsgBase.Tips.TipMultGJ, "")
             End Select
 
