@@ -128,11 +128,13 @@ Friend Class glbCulture
 
         If strLanguage <> DbLanguage Then
             If strLanguage = "E" Then
-                glbCulture.SetLanguage("en")
+                Return glbCulture.SetLanguage("en")
             Else
-                glbCulture.SetLanguage("fr")
+                Return glbCulture.SetLanguage("fr")
             End If
         End If
+
+        Return True
 
     End Function
 
