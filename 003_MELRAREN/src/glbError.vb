@@ -235,8 +235,8 @@ Friend Class glbError
         Do
             ' Names follow the pattern ErrorYYYYMMDD-NN.txt, with two-digit month, day and index.
             strFilePath = "Error" & Now.Year & Format(Now.Month, "00") & Format(Now.Day, "00") & "-" & Format(intIndex, "00") & ".txt"
-            If Not System.IO.File.Exists(strFilePath) Then Exit Do
-            If intIndex = 99 Then System.IO.File.Delete(strFilePath)
+            If Not System.IO.File.Exists(utlLocal.GetLocalLogPath(strFilePath)) Then Exit Do
+            If intIndex = 99 Then System.IO.File.Delete(utlLocal.GetLocalLogPath(strFilePath))
             intIndex += 1
         Loop
 
