@@ -101,7 +101,7 @@ Friend Class mgrCraExport
 
             If province = "BC" Then
                 _deductions.Add(New DeductionRate(DeductionType.ProvincialTax, province, "S") With {.Max = _cra.SFactor2, .Amount = _cra.SFactor})
-                _deductions.Add(New DeductionRate(DeductionType.ProvincialTax, province, "S") With {.Rate = _cra.SFactor3, .Max = 39703, .Amount = _cra.SFactor})
+                _deductions.Add(New DeductionRate(DeductionType.ProvincialTax, province, "S") With {.Rate = _cra.SFactor3, .Max = Math.Round(_cra.SFactor2 + _cra.SFactor / _cra.SFactor3), .Amount = _cra.SFactor})
                 _deductions.Add(New DeductionRate(DeductionType.ProvincialTax, province, "S") With {.Max = _max})
             End If
 
@@ -127,10 +127,11 @@ Friend Class mgrCraExport
 
         ' The loop gives each record a fresh Guid, so two exports of the same tables never share
         ' Ids.
+        _cra = prxCRA.GetCRA("FD", Date.MinValue)
         For Each cc In _deductions
             cc.Id = Guid.NewGuid.ToString 'Unique Guid
-            ' At this point _cra holds the table of the last province in the loop, not the federal
-            ' one, so every record's dates come from that province's Version.
+            ' At this point _cra holds the federal table again, so every record's dates come from
+            ' the federal Version.
             cc.EffectiveStartDate = CDate(_cra.Version).ToString("yyyy-MM-ddTHH:mm:ssZ") 'The earliest effective start date
             ' The end is six months after Version, less one second. A version at midnight on the
             ' first of a month ends at 23:59:59 on the last day of the fifth month after it.
@@ -294,8 +295,7 @@ Friend Class mgrCraExport
 
     Private Shared Sub SerializeDeductionRatesToFile()
 
-        ' The file name takes the federal table's Version. This can differ from the dates inside
-        ' the records, which come from the last province loaded.
+        ' The file name takes the federal table's Version, as do the dates inside the records.
         _cra = prxCRA.GetCRA("FD", Date.MinValue)
 
         ' FileMode.Create overwrites an existing file with the same date.
