@@ -763,7 +763,7 @@ Friend Class utlCmn
 
         LoadTheWords(sVingt, sCent)
 
-        dcNumberToConvert = Math.Abs(Int(dcNumberToConvert))
+        dcNumberToConvert = Math.Abs(Fix(dcNumberToConvert))
         ' place is the digit count of the whole part, and result holds those digits.
         place = dcNumberToConvert.ToString.Length
 
@@ -997,7 +997,7 @@ Friend Class utlCmn
         End Select
 
         ' The fraction of the original value follows as " et NN/100".
-        sNumber = sNumber & " et " & Format((dcTemp - Int(dcTemp)) * 100, "00") & "/100"
+        sNumber = sNumber & " et " & Format(Math.Abs(dcTemp - Fix(dcTemp)) * 100, "00") & "/100"
 
         Return sNumber
 
