@@ -31,7 +31,6 @@ Friend Class AEPickerLookupAgristability
                 Else
                     EditValue = value
                 End If
-                AEOnModified(New AEEventArgs("AEPickerDropAgriStabilityCommodities modified."))
             End If
         End Set
     End Property
