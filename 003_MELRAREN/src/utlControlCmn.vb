@@ -5,7 +5,7 @@ Friend Class utlControlCmn
     ''' </summary>
     Public Shared Function SelectAccount(ByVal intAccountSearchType As mgrGXStatic.genmAccountSearchType) As String
 
-        Dim frm As New frmGXAccountSelect
+        Using frm As New frmGXAccountSelect
         Dim result As DialogResult
 
         ' Numeric overloads bound the picker by account number range; the letter overloads filter
@@ -57,6 +57,7 @@ Friend Class utlControlCmn
         Else
             Return String.Empty
         End If
+        End Using
     End Function
 
     ''' <summary>
