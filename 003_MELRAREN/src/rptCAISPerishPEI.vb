@@ -11,6 +11,8 @@ Partial Friend Class rptCAISPerishPEI
     Private mblnSwitch As Boolean
     Private mobjFiscalYear As clsGXFiscalYears
     Private mtxtTransactionDetailId As TextBox
+    Private mfntRegular As New Font("Arial", 9, FontStyle.Regular)
+    Private mfntBold As New Font("Arial", 9, FontStyle.Bold)
     Public WriteOnly Property SetStartPageNumber As Integer
         Set(ByVal value As Integer)
             mintStartPageNumber = value
@@ -63,13 +65,13 @@ Partial Friend Class rptCAISPerishPEI
         ' keeps the font of the row before it.
         Select Case CInt(Fields("SectionId").Value)
             Case 1
-                txtUnits.Font = New Font("Arial", 9, FontStyle.Regular)
-                txtColumn1.Font = New Font("Arial", 9, FontStyle.Regular)
-                txtColumn2.Font = New Font("Arial", 9, FontStyle.Regular)
+                txtUnits.Font = mfntRegular
+                txtColumn1.Font = mfntRegular
+                txtColumn2.Font = mfntRegular
             Case 2, 3
-                txtUnits.Font = New Font("Arial", 9, FontStyle.Bold)
-                txtColumn1.Font = New Font("Arial", 9, FontStyle.Bold)
-                txtColumn2.Font = New Font("Arial", 9, FontStyle.Bold)
+                txtUnits.Font = mfntBold
+                txtColumn1.Font = mfntBold
+                txtColumn2.Font = mfntBold
         End Select
         ' Flips after each row so shading alternates grey, white, grey within the group.
         mblnSwitch = Not mblnSwitch
