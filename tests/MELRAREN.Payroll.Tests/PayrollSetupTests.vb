@@ -142,4 +142,17 @@ Public Class PayrollSetupTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ANumberBoxLeftEmptyCommitsAgain()
+        ' A number box (as the employee screen's WCB rate) is cleared, then committed by two saves.
+        Using ctx As New agxTextBoxNumeric
+            ctx.agxNumberFmtTrimDecimal(2, 3, "")
+            ctx.Value = 2.5D
+            ctx.Text = String.Empty
+            Assert.True(ctx.agxCommitChange())
+            Assert.True(ctx.ValueIsDbNull)
+            Assert.True(ctx.agxCommitChange(), glbError.ExceptionMessage)
+        End Using
+    End Sub
+
 End Class
