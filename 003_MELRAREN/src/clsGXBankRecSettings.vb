@@ -169,7 +169,7 @@ Friend Class clsGXBankRecSettings
 			SetError(-272612277, clsGXBankRecSettings.menmFields.BankBalance, "BankBalance", clsGXBankRecSettings.mcdecBankBalanceMinValue.ToString, clsGXBankRecSettings.mcdecBankBalanceMaxValue.ToString)
 			Return False
 		ElseIf utlCmn.CheckDecimals(mdecBankBalance, 2) = False Then
-			SetError(112174595, clsGXBankRecSettings.menmFields.BankBalance, "BankBalance", clsGXBankRecSettings.mcdecBankBalanceMinValue.ToString, clsGXBankRecSettings.mcdecBankBalanceMaxValue.ToString)
+			SetError(112174595, clsGXBankRecSettings.menmFields.BankBalance, "BankBalance", "2")
 			Return False
 		End If
 
