@@ -87,4 +87,13 @@ Public Class PayrollYearTests
         glbError.ClearError()
     End Sub
 
+    <Fact>
+    Public Sub RecordOfEmploymentSemiMonthlyPeriodsStartWithTheHalfOfTheLastDayPaid()
+        ' A last day paid on the 10th falls in the 1st-to-15th period, the newest one.
+        Dim objROE As New clsLinqROE(mgrGXEmployees.GetByKey(mobjYear.File.EmployeeID)) With {
+            .Block6 = "S", .Block11 = New Date(2025, 12, 10), .Block12 = New Date(2025, 12, 10)}
+        objROE.RecalcAmounts()
+        Assert.Equal(New Date(2025, 12, 1), objROE.PeriodsFor15C(0).PayPeriodStart)
+    End Sub
+
 End Class
