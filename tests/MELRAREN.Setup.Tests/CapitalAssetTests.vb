@@ -106,6 +106,11 @@ Public Class CapitalAssetTests
             Assert.False(mgrGXCCASchedule.InsertCCAScheduleAndYear(New clsGXCCASchedule("8", objEight.BookValueAccountID, objEight.AccumulatedDepreciationAccountID),
                                                                   New clsGXCCAScheduleYears, False, False), CStr(glbError.ErrorCode))
             Assert.Equal(utlMsgBase.CapitalAssets.ErCCAClassdup, glbError.ErrorCode)
+            ' And an edit that gives a class another class's number.
+            Dim objOther As clsGXCCASchedule = mgrGXCCASchedule.GetDictionaryCCASchedulesAll().Values.First(Function(x) x.ClassNumber <> "8" And x.ClassNumber <> "10.1")
+            objOther.ClassNumber = "8"
+            Assert.False(mgrGXCCASchedule.UpdateCCASchedule(objOther, False, False), CStr(glbError.ErrorCode))
+            Assert.Equal(utlMsgBase.CapitalAssets.ErCCAClassdup, glbError.ErrorCode)
         End Using
     End Sub
 
