@@ -125,4 +125,19 @@ Public Class ImportExportTests
         End Using
     End Sub
 
+    ''' <summary>O6: a farm name with quotes stays one quoted field of the CaseWare header, its quotes doubled.</summary>
+    <Fact>
+    Public Sub CaseWareExportDoublesTheQuotesOfTheFarmName()
+        Dim objInfo = mgrGXBusinessInformation.Settings()
+        objInfo.CompanyName = "Brown ""Hilltop"" Farms"
+        Assert.True(mgrGXBusinessInformation.UpdateBusinessInformation(objInfo), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+        Dim strOut As String = Path.Combine(mstrTemp, "farm.cwe")
+        Using frm As New frmCaseWareExport
+            GetType(frmCaseWareExport).GetField("msExportFilename", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, strOut)
+            Dim objStart = GetType(frmCaseWareExport).GetMethod("StartExport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.True(CBool(objStart.Invoke(frm, {"A", "A", "", mgrGXFiscalYears.GetFiscalYears(objInfo.CurrentFiscalYearID)})), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+            Assert.StartsWith("C1,""Brown """"Hilltop"""" Farms"",", File.ReadLines(strOut).First())
+        End Using
+    End Sub
+
 End Class
