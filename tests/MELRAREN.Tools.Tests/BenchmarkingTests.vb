@@ -40,6 +40,21 @@ Public Class BenchmarkingTests
     End Sub
 
     <Fact>
+    Public Sub TheScreenKeepsTheSavedFinancialRatiosDateWhenItSavesAgain()
+        Using objFile As New NewDataFile
+            Dim objYear As clsGXFiscalYears = mgrGXBusinessInformation.Settings.GetCurrentFiscalYear()
+            Assert.True(Save(mgrGXBenchmarking.GetBenchmarkingDefaultObject(objYear)), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+            Using frm As New frmBenchmarking
+                frm.Show()
+                Dim objSave = GetType(frmBenchmarking).GetMethod("SaveData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.True(CBool(objSave.Invoke(frm, Nothing)), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
+                frm.Close()
+            End Using
+            Assert.Equal(objYear.FiscalYearEnd, mgrGXBenchmarking.GetSetupObject().FinancialRatiosEndDate)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsOutOfRangeAreRefusedAndNothingIsSaved()
         Using objFile As New NewDataFile
             Dim obj As clsGXBenchmarkingSettings = mgrGXBenchmarking.GetBenchmarkingDefaultObject(mgrGXBusinessInformation.Settings.GetCurrentFiscalYear())
