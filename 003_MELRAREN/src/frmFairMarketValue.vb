@@ -789,6 +789,7 @@ Friend Class frmFairMarketValue
                             If objCapAssetFMV.RowID.Length = 0 OrElse _
                                 objCapAssetFMV.TotalValue <> dec Then
 
+                                objCapAssetFMV = objCapAssetFMV.Clone
                                 objCapAssetFMV.TotalValue = dec
                                 lstCapAssetFMV.Add(objCapAssetFMV)
 
@@ -808,6 +809,7 @@ Friend Class frmFairMarketValue
                                 For i As Integer = intSpread To 1 Step -1
                                     objCapAssetFMVSpread = TryCast(.Item(intRow, CalcCapitalAssetFMVColumn(intMonth - i, menmColsCap.objCapitalAssetFMV)), clsGXCapitalAssetFairMarketValues)
                                     If objCapAssetFMVSpread Is Nothing Then objCapAssetFMVSpread = New clsGXCapitalAssetFairMarketValues
+                                    objCapAssetFMVSpread = objCapAssetFMVSpread.Clone
                                     objCapAssetFMVSpread.Month = intMonth - i
                                     objCapAssetFMVSpread.CapitalAssetID = strCapAssetID
                                     objCapAssetFMVSpread.Year = cboYear.AEValue
