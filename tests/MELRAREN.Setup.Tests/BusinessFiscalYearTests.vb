@@ -44,6 +44,27 @@ Public Class BusinessFiscalYearTests
     End Sub
 
     <Fact>
+    Public Sub AnAccountantsCopyKeepsItsBusinessInformationWhenTheScreenCloses()
+        Using objFile As New NewDataFile
+            Dim strProvince As String = mgrGXBusinessInformation.Settings.Province
+            mgrGXSystemSettings.Settings.IsAccountantCopy = True
+            Try
+                ' Save is off; closing after a change, with the save question answered Yes, keeps nothing either.
+                Using frm As New frmGXBusinessInformation, objAnswer As New MessageAnswer(DialogResult.Yes)
+                    frm.Show()
+                    Application.DoEvents()
+                    Assert.False(frm.btnSave.Enabled)
+                    frm.cboProvince.AEValue = If(strProvince = "MB", "SK", "MB")
+                    frm.Close()
+                End Using
+            Finally
+                mgrGXSystemSettings.Settings.IsAccountantCopy = False
+            End Try
+            Assert.Equal(strProvince, mgrGXBusinessInformation.Settings.Province)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NewYearAndYearEndAreRefusedUntilActivatedThenAdded()
         Using objFile As New NewDataFile
             Dim intActivate As Integer
