@@ -155,4 +155,26 @@ Public Class PayrollSetupTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The vacation step's switch from weeks to a percent, in French: 2 weeks is 3.85 %, cents kept.
+    ''' </summary>
+    <Fact>
+    Public Sub WeeksTurnToAPercentWithItsCentsInFrench()
+        Dim objCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Using objFile As New PayrollFile(2000D)
+            Using frm As New frmPayrollWizard
+                Assert.True(frm.InitializeForm(), PayrollFile.Why())
+                Try
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-CA")
+                    frm.optWeeks.Checked = True
+                    frm.ctxtRate1.Value = 2D
+                    frm.optPercent.Checked = True
+                    Assert.Equal(3.85D, CDec(frm.ctxtRate1.Value))
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = objCulture
+                End Try
+            End Using
+        End Using
+    End Sub
+
 End Class
