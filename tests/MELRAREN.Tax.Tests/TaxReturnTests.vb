@@ -57,6 +57,37 @@ Public Class TaxReturnTests
     End Sub
 
     ''' <summary>
+    ''' Notes typed on the return screen go with the return recorded there, not with the next one
+    ''' recorded on the same screen (each dialog answered: the notes typed and OK, the confirmation Yes).
+    ''' </summary>
+    <Fact>
+    Public Sub ReturnNotesDoNotGoWithTheNextReturn()
+        Using objFile As New NewDataFile, frm As New frmTransactionsProcessTax, tmr As New Timer With {.Interval = 50}
+            Record("D", #2/1/2025#, 441000, 100D, 5D)
+            Record("D", #5/1/2025#, 441000, 200D, 10D)
+            AddHandler tmr.Tick, Sub()
+                                     For Each dlg As frmTransactionNotes In Application.OpenForms.OfType(Of frmTransactionNotes)().Where(Function(x) x.Visible).ToList()
+                                         dlg.txtInternalNotes.agxText = "Paid early"
+                                         dlg.btnOk.PerformClick()
+                                     Next
+                                     For Each dlg As frmMessageAutoSize In Application.OpenForms.OfType(Of frmMessageAutoSize)().Where(Function(x) x.Visible).ToList()
+                                         dlg.DialogResult = DialogResult.Yes
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Assert.True(frm.InitializeForm(mgrGXStatic.genmTaxRemittanceType.GST))
+            frm.Show()
+            frm.btnInternalNotes.PerformClick()
+            Cutoff(frm, #3/31/2025#)
+            frm.btnRecord.PerformClick()
+            Assert.Equal((5D, "Paid early"), (mgrGXTransactions.GetLastTransaction().Amount, mgrGXTransactions.GetLastTransaction().InternalNotes))
+            Cutoff(frm, #6/30/2025#)
+            frm.btnRecord.PerformClick()
+            Assert.Equal((10D, ""), (mgrGXTransactions.GetLastTransaction().Amount, If(mgrGXTransactions.GetLastTransaction().InternalNotes, "")))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' In Saskatchewan a PST return counts only the sales that charged PST, and PST paid on a
     ''' purchase went into its cost; the net owing is posted as a PST remittance and the GST stays
     ''' unremitted.
