@@ -147,6 +147,7 @@ Friend Class frmGXGeneralJournal
 		'CLEAR CONTROLS
 		cboDescription.AEValue = ""
         cboReference.AEValue = ""
+		mstrInternalNotes = String.Empty
 
 		LoadReferenceCombo()
 		LoadDescriptionCombo(True)
