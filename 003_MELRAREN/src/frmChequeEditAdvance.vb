@@ -258,10 +258,10 @@ Partial Friend Class frmChequeEditAdvance
     End Function
 
     ''' <summary>
-    ''' Only the amount fields mark the form dirty, so editing the memo or reference alone closes
+    ''' Only the amount and memo fields mark the form dirty, so editing the reference alone closes
     ''' without a save prompt.
     ''' </summary>
-    Private Sub Dirty(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctxtAccruedAdvances.TextChanged, ctxtAdvancePay.TextChanged
+    Private Sub Dirty(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctxtAccruedAdvances.TextChanged, ctxtAdvancePay.TextChanged, txtMemo.TextChanged
         mblnDirty = True
     End Sub
 

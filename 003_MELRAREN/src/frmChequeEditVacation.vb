@@ -472,7 +472,7 @@ Friend Class frmChequeEditVacation
     Me.Close()
   End Sub
 
-  Private Sub Dirty(ByVal sender As Object, ByVal e As EventArgs) Handles ctxtVacationPaid.TextChanged, ctxtChequeNumber.TextChanged, ctxtAccruedVacation.TextChanged
+  Private Sub Dirty(ByVal sender As Object, ByVal e As EventArgs) Handles ctxtVacationPaid.TextChanged, ctxtChequeNumber.TextChanged, ctxtAccruedVacation.TextChanged, txtMemo.TextChanged
     mblnDirty = True
   End Sub
 
