@@ -427,7 +427,7 @@ Partial Class frmFMPro
                 For Each lobjSale In mlstSales
                     ' Sales use NetAmount for both the zero check and the display, and the initial
                     ' price is shown in currency format.
-                    If ((lobjSale.DateCreated >= ldtStartDate) And (lobjSale.DateCreated <= ldtEndDate)) And (Math.Abs(utlCmn.Round(lobjSale.NetAmount, 3)) > 0) Then
+                    If ((lobjSale.DateCreated >= ldtStartDate) And (lobjSale.DateCreated < ldtEndDate.Date.AddDays(1))) And (Math.Abs(utlCmn.Round(lobjSale.NetAmount, 3)) > 0) Then
                         lintRow = .agxAddRow()
                         .SetData(lintRow, meCols.iNo, lobjSale.RowID)
                         .SetData(lintRow, meCols.iTableId, "S")
@@ -459,7 +459,7 @@ Partial Class frmFMPro
             If chkAdjustments.Checked Then
                 'Add Adjustments
                 For Each lobjAdjustment In mlstAdjustments
-                    If ((lobjAdjustment.TransactionDate >= ldtStartDate) And (lobjAdjustment.TransactionDate <= ldtEndDate)) And (Math.Abs(utlCmn.Round(lobjAdjustment.Amount, 3)) > 0) Then
+                    If ((lobjAdjustment.TransactionDate >= ldtStartDate) And (lobjAdjustment.TransactionDate < ldtEndDate.Date.AddDays(1))) And (Math.Abs(utlCmn.Round(lobjAdjustment.Amount, 3)) > 0) Then
                         lintRow = .agxAddRow()
                         .SetData(lintRow, meCols.iNo, lobjAdjustment.RowID)
                         .SetData(lintRow, meCols.iTableId, "A")
