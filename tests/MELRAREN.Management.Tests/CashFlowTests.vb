@@ -86,4 +86,29 @@ Public Class CashFlowTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Auto fill's "amount, then add each month" with the increment cleared: every month gets the amount.
+    ''' </summary>
+    <Fact>
+    Public Sub RowFillWithTheIncrementClearedRepeatsTheAmount()
+        Using objFile As New NewDataFile
+            Dim objGrain = Acct(401000)
+            objGrain.CashFlowSections = "C"
+            Assert.True(mgrGXCashFlow.UpdateCashflowAccounts(New List(Of clsGXAccounts) From {objGrain}), glbError.ErrorMessage)
+            Dim objYear = mgrGXBusinessInformation.Settings.GetCurrentFiscalYear()
+            Using frm As New frmCashFlowFill
+                frm.mlst = mgrGXCashFlow.GetCashFlow(False, objYear.FiscalYearID)
+                frm.mobjYear = objYear
+                frm.mintRow = frm.mlst.FindIndex(Function(x) x.AccountID = objGrain.AccountID)
+                frm.mdteStartMonth = objYear.FiscalYearBegin
+                frm.Show()
+                frm.rdbRow3.Checked = True
+                frm.ctxtRowAmt3.Value = 500D
+                frm.ctxtRowInc3.Value = DBNull.Value
+                GetType(frmCashFlowFill).GetMethod("btnFillRow_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+                Assert.Equal(6000D, frm.mlst(frm.mintRow).Total)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -72,6 +72,25 @@ Public Class PayrollSetupTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' An employee with a temporary SIN (it starts with 9) keeps its saved expiry date when the
+    ''' employee screen opens it.
+    ''' </summary>
+    <Fact>
+    Public Sub EmployeeScreenKeepsTheSavedSinExpiryDate()
+        Using objFile As New PayrollFile(2000D)
+            Dim objEmployee As clsGXEmployees = mgrGXEmployees.GetByKey(objFile.EmployeeID).Clone()
+            objEmployee.SIN = "900000001"
+            objEmployee.SINExpiryDate = New Date(2026, 6, 30)
+            Assert.True(mgrGXEmployees.UpdateEmployee(objEmployee, mgrGXEmployees.GetPayTypesList(objFile.EmployeeID), New List(Of clsGXEmployeeBenefits),
+                                                      mgrGXEmployees.GetDeductionsList(objFile.EmployeeID), New List(Of clsGXEmployeeRL1Numbers)), PayrollFile.Why())
+            Using frm As New frmEmployeeEdit
+                Assert.True(frm.InitializeForm(objFile.EmployeeID), PayrollFile.Why())
+                Assert.Equal(New Date(2026, 6, 30), frm.txtSINExpiryDate.AEValue)
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PayTypeIsSavedAndCannotBeDeletedWhileAnEmployeeHasIt()
         Using objFile As New PayrollFile(2000D)
