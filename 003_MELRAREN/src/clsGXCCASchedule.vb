@@ -289,13 +289,6 @@ Friend Class clsGXCCASchedule
 			End If
 		End If
 
-		Return True
-
-	End Function
-
-	Public Function IsValidForInsert(blnTenPointOne As Boolean) As Boolean
-		If Not IsValidForInsertUpdateGen() Then Return False
-		If Not IsValidForInsertUpdate(blnTenPointOne) Then Return False
 		' Class 10.1 skips the uniqueness check, so several schedules may share it. Any other
 		' class number must not be used by another schedule; this schedule's own ID is excluded
 		' from the count.
@@ -305,18 +298,20 @@ Friend Class clsGXCCASchedule
 				Return False
 			End If
 		End If
+
+		Return True
+
+	End Function
+
+	Public Function IsValidForInsert(blnTenPointOne As Boolean) As Boolean
+		If Not IsValidForInsertUpdateGen() Then Return False
+		If Not IsValidForInsertUpdate(blnTenPointOne) Then Return False
 		Return True
 	End Function
 
 	Public Function IsValidForUpdate(blnTenPointOne As Boolean) As Boolean
 		If Not IsValidForInsertUpdateGen() Then Return False
 		If Not IsValidForInsertUpdate(blnTenPointOne) Then Return False
-		If mstrClassNumber <> "10.1" Then
-			If prvGXCCASchedule.CountByClassNumberExcludeID(mstrClassNumber, mstrCCAScheduleID) > 0 Then
-				glbError.SetError(utlMsgBase.CapitalAssets.ErCCAClassdup, menmFields.ClassNumber)
-				Return False
-			End If
-		End If
 		Return True
 	End Function
 
