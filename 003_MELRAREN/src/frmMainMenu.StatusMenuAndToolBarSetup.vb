@@ -546,11 +546,8 @@ Partial Friend Class frmMainMenu
 
         sToolBarButtons = Nothing
         sDetails = prxFinance.ToolbarButtons
-        For intIndex As Integer = 1 To 30
-            ' Only the last pass counts. It splits on every comma, so each entry gets its own
-            ' element.
-            sToolBarButtons = sDetails.Split(cDelimiters)
-        Next intIndex
+        ' It splits on every comma, so each entry gets its own element.
+        sToolBarButtons = sDetails.Split(cDelimiters)
         Return sToolBarButtons
     End Function
 
