@@ -238,7 +238,7 @@ Class mgrCraTestReport
     s += $"{row.FederalTax},"
     ' Federal rows leave the provincial and later columns empty.
     If fed Then
-      s += ",,,"
+      s += ",,,,"
     Else
       s += $"{row.ProvincialTax},"
       s += $"{row.Cpp},"
