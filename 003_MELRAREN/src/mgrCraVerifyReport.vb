@@ -43,6 +43,7 @@ Class mgrCraVerifyReport
         For Each prop In props
             head += $"{prop.Name},"
         Next
+        head = head.TrimEnd(","c)
 
         Dim bodyValues As New List(Of String)
         For Each obj In objs
@@ -65,7 +66,7 @@ Class mgrCraVerifyReport
                     End Select
                 End If
 
-                bodyArr.Add(valStr)
+                bodyArr.Add(CsvField(valStr))
             Next
 
             Dim line = $"{String.Join(",", bodyArr)}"
@@ -76,5 +77,10 @@ Class mgrCraVerifyReport
         Dim result = head & vbNewLine & String.Join(vbNewLine, bodyValues)
 
         Return result
+    End Function
+
+    Private Shared Function CsvField(value As String) As String
+        If value.IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return value
+        Return """" & value.Replace("""", """""") & """"
     End Function
 End Class
