@@ -171,7 +171,13 @@ Class mgrEmailCsvContacts
     Private Function GetFileAsArrayList(strFileName As String) As System.Collections.Generic.List(Of clsGXContacts)
         ' Arraylist with csv content'.
         Dim intColumnCount As Integer
-        Dim objParser As New Microsoft.VisualBasic.FileIO.TextFieldParser(strFileName)
+        Dim objParser As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
+        Try
+            objParser = New Microsoft.VisualBasic.FileIO.TextFieldParser(strFileName)
+        Catch ex As Exception
+            mintError = -1707513763 ' Cannot read (-1707513763)
+            Return Nothing
+        End Try
         Dim dt As DataTable = Nothing
         Dim dc As DataColumn
         Dim dr As DataRow
@@ -227,6 +233,7 @@ Class mgrEmailCsvContacts
                 ' Any exception, including a malformed line, discards the contacts already read
                 ' and returns Nothing.
                 mintError = -1707513763 ' Cannot read (-1707513763)
+                objParser.Dispose()
                 Return Nothing
             End Try
         End While
@@ -280,7 +287,7 @@ Class mgrEmailCsvContacts
                     blnIsFirst = False
                 Else
                     If .Address2 = String.Empty Then
-                        .Address2 = strValue
+                        .Address2 = mgrQuickbooksCmn.Clean(strValue, 50)
                     Else
                         .Address2 &= " " & mgrQuickbooksCmn.Clean(strValue, 50)
                     End If
