@@ -76,7 +76,7 @@ Class mgrGXAccounts
             ' Category 0 means any account whose ExpenseCategory is not blank.
             Return prvGXAccounts.GetList("ExpenseCategory <> '' ", "")
         Else
-            Return prvGXAccounts.GetList("ExpenseCategory = " & intCategory & ") ", "")
+            Return prvGXAccounts.GetList("ExpenseCategory = " & intCategory & " ", "")
         End If
     End Function
 
