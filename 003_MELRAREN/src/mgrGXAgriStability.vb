@@ -55,7 +55,9 @@ Friend Class mgrGXAgriStability
             lstReturn.Add(New GARDENIA.AEListItemString(objAgriStabilityCommodities.AgriStabilityCommodityID, objAgriStabilityCommodities.Description))
         Next
 
-        mgrGXStatic.StSLoadComboApplyOptions(lstReturn, mgrGXStatic.genmDropDownOptions.AddBlankTop)
+        If blnIncludeNone = True Then
+            mgrGXStatic.StSLoadComboApplyOptions(lstReturn, mgrGXStatic.genmDropDownOptions.AddBlankTop)
+        End If
         Return lstReturn
 
     End Function
@@ -289,8 +291,8 @@ Friend Class mgrGXAgriStability
                             ' Receivable rows are merged on commodity ID alone.
                             If lstReports.Exists(Function(l) l.AgristabilityCommodityId = objAgriStabilityCommodity.AgriStabilityCommodityID) Then
                                 iPos = lstReports.FindIndex(Function(l) l.AgristabilityCommodityId = objAgriStabilityCommodity.AgriStabilityCommodityID)
-                                lstReports.Item(iPos).Amount += objTransactionDetail.AmountSigned
-                                lstReports.Item(iPos).Quantity += objTransactionDetail.QuantitySigned
+                                lstReports.Item(iPos).Amount += objDetail.AmountSigned
+                                lstReports.Item(iPos).Quantity += objDetail.QuantitySigned
                             Else
                                 With objAgristabilityReportPerishSale
                                     .AgristabilityCommodityId = objAgriStabilityCommodity.AgriStabilityCommodityID
@@ -384,7 +386,7 @@ Friend Class mgrGXAgriStability
 
                         'Search Report for existing Record.
                         If objFromDetail Is Nothing = False AndAlso lstReports.Exists(Function(x) x.GroupingId = objTo.AgriStabilityCommodityID And x.InventoryTransactionType = objFromDetail.InventoryTransactionType) Then
-                            Dim iPos As Integer = lstReports.FindIndex(Function(x) x.GroupingId = objFromDetail.AgriStabilityCommodityID)
+                            Dim iPos As Integer = lstReports.FindIndex(Function(x) x.GroupingId = objTo.AgriStabilityCommodityID And x.InventoryTransactionType = objFromDetail.InventoryTransactionType)
                             lstReports.Item(iPos).Amount += objTo.AmountSigned
                             lstReports.Item(iPos).Quantity += objTo.QuantitySigned
 
@@ -392,14 +394,14 @@ Friend Class mgrGXAgriStability
 
                             'Search REPORT for another record of the same account
                             If objFromDetail Is Nothing = False AndAlso lstReports.Exists(Function(x) x.GroupingId = objTo.AccountID And x.InventoryTransactionType = objFromDetail.InventoryTransactionType) Then
-                                Dim iPos As Integer = lstReports.FindIndex(Function(x) x.GroupingId = objFromDetail.AccountID)
+                                Dim iPos As Integer = lstReports.FindIndex(Function(x) x.GroupingId = objTo.AccountID And x.InventoryTransactionType = objFromDetail.InventoryTransactionType)
                                 lstReports.Item(iPos).Amount += objTo.AmountSigned
                                 lstReports.Item(iPos).Quantity += objTo.QuantitySigned
 
                             Else
 
                                 With objAgristabilityReportPerishSale
-                                    .AgristabilityCommodityId = If(objAgriStabilityCommodity Is Nothing, "", objAgriStabilityCommodity.AgriStabilityCommodityID)
+                                    .AgristabilityCommodityId = ""
                                     .Amount += objTo.AmountSigned
                                     .Quantity += objTo.QuantitySigned
                                     .InventoryTransactionType = objTo.InventoryTransactionType
@@ -431,6 +433,7 @@ Friend Class mgrGXAgriStability
                                             .InventoryTransactionType = objFromDetail.InventoryTransactionType
                                             .Description = mgrGXAccounts.GetAccount(objFromDetail.AccountID).Description
                                             .Units = mgrGXAccounts.GetAccount(objFromDetail.AccountID).QuantityLabel
+                                            .AgristabilityCommodityId = If(objAgriStabilityCommodity Is Nothing, "", objAgriStabilityCommodity.AgriStabilityCommodityID)
                                         Else
                                             .Description = objAgriStabilityCommodity.Description
                                             .GroupingId = objAgriStabilityCommodity.AgriStabilityCommodityID
@@ -730,7 +733,7 @@ Friend Class mgrGXAgriStability
                                                 .OriginalDetailsStarting.Add(New Tuple(Of clsGXTransactionDetails, Decimal)(objDetail, chargesPayment.ProRatedFactorAmountLeft))
                                             Else
 
-                                                .EndingQuantity = objDetail.Quantity
+                                                .EndingQuantity = objDetail.QuantitySigned
                                                 .Ending = decAmountSigned * chargesPayment.ProRatedFactorAmountLeft
                                                 .OriginalDetailsEnding.Add(New Tuple(Of clsGXTransactionDetails, Decimal)(objDetail, chargesPayment.ProRatedFactorAmountLeft))
                                             End If
