@@ -159,9 +159,9 @@ Friend Class mgrGXAppTransactions
                     'only the first main detail is used
                     If blnAsRecPay = True _
                         And objTransactionDetail.ContactID <> String.Empty _
-                        And objTempMemorizedTransaction.ContactID <> String.Empty Then
+                        And objTempMemorizedTransaction.ContactID = String.Empty Then
 
-                        'if contact has already been set and a valid contact has been found, set it
+                        'if contact has not been set yet and a valid contact has been found, set it
                         objTempMemorizedTransaction.ContactID = objTransactionDetail.ContactID
 
                     End If
