@@ -20,6 +20,7 @@ Friend Class mgrGXCheques
         End If
 
         Dim frmRptViewer As frmReportViewer = New frmReportViewer()
+        Try
         frmRptViewer.Viewer1.Document = srcSection
 
         If Not frmRptViewer.Viewer1.Document.Printer.PrinterSettings.IsValid Then
@@ -46,6 +47,9 @@ Friend Class mgrGXCheques
             ShowError()
             Return False
         End If
+        Finally
+            frmRptViewer.Dispose()
+        End Try
 
         Return True
     End Function
