@@ -328,7 +328,7 @@ Friend Class mgrGXEmployees
     ''' ninth digit.
     ''' </summary>
     Public Shared Function CheckSIN(sSin As String) As Boolean
-        On Error Resume Next
+        On Error GoTo InvalidSIN
         Dim sEven As String
         Dim sOdd As String
         Dim iCalc As Integer
@@ -367,6 +367,9 @@ Friend Class mgrGXEmployees
         Else
             CheckSIN = False
         End If
+        Exit Function
+InvalidSIN:
+        CheckSIN = False
     End Function
 
     ''' <summary>
