@@ -20,7 +20,7 @@ Friend Class mgrGXExport
                                                  ByVal dtmEndDate As Date, _
                                                  ByVal blnCash As Boolean) As Boolean
 
-        Dim strmWriter As IO.StreamWriter
+        Dim strmWriter As IO.StreamWriter = Nothing
         Dim dictBalances As Dictionary(Of String, clsGXAccountBalance)
         Dim decSum As Decimal = 0
 
@@ -53,6 +53,7 @@ Friend Class mgrGXExport
             Cursor.Current = Cursors.Default
 
         Catch objException As System.Exception
+            If strmWriter IsNot Nothing Then strmWriter.Close()
             glbError.SetError(42126764, "", "", "")
             Return False
 
