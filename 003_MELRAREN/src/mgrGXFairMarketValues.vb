@@ -118,12 +118,14 @@ Friend Class mgrGXFairMarketValues
 
     Private Shared Function InitializeNewYear(intNewYear As Integer, lstAccountOld As List(Of clsGXAccountFairMarketValues), lstCapitalOld As List(Of clsGXCapitalAssetFairMarketValues)) As Boolean
         Dim intNumMonths As Integer
-        ' If the view matches none of these cases, intNumMonths stays 0 and no rows are created.
+        ' Values are stored per calendar month in every view: quarterly shows months 3, 6, 9 and
+        ' 12, annual month 12, so each view seeds all twelve. If the view matches none of these
+        ' cases, intNumMonths stays 0 and no rows are created.
         Select Case mgrGXPreferences.Settings().FairMarketValueView
             Case mgrGXStatic.genmFairMarketValueView.Monthly
-                intNumMonths = 1
+                intNumMonths = 12
             Case mgrGXStatic.genmFairMarketValueView.Quarterly
-                intNumMonths = 3
+                intNumMonths = 12
             Case mgrGXStatic.genmFairMarketValueView.Annually
                 intNumMonths = 12
         End Select
@@ -142,8 +144,8 @@ Friend Class mgrGXFairMarketValues
 
                 'create new fmvs with same values as last month for all months of the new year
                 For i = 1 To intNumMonths
-                    ' Months run from 1 to intNumMonths. For example, Quarterly gives months 1, 2
-                    ' and 3, each holding the latest Quantity and UnitValue from the old year.
+                    ' Months run from 1 to intNumMonths, each holding the latest Quantity and
+                    ' UnitValue from the old year.
                     Dim objFMV As New clsGXAccountFairMarketValues()
                     objFMV.AccountID = strAccountID
                     objFMV.Year = intNewYear
