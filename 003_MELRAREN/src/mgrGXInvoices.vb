@@ -33,7 +33,7 @@ Friend Class mgrGXInvoices
             Return False
         End If
 
-        Dim frm As New frmInvoicePrintRptDlg()
+        Using frm As New frmInvoicePrintRptDlg()
         frm.Transaction = obj
         frm.NumberCopies = intCopiesToPrint
         frm.InvoiceTemplate = (mgrGXPreferences.Settings()).InvoiceTemplate
@@ -46,7 +46,7 @@ Friend Class mgrGXInvoices
             Return False
         End If
 
-        Dim viewer As New frmReportViewer()
+        Using viewer As New frmReportViewer()
         viewer.Viewer1.Document = frm.GetDocument()
         If Not viewer.Viewer1.Document.Printer.PrinterSettings.IsValid Then
             glbError.SetError(-894508324)
@@ -74,6 +74,8 @@ Friend Class mgrGXInvoices
         Else
             Return True
         End If
+        End Using
+        End Using
 
     End Function
 
