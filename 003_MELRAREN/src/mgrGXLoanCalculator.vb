@@ -37,8 +37,8 @@ Friend Class mgrGXLoanCalculator
 
         paydate = dStartDate.Day
 
-        ' 1, 2 and 12 payments a year map to 12, 6 and 1 months. Any other count leaves difDue
-        ' at 0, so every payment date stays at the start date.
+        ' A count of payments a year that divides 12 maps to 12 / count months. Any other count
+        ' leaves difDue at 0, so every payment date stays at the start date.
         Select Case dblNoPayments
             Case Is = 1
                 difDue = 12
@@ -46,6 +46,8 @@ Friend Class mgrGXLoanCalculator
                 difDue = 6
             Case Is = 12
                 difDue = 1
+            Case 3, 4, 6
+                difDue = CInt(12 / dblNoPayments)
         End Select
 
         ' A zero dblExtra uses the regular payment. Otherwise dblExtra is the payment, NPer
