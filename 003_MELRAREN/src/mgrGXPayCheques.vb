@@ -50,7 +50,7 @@ Friend Class mgrGXPayCheques
 
         objOldPayCheque.PayChequeIDBeingReversed = objNewPayCheque.PayChequeID
 
-        If objOldPayCheque.IsValidForInsert() = False Then
+        If objOldPayCheque.IsValidForUpdate() = False Then
             Return False
         End If
 
