@@ -13,8 +13,8 @@ Friend Class mgrGXPayrollSettings
                     Return False
                 End If
                 prvGXPayrollSettings.Update(obj)
-                prvGXPayrollSettings.SetRecord(obj)
                 T.Commit()
+                prvGXPayrollSettings.SetRecord(obj)
             End Using
         Catch ex As Exception
 			SetError(ex)
