@@ -69,7 +69,7 @@ Friend Class mgrGXPreferences
         End If
 
         If dtResult > objFiscal.FiscalYearEnd Then
-            dtResult = objFiscal.FiscalYearBegin
+            dtResult = objFiscal.FiscalYearEnd
         End If
 
         Return dtResult
