@@ -343,6 +343,9 @@ Friend Class mgrGXRL1
 
         If ExportXML(blnNoException.objRL1, intYear, strSlipCode, blnXML, fncGetXMLFolderPath, blnIsInTestMode) = False Then Return (False, Nothing)
 
+        ' ExportXML advances the file counter, which is stored here.
+        If blnXML AndAlso Save() = False Then Return (False, Nothing)
+
         Dim objDoc = RenderReport(blnNoException.objRL1, blnNoException.rl1Summary, lstEmployeeIDs, intYear, blnSlip, blnSummary)
 
         ' Create Document
@@ -857,7 +860,7 @@ Friend Class mgrGXRL1
                 ' amount payable by employer
                 .Box82 = .Box80
 
-                If .Box82 > 0 Then
+                If .Box82 > 0 AndAlso objPayroll.QuebecAccountNumber.Length = 16 Then
                     .PaymentCode = GetPaymentCode(.Year, objPayroll)
 
                     .OCR = GetOCR(.Year, objPayroll, .Box82)
