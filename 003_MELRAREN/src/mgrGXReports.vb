@@ -424,9 +424,9 @@ Friend Class mgrGXReports
                 ' Only the current-year dictionary is tested with ContainsKey. The earlier-year
                 ' lookups below rely on the account being present in every year read, since
                 ' Dictionary.Item throws KeyNotFoundException for a missing key.
-                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) Then
+                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) AndAlso decQuantity <> 0 Then
                     objAccountBalance = dicBalancesCurrent.Item(objAccount.AccountID)
-                    ' decQuantity must be nonzero here. There is no zero guard in this method, and
+                    ' When decQuantity is 0 this block is skipped and the balances stay 0, since
                     ' Decimal division by zero throws DivideByZeroException.
                     objPUCSumI.Balance = objAccountBalance.GetBalance(blnUseCash) / decQuantity
                     If blnShowFiveYear Then
@@ -473,7 +473,7 @@ Friend Class mgrGXReports
                 objPUCSumE.GridHeader = strHeader
                 objPUCSumE.TotalYears = intCount
 
-                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) Then
+                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) AndAlso decQuantity <> 0 Then
                     objAccountBalance = dicBalancesCurrent.Item(objAccount.AccountID)
                     objPUCSumE.Balance = objAccountBalance.GetBalance(blnUseCash) / decQuantity
 
@@ -628,7 +628,7 @@ Friend Class mgrGXReports
 
             Dim decPercent As Decimal
             For Each objAccount In lstGXAccounts
-                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) Then
+                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) AndAlso decQuantity <> 0 Then
                     ' Income accounts without a split entry for this enterprise default to 0%, so
                     ' they add nothing.
                     decPercent = 0
@@ -682,7 +682,7 @@ Friend Class mgrGXReports
             lstGXAccounts = lstExpenseSelected.FindAll(Function(x) lstEnterpriseSplits.Exists(Function(y) y.AccountID = x.AccountID)).OrderBy(Function(z) z.AccountNumber).ToList
 
             For Each objAccount In lstGXAccounts
-                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) Then
+                If (objAccount.ClassCode = "D" Or objAccount.ClassCode = "S") AndAlso dicBalancesCurrent.ContainsKey(objAccount.AccountID) AndAlso decQuantity <> 0 Then
                     ' Expense accounts without a split entry for this enterprise count in full,
                     ' unlike the 0% default used for income.
                     Dim decPercent As Decimal = 100  'default for non-split accounts
@@ -1551,9 +1551,9 @@ Friend Class mgrGXReports
 
         mlstFRSummary = dicRatios.Values.ToList
 
-        ' After a full loop intCount is maxYears + 1, which can be 5. Capping it at 4 keeps it
-        ' within the chart's highest year case.
-        intCount = Math.Min(intCount, 4)
+        ' After a full loop intCount is maxYears + 1. Capping it at maxYears keeps it at the
+        ' highest year index actually read.
+        intCount = Math.Min(intCount, maxYears)
         If blnCreateReport Then
             Dim ctlChart As New C1.Win.C1Chart.C1Chart
             If blnShowFiveYear Then
@@ -1772,8 +1772,8 @@ Friend Class mgrGXReports
                         ' The balance key is the account ID, crop year and commodity ID joined
                         ' with commas.
                         strKey = account.AccountID & "," & intCropYear & "," & strCommodityId
-                        If dicBalancesCurrent.ContainsKey(strKey) Then
-                            ' decQuantity must be nonzero, since Decimal division by zero throws.
+                        If dicBalancesCurrent.ContainsKey(strKey) AndAlso decQuantity <> 0 Then
+                            ' A zero decQuantity adds nothing, since Decimal division by zero throws.
                             ' Each account is rounded before it is added.
                             decDataE += utlCmn.Round((dicBalancesCurrent(strKey).Balance) / decQuantity)
                         End If
