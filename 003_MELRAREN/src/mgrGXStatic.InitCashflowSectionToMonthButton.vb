@@ -71,7 +71,7 @@ Partial Friend Class mgrGXStatic
          lst.Add(New clsGXChequeDateFormat("C", "C", "yyyyMMdd", "YYYYMMDD", "AAAAMMJJ"))
          lst.Add(New clsGXChequeDateFormat("D", "S", "dd/MM/yyyy", "DD/MM/YYYY", "JJ/MM/AAAA"))
          lst.Add(New clsGXChequeDateFormat("E", "S", "MM/dd/yyyy", "MM/DD/YYYY", "MM/JJ/AAAA"))
-         lst.Add(New clsGXChequeDateFormat("F", "S", "MMMM  dd, yyyy", "MMMM DD, YYYY", "JJ MMMM YYYY"))
+         lst.Add(New clsGXChequeDateFormat("F", "S", "MMMM dd, yyyy", "MMMM DD, YYYY", "JJ MMMM YYYY"))
       End If
    End Sub
 
