@@ -386,9 +386,9 @@ Partial Friend Class mgrGXStatic
         If Not mdicILists.ContainsKey(genmIStatic.ContactType) Then
             Dim lresult As New List(Of AEListItemInteger)
             mdicILists.Add(genmIStatic.ContactType, lresult)
-            lresult.Add(New AEListItemInteger(1, "Customer", "Débit"))
-            lresult.Add(New AEListItemInteger(2, "Supplier", "Crédit"))
-            lresult.Add(New AEListItemInteger(3, "Personal", "Crédit"))
+            lresult.Add(New AEListItemInteger(1, "Customer", "Client"))
+            lresult.Add(New AEListItemInteger(2, "Supplier", "Fournisseur"))
+            lresult.Add(New AEListItemInteger(3, "Personal", "Personnel"))
         End If
     End Sub
 
