@@ -938,7 +938,7 @@ Partial Friend Class mgrGXStatic
         AddAllTop = 3
         AddAllBottom = 4
         AddBlankTop = 5
-        AddBlankBottom = 5
+        AddBlankBottom = 6
     End Enum
     Friend Enum genmDropDownResult
         All = -1
