@@ -232,7 +232,7 @@ Friend Class mgrGXSync
                 glbErrorLog.ClearErrors()
 
                 ' Eight OneTick steps follow; the total given here sets the progress range.
-                RaiseEvent StartTick("START", 10)
+                RaiseEvent StartTick("START", 8)
 
                 '-----------------------
                 ' CONNECT TO ACCOUNTANT
@@ -410,7 +410,7 @@ Friend Class mgrGXSync
 
                         End Select
 
-                        If objLog.SyncResult <> mgrGXStatic.genmSyncResult.Skipped Then
+                        If objLog.DBTableID = mgrDbCommon.genmTable.Transactions AndAlso objLog.SyncResult <> mgrGXStatic.genmSyncResult.Skipped Then
                             If ErrorMessageToFirstCrlf <> String.Empty Then
                                 LogWrite(objLog, "4," & objLog.SequenceID & "," & objLog.SyncResult.ToString & ",failed," & objLog.ToString & "," & ErrorMessageToFirstCrlf)
                             Else
@@ -1074,12 +1074,12 @@ Friend Class mgrGXSync
             Case mgrGXStatic.genmSyncTransactionType.Insert
                 SetDb(menmDb.Accountant)
                 objTransactions = prvGXMemorizedTransactions.GetByRowID(objLog.RowID)
-                lstDetails = prvGXMemorizedTransactionDetails.GetListByMemorizedTransactionID(objTransactions.MemorizedTransactionID)
                 If objTransactions Is Nothing Then
                     ' is being deleted
                     ' ignore
                     Return True
                 End If
+                lstDetails = prvGXMemorizedTransactionDetails.GetListByMemorizedTransactionID(objTransactions.MemorizedTransactionID)
 
                 SetDb(menmDb.Local)
                 Dim intCtr As Integer = 0
@@ -1338,13 +1338,13 @@ Friend Class mgrGXSync
 
         SetDb(menmDb.Accountant)
         Dim objtransaction As clsGXTransactions = prvGXTransactions.GetByRowID(objLog.RowID)
-        Dim lstDetails As List(Of clsGXTransactionDetails) = prvGXTransactionDetails.GetListByTransactionID(objtransaction.TransactionID)
 
         If objtransaction Is Nothing Then
             ' is being deleted
             ' ignore
             Return True
         End If
+        Dim lstDetails As List(Of clsGXTransactionDetails) = prvGXTransactionDetails.GetListByTransactionID(objtransaction.TransactionID)
 
         SetDb(menmDb.Local)
 
@@ -1704,7 +1704,7 @@ Friend Class mgrGXSync
 
         LogWrite("BEGIN")
         LogWrite("0," & strLocalFile & ", " & strAccountantFile)
-        LogWrite("0," & Format(Now, "yyyy/MM/dd hh:mm:ss"))
+        LogWrite("0," & Format(Now, "yyyy/MM/dd HH:mm:ss"))
 
     End Sub
 
