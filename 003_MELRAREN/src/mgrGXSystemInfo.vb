@@ -37,7 +37,8 @@ Friend Class mgrGXSystemInfo
 
             objOS = New ManagementObjectSearcher("SELECT * FROM Win32_OperatingSystem")
 
-            For Each objMgmt In objOS.Get()
+            Using colOS As ManagementObjectCollection = objOS.Get()
+            For Each objMgmt In colOS
                 ' Keeps the part of the name before the first "|". With no "|", InStr gives 0,
                 ' Substring throws, and the Catch sets the fallbacks.
                 msOSName = objMgmt("name").ToString().Substring(0, InStr(objMgmt("name").ToString(), "|") - 1)
@@ -47,12 +48,15 @@ Friend Class mgrGXSystemInfo
                 ' With this all-# pattern a zero formats as an empty string, leaving only " KB".
                 msFreeMemory = Format(objMgmt("FreeVirtualMemory"), "###,###,###,###,###") & " KB"
             Next
+            End Using
         Catch ex As Exception
             msOSName = "N/A"
             msOSVersion = Environment.OSVersion.ToString()
             msComputerName = "N/A"
             msWindowsDir = Environment.CurrentDirectory
             msFreeMemory = "N/A"
+        Finally
+            If objOS IsNot Nothing Then objOS.Dispose()
         End Try
 
         'Computer System Info
@@ -60,7 +64,8 @@ Friend Class mgrGXSystemInfo
 
             objCS = New ManagementObjectSearcher("SELECT * FROM Win32_ComputerSystem")
 
-            For Each objMgmt In objCS.Get()
+            Using colCS As ManagementObjectCollection = objCS.Get()
+            For Each objMgmt In colCS
 
                 msManufacturer = objMgmt("manufacturer").ToString
                 msModel = objMgmt("model").ToString
@@ -68,11 +73,14 @@ Friend Class mgrGXSystemInfo
                 ' Converts bytes to MB, e.g. 8589934592 / 1048576 = 8,192 MB.
                 msTPM = Format((Val(objMgmt("totalphysicalmemory").ToString) / 1048576), "###,###,###,###,###") & " MB"
             Next
+            End Using
         Catch ex As Exception
             msManufacturer = "N/A"
             msModel = "N/A"
             msSystemType = "N/A"
             msTPM = "N/A"
+        Finally
+            If objCS IsNot Nothing Then objCS.Dispose()
         End Try
 
         Try
@@ -80,11 +88,15 @@ Friend Class mgrGXSystemInfo
 
             objP = New ManagementObjectSearcher("SELECT * FROM Win32_Processor")
             ' With several processors, the last one listed wins.
-            For Each objMgmt In objP.Get()
+            Using colP As ManagementObjectCollection = objP.Get()
+            For Each objMgmt In colP
                 msCPU = objMgmt("Name").ToString
             Next
+            End Using
         Catch ex As Exception
             msCPU = "N/A"
+        Finally
+            If objP IsNot Nothing Then objP.Dispose()
         End Try
 
 
