@@ -72,7 +72,7 @@ Friend Class mgrGXTaxRemittances
         Dim lstTaxRemitNo As List(Of clsGXTaxRemittances) = prvGXTaxRemittances.GetListTaxReturnNos(intTaxType)
 
         For Each objTR As clsGXTaxRemittances In lstTaxRemitNo
-            If objTR.TaxRemittanceID IsNot String.Empty Then
+            If objTR.TaxRemittanceID <> String.Empty Then
                 ' A start date later than the stop date marks the initial return. Its label shows
                 ' only the stop date, not a range.
                 If objTR.StartDate > objTR.StopDate Then
