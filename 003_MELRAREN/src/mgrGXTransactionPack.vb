@@ -83,6 +83,10 @@ Friend Class mgrGXTransactionPack
             Return False
         End If
 
+        If Not LoadCreditNotes() Then
+            Return False
+        End If
+
         If Not LoadDetails() Then
             Return False
         End If
@@ -252,6 +256,8 @@ Friend Class mgrGXTransactionPack
 #Region " Details "
 
     Private Function LoadDetails() As Boolean
+
+        mdicDetails = New Dictionary(Of Integer, clsGXMemorizedTransactionDetails)()
 
         '  28JAN13 Moved transaction type tests to new
         '  routines: this section now just calls the new ones
