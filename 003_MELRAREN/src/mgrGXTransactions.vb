@@ -1212,7 +1212,7 @@ Friend Class mgrGXTransactions
                 prvGXPayCheques.Update(objPayChequeToUpdate)
 
                 For Each objPayChequeDetail As clsGXPayChequeDetails In lstPayChequeDetailsToUpdate
-                    If Not objPayChequeToUpdate.IsValidForUpdate Then Return False
+                    If Not objPayChequeDetail.IsValidForUpdate Then Return False
                     prvGXPayChequeDetails.Update(objPayChequeDetail)
                 Next
 
@@ -1421,7 +1421,7 @@ Friend Class mgrGXTransactions
             Using dbX = glbConnections.Connection.CreateTransaction
 
                 'Reverse
-                ReverseTansaction(strEditTransactionID, True)
+                If Not ReverseTansaction(strEditTransactionID, True) Then Return False
 
                 'insert the transaction
                 If Not InsertTransactionPrivate(obj, lstDetails) Then Return False
@@ -2301,7 +2301,7 @@ Friend Class mgrGXTransactions
         For Each objOldTransactionDetail As clsGXTransactionDetails In lstOldTransactionDetails
             For Each objNewTransactionDetail As clsGXTransactionDetails In lstNewTransactionDetails
                 If objOldTransactionDetail.DetailRowOrder = objNewTransactionDetail.DetailRowOrder Then
-                    objOldTransactionDetail.TransactionDetailIDBeingReversed = objNewTransactionDetail.TransactionDetailIDBeingReversed
+                    objOldTransactionDetail.TransactionDetailIDBeingReversed = objNewTransactionDetail.TransactionDetailID
                 End If
             Next
         Next
