@@ -1552,7 +1552,7 @@ REDONEXT:
                         Else
                             'increment actual account number to same as the starters
                             obj.AccountNumber = intAccountNumber
-                            CreateAccounts(obj)
+                            If CreateAccounts(obj) = False Then Return False
                             Exit Do
                         End If
                     Loop
