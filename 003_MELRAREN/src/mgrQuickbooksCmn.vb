@@ -20,7 +20,7 @@ Friend Class mgrQuickbooksCmn
             If strField.Substring(0, 1) = Chr(34) Then
                 strField = strField.Substring(1, strField.Length - 1)
             End If
-            If strField.Substring(strField.Length - 1, 1) = Chr(34) Then
+            If strField.Length > 0 AndAlso strField.Substring(strField.Length - 1, 1) = Chr(34) Then
                 strField = strField.Substring(0, strField.Length - 1)
             End If
 
@@ -62,8 +62,11 @@ Friend Class mgrQuickbooksCmn
         Else
             strField = strField.Replace(",", "")
             glbCulture.SetCultureNeutral()
-            CleanDecimal = CDec(strField)
-            glbCulture.SetCultureNormal()
+            Try
+                CleanDecimal = CDec(strField)
+            Finally
+                glbCulture.SetCultureNormal()
+            End Try
         End If
 
     End Function
