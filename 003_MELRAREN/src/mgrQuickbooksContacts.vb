@@ -125,6 +125,7 @@ Friend Class mgrQuickbooksContacts
         Dim strMiddleInitial As String
 
         strFields = strLine.Split(Microsoft.VisualBasic.vbTab)
+        If strFields.Length <= menmFields.intAddress4 Then Return Nothing
 
         With objContact
             ' Each row gets a new GUID, so importing the same file twice gives distinct contacts.
