@@ -37,6 +37,7 @@ Friend Class mgrQuickbooksEmployees
         Dim strFields() As String
 
         arlItems = New System.Collections.Generic.List(Of clsGXEmployees)
+        mintError = 0
 
         'Make sure that there is at least one pay type available in the Pay Auto Setup.
         If mgrGXPayTypes.GetArrayListAll.Count = 0 Then
@@ -152,12 +153,12 @@ Friend Class mgrQuickbooksEmployees
             strAddressTemp = strAddressTemp & strFields(menmFields1.intAddr5).Trim
 
             '**** OMIT any part of the address that equals a previous part. ****
-            If strName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(strName, String.Empty)
-            If strFirstName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(strFirstName, String.Empty)
-            If strLastName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(strLastName, String.Empty)
-            If .City <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.City, String.Empty)
-            If .Province <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.Province, String.Empty)
-            If .PostalCode <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.PostalCode, String.Empty)
+            If strName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(strName) & "(?!\w)", String.Empty)
+            If strFirstName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(strFirstName) & "(?!\w)", String.Empty)
+            If strLastName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(strLastName) & "(?!\w)", String.Empty)
+            If .City <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.City) & "(?!\w)", String.Empty)
+            If .Province <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.Province) & "(?!\w)", String.Empty)
+            If .PostalCode <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.PostalCode) & "(?!\w)", String.Empty)
             strAddressTemp = strAddressTemp.Replace(",", String.Empty)
             strAddressTemp = strAddressTemp.Replace(".", String.Empty)
 
