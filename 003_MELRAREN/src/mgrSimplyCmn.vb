@@ -53,6 +53,7 @@ Friend Class mgrSimplyCmn
         Next
 
         strTemp = Format(Val(strTemp), "##########")
+        If intLength <> -1 And strTemp.Length > intLength Then strTemp = strTemp.Substring(0, intLength)
 
         Return strTemp
     End Function
