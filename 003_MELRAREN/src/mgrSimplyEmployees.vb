@@ -81,9 +81,13 @@ Friend Class mgrSimplyEmployees
             ' Data rows start at index 2. Empty lines are skipped and not counted.
             For intIndex = 2 To UBound(strLines)
                 If strLines(intIndex) <> String.Empty Then
-                    ' ProcessLine never returns Nothing. A bad row throws instead, which ends the
-                    ' whole import through the Catch and discards the rows already read.
-                    objEmployee = ProcessLine(strLines(intIndex))
+                    ' ProcessLine never returns Nothing. A bad row throws instead, which is caught
+                    ' here so that the row is counted as rejected and the import goes on.
+                    Try
+                        objEmployee = ProcessLine(strLines(intIndex))
+                    Catch
+                        objEmployee = Nothing
+                    End Try
 
                     If objEmployee Is Nothing Then
                         mintFailed += 1
