@@ -840,7 +840,7 @@ Friend Class prvGXTaxRemittances
 	Public Shared Function GetLastRemitDateByFiscalYearEndDate(intTaxType As mgrGXStatic.genmTaxRemittanceType, dtmFiscalYearEndDate As Date) As Date
 
 		Dim strSql As String
-		strSql = "SELECT MAX([StopDate]) FROM [TaxRemittances] WHERE [RemittanceType] = " & utlData.DbString(intTaxType) & " And [StartDate] >= " & utlData.DbString(mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearBegin) & " And [STOPDATE] <= " & utlData.DbString(dtmFiscalYearEndDate)
+		strSql = "SELECT MAX([StopDate]) FROM [TaxRemittances] WHERE [RemittanceType] = " & utlData.DbString(intTaxType) & " And [StartDate] >= " & utlData.DbString(mgrGXFiscalYears.GetFiscalYearByAsAtDate(dtmFiscalYearEndDate).FiscalYearBegin) & " And [STOPDATE] <= " & utlData.DbString(dtmFiscalYearEndDate)
 		Return glbConnections.Connection.GetItemDateTime(strSql)
 	End Function
 	Public Shared Function GetLastRemitNumberCurrentFiscal(intTaxType As mgrGXStatic.genmTaxRemittanceType) As Integer
