@@ -850,11 +850,13 @@ Friend Class prvGXAccounts
             ExcludeAccountsSql = String.Empty
         Else
             Dim strWhere As String = "("
+            Dim intPosition As Integer = 0
             For Each strExcludeID As String In lstExcludeIDs
                 strWhere += "AccountID <> " & utlData.DbString(strExcludeID)
-                ' IndexOf finds where the current ID sits so that only the last entry closes the
+                intPosition += 1
+                ' A running count finds where the current ID sits so that only the last entry closes the
                 ' group. Two IDs give "(AccountID <> x AND AccountID <> y ) ".
-                If lstExcludeIDs.IndexOf(strExcludeID) = lstExcludeIDs.Count - 1 Then
+                If intPosition = lstExcludeIDs.Count Then
                     strWhere += " ) "
                 Else
                     strWhere += " AND "
