@@ -178,7 +178,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Strawberries, N/A", "Fraise, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Summer Savory, N/A", "Sarriette, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Swiss Chard, Field Fresh", "Bette a carde, Fraîche"), ""))
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tarragon, N/A", "Tomate, de serre, S/O"), ""))
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tarragon, N/A", "Estragon, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tomatoes, Field, Field processing", "Tomate, champ, Traitement préliminaire"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tomatoes, Field, Fresh", "Tomate, champ, Fraîches"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tomatoes, Field, Greenhouse - Cherry", "Tomate, champ, Tomates cerises de serre"), ""))
