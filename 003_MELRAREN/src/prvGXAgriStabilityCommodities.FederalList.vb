@@ -986,7 +986,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
             ' Dairy feeder bands repeat the beef layout from 8218 to 8262: heavy bands first, then
             ' 301 to 1000 lb. Heifers top out at 1301 lb and more, while steers have a 1301 to
             ' 1400 band before the 1401 lb top band.
-            mlstFed.Add(New clsGXAgriStabilityCommoditiesFed(3, "Dairy, Feeder 1001 - 1100 lb, Heifers", "Bovin laitier, d'engraissement, 1101 à 1100 livres, génisse", "8218"))
+            mlstFed.Add(New clsGXAgriStabilityCommoditiesFed(3, "Dairy, Feeder 1001 - 1100 lb, Heifers", "Bovin laitier, d'engraissement, 1001 à 1100 livres, génisse", "8218"))
             mlstFed.Add(New clsGXAgriStabilityCommoditiesFed(3, "Dairy, Feeder 1001 - 1100 lb, Steers", "Bovin laitier, d'engraissement, 1001 à 1100 livres, bouvillon", "8220"))
             mlstFed.Add(New clsGXAgriStabilityCommoditiesFed(3, "Dairy, Feeder 1101 - 1200 lb, Heifers", "Bovin laitier, d'engraissement, 1101 à 1200 livres, génisse", "8222"))
             mlstFed.Add(New clsGXAgriStabilityCommoditiesFed(3, "Dairy, Feeder 1101 - 1200 lb, Steers", "Bovin laitier, d'engraissement, 1101 à 1200 livres, bouvillon", "8224"))
