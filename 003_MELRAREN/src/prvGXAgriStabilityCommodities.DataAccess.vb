@@ -242,13 +242,16 @@ Partial Friend Class prvGXAgriStabilityCommodities
         Dim rdr As clsDbReader
 
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            ' Hashtable.Add throws on a duplicate key, so two rows with the same GetListKey stop
-            ' the load.
-            lstData.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                ' Hashtable.Add throws on a duplicate key, so two rows with the same GetListKey stop
+                ' the load.
+                lstData.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return lstData
 
@@ -315,12 +318,15 @@ Partial Friend Class prvGXAgriStabilityCommodities
         Dim rdr As clsDbReader
 
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            ' Dictionary.Add also throws on a duplicate GetListKey.
-            lstData.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                ' Dictionary.Add also throws on a duplicate GetListKey.
+                lstData.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return lstData
 
