@@ -137,6 +137,10 @@ Friend Class prvGXBalances
 
     Public Shared Sub CacheEventPre(ByVal objTransactionDetail As clsGXTransactionDetails)
 
+        ' Clears by the detail as it is in the database, so a move to another account also drops
+        ' the totals of the old account; CacheEvent covers the new one.
+        Dim objTransactionDetailCurrent As clsGXTransactionDetails = prvGXTransactionDetails.GetByKey(objTransactionDetail.TransactionDetailID)
+        If Not objTransactionDetailCurrent Is Nothing Then CacheEvent(objTransactionDetailCurrent)
 
     End Sub
 
