@@ -150,12 +150,14 @@ Friend Class prvGXBankRecSettings
 
         rdr = GetDataReader(strWhere, strOrderBy)
 
-        While rdr.Read()
-            Dim obj As clsGXBankRecSettings = prvGXBankRecSettings.MapToObject(rdr)
-            hshReturnVal.Add(obj.GetListKey(), obj)
-        End While
-
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXBankRecSettings = prvGXBankRecSettings.MapToObject(rdr)
+                hshReturnVal.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
 
         Return hshReturnVal
 
@@ -218,12 +220,14 @@ Friend Class prvGXBankRecSettings
 
         rdr = GetDataReader(strWhere, strOrderBy)
 
-        While rdr.Read()
-            Dim obj As clsGXBankRecSettings = prvGXBankRecSettings.MapToObject(rdr)
-            dctReturnVal.Add(obj.GetListKey(), obj)
-        End While
-
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXBankRecSettings = prvGXBankRecSettings.MapToObject(rdr)
+                dctReturnVal.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
 
         Return dctReturnVal
 
