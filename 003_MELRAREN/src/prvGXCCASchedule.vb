@@ -487,7 +487,7 @@ Friend Class prvGXCCASchedule
 
     Private Shared Function GetListActive101() As System.Collections.Generic.List(Of clsGXCCASchedule)
         Dim strSQL As String = String.Empty
-        strSQL = "SELECT "
+        strSQL = "SELECT DISTINCT "
         ' MapToObject reads by ordinal, so this relies on the table's physical column order
         ' matching the column list in GetSelectString.
         strSQL += "    [CCASchedule].* "
