@@ -153,12 +153,15 @@ Friend Class prvGXCashFlowBeginningCash
     Dim aStaticObj As clsGXCashFlowBeginningCash
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-    Do While rdr.Read
-      aStaticObj = MapToObject(rdr)
-      ' Hashtable.Add throws if two rows give the same GetListKey, which ends the load.
-      GetHashTable.Add(aStaticObj.GetListKey, aStaticObj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        aStaticObj = MapToObject(rdr)
+        ' Hashtable.Add throws if two rows give the same GetListKey, which ends the load.
+        GetHashTable.Add(aStaticObj.GetListKey, aStaticObj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
   End Function
 
@@ -169,11 +172,14 @@ Friend Class prvGXCashFlowBeginningCash
     Dim aStaticObj As clsGXCashFlowBeginningCash
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-    Do While rdr.Read
-      aStaticObj = MapToObject(rdr)
-      GetArrayList.Add(aStaticObj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        aStaticObj = MapToObject(rdr)
+        GetArrayList.Add(aStaticObj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
   End Function
 
@@ -183,10 +189,13 @@ Friend Class prvGXCashFlowBeginningCash
 
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-    Do While rdr.Read
-      GetList.Add(MapToObject(rdr))
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        GetList.Add(MapToObject(rdr))
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
   End Function
 
@@ -196,10 +205,13 @@ Friend Class prvGXCashFlowBeginningCash
 
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy, intRows)
 
-    Do While rdr.Read
-      GetTopList.Add(MapToObject(rdr))
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        GetTopList.Add(MapToObject(rdr))
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
   End Function
 
@@ -216,12 +228,15 @@ Friend Class prvGXCashFlowBeginningCash
     Dim aStaticObj As clsGXCashFlowBeginningCash
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-    Do While rdr.Read
-      aStaticObj = MapToObject(rdr)
-      ' Dictionary.Add throws if two rows give the same GetListKey, which ends the load.
-      GetDictionary.Add(aStaticObj.GetListKey, aStaticObj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        aStaticObj = MapToObject(rdr)
+        ' Dictionary.Add throws if two rows give the same GetListKey, which ends the load.
+        GetDictionary.Add(aStaticObj.GetListKey, aStaticObj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
   End Function
 
@@ -250,10 +265,13 @@ Friend Class prvGXCashFlowBeginningCash
     strWhere = "[CashFlowBeginningCashID] = " & DbString(strCashFlowBeginningCashID)
 
     aDbRsp = GetDataReader(strWhere, "")
-    Do While aDbRsp.Read
-      aStaticObj = MapToObject(aDbRsp)
-    Loop
-    aDbRsp.Close()
+    Try
+      Do While aDbRsp.Read
+        aStaticObj = MapToObject(aDbRsp)
+      Loop
+    Finally
+      aDbRsp.Close()
+    End Try
 
     Return aStaticObj
 
@@ -272,10 +290,13 @@ Friend Class prvGXCashFlowBeginningCash
     strWhere = "[FiscalYearID] = " & DbString(strFiscalYearID)
 
     rdr = GetDataReader(strWhere, "")
-    Do While rdr.Read
-      aStaticObj = MapToObject(rdr)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        aStaticObj = MapToObject(rdr)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return aStaticObj
 
@@ -290,10 +311,13 @@ Friend Class prvGXCashFlowBeginningCash
     strWhere = "[RowID] = " & DbString(strRowID)
 
     rdr = GetDataReader(strWhere, "")
-    Do While rdr.Read
-      aStaticObj = MapToObject(rdr)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        aStaticObj = MapToObject(rdr)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return aStaticObj
 
