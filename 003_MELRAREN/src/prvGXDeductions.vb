@@ -139,7 +139,7 @@ Friend Class prvGXDeductions
 	End Function
 
 	Public Shared Function ExistsByDescription(ByVal strDescription As String) As Boolean
-		Return (glbConnections.Connection.Count("[Deductions]", "[Description] = " & DbStringFK(strDescription)) = 1)
+		Return (glbConnections.Connection.Count("[Deductions]", "[Description] = " & DbStringFK(strDescription)) > 0)
 	End Function
 
 	Public Shared Function ExistsByRowID(ByVal strRowID As String) As Boolean
