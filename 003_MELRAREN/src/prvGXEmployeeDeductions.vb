@@ -127,12 +127,15 @@ Friend Class prvGXEmployeeDeductions
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         Dim Table As New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
-            ' Hashtable.Add throws if two rows give the same GetListKey.
-            Table.Add(obj.GetListKey(), obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
+                ' Hashtable.Add throws if two rows give the same GetListKey.
+                Table.Add(obj.GetListKey(), obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return Table
     End Function
 
@@ -174,13 +177,16 @@ Friend Class prvGXEmployeeDeductions
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEmployeeDeductions)
         Dim dic As New Dictionary(Of String, clsGXEmployeeDeductions)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
-            ' Dictionary.Add throws on a repeated GetListKey, so the filter must not return two
-            ' rows with one key.
-            dic.Add(obj.GetListKey(), obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
+                ' Dictionary.Add throws on a repeated GetListKey, so the filter must not return two
+                ' rows with one key.
+                dic.Add(obj.GetListKey(), obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return dic
     End Function
 
