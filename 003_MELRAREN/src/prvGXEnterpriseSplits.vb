@@ -87,12 +87,15 @@ Friend Class prvGXEnterpriseSplits
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         Dim objList As New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXEnterpriseSplits = MapToObject(rdr)
-            ' Hashtable.Add throws if two splits share a GetListKey, so the whole load fails.
-            objList.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXEnterpriseSplits = MapToObject(rdr)
+                ' Hashtable.Add throws if two splits share a GetListKey, so the whole load fails.
+                objList.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function
@@ -134,12 +137,15 @@ Friend Class prvGXEnterpriseSplits
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEnterpriseSplits)
         Dim objList As New Dictionary(Of String, clsGXEnterpriseSplits)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXEnterpriseSplits = MapToObject(rdr)
-            ' Dictionary.Add throws on a duplicate GetListKey, so the whole load fails.
-            objList.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXEnterpriseSplits = MapToObject(rdr)
+                ' Dictionary.Add throws on a duplicate GetListKey, so the whole load fails.
+                objList.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function
@@ -254,11 +260,11 @@ Friend Class prvGXEnterpriseSplits
         ' values is not valid SQL.
         If lstEnterpriseIDs.Count = 0 Then Return New Dictionary(Of String, Decimal)
 
-        ' Each ID is written with DbString and followed by a comma, except where IndexOf finds
-        ' that ID at the last position of the list.
+        ' Each ID is written with DbString, with a comma placed before every ID except the
+        ' first one written.
         For Each strEnterpriseID As String In lstEnterpriseIDs
+            If strWhereInClause <> String.Empty Then strWhereInClause &= ","
             strWhereInClause &= utlData.DbString(strEnterpriseID)
-            If lstEnterpriseIDs.IndexOf(strEnterpriseID) <> lstEnterpriseIDs.Count - 1 Then strWhereInClause &= ","
         Next
 
         ' Sums Percent per account, counting only the chosen enterprises. Example: an account
