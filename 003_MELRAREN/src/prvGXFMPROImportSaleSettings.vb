@@ -203,12 +203,15 @@ Class prvGXFMPROImportSaleSettings
     Dim tbl As New Hashtable
 
     rdr = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read
-      Dim obj As clsGXFMPROImportSaleSettings
-      obj = MapToObject(rdr)
-      tbl.Add(obj.GetListKey, obj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        Dim obj As clsGXFMPROImportSaleSettings
+        obj = MapToObject(rdr)
+        tbl.Add(obj.GetListKey, obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return tbl
   End Function
@@ -281,12 +284,15 @@ Class prvGXFMPROImportSaleSettings
     Dim lst As New System.Collections.Generic.Dictionary(Of String, clsGXFMPROImportSaleSettings)
 
     rdr = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read
-      Dim obj As clsGXFMPROImportSaleSettings
-      obj = MapToObject(rdr)
-      lst.Add(obj.GetListKey(), obj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read
+        Dim obj As clsGXFMPROImportSaleSettings
+        obj = MapToObject(rdr)
+        lst.Add(obj.GetListKey(), obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return lst
   End Function
