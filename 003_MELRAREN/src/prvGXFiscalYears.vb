@@ -152,14 +152,17 @@ Friend Class prvGXFiscalYears
 		Dim rdr As clsDbReader
 		GetHashTable = New Hashtable
 		rdr = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read
-			Dim obj As clsGXFiscalYears
-			obj = MapToObject(rdr)
-			' Hashtable.Add throws on a repeated key, so two rows with the same GetListKey value
-			' fail the whole load.
-			GetHashTable.Add(obj.GetListKey, obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read
+				Dim obj As clsGXFiscalYears
+				obj = MapToObject(rdr)
+				' Hashtable.Add throws on a repeated key, so two rows with the same GetListKey value
+				' fail the whole load.
+				GetHashTable.Add(obj.GetListKey, obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 	End Function
 
 	Public Shared Function GetArrayList(ByVal strWhere As String, ByVal strOrderBy As String) As ArrayList
@@ -202,13 +205,16 @@ Friend Class prvGXFiscalYears
 		Dim rdr As clsDbReader
 		GetDictionary = New Dictionary(Of String, clsGXFiscalYears)
 		rdr = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read
-			Dim obj As clsGXFiscalYears
-			obj = MapToObject(rdr)
-			' Dictionary.Add throws on a repeated key, the same as the Hashtable version.
-			GetDictionary.Add(obj.GetListKey, obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read
+				Dim obj As clsGXFiscalYears
+				obj = MapToObject(rdr)
+				' Dictionary.Add throws on a repeated key, the same as the Hashtable version.
+				GetDictionary.Add(obj.GetListKey, obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 	End Function
 
 	Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXFiscalYears)
