@@ -598,6 +598,7 @@ Friend Class prvGXPayCheques
 	Public Shared Function GetListUnremittedWCBReversals(ByVal strProvince As String, ByVal dtmFrom As Date, ByVal dtmTo As Date) As List(Of clsGXPayCheques)
 
 		Return GetList("[PayChequeIDBeingReversed] IS NOT NULL" &
+						" AND [WCBTaxTable] = " & utlData.DbString(strProvince) &
 						" AND [ChequeDate] BETWEEN " &
 						"        " & utlData.DbString(dtmFrom) &
 						"    AND " & utlData.DbString(dtmTo) &
