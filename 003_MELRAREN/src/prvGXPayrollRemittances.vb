@@ -404,9 +404,9 @@ Friend Class prvGXPayrollRemittances
 
         strCmd = "SELECT MAX([PayrollRemittanceNumber]) " _
                  & "FROM [PayrollRemittances] WHERE [RemittanceType] = " & utlData.DbString(CInt(intRemittanceType))
-        ' Numbering restarts each calendar year of the stop date. Only rows whose start and stop
-        ' dates both lie within that year are counted.
-        strCmd = strCmd & " AND [StartDate] >= " & utlData.DbString(dtmYearStart) & " And [StopDate] <= " & utlData.DbString(dtmYearStop)
+        ' Numbering restarts each calendar year of the stop date. Only rows whose stop date lies
+        ' within that year are counted.
+        strCmd = strCmd & " AND [StopDate] >= " & utlData.DbString(dtmYearStart) & " And [StopDate] <= " & utlData.DbString(dtmYearStop)
 
         ' MAX over no matching rows gives no number, and Math.Max keeps the result at least 1. If
         ' the highest number this year is 4, the next is 5; if there are none, the first is 1.
