@@ -209,13 +209,15 @@ Friend Class prvGXReportOptions
 
         rdr = GetDataReader(strWhere, strOrderBy)
 
-        Do While rdr.Read()
-            obj = MapToObject(rdr)
-            ' Hashtable.Add throws ArgumentException when two rows give the same GetListKey.
-            ht.Add(obj.GetListKey, obj)
-        Loop
-
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                obj = MapToObject(rdr)
+                ' Hashtable.Add throws ArgumentException when two rows give the same GetListKey.
+                ht.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return ht
 
