@@ -861,9 +861,9 @@ Friend Class prvGXTransactions
         strSelect += "     GROUP BY [TransactionIDBeingReversed]) AS d "
 
         ' COUNT of a column skips NULLs, so the group of rows that reverse nothing counts 0. The
-        ' check returns False only when the largest group holds exactly 2 rows pointing at the
+        ' check returns False when the largest group holds 2 or more rows pointing at the
         ' same transaction. Any other maximum, including 0 on an empty table, returns True.
-        If glbConnections.Connection.GetItemInteger(strSelect) = 2 Then
+        If glbConnections.Connection.GetItemInteger(strSelect) >= 2 Then
             Return False
         Else
             Return True
