@@ -327,6 +327,10 @@ Friend Class prxCRA
             SetError(367394272, mcstrCRAXmlPath)
             Return False
 
+        Catch ex As Exception
+            mds = Nothing
+            Throw
+
         End Try
 
         ' Also True when the data was already cached from an earlier call.
@@ -714,6 +718,7 @@ Friend Class prxCRA
             Return cra2
 
         Catch ex As Exception
+            SetError(ex)
         Finally
             'force to gui language 
             If wasNonNeutral Then
