@@ -389,10 +389,14 @@ Friend Class prxFinance
 
     Private Shared Sub SaveSettings()
         Try
+            Dim strTempPath As String = mcstrSettingsXMLPath & ".tmp"
+            mobjDataset.WriteXml(strTempPath)
             'Remove old data file
             File.Delete(mcstrSettingsXMLPath)
-            mobjDataset.WriteXml(mcstrSettingsXMLPath)
-        Catch
+            File.Move(strTempPath, mcstrSettingsXMLPath)
+        Catch ex As Exception
+            Call glbError.SetError(ex)
+            Call glbError.ShowError()
         End Try
     End Sub
 
