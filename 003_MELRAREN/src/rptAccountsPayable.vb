@@ -915,6 +915,7 @@ Friend Class rptAccountsPayable
         ' The balance is added before the blanking below. Lines whose balance text is later
         ' cleared still add their bound closing balance to the report total.
         mdecSummaryTotal += txtBalanceSummary.AsDecimal(0D)
+        txtFooterCardName.Font = txtFooterCardName.Font.GetRegular
         ' An empty card number marks a special line rather than a supplier. Only the name, and for
         ' some line types the balance, stay visible.
         If txtCardNo.Text.Trim.Length = 0 Then
@@ -930,7 +931,7 @@ Friend Class rptAccountsPayable
                 txtFooterCardName.Font = txtFooterCardName.Font.GetBold
                 txtBalanceSummary.Text = String.Empty
             End If
-            ' The bold font set for a Title line stays on the control for later lines. Adjustment
+            ' The bold font set for a Title line is reset at the start of each line. Adjustment
             ' lines set it back to regular.
             If mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.AdjustmentsCurrent.ToString _
             Or mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.AdjustmentsPast.ToString Then
