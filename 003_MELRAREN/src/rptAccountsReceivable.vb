@@ -891,6 +891,7 @@ Friend Class rptAccountsReceivable
         ' Added before any text is blanked below, so a Space or Title line's ClosingBalance is
         ' still counted in the report total.
         mdecSummaryTotal += Me.txtBalanceSummary.AsDecimal(0D)
+        Me.txtFooterCardName.Font = Me.txtFooterCardName.Font.GetRegular
         ' An empty ContactID marks a special line (space, title or adjustment) rather than a
         ' customer.
         If Me.txtCardNo.Text.Trim.Length = 0 Then
@@ -904,8 +905,8 @@ Friend Class rptAccountsReceivable
             End If
 
             If mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.Title.ToString Then
-                ' The same control is reused for every summary row, so a font set here stays in
-                ' effect until another row changes it.
+                ' The same control is reused for every summary row; the font set here is reset
+                ' to regular at the start of the next row.
                 Me.txtFooterCardName.Font = Me.txtFooterCardName.Font.GetBold
                 Me.txtBalanceSummary.Text = String.Empty
             End If
