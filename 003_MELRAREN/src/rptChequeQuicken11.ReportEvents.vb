@@ -143,7 +143,7 @@ Partial Friend Class rptChequeQuicken11
                 ' Pixel count divided by dots per inch gives the picture size in inches. A 300
                 ' pixel image at 150 dpi is 2 inches. When no image can be read, the picture keeps
                 ' its designed size and image.
-                Me.picLogo.Size = New SizeF(imgLogo.Width / imgLogo.VerticalResolution, imgLogo.Height / imgLogo.HorizontalResolution)
+                Me.picLogo.Size = New SizeF(imgLogo.Width / imgLogo.HorizontalResolution, imgLogo.Height / imgLogo.VerticalResolution)
                 Me.picLogo.Image = imgLogo
             End If
         End If
