@@ -250,7 +250,7 @@ Partial Class rptChequeSettler11
                 ' Pixel count divided by resolution gives the size in inches, the report's unit;
                 ' for example, 300 px at 150 dpi is 2 in. When no image can be built, the picture
                 ' keeps its designed size and content.
-                picLogo.Size = New SizeF(lbmpLogo.Width / lbmpLogo.VerticalResolution, lbmpLogo.Height / lbmpLogo.HorizontalResolution)
+                picLogo.Size = New SizeF(lbmpLogo.Width / lbmpLogo.HorizontalResolution, lbmpLogo.Height / lbmpLogo.VerticalResolution)
                 picLogo.Image = lbmpLogo
             End If
         End If
