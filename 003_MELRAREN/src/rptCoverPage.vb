@@ -8,7 +8,7 @@ Partial Class rptCoverPage
 
     Public WriteOnly Property Title As String
         Set(value As String)
-            txtTitle.Value = value
+            txtTitle.Text = value
         End Set
     End Property
 
