@@ -133,6 +133,11 @@ Partial Class rptGeneralLedger
             lblBeginQty.Visible = False
             lblBBQtyUnit.Visible = False
         Else
+            lblBalanceAsAt.Visible = True
+            lblBeginBalCredit.Visible = True
+            lblBeginBalDebit.Visible = True
+            lblBeginQty.Visible = True
+            lblBBQtyUnit.Visible = True
             ' The default column is looked up from the account number, and the running balance is
             ' signed against it.
             Dim mstrDefaultColumn As String = utlReport.getDefaultColumn(txtAcctNo.AsInteger(0))
