@@ -210,7 +210,7 @@ Friend Class rptInvoice05
         Me.txtInvoiceDate.Location = New System.Drawing.PointF(Me.lblInvoiceDate.Location.X + Me.lblInvoiceDate.Width, Me.txtInvoiceDate.Location.Y)
 
         ' The contact rule runs to the end of the longest header line plus 0.1 inch.
-        Me.linContact.X2 = Me.mobjInvoice.GetLongest(Me.txtBusinessAddress, Me.txtBusinessAddress, Me.txtEmail, Me.txtWebAddress) + 0.1!
+        Me.linContact.X2 = Me.mobjInvoice.GetLongest(Me.txtBusinessName, Me.txtBusinessAddress, Me.txtEmail, Me.txtWebAddress) + 0.1!
     End Sub
     Private Sub GroupFooterOutside_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooterOutside.Format
         ' Sized to the measured text plus 0.2 inch.
