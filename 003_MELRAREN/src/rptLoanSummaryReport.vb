@@ -476,13 +476,13 @@ Friend Class rptLoanSummaryReport
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         ' Ending balance is computed per row, not bound to a field. For example, 1,000.00 + 250.00
         ' - 400.00 = 850.00.
-        txtEndBal.Value = CStr(txtBegBal.AsDecimal + txtAdditions.AsDecimal - txtPayments.AsDecimal)
+        txtEndBal.Value = txtBegBal.AsDecimal + txtAdditions.AsDecimal - txtPayments.AsDecimal
     End Sub
 
     Private Sub ReportFooter_Format(sender As Object, e As EventArgs) Handles ReportFooter.Format
         ' The grand ending balance is derived from the other three grand totals with the same
         ' formula, so it always matches them.
-        txtEndBalTotal.Value = CStr(txtBegBalTotal.AsDecimal + txtAdditionsTotal.AsDecimal - txtPaymentsTotal.AsDecimal)
+        txtEndBalTotal.Value = txtBegBalTotal.AsDecimal + txtAdditionsTotal.AsDecimal - txtPaymentsTotal.AsDecimal
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As EventArgs) Handles Detail.BeforePrint
