@@ -1013,6 +1013,8 @@ Class rptQuebecDeductionsP1
         If decValue <> 0 Then
             rpt.Report = New rptQuebecDeductionsSubNumber(decValue, sngDigitWidth, 0.2F)
             msetNumberSubs.Add(rpt)
+        Else
+            rpt.Report = Nothing
         End If
     End Sub
     Private Sub LoadNumberText(strValue As String, rpt As GrapeCity.ActiveReports.SectionReportModel.SubReport, Optional sngCharWidth As Single = 0.13)
