@@ -121,6 +121,8 @@ Friend Class rptQuebecDeductionsP1F
             ' Only boxes that got a number report are realigned. The HashSet keeps a box from
             ' being listed twice across records.
             msetNumberSubs.Add(rpt)
+        Else
+            rpt.Report = Nothing
         End If
     End Sub
 
@@ -129,6 +131,8 @@ Friend Class rptQuebecDeductionsP1F
         ' keep their designer position.
         If strValue.Trim <> String.Empty Then
             rpt.Report = New rptQuebecDeductionsSubText(strValue, sngCharWidth)
+        Else
+            rpt.Report = Nothing
         End If
     End Sub
 
