@@ -809,8 +809,10 @@ Friend Class rptQuebecRL1
             Case "R"
                 imgStamp.Visible = False
             Case "A"
+                imgStamp.Visible = True
                 imgStamp.Image = My.Resources.imgModified
             Case "D"
+                imgStamp.Visible = True
                 imgStamp.Image = My.Resources.imgCancelled
 
         End Select
