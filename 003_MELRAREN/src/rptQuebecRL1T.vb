@@ -26,8 +26,10 @@ Partial Class rptQuebecRL1T
 				imgStamp.Visible = False
 			Case "A"
                 imgStamp.Image = My.Resources.imgModified
+                imgStamp.Visible = True
             Case "D"
                 imgStamp.Image = My.Resources.imgCancelled
+                imgStamp.Visible = True
         End Select
 
         FormatAmountBox(txtBoxA1)
