@@ -44,7 +44,7 @@ Public Class rptRL1Summary_SubText
         Next
 
         ' Drops the entries left unfilled from the list only.
-        For intIndex As Integer = mstrValue.Length To mintLabelCount - 1
+        For intIndex As Integer = mstrValue.Length To mlstLabels.Count - 1
             mlstLabels.RemoveAt(mlstLabels.Count - 1)
         Next
     End Sub
