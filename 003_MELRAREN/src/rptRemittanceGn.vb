@@ -439,7 +439,7 @@ Class rptRemittanceGn
 			lblEmployeeName.Text = "Nom de l'employé"
 			lblChequeDate.Text = "Date"
 			lblChequeNo.Text = "Référence"
-			lblTotalRemittance.Text = " : "
+			lblTotalRemittance.Text = "Paiement :"
 		End If
 	End Sub
 
