@@ -91,7 +91,7 @@ Partial Class rptStatement01
         Me.lblDate.Padding = New GrapeCity.ActiveReports.PaddingEx(0, 0, 4, 0)
         Me.lblDate.Style = "font-family: Arial; font-size: 10pt; font-weight: bold; text-align: left; vertical-" &
     "align: middle; ddo-char-set: 1"
-        Me.lblDate.Text = "!!Quantity"
+        Me.lblDate.Text = "!!Date"
         Me.lblDate.Top = 0.062!
         Me.lblDate.Width = 1.275!
         '
