@@ -574,8 +574,12 @@ Friend Class rptStatementBlank
     End Sub
 
     Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
-        ' Without a BalanceReport, the amount due box is not given a value here.
-        If mobjCustomer.BalanceReport IsNot Nothing Then txtCurrentBalance.Value = mobjCustomer.BalanceReport.ReceivableBalance
+        ' Without a BalanceReport, the amount due box is left empty.
+        If mobjCustomer.BalanceReport IsNot Nothing Then
+            txtCurrentBalance.Value = mobjCustomer.BalanceReport.ReceivableBalance
+        Else
+            txtCurrentBalance.Text = String.Empty
+        End If
     End Sub
 
     Private Sub Details_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
