@@ -78,7 +78,7 @@ Friend Class rptT4Summary
 			Dim decWholeNumberPortion As Decimal = Math.Truncate(decValue)
             Dim decCents = (decValue - decWholeNumberPortion) * 100
 
-            ctl.Text = Format(decWholeNumberPortion, "##,###,###")
+            ctl.Text = If(decValue = 0, "0", Format(decWholeNumberPortion, "##,###,###"))
             ctlD.Text = Format(decCents, "00")
         End If
 	End Sub
