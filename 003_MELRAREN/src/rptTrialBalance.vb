@@ -386,8 +386,8 @@ Friend Class rptTrialBalance
         ' example, 123405 becomes "1234". A number of 1000000 or more gives five or more digits,
         ' and only the first four are kept.
         strBase = Left(strAcctNo, 1) & Mid(strAcctNo, 2, 3)
-        ' mstrAcctBase starts as Nothing, which VB compares equal to an empty string. The first
-        ' row of the first run therefore shows its base number.
+        ' mstrAcctBase starts each run as Nothing, which VB compares equal to an empty string.
+        ' The first row of each run therefore shows its base number.
         If mstrAcctBase <> strBase Then
             'only print it if the base number has changed
             mstrAcctBase = strBase
@@ -530,6 +530,7 @@ Friend Class rptTrialBalance
         ' totals.
         mdecSumDebits = 0
         mdecSumCredits = 0
+        mstrAcctBase = Nothing
     End Sub
 
     ''' <summary>
