@@ -5,18 +5,19 @@ Friend Class utlAgriStabilityCommodity
 	''' True and leaves strID unchanged.
 	''' </summary>
 	Public Shared Function AddAgriStabilityCommodityNotFromList(intCommodityType As mgrGXStatic.genmAgriStabilityCommodityType, ByRef strID As String) As Boolean
-		Dim frmEdit As New frmAgriStabilityCommodityEdit
+		Using frmEdit As New frmAgriStabilityCommodityEdit
 
 		If frmEdit.InitializeForm(intCommodityType) = False Then Return False
 
 		If frmEdit.ShowDialog() = DialogResult.OK Then strID = frmEdit.AgriStabilityCommodity.AgriStabilityCommodityID
+		End Using
 
 		Return True
 	End Function
 
 
 	Public Shared Function AddAgriStabilityCommodityFromList(intCommodityType As mgrGXStatic.genmAgriStabilityCommodityType, ByRef strID As String) As Boolean
-		Dim frmPicker As New frmAgriStabilityCommodityPicker
+		Using frmPicker As New frmAgriStabilityCommodityPicker
 
 		If frmPicker.InitializeForm(intCommodityType) = False Then Return False
 
@@ -43,6 +44,7 @@ Friend Class utlAgriStabilityCommodity
 			' ID.
 			If strID = String.Empty Then strID = objAgriStabilityCommodity.AgriStabilityCommodityID
 		Next
+		End Using
 
 		Return True
 	End Function
