@@ -137,6 +137,7 @@ Friend Class utlExportEagle
         objReq.Accept = "text/html, application/xhtml+xml, */*"
         objReq.UserAgent = "Mozilla/5.0 (Windows NT 6.1; WOW64; Trident/7.0; EIE10;ENCAWOL; rv:11.0) like Gecko"
         objReq.Headers.Add(HttpRequestHeader.AcceptEncoding, "gzip, deflate")
+        objReq.AutomaticDecompression = DecompressionMethods.GZip Or DecompressionMethods.Deflate
         objReq.Headers.Add(HttpRequestHeader.AcceptLanguage, "en-US")
 
         Return objReq
@@ -160,20 +161,19 @@ Friend Class utlExportEagle
                 objResponse.RawData = reader.ReadToEnd()
             End Using
 
-            ' Only an exact Content-Type of application/json is parsed. Any other value, including
-            ' that type followed by parameters, goes to the EagleException path with the body
+            ' Only a Content-Type of application/json is parsed, with any parameters such as
+            ' charset ignored. Any other value goes to the EagleException path with the body
             ' attached.
-            If wrsp.ContentType = "application/json" Then
+            If wrsp.ContentType.Split(";"c)(0).Trim().Equals("application/json", StringComparison.OrdinalIgnoreCase) Then
                 Dim jss As New Web.Script.Serialization.JavaScriptSerializer()
                 Dim objEagle As Dictionary(Of String, Object)
                 objEagle = CType(jss.DeserializeObject(objResponse.RawData), Dictionary(Of String, Object))
                 ' A reply without an errorCode key, or with one CInt cannot convert, throws here
                 ' and is reported below with Success left False.
                 objResponse.SetError(CInt(objEagle.Item("errorCode")))
-                ' SetError has already run when url is read. A reply with errorCode 0 but no url
-                ' key comes back with Success True and an empty Url after the error has been
-                ' reported.
-                objResponse.Url = CStr(objEagle.Item("url"))
+                ' SetError has already run when url is read. A reply without a url key keeps an
+                ' empty Url.
+                If objEagle.ContainsKey("url") Then objResponse.Url = CStr(objEagle.Item("url"))
             Else
                 Throw New EagleException(objResponse.RawData)
             End If
@@ -663,18 +663,22 @@ Friend Class utlExportEagle
         objReq.ContentType = "application/xml"
 
         'Populate the request stream with our model
-        Using str As IO.Stream = objReq.GetRequestStream
-            'Serialize our model to XML and write to stream.
-            Dim xsl As New Xml.Serialization.XmlSerializer(GetType(VellaRia.AnalystAccounts))
-            ' GetModel runs while the request stream is open and outside any Try. A failure while
-            ' building the model, or while opening the stream, propagates out of Export instead of
-            ' becoming an EagleResponse.
-            xsl.Serialize(str, GetModel())
-            ' The body must be fully written and the stream closed before GetWebResponse sends the
-            ' request and reads the reply.
-            str.Flush()
-            str.Close()
-        End Using
+        Try
+            Using str As IO.Stream = objReq.GetRequestStream
+                'Serialize our model to XML and write to stream.
+                Dim xsl As New Xml.Serialization.XmlSerializer(GetType(VellaRia.AnalystAccounts))
+                ' GetModel runs while the request stream is open. A failure while building the
+                ' model propagates out of Export instead of becoming an EagleResponse.
+                xsl.Serialize(str, GetModel())
+                ' The body must be fully written and the stream closed before GetWebResponse sends the
+                ' request and reads the reply.
+                str.Flush()
+                str.Close()
+            End Using
+        Catch ex As WebException
+            glbError.SetError(ex, -1, "", "", "")
+            Return New EagleResponse
+        End Try
 
         'Get the response
         Export = GetWebResponse(objReq)
