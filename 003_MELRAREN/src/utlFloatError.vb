@@ -26,7 +26,7 @@ Friend Class utlFloatError2
   End Function
   Public Shared Function FixMathError() As Integer
     Try
-      _controlfp(&H8001F, &H10)
+      _controlfp(&H8001F, &H8001F)
     Catch ex As System.TypeLoadException ' no msvcrt.dll, or (Mono's libc for it) no _controlfp
     End Try
   End Function
