@@ -136,7 +136,7 @@ Friend Class utlForm
   Private Shared Sub GenLangCode(ByVal ctlContainer As Control, ByRef strCode As String)
     If TypeOf ctlContainer Is Form Then
       strCode = strCode & "    <item key=""Title"">" & vbCrLf
-      strCode = strCode & "      <english>" & ctlContainer.Text.Replace("!!", "") & "</english>" & vbCrLf
+      strCode = strCode & "      <english>" & ctlContainer.Text.Replace("!!", "").Replace("&", "&amp;") & "</english>" & vbCrLf
       strCode = strCode & "      <french></french>" & vbCrLf
       strCode = strCode & "    </item>" & vbCrLf
     End If
@@ -677,7 +677,8 @@ Friend Class utlForm
     ctl.Cols(iCol).AllowEditing = True
     ctl.Cols(iCol).Caption = sCaption
     ctl.Cols(iCol).DataType = GetType(Decimal)
-    ctl.Cols(iCol).Format = "##,###,###.000;(##,###,###.000)"
+    Dim sDec As String = "0000000000".Substring(0, iDec)
+    ctl.Cols(iCol).Format = "##,###,###." & sDec & ";(##,###,###." & sDec & ")"
     ctl.Cols(iCol).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.RightCenter
     ctl.Cols(iCol).Width = iWidth
     ctl.Cols(iCol).Visible = bVisible
