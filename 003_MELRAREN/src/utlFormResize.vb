@@ -69,7 +69,7 @@ Friend Class utlFormResize
     Public Property GridRowHeightMultiplier() As Int32
         'get/set the multiplier for the Grid Row Height
         Get
-            Return mintOrigRowHeight
+            Return mintRowHeightMultiplier
         End Get
         Set(value As Int32)
 
@@ -332,7 +332,7 @@ Friend Class utlFormResize
 
                         'Resize control
                         'If the autosize property of the textbox is set to true, it doesnt allow setting the height of the textbox.
-                        If TypeOf c Is C1.Win.C1Input.C1TextBox And c.AutoSize = False Then
+                        If TypeOf c Is C1.Win.C1Input.C1TextBox And c.AutoSize = True Then
                             DirectCast(c, C1.Win.C1Input.C1TextBox).AutoSize = False
                         End If
 
@@ -378,8 +378,8 @@ Friend Class utlFormResize
                                 Dim cal As MonthCalendar
                                 cal = c
                                 cal.Font = fntNewFont
-                                cal.Height = objControl.intOrigHeightRatio
-                                cal.Width = objControl.intOrigWidthRatio
+                                cal.Height = objControl.intOrigHeightRatio * c.Parent.Height
+                                cal.Width = objControl.intOrigWidthRatio * c.Parent.Width
 
                             Case TypeOf c Is C1.Win.C1FlexGrid.C1FlexGrid
                                 Dim grd As C1.Win.C1FlexGrid.C1FlexGrid
