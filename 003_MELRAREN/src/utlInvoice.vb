@@ -196,27 +196,32 @@ Friend Class utlInvoice
         mlstPhoneAndLabel = New List(Of String)
 
         If Not mobjB.PhoneNumber = String.Empty Then
-            ' Val reads only leading digits and spaces before the mask is applied. With the
-            ' default format, "416 555 1234" prints as "416 555-1234", but "416-555-1234" reads as
-            ' 416 and prints as "000 000-0416".
-            mlstPhone.Add(Format(Val(mobjB.PhoneNumber), mobjL.PhoneFormat))
+            ' Only the digits are kept before the mask is applied. With the default format, both
+            ' "416 555 1234" and "416-555-1234" print as "416 555-1234".
+            mlstPhone.Add(Format(Val(DigitsOnly(mobjB.PhoneNumber)), mobjL.PhoneFormat))
             mlstPhoneLabel.Add(mobjL.Phone)
-            mlstPhoneAndLabel.Add(mobjL.Phone & Format(Val(mobjB.PhoneNumber), mobjL.PhoneFormat))
+            mlstPhoneAndLabel.Add(mobjL.Phone & Format(Val(DigitsOnly(mobjB.PhoneNumber)), mobjL.PhoneFormat))
         End If
 
         If Not mobjB.CellPhoneNumber = String.Empty Then
-            mlstPhone.Add(Format(Val(mobjB.CellPhoneNumber), mobjL.PhoneFormat))
+            mlstPhone.Add(Format(Val(DigitsOnly(mobjB.CellPhoneNumber)), mobjL.PhoneFormat))
             mlstPhoneLabel.Add(mobjL.Cell)
-            mlstPhoneAndLabel.Add(mobjL.Cell & Format(Val(mobjB.CellPhoneNumber), mobjL.PhoneFormat))
+            mlstPhoneAndLabel.Add(mobjL.Cell & Format(Val(DigitsOnly(mobjB.CellPhoneNumber)), mobjL.PhoneFormat))
         End If
 
         If Not mobjB.FaxNumber = String.Empty Then
-            mlstPhone.Add(Format(Val(mobjB.FaxNumber), mobjL.PhoneFormat))
+            mlstPhone.Add(Format(Val(DigitsOnly(mobjB.FaxNumber)), mobjL.PhoneFormat))
             mlstPhoneLabel.Add(mobjL.Fax)
-            mlstPhoneAndLabel.Add(mobjL.Fax & Format(Val(mobjB.FaxNumber), mobjL.PhoneFormat))
+            mlstPhoneAndLabel.Add(mobjL.Fax & Format(Val(DigitsOnly(mobjB.FaxNumber)), mobjL.PhoneFormat))
         End If
 
     End Sub
+
+    Private Shared Function DigitsOnly(ByVal strNumber As String) As String
+
+        Return System.Text.RegularExpressions.Regex.Replace(strNumber, "[^0-9]", "")
+
+    End Function
 
     Public Sub SetupWeb()
 
