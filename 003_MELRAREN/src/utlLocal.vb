@@ -275,7 +275,7 @@ Friend Class utlLocal
 
         While True
 
-            strFileFinal = IO.Path.ChangeExtension(IO.Path.Combine(strFolder, strFileName & "(" & intIndex.ToString & ")"), strExtension)
+            strFileFinal = IO.Path.ChangeExtension(IO.Path.ChangeExtension(strFileSeed, Nothing) & "(" & intIndex.ToString & ")", strExtension)
 
             If Not IO.File.Exists(strFileFinal) Then
 
