@@ -126,7 +126,7 @@ Friend Class utlMsg
     End Sub
 
     Public Shared Sub ShowInformation(intIndex As Integer, Optional strParam1 As String = "", Optional strParam2 As String = "")
-        ShowMessage(intIndex, strParam1, strParam2, "", MessageButtons.OK, MessageIcons.Success)
+        ShowMessage(intIndex, strParam1, strParam2, "", MessageButtons.OK, MessageIcons.Information)
     End Sub
 
     Public Shared Sub ShowSuccess(intIndex As Integer, Optional strParam1 As String = "", Optional strParam2 As String = "")
