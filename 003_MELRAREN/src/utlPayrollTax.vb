@@ -87,16 +87,16 @@ Public Class utlPayrollTax
                     ' maximum, and the excess becomes the second tier. For example, with a maximum
                     ' of 4000 and 3950 already counted, a 100 deduction splits into 50 base and 50
                     ' second tier.
-                    tax.CPPEmployee = Math.Min(itm.Amount, Math.Max(0, dblCppContribMax - tmpCPPContrib))
-                    tax.CPP2Employee = itm.Amount - tax.CPPEmployee
+                    tax.CPPEmployee += Math.Min(itm.Amount, Math.Max(0, dblCppContribMax - tmpCPPContrib))
+                    tax.CPP2Employee += itm.Amount - Math.Min(itm.Amount, Math.Max(0, dblCppContribMax - tmpCPPContrib))
 
                     ' The employer share is capped separately, against its own running total.
-                    tax.CPPEmployer = Math.Min(itm.EmployerAmount, Math.Max(0, dblCppContribMax - tmpCPPContribEr))
-                    tax.CPP2Employer = itm.EmployerAmount - tax.CPPEmployer
+                    tax.CPPEmployer += Math.Min(itm.EmployerAmount, Math.Max(0, dblCppContribMax - tmpCPPContribEr))
+                    tax.CPP2Employer += itm.EmployerAmount - Math.Min(itm.EmployerAmount, Math.Max(0, dblCppContribMax - tmpCPPContribEr))
                 Else
                     ' Before 2024 there is no second tier, so the whole amount stays in the base.
-                    tax.CPPEmployee = itm.Amount
-                    tax.CPPEmployer = itm.EmployerAmount
+                    tax.CPPEmployee += itm.Amount
+                    tax.CPPEmployer += itm.EmployerAmount
                 End If
 
                 ' The full amount, base plus second tier, is added to the running total so that
@@ -113,14 +113,14 @@ Public Class utlPayrollTax
                 If (intYear >= 2024) Then
                     ' The QPP split follows the same rule as CPP, using the QPP maximum and its
                     ' own running totals.
-                    tax.QPPEmployee = Math.Min(itm.Amount, Math.Max(0, dblQppContribMax - tmpQPPContrib))
-                    tax.QPP2Employee = itm.Amount - tax.QPPEmployee
+                    tax.QPPEmployee += Math.Min(itm.Amount, Math.Max(0, dblQppContribMax - tmpQPPContrib))
+                    tax.QPP2Employee += itm.Amount - Math.Min(itm.Amount, Math.Max(0, dblQppContribMax - tmpQPPContrib))
 
-                    tax.QPPEmployer = Math.Min(itm.EmployerAmount, Math.Max(0, dblQppContribMax - tmpQPPContribEr))
-                    tax.QPP2Employer = itm.EmployerAmount - tax.QPPEmployer
+                    tax.QPPEmployer += Math.Min(itm.EmployerAmount, Math.Max(0, dblQppContribMax - tmpQPPContribEr))
+                    tax.QPP2Employer += itm.EmployerAmount - Math.Min(itm.EmployerAmount, Math.Max(0, dblQppContribMax - tmpQPPContribEr))
                 Else
-                    tax.QPPEmployee = itm.Amount
-                    tax.QPPEmployer = itm.EmployerAmount
+                    tax.QPPEmployee += itm.Amount
+                    tax.QPPEmployer += itm.EmployerAmount
                 End If
 
                 tmpQPPContrib += itm.Amount
@@ -191,6 +191,7 @@ Public Class utlPayrollTax
         Else
 
             Call utlRptGrids.FillGridPayrollTax(lstFinal, intHighlightColumn, strTitle).Show()
+            Return True
         End If
 
 
