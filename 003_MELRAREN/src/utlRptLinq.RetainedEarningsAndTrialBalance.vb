@@ -144,9 +144,9 @@ Partial Friend Class utlRptLinq
 
         Dim lstQ As IQueryable(Of clsGXAccountBalance)
         If showZeros = False Then
-            ' With zeros hidden, non-zero accounts of class H are kept. Class T and the current
+            ' With zeros hidden, only non-zero accounts are kept. Class T, class H and the current
             ' earnings account are always excluded.
-            lstQ = (From q In lstBalances.AsQueryable Where q.Balance <> 0 And q.ClassCode <> "T" And q.AccountID <> strCurrentEarningsAccountID Order By q.AccountNumber)
+            lstQ = (From q In lstBalances.AsQueryable Where q.Balance <> 0 And q.ClassCode <> "T" And q.ClassCode <> "H" And q.AccountID <> strCurrentEarningsAccountID Order By q.AccountNumber)
         Else
             ' With zeros shown, class H accounts are dropped entirely.
             lstQ = (From q In lstBalances.AsQueryable Where q.ClassCode <> "T" And q.ClassCode <> "H" And q.AccountID <> strCurrentEarningsAccountID Order By q.AccountNumber)
