@@ -98,7 +98,7 @@ Partial Friend Class utlRptLinq
             Dim perBalance As New GARDENIA.AEDateRange(objFilter.StartDate, objFilter.EndDate)
             ' If we have RE and GL as at dates in the range, then we need to add a B/F entry
 
-            If (qryResults.Any(Function(q) q.TransactionID = objRE.AccountID)) Then
+            If (qryAccountBalances.Any(Function(q) q.AccountID = objRE.AccountID)) Then
                 For Each debt As clsGXFiscalYears In mgrGXFiscalYears.GetFiscalYearsByStartEndDates(objFilter.StartDate, objFilter.EndDate)
                     ' A fiscal year only gets a B/F line when its start date falls inside the
                     ' report period.
