@@ -59,8 +59,7 @@ Partial Class utlRptLinq
             Return (From pcd In QueryRemittanceDetails(dtcAE, intRemitType, Nothing, Nothing, strTag)
                     Group By pcd.PayChequeID Into Group
                     Join pc In dtcAE.PayCheques On PayChequeID Equals pc.PayChequeID
-                    Select pc.ChequeDate
-                    Order By ChequeDate).Distinct.ToList
+                    Select pc.ChequeDate).Distinct.OrderBy(Function(d) d).ToList
         End Using
     End Function
 
