@@ -304,6 +304,8 @@ Partial Public Class AEImport
                 mobjImportDatahelper.MapValue(rdr, CategoryId, 0)
             End If
 
+            rdr.Close()
+
             Return CategoryId
         End Function
 
