@@ -325,7 +325,7 @@ Partial Public Class AEImport
             objCol = New Hashtable
             While rdr.Read
                 obj = MapToObject(rdr)
-                objCol.Add(rdr.GetInt32(0).ToString, obj)
+                objCol.Add(rdr.GetInt32(25).ToString, obj)
             End While
             rdr.Close()
 
