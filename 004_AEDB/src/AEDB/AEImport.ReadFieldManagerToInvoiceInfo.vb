@@ -99,24 +99,26 @@ Namespace AEDB
 
                 ' Rows are keyed by their key columns, so the table has no order of its own. Use
                 ' GetArrayList when order matters.
-                While rdr.Read
-                    obj = MapToObject(rdr)
-                    ' The key is the three key columns joined with commas. For example, DatabaseID
-                    ' "A1", CropID "WHT" and RecordType "S" give "A1,WHT,S". Hashtable.Add throws
-                    ' ArgumentException on a repeated key, so two rows sharing these values stop
-                    ' the whole load.
-                    Dim oTmpArray(4) As String
-                    ' The key columns are read without an IsDBNull check, so a NULL in any of them
-                    ' throws here even though MapToObject accepted the row.
-                    oTmpArray(0) = rdr.GetString(0)
-                    oTmpArray(1) = ","
-                    oTmpArray(2) = rdr.GetString(1)
-                    oTmpArray(3) = ","
-                    oTmpArray(4) = rdr.GetString(2)
-                    ht.Add((String.Concat(oTmpArray)), obj)
-                End While
-
-                rdr.Close()
+                Try
+                    While rdr.Read
+                        obj = MapToObject(rdr)
+                        ' The key is the three key columns joined with commas. For example, DatabaseID
+                        ' "A1", CropID "WHT" and RecordType "S" give "A1,WHT,S". Hashtable.Add throws
+                        ' ArgumentException on a repeated key, so two rows sharing these values stop
+                        ' the whole load.
+                        Dim oTmpArray(4) As String
+                        ' The key columns are read without an IsDBNull check, so a NULL in any of them
+                        ' throws here even though MapToObject accepted the row.
+                        oTmpArray(0) = rdr.GetString(0)
+                        oTmpArray(1) = ","
+                        oTmpArray(2) = rdr.GetString(1)
+                        oTmpArray(3) = ","
+                        oTmpArray(4) = rdr.GetString(2)
+                        ht.Add((String.Concat(oTmpArray)), obj)
+                    End While
+                Finally
+                    rdr.Close()
+                End Try
 
                 GetHashTable = ht
 
@@ -329,14 +331,16 @@ Namespace AEDB
                 Dim ht As New Hashtable
                 Dim obj As iclsFieldManagerSale
 
-                While rdr.Read
-                    obj = MapToObject(rdr)
-                    ' The key joins DatabaseID and CropID, for example "A1,WHT". A repeated pair
-                    ' makes Add throw. A NULL in either column makes GetString throw.
-                    ht.Add(rdr.GetString(0) & "," & rdr.GetString(1), obj)
-                End While
-
-                rdr.Close()
+                Try
+                    While rdr.Read
+                        obj = MapToObject(rdr)
+                        ' The key joins DatabaseID and CropID, for example "A1,WHT". A repeated pair
+                        ' makes Add throw. A NULL in either column makes GetString throw.
+                        ht.Add(rdr.GetString(0) & "," & rdr.GetString(1), obj)
+                    End While
+                Finally
+                    rdr.Close()
+                End Try
 
                 GetHashTable = ht
 
