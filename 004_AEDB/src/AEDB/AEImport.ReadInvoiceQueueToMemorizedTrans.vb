@@ -183,6 +183,7 @@ Partial Public Class AEImport
 
             objReader = GetDataReader(sWhere, sOrderBy)
 
+            Try
             Do While objReader.Read
                 obj = MapToObject(objReader)
 
@@ -194,7 +195,9 @@ Partial Public Class AEImport
                 htResult.Add(objReader.GetInt32(0), objReader.GetInt32(11))
             Loop
 
-            objReader.Close()
+            Finally
+                objReader.Close()
+            End Try
 
             Return htResult
 
