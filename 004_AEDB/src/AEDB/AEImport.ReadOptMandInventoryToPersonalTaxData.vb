@@ -47,8 +47,8 @@ Partial Public Class AEImport
         End Function
 
         ''' <summary>
-        ''' An empty or Nothing filter loads the whole table. The reader is closed only after the
-        ''' last row has been added.
+        ''' An empty or Nothing filter loads the whole table. The reader is closed after the last
+        ''' row has been added, or when a row fails to load.
         ''' </summary>
         Public Shared Function GetHashTable(ByVal sWhere As String, ByVal sOrderBy As String) As Hashtable
 
@@ -58,15 +58,17 @@ Partial Public Class AEImport
 
             objReader = GetDataReader(sWhere, sOrderBy)
 
-            Do While objReader.Read
-                objMemorizedTrans = MapToObject(objReader)
-                ' Key is the MemNo text, e.g. "42". Hashtable matches keys by type as well as
-                ' value, so a lookup must use the string "42", not the Integer 42. The column is
-                ' read without an IsDBNull check, so MemNo must be non-null.
-                objHashTable.Add(objReader.GetInt32(0).ToString, objMemorizedTrans)
-            Loop
-
-            objReader.Close()
+            Try
+                Do While objReader.Read
+                    objMemorizedTrans = MapToObject(objReader)
+                    ' Key is the MemNo text, e.g. "42". Hashtable matches keys by type as well as
+                    ' value, so a lookup must use the string "42", not the Integer 42. The column is
+                    ' read without an IsDBNull check, so MemNo must be non-null.
+                    objHashTable.Add(objReader.GetInt32(0).ToString, objMemorizedTrans)
+                Loop
+            Finally
+                objReader.Close()
+            End Try
 
             Return objHashTable
 
