@@ -624,7 +624,9 @@ Partial Public Class AEImport
 
         ' The fiscal years are created from the old record's dates before the business record is
         ' validated. They stay inserted even when the return below is taken.
-        CreateFiscalYears(iclsOldBusinessInfo.FiscalYearBeg, iclsOldBusinessInfo.FiscalYearEnd)
+        If Not CreateFiscalYears(iclsOldBusinessInfo.FiscalYearBeg, iclsOldBusinessInfo.FiscalYearEnd) Then
+            Return False
+        End If
 
         iclsNewBusinessInfo = MapBusinessInformation(iclsOldBusinessInfo)
 
