@@ -209,7 +209,7 @@ Partial Public Class AEImport
             objHash = New Hashtable
             Do While rdr.Read
                 objValue = MapToObject(rdr)
-                objHash.Add(rdr.GetInt32(0).ToString, objValue)
+                objHash.Add(rdr.GetInt32(1).ToString, objValue)
             Loop
             rdr.Close()
 
@@ -391,7 +391,7 @@ Partial Public Class AEImport
             sSQL.Append("Select Sum(Amount) From Transactions_Details ")
             ' Single quotes are doubled so the value stays inside the literal; for example,
             ' O'Brien becomes 'O''Brien'.
-            sSQL.Append("Where Column = '" & Replace(sColumnType, "'", "''") & "'")
+            sSQL.Append("Where [Column] = '" & Replace(sColumnType, "'", "''") & "'")
             decValue = mobjImportDatahelper.GetItemDecimal(sSQL.ToString)
 
             Return decValue
@@ -749,7 +749,7 @@ Partial Public Class AEImport
             objHash = New Hashtable
             Do While rdr.Read
                 objValue = MapToObject(rdr)
-                objHash.Add(rdr.GetInt32(0).ToString, objValue)
+                objHash.Add(rdr.GetInt32(1).ToString, objValue)
             Loop
             rdr.Close()
 
