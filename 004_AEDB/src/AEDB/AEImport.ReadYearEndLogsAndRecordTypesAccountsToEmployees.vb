@@ -72,11 +72,14 @@ Partial Public Class AEImport
             Dim obj As iclsYearEndLog
 
             rdr = GetDataReader(sWhere, sOrderBy)
-            Do While rdr.Read
-                obj = MapToObject(rdr)
-                hsh.Add("0", obj)
-            Loop
-            rdr.Close()
+            Try
+                Do While rdr.Read
+                    obj = MapToObject(rdr)
+                    hsh.Add("0", obj)
+                Loop
+            Finally
+                rdr.Close()
+            End Try
 
             Return hsh
         End Function
