@@ -62,7 +62,7 @@ Partial Public Class AEImport
         ' account is reset to "N".
         If Not ((objNew.TypeCode = "E" And objNew.IsPostable And objNew.PSTUsed <> String.Empty) Or _
         ((objNew.TypeCode = "I") And objNew.IsPostable And objNew.PSTUsed <> String.Empty) Or _
-        ((objNew.TypeCode = "C") And objNew.IsPostable And objNew.GSTUsed <> String.Empty) Or _
+        ((objNew.TypeCode = "C") And objNew.IsPostable And objNew.PSTUsed <> String.Empty) Or _
         objNew.PSTUsed = "N") Then
 
             objNew.PSTUsed = "N"
@@ -151,6 +151,8 @@ Partial Public Class AEImport
                 If mdctAccountMap.ContainsKey(objOld.AcctNo) Then
                     strInventoryAccountID = mdctAccountMap.Item(objOld.AcctNo)
                     objNew = prvGXAccounts.GetByKey(strInventoryAccountID)
+                Else
+                    Continue Do
                 End If
 
                 ' Map the old values to the new object
