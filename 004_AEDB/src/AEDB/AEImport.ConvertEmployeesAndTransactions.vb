@@ -512,19 +512,24 @@ Partial Public Class AEImport
         mstrCurrentModule = "Transactions - Update Reversed"
         Try
             For Each kvpReverseMap As KeyValuePair(Of String, Integer) In dctReverseMap
-                ' RevTransNo is looked up among the converted old transaction numbers.
+                ' RevTransNo is looked up among the converted old transaction numbers. A reversed
+                ' transaction that was not converted leaves its reversing row unlinked.
+                If Not mdctTransactionsMap.ContainsKey(kvpReverseMap.Value) Then
+                    Continue For
+                End If
                 Dim strTransIDBeingReversed As String = mdctTransactionsMap(kvpReverseMap.Value)
                 Dim objTransExisting As clsGXTransactions = prvGXTransactions.GetByKey(kvpReverseMap.Key)
                 objTransExisting.TransactionIDBeingReversed = strTransIDBeingReversed
 
-                ' A row that fails validation is left unlinked without an error, and this method
-                ' always returns True.
+                ' A row that fails validation is left unlinked without an error.
                 If objTransExisting.IsValidForInsertUpdateGen() Then
                     prvGXTransactions.Update(objTransExisting)
                 End If
 
             Next
-        Catch
+        Catch ex As Exception
+            glbError.SetError(ex, -1, "", "", "")
+            Return False
         End Try
 
         Return True
@@ -646,8 +651,8 @@ Partial Public Class AEImport
 
         Next
 
-        ' Parent links for D rows are set only when dctReverseChainMap has at least one entry.
-        If dctReverseChainMap.Count > 0 Then
+        ' Parent links for D rows are set only when dctDerivedDetailsMap has at least one entry.
+        If dctDerivedDetailsMap.Count > 0 Then
             UpdateDerivedTransactionDetails(dctDerivedDetailsMap, dctMainDetailsMap, dctMainDetailsWithoutGroupMap)
         End If
 
