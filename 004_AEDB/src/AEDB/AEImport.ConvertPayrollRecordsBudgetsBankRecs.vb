@@ -639,14 +639,14 @@ Partial Public Class AEImport
         Dim clgAcct As iclsAccounts
 
         If Not mdctAccountMap.ContainsKey(intBankAcct) Then
-            ' An account missing from the map logs an info-only error with ID "0". A type code
+            ' An account missing from the map logs an info-only error with ID "0". A class code
             ' other than D or S rejects without logging.
             AddConversionError(utlMsg.GetString(5185, "", "", ""), "0", menmErrType.intInfoOnly)
             Return False
         End If
 
         clgAcct = iprvAccounts.GetByKey(intBankAcct)
-        If Not (clgAcct.TypeCode = "D" Or clgAcct.TypeCode = "S") Then
+        If Not (clgAcct.ClassCode = "D" Or clgAcct.ClassCode = "S") Then
             Return False
         End If
         Return True
@@ -666,6 +666,7 @@ Partial Public Class AEImport
 
                 ' Nothing for a Date is its default value, so this catches an unset bank date.
                 ' Such a record is kept only if it has detail rows.
+                bln = True
                 If objClsBankRecHist.BankDate = Nothing Then
                     arlDetails = iprvBankRecHistoryDetail.GetArrayList("BankRecHistoryNo = " & utlData.DbString(objClsBankRecHist.BankRecHistoryNo))
                     If arlDetails.Count > 0 Then
