@@ -143,7 +143,7 @@ Partial Public Class AEImport
         Dim alAllObjects As ArrayList = iprvCAISCrop.GetArrayListAll()
         Dim objNewOf As clsGXAgriStabilityAcresPlanted
 
-        ' An exception anywhere in the loop is caught and the function still returns True. Rows
+        ' An exception anywhere in the loop is passed on to the caller. Rows
         ' inserted before the exception remain.
         Try
             'Group by commodity.  There seems to be 5 commodities that got split into 2 this year.
@@ -188,6 +188,7 @@ Partial Public Class AEImport
                                     Return False
                                 Else
                                     prvGXAgriStabilityAcresPlanted.Update(objNewOf)
+                                    dctCommodities.Item(objNewOf.AgriStabilityCommodityID) = objNewOf.Acres
                                 End If
                             End If
                         End If
@@ -197,6 +198,7 @@ Partial Public Class AEImport
             Next
         Catch ex As Exception
             Dim intstop As Int32 = 1
+            Throw
         End Try
 
        
