@@ -467,7 +467,7 @@ Namespace AEDB
 
             If objOld.FirstName = String.Empty Then
                 objNewEmployee.FirstName = utlMsg.GetString(5245)
-                Call AddConversionError(utlMsg.GetString(5331, objNewEmployee.LastName, objNewEmployee.FirstName))
+                Call AddConversionError(utlMsg.GetString(5331, objOld.LastName.Trim, objNewEmployee.FirstName))
             Else
                 objNewEmployee.FirstName = objOld.FirstName
             End If
