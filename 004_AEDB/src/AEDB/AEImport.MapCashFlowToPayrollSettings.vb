@@ -804,9 +804,9 @@ Partial Public Class AEImport
                     arlRemits = objRecordsRemitted.GetRemitArrayList(intRemittanceType, datStartDate, datEndDate, strTag, True)
                 End If
 
-                ' The Boolean result is not checked. A remittance that fails validation is
-                ' skipped, but its number has already been counted.
-                MapPayrollRemittances(arlRemits, intPayrollRemittanceNumber, datStartDate, datEndDate, intRemittanceType, decHSFRate)
+                ' The function returns True once any remittance is created. A remittance that fails
+                ' validation is skipped, but its number has already been counted.
+                ProcessPayrollRemittanceTransactions = MapPayrollRemittances(arlRemits, intPayrollRemittanceNumber, datStartDate, datEndDate, intRemittanceType, decHSFRate) Or ProcessPayrollRemittanceTransactions
 
             End If
         Next
