@@ -170,6 +170,8 @@ Partial Public Class AEImport
             Exit Function
         End If
 
+        Dim blnCreated As Boolean = False
+
         Try
 
             Call glbCulture.SetLanguage(strLanguage)
@@ -195,6 +197,7 @@ Partial Public Class AEImport
 
                 Return False
             End If
+            blnCreated = True
 
             Dim blnSuccess As Boolean = Nothing
             Dim blnShowReport As Boolean = Nothing
@@ -212,6 +215,12 @@ Partial Public Class AEImport
             Return blnSuccess
 
         Catch ex As Exception
+            glbError.SetError(ex, -1, "", "", "")
+            glbError.ShowError()
+            If blnCreated Then
+                Call utlGXDatabase.CloseDatabase()
+                Call utlGXDatabase.DeleteFile(strDestFile)
+            End If
         Finally
 
             ' This runs on every path, including the early returns and swallowed exceptions, so
@@ -348,7 +357,7 @@ Partial Public Class AEImport
 		'Rebuilding must be done before the conversion process
 		If Not DoRebuildFunctions() Then
 			blnSuccess = False
-			blnShowReport = False
+			blnShowReport = True
 		Else
 			If Not DoConvert() Then
 				'Convert failed
@@ -814,7 +823,7 @@ Partial Public Class AEImport
 			dblAmountRE = -dblAmountRE
 		End If
 		If dblAbsDiff < 0 Then
-			dblNewAmountRE = dblAmountRE + dblAbsDiff
+			dblNewAmountRE = dblAmountRE - dblAbsDiff
 		Else
 			dblNewAmountRE = dblAmountRE - dblAbsDiff
 		End If
