@@ -68,6 +68,7 @@ Friend Class clsDbHelper
         Dim objEngine As New SqlCeEngine(mcstrConnectString & sFileName)
 
         objEngine.CreateDatabase()
+        objEngine.Dispose()
     End Sub
 
     ''' <summary>
@@ -292,6 +293,8 @@ Friend Class clsDbHelper
         Loop
 
         objDataReader.Close()
+        objDataReader.Dispose()
+        objCommand.Dispose()
 
         Return Items
     End Function
@@ -307,7 +310,7 @@ Friend Class clsDbHelper
 
         strSql = "SELECT DISTINCT " & strFieldName & " "
         strSql = strSql & "FROM " & strTableName & " "
-        strSql = strSql & "WHERE " & strFieldName & " <> '' "
+        strSql = strSql & "WHERE " & strFieldName & " IS NOT NULL "
         strSql = strSql & "ORDER BY " & strFieldName
 
         If Not IsInTransaction() Then
@@ -325,6 +328,7 @@ Friend Class clsDbHelper
         Loop
 
         objDataReader.Close()
+        objCommand.Dispose()
 
         Return Integers
     End Function
@@ -357,6 +361,7 @@ Friend Class clsDbHelper
         Loop
 
         objDataReader.Close()
+        objCommand.Dispose()
 
         Return Items
     End Function
@@ -389,6 +394,7 @@ Friend Class clsDbHelper
         Loop
 
         objDataReader.Close()
+        objCommand.Dispose()
 
         Return Items
     End Function
@@ -425,6 +431,7 @@ Friend Class clsDbHelper
         Loop
 
         objDataReader.Close()
+        objCommand.Dispose()
 
         Return Al
     End Function
@@ -598,17 +605,20 @@ Friend Class clsDbHelper
         End If
         objDataReader = objCommand.ExecuteReader
 
-        Do While objDataReader.Read()
-            If Not IsDBNull(objDataReader.Item(intColIndex)) Then
-                Dim value As Object = objDataReader.GetValue(intColIndex)
-                If value.GetType() Is GetType(Guid) Then
-                    value = CType(value, Guid).ToString()
+        Try
+            Do While objDataReader.Read()
+                If Not IsDBNull(objDataReader.Item(intColIndex)) Then
+                    Dim value As Object = objDataReader.GetValue(intColIndex)
+                    If value.GetType() Is GetType(Guid) Then
+                        value = CType(value, Guid).ToString()
+                    End If
+                    Items.Add(CType(value, ThisType))
                 End If
-                Items.Add(CType(value, ThisType))
-            End If
-        Loop
-
-        objDataReader.Close()
+            Loop
+        Finally
+            objDataReader.Close()
+            objCommand.Dispose()
+        End Try
 
         Return Items
     End Function
@@ -628,17 +638,20 @@ Friend Class clsDbHelper
         End If
         objDataReader = objCommand.ExecuteReader
 
-        Do While objDataReader.Read()
-            If Not IsDBNull(objDataReader.Item(intColIndex)) Then
-                Dim value As Object = objDataReader.GetValue(intColIndex)
-                If value.GetType() Is GetType(Guid) Then
-                    value = CType(value, Guid).ToString()
+        Try
+            Do While objDataReader.Read()
+                If Not IsDBNull(objDataReader.Item(intColIndex)) Then
+                    Dim value As Object = objDataReader.GetValue(intColIndex)
+                    If value.GetType() Is GetType(Guid) Then
+                        value = CType(value, Guid).ToString()
+                    End If
+                    objHashSet.Add(CType(value, ThisType))
                 End If
-                objHashSet.Add(CType(value, ThisType))
-            End If
-        Loop
-
-        objDataReader.Close()
+            Loop
+        Finally
+            objDataReader.Close()
+            objCommand.Dispose()
+        End Try
 
         Return objHashSet
     End Function
@@ -662,21 +675,24 @@ Friend Class clsDbHelper
         End If
         objDataReader = objCommand.ExecuteReader
 
-        Do While objDataReader.Read()
-            If Not IsDBNull(objDataReader.Item(intKeyIndex)) And Not IsDBNull(objDataReader.Item(intValueIndex)) Then
-                Dim key As Object = objDataReader.GetValue(intKeyIndex)
-                Dim value As Object = objDataReader.GetValue(intValueIndex)
-                If key.GetType() Is GetType(Guid) Then
-                    key = CType(key, Guid).ToString()
+        Try
+            Do While objDataReader.Read()
+                If Not IsDBNull(objDataReader.Item(intKeyIndex)) And Not IsDBNull(objDataReader.Item(intValueIndex)) Then
+                    Dim key As Object = objDataReader.GetValue(intKeyIndex)
+                    Dim value As Object = objDataReader.GetValue(intValueIndex)
+                    If key.GetType() Is GetType(Guid) Then
+                        key = CType(key, Guid).ToString()
+                    End If
+                    If value.GetType() Is GetType(Guid) Then
+                        value = CType(value, Guid).ToString()
+                    End If
+                    objDictionary(CType(key, ThisKey)) = CType(value, ThisValue)
                 End If
-                If value.GetType() Is GetType(Guid) Then
-                    value = CType(value, Guid).ToString()
-                End If
-                objDictionary(CType(key, ThisKey)) = CType(value, ThisValue)
-            End If
-        Loop
-
-        objDataReader.Close()
+            Loop
+        Finally
+            objDataReader.Close()
+            objCommand.Dispose()
+        End Try
 
         Return objDictionary
     End Function
@@ -900,6 +916,7 @@ Friend Class clsDbTransaction
         mobjTransaction.Commit()
         mobjTransaction.Dispose()
         mobjTransaction = Nothing
+        Return True
     End Function
 #End Region
 
