@@ -637,9 +637,9 @@ Friend Class clsGXBudget
                 Else
                     mstrClassCode = objAcct.ClassCode
                     If (objAcct.ClassCode = "S") Then
-                        mstrDescription = "         " + objAcct.AccountString
+                        mstrDescription = "   " + objAcct.AccountString
                     Else
-                        mstrDescription = "      " + objAcct.AccountString
+                        mstrDescription = objAcct.AccountString
                     End If
                     mstrType = objAcct.TypeCode
                     mintAcctNum = objAcct.AccountNumber
