@@ -245,7 +245,7 @@ Friend Class clsGXCCASchedule
         Return True
     End Function
     ''' <summary>
-    ''' Update runs the shared checks and the 10.1 rule, but not the class-number uniqueness check
+    ''' Update runs the shared checks, the 10.1 rule and the class-number uniqueness check
     ''' done on insert.
     ''' </summary>
     Public Function IsValidForUpdate(ByVal blnTenPointOne As Boolean) As Boolean
@@ -256,6 +256,10 @@ Friend Class clsGXCCASchedule
         End If
         blnReturn = IsValidForInsertUpdate(blnTenPointOne)
         If blnReturn = False Then
+            Return False
+        End If
+        If mstrClassNumber <> "10.1" AndAlso prvGXCCASchedule.CountByClassNumberExcludeID(mstrClassNumber, mstrCCAScheduleID) > 0 Then
+            glbError.SetError(113, menmFields.ClassNumber)
             Return False
         End If
         Return True
