@@ -563,7 +563,7 @@ Friend Class clsGXCapitalAssets
         ' The drawing-account test runs before the zero test. So a BusinessPercent of 0 with no
         ' account reports CapitalAssets.ErCaBusPercentPersDraw, and CapitalAssets.ErCaBusPercent is reached only when an account is set. The check
         ' uses the stored two-place value.
-        If Me.mdecBusinessPercent < 100 AndAlso Me.mstrPersonalDrawingAccountID.Length = 0 Then
+        If Me.mdecBusinessPercent < 100 AndAlso Len(Me.mstrPersonalDrawingAccountID) = 0 Then
 
             glbError.SetError(utlMsgBase.CapitalAssets.ErCaBusPercentPersDraw, menmFields.BusinessPercent, "", "", "") ' When BusinessPercent is less than 100%, you MUST include a Personal Drawing Account.
 
