@@ -1149,21 +1149,21 @@ Friend Class clsGXEmployees
         End If
 
         ' The status "T" requires a termination date.
-        If DateTerminated = cndtEmptyDate And Status.ToString = "T" Then
+        If DateTerminated = cndtEmptyDate And Status = "T" Then
             Call glbError.SetError(201, menmFields.DateTerminated, "", "", "")
             Return False
         End If
 
         ' By this point a "T" status is known to have a real termination date, so this compares
         ' two actual dates. A termination on the hire date itself passes.
-        If DateTerminated < DateHired And Status.ToString = "T" Then
+        If DateTerminated < DateHired And Status = "T" Then
             Call glbError.SetError(2111, menmFields.DateTerminated, "", "", "")
             Return False
         End If
 
         ' A termination date is allowed only with the status "T". An active employee cannot carry
         ' one.
-        If DateTerminated <> cndtEmptyDate And Status.ToString <> "T" Then
+        If DateTerminated <> cndtEmptyDate And Status <> "T" Then
             Call glbError.SetError(234, menmFields.DateTerminated, "", "", "")
             Return False
         End If
