@@ -590,7 +590,7 @@ Friend Class clsGXRL1Settings
             End If
 
             ' First 10 Numeric
-            If Not IsNumeric(AccountNumber.Substring(0, 10)) Then
+            If Not AccountNumber.Substring(0, 10) Like "[0-9][0-9][0-9][0-9][0-9][0-9][0-9][0-9][0-9][0-9]" Then
                 glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
