@@ -539,7 +539,7 @@ Friend Class clsGXT4Settings
                 Return False
             End If
             ' If first 9 are not numeric return error
-            If IsNumeric(AccountNumber.Substring(0, 9)) = False Then
+            If System.Text.RegularExpressions.Regex.IsMatch(AccountNumber.Substring(0, 9), "^[0-9]{9}$") = False Then
                 glbError.SetError(3173, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
@@ -549,7 +549,7 @@ Friend Class clsGXT4Settings
                 Return False
             End If
             ' If next 4 are not numeric return error
-            If IsNumeric(AccountNumber.Substring(11, 4)) = False Then
+            If System.Text.RegularExpressions.Regex.IsMatch(AccountNumber.Substring(11, 4), "^[0-9]{4}$") = False Then
                 glbError.SetError(3173, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
