@@ -188,7 +188,7 @@ Friend Class glbError
         mintErrorCode = intErrorCode
 
         mstrErrorMessage = utlMsg.GetString(2373, "", "", "")
-        If (intErrorCode <> 0) Then
+        If (intErrorCode <> -1) Then
             mstrErrorMessage &= vbCrLf & utlMsg.GetString(intErrorCode, strParam1, strParam2, strParam3)
         End If
         mstrErrorMessage &= utlMsg.GetString(2380, "", "", "")
