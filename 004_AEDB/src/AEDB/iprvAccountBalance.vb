@@ -207,7 +207,7 @@ Partial Public Class AEImport
             strT1.Append("    (((Transactions_Details.TransactionNo)=[Transactions].[TransactionNo]) AND ")
             ' Both ends of the range are inclusive, and only the date part of each argument is
             ' used.
-            strT1.Append("    ((Transactions.Date) Between #" & Format(dtMinDate, "yyyy/MM/dd") & "# And #" & Format(dtMaxDate, "yyyy/MM/dd") & "#) AND ")
+            strT1.Append("    ((Transactions.Date) Between #" & Format(dtMinDate, "yyyy\/MM\/dd") & "# And #" & Format(dtMaxDate, "yyyy\/MM\/dd") & "#) AND ")
             ' Opening-balance rows are dropped unless their Type is O.
             strT1.Append("    (([Transactions_Details].[Type]<>'O' AND ")
             strT1.Append("    [Transactions_Details].[OpenBal]='Y')=False) AND ")
