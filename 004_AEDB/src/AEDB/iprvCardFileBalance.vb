@@ -102,7 +102,7 @@ Partial Public Class AEImport
             ' Unlike the ledger queries, rows here are not filtered on OpenBal.
             strSql.Append("    WHERE ")
             strSql.Append("        (Transactions_Details.Type='G' OR Transactions_Details.Type='H') AND ")
-            strSql.Append("        Transactions.Date Between #" & Format(dtMinDate, "yyyy/MM/dd") & "# And #" & Format(dtMaxDate, "yyyy/MM/dd") & "# AND ")
+            strSql.Append("        Transactions.Date Between #" & dtMinDate.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture) & "# And #" & dtMaxDate.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture) & "# AND ")
             strSql.Append("        Transactions_Details.TransactionNo = Transactions.TransactionNo ")
             strSql.Append("    GROUP BY ")
             strSql.Append("        Transactions_Details.AcctNo ")
@@ -143,7 +143,7 @@ Partial Public Class AEImport
             strSql.Append("        Transactions ")
             strSql.Append("    WHERE ")
             strSql.Append("        (Transactions_Details.Type='X' OR Transactions_Details.Type='Y') AND ")
-            strSql.Append("        Transactions.Date Between #" & Format(dtMinDate, "yyyy/MM/dd") & "# And #" & Format(dtMaxDate, "yyyy/MM/dd") & "# AND ")
+            strSql.Append("        Transactions.Date Between #" & dtMinDate.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture) & "# And #" & dtMaxDate.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture) & "# AND ")
             strSql.Append("        Transactions_Details.TransactionNo = Transactions.TransactionNo ")
             strSql.Append("    GROUP BY ")
             strSql.Append("        Transactions_Details.AcctNo ")
