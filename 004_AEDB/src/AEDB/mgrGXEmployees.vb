@@ -430,6 +430,7 @@ CheckSinError:
 
             ' The combo is filled by data binding here, so DisplayMember and ValueMember must name
             ' columns from the SELECT.
+            cboNumbers.DataSource = Nothing
             cboNumbers.Items.Clear()
             strSQL = "SELECT DISTINCT EmployeeID,"
             strSQL = strSQL & " EmployeeNumber"
@@ -470,6 +471,7 @@ CheckSinError:
         Try
             strWhere = getEmployeeListsByTypeFilter(bActive, bLeave, bTerminated)
 
+            cboNames.DataSource = Nothing
             cboNames.Items.Clear()
             strSQL = "SELECT DISTINCT EmployeeID,"
             strSQL = strSQL & " LastName,"
