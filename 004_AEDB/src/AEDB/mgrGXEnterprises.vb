@@ -94,7 +94,7 @@ Namespace AEDB
             Try
                 Using cnSQL As clsDbTransaction = glbConnections.Connection.CreateTransaction()
 
-                    If strEntpriseIDToAllocateTo <> String.Empty Then ReAllocateEnterpriseSplits(obj.EnterpriseID, strEntpriseIDToAllocateTo)
+                    If strEntpriseIDToAllocateTo <> String.Empty AndAlso ReAllocateEnterpriseSplits(obj.EnterpriseID, strEntpriseIDToAllocateTo) = False Then Return False
 
                     prvGXEnterpriseSplits.DeleteByEnterpriseID(obj.EnterpriseID)
                     prvGXReportFilterEnterprises.DeleteByEnterpriseID(obj.EnterpriseID)
