@@ -168,7 +168,7 @@ Namespace AEDB
         End Function
         Public Shared Function IsValidDateAnyFiscal(dtm As Date, Optional blnSetError As Boolean = True) As Boolean
             Dim lst As List(Of clsGXFiscalYears) = GetFiscalYears()
-            If lst.Count = 0 Then
+            If lst.Count < 2 Then
                 glbError.SetError(5030, "", "", "")
                 Return False
             End If
