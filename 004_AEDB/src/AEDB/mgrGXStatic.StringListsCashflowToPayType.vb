@@ -93,7 +93,7 @@ Namespace AEDB
             lst.Add(New clsGXChequeDateFormat("E", "S", "MM/dd/yyyy", "MM/DD/YYYY", "MM/JJ/AAAA"))
             ' MMMM takes the full month name from the formatting culture, so the same format gives
             ' English or French names depending on the culture used.
-            lst.Add(New clsGXChequeDateFormat("F", "S", "MMMM  dd, yyyy", "MMMM DD, YYYY", "JJ MMMM YYYY"))
+            lst.Add(New clsGXChequeDateFormat("F", "S", "MMMM dd, yyyy", "MMMM DD, YYYY", "JJ MMMM YYYY"))
         End Sub
         '**************************************************************************************************
         Private Shared Sub InitChequePaperType()
