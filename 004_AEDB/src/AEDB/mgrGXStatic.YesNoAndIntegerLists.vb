@@ -172,7 +172,7 @@ Partial Friend Class mgrGXStatic
         mdicILists.Add(genmIStatic.DropDownResult, lst)
         ' The "<All>" entry has id -1 and "<None>" has id 0, both below the ids from 1 up that
         ' most lists here use.
-        lst.Add(New agxListItemInteger(-1, "<All>", "<None>"))
+        lst.Add(New agxListItemInteger(-1, "<All>", "<Tous>"))
         lst.Add(New agxListItemInteger(0, "<None>", "<Aucun>"))
     End Sub
 
@@ -235,7 +235,7 @@ Partial Friend Class mgrGXStatic
         "liquid.  If the ratio is less than 1 the business " & _
         "may have a liquidity problem.", _
         "Le ratio de liquidité générale mesure la capacité d'une entreprise à remplir ses engagements financiers dans les temps sans perturber le cours normal de l'exploitation.  " & _
-        "Si le ratio est inférieur à 1, il pourrait y avoir un problème de liquidité. " & _
+        "Si le ratio est supérieur à 1, l'entreprise est considérée comme liquide. " & _
         "Un ratio de moins de 1 peut indiquer un problème de liquidité."), agxListItemInteger))
 
         ' Current liabilities of 30,000 out of total liabilities of 120,000 give 0.25, the share
