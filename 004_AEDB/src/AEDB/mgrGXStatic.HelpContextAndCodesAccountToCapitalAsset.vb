@@ -173,7 +173,7 @@ Partial Friend Class mgrGXStatic
         mdicHelpContext.Add("frmNISARptDlg", "ReportsAgristability.htm")
         mdicHelpContext.Add("frmOpeningBalances,Accrual", "SetupOpeningBalances.htm")
         mdicHelpContext.Add("frmOpeningBalances,Opening", "SetupOpeningBalances.htm")
-        mdicHelpContext.Add("frmPassword", "Password.htm.htm")
+        mdicHelpContext.Add("frmPassword", "Password.htm")
         mdicHelpContext.Add("frmPastYears", "SetupPastYearsIncExp.htm")
         mdicHelpContext.Add("frmPastYearsBalance", "SetupPastYearsBalanceSheet.htm")
         mdicHelpContext.Add("frmPastYearsFairMarketValue", "SetupPastYearsFairMarketValue.htm")
