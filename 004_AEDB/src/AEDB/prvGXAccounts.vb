@@ -250,10 +250,13 @@ Friend Class prvGXAccounts
 		Dim lst As List(Of clsGXAccounts)
 		lst = New List(Of clsGXAccounts)
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			lst.Add(MapToObject(rdr))
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				lst.Add(MapToObject(rdr))
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return lst
 
@@ -765,12 +768,12 @@ Friend Class prvGXAccounts
         ' An empty list returns an empty string, and callers then skip the extra " AND ".
         If lstExcludeIDs.Count = 0 Then Return String.Empty
         strBuilder = "("
-        For Each strAccountID In lstExcludeIDs
+        For intIndex As Integer = 0 To lstExcludeIDs.Count - 1
+            strAccountID = lstExcludeIDs(intIndex)
             strBuilder = strBuilder & "AccountID <> " & utlData.DbString(strAccountID)
-            ' The IDs must be distinct. IndexOf returns the first match, so the closing
-            ' parenthesis is added only when the current item's first position is the last index.
+            ' The closing parenthesis is added after the item at the last index.
             ' Two IDs a and b give "(AccountID <> a AND AccountID <> b ) ".
-            If lstExcludeIDs.IndexOf(strAccountID) = lstExcludeIDs.Count - 1 Then
+            If intIndex = lstExcludeIDs.Count - 1 Then
                 strBuilder += " ) "
             Else
                 strBuilder += " AND "
