@@ -211,7 +211,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Summer Savory, N/A", "Sarriette, S/O")))
             lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Swiss Chard, Field Fresh", "Bette a carde, Fraîche")))
 
-            lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tarragon, N/A", "Tomate, de serre, S/O")))
+            lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tarragon, N/A", "Estragon, S/O")))
             lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tomatoes, Field, Field processing", "Tomate, champ, Traitement préliminaire")))
             lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tomatoes, Field, Fresh", "Tomate, champ, Fraîches")))
             lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tomatoes, Field, Greenhouse - Cherry", "Tomate, champ, Tomates cerises de serre")))
