@@ -37,7 +37,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Honey Bees, N/A", "Abeille mellifere, S/O"), "7606"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Honey Bees, Nuclear Colony, N/A", "Abeille mellifere, colonie fondatrice, S/O"), "7608"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Honey Bees, Package, N/A", "Abeille mellifere, colonie de depart, S/O"), "7610"))
-        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Leaf Cutter Bees, N/A", "Canard, femelle de reforme, S/O"), "7616"))
+        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Leaf Cutter Bees, N/A", "Abeille coupe-feuille, S/O"), "7616"))
 
         ' The chicken layer, pullet, rooster and spent hen codes are the even numbers 7654 to
         ' 7662.
@@ -471,8 +471,8 @@ Partial Class prvGXAgriStabilityCommodities
 
         ' The hog codes start at 8752. The breeding and gilt codes 8752 to 8755 come before the
         ' weight bands.
-        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Hogs, Breeding, Boars, N/A", "Sanglier, de reproduction, verrat, S/O"), "8752"))
-        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Hogs, Breeding, Sows, N/A", "Sanglier, de reproduction, truie, S/O"), "8754"))
+        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Hogs, Breeding, Boars, N/A", "Porc, de reproduction, verrat, S/O"), "8752"))
+        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Hogs, Breeding, Sows, N/A", "Porc, de reproduction, truie, S/O"), "8754"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Hogs, Gilts, N/A", "Porc, cochette, S/O"), "8755"))
         ' The hog feeder bands use eight consecutive codes, 8763 to 8770, and the bands are of
         ' uneven width: birth to 18 lb, 19 to 36, 37 to 65, 66 to 100, 101 to 140, 141 to 180, 181
