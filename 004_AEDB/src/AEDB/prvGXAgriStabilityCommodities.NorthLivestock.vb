@@ -271,7 +271,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Calves, Steer", "Veaux – mâles de race laitière"), "8212"))
     ' The dairy feeder codes are the beef feeder codes plus 204, with the same bands in the same
     ' order. For example, 8014 becomes 8218 and 8058 becomes 8262.
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Feeder 1001 – 1100 lb, Heifers", "Bovin laitier, d’engraissement, 1101 à 1100 lb, génisse"), "8218"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Feeder 1001 – 1100 lb, Heifers", "Bovin laitier, d’engraissement, 1001 à 1100 lb, génisse"), "8218"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Feeder 1001 – 1100 lb, Steers", "Bovin laitier, d’engraissement, 1001 à 1100 lb, bouvillon"), "8220"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Feeder 1101 – 1200 lb, Heifers", "Bovin laitier, d’engraissement, 1101 à 1200 lb, génisse"), "8222"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Dairy, Feeder 1101 – 1200 lb, Steers", "Bovin laitier, d’engraissement, 1101 à 1200 lb, bouvillon"), "8224"))
@@ -309,32 +309,32 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' The purebred dairy feeder bands use the same bounds as commercial dairy, with the heifer
     ' first and the bull 2 higher. They run from 8282 to 8326.
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1001 – 1100 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 1001 à 1100 lb, génisse"), "8282"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1001 – 1100 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 1001 à 1100 lb, génisse"), "8284"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1001 – 1100 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 1001 à 1100 lb, bouvillon"), "8284"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1101 – 1200 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 1101 à 1200 lb, génisse"), "8286"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1101 – 1200 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 1101 à 1200 lb, bouvillon"), "8288"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1201 – 1300 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 1201 à 1300 lb, génisse"), "8290"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1201 – 1300 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 1201 à 1300 lb, bouvillon"), "8292"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1301 – 1400 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 1301 à 1400 lb, bouvillon"), "8294"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1301 lb +, Heifers", "Bovin laitier, pure race, d’engraissement, 1201 à 1300 lb, génisse"), "8296"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1301 lb +, Heifers", "Bovin laitier, pure race, d’engraissement, 1301 lb et plus, génisse"), "8296"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 1401 lb +, Bulls", "Bovin laitier, pure race, d’engraissement, 1401 lb et plus, bouvillon"), "8298"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 301 – 400 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 301 à 400 lb, génisse"), "8300"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 301 – 400 lb, Bulls", "Bovin laitier, pure race, veau, bouvillon"), "8302"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 301 – 400 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 301 à 400 lb, bouvillon"), "8302"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 401 – 500 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 401 à 500 lb, génisse"), "8304"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 401 – 500 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 301 à 400 lb, bouvillon"), "8306"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 401 – 500 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 401 à 500 lb, bouvillon"), "8306"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 501 – 600 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 501 à 600 lb, génisse"), "8308"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 501 – 600 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 401 à 500 lb, bouvillon"), "8310"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 501 – 600 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 501 à 600 lb, bouvillon"), "8310"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 601 – 700 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 601 à 700 lb, génisse"), "8312"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 601 – 700 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 501 à 600 lb, bouvillon"), "8314"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 601 – 700 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 601 à 700 lb, bouvillon"), "8314"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 701 – 800 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 701 à 800 lb, génisse"), "8316"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 701 – 800 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 601 à 700 lb, bouvillon"), "8318"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 701 – 800 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 701 à 800 lb, bouvillon"), "8318"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 801 – 900 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 801 à 900 lb, génisse"), "8320"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 801 – 900 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 701 à 800 lb, bouvillon"), "8322"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 801 – 900 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 801 à 900 lb, bouvillon"), "8322"))
     lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 901 – 1000 lb, Heifers", "Bovin laitier, pure race, d’engraissement, 901 à 1000 lb, génisse"), "8324"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 901 – 1000 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 801 à 900 lb, bouvillon"), "8326"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, 901 – 1000 lb, Bulls", "Bovin laitier, pure race, d’engraissement, 901 à 1000 lb, bouvillon"), "8326"))
     ' Bred heifers (8327) and replacement heifers (8328) get separate codes after the last feeder
     ' band, as in purebred beef.
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, Heifers, Bred", "Bovin laitier, pure race, d’engraissement, 1401 lb et plus, bouvillon"), "8327"))
-    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, Replacement Heifers", "Bovin laitier, pure race, génisse pleine"), "8328"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, Heifers, Bred", "Bovin laitier, pure race, génisse pleine"), "8327"))
+    lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Purebred Dairy, Replacement Heifers", "Bovin laitier, pure race, génisse nécessaire à la relève"), "8328"))
 
 
     ' Deer codes mix animals and products. Semen takes 8419 and hunt bucks take 8421, placed
