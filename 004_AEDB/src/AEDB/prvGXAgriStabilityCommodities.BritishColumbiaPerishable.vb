@@ -102,7 +102,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("St. Johns Wort, N/A", "Millepertuis, S/O"), "6896"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Stevia, N/A", "Stevia, S/O"), "6898"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Summer Savory, N/A", "Sarriette, S/O"), "6900"))
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tarragon, N/A", "Tomate, de serre, S/O"), "6902"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Tarragon, N/A", "Estragon, S/O"), "6902"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Thyme, N/A", "Thym, S/O"), "6903"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Water Cress, N/A", "Cresson, S/O"), "6904"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Kenaf, N/A", "Kenaf, S/O"), "6920"))
