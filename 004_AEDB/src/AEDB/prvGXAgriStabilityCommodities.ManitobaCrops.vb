@@ -599,7 +599,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat CWB, CWRW, No. 2 (11.5)", "Blé, CWRW no 2 (11,5), CCB"), "6490"))
         ' Organic and pedigreed CWRW (6495, 6500) sit inside the CWB range by code.
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat, CWRW, Organic", "Blé, CWRW, biologique"), "6495"))
-        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat, CWRW, Pedigreed Seed", "Blé CWRW, de semences contrôlées, CCB"), "6500"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat, CWRW, Pedigreed Seed", "Blé, CWRW, de semences contrôlées"), "6500"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat CWB, CWRWS, No. 1 (12.0)", "Blé, CWRWS no 1 (12,0), CCB"), "6510"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat CWB, CWRWS, No. 1 (13.0)", "Blé, CWRWS no 1 (13,0), CCB"), "6520"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Wheat CWB, CWRWS, No. 1 (14.0)", "Blé, CWRWS no 1 (14,0), CCB"), "6530"))
