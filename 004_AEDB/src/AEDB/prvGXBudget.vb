@@ -273,14 +273,16 @@ Namespace AEDB
 			Dim obj As clsGXBudget
 			Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-			Do While rdr.Read
-				obj = MapToObject(rdr)
-				' Hashtable.Add throws ArgumentException if two rows give the same list key, so
-				' duplicates stop the load.
-				ht.Add(obj.GetListKey, obj)
-			Loop
-
-			rdr.Close()
+			Try
+				Do While rdr.Read
+					obj = MapToObject(rdr)
+					' Hashtable.Add throws ArgumentException if two rows give the same list key, so
+					' duplicates stop the load.
+					ht.Add(obj.GetListKey, obj)
+				Loop
+			Finally
+				rdr.Close()
+			End Try
 
 			Return ht
 		End Function
@@ -346,14 +348,16 @@ Namespace AEDB
 			Dim obj As clsGXBudget
 			Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-			Do While rdr.Read
-				obj = MapToObject(rdr)
-				' Dictionary.Add throws ArgumentException on a repeated list key, as in
-				' GetHashTable.
-				dict.Add(obj.GetListKey, obj)
-			Loop
-
-			rdr.Close()
+			Try
+				Do While rdr.Read
+					obj = MapToObject(rdr)
+					' Dictionary.Add throws ArgumentException on a repeated list key, as in
+					' GetHashTable.
+					dict.Add(obj.GetListKey, obj)
+				Loop
+			Finally
+				rdr.Close()
+			End Try
 
 			Return dict
 		End Function
