@@ -554,7 +554,7 @@ Friend Class prvGXCapitalAssets
     ''' <summary>
     ''' Returns one total per BookValueAccountID, built from each asset's most recent fair market
     ''' value at or before dtmMaxDate's month. Assets with no value in that range drop out.
-    ''' Availability is tested as of now, not as of dtmMaxDate.
+    ''' Availability is tested as of dtmMaxDate.
     ''' </summary>
     Public Shared Function GetFairMarketValues(ByVal dtmMaxDate As Date) As System.Collections.Generic.Dictionary(Of String, Decimal)
 
@@ -581,8 +581,8 @@ Friend Class prvGXCapitalAssets
         strSQL += "    CapitalAssetFairMarketValues.CapitalAssetID = CapitalAssets.CapitalAssetID AND "
         strSQL += "    CapitalAssetFairMarketValues.CapitalAssetID = TopValues.CapitalAssetID AND "
         strSQL += "    ([CapitalAssetFairMarketValues].[Year] * 100 + [CapitalAssetFairMarketValues].[Month]) = TopValues.TopDate AND "
-        ' Uses the undated overload, so assets sold after dtmMaxDate are already left out.
-        strSQL += "    (" & GetAvailableSql("") & ")"
+        ' Uses the dated overload, so only sales dated on or before dtmMaxDate leave an asset out.
+        strSQL += "    (" & GetAvailableSql(dtmMaxDate) & ")"
         strSQL += "GROUP BY"
         strSQL += "    CCASchedule.BookValueAccountID"
 
