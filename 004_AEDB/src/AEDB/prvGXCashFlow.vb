@@ -282,13 +282,16 @@ Friend Class prvGXCashFlow
 		Dim obj As clsGXCashFlow
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
+		Try
 		Do While rdr.Read
 			obj = MapToObject(rdr)
 			' Hashtable.Add throws when two rows produce the same GetListKey, so a duplicate key
 			' stops the load.
 			hash.Add(obj.GetListKey, obj)
 		Loop
+		Finally
 		rdr.Close()
+		End Try
 
 		Return hash
 
@@ -370,12 +373,15 @@ Friend Class prvGXCashFlow
 		Dim obj As clsGXCashFlow
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
+		Try
 		Do While rdr.Read
 			obj = MapToObject(rdr)
 			' Dictionary.Add throws ArgumentException when two rows produce the same GetListKey.
 			dctData.Add(obj.GetListKey(), obj)
 		Loop
+		Finally
 		rdr.Close()
+		End Try
 
 		Return dctData
 
