@@ -311,11 +311,14 @@ Friend Class prvGXChequeTemplates
 		Dim col As New System.Collections.Hashtable
 		Dim obj As clsGXChequeTemplates
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read
-			obj = MapToObject(rdr)
-			col.Add(obj.GetListKey, obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read
+				obj = MapToObject(rdr)
+				col.Add(obj.GetListKey, obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 		Return col
 	End Function
 
@@ -368,11 +371,14 @@ Friend Class prvGXChequeTemplates
 		Dim col As New System.Collections.Generic.Dictionary(Of String, clsGXChequeTemplates)
 		Dim obj As clsGXChequeTemplates
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read
-			obj = MapToObject(rdr)
-			col.Add(obj.GetListKey, obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read
+				obj = MapToObject(rdr)
+				col.Add(obj.GetListKey, obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 		Return col
 	End Function
 
