@@ -274,11 +274,14 @@ Friend Class prvGXDeductions
 
         Dim obj As clsGXDeductions
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            ht.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                ht.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return ht
 
     End Function
@@ -363,11 +366,14 @@ Friend Class prvGXDeductions
 
         Dim obj As clsGXDeductions
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            dct.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                dct.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return dct
 
     End Function
