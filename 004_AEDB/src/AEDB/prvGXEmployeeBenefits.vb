@@ -218,11 +218,14 @@ Friend Class prvGXEmployeeBenefits
 
         Dim obj As clsGXEmployeeBenefits
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            ht.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                ht.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return ht
 
     End Function
@@ -302,11 +305,14 @@ Friend Class prvGXEmployeeBenefits
 
         Dim obj As clsGXEmployeeBenefits
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            dct.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                dct.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return dct
 
     End Function
