@@ -137,12 +137,15 @@ Friend Class prvGXEmployeePayTypes
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         GetHashTable = New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
-            ' Adding a second row with the same GetListKey throws and ends the load.
-            GetHashTable.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
+                ' Adding a second row with the same GetListKey throws and ends the load.
+                GetHashTable.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetArrayList(ByVal strWhere As String, ByVal strOrderBy As String) As ArrayList
@@ -182,11 +185,14 @@ Friend Class prvGXEmployeePayTypes
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEmployeePayTypes)
         GetDictionary = New Dictionary(Of String, clsGXEmployeePayTypes)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
-            GetDictionary.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
+                GetDictionary.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXEmployeePayTypes)
