@@ -732,6 +732,8 @@ Friend Class prvGXEmployees
             End If
         Next
 
+        If strList = String.Empty Then Return New List(Of clsGXEmployees)
+
         strSQL &= strList & ")"
 
         Return GetList(strSQL, "FirstName,LastName")
