@@ -304,12 +304,12 @@ Friend Class prvGXEnterpriseSplits
         Else
             Dim str As String
             For Each strEnterprise As String In lstEnterpriseIDs
-                enterpriseIds = enterpriseIds & utlData.DbString(strEnterprise)
-                ' A comma follows every value except the one at the last position, giving a list
+                ' A comma precedes every value except the first, giving a list
                 ' such as x,y,z for the IN clause.
-                If (lstEnterpriseIDs.IndexOf(strEnterprise) <> lstEnterpriseIDs.Count - 1) Then
+                If (enterpriseIds <> String.Empty) Then
                     enterpriseIds = enterpriseIds & ","
                 End If
+                enterpriseIds = enterpriseIds & utlData.DbString(strEnterprise)
             Next
             str = "SELECT "
             str = str & "    [AccountId], SUM([Percent]) "
