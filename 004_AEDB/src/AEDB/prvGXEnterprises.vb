@@ -131,12 +131,15 @@ Friend Class prvGXEnterprises
         Dim result As New Hashtable
       
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim item As clsGXEnterprises = MapToObject(rdr)
-            ' Hashtable.Add throws if two rows give the same GetListKey.
-            result.Add(item.GetListKey(), item)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim item As clsGXEnterprises = MapToObject(rdr)
+                ' Hashtable.Add throws if two rows give the same GetListKey.
+                result.Add(item.GetListKey(), item)
+            End While
+        Finally
+            rdr.Close()
+        End Try
       
         Return (result)
     End Function
@@ -186,12 +189,15 @@ Friend Class prvGXEnterprises
         Dim result As New Dictionary(Of String, clsGXEnterprises)
       
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim item As clsGXEnterprises = MapToObject(rdr)
-            ' Dictionary.Add throws ArgumentException if two rows give the same GetListKey.
-            result.Add(item.GetListKey(), item)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim item As clsGXEnterprises = MapToObject(rdr)
+                ' Dictionary.Add throws ArgumentException if two rows give the same GetListKey.
+                result.Add(item.GetListKey(), item)
+            End While
+        Finally
+            rdr.Close()
+        End Try
       
         Return (result)
     End Function
