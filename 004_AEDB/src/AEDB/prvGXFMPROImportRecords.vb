@@ -163,12 +163,15 @@ Friend Class prvGXFMPROImportRecords
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			' Hashtable.Add throws ArgumentException if two rows give the same GetListKey.
-			tbl.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				' Hashtable.Add throws ArgumentException if two rows give the same GetListKey.
+				tbl.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return tbl
 
@@ -234,13 +237,15 @@ Friend Class prvGXFMPROImportRecords
 		Dim obj As clsGXFMPROImportRecords
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			' Dictionary.Add throws ArgumentException on a duplicate GetListKey.
-			list.Add(obj.GetListKey, obj)
-		Loop
-
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				' Dictionary.Add throws ArgumentException on a duplicate GetListKey.
+				list.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return list
 
