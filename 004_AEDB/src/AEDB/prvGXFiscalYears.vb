@@ -390,6 +390,7 @@ Friend Class prvGXFiscalYears
 		' earliest.
 		lst = GetTopList(String.Empty, "FiscalYearBegin ASC", 1)
 		
+		If lst.Count = 0 Then Return Nothing
 		Dim obj As clsGXFiscalYears = lst(0)
 		Return obj
 	End Function
