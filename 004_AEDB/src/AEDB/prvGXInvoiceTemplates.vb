@@ -250,12 +250,15 @@ Friend Class prvGXInvoiceTemplates
         Dim obj As clsGXInvoiceTemplates
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
+        Try
         While rdr.Read()
             obj = MapToObject(rdr)
             ' Hashtable.Add throws if two rows give the same GetListKey.
             items.Add(obj.GetListKey, obj)
         End While
+        Finally
         rdr.Close()
+        End Try
         Return items
     End Function
 
@@ -311,12 +314,15 @@ Friend Class prvGXInvoiceTemplates
         Dim obj As clsGXInvoiceTemplates
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
+        Try
         While rdr.Read()
             obj = MapToObject(rdr)
             ' Dictionary.Add throws if two rows give the same GetListKey.
             items.Add(obj.GetListKey, obj)
         End While
+        Finally
         rdr.Close()
+        End Try
         Return items
     End Function
 
