@@ -284,13 +284,16 @@ Class prvGXMemorizedTransactions
         Dim rdr As clsDbReader
         Dim obj As clsGXMemorizedTransactions
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            obj = MapToObject(rdr)
-            ' Dictionary.Add throws ArgumentException on a duplicate GetListKey, which ends the
-            ' load part way through.
-            dt.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                obj = MapToObject(rdr)
+                ' Dictionary.Add throws ArgumentException on a duplicate GetListKey, which ends the
+                ' load part way through.
+                dt.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return dt
     End Function
 
