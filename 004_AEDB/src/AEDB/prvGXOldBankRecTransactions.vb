@@ -185,11 +185,14 @@ Friend Class prvGXOldBankRecTransactions
 
         Dim hash As New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim obj As clsGXOldBankRecTransactions = MapToObject(rdr)
-            hash.Add(obj.GetListKey(), obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXOldBankRecTransactions = MapToObject(rdr)
+                hash.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return hash
 
     End Function
@@ -248,11 +251,14 @@ Friend Class prvGXOldBankRecTransactions
 
         Dim dct As New Dictionary(Of String, clsGXOldBankRecTransactions)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim obj As clsGXOldBankRecTransactions = MapToObject(rdr)
-            dct.Add(obj.GetListKey(), obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXOldBankRecTransactions = MapToObject(rdr)
+                dct.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return dct
 
     End Function
