@@ -386,9 +386,10 @@ Namespace AEDB
 
         Public Shared Function Delete(ByRef obj As clsGXPayrollSettings) As Integer
 
-            ' The GetRecord cache is not cleared here, so a deleted record is still returned until
-            ' ResetRecord or SetRecord runs.
+            ' The GetRecord cache is cleared after the delete, so the next GetRecord rereads the
+            ' table.
             Delete = DeleteByKey(obj.PayrollSettingID)
+            ResetRecord()
 
         End Function
 
