@@ -62,4 +62,20 @@ Public Class FairMarketValueTests
         End Using
     End Sub
 
+    ''' <summary>Seeding a new year from the last month of the old one fills all twelve months, as
+    ''' every view stores them (annual shows month 12).</summary>
+    <Fact>
+    Public Sub SeedingANewYearFillsEveryMonth()
+        Using objFile As New NewDataFile
+            Dim strPrepaid As String = AddPrepaid().AccountID
+            Dim lstOld As New List(Of clsGXAccountFairMarketValues) From {New clsGXAccountFairMarketValues With {.AccountID = strPrepaid, .Year = 2025, .Month = 12, .Quantity = 100D, .UnitValue = 6D}}
+            Dim objSeed = GetType(mgrGXFairMarketValues).GetMethod("InitializeNewYear", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            For Each intView As Integer In {mgrGXStatic.genmFairMarketValueView.Monthly, mgrGXStatic.genmFairMarketValueView.Annually}
+                mgrGXPreferences.Settings().FairMarketValueView = intView
+                Assert.True(CBool(objSeed.Invoke(Nothing, {2025 + intView, lstOld, New List(Of clsGXCapitalAssetFairMarketValues)})), glbError.ErrorMessage)
+                Assert.Equal(Enumerable.Range(1, 12), mgrGXFairMarketValues.GetAccountFairMarketValuesListByYear(2025 + intView).Select(Function(x) x.Month).OrderBy(Function(x) x))
+            Next
+        End Using
+    End Sub
+
 End Class
