@@ -196,4 +196,11 @@ Public Class PayrollSetupTests
         End Using
     End Sub
 
+    ''' <summary>A SIN with a letter typed in it fails the check.</summary>
+    <Fact>
+    Public Sub SinWithALetterFailsTheCheck()
+        Assert.True(mgrGXEmployees.CheckSIN("046454286"))
+        Assert.False(mgrGXEmployees.CheckSIN("04645428A"))
+    End Sub
+
 End Class
