@@ -43,9 +43,8 @@ Friend Class mgrGXPreferences
 
 	''' <summary>
 	''' A DefaultDate of 2 takes the last entered transaction date, except for source "PS". The
-	''' result is then forced into the current fiscal year. A date past the year end goes to the
-	''' year begin, not the end. For example, with a January 1 to December 31 year, February 3 of
-	''' the next year gives January 1.
+	''' result is then forced into the current fiscal year. For example, with a January 1 to
+	''' December 31 year, February 3 of the next year gives December 31.
 	''' </summary>
 	Public Shared Function GetDefaultDate(ByVal strSource As String) As Date
 		Dim objGXFiscalYear As clsGXFiscalYears
@@ -63,7 +62,7 @@ Friend Class mgrGXPreferences
 			GetDefaultDate = objGXFiscalYear.FiscalYearBegin
 		End If
 		If GetDefaultDate > objGXFiscalYear.FiscalYearEnd Then
-			GetDefaultDate = objGXFiscalYear.FiscalYearBegin
+			GetDefaultDate = objGXFiscalYear.FiscalYearEnd
 		End If
 	End Function
 
