@@ -147,9 +147,9 @@ Partial Friend Class mgrGXStatic
 
         lstcontacttype = New List(Of agxListItemInteger)()
         mdicILists.Add(genmIStatic.ContactType, lstcontacttype)
-        lstcontacttype.Add(New agxListItemInteger(1, "Customer", "Débit"))
-        lstcontacttype.Add(New agxListItemInteger(2, "Supplier", "Crédit"))
-        lstcontacttype.Add(New agxListItemInteger(3, "Personal", "Crédit"))
+        lstcontacttype.Add(New agxListItemInteger(1, "Customer", "Client"))
+        lstcontacttype.Add(New agxListItemInteger(2, "Supplier", "Fournisseur"))
+        lstcontacttype.Add(New agxListItemInteger(3, "Personal", "Personnel"))
     End Sub
 
     Private Shared Sub InitDefaultDate()
