@@ -51,6 +51,13 @@ Public Class BenchmarkingReportTests
         Assert.All(mobjReports.lstPUCSummary, Sub(x) Assert.Equal(0D, x.Balance))
     End Sub
 
+    ''' <summary>Costing by account with no quantity: nothing per unit, as the summary gives.</summary>
+    <Fact>
+    Public Sub ProductionUnitCostingByAccountWithNoQuantity()
+        Assert.True(mobjReports.GenProductionUnitCostingByAccount(mgrGXBenchmarking.CreateNewIncome(), mgrGXBenchmarking.CreateNewExpense(), Nothing, 0D, "head", False, False, False, mstrYear))
+        Assert.All(mobjReports.lstPUCSummary, Sub(x) Assert.Equal(0D, x.Balance))
+    End Sub
+
     <Fact>
     Public Sub AverageSalePriceOfTheGrain()
         Dim intYears As Integer = 0, strHeader As String = ""
