@@ -131,12 +131,15 @@ Friend Class prvGXBankRecSettings
         Dim obj As clsGXBankRecSettings
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            obj = MapToObject(rdr)
-            ' Hashtable.Add throws if two rows give the same list key.
-            objMyCollection.Add(obj.GetListKey(), obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                obj = MapToObject(rdr)
+                ' Hashtable.Add throws if two rows give the same list key.
+                objMyCollection.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return objMyCollection
     End Function
     Public Shared Function GetArrayList(strWhere As String, strOrderBy As String) As ArrayList
@@ -176,12 +179,15 @@ Friend Class prvGXBankRecSettings
         Dim dic As New Dictionary(Of String, clsGXBankRecSettings)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
         Dim obj As clsGXBankRecSettings
-        While rdr.Read
-            obj = MapToObject(rdr)
-            ' Dictionary.Add throws on a duplicate list key.
-            dic.Add(obj.GetListKey(), obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                obj = MapToObject(rdr)
+                ' Dictionary.Add throws on a duplicate list key.
+                dic.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return dic
     End Function
     Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXBankRecSettings)

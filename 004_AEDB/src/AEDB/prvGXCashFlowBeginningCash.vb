@@ -223,12 +223,15 @@ Friend Class prvGXCashFlowBeginningCash
 		Dim obj As clsGXCashFlowBeginningCash
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			obj = MapToObject(rdr)
-			' Hashtable.Add throws on a duplicate GetListKey.
-			hash.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				obj = MapToObject(rdr)
+				' Hashtable.Add throws on a duplicate GetListKey.
+				hash.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return hash
 
@@ -307,12 +310,15 @@ Friend Class prvGXCashFlowBeginningCash
 		Dim obj As clsGXCashFlowBeginningCash
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			obj = MapToObject(rdr)
-			' Dictionary.Add throws ArgumentException when two rows share a GetListKey.
-			dctData.Add(obj.GetListKey(), obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				obj = MapToObject(rdr)
+				' Dictionary.Add throws ArgumentException when two rows share a GetListKey.
+				dctData.Add(obj.GetListKey(), obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return dctData
 

@@ -137,13 +137,16 @@ Friend Class prvGXEmployeeDeductions
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         GetHashTable = New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
-            ' Hashtable.Add throws when the key is already present, so two rows with the same
-            ' GetListKey stop the load.
-            GetHashTable.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
+                ' Hashtable.Add throws when the key is already present, so two rows with the same
+                ' GetListKey stop the load.
+                GetHashTable.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetArrayList(ByVal strWhere As String, ByVal strOrderBy As String) As ArrayList
@@ -183,12 +186,15 @@ Friend Class prvGXEmployeeDeductions
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEmployeeDeductions)
         GetDictionary = New Dictionary(Of String, clsGXEmployeeDeductions)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
-            ' Dictionary.Add throws on a duplicate GetListKey, as in GetHashTable.
-            GetDictionary.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeeDeductions = MapToObject(rdr)
+                ' Dictionary.Add throws on a duplicate GetListKey, as in GetHashTable.
+                GetDictionary.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXEmployeeDeductions)

@@ -116,11 +116,14 @@ Friend Class prvGXEnterpriseSplits
         Dim result As New Hashtable
       
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim item As clsGXEnterpriseSplits = MapToObject(rdr)
-            result.Add(item.GetListKey(), item)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim item As clsGXEnterpriseSplits = MapToObject(rdr)
+                result.Add(item.GetListKey(), item)
+            End While
+        Finally
+            rdr.Close()
+        End Try
       
         Return (result)
     End Function
@@ -170,12 +173,15 @@ Friend Class prvGXEnterpriseSplits
         Dim result As New Dictionary(Of String, clsGXEnterpriseSplits)
       
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read()
-            Dim item As clsGXEnterpriseSplits = MapToObject(rdr)
-            ' Dictionary.Add throws ArgumentException if two rows give the same GetListKey.
-            result.Add(item.GetListKey(), item)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim item As clsGXEnterpriseSplits = MapToObject(rdr)
+                ' Dictionary.Add throws ArgumentException if two rows give the same GetListKey.
+                result.Add(item.GetListKey(), item)
+            End While
+        Finally
+            rdr.Close()
+        End Try
       
         Return (result)
     End Function

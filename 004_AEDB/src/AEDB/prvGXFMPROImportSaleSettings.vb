@@ -228,13 +228,16 @@ Friend Class prvGXFMPROImportSaleSettings
     Dim obj As clsGXFMPROImportSaleSettings
     Dim rdr As clsDbReader
     rdr = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read()
-      obj = MapToObject(rdr)
-      ' Hashtable.Add throws on a duplicate key. Two rows giving the same GetListKey stop the load
-      ' with an exception.
-      lst.Add(obj.GetListKey, obj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read()
+        obj = MapToObject(rdr)
+        ' Hashtable.Add throws on a duplicate key. Two rows giving the same GetListKey stop the load
+        ' with an exception.
+        lst.Add(obj.GetListKey, obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
     Return lst
   End Function
 
@@ -292,13 +295,16 @@ Friend Class prvGXFMPROImportSaleSettings
     Dim obj As clsGXFMPROImportSaleSettings
     Dim rdr As clsDbReader
     rdr = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read()
-      obj = MapToObject(rdr)
-      ' Dictionary.Add throws on a duplicate key, so every row read must give a distinct
-      ' GetListKey.
-      dict.Add(obj.GetListKey, obj)
-    Loop
-    rdr.Close()
+    Try
+      Do While rdr.Read()
+        obj = MapToObject(rdr)
+        ' Dictionary.Add throws on a duplicate key, so every row read must give a distinct
+        ' GetListKey.
+        dict.Add(obj.GetListKey, obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
     Return dict
   End Function
 

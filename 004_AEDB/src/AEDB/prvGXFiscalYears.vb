@@ -171,13 +171,16 @@ Friend Class prvGXFiscalYears
 		Dim obj As clsGXFiscalYears
 		
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			obj = MapToObject(rdr)
-			' Hashtable.Add throws when two rows give the same GetListKey() value, so the filter
-			' must not return duplicate keys.
-			hashFiscalYearss.Add(obj.GetListKey(), obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				obj = MapToObject(rdr)
+				' Hashtable.Add throws when two rows give the same GetListKey() value, so the filter
+				' must not return duplicate keys.
+				hashFiscalYearss.Add(obj.GetListKey(), obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hashFiscalYearss
 	End Function
 	''' <summary>
@@ -236,13 +239,16 @@ Friend Class prvGXFiscalYears
 		Dim obj As clsGXFiscalYears
 		
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			obj = MapToObject(rdr)
-			' Dictionary.Add throws on a duplicate GetListKey() value, as the Hashtable version
-			' does.
-			dictFiscalYearss.Add(obj.GetListKey(), obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				obj = MapToObject(rdr)
+				' Dictionary.Add throws on a duplicate GetListKey() value, as the Hashtable version
+				' does.
+				dictFiscalYearss.Add(obj.GetListKey(), obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return dictFiscalYearss
 	End Function
 	Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXFiscalYears)
