@@ -484,13 +484,13 @@ Namespace AEDB
         Public Shared Function GetNextRemitNumber(ByVal intRemittanceType As mgrGXStatic.genmPayrollRemittanceType, ByVal dtmStopDate As Date) As Integer
 
             ' The window is the whole calendar year of dtmStopDate. Only remittances of this type
-            ' that both start and stop inside that year count toward the maximum.
+            ' that stop inside that year count toward the maximum.
             Dim startDate As New Date(dtmStopDate.Year, 1, 1)
             Dim stopDate As New Date(dtmStopDate.Year, 12, 31)
 
             Dim sql As String = "SELECT MAX([PayrollRemittanceNumber]) FROM [PayrollRemittances] " & _
                                 "WHERE [RemittanceType] = " & utlData.DbString(intRemittanceType) & _
-                                " AND [StartDate] >= " & utlData.DbString(startDate) & _
+                                " AND [StopDate] >= " & utlData.DbString(startDate) & _
                                 " And [StopDate] <= " & utlData.DbString(stopDate)
 
             ' Returns one more than the highest number found, and never less than 1. A maximum of
