@@ -137,6 +137,7 @@ Friend Class mgrQuickbooksCmn
 
             'Make sure to change to string.
             strTemp = Format(Val(strTemp), "##########")
+            If intLength <> -1 And strTemp.Length > intLength Then strTemp = strTemp.Substring(0, intLength)
 
             Return strTemp
 
