@@ -158,15 +158,14 @@ Friend Class mgrQuickbooksContacts
             strAddressTemp = strAddressTemp & strFields(menmFields.intAddress4).Trim
 
             '**** OMIT any part of the address that equals a previous part. ****
-            If .CompanyName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.CompanyName, String.Empty)
-            ' Replace removes matching text anywhere and is case-sensitive, not only whole parts.
-            ' LastName "Ann" turns "Annapolis St" into "apolis St".
-            If .FirstName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.FirstName, String.Empty)
-            If strMiddleInitial <> String.Empty Then strAddressTemp = strAddressTemp.Replace(strMiddleInitial, String.Empty)
-            If .LastName <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.LastName, String.Empty)
-            If .City <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.City, String.Empty)
-            If .Province <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.Province, String.Empty)
-            If .PostalCode <> String.Empty Then strAddressTemp = strAddressTemp.Replace(.PostalCode, String.Empty)
+            If .CompanyName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.CompanyName) & "(?!\w)", String.Empty)
+            ' Only whole words are removed, case-sensitively: LastName "Ann" leaves "Annapolis St".
+            If .FirstName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.FirstName) & "(?!\w)", String.Empty)
+            If strMiddleInitial <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(strMiddleInitial) & "(?!\w)", String.Empty)
+            If .LastName <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.LastName) & "(?!\w)", String.Empty)
+            If .City <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.City) & "(?!\w)", String.Empty)
+            If .Province <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.Province) & "(?!\w)", String.Empty)
+            If .PostalCode <> String.Empty Then strAddressTemp = System.Text.RegularExpressions.Regex.Replace(strAddressTemp, "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(.PostalCode) & "(?!\w)", String.Empty)
             ' Commas and periods are removed from street text too, so "St." becomes "St".
             strAddressTemp = strAddressTemp.Replace(",", String.Empty)
             strAddressTemp = strAddressTemp.Replace(".", String.Empty)
