@@ -96,7 +96,13 @@ Friend Class mgrSimplyContacts
             ' lines are skipped and not counted as failures.
             For intIndex = 2 To UBound(strLines)
                 If strLines(intIndex) <> String.Empty Then
-                    objContact = ProcessLine(strLines(intIndex), intContactType)
+                    ' A row that throws, such as one with too few fields, is counted as rejected and
+                    ' the import goes on.
+                    Try
+                        objContact = ProcessLine(strLines(intIndex), intContactType)
+                    Catch
+                        objContact = Nothing
+                    End Try
 
                     If objContact Is Nothing Then
                         mintFailed += 1
@@ -120,8 +126,8 @@ Friend Class mgrSimplyContacts
             Return objList
 
         Catch ex As Exception
-            ' Any exception ends the whole import, including a row with fewer fields than the
-            ' enumeration reads. Rows already processed are discarded.
+            ' Any other exception ends the whole import, and rows already processed are
+            ' discarded.
             If intContactType = mgrGXStatic.genmContactType.Customer Then
                 mintError = -193248636
             Else
