@@ -523,7 +523,7 @@ Friend Class frmRemittanceRptDlg
         End If
 
         For Each objRemit As clsGXPayrollRemittances In dicPayrollRemits.Values
-            If objRemit.PayrollRemittanceID IsNot String.Empty Then
+            If objRemit.PayrollRemittanceID <> String.Empty Then
                 lstSource.Add(New GARDENIA.AEListItemString(objRemit.PayrollRemittanceID, objRemit.PayrollRemittanceNumber & ": " & utlReport.DateRange(objRemit.StartDate, objRemit.StopDate)))
             End If
         Next
