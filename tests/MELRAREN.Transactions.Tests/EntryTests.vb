@@ -246,6 +246,42 @@ Public Class EntryTests
     End Sub
 
     ''' <summary>
+    ''' A second save of an edit of that deposit, once the first has replaced it, is refused: its
+    ''' reversal fails, so nothing is posted and the bank still holds 150.00.
+    ''' </summary>
+    <Fact>
+    Public Sub EditedDeposit_SavedAgain_IsNotPostedTwice()
+        Using objFile As New NewDataFile
+            Dim Deposit = Function(decAmount As Decimal) New clsGXMemorizedTransactions With {.TransactionType = "D", .ScreenEnteredWith = "EN", .Description = "Custom",
+                              .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = decAmount}
+            Dim Line = Function(decAmount As Decimal) New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1,
+                           .TransactionDetailType = "I", .AccountID = Account(441000).AccountID, .Description = "Custom", .Amount = decAmount, .Total = decAmount}}
+            Dim strOriginal As String = Enter(Deposit(100D), Line(100D).ToArray())
+            For Each blnFirst As Boolean In {True, False}
+                Dim objProcess As New mgrGXTransactionsProcess
+                Assert.True(objProcess.ProcessTransaction(Deposit(150D), Line(150D), strOriginal), glbError.ErrorMessage)
+                Assert.Equal(blnFirst, mgrGXTransactions.ReverseInsertTransaction(strOriginal, objProcess.GetHeader, objProcess.GetDetails))
+            Next
+            Assert.Equal((150D, 150D), (Balance(101000), Balance(441000)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Reversing a deposit pairs each of its lines with the reversing line, both ways.
+    ''' </summary>
+    <Fact>
+    Public Sub ReversedDeposit_LinesArePairedWithTheirReversingLines()
+        Using objFile As New NewDataFile
+            Dim strDeposit As String = Enter(New clsGXMemorizedTransactions With {.TransactionType = "D", .BankAccountID = Account(101000).AccountID, .TransactionDate = New Date(2025, 5, 1), .Amount = 100D},
+                                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "I", .AccountID = Account(441000).AccountID, .Amount = 100D, .Total = 100D})
+            Assert.True(mgrGXTransactions.ReverseTansaction(strDeposit), glbError.ErrorMessage)
+            For Each objReversing As clsGXTransactionDetails In mgrGXTransactions.GetDetailsListForTransactionID(mgrGXTransactions.GetByKey(strDeposit).TransactionIDBeingReversed)
+                Assert.Equal(objReversing.TransactionDetailID, prvGXTransactionDetails.GetByKey(objReversing.TransactionDetailIDBeingReversed).TransactionDetailIDBeingReversed)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Refused, nothing stored: a cheque to print with no payee, and a transaction memorized
     ''' without a name.
     ''' </summary>
