@@ -101,4 +101,13 @@ Public Class CompetitorImportTests
         Assert.Equal(136734025, objEmployees.intError)
     End Sub
 
+    ''' <summary>A QuickBooks employee's street that holds the last name inside a longer word stays whole.</summary>
+    <Fact>
+    Public Sub QuickbooksEmployeeStreetHoldingTheNameStaysWhole()
+        Dim strEmp As String() = Enumerable.Repeat("", 42).ToArray()
+        strEmp(0) = "EMP" : strEmp(1) = "Doe, Jane" : strEmp(5) = "1 Doeville Rd" : strEmp(10) = "Regina" : strEmp(11) = "SK" : strEmp(14) = "046 454 286" : strEmp(21) = "Jane" : strEmp(23) = "Doe"
+        File.WriteAllText(mstrFile, "!EMP" & vbCrLf & String.Join(vbTab, strEmp) & vbCrLf)
+        Assert.Equal("1 Doeville Rd", New mgrQuickbooksEmployees().GetList(mstrFile).Single().Address1)
+    End Sub
+
 End Class
