@@ -809,7 +809,7 @@ Friend Class prvGXTransactions
 		strSql = strSql & "     GROUP BY [TransactionIDBeingReversed]) AS d "
 
 		Select Case glbConnections.Connection.GetItemInteger(strSql)
-			Case 2
+			Case Is >= 2
 				Return False
 
 			Case Else
