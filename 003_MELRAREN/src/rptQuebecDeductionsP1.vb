@@ -1021,6 +1021,8 @@ Class rptQuebecDeductionsP1
         ' A blank or all-space value leaves the subreport empty. A Nothing value throws on Trim.
         If strValue.Trim <> String.Empty Then
             rpt.Report = New rptQuebecDeductionsSubText(strValue, sngCharWidth)
+        Else
+            rpt.Report = Nothing
         End If
     End Sub
 
