@@ -59,7 +59,7 @@ Public Class rptQuebecDeductionsSubText
 
         ' Runs only for values shorter than ten. It shortens the list, but the unused labels stay
         ' in the section with empty text.
-        For I As Integer = mstrValue.Length To 9
+        For I As Integer = mstrValue.Length To mlstLabels.Count - 1
             mlstLabels.RemoveAt(mlstLabels.Count - 1)
         Next
     End Sub
