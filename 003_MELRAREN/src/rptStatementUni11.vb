@@ -175,9 +175,11 @@ Partial Friend Class rptStatementUni11
         FillFrenchCaptions()
 
         Me.txtCustomerInfo.Text = mobjCustomer.ShipTo
-        ' Without a balance report, the amount-due box keeps its designer text.
+        ' Without a balance report, the amount-due box is left empty.
         If mobjCustomer.BalanceReport IsNot Nothing Then
             Me.txtCurrentBalance.Value = mobjCustomer.BalanceReport.ReceivableBalance
+        Else
+            Me.txtCurrentBalance.Text = String.Empty
         End If
 
         SetDataFields()
