@@ -66,6 +66,26 @@ Public Class BookkeepingTests
         End Using
     End Sub
 
+    ''' <summary>Support's health check: a file in which three entries reverse the same one.</summary>
+    <Fact>
+    Public Sub HealthCheckFindsAnEntryReversedThreeTimes()
+        Using objFile As New NewDataFile
+            Dim objExpense As clsGXAccounts = mgrGXAccounts.GetAllAccounts().First(Function(a) a.TypeCode = "E" AndAlso a.IsPostable)
+            Dim objBank As clsGXAccounts = mgrGXAccounts.GetActivePostableBankAndCreditCard().First()
+            Dim lstIDs As New List(Of String)
+            For intEntry As Integer = 1 To 4
+                Dim objHeader As clsGXTransactions = mgrGXTransactions.GetGeneralJournalHeader(New Date(2025, 6, intEntry), "R" & intEntry, "Fuel", "", False)
+                Dim lstDetails As List(Of clsGXTransactionDetails) = mgrGXTransactions.GetGeneralJournalDetails(1, objExpense.AccountID, "Fuel", 0, 10D, 0)
+                lstDetails.AddRange(mgrGXTransactions.GetGeneralJournalDetails(2, objBank.AccountID, "Fuel", 0, 0, 10D))
+                Assert.True(mgrGXTransactions.InsertTransaction(objHeader, lstDetails), CStr(glbError.ErrorCode))
+                lstIDs.Add(objHeader.TransactionID)
+            Next
+            Assert.True(prvGXTransactions.HealthCheckDoubleReversals())
+            glbConnections.Connection.Execute("UPDATE [Transactions] SET [TransactionIDBeingReversed] = " & utlData.DbString(lstIDs(0)) & " WHERE [TransactionID] <> " & utlData.DbString(lstIDs(0)))
+            Assert.False(prvGXTransactions.HealthCheckDoubleReversals())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub JournalLinesAndFiscalYearsKeepTheirRules()
         Using objFile As New NewDataFile
