@@ -161,7 +161,7 @@ Namespace AEDB
 											Optional ByVal strParam1 As String = "",
                                             Optional ByVal strParam2 As String = "")
 
-            ShowMessage(intIndex, strParam1, strParam2, "", MessageButtons.OK, MessageIcons.Success)
+            ShowMessage(intIndex, strParam1, strParam2, "", MessageButtons.OK, MessageIcons.Information)
 
 		End Sub
 
