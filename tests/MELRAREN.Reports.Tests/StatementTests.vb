@@ -117,6 +117,14 @@ Public Class StatementTests
     End Sub
 
     <Fact>
+    Public Sub GeneralLedgerBringsLastYearsEarningsForward()
+        Assert.True(mgrGXFiscalYears.InsertNewFiscalYear(#1/1/2026#, #12/31/2026#), CStr(glbError.ErrorCode))
+        Dim objRE = mgrGXMandatoryAccountSettings.Settings.GetRetainedEarningsAccount
+        Dim lst = utlRptLinq.GetReportData_GeneralLedger(New clsReportGeneralLedgerFilter(#1/1/2026#, #12/31/2026#, True))
+        Assert.Contains(lst, Function(q) q.AccountID = objRE.AccountID And q.TransactionDate = #1/1/2026# And q.Amount = 710D)   ' 2025's net income, brought forward
+    End Sub
+
+    <Fact>
     Public Sub TransactionReportListsEachEntryWithItsLines()
         Dim dlg As New frmTransactionRptDlg
         Assert.True(dlg.InitializeForm())
