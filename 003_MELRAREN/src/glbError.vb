@@ -189,8 +189,8 @@ Friend Class glbError
         ClearError()
         mintErrorCode = intErrorCode
         mstrErrorMessage = utlMsg.GetString(-242597669, "", "", "")
-        ' Only an explicit code of 0 skips this. The default of -1 still appends a message lookup.
-        If intErrorCode <> 0 Then
+        ' The default of -1 means no code, so no message is looked up for it.
+        If intErrorCode <> -1 Then
             mstrErrorMessage &= vbCrLf & utlMsg.GetString(intErrorCode, strParam1, strParam2, strParam3)
         End If
         mstrErrorMessage &= utlMsg.GetString(321262376, "", "", "")
