@@ -68,6 +68,7 @@ Friend Class clsDbTransaction
         ' With the field cleared, a later Dispose skips the rollback. Commit or Rollback after
         ' this throws NullReferenceException.
         mobjTransaction = Nothing
+        Return True
     End Function
 #End Region
 
