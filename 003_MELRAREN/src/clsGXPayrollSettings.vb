@@ -1256,8 +1256,8 @@ Class clsGXPayrollSettings
 
     ''' <summary>
     ''' An empty federal account number is accepted. Otherwise it must be exactly 15 characters:
-    ''' nine that pass IsNumeric, the letters "RP" at positions 9 and 10, then four more that pass
-    ''' IsNumeric, for example 123456789RP0001. No check digit is tested here, and every failure
+    ''' nine digits, the letters "RP" at positions 9 and 10, then four digits, for example
+    ''' 123456789RP0001. No check digit is tested here, and every failure
     ''' reports the same error code.
     ''' </summary>
     Private Function CheckAccountNumber() As Boolean
@@ -1269,7 +1269,7 @@ Class clsGXPayrollSettings
                 glbError.SetError(-1079655898, CInt(menmFields.AccountNumber), "", "", "")
                 Return False
             End If
-            If Not IsNumeric(AccountNumber.Substring(0, 9)) Then
+            If Not AccountNumber.Substring(0, 9) Like "#########" Then
                 glbError.SetError(-1079655898, CInt(menmFields.AccountNumber), "", "", "")
                 Return False
             End If
@@ -1278,7 +1278,7 @@ Class clsGXPayrollSettings
                 glbError.SetError(-1079655898, CInt(menmFields.AccountNumber), "", "", "")
                 Return False
             End If
-            If Not IsNumeric(AccountNumber.Substring(11, 4)) Then
+            If Not AccountNumber.Substring(11, 4) Like "####" Then
                 glbError.SetError(-1079655898, CInt(menmFields.AccountNumber), "", "", "")
                 Return False
 
@@ -1290,8 +1290,8 @@ Class clsGXPayrollSettings
 
     ''' <summary>
     ''' An empty Quebec account number is accepted. Otherwise it must be exactly 16 characters: ten
-    ''' digits, the letters "RS" at positions 10 and 11, then four more that
-    ''' pass IsNumeric. The tenth character must also equal the check digit computed from the first
+    ''' digits, the letters "RS" at positions 10 and 11, then four more
+    ''' digits. The tenth character must also equal the check digit computed from the first
     ''' nine.
     ''' </summary>
     Private Function CheckQuebecAccountNumber() As Boolean
@@ -1311,7 +1311,7 @@ Class clsGXPayrollSettings
                 glbError.SetError(-831607781, CInt(menmFields.QuebecAccountNumber), "", "", "")
                 Return False
             End If
-            If Not IsNumeric(QuebecAccountNumber.Substring(12, 4)) Then
+            If Not QuebecAccountNumber.Substring(12, 4) Like "####" Then
                 glbError.SetError(-831607781, CInt(menmFields.QuebecAccountNumber), "", "", "")
 
                 Return False
