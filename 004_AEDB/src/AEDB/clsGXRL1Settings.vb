@@ -602,7 +602,7 @@ Friend Class clsGXRL1Settings
             End If
 
             ' Last 4 Numeric
-            If Not IsNumeric(AccountNumber.Substring(12, 4)) Then
+            If Not AccountNumber.Substring(12, 4) Like "####" Then
                 glbError.SetError(utlMsgBase.Payroll.ErInvalidPayrollAccountNumberQuebec, menmFields.AccountNumber, "", "", "")
                 Return False
             End If
