@@ -1020,8 +1020,8 @@ Friend Class utlCmn
     End Function
 
     ''' <summary>
-    ''' The empty-date marker becomes an unquoted SQL Null. Other dates are wrapped in '#'; the '/'
-    ''' in the pattern is replaced by the current culture's date separator.
+    ''' The empty-date marker becomes an unquoted SQL Null. Other dates are wrapped in '#'; the escaped
+    ''' '/' stays a slash whatever the current culture's date separator.
     ''' </summary>
     Public Shared Function DbfString(ByVal dt As Date) As String
 
@@ -1029,7 +1029,7 @@ Friend Class utlCmn
             Return "Null"
         End If
 
-        Return "#" & dt.ToString("yyyy/MM/dd") & "#"
+        Return "#" & dt.ToString("yyyy\/MM\/dd") & "#"
 
     End Function
 

@@ -530,8 +530,8 @@ Partial Public Class AEImport
             strSQL = strSQL & "        [ChequeDate] BETWEEN "
             ' The dates go into the SQL as #...# date literals inside the string, not as
             ' parameters.
-            strSQL = strSQL & "             #" & Format(dtmFrom, "yyyy/MM/dd") & "# AND "
-            strSQL = strSQL & "             #" & Format(dtmTo, "yyyy/MM/dd") & "#) AND "
+            strSQL = strSQL & "             #" & Format(dtmFrom, "yyyy\/MM\/dd") & "# AND "
+            strSQL = strSQL & "             #" & Format(dtmTo, "yyyy\/MM\/dd") & "#) AND "
             strSQL = strSQL & "[Record_Details].[DeductionNo] IN "
             ' Only deductions with a nonzero liability account and one of the four source codes
             ' listed below count. Any other SourceDeduction value is left out.

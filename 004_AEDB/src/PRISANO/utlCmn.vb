@@ -726,8 +726,8 @@ Friend Class utlCmn
     Public Shared Function DbfString(ByVal dt As Date) As String
         ' The application's empty-date value becomes an unquoted Null.
         If dt = glbConstants.cndtEmptyDate Then Return "Null"
-        ' In a custom format, "/" is replaced by the current culture's date separator.
-        Return "#" & dt.ToString("yyyy/MM/dd") & "#"
+        ' The escaped "/" stays a slash whatever the current culture's date separator.
+        Return "#" & dt.ToString("yyyy\/MM\/dd") & "#"
     End Function
     Public Shared Function DbfString(ByVal i As Int32) As String
         ' Formats with glbCulture.AppNeutral rather than the current culture.
