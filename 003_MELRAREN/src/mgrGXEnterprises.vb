@@ -87,7 +87,7 @@ Friend Class mgrGXEnterprises
         Try
             Using tran As clsDbTransaction = glbConnections.Connection.CreateTransaction()
                 If strEntpriseIDToAllocateTo <> String.Empty Then
-                    ReAllocateEnterpriseSplits(obj.EnterpriseID, strEntpriseIDToAllocateTo)
+                    If Not ReAllocateEnterpriseSplits(obj.EnterpriseID, strEntpriseIDToAllocateTo) Then Return False
                 End If
                 prvGXEnterpriseSplits.DeleteByEnterpriseID(obj.EnterpriseID)
                 prvGXReportFilterEnterprises.DeleteByEnterpriseID(obj.EnterpriseID)
