@@ -400,7 +400,7 @@ Friend Class mgrGXFiscalYears
 
 	Public Shared Function IsValidDateAnyFiscal(dtm As Date, Optional blnSetError As Boolean = True) As Boolean
 		Dim lst As List(Of clsGXFiscalYears) = GetFiscalYears()
-		If lst.Count = 0 Then
+		If lst.Count < 2 Then
 			glbError.SetError(523005946)
 			Return False
 		Else
