@@ -55,7 +55,7 @@ Partial Friend Class mgrGXStatic
                                             "Current Ratio", "Ratio de liquidité générale", "Liquidity", "liquidités",
                                             "Current Assets", "Actif à court terme", "Current Liabilities", "Passif à court terme",
                                             "This ratio is a measure of a business's ability to meet financial obligations without disrupting normal business operations.  If the ratio is greater than 1, the business is considered to be liquid.  If the ratio is less than 1 the business may have a liquidity problem.",
-                                            "Le ratio de liquidité générale mesure la capacité d'une entreprise à remplir ses engagements financiers dans les temps sans perturber le cours normal de l'exploitation.  Si le ratio est inférieur à 1, il pourrait y avoir un problème de liquidité. Un ratio de moins de 1 peut indiquer un problème de liquidité."))
+                                            "Le ratio de liquidité générale mesure la capacité d'une entreprise à remplir ses engagements financiers dans les temps sans perturber le cours normal de l'exploitation.  Si le ratio est supérieur à 1, l'entreprise est considérée comme liquide. Un ratio de moins de 1 peut indiquer un problème de liquidité."))
 
         ' Current liabilities are part of total liabilities, so for a positive total this value
         ' lies between 0 and 1. For example, 30,000 current out of 120,000 total gives 0.25.
