@@ -444,6 +444,7 @@ Friend Class prvGXEmployees
         strWhere &= "," & utlData.DbString(strId)
       End If
     Next
+    If strWhere = String.Empty Then Return New List(Of clsGXEmployees)
     strSelect &= strWhere & ")"
     Return GetList(strSelect, "FirstName,LastName")
   End Function
