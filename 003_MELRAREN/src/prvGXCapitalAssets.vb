@@ -739,9 +739,9 @@ Friend Class prvGXCapitalAssets
         ' Only the value rows from that latest month are summed. If one asset has several rows in
         ' the same month, all of them are added.
         strSql &= "    ([CapitalAssetFairMarketValues].[Year] * 100 + [CapitalAssetFairMarketValues].[Month]) = TopValues.TopDate AND "
-        ' This uses the undated availability fragment, so sold or reversed status comes from all
-        ' transactions, whatever dtmMaxDate is.
-        strSql &= "    (" & GetAvailableSql() & ")"
+        ' This uses the dated availability fragment, so only sales and reversals dated on or
+        ' before dtmMaxDate leave an asset out.
+        strSql &= "    (" & GetAvailableSql(dtmMaxDate) & ")"
 
         strSql &= "GROUP BY"
         strSql &= "    CCASchedule.BookValueAccountID"
