@@ -339,16 +339,19 @@ Friend Class prvGXAccounts
         rdr = GetDataReader(strWhere, strOrderBy)
 
         ' read and load into list until end of data
-        Do While rdr.Read()
+        Try
+            Do While rdr.Read()
 
-            ' load the object
-            Dim obj As clsGXAccounts = MapToObject(rdr)
+                ' load the object
+                Dim obj As clsGXAccounts = MapToObject(rdr)
 
-            ' add to the list
-            objList.Add(obj)
+                ' add to the list
+                objList.Add(obj)
 
-        Loop
-        rdr.Close()
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         ' return OK
         Return objList

@@ -240,14 +240,16 @@ Friend Class prvGXCashFlow
         rdr = GetDataReader(strWhere, strOrderBy)
 
         'Loop through and add to hashtable
-        While rdr.Read
-            obj = MapToObject(rdr)
-            ' Hashtable.Add throws ArgumentException when two rows produce the same GetListKey.
-            ht.Add(obj.GetListKey, obj)
-        End While
-
-        'Close the reader
-        rdr.Close()
+        Try
+            While rdr.Read
+                obj = MapToObject(rdr)
+                ' Hashtable.Add throws ArgumentException when two rows produce the same GetListKey.
+                ht.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            'Close the reader
+            rdr.Close()
+        End Try
 
         'Return
         Return ht
@@ -339,14 +341,16 @@ Friend Class prvGXCashFlow
         rdr = GetDataReader(strWhere, strOrderBy)
 
         'Loop through and add to dictionary
-        While rdr.Read
-            obj = MapToObject(rdr)
-            ' Dictionary.Add throws ArgumentException when two rows produce the same GetListKey.
-            dic.Add(obj.GetListKey, obj)
-        End While
-
-        'Close the reader
-        rdr.Close()
+        Try
+            While rdr.Read
+                obj = MapToObject(rdr)
+                ' Dictionary.Add throws ArgumentException when two rows produce the same GetListKey.
+                dic.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            'Close the reader
+            rdr.Close()
+        End Try
 
         'Return
         Return dic

@@ -350,14 +350,16 @@ Class prvGXChequeTemplates
         Dim ht As New Hashtable
         Dim rdr As MELRAREN.clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-        While rdr.Read()
-            Dim obj As clsGXChequeTemplates = MapToObject(rdr)
-            ' Hashtable.Add throws ArgumentException when two rows give the same GetListKey value,
-            ' so the list key must be unique across the selected rows.
-            ht.Add(obj.GetListKey(), obj)
-        End While
-
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXChequeTemplates = MapToObject(rdr)
+                ' Hashtable.Add throws ArgumentException when two rows give the same GetListKey value,
+                ' so the list key must be unique across the selected rows.
+                ht.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return ht
 
     End Function
@@ -414,14 +416,16 @@ Class prvGXChequeTemplates
         Dim rdr As MELRAREN.clsDbReader = GetDataReader(strWhere, strOrderBy)
         Dim aDic As New Dictionary(Of String, clsGXChequeTemplates)
 
-        While rdr.Read()
-            Dim obj As clsGXChequeTemplates = MapToObject(rdr)
-            ' Dictionary.Add throws ArgumentException on a duplicate GetListKey, just as the
-            ' Hashtable version does.
-            aDic.Add(obj.GetListKey(), obj)
-        End While
-
-        rdr.Close()
+        Try
+            While rdr.Read()
+                Dim obj As clsGXChequeTemplates = MapToObject(rdr)
+                ' Dictionary.Add throws ArgumentException on a duplicate GetListKey, just as the
+                ' Hashtable version does.
+                aDic.Add(obj.GetListKey(), obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return aDic
     End Function
 

@@ -232,11 +232,14 @@ Friend Class prvGXDeductions
 		Dim hshData As New Hashtable
 		Dim obj As clsGXDeductions
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = prvGXDeductions.MapToObject(rdr)
-			hshData.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = prvGXDeductions.MapToObject(rdr)
+				hshData.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hshData
 	End Function
 
@@ -296,11 +299,14 @@ Friend Class prvGXDeductions
 		Dim hsh As New Dictionary(Of String, clsGXDeductions)
 		Dim obj As clsGXDeductions
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			hsh.Add(obj.GetListKey(), obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				hsh.Add(obj.GetListKey(), obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hsh
 	End Function
 	

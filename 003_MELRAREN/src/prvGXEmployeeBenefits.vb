@@ -168,11 +168,14 @@ Friend Class prvGXEmployeeBenefits
 		Dim hshData As New Hashtable
 		Dim obj As clsGXEmployeeBenefits
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = prvGXEmployeeBenefits.MapToObject(rdr)
-			hshData.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = prvGXEmployeeBenefits.MapToObject(rdr)
+				hshData.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hshData
 	End Function
 
@@ -232,11 +235,14 @@ Friend Class prvGXEmployeeBenefits
 		Dim hsh As New Dictionary(Of String, clsGXEmployeeBenefits)
 		Dim obj As clsGXEmployeeBenefits
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			hsh.Add(obj.GetListKey(), obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				hsh.Add(obj.GetListKey(), obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hsh
 	End Function
 	

@@ -131,12 +131,15 @@ Friend Class prvGXEmployeePayTypes
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         Dim Table As New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
-            ' A second row with the same GetListKey makes Hashtable.Add throw.
-            Table.Add(obj.GetListKey(), obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
+                ' A second row with the same GetListKey makes Hashtable.Add throw.
+                Table.Add(obj.GetListKey(), obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return Table
     End Function
 
@@ -178,12 +181,15 @@ Friend Class prvGXEmployeePayTypes
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEmployeePayTypes)
         Dim dic As New Dictionary(Of String, clsGXEmployeePayTypes)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read()
-            Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
-            ' A duplicate GetListKey makes Dictionary.Add throw an exception.
-            dic.Add(obj.GetListKey(), obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXEmployeePayTypes = MapToObject(rdr)
+                ' A duplicate GetListKey makes Dictionary.Add throw an exception.
+                dic.Add(obj.GetListKey(), obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return dic
     End Function
 

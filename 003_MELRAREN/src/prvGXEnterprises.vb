@@ -96,13 +96,16 @@ Friend Class prvGXEnterprises
     Public Shared Function GetHashTable(ByVal strWhere As String, ByVal strOrderBy As String) As Hashtable
         Dim objList As New Hashtable
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXEnterprises = MapToObject(rdr)
-            ' Hashtable.Add throws if two rows share a GetListKey, so the whole load fails instead
-            ' of keeping one of them.
-            objList.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXEnterprises = MapToObject(rdr)
+                ' Hashtable.Add throws if two rows share a GetListKey, so the whole load fails instead
+                ' of keeping one of them.
+                objList.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function
@@ -144,13 +147,16 @@ Friend Class prvGXEnterprises
     Public Shared Function GetDictionary(ByVal strWhere As String, ByVal strOrderBy As String) As Dictionary(Of String, clsGXEnterprises)
         Dim objList As New Dictionary(Of String, clsGXEnterprises)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXEnterprises = MapToObject(rdr)
-            ' Dictionary.Add throws on a duplicate GetListKey, so the whole load fails instead of
-            ' keeping one of them.
-            objList.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXEnterprises = MapToObject(rdr)
+                ' Dictionary.Add throws on a duplicate GetListKey, so the whole load fails instead of
+                ' keeping one of them.
+                objList.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function

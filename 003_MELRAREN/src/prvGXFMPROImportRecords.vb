@@ -144,15 +144,17 @@ Friend Class prvGXFMPROImportRecords
         Dim tbl As New Hashtable()
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-        Do While rdr.Read()
+        Try
+            Do While rdr.Read()
 
-            Dim obj As clsGXFMPROImportRecords = MapToObject(rdr)
-            ' Hashtable.Add throws when two rows give the same GetListKey value.
-            tbl.Add(obj.GetListKey(), obj)
+                Dim obj As clsGXFMPROImportRecords = MapToObject(rdr)
+                ' Hashtable.Add throws when two rows give the same GetListKey value.
+                tbl.Add(obj.GetListKey(), obj)
 
-        Loop
-
-        rdr.Close()
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return tbl
 
@@ -213,13 +215,15 @@ Friend Class prvGXFMPROImportRecords
         Dim dic As New Generic.Dictionary(Of String, clsGXFMPROImportRecords)
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
 
-        Do While rdr.Read()
-            Dim obj As clsGXFMPROImportRecords = MapToObject(rdr)
-            ' Dictionary.Add throws when two rows give the same GetListKey value.
-            dic.Add(obj.GetListKey, obj)
-        Loop
-
-        rdr.Close()
+        Try
+            Do While rdr.Read()
+                Dim obj As clsGXFMPROImportRecords = MapToObject(rdr)
+                ' Dictionary.Add throws when two rows give the same GetListKey value.
+                dic.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return dic
 

@@ -296,11 +296,14 @@ Friend Class prvGXMemorizedTransactions
 
         hash = New Hashtable
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            hash.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                hash.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return hash
     End Function
@@ -396,11 +399,14 @@ Friend Class prvGXMemorizedTransactions
 
         dic = New Dictionary(Of String, clsGXMemorizedTransactions)
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            dic.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                dic.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
         Return dic
     End Function

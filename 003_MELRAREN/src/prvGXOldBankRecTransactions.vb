@@ -128,13 +128,16 @@ Friend Class prvGXOldBankRecTransactions
 
         GetHashTable = New Hashtable
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXOldBankRecTransactions
-            obj = MapToObject(rdr)
-            ' Hashtable.Add throws on a repeated GetListKey value.
-            GetHashTable.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXOldBankRecTransactions
+                obj = MapToObject(rdr)
+                ' Hashtable.Add throws on a repeated GetListKey value.
+                GetHashTable.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetArrayList(ByVal strWhere As String, ByVal strOrderBy As String) As ArrayList
@@ -181,13 +184,16 @@ Friend Class prvGXOldBankRecTransactions
 
         GetDictionary = New Dictionary(Of String, clsGXOldBankRecTransactions)
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXOldBankRecTransactions
-            obj = MapToObject(rdr)
-            ' Dictionary.Add throws on a repeated GetListKey value.
-            GetDictionary.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXOldBankRecTransactions
+                obj = MapToObject(rdr)
+                ' Dictionary.Add throws on a repeated GetListKey value.
+                GetDictionary.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
     End Function
 
     Public Shared Function GetDictionaryAll() As Dictionary(Of String, clsGXOldBankRecTransactions)
