@@ -47,4 +47,27 @@ Public Class CapitalAssetTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A tractor, worth 25,000.00 in June and sold in September, still counts at that market value
+    ''' as at the end of June (the net worth's capital assets as at a past date).
+    ''' </summary>
+    <Fact>
+    Public Sub Tractor_SoldLater_CountsAtItsMarketValueBeforeTheSale()
+        Using objFile As New NewDataFile
+            Dim objMachinery As clsGXAccounts = EntryTests.Account(154000)
+            Dim objTractor As New clsGXCapitalAssets With {.Description = "Tractor", .BusinessPercent = 100, .OriginalCost = 30000D, .AdjustedCost = 30000D,
+                .PurchaseDate = New Date(2025, 3, 1), .CCAScheduleID = mgrGXCCASchedule.GetActiveListByClassNumber("8").Single().CCAScheduleID}
+            Assert.True(mgrGXCapitalAssets.CheckCapitalAssetForTransaction(objTractor, "8", True), glbError.ErrorCode & " " & glbError.ErrorField)
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "W", .BankAccountID = EntryTests.Account(101000).AccountID, .TransactionDate = New Date(2025, 3, 1), .Amount = 30000D},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "C", .AccountID = objMachinery.AccountID, .Amount = 30000D, .Total = 30000D, .CapitalAsset = objTractor})
+            Dim strAssetID As String = mgrGXCapitalAssets.GetAvailableForSaleByAccountID(objMachinery.AccountID).Single().CapitalAssetID
+            Assert.True(mgrGXFairMarketValues.UpdateCapitalAssetFairMarketValuesList({New clsGXCapitalAssetFairMarketValues With {.CapitalAssetID = strAssetID, .Year = 2025, .Month = 6, .TotalValue = 25000D}}), glbError.ErrorMessage)
+            EntryTests.Enter(New clsGXMemorizedTransactions With {.TransactionType = "D", .BankAccountID = EntryTests.Account(101000).AccountID, .TransactionDate = New Date(2025, 9, 1), .Amount = 12000D},
+                             New clsGXMemorizedTransactionDetails With {.TransactionDetailType = "F", .AccountID = objMachinery.AccountID, .Amount = 12000D, .Total = 12000D, .CapitalAssetID = strAssetID})
+
+            Assert.Equal({25000D}, prvGXCapitalAssets.GetFairMarketValues(New Date(2025, 6, 30)).Values)
+            Assert.Empty(prvGXCapitalAssets.GetFairMarketValues(New Date(2025, 9, 30)))
+        End Using
+    End Sub
+
 End Class
