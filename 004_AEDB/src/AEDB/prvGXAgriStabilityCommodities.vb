@@ -193,15 +193,16 @@ Partial Friend Class prvGXAgriStabilityCommodities
     Dim hshRecords As New Hashtable
 
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read()
-      Dim obj As clsGXAgriStabilityCommodities = MapToObject(rdr)
-      ' Hashtable.Add throws on a duplicate key, so GetListKey must be unique across the returned
-      ' rows or the load stops partway through.
-      hshRecords.Add(obj.GetListKey, obj)
-    Loop
-
-    ' The reader is closed only after every row has been mapped.
-    rdr.Close()
+    Try
+      Do While rdr.Read()
+        Dim obj As clsGXAgriStabilityCommodities = MapToObject(rdr)
+        ' Hashtable.Add throws on a duplicate key, so GetListKey must be unique across the returned
+        ' rows or the load stops partway through.
+        hshRecords.Add(obj.GetListKey, obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return hshRecords
 
@@ -278,14 +279,16 @@ Partial Friend Class prvGXAgriStabilityCommodities
     Dim dic As New Dictionary(Of String, clsGXAgriStabilityCommodities)
 
     Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-    Do While rdr.Read()
-      Dim obj As clsGXAgriStabilityCommodities = MapToObject(rdr)
-      ' Dictionary.Add throws on a duplicate key, so GetListKey must be unique across the returned
-      ' rows.
-      dic.Add(obj.GetListKey, obj)
-    Loop
-
-    rdr.Close()
+    Try
+      Do While rdr.Read()
+        Dim obj As clsGXAgriStabilityCommodities = MapToObject(rdr)
+        ' Dictionary.Add throws on a duplicate key, so GetListKey must be unique across the returned
+        ' rows.
+        dic.Add(obj.GetListKey, obj)
+      Loop
+    Finally
+      rdr.Close()
+    End Try
 
     Return dic
 
