@@ -243,7 +243,7 @@ Partial Class prvGXAgriStabilityCommodities
         ' The dairy feeder bands follow the beef layout: the heavy bands first, heifer code then
         ' steer code two higher, and heifers topping out at 1301+ lb (8232) while steers split at
         ' 1401 lb.
-        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Feeder 1001 – 1100 lb, Heifers", "Bovin laitier, d’engraissement, 1101 à 1100 lb, génisse"), "8218"))
+        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Feeder 1001 – 1100 lb, Heifers", "Bovin laitier, d’engraissement, 1001 à 1100 lb, génisse"), "8218"))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Feeder 1001 – 1100 lb, Steers", "Bovin laitier, d’engraissement, 1001 à 1100 lb, bouvillon"), "8220"))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Feeder 1101 – 1200 lb, Heifers", "Bovin laitier, d’engraissement, 1101 à 1200 lb, génisse"), "8222"))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Feeder 1101 – 1200 lb, Steers", "Bovin laitier, d’engraissement, 1101 à 1200 lb, bouvillon"), "8224"))
