@@ -640,7 +640,7 @@ Partial Class prvGXAgriStabilityCommodities
         ' The English text of 6495 and 6500 has no "CWB", even though both codes sit inside the
         ' CWB range.
         lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat, CWRW, Organic", "Blé, CWRW, biologique"), "6495"))
-        lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat, CWRW, Pedigreed Seed", "Blé CWRW, de semences contrôlées, CCB"), "6500"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat, CWRW, Pedigreed Seed", "Blé, CWRW, de semences contrôlées"), "6500"))
         lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat CWB, CWRWS, No. 1 (12.0)", "Blé, CWRWS no 1 (12,0), CCB"), "6510"))
         lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat CWB, CWRWS, No. 1 (13.0)", "Blé, CWRWS no 1 (13,0), CCB"), "6520"))
         lst.Add(New clsGXAgriStabilityCommodities(1, Translate("Wheat CWB, CWRWS, No. 1 (14.0)", "Blé, CWRWS no 1 (14,0), CCB"), "6530"))
