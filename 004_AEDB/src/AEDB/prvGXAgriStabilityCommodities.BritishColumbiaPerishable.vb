@@ -123,7 +123,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Flowers, Fresh Cut, Greenhouse, N/A", "Fleur, coupée, serre, S/O"), "6949"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Flowers, Fresh Cut, N/A", "Fleur, coupée, S/O"), "6951"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Strawberry, Plants, N/A", "Fraise, plant, S/O"), "6956"))
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Rasperry Plants (Canes), N/A", "Usines De Framboise (Cannes), S/O"), "6957"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Rasperry Plants (Canes), N/A", "Framboisier, tige, S/O"), "6957"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Beans, Adzuki, N/A", "Haricot Adzuki, S/O"), "6970"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Beans, Broad, N/A", "Gourgane, S/O"), "6972"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Beans, Green, N/A", "Haricot vert, S/O"), "6974"))

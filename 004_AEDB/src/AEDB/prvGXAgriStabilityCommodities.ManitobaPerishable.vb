@@ -108,7 +108,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Flowers, Fresh Cut, Greenhouse, N/A", "Fleur, coupée, serre, S/O"), "6949"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Flowers, Fresh Cut, N/A", "Fleur, coupée, S/O"), "6951"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Strawberry, Plants, N/A", "Fraise, plant, S/O"), "6956"))
-		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Rasperry Plants (Canes), N/A", "Usines De Framboise (Cannes), S/O"), "6957"))
+		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Rasperry Plants (Canes), N/A", "Framboisier, tige, S/O"), "6957"))
 		' Beans run from 6970 to 6986. Snap beans have two codes, 6982 for the general entry and
 		' 6983 for fresh.
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Beans, Adzuki, N/A", "Haricot Adzuki, S/O"), "6970"))

@@ -117,7 +117,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Flowers, Fresh Cut, Greenhouse, N/A", "Fleur, coupée, serre, S/O"), "6949")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Flowers, Fresh Cut, N/A", "Fleur, coupée, S/O"), "6951")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Strawberry, Plants, N/A", "Fraise, plant, S/O"), "6956")) 'Table 11
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Rasperry Plants (Canes), N/A", "Usines De Framboise (Cannes), S/O"), "6957")) 'Table 11
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Rasperry Plants (Canes), N/A", "Framboisier, tige, S/O"), "6957")) 'Table 11
         ' Beans run from 6970 to 6986. Snap 6982 and Snap, Fresh 6983 are separate codes, so a
         ' fresh snap-bean record does not share an entry with the general one.
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Beans, Adzuki, N/A", "Haricot Adzuki, S/O"), "6970")) 'Table 11
