@@ -27,7 +27,7 @@ Namespace AEDB
             ' codes, 5002 and 5004. A French label cannot be mapped back to one entry, so match on
             ' the code.
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Highbush, N/A", "Bleuet, S/O"), "5002"))
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet, S/O"), "5004"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet nain, S/O"), "5004"))
             ' This general cranberry code is separate from the staged codes 4990 to 4994 above. An
             ' entry that names a production year uses a staged code, not this one.
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cranberries, N/A", "Canneberge, S/O"), "5006"))
@@ -163,7 +163,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, English, N/A", "Concombre, anglais, S/O"), "7026"))
             ' The greenhouse cucumber entry has the same French label as 7024, "Concombre, S/O".
             ' In French the two can only be told apart by code.
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, S/O"), "7028"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, de serre, S/O"), "7028"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Egg Plant, N/A", "Aubergine, S/O"), "7030"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Endive, N/A", "Endive, S/O"), "7032"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Fiddle Heads, N/A", "Fougere-de-terre, S/O"), "7034"))
@@ -181,7 +181,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Organic", "Laitue, biologique"), "7049"))
             ' The greenhouse lettuce entry has the same French label as 7048, "Laitue, S/O". Match
             ' on code 7050, not the label.
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, S/O"), "7050"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, de serre, S/O"), "7050"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Romaine, N/A", "Laitue romaine, S/O"), "7052"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Melons, N/A", "Melon, S/O"), "7054"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Onions, N/A", "Oignon, S/O"), "7056"))
@@ -192,7 +192,7 @@ Namespace AEDB
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Green, N/A", "Poivron (vert), S/O"), "7064"))
             ' Green peppers are 7064 and greenhouse peppers are 7066. The French labels differ
             ' only by "(vert)".
-            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, S/O"), "7066"))
+            lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, de serre, S/O"), "7066"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Pumpkin, N/A", "Citrouille, S/O"), "7068"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Gourds, N/A", "Gourde, S/O"), "7069"))
             lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Radish, N/A", "Radis, S/O"), "7070"))

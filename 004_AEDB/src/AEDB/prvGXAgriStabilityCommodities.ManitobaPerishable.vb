@@ -17,7 +17,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
 		' French names are not unique. "Bleuet, S/O" is used for both 5002 and 5004, and
 		' "Groseille, S/O" for both 5008 and 5012. A lookup by name can match more than one entry,
 		' so match on the code string.
-		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Blueberries, Lowbush, N/A", "Bleuet, S/O"), "5004"))
+		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Blueberries, Lowbush, N/A", "Bleuet nain, S/O"), "5004"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Cranberries, N/A", "Canneberge, S/O"), "5006"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Currants, Black, N/A", "Groseille, noire, S/O"), "5007"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Currants, N/A", "Groseille, S/O"), "5008"))
@@ -147,7 +147,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Cucumbers, English, N/A", "Concombre, anglais, S/O"), "7026"))
 		' Same French text as 7024, so the two cucumber entries can only be told apart by code or
 		' by the English name.
-		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Cucumbers, Greenhouse, N/A", "Concombre, S/O"), "7028"))
+		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Cucumbers, Greenhouse, N/A", "Concombre, de serre, S/O"), "7028"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Egg Plant, N/A", "Aubergine, S/O"), "7030"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Endive, N/A", "Endive, S/O"), "7032"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Fiddle Heads, N/A", "Fougere-de-terre, S/O"), "7034"))
@@ -165,7 +165,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Lettuce, Organic", "Laitue, biologique"), "7049"))
         ' Same French text as 7048; only the code and the English name separate the field and
         ' greenhouse lettuce entries.
-        lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Lettuce, Greenhouse, N/A", "Laitue, S/O"), "7050"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Lettuce, Greenhouse, N/A", "Laitue, de serre, S/O"), "7050"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Lettuce, Romaine, N/A", "Laitue romaine, S/O"), "7052"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Melons, N/A", "Melon, S/O"), "7054"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Onions, N/A", "Oignon, S/O"), "7056"))
@@ -174,7 +174,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Peas, Green, Fresh, N/A", "Pois, vert, frais, S/O"), "7060"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Peas, Sweet, N/A", "Pois de senteur, S/O"), "7062"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Peppers, Green, N/A", "Poivron (vert), S/O"), "7064"))
-		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Peppers, Greenhouse, N/A", "Poivron, S/O"), "7066"))
+		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Peppers, Greenhouse, N/A", "Poivron, de serre, S/O"), "7066"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Pumpkin, N/A", "Citrouille, S/O"), "7068"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Gourds, N/A", "Gourde, S/O"), "7069"))
 		lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Radish, N/A", "Radis, S/O"), "7070"))

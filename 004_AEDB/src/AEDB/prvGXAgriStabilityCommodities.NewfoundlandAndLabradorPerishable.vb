@@ -22,7 +22,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         ' The French text "Bleuet, S/O" is the same as for code 5002. Only the code and the
         ' English text tell the highbush and lowbush entries apart, so a lookup by French
         ' description alone can't distinguish them.
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet, S/O"), "5004"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet nain, S/O"), "5004"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cranberries, N/A", "Canneberge, S/O"), "5006"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Currants, Black, N/A", "Groseille, noire, S/O"), "5007"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Currants, N/A", "Groseille, S/O"), "5008"))
@@ -147,7 +147,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, English, N/A", "Concombre, anglais, S/O"), "7026"))
         ' The French text "Concombre, S/O" is the same as for code 7024, so the greenhouse entry
         ' differs from the field entry only by code and English text.
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, S/O"), "7028"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, de serre, S/O"), "7028"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Egg Plant, N/A", "Aubergine, S/O"), "7030"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Endive, N/A", "Endive, S/O"), "7032"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Fiddle Heads, N/A", "Fougere-de-terre, S/O"), "7034"))
@@ -165,7 +165,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Organic", "Laitue, biologique"), "7049"))
         ' The French text "Laitue, S/O" is the same as for code 7048, so the greenhouse lettuce
         ' differs from plain lettuce only by code and English text.
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, S/O"), "7050"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, de serre, S/O"), "7050"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Romaine, N/A", "Laitue romaine, S/O"), "7052"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Melons, N/A", "Melon, S/O"), "7054"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Onions, N/A", "Oignon, S/O"), "7056"))
@@ -174,7 +174,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peas, Green, Fresh, N/A", "Pois, vert, frais, S/O"), "7060"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peas, Sweet, N/A", "Pois de senteur, S/O"), "7062"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Green, N/A", "Poivron (vert), S/O"), "7064"))
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, S/O"), "7066"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, de serre, S/O"), "7066"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Pumpkin, N/A", "Citrouille, S/O"), "7068"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Gourds, N/A", "Gourde, S/O"), "7069"))
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Radish, N/A", "Radis, S/O"), "7070"))

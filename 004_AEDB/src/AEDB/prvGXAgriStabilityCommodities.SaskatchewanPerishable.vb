@@ -23,7 +23,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         ' Every entry carries the Table 11 tag, but only seven also carry Table 3: 5002, 5004,
         ' 5024, 5038, 5095, 5098 and 5099.
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Highbush, N/A", "Bleuet, S/O"), "5002")) 'Table 3 'Table 11
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet, S/O"), "5004")) 'Table 3 'Table 11
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Blueberries, Lowbush, N/A", "Bleuet nain, S/O"), "5004")) 'Table 3 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cranberries, N/A", "Canneberge, S/O"), "5006")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Currants, Black, N/A", "Groseille, noire, S/O"), "5007")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Currants, N/A", "Groseille, S/O"), "5008")) 'Table 11
@@ -160,7 +160,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Corn, Sweet, N/A", "Mais sucre, S/O"), "7022")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, N/A", "Concombre, S/O"), "7024")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, English, N/A", "Concombre, anglais, S/O"), "7026")) 'Table 11
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, S/O"), "7028")) 'Table 11
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Cucumbers, Greenhouse, N/A", "Concombre, de serre, S/O"), "7028")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Egg Plant, N/A", "Aubergine, S/O"), "7030")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Endive, N/A", "Endive, S/O"), "7032")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Fiddle Heads, N/A", "Fougere-de-terre, S/O"), "7034")) 'Table 11
@@ -176,7 +176,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Leeks, Organic", "Poireau, biologique"), "7047")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, N/A", "Laitue, S/O"), "7048")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Organic", "Laitue, biologique"), "7049")) 'Table 11
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, S/O"), "7050")) 'Table 11
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Greenhouse, N/A", "Laitue, de serre, S/O"), "7050")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Lettuce, Romaine, N/A", "Laitue romaine, S/O"), "7052")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Melons, N/A", "Melon, S/O"), "7054")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Onions, N/A", "Oignon, S/O"), "7056")) 'Table 11
@@ -185,7 +185,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peas, Green, Fresh, N/A", "Pois, vert, frais, S/O"), "7060")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peas, Sweet, N/A", "Pois de senteur, S/O"), "7062")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Green, N/A", "Poivron (vert), S/O"), "7064")) 'Table 11
-        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, S/O"), "7066")) 'Table 11
+        lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Peppers, Greenhouse, N/A", "Poivron, de serre, S/O"), "7066")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Pumpkin, N/A", "Citrouille, S/O"), "7068")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Gourds, N/A", "Gourde, S/O"), "7069")) 'Table 11
         lst.Add(New clsGXAgriStabilityCommodities(4, utlCmn.Translate("Radish, N/A", "Radis, S/O"), "7070")) 'Table 11
