@@ -102,7 +102,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, 901 lbs +", "Bovin, bouvillon, 901 lb et plus")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Custom Fed - Commercial", "Bovin, bouvillon, Engraissement à façon - Commercial")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Homeraised - Commercial", "Bovin, bouvillon, Élevage maison - Commercial")))
-        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Homeraised - Purebred", "Bovin, bouvillon, Achetées - Commercial")))
+        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Homeraised - Purebred", "Bovin, bouvillon, Élevage maison - pure race")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Overweight Fats", "Bovin, bouvillon, Graisses de poids excessif")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Beef, Steers, Purchased - Commercial", "Bovin, bouvillon, Achetées - Commercial")))
         ' The list mixes live animals with animal products. Here that means pollen and wax;
@@ -327,10 +327,10 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Goats, Wethers, Commercial", "Chevre, Laine, Commercial")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Goats, Wethers, Purebred", "Chevre, Laine, Pure race")))
 
-        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, truie de reforme")))
+        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, verrats de réforme")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, verrats de réforme")))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, truie de reforme")))
-        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, verrats de réforme")))
+        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, truie de reforme")))
         ' Hog weight bands are in kilograms and run Birth-8, 9-22, 23-68 and 69-110. In that
         ' scheme a 22 kg pig sits in the weaner band and a 23 kg one in the grower band. The
         ' entries are listed finishers, growers, market, nursing, weaners, which is not weight

@@ -96,7 +96,7 @@ Partial Friend Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, 901 lbs +", "Bovin, bouvillon, 901 lb et plus"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Custom Fed - Commercial", "Bovin, bouvillon, Engraissement à façon - Commercial"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Homeraised - Commercial", "Bovin, bouvillon, Élevage maison - Commercial"), ""))
-        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Homeraised - Purebred", "Bovin, bouvillon, Achetées - Commercial"), ""))
+        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Homeraised - Purebred", "Bovin, bouvillon, Élevage maison - pure race"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Overweight Fats", "Bovin, bouvillon, Graisses de poids excessif"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Beef, Steers, Purchased - Commercial", "Bovin, bouvillon, Achetées - Commercial"), ""))
         ' The bee entries include products such as pollen and wax alongside the colonies
@@ -307,10 +307,10 @@ Partial Friend Class prvGXAgriStabilityCommodities
         ' The entries from here through "Hogs, Weaners 9kg - 22kg" use "Sanglier" in French. The
         ' hog entries with origin and breed status that follow use "Porcs". Both groups sit under
         ' the English "Hogs".
-        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, truie de reforme"), ""))
+        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, verrats de réforme"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Boars", "Sanglier, verrats de réforme"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, truie de reforme"), ""))
-        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, verrats de réforme"), ""))
+        lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Cull Sows", "Sanglier, truie de reforme"), ""))
         ' The finishers stage stops at 110 kg, and no weight band in this list goes above that.
         ' Market hogs are a separate entry with no weight in the name.
         lst.Add(New clsGXAgriStabilityCommodities(genmAgriStabilityCommodityType.Livestock, utlCmn.Translate("Hogs, Finishers 69kg - 110kg", "Sanglier, de finition 69kg - 110kg"), ""))
