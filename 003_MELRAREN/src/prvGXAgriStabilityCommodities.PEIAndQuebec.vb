@@ -31,7 +31,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Heifers, Bred, N/A", "Bovin laitier, génisse, gestantes, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Dairy, Heifers, Open, N/A", "Bovin laitier, génisse, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Boars, N/A", "Sanglier,  verrat, S/O"), ""))
-        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Sows, N/A", "Sanglier, de croissance, S/O"), ""))
+        lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Cull Sows, N/A", "Sanglier, truie de reforme, S/O"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Finishers, 110 lbs - market", "Sanglier, de finition, 110 lb - marché"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Growers, 35 - 110 lbs", "Sanglier, de croissance, 35 à 110 lb"), ""))
         lst.Add(New clsGXAgriStabilityCommodities(3, utlCmn.Translate("Hogs, Nursing Pigs, N/A", "Sanglier, truie allaitaut, S/O"), ""))
