@@ -69,8 +69,8 @@ Partial Class prvGXAgriStabilityCommodities
     ''' </summary>
     Public Shared Sub LoadQuebecCrops(lst As List(Of clsGXAgriStabilityCommodities))
 
-        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Beans, dry edible, N/A", "Haricot sec comestible, S/0"), "51004"))
-        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Borage, N/A", "Bourrache, S/0"), "51006"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Beans, dry edible, N/A", "Haricot sec comestible, S/O"), "51004"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Borage, N/A", "Bourrache, S/O"), "51006"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Buckwheat, N/A", "Sarrasin, S/O"), "51007"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Canary seed, N/A", "Graine d’alpiste des Canaries, S/O"), "51008"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Canola, N/A", "Canola, S/O"), "51010"))
@@ -90,7 +90,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Grain corn, Silage or forage", "Maïs-grain, Ensilage ou fourrage de maïs"), "51024"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Hemp, N/A", "Chanvre, S/O"), "51030"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Kamut, N/A", "Kamut, S/O"), "51036"))
-        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Spelt, N/A", "Épeautre, S/0"), "51037"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Spelt, N/A", "Épeautre, S/O"), "51037"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Oilseed radish, N/A", "Radis oléagineux, S/O"), "51038"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Lathyrus, N/A", "Lathyrus, S/O"), "51040"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Lentils, N/A", "Lentille, S/O"), "51041"))
