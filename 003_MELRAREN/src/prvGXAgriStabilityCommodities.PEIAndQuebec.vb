@@ -101,7 +101,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Rice, N/A", "Riz, S/O"), "51048"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Rye, N/A", "Seigle, S/O"), "51049"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Safflower, N/A", "Carthame, S/O"), "51050"))
-        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Vegetable seed, produced, N/A", "Semences de légumes produites, S/P"), "51051"))
+        lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Vegetable seed, produced, N/A", "Semences de légumes produites, S/O"), "51051"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Sunflowers, N/A", "Tournesol, S/O"), "51054"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Triticale, N/A", "Triticale, S/O"), "51055"))
         lst.Add(New clsGXAgriStabilityCommodities(1, utlCmn.Translate("Soybeans, including canatto and nato, N/A", "Soja, incluant canatto et natto, S/O"), "51057"))
