@@ -170,7 +170,7 @@ Partial Class prvGXAgriStabilityCommodities
         ' sits between them by code. Under the English wording, a 9.0 kg bird falls in "over 8.5
         ' kg up to 10.8 kg" (7865), a bird of exactly 13.3 kg in 7867, and a 13.4 kg bird in 7869.
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, up to 6.2 kg", "Dindes, jusqu'à 6,2 kg"), "7861"))
-        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, Broilers, N/A", "Indes, S/O"), "7862"))
+        lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, Broilers, N/A", "Dindes, à griller, S/O"), "7862"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, over 6.2 kg up to 8.5 kg", "Dindes, de 6,2 kg à 8,5 kg"), "7863"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, over 8.5 kg up to 10.8 kg", "Dindes, de 8,5 kg à 10,8 kg"), "7865"))
         lst.Add(New clsGXAgriStabilityCommodities(3, Translate("Turkeys, over 10.8 kg up to 13.3 kg", "Dindes, de 10,8 kg à 13,3 kg"), "7867"))
