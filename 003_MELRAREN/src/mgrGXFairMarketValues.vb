@@ -122,11 +122,7 @@ Friend Class mgrGXFairMarketValues
         ' 12, annual month 12, so each view seeds all twelve. If the view matches none of these
         ' cases, intNumMonths stays 0 and no rows are created.
         Select Case mgrGXPreferences.Settings().FairMarketValueView
-            Case mgrGXStatic.genmFairMarketValueView.Monthly
-                intNumMonths = 12
-            Case mgrGXStatic.genmFairMarketValueView.Quarterly
-                intNumMonths = 12
-            Case mgrGXStatic.genmFairMarketValueView.Annually
+            Case mgrGXStatic.genmFairMarketValueView.Monthly, mgrGXStatic.genmFairMarketValueView.Quarterly, mgrGXStatic.genmFairMarketValueView.Annually
                 intNumMonths = 12
         End Select
 
