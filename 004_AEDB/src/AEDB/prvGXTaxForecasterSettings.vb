@@ -560,11 +560,14 @@ Friend Class prvGXTaxForecasterSettings
 	Public Shared Function GetHashTable(strWhere As String, strOrderBy As String) As System.Collections.Hashtable
 		GetHashTable = New System.Collections.Hashtable
 		Dim rdr As AEDB.clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read = True
-			Dim obj As clsGXTaxForecasterSettings = MapToObject(rdr)
-			GetHashTable.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read = True
+				Dim obj As clsGXTaxForecasterSettings = MapToObject(rdr)
+				GetHashTable.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 	End Function
 
 	''' <summary>
@@ -616,11 +619,14 @@ Friend Class prvGXTaxForecasterSettings
 	Public Shared Function GetDictionary(strWhere As String, strOrderBy As String) As System.Collections.Generic.Dictionary(Of String, clsGXTaxForecasterSettings)
 		GetDictionary = New Dictionary(Of String, clsGXTaxForecasterSettings)
 		Dim rdr As AEDB.clsDbReader = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read = True
-			Dim obj As clsGXTaxForecasterSettings = MapToObject(rdr)
-			GetDictionary.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read = True
+				Dim obj As clsGXTaxForecasterSettings = MapToObject(rdr)
+				GetDictionary.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 	End Function
 
 	Public Shared Function GetDictionaryAll() As System.Collections.Generic.Dictionary(Of String, clsGXTaxForecasterSettings)
