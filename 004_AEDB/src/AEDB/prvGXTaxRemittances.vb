@@ -167,13 +167,16 @@ Class prvGXTaxRemittances
         Dim obj As clsGXTaxRemittances
 
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr:=rdr)
-            ' Hashtable.Add throws on a duplicate key, so GetListKey must be distinct across every
-            ' row the filter returns.
-            objList.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr:=rdr)
+                ' Hashtable.Add throws on a duplicate key, so GetListKey must be distinct across every
+                ' row the filter returns.
+                objList.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function
@@ -228,12 +231,15 @@ Class prvGXTaxRemittances
         Dim objList As New Dictionary(Of String, clsGXTaxRemittances)
         Dim obj As clsGXTaxRemittances
         Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr:=rdr)
-            ' Dictionary.Add throws on a duplicate GetListKey, just like the Hashtable version.
-            objList.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr:=rdr)
+                ' Dictionary.Add throws on a duplicate GetListKey, just like the Hashtable version.
+                objList.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
         Return objList
 
     End Function
