@@ -275,11 +275,14 @@ Partial Public Class AEImport
             Dim obj As iclsChequeQueue
             Dim dic As New Dictionary(Of Integer, Integer)
 
-            Do While rdr.Read
-                obj = MapToObject(rdr)
-                dic.Add(rdr.GetInt32(0), rdr.GetInt32(9))
-            Loop
-            rdr.Close()
+            Try
+                Do While rdr.Read
+                    obj = MapToObject(rdr)
+                    dic.Add(rdr.GetInt32(0), rdr.GetInt32(9))
+                Loop
+            Finally
+                rdr.Close()
+            End Try
 
             Return dic
 
