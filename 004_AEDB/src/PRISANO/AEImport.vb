@@ -76,7 +76,7 @@ Partial Public Class AEImport
 
         If objOld.Amount < 0 Then
 
-            If objOld.Column = "C" Then
+            If objOld.Column.ToUpperInvariant = "C" Then
                 objNew.Column = "D"
             Else
                 objNew.Column = "C"
@@ -180,7 +180,9 @@ Partial Public Class AEImport
             objNew.PSTRemittanceID = MapTaxReturnTransactionDetails(objOld, False)
         End If
 
-        objNew.Column = objOld.Column.ToUpperInvariant
+        If objOld.Amount >= 0 Then
+            objNew.Column = objOld.Column.ToUpperInvariant
+        End If
 
         If objOld.Type = "C" OrElse objOld.Type = "F" Then
             ProcessTransDetailCapitalAssets(objOld, objNew)
