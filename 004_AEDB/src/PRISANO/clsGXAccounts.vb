@@ -943,6 +943,10 @@ Friend Class clsGXAccounts
                 End If
                 ' This runs before IsValidForInsertUpdateGen confirms that the personal account
                 ' exists.
+                If GetPersonalAccount() Is Nothing Then
+                    glbError.SetError(3018, clsGXAccounts.menmFields.PersonalAccountID, "PersonalAccountID", "", "")
+                    Return False
+                End If
                 strPersonalTypeCode = GetPersonalAccount.TypeCode
                 If Me.AccountCategory = mgrGXStatic.genmAccountCategory.Income And strPersonalTypeCode <> "P" Then
                     glbError.SetError(362, "", "", "")
@@ -1029,7 +1033,7 @@ Friend Class clsGXAccounts
 
         If Not ((TypeCode = "E" And IsPostable And PSTUsed <> String.Empty) Or _
                 (TypeCode = "I" And IsPostable And PSTUsed <> String.Empty) Or _
-                (TypeCode = "C" And IsPostable And GSTUsed <> String.Empty) Or PSTUsed = "N") Then
+                (TypeCode = "C" And IsPostable And PSTUsed <> String.Empty) Or PSTUsed = "N") Then
             glbError.SetError(4767, clsGXAccounts.menmFields.PSTUsed, "PSTUsed", "", "")
             Return False
         End If
