@@ -107,7 +107,7 @@ Friend Class clsGXTransactionCommodities
         mstrTransactionDetailID = strTransactionDetailID
         mstrCommodityID = strCommodityID
         mintCropYear = intCropYear
-        mdecAmount = decAmount
+        mdecAmount = System.Math.Round(decAmount, 4)
 
     End Sub
 
