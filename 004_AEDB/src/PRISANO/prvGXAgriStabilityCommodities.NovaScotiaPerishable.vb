@@ -109,7 +109,7 @@ Partial Class prvGXAgriStabilityCommodities
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("St. Johns Wort, N/A", "Millepertuis, S/O"), "6896"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Stevia, N/A", "Stevia, S/O"), "6898"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Summer Savory, N/A", "Sarriette, S/O"), "6900"))
-        lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tarragon, N/A", "Tomate, de serre, S/O"), "6902"))
+        lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Tarragon, N/A", "Estragon, S/O"), "6902"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Thyme, N/A", "Thym, S/O"), "6903"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Water Cress, N/A", "Cresson, S/O"), "6904"))
         lst.Add(New clsGXAgriStabilityCommodities(4, Translate("Kenaf, N/A", "Kenaf, S/O"), "6920"))
