@@ -551,7 +551,7 @@ Friend Class prvGXBalances
 		'Load FMV Dictionary
 		For Each objCapitalAssetFMV As clsGXAccountFairMarketValues In prvGXAccountFairMarketValues.GetListAllSortMostRecent
 			If Not dicCapitalAssetFMV.ContainsKey(objCapitalAssetFMV.AccountID) Then
-				If objCapitalAssetFMV.Year <= dtmMaxDate.Year And objCapitalAssetFMV.Month <= dtmMaxDate.Month Then
+				If objCapitalAssetFMV.Year < dtmMaxDate.Year Or (objCapitalAssetFMV.Year = dtmMaxDate.Year And objCapitalAssetFMV.Month <= dtmMaxDate.Month) Then
 					dicCapitalAssetFMV.Add(objCapitalAssetFMV.AccountID, utlCmn.Round(objCapitalAssetFMV.UnitValue * objCapitalAssetFMV.Quantity))
 				End If
 			End If
