@@ -157,11 +157,14 @@ Friend Class prvGXBankRecDetails
 		Dim obj As clsGXBankRecDetails
 		Dim hshTmp As New Hashtable
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			hshTmp.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				hshTmp.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hshTmp
 	End Function
 
@@ -216,11 +219,14 @@ Friend Class prvGXBankRecDetails
 		Dim obj As clsGXBankRecDetails
 		Dim dicTmp As New Dictionary(Of String, clsGXBankRecDetails)
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			dicTmp.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				dicTmp.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return dicTmp
 	End Function
 	
