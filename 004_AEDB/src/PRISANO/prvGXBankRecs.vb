@@ -149,11 +149,14 @@ Friend Class prvGXBankRecs
 		Dim obj As clsGXBankRecs
 		Dim hshTmp As New Hashtable
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			hshTmp.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				hshTmp.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return hshTmp
 	End Function
 
@@ -208,11 +211,14 @@ Friend Class prvGXBankRecs
 		Dim obj As clsGXBankRecs
 		Dim dicTmp As New Dictionary(Of String, clsGXBankRecs)
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read()
-			obj = MapToObject(rdr)
-			dicTmp.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read()
+				obj = MapToObject(rdr)
+				dicTmp.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 		Return dicTmp
 	End Function
 	
