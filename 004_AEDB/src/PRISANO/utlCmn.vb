@@ -108,7 +108,7 @@ Friend Class utlCmn
     Public Shared Function FileNameAppend(ByVal strFileName As String, ByVal strTextToAppend As String) As String
         ' The text goes before the extension: "C:\d\report.pdf" with "_1" gives
         ' "C:\d\report_1.pdf".
-        Return utlCmn.PathCombine(System.IO.Path.GetDirectoryName(strFileName), System.IO.Path.ChangeExtension(System.IO.Path.GetFileNameWithoutExtension(strFileName) & strTextToAppend, System.IO.Path.GetExtension(strFileName)))
+        Return utlCmn.PathCombine(System.IO.Path.GetDirectoryName(strFileName), System.IO.Path.GetFileNameWithoutExtension(strFileName) & strTextToAppend & System.IO.Path.GetExtension(strFileName))
     End Function
 
     Public Shared Function DeleteFile(ByVal strFilePath As String) As Boolean
@@ -404,10 +404,10 @@ Friend Class utlCmn
             sTheGroupedWords(3) = utlMsg.GetString(636, "", "", "")
 
             ' Retrieve the cents if any
-            sNumberInWords = "and " & Format((dcValue - Int(dcValue)) * 100, "00") & "/100"
+            sNumberInWords = "and " & Format(Math.Abs(dcValue - Fix(dcValue)) * 100, "00") & "/100"
 
             ' Convert the number to a string.
-            sNumber = CStr(Math.Abs(Int(dcValue)))
+            sNumber = CStr(Math.Abs(Fix(dcValue)))
 
             ' Starting from the end of the long number, cut the number in group of 3 numbers each.
             iPosition = Len(sNumber)
@@ -693,7 +693,7 @@ Friend Class utlCmn
                     iTemp3 = CInt(sNumber.Substring(sNumber.Length - 10, 1))
                 End If
 
-                If iTextLength >= 11 Then
+                If iTextLength > 11 Then
                     iTemp1 = CInt(sNumber.Substring(sNumber.Length - 12, 1))
                 End If
                 sResult = " " & sResult
@@ -720,7 +720,7 @@ Friend Class utlCmn
         Return "'" & Replace(s, "'", "''") & "'"
     End Function
     Public Shared Function DbfString(ByVal s As String, ByVal iMaxChars As Integer) As String
-        If s.Length > iMaxChars Then s = s.Substring(0, iMaxChars - 1)
+        If s.Length > iMaxChars Then s = s.Substring(0, iMaxChars)
         Return "'" & Replace(s, "'", "''") & "'"
     End Function
     Public Shared Function DbfString(ByVal dt As Date) As String
@@ -808,11 +808,13 @@ Friend Class utlCmn
         iEncoderParams.Param(0) = New EncoderParameter(Encoder.Quality, 90&)
 
         img.Save(iStream, jgpEncoder, iEncoderParams)
+        iEncoderParams.Dispose()
 
         ' Copies the whole encoded stream into an array sized to its length.
         Dim bytOut(CInt(iStream.Length - 1)) As Byte
         iStream.Position = 0
         iStream.Read(bytOut, 0, CInt(iStream.Length))
+        iStream.Dispose()
 
         Return bytOut
     End Function
@@ -827,7 +829,7 @@ Friend Class utlCmn
 
         Dim i As Image = Image.FromStream(iStream)
 
-        Return Image.FromStream(iStream)
+        Return i
     End Function
 
     Private Shared Function GetEncoderInfo(ByVal strMimeType As String) As ImageCodecInfo
