@@ -19,7 +19,7 @@ Public Class AEButtonMenu
 
     End Sub
 
-    <System.ComponentModel.DefaultValue(GetType(DevExpress.XtraEditors.DropDownArrowStyle), "Hide")> _
+    <System.ComponentModel.DefaultValue(GetType(DevExpress.XtraEditors.DropDownArrowStyle), "Show")> _
     Public Shadows Property DropDownArrowStyle() As DevExpress.XtraEditors.DropDownArrowStyle
         Get
             Return MyBase.DropDownArrowStyle
