@@ -118,9 +118,12 @@ Imports System.ComponentModel
         End Get
         Set(ByVal value As Boolean)
             ' Both events are raised on every set, even when the value is unchanged.
-            Checked = value
-            RaiseEvent AEDirtied(Me, New AEEventArgs("AECheckEdit dirtied."))
-            RaiseEvent AEModified(Me, New AEEventArgs("AECheckEdit modified."))
+            If Checked = value Then
+                RaiseEvent AEDirtied(Me, New AEEventArgs("AECheckEdit dirtied."))
+                RaiseEvent AEModified(Me, New AEEventArgs("AECheckEdit modified."))
+            Else
+                Checked = value
+            End If
         End Set
     End Property
 
