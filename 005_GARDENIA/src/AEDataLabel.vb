@@ -52,7 +52,7 @@ Imports System.ComponentModel
         End Set
     End Property
 
-    <DefaultValue(GetType(Controls.BorderStyles), "None")>
+    <DefaultValue(GetType(Controls.BorderStyles), "Simple")>
     Public Shadows Property BorderStyle() As Controls.BorderStyles
         Get
             Return MyBase.BorderStyle
@@ -100,12 +100,13 @@ Imports System.ComponentModel
         Appearance.BorderColor = mcolReadOnlyBorder
         Appearance.ForeColor = Drawing.Color.Black
 
-        ' Left and Block never set HAlignment. An alignment from an earlier Center or Right call
+        ' Block never sets HAlignment. An alignment from an earlier Center or Right call
         ' stays in place.
         Select Case Me.mintAESpecialType
 
             Case menmSpecialTypes.Left
 
+                Appearance.TextOptions.HAlignment = HorzAlignment.Near
                 Me.Padding = New Padding(3, 0, 3, 0)
 
             Case menmSpecialTypes.Center
