@@ -531,7 +531,7 @@ Partial Public Class AEGrid
         If hitInfo.InRow OrElse hitInfo.InRowCell Then
 
             'get id and index
-            Dim strID As String = mgrdView.GetRowCellValue(hitInfo.RowHandle, mstrKeyColumn).ToString
+            Dim strID As String = Convert.ToString(mgrdView.GetRowCellValue(hitInfo.RowHandle, mstrKeyColumn))
             Dim intIndex As Integer = mgrdView.GetDataSourceRowIndex(hitInfo.RowHandle)
 
             'validate and raise event
