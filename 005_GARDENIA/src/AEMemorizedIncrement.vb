@@ -151,6 +151,7 @@ Public Partial Class AEMemorizedIncrement
             ' Only the increment button acts here; the drop button case does nothing.
             Case CObj(e.Button) Is mbtnIncrement
                 Me.IncrementValue(1)
+                RaiseEvent AEIncrementButtonClicked(Me, EventArgs.Empty)
             Case CObj(e.Button) Is mbtnDrop
         End Select
 
@@ -163,6 +164,7 @@ Public Partial Class AEMemorizedIncrement
     ''' </summary>
     Private Sub AEMemorizedIncrement_KeyDown(ByVal sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
+        mblnThrowKey = False
         Select Case True
             Case e.KeyCode = Keys.Add
                 Me.IncrementValue(1)
