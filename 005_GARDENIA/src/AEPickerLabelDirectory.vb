@@ -143,16 +143,17 @@ Imports System.IO
     End Sub
 
     Private Sub SelectDirectory()
-        Dim aFileDialog As New FolderBrowserDialog
-        ' The browser opens at the current directory when one is held.
-        If Me.AEValue <> String.Empty Then
-            aFileDialog.SelectedPath = Me.AEValue
-        End If
-        ' Cancel changes nothing and raises nothing.
-        If aFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
-        Me.AEValue = aFileDialog.SelectedPath
-        ' Comes after any modified notification; reselecting the same folder raises only this.
-        AEOnSelected(New AEEventArgs("AEPickerLabelDirectory item selected."))
+        Using aFileDialog As New FolderBrowserDialog
+            ' The browser opens at the current directory when one is held.
+            If Me.AEValue <> String.Empty Then
+                aFileDialog.SelectedPath = Me.AEValue
+            End If
+            ' Cancel changes nothing and raises nothing.
+            If aFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
+            Me.AEValue = aFileDialog.SelectedPath
+            ' Comes after any modified notification; reselecting the same folder raises only this.
+            AEOnSelected(New AEEventArgs("AEPickerLabelDirectory item selected."))
+        End Using
     End Sub
 
     Private Sub Enable()
