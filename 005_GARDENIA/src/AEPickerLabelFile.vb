@@ -141,10 +141,12 @@ Public Class AEPickerLabelFile
             Return mblnInError
         End Get
         Set(ByVal value As Boolean)
-            mblnInError = value
-            If mblnInError Then
+            If value And Not mblnInError Then
                 ' Saves the current background so that clearing the error can restore it.
                 mcolSavedBackColor = Me.BackColor
+            End If
+            mblnInError = value
+            If mblnInError Then
                 Me.BackColor = Color.LightCoral
             Else
                 Me.BackColor = mcolSavedBackColor
@@ -204,19 +206,20 @@ Public Class AEPickerLabelFile
     End Sub
 
     Private Sub SelectFile()
-        Dim openFileDialog As New OpenFileDialog
-        ' Nothing compares equal to String.Empty in VB, so an unset default directory skips this.
-        If mstrDefaultDirectory <> String.Empty Then
-            openFileDialog.InitialDirectory = mstrDefaultDirectory
-        End If
-        openFileDialog.Filter = mstrFilter
-        openFileDialog.Title = mstrTitle
-        ' Cancel leaves the value unchanged and raises nothing.
-        If openFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
-        AEValue = openFileDialog.FileName
-        ' The modified notification, if any, comes first. Picking the current file again raises
-        ' only this one.
-        AEOnSelected(New AEEventArgs("AEPickerLabelFile item selected."))
+        Using openFileDialog As New OpenFileDialog
+            ' Nothing compares equal to String.Empty in VB, so an unset default directory skips this.
+            If mstrDefaultDirectory <> String.Empty Then
+                openFileDialog.InitialDirectory = mstrDefaultDirectory
+            End If
+            openFileDialog.Filter = mstrFilter
+            openFileDialog.Title = mstrTitle
+            ' Cancel leaves the value unchanged and raises nothing.
+            If openFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
+            AEValue = openFileDialog.FileName
+            ' The modified notification, if any, comes first. Picking the current file again raises
+            ' only this one.
+            AEOnSelected(New AEEventArgs("AEPickerLabelFile item selected."))
+        End Using
     End Sub
 
     Private Sub Enable()
