@@ -123,33 +123,34 @@ Imports System.ComponentModel.Design
     End Sub
 
     Private Sub SelectFileName()
-        Dim objFileDialog As New SaveFileDialog
+        Using objFileDialog As New SaveFileDialog
 
-        With objFileDialog
-            ' Appends the selected filter's extension when the user types a name without one.
-            .AddExtension = True
-            ' Lets the user name a file that does not exist yet.
-            .CheckFileExists = False
-            .FileName = mstrFileName
-            .Filter = mstrFilter
-            ' FilterIndex is 1-based, so this preselects the second filter entry.
-            .FilterIndex = 2
-            ' The configured default directory wins; otherwise the dialog opens in the folder of
-            ' the current file name.
-            If mstrDefaultDirectory <> String.Empty Then
-                .InitialDirectory = mstrDefaultDirectory
-            ElseIf mstrFileName <> String.Empty Then
-                .InitialDirectory = Path.GetDirectoryName(mstrFileName)
-            End If
-            ' Restores the process current directory after the dialog closes.
-            .RestoreDirectory = True
-            .Title = mstrTitle
-        End With
+            With objFileDialog
+                ' Appends the selected filter's extension when the user types a name without one.
+                .AddExtension = True
+                ' Lets the user name a file that does not exist yet.
+                .CheckFileExists = False
+                .FileName = mstrFileName
+                .Filter = mstrFilter
+                ' FilterIndex is 1-based, so this preselects the second filter entry.
+                .FilterIndex = 2
+                ' The configured default directory wins; otherwise the dialog opens in the folder of
+                ' the current file name.
+                If mstrDefaultDirectory <> String.Empty Then
+                    .InitialDirectory = mstrDefaultDirectory
+                ElseIf mstrFileName <> String.Empty Then
+                    .InitialDirectory = Path.GetDirectoryName(mstrFileName)
+                End If
+                ' Restores the process current directory after the dialog closes.
+                .RestoreDirectory = True
+                .Title = mstrTitle
+            End With
 
-        ' Cancel leaves the value and events untouched.
-        If objFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
-        AEValue = objFileDialog.FileName
-        AEOnSelected(New AEEventArgs("AEPickerLabelSaveAs item selected."))
+            ' Cancel leaves the value and events untouched.
+            If objFileDialog.ShowDialog <> System.Windows.Forms.DialogResult.OK Then Return
+            AEValue = objFileDialog.FileName
+            AEOnSelected(New AEEventArgs("AEPickerLabelSaveAs item selected."))
+        End Using
 
     End Sub
 
