@@ -145,7 +145,7 @@ Partial Public MustInherit Class AEPickerLookup
             ' "Clear"
             mbtnClear = New EditorButton
             mbtnClear.Image = My.Resources.imgButtonClear
-            mbtnAdd.ImageLocation = ImageLocation.MiddleCenter
+            mbtnClear.ImageLocation = ImageLocation.MiddleCenter
             mbtnClear.Kind = ButtonPredefines.Glyph
             Me.Properties.Buttons.Add(mbtnClear)
 
@@ -161,9 +161,9 @@ Partial Public MustInherit Class AEPickerLookup
     '                *e      -> KeyEventArgs
     ' Returns      : nothing
     Private Sub AEPickerLabel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Delete clears only when the clear button is shown. And evaluates both sides, so
-        ' mbtnClear must exist.
-        If e.KeyCode = Keys.Delete And Me.mbtnClear.Visible Then
+        ' Delete clears only when the clear button is shown. AndAlso reads mbtnClear only
+        ' for Delete, so it must exist by then.
+        If e.KeyCode = Keys.Delete AndAlso Me.mbtnClear.Visible Then
             Me.AEClear()
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public MustInherit Class AEPickerLookup
     Public ReadOnly Property AUIsClearPresent() As Boolean
         Get
 
-            Return Me.Properties.Buttons.Count > 1
+            Return Me.mbtnClear IsNot Nothing AndAlso Me.mbtnClear.Visible
 
         End Get
     End Property
@@ -225,7 +225,7 @@ Partial Public MustInherit Class AEPickerLookup
                 Return False
             End If
 
-            Return Me.Properties.Buttons(1).Enabled
+            Return Me.mbtnClear.Enabled
 
         End Get
     End Property
