@@ -31,7 +31,7 @@ Imports DevExpress.Utils
         End Set
     End Property
 
-    <DefaultValue(GetType(BorderStyles), "None")> _
+    <DefaultValue(GetType(BorderStyles), "Simple")> _
     Public Overloads Property BorderStyle() As BorderStyles
         Get
             Return MyBase.BorderStyle
