@@ -302,12 +302,15 @@ Friend Class prvGXTransactions
 		Dim obj As clsGXTransactions
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read()
-			obj = MapToObject(rdr)
-			' Hashtable.Add throws if two rows give the same list key.
-			htl.Add(obj.GetListKey(), obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read()
+				obj = MapToObject(rdr)
+				' Hashtable.Add throws if two rows give the same list key.
+				htl.Add(obj.GetListKey(), obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 
 		Return htl
 
@@ -370,12 +373,15 @@ Friend Class prvGXTransactions
 		Dim obj As clsGXTransactions
 
 		Dim rdr As clsDbReader = GetDataReader(strWhere, strOrderBy)
-		While rdr.Read()
-			obj = MapToObject(rdr)
-			' Dictionary.Add throws if two rows give the same list key.
-			dct.Add(obj.GetListKey(), obj)
-		End While
-		rdr.Close()
+		Try
+			While rdr.Read()
+				obj = MapToObject(rdr)
+				' Dictionary.Add throws if two rows give the same list key.
+				dct.Add(obj.GetListKey(), obj)
+			End While
+		Finally
+			rdr.Close()
+		End Try
 
 		Return dct
 
