@@ -155,13 +155,16 @@ Friend Class prvGXBankRecDetails
         Dim coll As New Hashtable
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXBankRecDetails = MapToObject(rdr)
-            ' Hashtable.Add throws on a duplicate key, so two rows with the same GetListKey make
-            ' this call fail.
-            coll.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXBankRecDetails = MapToObject(rdr)
+                ' Hashtable.Add throws on a duplicate key, so two rows with the same GetListKey make
+                ' this call fail.
+                coll.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return coll
     End Function
 
@@ -212,13 +215,16 @@ Friend Class prvGXBankRecDetails
         Dim coll As New Dictionary(Of String, clsGXBankRecDetails)
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXBankRecDetails = MapToObject(rdr)
-            ' Dictionary.Add throws on a duplicate key, so GetListKey must be unique within the
-            ' result.
-            coll.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXBankRecDetails = MapToObject(rdr)
+                ' Dictionary.Add throws on a duplicate key, so GetListKey must be unique within the
+                ' result.
+                coll.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return coll
     End Function
 

@@ -135,12 +135,15 @@ Friend Class prvGXBankRecs
         Dim coll As New Hashtable
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXBankRecs = MapToObject(rdr)
-            ' A repeated GetListKey makes Hashtable.Add throw.
-            coll.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXBankRecs = MapToObject(rdr)
+                ' A repeated GetListKey makes Hashtable.Add throw.
+                coll.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return coll
     End Function
 
@@ -191,12 +194,15 @@ Friend Class prvGXBankRecs
         Dim coll As New Dictionary(Of String, clsGXBankRecs)
         Dim rdr As clsDbReader
         rdr = GetDataReader(strWhere, strOrderBy)
-        While rdr.Read
-            Dim obj As clsGXBankRecs = MapToObject(rdr)
-            ' A repeated GetListKey makes Dictionary.Add throw.
-            coll.Add(obj.GetListKey, obj)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Dim obj As clsGXBankRecs = MapToObject(rdr)
+                ' A repeated GetListKey makes Dictionary.Add throw.
+                coll.Add(obj.GetListKey, obj)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         Return coll
     End Function
 

@@ -288,12 +288,15 @@ Friend Class prvGXTransactions
 		Dim obj As clsGXTransactions
 
 		rdr = GetDataReader(strWhere, strOrderBy)
-		Do While rdr.Read
-			obj = MapToObject(rdr)
-			' Add throws if two rows share the same GetListKey.
-			tblHashTable.Add(obj.GetListKey, obj)
-		Loop
-		rdr.Close()
+		Try
+			Do While rdr.Read
+				obj = MapToObject(rdr)
+				' Add throws if two rows share the same GetListKey.
+				tblHashTable.Add(obj.GetListKey, obj)
+			Loop
+		Finally
+			rdr.Close()
+		End Try
 
 		Return tblHashTable
 
@@ -362,12 +365,15 @@ Friend Class prvGXTransactions
         Dim obj As clsGXTransactions
 
         rdr = GetDataReader(strWhere, strOrderBy)
-        Do While rdr.Read
-            obj = MapToObject(rdr)
-            ' Add throws if two rows share the same GetListKey.
-            dic.Add(obj.GetListKey, obj)
-        Loop
-        rdr.Close()
+        Try
+            Do While rdr.Read
+                obj = MapToObject(rdr)
+                ' Add throws if two rows share the same GetListKey.
+                dic.Add(obj.GetListKey, obj)
+            Loop
+        Finally
+            rdr.Close()
+        End Try
 
 		Return dic
 
