@@ -1152,12 +1152,14 @@ Friend Class utlCmn
 
             'save to memory stream with selected quality
             img.Save(ms, codec, ecps)
+            ecps.Dispose()
 
             'return the bytes from the image
             Dim bytes(ms.Length - 1) As Byte
             ' Rewind before reading, because Save leaves the position at the end of the stream.
             ms.Position = 0
             ms.Read(bytes, 0, CInt(ms.Length))
+            ms.Dispose()
             Return bytes
 
         End If
