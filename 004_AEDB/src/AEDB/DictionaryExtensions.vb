@@ -10,17 +10,17 @@ Friend Module DictionaryExtensions
 	''' <summary>
 	''' A merger action between values of the two dictionaries.
 	''' </summary>
-	Public Delegate Sub ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSource)(ByVal dic As IDictionary(Of TDestKey, TDestValue), ByVal value As TSource)
+	Public Delegate Sub agxDictionaryMerger(Of TDestKey, TDestValue, TSource)(ByVal dic As IDictionary(Of TDestKey, TDestValue), ByVal value As TSource)
 
 	''' <summary>
 	''' A merger action between values of the two dictionaries (uses single user token)
 	''' </summary>
-	Public Delegate Sub ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken)(ByVal dicDest As IDictionary(Of TDestKey, TDestValue), ByVal value As TSourceValue, ByVal token As TToken)
+	Public Delegate Sub agxDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken)(ByVal dicDest As IDictionary(Of TDestKey, TDestValue), ByVal value As TSourceValue, ByVal token As TToken)
 
     ''' <summary>
     ''' A merger action between values of the two dictionaries (uses two user tokens)
     ''' </summary>
-    Public Delegate Sub ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken, TOtherToken)(ByVal dicDest As IDictionary(Of TDestKey, TDestValue), ByVal value As TSourceValue, ByVal token As TToken, ByVal other As TOtherToken)
+    Public Delegate Sub agxDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken, TOtherToken)(ByVal dicDest As IDictionary(Of TDestKey, TDestValue), ByVal value As TSourceValue, ByVal token As TToken, ByVal other As TOtherToken)
 
     ''' <summary>
 	''' Merges values from the given sequence according to the given action.
@@ -37,7 +37,7 @@ Friend Module DictionaryExtensions
         ByVal source As IEnumerable(Of TSourceValue), _
         ByVal token As TToken, _
         ByVal other As TOtherToken, _
-		ByVal action As ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken, TOtherToken) _
+		ByVal action As agxDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken, TOtherToken) _
 	)
         ' Items are passed in sequence order. Both tokens go unchanged to every call, so the
         ' action can share state without a closure.
@@ -61,7 +61,7 @@ Friend Module DictionaryExtensions
 		ByVal this As IDictionary(Of TDestKey, TDestValue), _
 		ByVal source As IEnumerable(Of TSourceValue), _
 		ByVal token As TToken, _
-		ByVal action As ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken) _
+		ByVal action As agxDictionaryMerger(Of TDestKey, TDestValue, TSourceValue, TToken) _
 	)
         ' Same as the two-token overload, with a single token passed to every call.
         Using iter As System.Collections.Generic.IEnumerator(Of TSourceValue) = source.GetEnumerator()
@@ -82,7 +82,7 @@ Friend Module DictionaryExtensions
 	( _
 		ByVal this As IDictionary(Of TDestKey, TDestValue), _
 		ByVal source As IEnumerable(Of TSourceValue), _
-		ByVal action As ixdedorDictionaryMerger(Of TDestKey, TDestValue, TSourceValue) _
+		ByVal action As agxDictionaryMerger(Of TDestKey, TDestValue, TSourceValue) _
 	)
         ' The action gets only the dictionary and the item. Any other state must come from the
         ' action itself.
