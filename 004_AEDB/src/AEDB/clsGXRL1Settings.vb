@@ -626,28 +626,28 @@ Friend Class clsGXRL1Settings
         ' The caller must pass at least nine digits. Weights 4,3,2,7,6,5,4,3,2 apply left to right
         ' and the sum is reduced Mod 11. Example: "123456789" sums to 174, 174 Mod 11 is 9, and 11
         ' - 9 gives check digit 2.
-        Dim inulCheckSum As Integer = 0
+        Dim intCheckSum As Integer = 0
 
-        inulCheckSum += CType(strIdNumber.Substring(0, 1), Integer) * 4
-        inulCheckSum += CType(strIdNumber.Substring(1, 1), Integer) * 3
-        inulCheckSum += CType(strIdNumber.Substring(2, 1), Integer) * 2
-        inulCheckSum += CType(strIdNumber.Substring(3, 1), Integer) * 7
-        inulCheckSum += CType(strIdNumber.Substring(4, 1), Integer) * 6
-        inulCheckSum += CType(strIdNumber.Substring(5, 1), Integer) * 5
-        inulCheckSum += CType(strIdNumber.Substring(6, 1), Integer) * 4
-        inulCheckSum += CType(strIdNumber.Substring(7, 1), Integer) * 3
-        inulCheckSum += CType(strIdNumber.Substring(8, 1), Integer) * 2
+        intCheckSum += CType(strIdNumber.Substring(0, 1), Integer) * 4
+        intCheckSum += CType(strIdNumber.Substring(1, 1), Integer) * 3
+        intCheckSum += CType(strIdNumber.Substring(2, 1), Integer) * 2
+        intCheckSum += CType(strIdNumber.Substring(3, 1), Integer) * 7
+        intCheckSum += CType(strIdNumber.Substring(4, 1), Integer) * 6
+        intCheckSum += CType(strIdNumber.Substring(5, 1), Integer) * 5
+        intCheckSum += CType(strIdNumber.Substring(6, 1), Integer) * 4
+        intCheckSum += CType(strIdNumber.Substring(7, 1), Integer) * 3
+        intCheckSum += CType(strIdNumber.Substring(8, 1), Integer) * 2
 
-        inulCheckSum = inulCheckSum Mod 11
+        intCheckSum = intCheckSum Mod 11
         ' Remainders 0 and 1 map to 1 and 0, and remainders 2 to 10 map to 9 down to 1. The result
         ' is therefore always a single digit 0 to 9, comparable with one character of the account
         ' number.
-        If inulCheckSum = 0 Then
+        If intCheckSum = 0 Then
             Return 1
-        ElseIf inulCheckSum = 1 Then
+        ElseIf intCheckSum = 1 Then
             Return 0
         Else
-            Return 11 - inulCheckSum
+            Return 11 - intCheckSum
         End If
 
     End Function

@@ -420,20 +420,20 @@ Friend Class prvGXCapitalAssets
             strSQL += " [TransactionDetails].[TransactionID] <> " & utlData.DbString(strTransactionIDToExclude) & " AND "
         End If
 
-        Dim strFoo As String
+        Dim strCountSQL As String
 
-        strFoo = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("F") & ") "
-        If glbConnections.Connection.GetItemInteger(strFoo) > 0 Then
+        strCountSQL = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("F") & ") "
+        If glbConnections.Connection.GetItemInteger(strCountSQL) > 0 Then
             Return False
         End If
 
-        strFoo = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("C") & ") "
-        If glbConnections.Connection.GetItemInteger(strFoo) > 0 Then
+        strCountSQL = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("C") & ") "
+        If glbConnections.Connection.GetItemInteger(strCountSQL) > 0 Then
             Return True
         End If
 
-        strFoo = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NOT NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("C") & ") " ' Reversed c
-        If glbConnections.Connection.GetItemInteger(strFoo) > 0 Then
+        strCountSQL = strSQL & " ([TransactionDetails].[TransactionDetailIDBeingReversed] IS NOT NULL AND [TransactionDetails].[TransactionDetailType] = " & utlData.DbString("C") & ") " ' Reversed c
+        If glbConnections.Connection.GetItemInteger(strCountSQL) > 0 Then
             Return False
         End If
 

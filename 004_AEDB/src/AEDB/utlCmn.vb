@@ -801,13 +801,13 @@ Friend Class utlCmn
         Dim iStream As New MemoryStream()
         Dim iEncoderParams As New EncoderParameters()
 
-        Dim jgpEncoder As ImageCodecInfo = GetEncoderInfo("image/jpeg")
+        Dim jpgEncoder As ImageCodecInfo = GetEncoderInfo("image/jpeg")
         ' The quality value is a Long because GDI+ expects a 64-bit integer for Encoder.Quality.
         ' Every image is re-encoded as JPEG at quality 90, so it loses detail and any
         ' transparency.
         iEncoderParams.Param(0) = New EncoderParameter(Encoder.Quality, 90&)
 
-        img.Save(iStream, jgpEncoder, iEncoderParams)
+        img.Save(iStream, jpgEncoder, iEncoderParams)
         iEncoderParams.Dispose()
 
         ' Copies the whole encoded stream into an array sized to its length.
