@@ -363,8 +363,7 @@ Partial Public Class AEImport
     ' Return Type:      Boolean = False if errors occur
     ' Purpose:          Insert Enterprise Detail records to mirror what is already
     '   in the Ag64 Database, so that when the Enterprise Assignment feature is
-    '   opened, there are no blank records where there should be percentages. See
-    '   bug #586 for details.
+    '   opened, there are no blank records where there should be percentages.
 
     ' Modification history:
     ' Date          Reason
@@ -849,7 +848,7 @@ Partial Public Class AEImport
 
     ' Modification history:
     ' Date          Reason 
-    ' Nov 21, 2006  #766 Change in EarnedVacAcctNo & PaidVacAcctNo mapping
+    ' Nov 21, 2006  Change in EarnedVacAcctNo & PaidVacAcctNo mapping
     '*********************************************************************
     Private Function ConvertDeductions() As Boolean
         Dim enmEnumerator As IEnumerator
@@ -924,7 +923,7 @@ Partial Public Class AEImport
 
     ' Modification history:
     ' Date          Reason
-    ' Nov 15, 2006  #767  field name ScheduleHours changed to WorkingHoursPerWeek  
+    ' Nov 15, 2006  field name ScheduleHours changed to WorkingHoursPerWeek  
     ' Nov 22,2006   GX field name change from HourlyWageRate to HourlyPayRate
     '********************************************************************************
     Private Function ConvertPayTypes() As Boolean

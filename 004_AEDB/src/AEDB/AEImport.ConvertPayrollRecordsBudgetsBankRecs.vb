@@ -451,7 +451,7 @@ Partial Public Class AEImport
         dteStartDate = mobjCurrentFiscalYear.FiscalYearBegin
         intDiffOfMonths = CalcDiffBetweenMonths(mobjCurrentFiscalYear.FiscalYearBegin, mobjCurrentFiscalYear.FiscalYearEnd)
 
-        'bso-1682 - filter on 'P' to remove cash flow year end going into the incorrect fiscal years
+        'filter on 'P' to remove cash flow year end going into the incorrect fiscal years
         strFilter = "Year = " & utlData.DbString(mobjCurrentFiscalYear.FiscalYearEnd.Year)
         ' Only mode P rows are read, so other modes for the same year are never converted.
         strFilter &= " AND MODE = " & utlData.DbString("P")

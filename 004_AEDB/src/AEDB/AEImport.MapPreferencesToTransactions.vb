@@ -9,7 +9,7 @@ Partial Public Class AEImport
 
 #Region "Constants"
 
-    'PT ID # 64268580 - setting min years to 1900 because some converted dates were throwing the app into ds overload mode.
+    'setting min years to 1900 because some converted dates were throwing the app into ds overload mode.
 
 #End Region
 

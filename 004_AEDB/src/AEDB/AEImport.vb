@@ -541,7 +541,7 @@ Partial Public Class AEImport
 				End If
 			End If
 
-			'US 3383717  Need to set 1.1 and 1.2 conversion issues to vbNo
+			'Need to set 1.1 and 1.2 conversion issues to vbNo
 			'Bank details without bank accounts will not be converted to GX. Do not error during pre-conversion test
 			If blnOk Then
 				' This failure is informational only. blnOk stays True, so the later checks still
@@ -552,7 +552,6 @@ Partial Public Class AEImport
 				End If
 			End If
 
-			'US 11911
 			If blnOk Then
 				' Receivables must be checked before payables, because the payables correction
 				' builds on the retained-earnings change made here.
@@ -562,7 +561,6 @@ Partial Public Class AEImport
 				End If
 			End If
 
-			'US 11911
 			If blnOk Then
 				If Not CheckPayBalance() Then
 					blnOk = False
@@ -595,7 +593,7 @@ Partial Public Class AEImport
 	Private Function CheckPaymentsOnRec() As Boolean
 
 		' check account balances vs ar/ap account for receivables payments
-		' DE 7902 trial balance does not match when have payments on certain reversed documents
+		' trial balance does not match when have payments on certain reversed documents
 
 		Dim ilstReceivablePayments As ArrayList
 		Dim blnOk As Boolean
@@ -628,7 +626,7 @@ Partial Public Class AEImport
 	Private Function CheckPaymentsOnPay() As Boolean
 
 		' check account balances vs ar/ap account for payables payments
-		' DE 7902 trial balance does not match when have payments on certain reversed documents
+		' trial balance does not match when have payments on certain reversed documents
 
 		Dim ilstPayablePayments As ArrayList
 		Dim blnOk As Boolean

@@ -46,7 +46,7 @@ Friend Class clsGXTransactionDetails
     Protected mstrColumn As String
     Protected mstrCapitalAssetID As String
     Protected mstrInventoryTransactionType As String
-    Protected mstrAgriStabilityCommodityID As String        'OACT-11 65
+    Protected mstrAgriStabilityCommodityID As String
     Protected mstrTransactionDetailIDBeingReversed As String
     Protected mstrTransactionIDBeingPaidOff As String
     Protected mstrItemClearedOnBankRec As String
@@ -96,7 +96,7 @@ Friend Class clsGXTransactionDetails
         'GenX 8.1.4
         InventoryTransactionType
         'GenX 9.5.0
-        AgriStabilityCommodityID        'OACT-11 65
+        AgriStabilityCommodityID
         'GenX 10.5.9
         TransactionDetailIDBeingReversed
         TransactionIDBeingPaidOff
@@ -377,7 +377,6 @@ Friend Class clsGXTransactionDetails
             Else mstrInventoryTransactionType = Value.Trim()
         End Set
     End Property
-    'OACT-11 65 + Begin
     Public Property AgriStabilityCommodityID() As String
         Get
             Return mstrAgriStabilityCommodityID
@@ -387,7 +386,6 @@ Friend Class clsGXTransactionDetails
             Else mstrAgriStabilityCommodityID = Value.Trim()
         End Set
     End Property
-    'OACT-11 65 + End
     'GenX 10.5.9
     Public Property TransactionDetailIDBeingReversed() As String
         Get
@@ -725,7 +723,7 @@ Friend Class clsGXTransactionDetails
                 Return False
             End If
         End If
-        ' Check AgriStabilityCommodityID 'OACT-11 65
+        ' Check AgriStabilityCommodityID
         ' GenX 9.5.0
         If (Len(mstrAgriStabilityCommodityID) <> 0) And (Len(mstrAgriStabilityCommodityID) <> 36) Then
             glbError.SetError(4754, 819, "AgriStabilityCommodityID")
@@ -840,7 +838,6 @@ Friend Class clsGXTransactionDetails
             glbError.SetError(3016, 791, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BankRecDetails))
             Return False
         End If
-        ''AEDR-2948 - Added 
         'AgriStabilityPEIPerishableSales via TransactionDetailID index
         If prvGXAgriStabilityPEIPerishableSales.CountByTransactionDetailID(mstrTransactionDetailID) > 0 Then
             ' Child rows exist - restricted delete - set error and return false
@@ -909,7 +906,7 @@ Friend Class clsGXTransactionDetails
         If mstrCapitalAssetID = String.Empty Then Return Nothing
         Return prvGXCapitalAssets.GetByKey(mstrCapitalAssetID)
     End Function
-    Public Function GetAgriStabilityCommodity() As clsGXAgriStabilityCommodities           'OACT-11 65
+    Public Function GetAgriStabilityCommodity() As clsGXAgriStabilityCommodities
         ' Get related parent object instance (get from cache)
         ' Record level security is implemented here.
         ' Optional foreign key, cannot return nothing per contract of object (parent) - check for nothing first.
@@ -975,7 +972,7 @@ Friend Class clsGXTransactionDetails
         mstrGSTRemittanceID = String.Empty
         mstrPSTRemittanceID = String.Empty
         mstrCapitalAssetID = String.Empty
-        mstrAgriStabilityCommodityID = String.Empty         'OACT-11 65
+        mstrAgriStabilityCommodityID = String.Empty
         mstrTransactionDetailIDBeingReversed = String.Empty
         mstrTransactionIDBeingPaidOff = String.Empty
         ' Every new instance starts with the reverse-charge check enabled. A caller must set
@@ -1009,7 +1006,7 @@ Friend Class clsGXTransactionDetails
         mstrColumn = strColumn
         mstrCapitalAssetID = strCapitalAssetID
         mstrInventoryTransactionType = strInventoryTransactionType     'GenX 8.1.4 
-        mstrAgriStabilityCommodityID = strAgriStabilityCommodityID      'OACT-11 65
+        mstrAgriStabilityCommodityID = strAgriStabilityCommodityID
         mstrTransactionDetailIDBeingReversed = strTransactionDetailIDBeingReversed  'GenX 10.5.9 - Include offsetting Reversed journals.
         mstrTransactionIDBeingPaidOff = strTransactionIDBeingPaidOff
         mstrItemClearedOnBankRec = strItemClearedOnBankRec
@@ -1031,7 +1028,7 @@ Friend Class clsGXTransactionDetails
         mstrGSTRemittanceID = String.Empty
         mstrPSTRemittanceID = String.Empty
         mstrCapitalAssetID = String.Empty
-        mstrAgriStabilityCommodityID = String.Empty             'OACT-11 65
+        mstrAgriStabilityCommodityID = String.Empty
         mstrTransactionDetailIDBeingReversed = String.Empty     'GenX 10.5.9
         mstrTransactionIDBeingPaidOff = String.Empty            'GenX 10.7.4
         mblnIgnoreReverseChargeCheck = False                    'GenX 10.7.4  - used in Calcs to avoid reverse charging check in IsValidForInsert
@@ -1273,7 +1270,7 @@ Friend Class clsGXTransactionDetails
             End If
 
             ' Both Sale Payment and Simple Receipt have same sign of amount and available for sale error can be reported based on 
-            ' any criteria specific to Sale Payment. Fix from OACT-156.
+            ' any criteria specific to Sale Payment.
             If objT.TransactionIDBeingReversed = String.Empty Then
                 ' Sale checks are skipped when the transaction is itself a reversal, so reversing
                 ' a sale of a disposed asset is still allowed.
@@ -1310,11 +1307,11 @@ Friend Class clsGXTransactionDetails
                 ' transaction's RowID, and validation continues.
                 If GetTransactionBeingPaidOff.TransactionIDBeingReversed <> String.Empty Then
                     If Not blnIsSync Then
-                        glbError.SetError(2108, 794, Me.DetailRowGroup, "") 'Added Unique messages for AR and AP ADJ records from OACT-167.
+                        glbError.SetError(2108, 794, Me.DetailRowGroup, "") 'Added Unique messages for AR and AP ADJ records.
                         Return False
                     Else
                         If Me.TransactionDetailType = "H" Then
-                            glbErrorLog.AddError(5597, 794, objT.RowID) 'Added Unique messages for AR and AP ADJ records from OACT-167.
+                            glbErrorLog.AddError(5597, 794, objT.RowID) 'Added Unique messages for AR and AP ADJ records.
                         Else
                             glbErrorLog.AddError(5600, 794, objT.RowID)
                         End If
@@ -1344,7 +1341,7 @@ Friend Class clsGXTransactionDetails
                 ' -50, which logs 5598 for H or 5599 for Y.
                 If objRPDArray.Balance - decNewAmount < 0 Then
                     If Me.TransactionDetailType = "H" Then
-                        glbErrorLog.AddError(5598, 794, objT.RowID) 'Added Unique messages for AR and AP ADJ records from OACT-167.
+                        glbErrorLog.AddError(5598, 794, objT.RowID) 'Added Unique messages for AR and AP ADJ records.
                     Else
                         glbErrorLog.AddError(5599, 794, objT.RowID)
                     End If
@@ -1366,7 +1363,7 @@ Friend Class clsGXTransactionDetails
     ''' Rules for general journal rows (type "J"). Errors here identify the row by DetailRowOrder.
     ''' </summary>
     Private Function UserCheckGeneralJournal() As Boolean
-        ' OACT-215 - Handle Identical Accounts cases for both Simple Journal (SJ)
+        ' Handle Identical Accounts cases for both Simple Journal (SJ)
         ' and Fiscal Year Start Balance Journal (SF) in Prop -> clsGXTransactions.vb
         ' and subd -> clsGXTransactionDetails.vb
         ' GenX 5.9

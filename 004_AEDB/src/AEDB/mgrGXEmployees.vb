@@ -95,7 +95,7 @@ Friend Class mgrGXEmployees
         Return True
     End Function
 
-    'ACCB-4874 Ability to update employee's information at once from Employee tab in Import file.
+    'Ability to update employee's information at once from Employee tab in Import file.
     Public Shared Function UpdateEmployee(ByVal objEmployee As clsGXEmployees, Optional ByVal blnAlreadyInTransaction As Boolean = False) As Boolean
         Try
             ' With blnAlreadyInTransaction the caller owns the transaction and must commit it;
@@ -314,7 +314,7 @@ CheckSinError:
         ' The vacation warning applies only when vacation pay is in use. The advances warning
         ' applies whenever advances are positive.
         If blnVacationPayUsed And obj.AccruedVacationPay > 0 Then
-            'ACCB-6250 Set AccruedVacationPay from zero to a non-zero value after employees are created.
+            'Set AccruedVacationPay from zero to a non-zero value after employees are created.
             utlMsg.ShowMessage(350)
         End If
         If obj.AccruedAdvances > 0 Then
