@@ -60,30 +60,30 @@ Friend Class clsGXCashFlow
     ''' <summary>
     ''' Each month has its own pair of bounds, all set to the same values.
     ''' </summary>
-    Friend Const mcdecJanMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecJanMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecFebMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecFebMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecMarMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecMarMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecAprMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecAprMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecMayMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecMayMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecJunMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecJunMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecJulMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecJulMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecAugMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecAugMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecSepMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecSepMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecOctMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecOctMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecNovMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecNovMaxValue As Decimal = CDec(99999999.99D)
-    Friend Const mcdecDecMinValue As Decimal = CDec(-99999999.99D)
-    Friend Const mcdecDecMaxValue As Decimal = CDec(99999999.99D)
+    Friend Const mcdecJanMinValue As Decimal = -99999999.99D
+    Friend Const mcdecJanMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecFebMinValue As Decimal = -99999999.99D
+    Friend Const mcdecFebMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecMarMinValue As Decimal = -99999999.99D
+    Friend Const mcdecMarMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecAprMinValue As Decimal = -99999999.99D
+    Friend Const mcdecAprMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecMayMinValue As Decimal = -99999999.99D
+    Friend Const mcdecMayMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecJunMinValue As Decimal = -99999999.99D
+    Friend Const mcdecJunMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecJulMinValue As Decimal = -99999999.99D
+    Friend Const mcdecJulMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecAugMinValue As Decimal = -99999999.99D
+    Friend Const mcdecAugMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecSepMinValue As Decimal = -99999999.99D
+    Friend Const mcdecSepMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecOctMinValue As Decimal = -99999999.99D
+    Friend Const mcdecOctMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecNovMinValue As Decimal = -99999999.99D
+    Friend Const mcdecNovMaxValue As Decimal = 99999999.99D
+    Friend Const mcdecDecMinValue As Decimal = -99999999.99D
+    Friend Const mcdecDecMaxValue As Decimal = 99999999.99D
 #End Region
 
 #Region " Properties "

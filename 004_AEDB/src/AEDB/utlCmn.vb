@@ -827,9 +827,7 @@ Friend Class utlCmn
         ' open for as long as the image is used.
         Dim iStream As New MemoryStream(bytImage)
 
-        Dim i As Image = Image.FromStream(iStream)
-
-        Return i
+        Return Image.FromStream(iStream)
     End Function
 
     Private Shared Function GetEncoderInfo(ByVal strMimeType As String) As ImageCodecInfo
