@@ -1183,7 +1183,7 @@ Friend Class clsGXEmployees
         ' be empty lists.
         If lstPayTypes.Count = 0 Then
             ' No paytypes associated with an employee is wrong
-            Call glbError.SetError(670, 311, "", "", "")
+            Call glbError.SetError(670, clsGXEmployeePayTypes.menmFields.PayTypeID, "", "", "")
             Return False
         End If
 
@@ -1193,7 +1193,7 @@ Friend Class clsGXEmployees
         For Each clsEmployeePayTypes In lstPayTypes
             If htbExistingPayTypes.ContainsKey(clsEmployeePayTypes.PayTypeID) Then
                 ' PayType already exists in the employee's PayType list
-                Call glbError.SetError(682, 311, "", "", "")
+                Call glbError.SetError(682, clsGXEmployeePayTypes.menmFields.PayTypeID, "", "", "")
                 Return False
             Else
                 htbExistingPayTypes.Add(clsEmployeePayTypes.PayTypeID, clsEmployeePayTypes.PayTypeID)
@@ -1210,7 +1210,7 @@ Friend Class clsGXEmployees
         For Each clsEmployeeBenefits As clsGXEmployeeBenefits In lstBenefits
             If htbExistingBenefits.ContainsKey(clsEmployeeBenefits.BenefitID) Then
                 ' Benefit already exists in the employee's Benefit list
-                Call glbError.SetError(682, 303, "", "", "")
+                Call glbError.SetError(682, clsGXEmployeeBenefits.menmFields.BenefitID, "", "", "")
                 Return False
             Else
                 htbExistingBenefits.Add(clsEmployeeBenefits.BenefitID, clsEmployeeBenefits.BenefitID)
@@ -1228,14 +1228,14 @@ Friend Class clsGXEmployees
         For Each clsEmployeeDeductions As clsGXEmployeeDeductions In lstDeductions
             If htbExistingDeductions.ContainsKey(clsEmployeeDeductions.DeductionID) Then
                 ' Deduction already exists in the employee's Deduction list
-                Call glbError.SetError(682, 307, "", "", "")
+                Call glbError.SetError(682, clsGXEmployeeDeductions.menmFields.DeductionID, "", "", "")
                 Return False
             Else
                 htbExistingDeductions.Add(clsEmployeeDeductions.DeductionID, clsEmployeeDeductions.DeductionID)
                 ' The rule is checked after the ID is recorded, so the first deduction of type "G"
                 ' stops validation unless TaxTable is "QC".
                 If prvGXDeductions.GetByKey(clsEmployeeDeductions.DeductionID).DeductionType = "G" And Me.TaxTable <> "QC" Then
-                    Call glbError.SetError(2026, 307, "", "", "")
+                    Call glbError.SetError(2026, clsGXEmployeeDeductions.menmFields.DeductionID, "", "", "")
                     Return False
                 End If
             End If
