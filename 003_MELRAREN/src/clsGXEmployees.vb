@@ -1134,13 +1134,11 @@ Friend Class clsGXEmployees
     End Function
 
     Public Function IsValidForDelete() As Boolean Implements GARDENIA.IAEPickerData.IsValidForDelete
-        'CR1718
         If prvGXEmployees.CountAccuredVacationByEmpNo(EmployeeID) Then
             ' This is raised when accrued vacation pay still exists for the employee.
             Call glbError.SetError(1621605524)
             Return False
         End If
-        'CR1721
         If prvGXEmployees.CountAccuredAdvancesByEmpNo(EmployeeID) Then
             ' This is raised when accrued advances still exist for the employee.
             Call glbError.SetError(2116157730)
@@ -1215,7 +1213,6 @@ Friend Class clsGXEmployees
             Call glbError.SetError(utlMsgBase.Payroll.ErPrEmpterm, clsGXEmployees.menmFields.DateTerminated)
             Return False
         End If
-        'CR1025
         If CheckBox29() = False Then
             Return False
         End If
@@ -1286,7 +1283,6 @@ Friend Class clsGXEmployees
     End Function
 
     Private Function CheckBox29() As Boolean
-        'CR1025
         If Me.T4Box29 = "17" Then
             If Not mgrGXStatic.StExists(mgrGXStatic.genmSStatic.T4Box29, Me.T4Box29) Then
                 Call glbError.SetError(utlMsgBase.Payroll.ErPrBox29, clsGXEmployees.menmFields.T4Box29)

@@ -256,7 +256,6 @@ Friend Class frmDashboard
                 cflxBankAccounts(intCounter, 0) = acctBank.AccountNumber.ToString("####-##")
                 cflxBankAccounts(intCounter, 1) = acctBank.Description
 
-                'bug 4028 fix
                 'account.balance does not produce correct result if transactions are entered into non-postable accounts.
                 cflxBankAccounts(intCounter, 2) = mdicBalances.Item(acctBank.AccountID).Balance
 

@@ -407,7 +407,7 @@ Partial Class frmFMPro
                             ' The link shows the transaction's audit number, while the transaction
                             ' id is kept in the hidden column for editing.
                             Dim lobjTrans As clsGXTransactions = mgrGXTransactions.GetByKey(lstrTransId)
-                            ' TFS 17060 - use audit number instead of ID
+                            ' Use audit number instead of ID
                             .SetData(lintRow, meCols.iLink, "#" & lobjTrans.AuditNumber)
                             .SetData(lintRow, meCols.iTransactionId, lstrTransId)
 
@@ -443,7 +443,7 @@ Partial Class frmFMPro
                             'Get transaction TorvaVex Analyst Id
                             lstrTransId = mdicRecorded(lobjSale.LogKey(mstrDatabaseId)).TransactionID
                             Dim lobjTrans As clsGXTransactions = mgrGXTransactions.GetByKey(lstrTransId)
-                            ' TFS 17060 - use audit number instead of ID
+                            ' Use audit number instead of ID
                             .SetData(lintRow, meCols.iLink, "#" & lobjTrans.AuditNumber)
                             .SetData(lintRow, meCols.iTransactionId, lstrTransId)
 
@@ -475,7 +475,7 @@ Partial Class frmFMPro
                             'Get transaction TorvaVex Analyst Id
                             lstrTransId = mdicRecorded(lobjAdjustment.LogKey(mstrDatabaseId)).TransactionID
                             Dim lobjTrans As clsGXTransactions = mgrGXTransactions.GetByKey(lstrTransId)
-                            ' TFS 17060 - use audit number instead of ID
+                            ' Use audit number instead of ID
                             .SetData(lintRow, meCols.iLink, "#" & lobjTrans.AuditNumber)
                             .SetData(lintRow, meCols.iTransactionId, lstrTransId)
 

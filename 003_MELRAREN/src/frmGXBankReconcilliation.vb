@@ -381,7 +381,6 @@ Friend Class frmGXBankReconcilliation
         Dim objOFX As utlOFX = GetOFXFromImport()
         Dim bankAcct As String = GetBankAccountFromImport()
 
-        'Added next line in to solve issue 108
         MapFromGrid()
 
         If Not mgrGXBankRec.UpdateTemporary(mobjBankRecSettings, mlstBankTrans) Then

@@ -435,7 +435,7 @@ Partial Friend Class frmGXTransactionHistory
         Dim trantoreverse As clsGXTransactions
         trantoreverse = mgrGXTransactions.GetByKey(strTransKey)
 
-        'PR469C  Cannot reverse opening balance on the audit history screen
+        'Cannot reverse opening balance on the audit history screen
         '(Opening balance cannot be reversed on transaction history screen )
         If trantoreverse.IsOpeningBalance And (trantoreverse.TransactionType = "R" Or trantoreverse.TransactionType = "P") Then
             If utlMsg.ShowConfirmation(-621826717) <> DialogResult.Yes Then Exit Sub

@@ -867,7 +867,7 @@ Friend Class mgrGXReports
                     End If
 
                 End If
-                'SF Task 18824 - don't show duplicate grandparent 'sub totals' when one of its children is shown 
+                'Don't show duplicate grandparent 'sub totals' when one of its children is shown 
                 'but don't show blank records that have no balance
                 If blnShowZero OrElse objASPSummary.AmountStringYear & objASPSummary.AmountStringYearMinus1 & objASPSummary.AmountStringYearMinus2 & objASPSummary.AmountStringYearMinus3 & objASPSummary.AmountStringYearMinus4 <> String.Empty Then
                     mlstASPSummary.Add(objASPSummary)

@@ -994,7 +994,7 @@ Friend Class prvGXAccounts
             " AND [T1163CodeID] IS NULL AND [TypeCode] <> " + DbString("J"),
             "[AccountNumber]")
         ' ----------------------------------------------------------------
-        ' PT # 35040  removal of asset accounts from incomplete check
+        ' Removal of asset accounts from incomplete check
         ' GROUPED T1163 report sets  removed code securing Asset accounts
         ' Decided that code is Not "protected"
         ' ----------------------------------------------------------------
@@ -1009,7 +1009,7 @@ Friend Class prvGXAccounts
             " AND [T2042CodeID] IS NULL AND [TypeCode] <> " + DbString("J"), _
             "[AccountNumber]")
         ' ----------------------------------------------------------------
-        ' PT # 35040  removal of asset accounts from incomplete check
+        ' Removal of asset accounts from incomplete check
         ' GROUPED T2042 report sets  removed code securing Asset accounts
         ' Decided that code is Not "protected"
         ' ----------------------------------------------------------------

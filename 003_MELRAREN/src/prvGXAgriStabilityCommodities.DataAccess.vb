@@ -7,7 +7,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Public Shared Function Insert(ByRef obj As clsGXAgriStabilityCommodities) As Integer
 
@@ -52,7 +51,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Public Shared Function Update(ByRef obj As clsGXAgriStabilityCommodities) As Integer
 
@@ -82,7 +80,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Private Shared Function GetSelectString(ByVal strWhere As String, ByVal strOrderBy As String, ByVal intRows As Integer) As String
 
@@ -107,7 +104,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Private Shared Function GetSelectString(ByVal strWhere As String, ByVal strOrderBy As String) As String
 
@@ -137,7 +133,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Public Shared Function Exists(ByVal strAgriStabilityCommodityID As String) As Boolean
 
@@ -165,7 +160,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Public Shared Function Count(ByVal strWhere As String) As Integer
 
@@ -180,7 +174,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Private Shared Function GetPkWhereClause(ByRef obj As clsGXAgriStabilityCommodities) As String
 
@@ -199,7 +192,6 @@ Partial Friend Class prvGXAgriStabilityCommodities
     ' Modification history:
     '
     ' Date      By      Reason
-    ' 10/09/2013    Issue 803
     ' ****************************************************************
     Public Shared Function GetDataReader(ByVal strWhere As String, ByVal strOrderBy As String) As clsDbReader
 

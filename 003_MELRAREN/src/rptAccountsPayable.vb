@@ -926,7 +926,7 @@ Friend Class rptAccountsPayable
             ' Space lines show as blank rows.
             If mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.Space.ToString Then txtBalanceSummary.Text = String.Empty
 
-            'mantis #5249- Add Title detail line to Reports group footer
+            'Add Title detail line to Reports group footer
             If mtxtSpecialLine.Text = clsLinqAccountsPayableReceivable.enmSpecialLines.Title.ToString Then
                 txtFooterCardName.Font = txtFooterCardName.Font.GetBold
                 txtBalanceSummary.Text = String.Empty

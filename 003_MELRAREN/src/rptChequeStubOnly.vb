@@ -121,7 +121,6 @@ Partial Class rptChequeStubOnly
 		End If
 		'---------------PHOENIX BEGIN------------------------------------------------------------
 		'	copied from rptCheckReportHeader_Format
-		'	case #4660
 		If GetEmployee() IsNot Nothing AndAlso GetEmployee.JobTitle.Trim <> String.Empty Then
 			strName = strName & " (" & GetEmployee.JobTitle.Trim & ")"
 		End If

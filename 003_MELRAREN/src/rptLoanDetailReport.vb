@@ -457,7 +457,6 @@ Friend Class rptLoanDetailReport
 
     Private Sub Detail_Format(sender As Object, e As System.EventArgs) Handles Detail.Format
         'Reason: Set Balance
-        'Task#109209                        
         If txtAuditNumber.Text = "#0" Then
             txtAuditNumber.Text = ""
         End If

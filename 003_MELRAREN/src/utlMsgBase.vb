@@ -1393,7 +1393,7 @@ Friend Class utlMsgBase
         RptNoDepCalc = -1201354126
         RptNoName = -1240828169
         RptOpenBalance = -194165325
-        RptEndingCRBalance = 876350569 ' We are now using Opening Balance to state "Beginning CR Balance:" (ticket 52412)
+        RptEndingCRBalance = 876350569 ' We are now using Opening Balance to state "Beginning CR Balance:"
 
         RptPayCharge = -878340857
         RptPayroll = 1161975686
@@ -1526,7 +1526,7 @@ Friend Class utlMsgBase
         RptAfter = -2038594639
         RptEmpReceive = -1401803094
 
-        'SR # 174 - New report account
+        'New report account
         rptNotUsed = -1829031413
         RptRetainEarn = 1758155058
         RptCurrEarn = -98393029
@@ -1537,7 +1537,6 @@ Friend Class utlMsgBase
         RptAcctReceive = -721534297
         RptDepExp = -239212063
 
-        'SR #20
         RptPSTReceive = 813085821
         RptBookValue = 1752531135
         RptAccumDep = 2038260329
@@ -1584,7 +1583,7 @@ Friend Class utlMsgBase
         RptInvAdjust = 2022309229
         RptTotInvAdjust = 1446059672
 
-        'SR#60 - Tax summary report header update
+        'Tax summary report header update
         RptBalanceReport5Year = 267413867
         RptPstPaid = -16432006
         RptPstUsed = 897541965
@@ -5077,7 +5076,6 @@ Friend Class utlMsgBase
         RptAdjustedCost = 1575798331
         RptNetBookValue = 731617253
 
-        'SR #20
         RptPurchaseAuditNumber = 1529799117
         RptSaleAuditNumber = -279795519
 
