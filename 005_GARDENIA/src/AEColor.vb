@@ -36,7 +36,6 @@ Partial Public Class AEColor
 
     Protected Overrides Sub OnCreateControl()
         Call MyBase.OnCreateControl()
-        ' Begin TFS8279
         If Not Me.DesignMode Then
             Call BaseEditExtensions.AESetCommonLookAndFeel(Me)
 
@@ -46,7 +45,6 @@ Partial Public Class AEColor
             Me.Properties.ShowSystemColors = False
 
         End If
-        ' End TFS8279
     End Sub
 
     Private Sub ctl_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged

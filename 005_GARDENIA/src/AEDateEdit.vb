@@ -36,12 +36,11 @@ Public Class AEDateEdit
     Protected Overrides Sub OnCreateControl()
         Call MyBase.OnCreateControl()
 
-        ' Begin TFS13724 : No longer using a base form to hold common logic for overriding form.items.
+        ' No longer using a base form to hold common logic for overriding form.items.
         If Not Me.DesignMode Then Call Me.AESetupDefaults()
-        ' End TFS13724
     End Sub
 
-    ' Begin TFS13724 : No longer using a base form to hold common logic for overriding form.items.
+    ' No longer using a base form to hold common logic for overriding form.items.
     Public ReadOnly Property AEValidDateRange As AEDateRange
         Get
             Return mobjValidRange
@@ -51,7 +50,6 @@ Public Class AEDateEdit
     Private Sub AESetupDefaults()
         If Not mblnInitialized Then Call SetupControl()
     End Sub
-    ' End TFS13724
 
     Public Function AESetup(ByVal objValidRange As AEDateRange, ByVal dtmInitialValue As Date) As Boolean
         'UPGRADE_NOTE: Object mobjValidRange may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
@@ -167,13 +165,12 @@ Public Class AEDateEdit
     ''' </summary>
     Public Property AEValue As Date Implements IAEValueControlDate.AEValue
         Get
-            'TFS 77685 removed DateTime.Timeofday
+            'Removed DateTime.Timeofday
             Return New Date(Me.DateTime.Year, Me.DateTime.Month, Me.DateTime.Day)
 
         End Get
         Set(value As Date)
             Me.DateTime = value
-            'TFS 15401 04/13/09
             If value = glbConstants.cndtmEmptyDate Then
                 ' The empty-date marker is shown as a blank editor, not as that date.
                 Me.EditValue = Nothing
@@ -207,7 +204,6 @@ Public Class AEDateEdit
     End Function
 
 #Region "RedBeep"
-    'MERGE TFS 3727 02/27/08
     Private WithEvents mtimFeedbackTimer As New System.Windows.Forms.Timer()
 
     ''' <summary>

@@ -28,12 +28,10 @@ Partial Public Class AEFont
 
     Protected Overrides Sub OnCreateControl()
         Call MyBase.OnCreateControl()
-        ' Begin TFS8279
         If Not Me.DesignMode Then
             ' Skipped in design mode, so the designer keeps the base editor's appearance.
             Call BaseEditExtensions.AESetCommonLookAndFeel(Me)
         End If
-        ' End TFS8279
     End Sub
 
     Private Sub ctl_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged

@@ -64,7 +64,6 @@ Public Class AERadioEdit
     ''' strValue must not be Nothing, because Trim is called on it directly.
     ''' </summary>
     Private Function CleanCaption(ByVal strValue As String) As String
-        ' TFS 64733 04/05/2019
         ' Ensure whitespace wasn't input at the end of the caption.
         CleanCaption = strValue.Trim
     End Function
