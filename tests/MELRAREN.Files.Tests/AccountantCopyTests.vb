@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The accountant's copy round trip (B1-B6, K14): the client makes the copy, the accountant (the
+''' The accountant's copy round trip: the client makes the copy, the accountant (the
 ''' Accountant edition) imports it, enters a transaction and notes and exports it, the client
 ''' imports the accountant's changes and undoes the copy.
 ''' </summary>
@@ -51,7 +51,7 @@ Public Class AccountantCopyTests
             End Try
 
             Assert.True(utlGXDatabase.OpenDatabase(objFile.FileName, True, True), glbError.ErrorMessage)
-            ' K14 with no report kept yet: nothing to choose, refused.
+            ' With no report kept yet: nothing to choose, refused.
             Using frm As New frmAccountantChangesImportedRptDlg
                 Assert.True(frm.InitializeReport(), glbError.ErrorMessage)
                 Assert.False(frm.Generate())
@@ -67,7 +67,7 @@ Public Class AccountantCopyTests
             Dim lstReports As List(Of GARDENIA.AEListItemString) = mgrGXSynchronizationReports.GetReportsAsListItems()
             Assert.Single(lstReports)
             Assert.StartsWith("%PDF", Text.Encoding.ASCII.GetString(mgrGXSynchronizationReports.GetByKey(lstReports(0).ID).ReportData, 0, 4))
-            ' K14, the imported changes report: the first kept report is chosen; its PDF is written out to open.
+            ' The imported changes report: the first kept report is chosen; its PDF is written out to open.
             Using frm As New frmAccountantChangesImportedRptDlg
                 Assert.True(frm.InitializeReport(), glbError.ErrorMessage)
                 Dim astrBefore As String() = Directory.GetFiles(Path.GetTempPath(), "*.pdf")
@@ -84,7 +84,7 @@ Public Class AccountantCopyTests
         End Using
     End Sub
 
-    ''' <summary>B1 on its screen: the divider date typed in its box (which has no range) is kept when the box is left, and Save writes the copy.</summary>
+    ''' <summary>The copy's screen: the divider date typed in its box (which has no range) is kept when the box is left, and Save writes the copy.</summary>
     <Fact>
     Public Sub CreateScreen_KeepsTheTypedDividerDate_AndWritesTheCopy()
         Using objFile As New NewDataFile, frm As New frmGXCreateAccountantCopy

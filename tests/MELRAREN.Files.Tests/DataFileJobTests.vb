@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' The data file jobs of the File menu (A5-A10) through the code their handlers call: the backup
+''' The data file jobs of the File menu through the code their handlers call: the backup
 ''' and restore dialogs' own routines, frmDbRebuild.CompactRepair, utlGXDatabase.SnapshotSave and
 ''' SnapshotRevert, and the Save As copy.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Contacts and employees from Simply Accounting (O1) and QuickBooks (O2) export files, read by the
+''' Contacts and employees from Simply Accounting and QuickBooks export files, read by the
 ''' managers frmCompetitorWizard reads them with and saved as its Save saves them.
 ''' </summary>
 Public Class CompetitorImportTests

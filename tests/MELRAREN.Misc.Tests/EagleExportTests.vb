@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' O8, Tools > Export to > Backswath EAGLE: the form's name check and upload (utlExportEagle) go to
+''' Tools > Export to > Backswath EAGLE: the form's name check and upload (utlExportEagle) go to
 ''' the stand-in stubs/EagleService on loopback, EAGLE_SERVICE_URL pointing at it.
 ''' </summary>
 Public Class EagleExportTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Import and export jobs (O3, O5, O6) through the managers their wizards and dialogs call, on a new file.
+''' Import and export jobs through the managers their wizards and dialogs call, on a new file.
 ''' </summary>
 Public Class ImportExportTests
     Implements IDisposable
@@ -26,7 +26,7 @@ Public Class ImportExportTests
         Assert.True(mgrGXTransactions.InsertTransaction(objT, lstDetails), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
     End Sub
 
-    ''' <summary>O3: a Google CSV read as frmEmailContactsWizard reads it, then inserted as its SaveData inserts.</summary>
+    ''' <summary>A Google CSV read as frmEmailContactsWizard reads it, then inserted as its SaveData inserts.</summary>
     <Fact>
     Public Sub EmailCsvContactsImport()
         Dim strCsv As String = Path.Combine(mstrTemp, "google.csv")
@@ -54,7 +54,7 @@ Public Class ImportExportTests
         Assert.Equal(-1934570152, objImport.intError)
     End Sub
 
-    ''' <summary>O5: fuel of 250.00 in a farm-plan section, exported as frmFMProFixedCostExport exports.</summary>
+    ''' <summary>Fuel of 250.00 in a farm-plan section, exported as frmFMProFixedCostExport exports.</summary>
     <Fact>
     Public Sub FMProFixedCostExport()
         Dim objFuel = mgrGXAccounts.GetAccountByAccountNumber(506000)
@@ -74,7 +74,7 @@ Public Class ImportExportTests
         Assert.Equal(42126764, glbError.ErrorCode)
     End Sub
 
-    ''' <summary>O5 on its screen: F4 on Fuel's farm-plan section cell drops the sections down, and the one picked is the cell's.</summary>
+    ''' <summary>The fixed cost export's screen: F4 on Fuel's farm-plan section cell drops the sections down, and the one picked is the cell's.</summary>
     <Fact>
     Public Sub FMProFixedCostExport_SectionIsPickedFromItsList()
         glbSettings.GridPeek = New agxLabel
@@ -92,7 +92,7 @@ Public Class ImportExportTests
     End Sub
 
     ''' <summary>
-    ''' O6: the CaseWare file as frmCaseWareExport's Export button writes it (its StartExport, on a form
+    ''' The CaseWare file as frmCaseWareExport's Export button writes it (its StartExport, on a form
     ''' that is made but never shown): balances only, then balances and transactions.
     ''' </summary>
     <Fact>
@@ -125,7 +125,7 @@ Public Class ImportExportTests
         End Using
     End Sub
 
-    ''' <summary>O6: a farm name with quotes stays one quoted field of the CaseWare header, its quotes doubled.</summary>
+    ''' <summary>A farm name with quotes stays one quoted field of the CaseWare header, its quotes doubled.</summary>
     <Fact>
     Public Sub CaseWareExportDoublesTheQuotesOfTheFarmName()
         Dim objInfo = mgrGXBusinessInformation.Settings()

@@ -4,8 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' The jobs that ask the help/activation web service (the stand-in stubs/HelpService on loopback,
-''' MIVADEX_WEBSERVICE_ENDPOINT pointing at it): the Help menu's links (Q1 to Q4) and the startup
-''' update check (Q8).
+''' MIVADEX_WEBSERVICE_ENDPOINT pointing at it): the Help menu's links and the startup
+''' update check.
 ''' </summary>
 Public Class ServiceTests
     Implements IDisposable
@@ -28,7 +28,7 @@ Public Class ServiceTests
     End Sub
 
     ''' <summary>
-    ''' Q1 to Q4 and B7 share utlForm.ShowHelp's lookup: each menu's topic (Search, Community, Support,
+    ''' The Help menu's links and the partner program login share utlForm.ShowHelp's lookup: each menu's topic (Search, Community, Support,
     ''' WhatsNew, the accountant's partner program login) answers its address; with no topic (utlForm's second attempt) the home address.
     ''' </summary>
     <Fact>
@@ -61,7 +61,7 @@ Public Class ServiceTests
     End Function
 
     ''' <summary>
-    ''' Q8: the main menu's startup update worker asks mgrGXActivation.CheckForUpdate only when the
+    ''' The main menu's startup update worker asks mgrGXActivation.CheckForUpdate only when the
     ''' program is activated; a newer version with a download is then offered.
     ''' </summary>
     <Fact>
@@ -85,7 +85,7 @@ Public Class ServiceTests
         End Try
     End Sub
 
-    ''' <summary>Q8 answers: no newer version, no action; a newer one without a download is announced.</summary>
+    ''' <summary>The update check's answers: no newer version, no action; a newer one without a download is announced.</summary>
     <Fact>
     Public Sub UpdateCheckAnswers()
         mobjService.AddVersion(glbConstants.cniDbVersion, "")

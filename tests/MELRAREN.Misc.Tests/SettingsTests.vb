@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' Toolbar customisation (P1), the EAGLE upload model (O8) and the hidden activation file view (R4),
+''' Toolbar customisation, the EAGLE upload model and the hidden activation file view,
 ''' on a new file.
 ''' </summary>
 Public Class SettingsTests
@@ -16,7 +16,7 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' P1: frmToolBarEdit's save writes the slots' buttons in slot order and the hide choice to
+    ''' frmToolBarEdit's save writes the slots' buttons in slot order and the hide choice to
     ''' Finance.xml, where the main menu's toolbar load reads them back.
     ''' </summary>
     <Fact>
@@ -56,7 +56,7 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' O8: the VellaRia model utlExportEagle.Export serializes and posts (the server cannot be had:
+    ''' The VellaRia model utlExportEagle.Export serializes and posts (the server cannot be had:
     ''' the XML it would send is checked): the business and each year's account balances.
     ''' </summary>
     <Fact>
@@ -78,7 +78,7 @@ Public Class SettingsTests
         Assert.Equal(250D, lstFuel.Sum())
     End Sub
 
-    ''' <summary>R4: the activation file's XML (Ctrl+Shift+Alt+A) reads back as the same activation.</summary>
+    ''' <summary>The activation file's XML (Ctrl+Shift+Alt+A) reads back as the same activation.</summary>
     <Fact>
     Public Sub ActivationXmlReadsBack()
         Dim strXml As String = mgrGXActivation.Activation.GetXML()
@@ -90,7 +90,7 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Q6: Help > About fills its labels on load (version, open file, payroll module, file status)
+    ''' Help > About fills its labels on load (version, open file, payroll module, file status)
     ''' and the system tab from mgrGXSystemInfo.
     ''' </summary>
     <Fact>
@@ -107,7 +107,7 @@ Public Class SettingsTests
         End Using
     End Sub
 
-    ''' <summary>P3: with no Analyst 2012 install in the registry (as under Mono) the path is empty, the not-found case.</summary>
+    ''' <summary>With no Analyst 2012 install in the registry (as under Mono) the path is empty, the not-found case.</summary>
     <Fact>
     Public Sub Analyst2012NotInstalled()
         Assert.Equal("", utlForm.GetAnalyst2012Path())

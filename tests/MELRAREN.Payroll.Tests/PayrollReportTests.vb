@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs I10-I13 (employee listing, earnings and deductions, employee year-to-date, payroll setup details): each report
+''' The payroll reports (employee listing, earnings and deductions, employee year-to-date, payroll setup details): each report
 ''' dialog's Generate over two bi-weekly cheques of 2,000.00, read from the pages it laid out.
 ''' </summary>
 Public Class PayrollReportTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs I1-I3 (payroll setup): the payroll wizard's save (mgrGXPayrollSettings), the employee
+''' Payroll setup: the payroll wizard's save (mgrGXPayrollSettings), the employee
 ''' screen's insert/update (mgrGXEmployees), the pay type, deduction and benefit screens' saves
 ''' (mgrGXPayTypes, mgrGXDeductions, mgrGXBenefits),
 ''' with the rules they refuse on.
@@ -9,7 +9,7 @@ Public Class PayrollSetupTests
     <Fact>
     Public Sub WizardSaveKeepsRemittanceAndVacationSettings()
         Using objFile As New PayrollFile(2000D)
-            ' The wizard opens again once an employee exists (I7), its employee grid's cursor on the first.
+            ' The wizard opens again once an employee exists, its employee grid's cursor on the first.
             Using frm As New frmPayrollWizard : Assert.True(frm.InitializeForm(), PayrollFile.Why()) : End Using
             Dim objSettings As clsGXPayrollSettings = mgrGXPayrollSettings.Settings().Clone()
             objSettings.AccountNumber = "123456789RP0001"

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job I5 (print pay cheques): the print queue (frmGXChequePrint) lists the recorded pay cheque and
+''' Printing pay cheques: the print queue (frmGXChequePrint) lists the recorded pay cheque and
 ''' builds its cheque document as GetCheque does; the document shows the cheque's net pay; once
 ''' marked printed it leaves the queue.
 ''' </summary>

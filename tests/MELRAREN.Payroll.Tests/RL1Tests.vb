@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job I9 (RL-1): the RL-1 slip of a Quebec employee paid two bi-weekly cheques, as the RL-1
+''' RL-1 slips: the RL-1 slip of a Quebec employee paid two bi-weekly cheques, as the RL-1
 ''' dialog (frmRL1RptDlg) generates it through mgrGXRL1.TryGenerate.
 ''' </summary>
 Public Class RL1Tests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs I6 and I14 (remit payroll deductions, remittance report): a month's unremitted period
+''' Remitting payroll deductions and the remittance report: a month's unremitted period
 ''' adds up its cheques' deductions and the employer's CPP (1x) and EI (1.4x) shares, as the
 ''' remittance screen (frmPayrollRemit) generates, reports and records it.
 ''' </summary>

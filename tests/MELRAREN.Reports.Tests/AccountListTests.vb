@@ -1,5 +1,5 @@
 ''' <summary>
-''' The account listings of the Setup menu: K12 chart of accounts (grid).
+''' The account listings of the Setup menu: the chart of accounts (grid).
 ''' </summary>
 Public Class AccountListTests
     Implements IDisposable

@@ -1,5 +1,5 @@
 ''' <summary>
-''' K16 bank reconciliation history: a statement of 380.00 as at 2025-04-30 clears a 500.00 deposit
+''' The bank reconciliation history: a statement of 380.00 as at 2025-04-30 clears a 500.00 deposit
 ''' and a 120.00 cheque; a 30.00 cheque stays outstanding, so the books' 350.00 reconciles.
 ''' </summary>
 Public Class BankRecHistoryTests

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Reports of the Report Console and the Setup menu: K7 five-year cash flow (grid), K9 cover page,
-''' K13 account references; over a 1,000.00 sale and 250.00 of fuel in 2025.
+''' Reports of the Report Console and the Setup menu: the five-year cash flow (grid), the cover page,
+''' the account references; over a 1,000.00 sale and 250.00 of fuel in 2025.
 ''' </summary>
 Public Class ConsoleReportTests
     Implements IDisposable

@@ -1,5 +1,5 @@
 ''' <summary>
-''' K21 contact mailing labels: the dialog lists the data file's contacts and lays out a label
+''' Contact mailing labels: the dialog lists the data file's contacts and lays out a label
 ''' for the one ticked.
 ''' </summary>
 Public Class ContactLabelTests

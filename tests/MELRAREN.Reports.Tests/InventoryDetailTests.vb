@@ -1,5 +1,5 @@
 ''' <summary>
-''' G4 detailed inventory manager (frmInventorySetup, frmInventoryDetailEdit) and K23 advanced
+''' The detailed inventory manager (frmInventorySetup, frmInventoryDetailEdit) and the advanced
 ''' inventory detail (frmAdvancedInventoryDetailRptDlg), over the grain inventory account and an
 ''' AgriStability commodity "Test wheat".
 ''' </summary>
@@ -45,7 +45,7 @@ Public Class InventoryDetailTests
     End Function
 
     ''' <summary>
-    ''' G4: the manager gives the grain account the Crops type and a unit (OK saves them); its
+    ''' The manager gives the grain account the Crops type and a unit (OK saves them); its
     ''' harvest line, still without a commodity, warns until the details editor gives it one.
     ''' </summary>
     <Fact>
@@ -87,7 +87,7 @@ Public Class InventoryDetailTests
     End Sub
 
     ''' <summary>
-    ''' G4: a commodity type picked from a cell's drop-down is kept, and once that cell's editor has
+    ''' A commodity type picked from a cell's drop-down is kept, and once that cell's editor has
     ''' closed, a click in the next modal loop (another row's cell, a menu) does not end on its drop-down.
     ''' </summary>
     <Fact>
@@ -118,7 +118,7 @@ Public Class InventoryDetailTests
     End Sub
 
     ''' <summary>
-    ''' K23: 500 harvested on 2025-08-15 and 200 sold on 2025-10-01, reported from 2025-09-01:
+    ''' Advanced inventory detail: 500 harvested on 2025-08-15 and 200 sold on 2025-10-01, reported from 2025-09-01:
     ''' the commodity opens at 500, then the sale. With no account ticked there is no report.
     ''' </summary>
     <Fact>
@@ -143,7 +143,7 @@ Public Class InventoryDetailTests
         Assert.Equal({"Test wheat", "Sales", "-200"}, {astrRows(1)(1), astrRows(1)(2), astrRows(1)(7)})
     End Sub
 
-    ''' <summary>G4 rests on: only a postable inventory account takes a commodity type.</summary>
+    ''' <summary>The inventory manager rests on: only a postable inventory account takes a commodity type.</summary>
     <Fact>
     Public Sub OnlyInventoryAccountsTakeACommodityType()
         Dim objFuel As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' K22 inventory report: 100 units of grain worth 250.00 brought in as the startup year's
+''' The inventory report: 100 units of grain worth 250.00 brought in as the startup year's
 ''' opening balance (the opening balances screen's save).
 ''' </summary>
 Public Class InventoryReportTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' K8 loan report: 5,000.00 borrowed into the bank on 2025-02-01, 1,000.00 of it repaid on
+''' The loan report: 5,000.00 borrowed into the bank on 2025-02-01, 1,000.00 of it repaid on
 ''' 2025-06-01; the loan stands at 4,000.00 at the year's end.
 ''' </summary>
 Public Class LoanReportTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' K17 receivables and K18 payables, detail and aged, and K20 sales analysis: a 300.00 charge dated 2025-03-10, 100.00
+''' Receivables and payables, detail and aged, and sales analysis: a 300.00 charge dated 2025-03-10, 100.00
 ''' of it paid on 2025-04-05; as at 2025-05-31 the 200.00 left is 82 days old (the 61-90 bucket).
 ''' </summary>
 Public Class ReceivablePayableTests

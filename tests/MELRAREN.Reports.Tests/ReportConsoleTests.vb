@@ -1,5 +1,5 @@
 ''' <summary>
-''' K1 report console: a report picked from its menu opens its dialog in the console; Generate
+''' The report console: a report picked from its menu opens its dialog in the console; Generate
 ''' Grid runs it, and it joins the recent reports.
 ''' </summary>
 Public Class ReportConsoleTests

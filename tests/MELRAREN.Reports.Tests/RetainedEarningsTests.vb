@@ -1,5 +1,5 @@
 ''' <summary>
-''' K6 retained earnings (grid): each row is the retained earnings a year opens with, so the 710.00
+''' Retained earnings (grid): each row is the retained earnings a year opens with, so the 710.00
 ''' net income of 2025 (a 1,000.00 sale less 290.00 of expenses) shows on the 2026 row, once the
 ''' next year is added; the 2025 row opens at 0.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The financial statements (K2 income and expense, K3 balance sheet, K4 net worth, K5 trial
-''' balance; K10 transactions, K11 general ledger, K15 bank, K19 cash
+''' The financial statements (income and expense, balance sheet, net worth, trial
+''' balance; transactions, general ledger, bank, cash
 ''' reconciliation) over a sale and two expenses recorded in the current fiscal year.
 ''' </summary>
 Public Class StatementTests
@@ -150,7 +150,7 @@ Public Class StatementTests
     End Sub
 
     ''' <summary>
-    ''' K10's period list, opened as Alt+Down opens it on the fiscal year: Down and Return, queued as
+    ''' The transactions report's period list, opened as Alt+Down opens it on the fiscal year: Down and Return, queued as
     ''' the display queues keys for the editor, which keeps the focus while its list is open, pick the
     ''' next period (the year's first quarter), and the from/to dates follow.
     ''' </summary>

@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Inventory › AgriStability Supplementary (H1): frmCAIS builds the crop schedule from the
-''' year's inventory rows and saves the acres typed on it; Inventory › AgriStability Grades (H3):
+''' Inventory › AgriStability Supplementary: frmCAIS builds the crop schedule from the
+''' year's inventory rows and saves the acres typed on it; Inventory › AgriStability Grades:
 ''' the commodity list over mgrGXAgriStabilityCommodities.
 ''' </summary>
 Public Class AgriStabilityTests
@@ -84,7 +84,7 @@ Public Class AgriStabilityTests
     End Sub
 
     ''' <summary>
-    ''' Inventory › Inventory Adjustment (G1) first asks for the inventory account: Select on the
+    ''' Inventory › Inventory Adjustment first asks for the inventory account: Select on the
     ''' picker (as utlControlCmn.SelectAccount shows it) returns the highlighted account.
     ''' </summary>
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The capital asset schedule (H11), the CCA schedule (H12) and the GST audit grid (H10), as
+''' The capital asset schedule, the CCA schedule and the GST audit grid, as
 ''' their report dialogs generate them, over a tractor (class 8) bought this year by cheque.
 ''' </summary>
 Public Class CapitalTests

@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Taxes › Optional/Mandatory Inventory Adjustments (H6) and the income tax statements T2042
-''' (H7) and T1163/T1273 (H8), built as their report dialogs build them, over a grain sale and a
+''' Taxes › Optional/Mandatory Inventory Adjustments and the income tax statements T2042
+''' and T1163/T1273, built as their report dialogs build them, over a grain sale and a
 ''' fuel purchase recorded in the current fiscal year.
 ''' </summary>
 Public Class StatementTests

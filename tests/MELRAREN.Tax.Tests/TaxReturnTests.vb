@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Taxes › Process GST/HST Return and Process PST Return as frmTransactionsProcessTax
-''' runs them through mgrTaxRemit, and Taxes › Reports › GST (H9): frmTaxRptDlg reprints a
+''' runs them through mgrTaxRemit, and Taxes › Reports › GST: frmTaxRptDlg reprints a
 ''' processed return.
 ''' </summary>
 Public Class TaxReturnTests

@@ -116,7 +116,7 @@ Public Class FMProImportTests
         End Using
     End Sub
 
-    ''' <summary>O4 on its screen: a start date typed over the highlighted one replaces it, and the list keeps the file's records from that day on.</summary>
+    ''' <summary>The import's screen: a start date typed over the highlighted one replaces it, and the list keeps the file's records from that day on.</summary>
     <Fact>
     Public Sub ScreenListsTheRecordsFromAStartDateTypedOverTheShownOne()
         Using objFile As New NewDataFile, frm As New frmFMPro

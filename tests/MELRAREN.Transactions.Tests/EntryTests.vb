@@ -4,7 +4,7 @@ Imports System.Reflection
 ''' The transaction entry screen's save: its screen-shaped header and lines
 ''' through mgrGXTransactionsProcess, then mgrGXTransactions.InsertTransaction, as
 ''' frmTransactionEdit.SaveData joins them; the history screen's reversal and order; the entry
-''' screen's bank account picker (D1) and the journal screen's account cell (D12).
+''' screen's bank account picker and the journal screen's account cell.
 ''' </summary>
 Public Class EntryTests
 
@@ -100,7 +100,7 @@ Public Class EntryTests
     End Function
 
     ''' <summary>
-    ''' The general journal screen (D12), active: an account number typed in the account cell (a
+    ''' The general journal screen, active: an account number typed in the account cell (a
     ''' text cell, its button or Space opening the account list, as its "|..." combo list asks) is
     ''' completed by Tab, which moves on to the description.
     ''' </summary>
