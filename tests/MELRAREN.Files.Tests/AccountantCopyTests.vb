@@ -55,7 +55,7 @@ Public Class AccountantCopyTests
             Using frm As New frmAccountantChangesImportedRptDlg
                 Assert.True(frm.InitializeReport(), glbError.ErrorMessage)
                 Assert.False(frm.Generate())
-                Assert.Equal(-9501905, glbError.ErrorCode)
+                Assert.Equal(CInt(utlMsgBase.Reports.ErRptNothingtodo), glbError.ErrorCode)
             End Using
             ' File > Import Accountant's Copy: the merge, then its report kept in the file as a PDF.
             Using frm As New frmGXSyncAccountantCopy
@@ -128,9 +128,9 @@ Public Class AccountantCopyTests
             Assert.True(objSync.ExportClientsCopy(strCopy, strOut), glbError.ErrorMessage)
             Assert.True(utlGXDatabase.OpenDatabase(objFile.FileName, True, True), glbError.ErrorMessage)
             Assert.False(New mgrGXSync().Sync(Path.Combine(strOut, Path.ChangeExtension(Path.GetFileName(strCopy), ".agextransfer"))))
-            Assert.Equal(1533216016, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.AccountantSync.ErDataFileNotLinked), glbError.ErrorCode)
             Assert.False(New mgrGXSync().Sync(strCopy))
-            Assert.Equal(269690064, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.AccountantSync.ErInvalidZip), glbError.ErrorCode)
         End Using
     End Sub
 

@@ -123,7 +123,7 @@ Public Class DataFileJobTests
             Assert.Equal(intAccounts, prvGXAccounts.GetListAll().Count)
 
             Assert.False(frmDbRebuild.CompactRepair(objFile.FileName & ".missing"))
-            Assert.Equal(1788769802, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Database.ErRebuildFailed), glbError.ErrorCode)
         End Using
     End Sub
 

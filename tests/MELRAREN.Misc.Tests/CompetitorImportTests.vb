@@ -36,7 +36,7 @@ Public Class CompetitorImportTests
         ' A customer file read as vendors is refused.
         objContacts = New mgrSimplyContacts
         Assert.Null(objContacts.GetList(mstrFile, mgrGXStatic.genmContactType.Supplier))
-        Assert.Equal(-327309326, objContacts.intError)
+        Assert.Equal(CInt(utlMsgBase.frmCompetitorWizardSimply.ErNotSupplierFile), objContacts.intError)
 
         File.WriteAllText(mstrFile, "Simply,Export,Employees" & vbCrLf & "Employee,..." & vbCrLf &
                                     "Jane Doe,1 Farm Rd,,Regina,SK,S4P 1A1,3065550102,,046454286,03/15/1980,04/01/2024,SK,26" & vbCrLf)
@@ -59,7 +59,7 @@ Public Class CompetitorImportTests
         File.WriteAllText(mstrFile, "Simply,Export,Customers" & vbCrLf)
         objEmployees = New mgrSimplyEmployees
         Assert.Null(objEmployees.GetList(mstrFile))
-        Assert.Equal(-1020942313, objEmployees.intError)
+        Assert.Equal(CInt(utlMsgBase.frmCompetitorWizardSimply.ErNotEmployeesFile), objEmployees.intError)
     End Sub
 
     <Fact>
@@ -81,7 +81,7 @@ Public Class CompetitorImportTests
         File.WriteAllText(mstrFile, "Name" & vbTab & "First Name" & vbCrLf & String.Join(vbTab, strRow) & vbCrLf)
         objContacts = New mgrQuickbooksContacts
         Assert.Null(objContacts.GetList(mstrFile, mgrGXStatic.genmContactType.Customer))
-        Assert.Equal(347186562, objContacts.intError)
+        Assert.Equal(CInt(utlMsgBase.frmCompetitorWizardSimply.ErNotCustomerFile), objContacts.intError)
 
         ' Employees: an EMP line, completed by the QBP EMPLOYEE line of the same name.
         Dim strEmp As String() = Enumerable.Repeat("", 42).ToArray(), strQbp As String() = Enumerable.Repeat("", 31).ToArray()
@@ -98,7 +98,7 @@ Public Class CompetitorImportTests
         File.WriteAllText(mstrFile, "!EMP" & vbCrLf)
         objEmployees = New mgrQuickbooksEmployees
         Assert.Null(objEmployees.GetList(mstrFile))
-        Assert.Equal(136734025, objEmployees.intError)
+        Assert.Equal(CInt(utlMsgBase.frmCompetitorWizardSimply.ErNoEmployees), objEmployees.intError)
     End Sub
 
     ''' <summary>A QuickBooks employee's street that holds the last name inside a longer word stays whole.</summary>

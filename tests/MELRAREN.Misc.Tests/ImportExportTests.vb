@@ -51,7 +51,7 @@ Public Class ImportExportTests
         File.WriteAllText(strCsv, "Given Name,Family Name" & vbCrLf)
         objImport = New mgrEmailCsvContacts
         Assert.Null(objImport.GetList(strCsv))
-        Assert.Equal(-1934570152, objImport.intError)
+        Assert.Equal(CInt(utlMsgBase.frmEmailContactsWizard.ErNoContacts), objImport.intError)
     End Sub
 
     ''' <summary>Fuel of 250.00 in a farm-plan section, exported as frmFMProFixedCostExport exports.</summary>
@@ -71,7 +71,7 @@ Public Class ImportExportTests
 
         ' A file that cannot be written sets the export error.
         Assert.False(mgrGXExport.ExportFMProFixedCosts(mstrTemp, mgrGXAccounts.GetAccountsByType("E", False), #1/1/2025#, #12/31/2025#, False))
-        Assert.Equal(42126764, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.Export.ExpErrorCreatingFile), glbError.ErrorCode)
     End Sub
 
     ''' <summary>The fixed cost export's screen: F4 on Fuel's farm-plan section cell drops the sections down, and the one picked is the cell's.</summary>

@@ -36,7 +36,7 @@ Public Class PayChequeTests
         glbError.ClearError()
         Assert.True(mgrCRA.CheckCRA(New Date(2025, 8, 15)))
         Assert.False(mgrCRA.CheckCRA(New Date(2031, 1, 15)))
-        Assert.Equal(-1012104016, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.CRA.ErCRAVersionNotFound), glbError.ErrorCode)
         glbError.ClearError()
     End Sub
 

@@ -37,7 +37,7 @@ Public Class PayrollReportTests
         Assert.True(dlg.InitializeForm())
         glbError.ClearError()
         Assert.False(dlg.Generate())                    ' nobody selected
-        Assert.Equal(-669392924, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.Payroll.ErPrEmpsel), glbError.ErrorCode)
         dlg.flxMain.agxSetCellCheck(dlg.flxMain.agxFirstRow, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)      ' the employee's Selected box
         Assert.True(dlg.Generate(), PayrollFile.Why())
         Dim str As String = PaperText(dlg)

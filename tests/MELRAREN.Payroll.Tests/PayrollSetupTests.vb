@@ -32,12 +32,12 @@ Public Class PayrollSetupTests
                                 Assert.Equal(intError, glbError.ErrorCode)
                             End Sub
             Dim objBad1 As clsGXPayrollSettings = objSaved.Clone() : objBad1.AccountNumber = "123456789rp0001"
-            fnRefused(objBad1, 1, -1079655898)
+            fnRefused(objBad1, 1, utlMsgBase.Payroll.ErInvalidPayrollAccountNumber)
             Dim objBad2 As clsGXPayrollSettings = objSaved.Clone() : objBad2.VacationRate2 = 0.04D : objBad2.VacationStart2 = 5
-            fnRefused(objBad2, 2, 2030397064)
+            fnRefused(objBad2, 2, utlMsgBase.Payroll.ErVacationPayRateInvalid)
             Dim objBad3 As clsGXPayrollSettings = objSaved.Clone()
             objBad3.ChequingAccountID = mgrGXAccounts.GetAccountsByType("E", True).First().AccountID
-            fnRefused(objBad3, 1, 1296435713)
+            fnRefused(objBad3, 1, utlMsgBase.DatagenNew.AccountWrongTypeCode)
             Assert.Equal("123456789RP0001", mgrGXPayrollSettings.Settings().AccountNumber)
             glbError.ClearError()
         End Using
@@ -103,10 +103,10 @@ Public Class PayrollSetupTests
 
             glbError.ClearError()
             Assert.False(mgrGXPayTypes.DeletePayType(objSalary))          ' the employee is paid a salary
-            Assert.Equal(-505307653, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.DatagenNew.UsedByAnotherTable), glbError.ErrorCode)
             Dim objNoName As clsGXPayTypes = objSalary.Clone() : objNoName.PayTypeID = "" : objNoName.RowID = "" : objNoName.Description = ""
             Assert.False(mgrGXPayTypes.InsertPayType(objNoName))
-            Assert.Equal(356532538, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Payroll.ErPrPayTypeNameRequired), glbError.ErrorCode)
             glbError.ClearError()
         End Using
     End Sub
@@ -132,9 +132,9 @@ Public Class PayrollSetupTests
                                 Assert.False(mgrGXDeductions.InsertDeduction(obj, True, False, False))
                                 Assert.Equal(intError, glbError.ErrorCode)
                             End Sub
-            fnRefused(Sub(x) x.LiabilityAccountID = "", -1927030564)
-            fnRefused(Sub(x) x.EmployerShareExpenseAccountID = "", -772298945)
-            fnRefused(Sub(x) x.Description = "Union dues", -175649086)
+            fnRefused(Sub(x) x.LiabilityAccountID = "", utlMsgBase.Payroll.ErPrLiabAcctRequired)
+            fnRefused(Sub(x) x.EmployerShareExpenseAccountID = "", utlMsgBase.Payroll.ErPrPayTypeExpAcctRequired)
+            fnRefused(Sub(x) x.Description = "Union dues", utlMsgBase.Payroll.DeductionNameMustBeUnique)
             Assert.False(mgrGXDeductions.GetListAll().Any(Function(x) x.Description = "Pension plan"))
             glbError.ClearError()
         End Using

@@ -65,7 +65,7 @@ Public Class PayrollYearTests
 
         ' A T4 needs the employer's address, which the new file does not have yet.
         Assert.False(mgrGXT4.CanGenerateT4(lstEmployees, False))
-        Assert.Equal(975839008, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.RL1Info.BusinessInfoRequired), glbError.ErrorCode)
         glbError.ClearError()
     End Sub
 

@@ -18,7 +18,7 @@ Public Class RL1Tests
             End With
             glbError.ClearError()
             Assert.False(objRL1.TryGenerate(lstEmployees, 2025, "R", True, False, False, Function() IO.Path.GetTempPath(), False).Item1)
-            Assert.Equal(975839008, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.RL1Info.BusinessInfoRequired), glbError.ErrorCode)
 
             Dim objInfo As clsGXBusinessInformation = mgrGXBusinessInformation.Settings.Clone()
             objInfo.City = "Farmville" : objInfo.PostalCode = "J0A 1A0"

@@ -131,7 +131,7 @@ Public Class InventoryDetailTests
         Assert.True(dlg.InitializeForm())
         Assert.Equal(1, dlg.cflxAccounts.agxRowCount)
         Assert.False(dlg.GenerateGrid())
-        Assert.Equal(-1398724500, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.Reports.ErRptSelect), glbError.ErrorCode)
         dlg.cflxAccounts.SetCellCheck(dlg.cflxAccounts.agxFirstRow, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
         dlg.agxDateRange.agxDateFrom = #9/1/2025#
         dlg.agxDateRange.agxDateTo = #12/31/2025#
@@ -149,7 +149,7 @@ Public Class InventoryDetailTests
         Dim objFuel As clsGXAccounts = mgrGXAccounts.GetAccountByAccountNumber(506000)
         objFuel.AgriStabilityCommodityType = mgrGXStatic.genmAgriStabilityCommodityType.Crops
         Assert.False(mgrGXAccounts.UpdateAccount(objFuel))
-        Assert.Equal(-2010531468, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.DatagenNew.BusinessRuleValueInvalid), glbError.ErrorCode)
     End Sub
 
 End Class

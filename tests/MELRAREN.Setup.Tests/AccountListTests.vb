@@ -43,20 +43,20 @@ Public Class AccountListTests
             Dim strDescription As String = objAccount.Description
             objAccount.Description = ""
             Assert.False(mgrGXAccounts.UpdateAccount(objAccount))
-            Assert.Equal(-903631249, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Accounts.ErAcDescbad), glbError.ErrorCode)
             objAccount.Description = strDescription
 
             ' A mandatory account stays.
             Assert.False(mgrGXAccounts.DeleteAccount(lstAccounts.First(Function(x) x.IsMandatory)))
-            Assert.Equal(764345196, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Accounts.CantDeleteMandatoryAccounts), glbError.ErrorCode)
 
             ' Renumber onto a number in use, then into another category.
             Dim objOther As clsGXAccounts = lstAccounts.First(Function(x) x.AccountCategory = objAccount.AccountCategory AndAlso x.AccountID <> objAccount.AccountID)
             Assert.False(mgrGXAccounts.RenumberAccount(objAccount, objOther.AccountNumber))
-            Assert.Equal(200656850, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Accounts.ErAcRenumberAccountExists), glbError.ErrorCode)
             Dim intOtherCategory As Integer = If(objAccount.AccountNumber >= 500000, 198700, 598700)
             Assert.False(mgrGXAccounts.RenumberAccount(objAccount, intOtherCategory))
-            Assert.Equal(1622048512, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Accounts.ErAcRenumberWrongCategory), glbError.ErrorCode)
             Assert.Equal(strDescription, mgrGXAccounts.GetAccount(objAccount.AccountID).Description)
         End Using
     End Sub

@@ -49,12 +49,12 @@ Public Class CapitalAssetTests
             objAsset = NewAsset("Baler")
             objAsset.CCAScheduleID = ""
             Assert.False(mgrGXCapitalAssets.InsertCapitalAsset(objAsset))
-            Assert.Equal(1067296858, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.DatagenNew.ForeignKeyRequired), glbError.ErrorCode)
 
             ' A class in use by an asset is not deleted.
             Assert.True(mgrGXCapitalAssets.InsertCapitalAsset(NewAsset("Baler")), glbError.ErrorMessage)
             Assert.False(mgrGXCCASchedule.CanDelete(Schedule("8")), CStr(glbError.ErrorCode))
-            Assert.Equal(1249365038, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.CapitalAssets.ErCCADelact), glbError.ErrorCode)
         End Using
     End Sub
 
@@ -93,14 +93,14 @@ Public Class CapitalAssetTests
             Dim objYear As New clsGXCCAScheduleYears With {.MaximumCCADepreciationRate = 20, .UserDepreciationRate = 20}
 
             Assert.False(mgrGXCCASchedule.CheckCCAScheduleAndYear(New clsGXCCASchedule("8", objEight.BookValueAccountID, objEight.AccumulatedDepreciationAccountID), objYear), CStr(glbError.ErrorCode))
-            Assert.Equal(-692571936, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.CapitalAssets.ErCCAClassdup), glbError.ErrorCode)
             Assert.False(mgrGXCCASchedule.CheckCCAScheduleAndYear(New clsGXCCASchedule("08", objEight.BookValueAccountID, objEight.AccumulatedDepreciationAccountID), objYear), CStr(glbError.ErrorCode))
-            Assert.Equal(1975682744, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.CapitalAssets.ErCCAClassno), glbError.ErrorCode)
             Assert.False(mgrGXCCASchedule.CheckCCAScheduleAndYear(New clsGXCCASchedule("43", objEight.BookValueAccountID, objEight.BookValueAccountID), objYear), CStr(glbError.ErrorCode))
-            Assert.Equal(2029210011, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.CapitalAssets.ErCCAConfirmSameAccounts), glbError.ErrorCode)
             objYear.UserDepreciationRate = 25
             Assert.False(mgrGXCCASchedule.CheckCCAScheduleAndYear(New clsGXCCASchedule("43", objEight.BookValueAccountID, objEight.AccumulatedDepreciationAccountID), objYear), CStr(glbError.ErrorCode))
-            Assert.Equal(-19515556, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.CapitalAssets.ErCCAUserrate), glbError.ErrorCode)
 
             ' The manager refuses a class number in use too.
             Assert.False(mgrGXCCASchedule.InsertCCAScheduleAndYear(New clsGXCCASchedule("8", objEight.BookValueAccountID, objEight.AccumulatedDepreciationAccountID),

@@ -33,10 +33,10 @@ Public Class ChequeTemplateTests
             Dim objOther As New clsGXChequeTemplates
             mgrGXChequeTemplate.SetDefaults(objOther)
             Assert.False(mgrGXChequeTemplate.InsertChequeTemplate(objOther))
-            Assert.Equal(377240451, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Setup.ErChequeTemplateNameRequired), glbError.ErrorCode)
             objOther.ChequeTemplateName = "Settler"
             Assert.False(mgrGXChequeTemplate.InsertChequeTemplate(objOther))
-            Assert.Equal(-2010908075, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Setup.ErChequeTemplateUniqueName), glbError.ErrorCode)
             Assert.True(mgrGXChequeTemplate.UpdateChequeTemplate(objSaved), CStr(glbError.ErrorCode))
             Assert.True(mgrGXChequeTemplate.DeleteChequeTemplate(objSaved.ChequeTemplateID), CStr(glbError.ErrorCode))
             Assert.Empty(mgrGXChequeTemplate.GetTemplatesAsListItems().Where(Function(x) x.Text = "Settler"))

@@ -33,7 +33,7 @@ Public Class ContactTests
             Assert.True(mgrGXContacts.DeleteContact(objMerged), CStr(glbError.ErrorCode))
             Assert.Null(mgrGXContacts.GetContact(objTo.ContactID))
             Assert.False(mgrGXContacts.DeleteContact(objMerged))
-            Assert.Equal(-1498521962, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.DatagenNew.RecordToDeleteDoesNotExist), glbError.ErrorCode)
         End Using
     End Sub
 
@@ -45,13 +45,13 @@ Public Class ContactTests
                               Assert.Equal(intCode, glbError.ErrorCode)
                           End Sub
             ' A first name alone is no name; a company or first and last name is.
-            Refused(New clsGXContacts With {.FirstName = "Ann", .ChequeDisplayName = "Ann"}, -1748356657)
-            Refused(New clsGXContacts With {.FirstName = "Ann", .LastName = "Lee"}, -890953888)
+            Refused(New clsGXContacts With {.FirstName = "Ann", .ChequeDisplayName = "Ann"}, utlMsgBase.Contacts.NameRequired)
+            Refused(New clsGXContacts With {.FirstName = "Ann", .LastName = "Lee"}, utlMsgBase.Contacts.ChequeDisplayNameRequired)
             Dim objNegative As clsGXContacts = NewContact("Hail Mutual")
             objNegative.CreditLimit = -1D
-            Refused(objNegative, 1392075439)
+            Refused(objNegative, utlMsgBase.Accounts.ErCdNegativeCreditLimit)
             Assert.True(mgrGXContacts.InsertContact(NewContact("Hail Mutual")), CStr(glbError.ErrorCode))
-            Refused(NewContact("Hail Mutual"), 1120009984)
+            Refused(NewContact("Hail Mutual"), utlMsgBase.DatagenNew.UniqueUsedByAnotherRecordMulti)
             Assert.Equal(1, mgrGXContacts.GetListAll().Where(Function(x) x.CompanyName = "Hail Mutual" Or x.FirstName = "Ann").Count())
         End Using
     End Sub

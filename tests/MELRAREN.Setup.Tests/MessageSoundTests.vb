@@ -9,7 +9,7 @@ Public Class MessageSoundTests
     Public Sub TenMessageBoxesLeaveTheProcessorIdle()
         Using objAnswer As New MessageAnswer(DialogResult.OK)
             For intBox As Integer = 1 To 10
-                utlMsg.ShowErrorMessage(-894508324)
+                utlMsg.ShowErrorMessage(utlMsgBase.Common.ErPrintSetupIncomplete)
             Next
             Assert.Equal(10, objAnswer.Count)
         End Using

@@ -86,7 +86,7 @@ Public Class CapitalTests
             ' A range with no taxed lines has nothing to show.
             dlg.ctlDateRange.agxDateTo = #5/31/2025#
             Assert.False(dlg.Generate())
-            Assert.Equal(-9501905, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Reports.ErRptNothingtodo), glbError.ErrorCode)
         End Using
     End Sub
 

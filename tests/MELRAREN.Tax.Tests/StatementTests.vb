@@ -101,7 +101,7 @@ Public Class StatementTests
     <Fact>
     Public Sub AccountsWithoutTaxCodesAreNamedBeforeTheStatements()
         Assert.False(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
-        Assert.Equal(568067559, glbError.ErrorCode)
+        Assert.Equal(CInt(utlMsgBase.Accounts.AccountIncomeExpenseNoT2042), glbError.ErrorCode)
         Assert.DoesNotContain(prvGXAccounts.GetAccountListByNoT2042(), Function(a) a.AccountNumber = 401000)
         Assert.False(mgrGXAccounts.CheckAccountsIncomeExpenseNoT1163())
     End Sub

@@ -52,7 +52,7 @@ Public Class TaxReturnTests
                 Assert.Equal(("1", #3/31/2025#.ToShortDateString), (frm.lblLastRemitNumber.Text, frm.lblLastRemitDate.Text))
             End Using
             Assert.False(NewReturn(mgrGXStatic.genmTaxRemittanceType.GST).ProcessTaxData())
-            Assert.Equal(-238397713, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Transactions.ErDcNoTaxInPeriod), glbError.ErrorCode)
         End Using
     End Sub
 
@@ -151,19 +151,19 @@ Public Class TaxReturnTests
     Public Sub EmptyPeriodsAndCutOffsOutsideTheFilesModeAreRefused()
         Using objFile As New NewDataFile
             Assert.False(NewReturn(mgrGXStatic.genmTaxRemittanceType.GST).ProcessTaxData())
-            Assert.Equal(-238397713, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Transactions.ErDcNoTaxInPeriod), glbError.ErrorCode)
 
             Dim objRemit As mgrTaxRemit = NewReturn(mgrGXStatic.genmTaxRemittanceType.GST)
             Assert.False(objRemit.ValidateDate(glbConstants.cndtEmptyDate))
-            Assert.Equal(-1958936232, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Transactions.ErCutOffDateRequired), glbError.ErrorCode)
             mgrGXSystemSettings.Settings.DividerDate = #3/31/2025#
             Assert.False(objRemit.ValidateDate(#3/31/2025#))
-            Assert.Equal(1053664252, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.AccountantSync.ErDividerDateClient), glbError.ErrorCode)
             Assert.True(objRemit.ValidateDate(#4/1/2025#))
             ' An accountant's copy works up to the dividing date only.
             mgrGXSystemSettings.Settings.IsAccountantCopy = True
             Assert.False(objRemit.ValidateDate(#4/1/2025#))
-            Assert.Equal(1273659847, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.AccountantSync.ErDividerDateAccountant), glbError.ErrorCode)
             Assert.True(objRemit.ValidateDate(#3/31/2025#))
         End Using
     End Sub

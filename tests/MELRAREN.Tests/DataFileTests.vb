@@ -92,7 +92,7 @@ Public Class BookkeepingTests
             ' A quantity on the side opposite the account's default column is refused.
             Dim objExpense As clsGXAccounts = mgrGXAccounts.GetAllAccounts().First(Function(a) a.TypeCode = "E" AndAlso a.IsPostable)
             Assert.Null(mgrGXTransactions.GetGeneralJournalDetails(1, objExpense.AccountID, "", -3, 10D, 0))
-            Assert.Equal(-1243356244, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Transactions.ErDcGjqtysgn), glbError.ErrorCode)
 
             ' The next year becomes current; a year overlapping the existing ones is refused.
             Assert.True(mgrGXFiscalYears.InsertNewFiscalYear(New Date(2026, 1, 1), New Date(2026, 12, 31)), CStr(glbError.ErrorCode))

@@ -61,7 +61,7 @@ Public Class BenchmarkingTests
             obj.CostOfProductionQuantity = 0
             glbError.ClearError()
             Assert.False(Save(obj))
-            Assert.Equal(-272612277, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.DatagenNew.NumericValueInvalid), glbError.ErrorCode)
             Assert.True(mgrGXBenchmarking.IsFirstTime())
             Assert.Empty(mgrGXBenchmarking.GetReportFilter_IncomeAccountsPUC())
         End Using

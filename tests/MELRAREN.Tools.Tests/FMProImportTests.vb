@@ -45,7 +45,7 @@ Public Class FMProImportTests
     Private Sub ReadFMProFile()
         Assert.True(mgrFMPro.OpenConnection(mstrFMProFile, True))
         mstrDatabaseId = mgrFMPro.GetDatabaseId()
-        Assert.True(mgrFMPro.GetVersion() >= 200901)
+        Assert.True(mgrFMPro.GetVersion() >= glbConstants.cniFMProImportVersionMin)
         Dim dtmStart As Date = mgrGXFiscalYears.GetLeastRecentFiscalYear().FiscalYearBegin
         Dim dtmEnd As Date = mgrGXFiscalYears.GetMostRecentFiscalYear().FiscalYearEnd.AddDays(1).AddSeconds(-1)
         Assert.Equal(5000D, Assert.Single(mgrFMPro.GetHarvestsList(dtmStart, dtmEnd)).Amount)

@@ -28,7 +28,7 @@ Public Class CommoditiesTests
 
             ' A quantity other than the line's is refused and nothing is stored.
             Assert.False(mgrGXCommoditiesProduction.InsertUpdateTCP(objLine, New clsGXTransactionCommoditiesProduction With {.CommodityID = objWheat.CommodityID, .CropYear = 2025, .Quantity = 90D}))
-            Assert.Equal(1677687743, glbError.ErrorCode)
+            Assert.Equal(CInt(utlMsgBase.Commodities.InventoryNotExactlyAllocated), glbError.ErrorCode)
             Assert.Equal(0D, mgrGXCommoditiesProduction.GetCommodityQuantity(objWheat.CommodityID, 2025))
 
             Assert.True(mgrGXCommoditiesProduction.InsertUpdateTCP(objLine, New clsGXTransactionCommoditiesProduction With {.CommodityID = objWheat.CommodityID, .CropYear = 2025, .Quantity = objLine.Quantity}), glbError.ErrorMessage)
