@@ -128,7 +128,7 @@ namespace DevExpress.XtraEditors
 
         void MoveToNextControl()
         {
-            Control root = FindForm() ?? (Control)TopLevelControl ?? Parent;
+            Control root = FindForm() ?? TopLevelControl ?? Parent;
             if (root == null) return;
             Control next = this;
             for (int guard = 0; guard < 10000; guard++)
