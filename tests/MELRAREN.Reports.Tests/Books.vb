@@ -33,8 +33,7 @@ Friend Module Books
     ''' <summary>The texts of the pages the dialog's last Generate laid out, one a line.</summary>
     Public Function PaperText(dlg As agxReportForm) As String
         Dim frm As frmReportViewer = PaperViewer(dlg)
-        Dim str = String.Join(vbLf, frm.Viewer1.Document.Pages.Select(Function(p) p.ToString()))
-        Return str
+        Return String.Join(vbLf, frm.Viewer1.Document.Pages.Select(Function(p) p.ToString()))
     End Function
 
     ''' <summary>The first picture laid out on the first page of the dialog's last Generate.</summary>
