@@ -71,12 +71,12 @@ Imports DevExpress.Utils
         End If
     End Sub
 
-    ' Method       : AEPickerLabelAccount_ButtonClick
+    ' Method       : AEFilterBox_ButtonClick
     ' Description  : This routine clears the text in the filter box control when the button "Clear" is clicked
     ' Parameters   : *         -> object
     '                *e        -> ButtonPressedEventArgs
     ' Returns      : nothing
-    Private Sub AEPickerLabelAccount_ButtonClick(ByVal sender As Object, ByVal e As ButtonPressedEventArgs) Handles Me.ButtonClick
+    Private Sub AEFilterBox_ButtonClick(ByVal sender As Object, ByVal e As ButtonPressedEventArgs) Handles Me.ButtonClick
         ' Only the clear button exists, so any click empties the filter.
         Me.Text = String.Empty
     End Sub

@@ -38,7 +38,7 @@ Partial Public Class AEFont
         Call utlDevX.SetForeColor(Me)
     End Sub
 
-    Private Sub AEColor_EditValueChanged(sender As Object, e As EventArgs) Handles MyBase.EditValueChanged
+    Private Sub AEFont_EditValueChanged(sender As Object, e As EventArgs) Handles MyBase.EditValueChanged
         RaiseEvent AEDirtied(Me, e)
         RaiseEvent AEModified(Me, e)
     End Sub

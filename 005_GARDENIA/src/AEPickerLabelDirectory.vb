@@ -127,7 +127,7 @@ Imports System.IO
         ClearDirectory()
     End Sub
 
-    Private Sub AEPickerLabelAccount_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
+    Private Sub AEPickerLabelDirectory_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
         ' Every button other than select acts as clear.
         If e.Button Is mbtnSelect Then
             SelectDirectory()

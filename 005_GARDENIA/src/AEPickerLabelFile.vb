@@ -190,7 +190,7 @@ Public Class AEPickerLabelFile
 #End Region ' Public interface
 
 #Region " Implementation "
-    Private Sub AEPickerLabelAccount_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
+    Private Sub AEPickerLabelFile_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
         ' Any button other than the select button is treated as clear.
         If e.Button Is mbtnSelect Then
             SelectFile()

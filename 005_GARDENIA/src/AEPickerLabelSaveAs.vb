@@ -109,7 +109,7 @@ Imports System.ComponentModel.Design
 #End Region ' Public interface
 
 #Region " Implementation "
-    Private Sub AEPickerLabelAccount_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
+    Private Sub AEPickerLabelSaveAs_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
         If e.Button Is mbtnSelect Then
             SelectFileName()
         Else

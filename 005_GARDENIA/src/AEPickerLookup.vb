@@ -155,12 +155,12 @@ Partial Public MustInherit Class AEPickerLookup
 
     End Sub
 
-    ' Method       : AEPickerLabel_KeyDown
+    ' Method       : AEPickerLookup_KeyDown
     ' Description  : If key pressed is "delete" then clear the label control
     ' Parameters   : *sender -> object
     '                *e      -> KeyEventArgs
     ' Returns      : nothing
-    Private Sub AEPickerLabel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub AEPickerLookup_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Delete clears only when the clear button is shown. AndAlso reads mbtnClear only
         ' for Delete, so it must exist by then.
         If e.KeyCode = Keys.Delete AndAlso Me.mbtnClear.Visible Then

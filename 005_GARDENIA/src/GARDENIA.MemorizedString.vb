@@ -107,7 +107,7 @@ Public Class AEDropCombo
     ' IAEDirtyControl event
     Public Event AEModified(ByVal sender As Object, e As System.EventArgs) Implements IAEDirtyControl.AEModified
 
-    Private Sub AEMemorized_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EditValueChanged
+    Private Sub AEDropCombo_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EditValueChanged
         'Signals the change in data
 
         RaiseEvent AEDirtied(Me, New AEEventArgs("AEMemorizedString dirtied."))
