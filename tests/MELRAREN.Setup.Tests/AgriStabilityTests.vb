@@ -14,7 +14,7 @@ Public Class AgriStabilityTests
             Using frm As New frmCAISResale With {.FiscalYear = objYear}
                 Assert.True(frm.InitializeForm(), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
                 Assert.Equal(lstInventory.Count, frm.flxGrid.agxRowCount)
-                frm.flxGrid.SetCellCheck(RowOf(frm.flxGrid, 0, lstInventory(0).AccountID), 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                frm.flxGrid.SetCellCheck(RowOf(frm.flxGrid, frmCAISResale.menmCols.intAccountID, lstInventory(0).AccountID), frmCAISResale.menmCols.intDescription, C1.Win.C1FlexGrid.CheckEnum.Checked)
                 frm.Show()
                 frm.DialogResult = DialogResult.OK
                 frm.Close()
@@ -24,7 +24,7 @@ Public Class AgriStabilityTests
             ' Opened again, the saved account shows checked.
             Using frm As New frmCAISResale With {.FiscalYear = objYear}
                 Assert.True(frm.InitializeForm(), glbError.ErrorMessage)
-                Assert.Equal(C1.Win.C1FlexGrid.CheckEnum.Checked, frm.flxGrid.GetCellCheck(RowOf(frm.flxGrid, 0, lstInventory(0).AccountID), 1))
+                Assert.Equal(C1.Win.C1FlexGrid.CheckEnum.Checked, frm.flxGrid.GetCellCheck(RowOf(frm.flxGrid, frmCAISResale.menmCols.intAccountID, lstInventory(0).AccountID), frmCAISResale.menmCols.intDescription))
             End Using
         End Using
     End Sub

@@ -29,9 +29,9 @@ Public Class EnterpriseTests
             Using frm As New frmGXEnterpriseList
                 Assert.True(frm.InitializeForm(), glbError.ErrorMessage & " " & glbError.ExceptionMessage)
                 Assert.Equal(mgrGXEnterprises.GetListAll().Count, frm.flxMain.agxRowCount)
-                Dim intRow As Integer = RowOf(frm.flxMain, 0, objAdded.EnterpriseID)
+                Dim intRow As Integer = RowOf(frm.flxMain, frmGXEnterpriseList.menmCols.EnterpriseID, objAdded.EnterpriseID)
                 Assert.True(intRow > 0)
-                Assert.Equal("Cow-calf herd", CStr(frm.flxMain(intRow, 1)))
+                Assert.Equal("Cow-calf herd", CStr(frm.flxMain(intRow, frmGXEnterpriseList.menmCols.Description)))
                 ' Closed as the program closes it, so its resize timer stops with it.
                 frm.Show()
                 frm.Close()
@@ -69,9 +69,9 @@ Public Class EnterpriseTests
                 Assert.True(frm.InitializeForm(lstSelected, -1))
                 ' Only the active enterprises are offered.
                 Assert.Equal(mgrGXEnterprises.GetListActive().Count, frm.flxGrid.agxRowCount)
-                Dim intRow As Integer = RowOf(frm.flxGrid, 0, objActive.EnterpriseID)
+                Dim intRow As Integer = RowOf(frm.flxGrid, frmEnterpriseSelectMulti.menmCols.intID, objActive.EnterpriseID)
                 Assert.True(intRow >= 0)
-                frm.flxGrid.SetCellCheck(intRow, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                frm.flxGrid.SetCellCheck(intRow, frmEnterpriseSelectMulti.menmCols.intDescription, C1.Win.C1FlexGrid.CheckEnum.Checked)
                 frm.Show()
                 frm.DialogResult = DialogResult.OK
                 frm.Close()

@@ -17,8 +17,8 @@ Public Class T2042CodeTests
                     ShowAndClose(frm, Function() frm.ShowDialog("I"),
                                  Sub()
                                      Assert.Equal(mgrGXT2042Codes.GetListByAccountType("I").Count, frm.flxMain.agxRowCount)
-                                     Dim intRow As Integer = RowOf(frm.flxMain, 0, objWheat.T2042CodeID)
-                                     Assert.Equal("9371 - Winter wheat", CStr(frm.flxMain(intRow, 1)))
+                                     Dim intRow As Integer = RowOf(frm.flxMain, frmT2042CodeList.menmCols.T2042CodeID, objWheat.T2042CodeID)
+                                     Assert.Equal("9371 - Winter wheat", CStr(frm.flxMain(intRow, frmT2042CodeList.menmCols.CodeString)))
                                      frm.flxMain.Row = intRow
                                      frm.btnSelect.PerformClick()
                                  End Sub)

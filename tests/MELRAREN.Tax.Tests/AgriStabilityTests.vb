@@ -61,7 +61,7 @@ Public Class AgriStabilityTests
             Assert.True(mgrGXAgriStabilityCommodities.UpdateAgriStabilityCommodity(obj), glbError.ErrorMessage)
             Using frm As New frmAgriStabilityCommodityList
                 Assert.True(frm.InitializeForm(mgrGXStatic.genmAgriStabilityCommodityType.Crops), glbError.ErrorMessage)
-                Assert.Contains(Enumerable.Range(1, frm.flxMain.Rows.Count - 1), Function(r) CStr(frm.flxMain(r, 2)) = "9002" AndAlso CStr(frm.flxMain(r, 3)) = "Spelt, organic")
+                Assert.Contains(Enumerable.Range(1, frm.flxMain.Rows.Count - 1), Function(r) CStr(frm.flxMain(r, frmAgriStabilityCommodityList.menmCols.Code)) = "9002" AndAlso CStr(frm.flxMain(r, frmAgriStabilityCommodityList.menmCols.Description)) = "Spelt, organic")
             End Using
         End Using
     End Sub
