@@ -8,7 +8,7 @@ Imports System.Reflection
 Public Class BudgetTests
 
     Private Shared Function Budget(strAccountID As String, decYearly As Decimal) As clsGXBudget
-        Return New clsGXBudget With {.FiscalYearID = mgrGXBusinessInformation.Settings.CurrentFiscalYearID, .AccountID = strAccountID, .BudgetType = 3, .Yearly = decYearly}
+        Return New clsGXBudget With {.FiscalYearID = mgrGXBusinessInformation.Settings.CurrentFiscalYearID, .AccountID = strAccountID, .BudgetType = mgrGXStatic.genmBudgetType.Yearly, .Yearly = decYearly}
     End Function
 
     Private Shared Function Field(frm As frmBudget, strName As String) As Object
@@ -59,7 +59,7 @@ Public Class BudgetTests
             Assert.Equal(CInt(utlMsgBase.DatagenNew.ForeignRecordMissing), glbError.ErrorCode)
             Dim objBudget = Budget(Acct(506000).AccountID, 100D)
             objBudget.Jan = 0.001D
-            objBudget.BudgetType = 1
+            objBudget.BudgetType = mgrGXStatic.genmBudgetType.Monthly
             Assert.False(mgrGXBudget.InsertBudget(objBudget))
             Assert.Equal(CInt(utlMsgBase.DatagenNew.DecimalsInvalid), glbError.ErrorCode)
             Assert.Empty(mgrGXBudget.GetBudgetListByFiscalYear(mgrGXBusinessInformation.Settings.CurrentFiscalYearID))
