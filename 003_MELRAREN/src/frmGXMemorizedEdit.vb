@@ -58,7 +58,7 @@ Partial Friend Class frmGXMemorizedEdit
             ctxtName.Focus()
             Save = False
         Else
-            '/ GX-1738 process memorized transaction
+            '/ process memorized transaction
             mobjMemorizedTransaction.TransactionName = CStr(ctxtName.Value).Trim()
             ' On failure the dialog stays open and Save returns False.
             If Not mgrGXMemorizedTransactions.UpdateMemorizedTransaction(mobjMemorizedTransaction) Then

@@ -72,14 +72,14 @@ Partial Friend Class frmMainMenu
 
     Private Sub Register()
 
-        'UIPT-226 : moving to singleton pattern for observer
+        'moving to singleton pattern for observer
         AddHandler mgrGXObserver.GetObserver.Refresh, AddressOf RefreshData
 
     End Sub
 
     Private Sub Unregister()
 
-        'UIPT-226 : moving to singleton pattern for observer
+        'moving to singleton pattern for observer
         RemoveHandler mgrGXObserver.GetObserver.Refresh, AddressOf RefreshData
 
     End Sub

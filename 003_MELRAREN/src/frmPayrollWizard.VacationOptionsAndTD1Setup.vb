@@ -109,7 +109,7 @@ Partial Class frmPayrollWizard
     ''' </summary>
     Private Sub TD1SetDefaults()
         Dim fy As clsGXFiscalYears = mgrGXFiscalYears.GetCurrentFiscalYear()
-        ctxtFD_F.Value = mgrCRA.GetIndexFactorFederal(fy.FiscalYearEnd.Year) 'ACPR-525 P 
+        ctxtFD_F.Value = mgrCRA.GetIndexFactorFederal(fy.FiscalYearEnd.Year)
         ctxtBC_F.Value = mgrCRA.GetIndexFactor("BC", fy.FiscalYearEnd.Year)
         ctxtAB_F.Value = mgrCRA.GetIndexFactor("AB", fy.FiscalYearEnd.Year)
         ctxtSK_F.Value = mgrCRA.GetIndexFactor("SK", fy.FiscalYearEnd.Year)
@@ -195,7 +195,6 @@ Partial Class frmPayrollWizard
         ctxtNT_A.Enabled = False
         ctxtNU_A.Enabled = False
 
-        'ACPR-525 
         ctxtFD_F.Enabled = False
         ctxtFD_A.Enabled = False
     End Sub

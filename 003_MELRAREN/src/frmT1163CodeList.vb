@@ -103,7 +103,7 @@ Friend Class frmT1163CodeList
             btnCancel.Text = utlMsg.GetString(-78056245)    '&Close
         End If
 
-        'PSS-756 If federal rename titles from ODA 1163 to 1273
+        'If federal rename titles from ODA 1163 to 1273
         If mgrGXAgriStability.IsFederal = True Then
             ' Only the caption changes; the stored code values are untouched.
             Me.Text = Replace(Me.Text, "1163", "1273")

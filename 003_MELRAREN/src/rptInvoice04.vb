@@ -64,7 +64,7 @@ Friend Class rptInvoice04
         txtBusinessName.Text = mobjBusiness.CompanyName
         txtBusinessAddress.Text = mobjInvoice.GetInvoiceAddress
         ' The address line breaks become ", " so it fits the single fixed-height footer line.
-        txtBusinessNameAndAddress.Text = mobjBusiness.CompanyName & ", " & mobjInvoice.GetInvoiceAddress.Replace(vbCrLf, ", ") ' IO-214 
+        txtBusinessNameAndAddress.Text = mobjBusiness.CompanyName & ", " & mobjInvoice.GetInvoiceAddress.Replace(vbCrLf, ", ")
         txtBusinessContact.Text = mobjInvoice.GetInvoiceContactLine("-")
         picLogo.Image = utlCmn.GetImageFromByteArray(mobjPreferences.InvoiceLogo)
         ' With a logo, the name and address move to the one-line footer. Without one, they print
@@ -155,7 +155,7 @@ Friend Class rptInvoice04
         utlReport.SetGroupHeader(GroupHeaderOutside, clsLinqInvoice.menmCols.TransactionId)
         utlReport.SetField(txtDescription, clsLinqInvoice.menmCols.Description, "")
         utlReport.SetFieldQuantityFlexDecimal(txtQuantity, clsLinqInvoice.menmCols.Quantity, False)
-        utlReport.SetFieldInvoiceUnitPrice(txtUnitPrice, clsLinqInvoice.menmCols.UnitPrice) 'IO-101 
+        utlReport.SetFieldInvoiceUnitPrice(txtUnitPrice, clsLinqInvoice.menmCols.UnitPrice)
         utlReport.SetFieldCurrencyWithDollar(txtAmount, clsLinqInvoice.menmCols.Amount, True, False)
         utlReport.SetFieldCurrencyWithDollar(txtSubTotal, clsLinqInvoice.menmCols.Amount, True, False)
         utlReport.SetFieldCurrencyWithDollar(txtGST, clsLinqInvoice.menmCols.GST, True, False)

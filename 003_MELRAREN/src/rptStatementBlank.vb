@@ -530,8 +530,8 @@ Friend Class rptStatementBlank
         lobjUtility.SetStatementMessageLine2and3(txtMessage2And3)
 
         txtCompanyInfo.Text = lobjUtility.GetStatementLetterhead()
-        txtContact.Text = lobjUtility.GetInvoiceContactLine("-")    '  "-" delimited due to GPI-2512.14.16
-        txtGSTPSTRegistration.Text = lobjUtility.GetInvoiceTaxRegistrationNumbers("-")   '  "-" delimited due to GPI-2512.14.16
+        txtContact.Text = lobjUtility.GetInvoiceContactLine("-")    '  "-" delimited
+        txtGSTPSTRegistration.Text = lobjUtility.GetInvoiceTaxRegistrationNumbers("-")   '  "-" delimited
     End Sub
 
     Private Sub SetPages()

@@ -1588,10 +1588,10 @@ Friend Class utlMsgBase
         RptPstPaid = -16432006
         RptPstUsed = 897541965
 
-        'new message for 82 release - ST-183 - PST additional returns
+        'new message for 82 release - PST additional returns
         RptPSTAdditionalReturn = 2039112537
 
-        'new message for 83 release - ST-324 - open AR and AP when message is clicked
+        'new message for 83 release - open AR and AP when message is clicked
         RptARReportRec = 1082236990
         RptAPReportRec = 1075265344
 
@@ -1752,7 +1752,7 @@ Friend Class utlMsgBase
         'Statement Reprint
         '"Payments"
         RptPayments = -813660258
-        'VOP-916 - new columns
+        'new columns
         RptReferenceHeader = 1087028917
         'common errors message
         RptContact = 954266437

@@ -62,7 +62,7 @@ Partial Friend Class utlRptLinq
             ' Is it a Trading business?
             Dim blnTrading As Boolean = (mgrGXBusinessInformation.Settings.TypeOfBusiness <> "C")
 
-            ' AC-4325 Specified the Inner Join for match Account ID condition
+            ' Specified the Inner Join for match Account ID condition
             Dim qryResults = _
             (From bal As clsGXAccountBalance In qryAccountBalances _
              Join a As clsGXAccounts In mgrGXAccounts.GetAccountsDictionary.Values On bal.AccountID Equals a.AccountID _
