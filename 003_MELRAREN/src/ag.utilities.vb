@@ -500,7 +500,7 @@ Friend Class utlCmn
             ' The fraction times 100 is written as two digits, e.g. 12.34 gives "and 34/100".
             ' Words are prepended to this string as digits are processed, so it ends up holding
             ' the full result.
-            sCent = "and " & Format(Math.Abs(CDec(dcValue) - Fix(dcValue)) * 100, "00") & "/100"
+            sCent = "and " & Format(Math.Abs(dcValue - Fix(dcValue)) * 100, "00") & "/100"
 
             sTemp = Math.Abs(Fix(dcValue))
 

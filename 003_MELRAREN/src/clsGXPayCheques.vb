@@ -503,7 +503,7 @@ Friend Class clsGXPayCheques
 
         ' EmployeeID is required. Once the length check passes, a blank value is rejected
         ' outright, and a non-blank value must load through GetEmployee.
-        If CStr(mstrEmployeeID) = "" Then
+        If mstrEmployeeID = "" Then
             Call glbError.SetError(utlMsgBase.DatagenNew.ForeignKeyRequired, menmFields.EmployeeID, "EmployeeID", "", "")
             Return False
         ElseIf Me.GetEmployee Is Nothing Then
@@ -549,7 +549,7 @@ Friend Class clsGXPayCheques
 
         ' TransactionID, PayChequeIDBeingReversed and WCBPayrollRemittanceID are optional. The
         ' parent lookup runs only when the key is not blank.
-        If CStr(mstrTransactionID) <> "" Then
+        If mstrTransactionID <> "" Then
             'Only check if parent object exists when field is not empty.
             If Me.GetTransaction Is Nothing Then
                 'Check if parent object exists.
@@ -566,7 +566,7 @@ Friend Class clsGXPayCheques
 
         ' A cheque can name another cheque as the one it reverses. That cheque must exist, and it
         ' then blocks its own deletion in IsValidForDeleteGen.
-        If CStr(mstrPayChequeIDBeingReversed) <> "" Then
+        If mstrPayChequeIDBeingReversed <> "" Then
             'Only check if parent object exists when field is not empty.
             If Me.GetPayChequeBeingReversed Is Nothing Then
                 'Check if parent object exists.
@@ -581,7 +581,7 @@ Friend Class clsGXPayCheques
             Return False
         End If
 
-        If CStr(mstrWCBPayrollRemittanceID) <> "" Then
+        If mstrWCBPayrollRemittanceID <> "" Then
             'Only check if parent object exists when field is not empty.
             If Me.GetWCBPayrollRemittance Is Nothing Then
                 'Check if parent object exists.
@@ -591,7 +591,7 @@ Friend Class clsGXPayCheques
         End If
 
         'Check WCBTaxTable.
-        If CStr(mstrWCBTaxTable) <> "" Then
+        If mstrWCBTaxTable <> "" Then
             'Validate StaticData exists only if field is not blank.
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrWCBTaxTable) = False Then
                 Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NotWithinEnumLimits), menmFields.WCBTaxTable, "WCBTaxTable", "", "")
@@ -626,7 +626,7 @@ Friend Class clsGXPayCheques
         'HSFRemitted has no range so we can not go wrong even if the value is invalid.
 
         'Check HSFTaxTable.
-        If CStr(mstrHSFTaxTable) <> "" Then
+        If mstrHSFTaxTable <> "" Then
             'Validate StaticData exists only if field is not blank.
             If mgrGXStatic.StExists(mgrGXStatic.genmSStatic.Province, mstrHSFTaxTable) = False Then
                 Call glbError.SetError(CInt(utlMsgBase.DatagenNew.NotWithinEnumLimits), menmFields.HSFTaxTable, "HSFTaxTable", "", "")
@@ -668,10 +668,10 @@ Friend Class clsGXPayCheques
         End If
 
         'Check if pay cheque already exists.
-        If CStr(mstrTransactionID) <> "" Then
+        If mstrTransactionID <> "" Then
             objPayCheque = prvGXPayCheques.GetByTransactionID(mstrTransactionID)
             If objPayCheque IsNot Nothing Then
-                If CStr(objPayCheque.RowID) <> CStr(mstrRowID) Then
+                If objPayCheque.RowID <> mstrRowID Then
                     Call glbError.SetError(utlMsgBase.DatagenNew.UniqueUsedByAnotherRecord, menmFields.TransactionID, "TransactionID", "", "")
                     Return False
                 End If
@@ -717,7 +717,7 @@ Friend Class clsGXPayCheques
     ''' </summary>
     Public Function GetEmployee() As clsGXEmployees
 
-        If CStr(mstrEmployeeID) = "" Then
+        If mstrEmployeeID = "" Then
             Return Nothing
         Else
             Return prvGXEmployees.GetByKey(mstrEmployeeID)
@@ -727,7 +727,7 @@ Friend Class clsGXPayCheques
 
     Public Function GetTransaction() As clsGXTransactions
 
-        If CStr(mstrTransactionID) = "" Then
+        If mstrTransactionID = "" Then
             Return Nothing
         Else
             Return prvGXTransactions.GetByKey(mstrTransactionID)
@@ -741,7 +741,7 @@ Friend Class clsGXPayCheques
     ''' </summary>
     Public Function GetPayChequeBeingReversed() As clsGXPayCheques
 
-        If CStr(mstrPayChequeIDBeingReversed) = "" Then
+        If mstrPayChequeIDBeingReversed = "" Then
             Return Nothing
         Else
             Return prvGXPayCheques.GetByKey(mstrPayChequeIDBeingReversed)
@@ -751,7 +751,7 @@ Friend Class clsGXPayCheques
 
     Public Function GetWCBPayrollRemittance() As clsGXPayrollRemittances
 
-        If CStr(mstrWCBPayrollRemittanceID) = "" Then
+        If mstrWCBPayrollRemittanceID = "" Then
             Return Nothing
         Else
             Return prvGXPayrollRemittances.GetByKey(mstrWCBPayrollRemittanceID)

@@ -101,7 +101,7 @@ Friend Class frmBase
                 End If
             End If
 
-            controlParent = DirectCast(controlChild, Control)
+            controlParent = controlChild
             If TypeOf controlParent Is Label Then
                 DirectCast(controlParent, Label).UseMnemonic = False
             End If

@@ -119,7 +119,7 @@ Partial Friend Class frmBudget
 
         'Draw rectangle
         Using br As New SolidBrush(col)
-            CType(e, CustomDrawEventArgs).Graphics.FillRectangle(br, New Rectangle(e.Bounds.X + 1, e.Bounds.Y + 1, intWidth - 2, e.Bounds.Height - 2))
+            e.Graphics.FillRectangle(br, New Rectangle(e.Bounds.X + 1, e.Bounds.Y + 1, intWidth - 2, e.Bounds.Height - 2))
         End Using
     End Sub
 

@@ -478,7 +478,7 @@ Friend Class mgrGXFiscalYears
 			' the rate stays 1. For Apr 1 to Sep 30 it gives 6, so the rate becomes (182 + 1) /
 			' 365 ≈ 0.5014. The 365 or 366 divisor depends on the end year.
 			If CInt(DateDiff(DateInterval.Month, .FiscalYearBegin, .FiscalYearEnd)) + 1 < 12 Then
-				curProRate = CDec(CDec(CInt(DateDiff(DateInterval.Day, .FiscalYearBegin, .FiscalYearEnd)) + 1) / CDec(If(Date.IsLeapYear(.FiscalYearEnd.Year) = True, 366, 365)))
+				curProRate = CDec(CInt(DateDiff(DateInterval.Day, .FiscalYearBegin, .FiscalYearEnd)) + 1) / CDec(If(Date.IsLeapYear(.FiscalYearEnd.Year) = True, 366, 365))
 			End If
 		End With
 		Return curProRate

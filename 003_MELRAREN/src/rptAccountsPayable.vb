@@ -883,7 +883,7 @@ Friend Class rptAccountsPayable
         ' restarts from the supplier's opening balance. DateRange must be set before Run, or
         ' StartDate is read from Nothing.
         mdecRunningBalance = txtOpeningBalance.AsDecimal(0D)
-        lblBalanceAsAt.Text = utlMsg.GetString(utlMsgBase.Reports.BalanceAsAtParam, CStr(mobjDateRange.StartDate.ToShortDateString), "", "")
+        lblBalanceAsAt.Text = utlMsg.GetString(utlMsgBase.Reports.BalanceAsAtParam, mobjDateRange.StartDate.ToShortDateString, "", "")
     End Sub
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format

@@ -172,7 +172,7 @@ Partial Class rptT2042
 
 #Region "Group Events"
     Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader1.Format
-        If txtTypeCode.Text = "I".ToString() Then
+        If txtTypeCode.Text = "I" Then
             txtAccountTypeTitle.Text = utlMsg.GetString(-1339069166, "", "", "")
         Else
             txtAccountTypeTitle.Text = utlMsg.GetString(91537992, "", "", "")

@@ -175,7 +175,7 @@ Partial Friend Class utlRptLinq
                                               .Quantity = td.Quantity,
                                               .QuantityLabel = If(td.QuantityLabel, String.Empty),
                                               .Column = td.Column,
-                                              .AuditNumber = CInt(t.AuditNumber),
+                                              .AuditNumber = t.AuditNumber,
                                               .Reference = If(t.Reference, String.Empty),
                                               .TransactionDescription = If(td.Description, String.Empty),
                                               .TransactionDate = t.TransactionDate,
