@@ -98,8 +98,7 @@ Friend Class AEDropDownTD
 
     Public Function AEContainsValue(strValue As String) As Boolean
         ' Needs AESetup first. Before that AEListItems returns Nothing and Find throws.
-        Dim bCondition = AEListItems().Find(Function(x) x.ID = strValue) IsNot Nothing
-        Return bCondition
+        Return AEListItems().Find(Function(x) x.ID = strValue) IsNot Nothing
     End Function
 
     Public Shadows Function AESelectedItem() As clsGXTransactionDetailType

@@ -47,8 +47,7 @@ Friend Class clsDbCommand
 	
 	Public Function ExecuteReader() As clsDbReader
 		' The returned reader is open, and the caller must Close it.
-		Dim rdr As clsDbReader = New clsDbReader(mobjCommand.ExecuteReader)
-		Return rdr
+		Return New clsDbReader(mobjCommand.ExecuteReader)
 	End Function
 	
 	''' <summary>

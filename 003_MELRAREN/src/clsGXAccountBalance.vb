@@ -376,9 +376,7 @@ Friend Class clsGXAccountBalance
             Throw New ArgumentException("Object is not clsGXAccountBalance")
         End If
 
-        Dim intReturn As Integer = Me.AccountNumber.CompareTo(ledgerBalance.AccountNumber)
-
-        Return intReturn
+        Return Me.AccountNumber.CompareTo(ledgerBalance.AccountNumber)
 
     End Function
 

@@ -43,9 +43,7 @@ Friend Class clsGXAccountBalanceAgristability
             Throw New ArgumentException("Object is not clsGXAccountBalanceAgristability")
         End If
 
-        Dim intReturn As Integer = Me.AccountNumber.CompareTo(ledgerBalanceAgristability.AccountNumber)
-
-        Return intReturn
+        Return Me.AccountNumber.CompareTo(ledgerBalanceAgristability.AccountNumber)
 
     End Function
 

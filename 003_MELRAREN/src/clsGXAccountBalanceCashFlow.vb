@@ -69,9 +69,7 @@ Friend Class clsGXAccountBalanceCashFlow
             Throw New ArgumentException("Object is not clsGXAccountBalance")
         End If
 
-        Dim intReturn As Integer = Me.AccountNumber.CompareTo(ledgerBalanceCashFlow.AccountNumber)
-
-        Return intReturn
+        Return Me.AccountNumber.CompareTo(ledgerBalanceCashFlow.AccountNumber)
 
     End Function
 

@@ -74,9 +74,7 @@ Class mgrCraVerifyReport
             bodyValues.Add(line)
         Next
 
-        Dim result = head & vbNewLine & String.Join(vbNewLine, bodyValues)
-
-        Return result
+        Return head & vbNewLine & String.Join(vbNewLine, bodyValues)
     End Function
 
     Private Shared Function CsvField(value As String) As String

@@ -120,8 +120,7 @@ Friend Class prvGXAccountFairMarketValues
 
       Dim strSQL As String
       strSQL = GetSelectString(strWhere, strOrderBy)
-      Dim rdr As clsDbReader = glbConnections.Connection.GetDataReader(strSQL)
-      Return rdr
+      Return glbConnections.Connection.GetDataReader(strSQL)
 
 
    End Function
@@ -130,8 +129,7 @@ Friend Class prvGXAccountFairMarketValues
 
       Dim strSQL As String
       strSQL = GetSelectString(strWhere, strOrderBy, intRows)
-      Dim rdr As clsDbReader = glbConnections.Connection.GetDataReader(strSQL)
-      Return rdr
+      Return glbConnections.Connection.GetDataReader(strSQL)
 
 
    End Function
@@ -140,8 +138,7 @@ Friend Class prvGXAccountFairMarketValues
 
       Dim strSQL As String
       strSQL = GetSelectString(strWhere, strOrderBy)
-      Dim ds As DataSet = glbConnections.Connection.GetDataset(strSQL)
-      Return ds
+      Return glbConnections.Connection.GetDataset(strSQL)
 
    End Function
 

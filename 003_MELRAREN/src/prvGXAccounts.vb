@@ -515,8 +515,7 @@ Friend Class prvGXAccounts
         Dim strDelete As String = "DELETE FROM [Accounts] WHERE "
         strDelete += "[AccountID] = " + DbString(strAccountID)
 
-        Dim intNumRows As Integer = glbConnections.Connection.Execute(strDelete)
-        Return intNumRows
+        Return glbConnections.Connection.Execute(strDelete)
     End Function
 
     ' *********************************************************************

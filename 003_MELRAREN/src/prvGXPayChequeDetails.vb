@@ -119,14 +119,10 @@ Friend Class prvGXPayChequeDetails
 
 #Region "Return a DB Reader"
     Public Shared Function GetDataReader(ByVal strWhere As String, ByVal strOrderBy As String) As clsDbReader
-        Dim rdr As clsDbReader
-        rdr = glbConnections.Connection.GetDataReader(GetSelectString(strWhere, strOrderBy))
-        Return rdr
+        Return glbConnections.Connection.GetDataReader(GetSelectString(strWhere, strOrderBy))
     End Function
     Public Shared Function GetDataReader(ByVal strWhere As String, ByVal strOrderBy As String, ByVal intRows As Integer) As clsDbReader
-        Dim rdr As clsDbReader
-        rdr = glbConnections.Connection.GetDataReader(GetSelectString(strWhere, strOrderBy, intRows))
-        Return rdr
+        Return glbConnections.Connection.GetDataReader(GetSelectString(strWhere, strOrderBy, intRows))
     End Function
 
 #End Region 'Return a DB Reader

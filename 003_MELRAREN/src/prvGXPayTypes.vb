@@ -66,8 +66,7 @@ Friend Class prvGXPayTypes
 		' Substring(7) drops the leading "SELECT " (seven characters) so that TOP can be spliced
 		' in after it. For example, "SELECT [RowID], ..." with 5 rows becomes "SELECT TOP(5)
 		' [RowID], ...". This only works while GetSelectString starts with exactly "SELECT ".
-		Dim strSelect As String = "SELECT TOP(" & utlData.DbString(intRows) & ") " & strSelectNoTop.Substring(7)
-		Return strSelect
+		Return "SELECT TOP(" & utlData.DbString(intRows) & ") " & strSelectNoTop.Substring(7)
 	End Function
     Private Shared Function GetSelectString(strWhere As String, strOrderBy As String) As String
 

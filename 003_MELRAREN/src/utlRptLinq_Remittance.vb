@@ -19,8 +19,7 @@ Partial Friend Class utlRptLinq
         End If
         ' Deferred query that nothing runs here. It keeps only unremitted deduction lines whose
         ' deduction and posted cheque pass the filters above.
-        Dim query = From pcd In dc.PayChequeDetails Where pcd.PayrollRemittanceID Is Nothing And pcd.DetailType = "D" And (From d In queryDeductions Where d.DeductionID = pcd.DeductionID).Any And (From pc In queryPayCheques Where pc.PayChequeID = pcd.PayChequeID).Any
-        Return query
+        Return From pcd In dc.PayChequeDetails Where pcd.PayrollRemittanceID Is Nothing And pcd.DetailType = "D" And (From d In queryDeductions Where d.DeductionID = pcd.DeductionID).Any And (From pc In queryPayCheques Where pc.PayChequeID = pcd.PayChequeID).Any
     End Function
 
     'WCB
