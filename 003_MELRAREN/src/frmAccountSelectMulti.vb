@@ -113,7 +113,7 @@ Friend Class frmAccountSelectMulti
             ' so it cannot be selected.
             If coo.ClassCode = "P" Or coo.ClassCode = "D" Or coo.ClassCode = "S" Then
                 If mlstAccountsSelected.Exists(Function(x) x.AccountID = coo.AccountID) Then
-                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 1)
+                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
                     ' An explicit row is passed because the cursor does not move while rows are
                     ' filled. At this point only subs already added are seen, which is enough
                     ' because later subs start unchecked.
@@ -123,17 +123,17 @@ Friend Class frmAccountSelectMulti
                     End If
                 Else
                     If mlstAccountsDisabled IsNot Nothing AndAlso mlstAccountsDisabled.Exists(Function(x) x.AccountID = coo.AccountID) Then
-                        Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 0)
+                        Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.None)
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intSelected, Me.flxGrid.Styles("Disabled"))
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intAcctNoText, Me.flxGrid.Styles("Disabled"))
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intDescription, Me.flxGrid.Styles("Disabled"))
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intSpacer, Me.flxGrid.Styles("Disabled"))
                     Else
-                        Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 2)
+                        Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
                     End If
                 End If
             Else
-                Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 0)
+                Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.None)
                 Me.flxGrid.SetCellStyle(intRow, menmCols.intDescription, Me.flxGrid.Styles("Bolded"))
             End If
         Next
@@ -151,14 +151,14 @@ Friend Class frmAccountSelectMulti
                     If CStr(Me.flxGrid(i, menmCols.intClassCode)) <> "S" Then Exit For
                     ' Check value 0 means no checkbox and the row cannot be selected, 1 is checked
                     ' and 2 is unchecked. The whole form relies on this three-way meaning.
-                    If Me.flxGrid.GetCellCheck(i, menmCols.intSelected) <> 0 Then
+                    If Me.flxGrid.GetCellCheck(i, menmCols.intSelected) <> C1.Win.C1FlexGrid.CheckEnum.None Then
                         blnSelectableItemExists = True
                         Exit For
                     End If
                 Next
 
                 If blnSelectableItemExists = False Then
-                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 0)
+                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.None)
                     Me.flxGrid.SetCellStyle(intRow, menmCols.intSelected, Me.flxGrid.Styles("Disabled"))
                     Me.flxGrid.SetCellStyle(intRow, menmCols.intAcctNoText, Me.flxGrid.Styles("Disabled"))
                     Me.flxGrid.SetCellStyle(intRow, menmCols.intDescription, Me.flxGrid.Styles("Disabled"))
@@ -174,11 +174,11 @@ Friend Class frmAccountSelectMulti
     Private Sub flxGrid_agxClick(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles flxGrid.agxClick
 
         'If selected account is available, go for it
-        If Me.flxGrid.GetCellCheck(e.Row, menmCols.intSelected) <> 0 Then
-            If Me.flxGrid.agxGetCellCheck(e.Row, menmCols.intSelected) = 1 Then
-                Me.flxGrid.agxSetCellCheck(e.Row, menmCols.intSelected, 2)
+        If Me.flxGrid.GetCellCheck(e.Row, menmCols.intSelected) <> C1.Win.C1FlexGrid.CheckEnum.None Then
+            If Me.flxGrid.agxGetCellCheck(e.Row, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
+                Me.flxGrid.agxSetCellCheck(e.Row, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
             Else
-                Me.flxGrid.agxSetCellCheck(e.Row, menmCols.intSelected, 1)
+                Me.flxGrid.agxSetCellCheck(e.Row, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
             End If
 
             If CStr(Me.flxGrid(e.Row, menmCols.intClassCode)) = "P" Then
@@ -200,7 +200,7 @@ Friend Class frmAccountSelectMulti
         If e.Col = menmCols.intSelected Then
             ' Rows with no checkbox must not be edited, or an edit could give a heading or
             ' disabled row a selectable value.
-            If Me.flxGrid.GetCellCheck(e.Row, menmCols.intSelected) = 0 Then
+            If Me.flxGrid.GetCellCheck(e.Row, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.None Then
                 e.Cancel = True
             End If
         End If
@@ -237,8 +237,8 @@ Friend Class frmAccountSelectMulti
 
         'First, check if there are any unchecked items.  If so, come along and check them.
         For intRow = Me.flxGrid.agxFirstRow To Me.flxGrid.agxLastRow
-            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = 2 Then
-                Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 1)
+            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Unchecked Then
+                Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
                 intUncheckedCount += 1
             End If
         Next
@@ -246,8 +246,8 @@ Friend Class frmAccountSelectMulti
         'If no unchecked items found, come along and uncheck everything
         If intUncheckedCount = 0 Then
             For intRow = Me.flxGrid.agxFirstRow To Me.flxGrid.agxLastRow
-                If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = 1 Then
-                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, 2)
+                If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
+                    Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
                 End If
             Next
         End If
@@ -279,7 +279,7 @@ Friend Class frmAccountSelectMulti
         blnAllChildrenUnchecked = True
         For i As Integer = intPrimaryRow + 1 To Me.flxGrid.agxLastRow
             If CStr(Me.flxGrid(i, menmCols.intClassCode)) <> "S" Then Exit For
-            If Me.flxGrid.GetCellCheck(i, menmCols.intSelected) = 1 Then
+            If Me.flxGrid.GetCellCheck(i, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
                 blnAllChildrenUnchecked = False
                 Exit For
             End If
@@ -293,7 +293,7 @@ Friend Class frmAccountSelectMulti
 
 
         'Check (or uncheck) primary
-        If Me.flxGrid.GetCellCheck(intPrimaryRow, menmCols.intSelected) <> 0 Then
+        If Me.flxGrid.GetCellCheck(intPrimaryRow, menmCols.intSelected) <> C1.Win.C1FlexGrid.CheckEnum.None Then
             Me.flxGrid.SetCellCheck(intPrimaryRow, menmCols.intSelected, iChecked)
         End If
 
@@ -309,7 +309,7 @@ Friend Class frmAccountSelectMulti
         'Now see that all subcategories are checked/unchecked accordingly
         For intRow = Me.flxGrid.Row + 1 To Me.flxGrid.agxLastRow
             If CStr(Me.flxGrid(intRow, menmCols.intClassCode)) <> "S" Then Exit For
-            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) <> 0 Then
+            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) <> C1.Win.C1FlexGrid.CheckEnum.None Then
                 Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, iChecked)
             End If
         Next
@@ -329,7 +329,7 @@ Friend Class frmAccountSelectMulti
         For intRow = Me.flxGrid.agxFirstRow To Me.flxGrid.agxLastRow
             ' Relies on the same row-to-list alignment as GridFill: row i must still be account i.
             coo = mlstAccounts(intRow)
-            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = 1 Then
+            If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
                 mlstAccountsSelected.Add(coo)
             End If
         Next

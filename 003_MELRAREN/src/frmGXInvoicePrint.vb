@@ -318,7 +318,7 @@ Partial Friend Class frmGXInvoicePrint
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
         ' Step through rows to collate sections
         For nRow = Me.flxMain.agxFirstRow To Me.flxMain.agxLastRow
-            If Me.flxMain.GetCellCheck(nRow, meCols.iSelected) = 1 Then  'CheckEnum.Checked
+            If Me.flxMain.GetCellCheck(nRow, meCols.iSelected) = CheckEnum.Checked Then
 
                 objTrans = flxMain.Item(nRow, meCols.objInvoice)
                 ' A row set to 0 copies adds no pages. If every ticked row does this, the page

@@ -123,7 +123,7 @@ Friend Class frmT1163CodePicker
 
 
         For r = flxList.agxFirstRow To flxList.agxLastRow
-            If flxList.agxGetCellCheck(r, CInt(menmCols.CodeString)) = 1 Then
+            If flxList.agxGetCellCheck(r, CInt(menmCols.CodeString)) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
                 ' Reads the stored position rather than the row number, because sorting can
                 ' reorder rows.
                 mlstT1163CodesSelected.Add(mlstT1163CodesAll(CInt(flxList(r, CInt(menmCols.Index)))))
@@ -141,7 +141,7 @@ Friend Class frmT1163CodePicker
     End Sub
 
     Private Sub flxList_agxClick(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles flxList.agxClick
-        If flxList.agxGetCellCheck(e.Row, CInt(menmCols.CodeString)) = 1 Then
+        If flxList.agxGetCellCheck(e.Row, CInt(menmCols.CodeString)) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
             flxList.agxSetCellCheck(e.Row, CInt(menmCols.CodeString), C1.Win.C1FlexGrid.CheckEnum.Unchecked)
         Else
             flxList.agxSetCellCheck(e.Row, CInt(menmCols.CodeString), C1.Win.C1FlexGrid.CheckEnum.Checked)
