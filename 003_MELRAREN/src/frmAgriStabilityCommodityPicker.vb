@@ -119,13 +119,13 @@ Friend Class frmAgriStabilityCommodityPicker
                 flxList(intRow, menmCols.Code) = objAgriStabilityItem.AgriStabilityCode
                 ' Column 2 is Description; the check box lives there, and UpdateSelectedItems
                 ' reads checks from that column.
-                flxList.SetCellCheck(intRow, 2, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
+                flxList.SetCellCheck(intRow, menmCols.Description, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
                 intRow += 1
             Next
 
-            flxList.agxSort(C1.Win.C1FlexGrid.SortFlags.Descending, 2)
+            flxList.agxSort(C1.Win.C1FlexGrid.SortFlags.Descending, menmCols.Description)
             If (flxList.agxRowCount > 1) Then
-                flxList.agxSelect(1, 2, False)
+                flxList.agxSelect(1, menmCols.Description, False)
             End If
             .agxRedrawOn()
 

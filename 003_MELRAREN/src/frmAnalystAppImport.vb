@@ -458,8 +458,7 @@ Friend Class frmAnalystAppImport
         'do not delete last remaining row
         If flxMain.Rows.Count <= 1 Then Exit Sub
 
-        ' Column 1 is menmCols.AppTransactionId, the dictionary key.
-        Dim objT As clsGXAppTransactions = mdicTransactions(flxMain.Item(flxMain.Row, 1))
+        Dim objT As clsGXAppTransactions = mdicTransactions(flxMain.Item(flxMain.Row, menmCols.AppTransactionId))
         'dictionary key - this is the APPTransactionId
         If Not mgrGXAppTransactions.DeleteAppTransaction(objT) Then
             glbError.ShowError()

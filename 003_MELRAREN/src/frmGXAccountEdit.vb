@@ -961,7 +961,7 @@ Friend Class frmGXAccountEdit
 
             Next
             ' Column 1 is the description, so rows stay in description order.
-            flxEnterprises.agxSort(C1.Win.C1FlexGrid.SortFlags.Ascending, 1)
+            flxEnterprises.agxSort(C1.Win.C1FlexGrid.SortFlags.Ascending, menmColsEnt.Description)
         End If
 
         EnableGridDelete()
@@ -1030,16 +1030,15 @@ Friend Class frmGXAccountEdit
             intRow += 1
         Next
 
-        flxEnterprises.agxSort(C1.Win.C1FlexGrid.SortFlags.Ascending, 1)
+        flxEnterprises.agxSort(C1.Win.C1FlexGrid.SortFlags.Ascending, menmColsEnt.Description)
         flxEnterprises.agxRedrawOn()
 
     End Sub
 
     Private Sub MapToEnterprisesGrid(ByVal intRow As Integer, ByRef obj As clsGXEnterpriseSplits)
-        ' Literal indices 0, 1 and 2 match menmColsEnt.EnterpriseID, Description and Percent.
-        flxEnterprises(intRow, 0) = obj.EnterpriseID
-        flxEnterprises(intRow, 1) = obj.GetEnterprise.Description
-        flxEnterprises(intRow, 2) = obj.Percent
+        flxEnterprises(intRow, menmColsEnt.EnterpriseID) = obj.EnterpriseID
+        flxEnterprises(intRow, menmColsEnt.Description) = obj.GetEnterprise.Description
+        flxEnterprises(intRow, menmColsEnt.Percent) = obj.Percent
     End Sub
 
     Private Sub MapFromEnterprisesGrid()
@@ -1050,8 +1049,8 @@ Friend Class frmGXAccountEdit
         For intRow As Integer = flxEnterprises.agxFirstRow To flxEnterprises.agxRowCount
 
             objgxEnterprisesSplits = New clsGXEnterpriseSplits
-            objgxEnterprisesSplits.EnterpriseID = flxEnterprises(intRow, 0)
-            objgxEnterprisesSplits.Percent = flxEnterprises(intRow, 2)
+            objgxEnterprisesSplits.EnterpriseID = flxEnterprises(intRow, menmColsEnt.EnterpriseID)
+            objgxEnterprisesSplits.Percent = flxEnterprises(intRow, menmColsEnt.Percent)
             mlstEnterprises.Add(objgxEnterprisesSplits)
 
         Next

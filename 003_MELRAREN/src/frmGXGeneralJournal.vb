@@ -303,13 +303,12 @@ Friend Class frmGXGeneralJournal
 	Private Sub cflxGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cflxGrid.MouseDown
 		If cflxGrid.Row > 0 Then
 			Select Case cflxGrid.Col
-				' 7 and 8 are menmCols.Delete and menmCols.Add.
-				Case 7
+				Case menmCols.Delete
 					GridRemoveRow(cflxGrid)
-				Case 8
+				Case menmCols.Add
 					' The Add click is ignored while the row's Delete cell shows the processing
 					' image.
-					If CInt(cflxGrid.Item(cflxGrid.Row, 7)) <> utlForm.menmButtonImages.intProcessing Then
+					If CInt(cflxGrid.Item(cflxGrid.Row, menmCols.Delete)) <> utlForm.menmButtonImages.intProcessing Then
 						GridAddNewRow(cflxGrid)
 					End If
 			End Select
@@ -319,13 +318,13 @@ Friend Class frmGXGeneralJournal
 	Private Sub cflxGrid_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cflxGrid.MouseUp
 		If cflxGrid.Row > 0 Then
 			Select Case cflxGrid.Col
-				Case 7
-					If CInt(cflxGrid.Item(cflxGrid.Row, 7)) = utlForm.menmButtonImages.intGridRedCrossClick Then
-						cflxGrid.Item(cflxGrid.Row, 7) = utlForm.menmButtonImages.intGridRedCrossHover
+				Case menmCols.Delete
+					If CInt(cflxGrid.Item(cflxGrid.Row, menmCols.Delete)) = utlForm.menmButtonImages.intGridRedCrossClick Then
+						cflxGrid.Item(cflxGrid.Row, menmCols.Delete) = utlForm.menmButtonImages.intGridRedCrossHover
 					End If
-				Case 8
-					If CInt(cflxGrid.Item(cflxGrid.Row, 8)) = utlForm.menmButtonImages.intGridGreenPlusClick Then
-						cflxGrid.Item(cflxGrid.Row, 8) = utlForm.menmButtonImages.intGridGreenPlusHover
+				Case menmCols.Add
+					If CInt(cflxGrid.Item(cflxGrid.Row, menmCols.Add)) = utlForm.menmButtonImages.intGridGreenPlusClick Then
+						cflxGrid.Item(cflxGrid.Row, menmCols.Add) = utlForm.menmButtonImages.intGridGreenPlusHover
 					End If
 			End Select
 		End If

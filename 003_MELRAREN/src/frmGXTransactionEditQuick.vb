@@ -321,9 +321,8 @@ Partial Friend Class frmGXTransactionEditQuick
     End Function
 
     Private Sub CalculateTotals()
-        ' These must match menmCols.Debit (5) and menmCols.Credit (6).
-        Const cintDebitCol As Integer = 5
-        Const cintCreditCol As Integer = 6
+        Const cintDebitCol As Integer = menmCols.Debit
+        Const cintCreditCol As Integer = menmCols.Credit
 
         Dim decDebitTotal As Decimal
         Dim decCreditTotal As Decimal

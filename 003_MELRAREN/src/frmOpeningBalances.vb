@@ -97,8 +97,8 @@ Friend Class frmOpeningBalances
     Private Function HandleKeyDown(ByVal key As Windows.Forms.Keys, ByVal bShift As Boolean) As Boolean
         ' These match menmCols.Quantity and menmCols.Balance. Tab jumps only between the two
         ' editable columns.
-        Const COL_TAB_LEFT As Integer = 6
-        Const COL_TAB_RIGHT As Integer = 7
+        Const COL_TAB_LEFT As Integer = menmCols.Quantity
+        Const COL_TAB_RIGHT As Integer = menmCols.Balance
 
         Dim bReturn As Boolean
         Select Case key
