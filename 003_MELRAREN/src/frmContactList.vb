@@ -90,7 +90,7 @@ Friend Class frmContactList
 
         Call AESetupBase(Me)
         ' Column 1 is menmCols.DescriptionSearch, the combined name-and-balance text.
-        Call flxMain.agxSetFilter(lblFilter, txtFilter, 1, -1)
+        Call flxMain.agxSetFilter(lblFilter, txtFilter, menmCols.DescriptionSearch, -1)
         Call SetupControls()
         Call MapToForm()
         Call FormatGrid()

@@ -93,8 +93,7 @@ Friend Class frmContactSelect
 	Private Sub CardList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		AESetupBase(Me)
 
-		' The 1 matches menmCols.DescriptionSearch.
-		flxMain.agxSetFilter(lblFilter, txtFilter, 1, -1)
+		flxMain.agxSetFilter(lblFilter, txtFilter, menmCols.DescriptionSearch, -1)
 		btnCancel.Text = utlMsg.GetString(-227292745, "", "", "")
 
 		Select Case mintContactType

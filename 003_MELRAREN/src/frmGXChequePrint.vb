@@ -68,8 +68,7 @@ Partial Friend Class frmGXChequePrint
         Return True
     End Function
     Private Sub Form_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
-        ' The literal 2 is the index of meCols.iSelected, the check column.
-        Call Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, 2)
+        Call Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, meCols.iSelected)
     End Sub
     Private Sub Form_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
         ' Static keeps this true for the form's lifetime, so the selection is rebuilt only on the

@@ -86,7 +86,7 @@ Partial Friend Class frmGXInvoicePrint
         Handles MyBase.Shown
 
         ' Turn on key highlighting after a delay and only if not already highlighting
-        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, 2)
+        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, meCols.iSelected)
 
     End Sub
 

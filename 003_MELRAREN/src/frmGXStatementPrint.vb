@@ -79,7 +79,7 @@ Friend Class frmGXStatementPrint
 
     Private Sub Form_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
-        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, 1)
+        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, meCols.iSelected)
 
     End Sub
 

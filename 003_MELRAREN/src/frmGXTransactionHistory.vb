@@ -49,7 +49,7 @@ Partial Friend Class frmGXTransactionHistory
             AESetupBase(Me)
             ' Column 5 is menmCols.SearchString, so the search box matches against the joined text
             ' built in FillGrid.
-            cflxMain.agxSetFilter(lblFilter, txtFilter, 5, -1)
+            cflxMain.agxSetFilter(lblFilter, txtFilter, menmCols.SearchString, -1)
             MaskSetTransNo()
             LoadCombos()
             SetDefaults()

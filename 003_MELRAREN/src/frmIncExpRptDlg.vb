@@ -60,7 +60,7 @@ Friend Class frmIncExpRptDlg
 #Region "Private Mehods  ********************************************************"
     Private Sub Form_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
         ' Column 1 is the selected-checkbox column, linked to btnSelectAll.
-        flxMain.agxTurnOnHighlighting(btnSelectAll, 1)
+        flxMain.agxTurnOnHighlighting(btnSelectAll, menmCols.intSelected)
     End Sub
     Private Sub ShowHidePreferences()
         If Not mgrGXPreferences.Settings.ShowEnterprises Then

@@ -71,7 +71,7 @@ Friend Class frmRL1RptDlg
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Column 1 is menmCols.intSelected, the check column that btnSelectAll toggles.
-        flxMain.agxTurnOnHighlighting(btnSelectAll, 1)
+        flxMain.agxTurnOnHighlighting(btnSelectAll, menmCols.intSelected)
     End Sub
 
 #End Region

@@ -36,7 +36,7 @@ Friend Class frmT1163CodePicker
         AESetupBase(Me)
 
         ' Column 1 is the CodeString column, so the search box matches code text.
-        flxList.agxSetFilter(lblFilter, txtFilter, 1, -1)
+        flxList.agxSetFilter(lblFilter, txtFilter, menmCols.CodeString, -1)
 
         SetGuiStrings()
         FormatGrid()

@@ -57,8 +57,7 @@ Friend Class frmT4RptDlg
     End Function
 
     Private Sub frmT4RptDlg_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        ' Column 1 is the selection column (menmCols.intSelected).
-        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, 1)
+        Me.flxMain.agxTurnOnHighlighting(Me.btnSelectAll, menmCols.intSelected)
     End Sub
 
     Public Overrides Function Generate() As Boolean
