@@ -199,9 +199,8 @@ Friend Class clsGXBankRecs
             glbError.SetError(-1498521962) '-1498521962  Record not found. Cannot be deleted
             IsValidForDeleteGen = False
         ElseIf prvGXBankRecDetails.CountByBankRecID(mstrBankRecID) > 0 Then ' this contains a Child entity
-            ' 71 equals menmFields.BankRecID of this class. The last argument supplies the
-            ' BankRecDetails table description for the message.
-            glbError.SetError(-505307653, 71, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BankRecDetails))  '-505307653 Entity cannot be deleted. This entity is linked to at least one record in {1}. Remove the association with all other objects before deleting this entity.
+            ' The last argument supplies the BankRecDetails table description for the message.
+            glbError.SetError(-505307653, menmFields.BankRecID, mgrDbCommon.GetTableNameDescription(mgrDbCommon.genmTable.BankRecDetails))  '-505307653 Entity cannot be deleted. This entity is linked to at least one record in {1}. Remove the association with all other objects before deleting this entity.
             IsValidForDeleteGen = False
         Else
             IsValidForDeleteGen = True

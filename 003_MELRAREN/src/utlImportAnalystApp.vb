@@ -86,7 +86,7 @@ Friend Class utlImportAnalystApp
 
         Dim obj As New clsGXAppTransactions
         ' Only a GUID can be kept as the row key; anything else gets a new one on insert.
-        If objApp.RowID IsNot Nothing AndAlso objApp.RowID.Trim.Length = 36 Then obj.RowID = objApp.RowID.Trim
+        If objApp.RowID IsNot Nothing AndAlso objApp.RowID.Trim.Length = glbConstants.cintGUIDLength Then obj.RowID = objApp.RowID.Trim
         obj.TransactionDate = objApp.TransactionDate.Date
         If objApp.TransactionType = agx.TransactionTypeEnum.Income Then
             obj.TransactionDetailType = "I"
