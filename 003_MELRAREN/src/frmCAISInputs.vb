@@ -5,8 +5,7 @@ Friend Class frmCAISInputs
 
     ''' <summary>
     ''' Each value is a grid column index, and the row string in GetAddRowStringPI must list fields
-    ''' in this same order. Customize uses the literal numbers, so reordering here also means
-    ''' updating it.
+    ''' in this same order.
     ''' </summary>
     Private Enum meCols
         iAgristabilityCommodityID = 0
@@ -58,29 +57,29 @@ Friend Class frmCAISInputs
     Private Sub Customize()
         Select Case mgrGXAgriStability.GetAgriStabilityProvince
             Case "AB"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(3).WidthDisplay = 0
-                cflxMain.Cols(5).WidthDisplay = 0
-                cflxMain.Cols(6).WidthDisplay = 0
-                cflxMain.Cols(8).WidthDisplay = 0
-                cflxMain.Cols(9).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iUnits).WidthDisplay = 0
+                cflxMain.Cols(meCols.iPurchase).WidthDisplay = 0
+                cflxMain.Cols(meCols.iSoldUsed).WidthDisplay = 0
+                cflxMain.Cols(meCols.iEndQuantity).WidthDisplay = 0
+                cflxMain.Cols(meCols.iValueChange).WidthDisplay = 0
             Case "ON"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(3).WidthDisplay = 0
-                cflxMain.Cols(8).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iUnits).WidthDisplay = 0
+                cflxMain.Cols(meCols.iEndQuantity).WidthDisplay = 0
             Case "PE"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(4).WidthDisplay = 0
-                cflxMain.Cols(7).WidthDisplay = 0
-                cflxMain.Cols(5).WidthDisplay = 0
-                cflxMain.Cols(6).WidthDisplay = 0
-                cflxMain.Cols(9).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iStartValue).WidthDisplay = 0
+                cflxMain.Cols(meCols.iEndValue).WidthDisplay = 0
+                cflxMain.Cols(meCols.iPurchase).WidthDisplay = 0
+                cflxMain.Cols(meCols.iSoldUsed).WidthDisplay = 0
+                cflxMain.Cols(meCols.iValueChange).WidthDisplay = 0
             Case Else
-                cflxMain.Cols(3).WidthDisplay = 0
-                cflxMain.Cols(5).WidthDisplay = 0
-                cflxMain.Cols(6).WidthDisplay = 0
-                cflxMain.Cols(8).WidthDisplay = 0
-                cflxMain.Cols(9).WidthDisplay = 0
+                cflxMain.Cols(meCols.iUnits).WidthDisplay = 0
+                cflxMain.Cols(meCols.iPurchase).WidthDisplay = 0
+                cflxMain.Cols(meCols.iSoldUsed).WidthDisplay = 0
+                cflxMain.Cols(meCols.iEndQuantity).WidthDisplay = 0
+                cflxMain.Cols(meCols.iValueChange).WidthDisplay = 0
         End Select
     End Sub
 

@@ -50,8 +50,7 @@ Friend Class frmCAISPay
     End Sub
 
     ''' <summary>
-    ''' Literal indexes follow meCols: 1 Code, 2 Vendor, 4 Start, 6 ChangeValue. A zero display
-    ''' width hides the column.
+    ''' A zero display width hides the column.
     ''' </summary>
     Private Sub Customize()
         Dim strProvinceCode As String
@@ -60,21 +59,21 @@ Friend Class frmCAISPay
         Select Case strProvinceCode
 
             Case "AB"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(6).WidthDisplay = 0
-                cflxMain.Cols(2).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iChangeValue).WidthDisplay = 0
+                cflxMain.Cols(meCols.iVendor).WidthDisplay = 0
 
             Case "ON"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(2).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iVendor).WidthDisplay = 0
             Case "PE"
-                cflxMain.Cols(1).WidthDisplay = 0
-                cflxMain.Cols(4).WidthDisplay = 0
-                cflxMain.Cols(6).WidthDisplay = 0
+                cflxMain.Cols(meCols.iCode).WidthDisplay = 0
+                cflxMain.Cols(meCols.iStart).WidthDisplay = 0
+                cflxMain.Cols(meCols.iChangeValue).WidthDisplay = 0
 
             Case Else
-                cflxMain.Cols(6).WidthDisplay = 0
-                cflxMain.Cols(2).WidthDisplay = 0
+                cflxMain.Cols(meCols.iChangeValue).WidthDisplay = 0
+                cflxMain.Cols(meCols.iVendor).WidthDisplay = 0
 
 
         End Select

@@ -4,8 +4,7 @@ Friend Class frmGXEnterprisePicker
 #Region "Private def"
 
     ''' <summary>
-    ''' Order must match the columns added in FormatGrid, so the literal column 1 used in the click
-    ''' handlers is the name column.
+    ''' Order must match the columns added in FormatGrid.
     ''' </summary>
     Private Enum menmCols
         intID
@@ -117,7 +116,7 @@ Friend Class frmGXEnterprisePicker
         Next
 
         If Me.flxList.agxRowCount > 0 Then
-            Me.flxList.agxSelect(0, 1, False)
+            Me.flxList.agxSelect(0, menmCols.intName, False)
         End If
 
         Me.flxList.agxRedrawOn()
@@ -173,15 +172,15 @@ Friend Class frmGXEnterprisePicker
     ''' already ticked.
     ''' </summary>
     Private Sub flxList_agxDoubleClick(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles flxList.agxDoubleClick
-        flxList.agxSetCellCheck(e.Row, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+        flxList.agxSetCellCheck(e.Row, menmCols.intName, C1.Win.C1FlexGrid.CheckEnum.Checked)
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub flxList_agxClick(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles flxList.agxClick
-        If flxList.agxGetCellCheck(e.Row, 1) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
-            flxList.agxSetCellCheck(e.Row, 1, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
+        If flxList.agxGetCellCheck(e.Row, menmCols.intName) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
+            flxList.agxSetCellCheck(e.Row, menmCols.intName, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
         Else
-            flxList.agxSetCellCheck(e.Row, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+            flxList.agxSetCellCheck(e.Row, menmCols.intName, C1.Win.C1FlexGrid.CheckEnum.Checked)
         End If
     End Sub
 
@@ -200,8 +199,8 @@ Friend Class frmGXEnterprisePicker
 
         'Check All Unchecked, if none
         For intRow = Me.flxList.agxFirstRow To Me.flxList.agxLastRow
-            If Me.flxList.GetCellCheck(intRow, 1) = C1.Win.C1FlexGrid.CheckEnum.Unchecked Then
-                Me.flxList.SetCellCheck(intRow, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+            If Me.flxList.GetCellCheck(intRow, menmCols.intName) = C1.Win.C1FlexGrid.CheckEnum.Unchecked Then
+                Me.flxList.SetCellCheck(intRow, menmCols.intName, C1.Win.C1FlexGrid.CheckEnum.Checked)
                 intCounter += 1
             End If
         Next
@@ -209,8 +208,8 @@ Friend Class frmGXEnterprisePicker
         'Uncheck All, if all rows are already selected
         If intCounter = 0 Then
             For intRow = Me.flxList.agxFirstRow To Me.flxList.agxLastRow
-                If Me.flxList.GetCellCheck(intRow, 1) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
-                    Me.flxList.SetCellCheck(intRow, 1, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
+                If Me.flxList.GetCellCheck(intRow, menmCols.intName) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
+                    Me.flxList.SetCellCheck(intRow, menmCols.intName, C1.Win.C1FlexGrid.CheckEnum.Unchecked)
                 End If
             Next
         End If
