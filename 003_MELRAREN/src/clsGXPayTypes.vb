@@ -213,9 +213,8 @@ Class clsGXPayTypes
 				IsValidForInsertUpdateGen = False
 				Exit Function
 			End If
-			' The limits of 2 and 3 are literals here, so changing mcintT4BoxMaxLength or
-			' mcintRL1BoxMaxLength alone does not change this check. An empty box is allowed.
-			If Len(mstrT4Box) > 2 Then
+			' An empty box is allowed.
+			If Len(mstrT4Box) > mcintT4BoxMaxLength Then
 				glbError.SetError(1183093767, _
 					menmFields.T4Box, "T4Box", "", "")
 				IsValidForInsertUpdateGen = False
@@ -226,7 +225,7 @@ Class clsGXPayTypes
 				IsValidForInsertUpdateGen = False
 				Exit Function
 			End If
-			If Len(mstrRL1Box) > 3 Then
+			If Len(mstrRL1Box) > mcintRL1BoxMaxLength Then
 				glbError.SetError(1183093767, _
 					menmFields.RL1Box, "RL1Box", "", "")
 				IsValidForInsertUpdateGen = False
