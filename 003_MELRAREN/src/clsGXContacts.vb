@@ -653,7 +653,7 @@ Partial Friend Class clsGXContacts
     Private mobjBalanceReport As clsGXContactBalance = Nothing
     Public Property BalanceReport() As clsGXContactBalance
         Get
-            Return CType(mobjBalanceReport, clsGXContactBalance)
+            Return mobjBalanceReport
         End Get
         Set(ByVal Value As clsGXContactBalance)
             mobjBalanceReport = Value

@@ -477,7 +477,7 @@ Friend Class frmCDMain
 		
 		cboDevices.Items.Clear()
 		For iLoop = 0 To mobjDVDEngine.GetDeviceCount() - 1
-			DVD = mobjDVDEngine.GetDevice(CShort(iLoop))
+			DVD = mobjDVDEngine.GetDevice(iLoop)
 			If DVD.IsWriter() Then
 				' The engine index is stored, not the combo index, because non-writers are
 				' skipped. If device 0 is a reader and device 1 a writer, combo item 0 holds 1.
