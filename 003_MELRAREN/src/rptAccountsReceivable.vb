@@ -927,12 +927,12 @@ Friend Class rptAccountsReceivable
         ' Every row sets or clears its links; otherwise the previous row's links would remain. A
         ' non-numeric audit number yields 0 in the link.
         If Me.txtTransactionNo.Text.Trim.Length > 0 And utlReport.ShowDrillDowns Then
-            Me.txtDate.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
-            Me.lblOrgDocNo.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtDescription.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtCharge.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtPayment.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
-            Me.txtBalance.HyperLink = 7 & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtDate.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.lblOrgDocNo.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtDescription.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtCharge.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtPayment.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
+            Me.txtBalance.HyperLink = glbConstants.genmDrilldownReportType.TransDetail & ";" & txtTransactionNo.AsInteger(0)
         Else
             Me.txtDate.HyperLink = String.Empty
             Me.lblOrgDocNo.HyperLink = String.Empty
@@ -947,24 +947,24 @@ Friend Class rptAccountsReceivable
         ' Customer link fields are joined with ";": the date range XML, the ContactID and the two
         ' flags, which appear as "True" or "False".
         If Not txtCardNo.Text Is Nothing AndAlso (txtCardNo.Text.Trim.Length > 0 And utlReport.ShowDrillDowns) Then
-            Me.txtFooterCardName.HyperLink = 11 & ";" & _
+            Me.txtFooterCardName.HyperLink = glbConstants.genmDrilldownReportType.ARDetail & ";" & _
                                              mobjDateRange.GetXML() & ";" & _
                                              Me.txtCardNo.Text & ";" & _
                                              mblnShowZeroBalances & ";" & _
                                              mblnShowOutstanding
-            Me.txtChargeSummary.HyperLink = 11 & ";" & _
+            Me.txtChargeSummary.HyperLink = glbConstants.genmDrilldownReportType.ARDetail & ";" & _
                                             mobjDateRange.GetXML() & ";" & _
                                             Me.txtCardNo.Text & ";" & _
                                             mblnShowZeroBalances & ";" & _
                                             mblnShowOutstanding
 
-            Me.txtPaymentSummary.HyperLink = 11 & ";" & _
+            Me.txtPaymentSummary.HyperLink = glbConstants.genmDrilldownReportType.ARDetail & ";" & _
                                              mobjDateRange.GetXML() & ";" & _
                                              Me.txtCardNo.Text & ";" & _
                                              mblnShowZeroBalances & ";" & _
                                              mblnShowOutstanding
 
-            Me.txtBalanceSummary.HyperLink = 11 & ";" & _
+            Me.txtBalanceSummary.HyperLink = glbConstants.genmDrilldownReportType.ARDetail & ";" & _
                                              mobjDateRange.GetXML() & ";" & _
                                              Me.txtCardNo.Text & ";" & _
                                              mblnShowZeroBalances & ";" & _
