@@ -130,7 +130,7 @@ Friend Class agxDateRange
 
     <System.ComponentModel.Browsable(False)> _
     <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)> _
-    Public ReadOnly Property cuh() As GARDENIA.AEDateRange
+    Public ReadOnly Property agxDateRange() As GARDENIA.AEDateRange
         Get
             ' Each call builds a new range from the pickers. A range already returned doesn't
             ' follow later edits.

@@ -67,7 +67,7 @@ Friend Class frmAccountsPayableRptDlg
             Return False
         End If
 
-        Dim objDateRange As GARDENIA.AEDateRange = ixdedorDateRange.cuh
+        Dim objDateRange As GARDENIA.AEDateRange = ixdedorDateRange.agxDateRange
 
         ' Aged and reconciliation are handled first; summary and detailed both fall through to
         ' GenerateReport, told apart by optSummary.

@@ -70,7 +70,7 @@ Friend Class frmAccountsReceivableRptDlg
         End If
         
         'Run the report
-        Dim objDateRange As GARDENIA.AEDateRange = agxDateRange.cuh
+        Dim objDateRange As GARDENIA.AEDateRange = agxDateRange.agxDateRange
 
         If optAged.Checked Then
             Return GenerateAgedReport(objDateRange, strCustomerID, chkAccountsWithZeroBalances.Checked)
