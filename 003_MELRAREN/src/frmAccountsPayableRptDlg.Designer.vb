@@ -42,7 +42,7 @@ Partial Class frmAccountsPayableRptDlg
         Me.grpType = New System.Windows.Forms.GroupBox()
         Me.chkOutstandingInvoices = New GARDENIA.AECheckEdit()
         Me.grpDate = New System.Windows.Forms.GroupBox()
-        Me.ixdedorDateRange = New agxDateRange()
+        Me.agxDateRange = New agxDateRange()
         Me.grpSupplier.SuspendLayout()
         CType(Me.bizContact.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkAccountsWithZeroBalances.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -185,7 +185,7 @@ Partial Class frmAccountsPayableRptDlg
         '
         'grpDate
         '
-        Me.grpDate.Controls.Add(Me.ixdedorDateRange)
+        Me.grpDate.Controls.Add(Me.agxDateRange)
         Me.grpDate.Location = New System.Drawing.Point(8, 180)
         Me.grpDate.Margin = New System.Windows.Forms.Padding(0)
         Me.grpDate.Name = "grpDate"
@@ -194,12 +194,12 @@ Partial Class frmAccountsPayableRptDlg
         Me.grpDate.TabStop = False
         Me.grpDate.Text = "Date"
         '
-        'ixdedorDateRange
+        'agxDateRange
         '
-        Me.ixdedorDateRange.Location = New System.Drawing.Point(8, 15)
-        Me.ixdedorDateRange.Name = "ixdedorDateRange"
-        Me.ixdedorDateRange.Size = New System.Drawing.Size(308, 53)
-        Me.ixdedorDateRange.TabIndex = 0
+        Me.agxDateRange.Location = New System.Drawing.Point(8, 15)
+        Me.agxDateRange.Name = "agxDateRange"
+        Me.agxDateRange.Size = New System.Drawing.Size(308, 53)
+        Me.agxDateRange.TabIndex = 0
         '
         'frmAccountsPayableRptDlg
         '
@@ -225,5 +225,5 @@ Partial Class frmAccountsPayableRptDlg
     End Sub
     Friend WithEvents bizContact As AEPickerLabelContact
     Friend WithEvents grpDate As System.Windows.Forms.GroupBox
-    Friend WithEvents ixdedorDateRange As agxDateRange
+    Friend WithEvents agxDateRange As agxDateRange
 End Class

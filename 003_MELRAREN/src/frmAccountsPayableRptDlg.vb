@@ -31,7 +31,7 @@ Friend Class frmAccountsPayableRptDlg
         bizContact.AESetup(mgrGXStatic.genmContactType.Supplier, False)
 
         'include as at date
-        ixdedorDateRange.agxIncludeAsAt = True
+        agxDateRange.agxIncludeAsAt = True
 
     End Sub
 
@@ -67,7 +67,7 @@ Friend Class frmAccountsPayableRptDlg
             Return False
         End If
 
-        Dim objDateRange As GARDENIA.AEDateRange = ixdedorDateRange.agxDateRange
+        Dim objDateRange As GARDENIA.AEDateRange = agxDateRange.agxDateRange
 
         ' Aged and reconciliation are handled first; summary and detailed both fall through to
         ' GenerateReport, told apart by optSummary.
@@ -218,7 +218,7 @@ Friend Class frmAccountsPayableRptDlg
         End Select
 
         ' Aged uses only the as-at date; every other type gets the full range back.
-        ixdedorDateRange.agxAsAtOnly(sender Is optAged)
+        agxDateRange.agxAsAtOnly(sender Is optAged)
 
     End Sub
 

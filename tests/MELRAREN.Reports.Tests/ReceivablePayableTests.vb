@@ -68,8 +68,8 @@ Public Class ReceivablePayableTests
         Dim dlg As New frmAccountsPayableRptDlg
         Assert.True(dlg.InitializeForm())
         dlg.optAllSuppliers.Checked = True
-        dlg.ixdedorDateRange.agxDateFrom = #1/1/2025#
-        dlg.ixdedorDateRange.agxDateTo = #5/31/2025#
+        dlg.agxDateRange.agxDateFrom = #1/1/2025#
+        dlg.agxDateRange.agxDateTo = #5/31/2025#
         dlg.optDetailed.Checked = True
         Assert.True(dlg.Generate(), glbError.ErrorMessage)
         Assert.Contains("INV1" & vbLf & "Entry" & vbLf & "300.00" & vbLf & "300.00" & vbLf & "2025-04-05" & vbLf & "Entry" & vbLf & "100.00" & vbLf & "200.00", PaperText(dlg))
