@@ -46,14 +46,14 @@ Friend Class frmCAISCropUnsal
         btnDelete.Text = utlMsg.GetString(utlMsgBase.frmCaisCropUnsal.btnDelete, "", "", "")
     End Sub
 
-    Private malg As Boolean
+    Private mbActivated As Boolean
     Private Sub frmCaisCropUnsal_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         ' Moves focus to the grid only on the first activation, not whenever the dialog is
         ' reactivated.
-        If malg = False Then
+        If mbActivated = False Then
             cflxMain.Focus()
         End If
-        malg = True
+        mbActivated = True
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As System.EventArgs) Handles btnClose.Click

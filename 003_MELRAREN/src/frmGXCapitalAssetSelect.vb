@@ -126,15 +126,15 @@ Friend Class frmGXCapitalAssetSelect
         AESetupResize()
     End Sub
 
-    Private ams As Boolean
+    Private mblnActivated As Boolean
 
     Private Sub CapitalAssetSetup_Activated _
     (ByVal sender As Object, ByVal e As EventArgs) _
     Handles MyBase.Activated
         ' Focus moves to the grid only on the first activation, so returning from another window
         ' keeps the user's focus.
-        If Not ams Then cflxMain.Focus()
-        ams = True
+        If Not mblnActivated Then cflxMain.Focus()
+        mblnActivated = True
     End Sub
 
 
