@@ -5,7 +5,7 @@ Friend Class frmAssetDepreciation
     Implements IAEForm
 
     Private mobjAsset As clsGXCapitalAssets
-    Private amz As Boolean
+    Private mblnCalculated As Boolean
 
 #Region " Windows Form Designer generated code "
 
@@ -181,11 +181,11 @@ Friend Class frmAssetDepreciation
             numStartYear.Maximum = iYearMax
             ' Only the first successful calculation does this. pnl1 covers the grid at the same
             ' spot and size until it is sent behind.
-            If amz = False Then
+            If mblnCalculated = False Then
                 pnl1.SendToBack()
                 numStartYear.Enabled = True
                 btnPrintReport.Enabled = True
-                amz = True
+                mblnCalculated = True
             End If
         End If
 
