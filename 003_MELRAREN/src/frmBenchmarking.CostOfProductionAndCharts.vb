@@ -382,7 +382,7 @@ Partial Friend Class frmBenchmarking
     ''' <summary>
     ''' Same rotation logic as chtResultsEM_MouseMove, using the COP chart and its own drag state.
     ''' </summary>
-    Private Sub chtResultsCOP_MousCOPove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtResultsCOP.MouseMove
+    Private Sub chtResultsCOP_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtResultsCOP.MouseMove
         Dim intDirection As Integer
         Dim objPie As C1.Win.C1Chart.Pie
 
