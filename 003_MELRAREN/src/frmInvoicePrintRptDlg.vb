@@ -196,7 +196,7 @@ Friend Class frmInvoicePrintRptDlg
 
         ' One viewer is kept for this form and reused, so a later preview replaces the document
         ' shown in it instead of opening another window.
-        Static anx As frmReportViewer
+        Static mfrmReportViewer As frmReportViewer
         Dim objReport As GrapeCity.ActiveReports.SectionReport = Nothing
         Dim sTransactionComments As String = Nothing
 
@@ -273,16 +273,16 @@ Friend Class frmInvoicePrintRptDlg
 
             ' Closing the viewer disposes it, so a new one is created when it was never made or
             ' has been closed.
-            If anx Is Nothing OrElse anx.IsDisposed Then
-                anx = New frmReportViewer()
+            If mfrmReportViewer Is Nothing OrElse mfrmReportViewer.IsDisposed Then
+                mfrmReportViewer = New frmReportViewer()
             End If
 
-            anx.Viewer1.Document = objReport.Document
+            mfrmReportViewer.Viewer1.Document = objReport.Document
 
-            anx.Text = utlMsg.GetString(360088933, "", "", "")
+            mfrmReportViewer.Text = utlMsg.GetString(360088933, "", "", "")
 
             ' The viewer is shown modeless, so it stays open after this method returns.
-            anx.Show()
+            mfrmReportViewer.Show()
 
         Else
             ' -- Only active reports has the number of copies property.
