@@ -70,12 +70,12 @@ Partial Class frmTransactionEdit
         End If
         bizContact.AESetup(intContactType, True, True)
     End Sub
-    Private ang As Boolean                               'set while mccboTdTransType_Leave runs
+    Private mblnTransTypeLeaving As Boolean              'set while mccboTdTransType_Leave runs
     Private Sub mccboTdTransType_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mccboTdTransType.Leave
         ' The selectors opened here move focus and can raise Leave again; the flag stops a nested
         ' run until this one finishes.
-        If Not ang Then
-            ang = True
+        If Not mblnTransTypeLeaving Then
+            mblnTransTypeLeaving = True
             ' Customer and supplier rows open the contact selector only when nothing has been
             ' chosen yet. Every other detail type refreshes the account.
             Select Case mgrGXStatic.StTransactionDetailType(mccboTdTransType.AEValue).ContactType
@@ -90,7 +90,7 @@ Partial Class frmTransactionEdit
                 Case Else
                     UpdateAccount()
             End Select
-            ang = False
+            mblnTransTypeLeaving = False
         End If
     End Sub
     Private Sub btnTdAccount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTdAccount.Click
