@@ -867,7 +867,7 @@ Friend Class rptInvoice02
 
     Private Sub MapToReport()
 
-        Dim strAddress As String = "{0} ({1})"
+        Dim strFmt As String = "{0} ({1})"
 
         txtBusinessName.Text = mobjBusiness.CompanyName
         txtBusinessAddress.Text = mobjInvoice.GetInvoiceAddressAndContact()
@@ -936,8 +936,8 @@ Friend Class rptInvoice02
 
         ' Shows the tax name with its rate as a two-decimal percentage, so a rate of 0.05 shows as
         ' 5.00 with the culture's percent sign.
-        lblGST.Text = String.Format(strAddress, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2"))
-        lblPST.Text = String.Format(strAddress, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2"))
+        lblGST.Text = String.Format(strFmt, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2"))
+        lblPST.Text = String.Format(strFmt, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2"))
 
         txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers("-")
         txtInvoiceGreeting.Text = mobjPreferences.InvoiceGreeting

@@ -58,7 +58,7 @@ Friend Class rptInvoice04
 
     Private Sub MapToReport()
 
-        Dim msqGSTPSTFormat As String = "{0} ({1})"
+        Dim strFmt As String = "{0} ({1})"
         Dim strPaidBy As String
 
         txtBusinessName.Text = mobjBusiness.CompanyName
@@ -127,10 +127,10 @@ Friend Class rptInvoice04
         End If
 
         'Taxes
-        lblGST.Text = utlMsg.AddColon(String.Format(msqGSTPSTFormat, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2")))
+        lblGST.Text = utlMsg.AddColon(String.Format(strFmt, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2")))
         ' The rate prints with the "P2" percent format, e.g. 0.05 gives 5.00 with the culture's
         ' percent sign.
-        lblPST.Text = utlMsg.AddColon(String.Format(msqGSTPSTFormat, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2")))
+        lblPST.Text = utlMsg.AddColon(String.Format(strFmt, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2")))
         txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers("-").Replace(vbCrLf, " - ")
 
         txtInvoiceGreeting.Text = mobjPreferences.InvoiceGreeting

@@ -52,7 +52,7 @@ Friend Class rptInvoice06 : Inherits SectionReport
     End Sub
 
     Private Sub MapToReport()
-        Dim strUnit As String = "{0} ({1})"
+        Dim strFmt As String = "{0} ({1})"
         Dim stlInvoiceDetail As String
 
         txtBusinessName.Text = mobjBusiness.CompanyName
@@ -97,8 +97,8 @@ Friend Class rptInvoice06 : Inherits SectionReport
 
         ' P2 prints the rate as a percent with two decimals, so 0.05 gives 5.00 with the culture's
         ' percent sign.
-        lblGST.Text = utlMsg.AddColon(String.Format(strUnit, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2")))
-        lblPST.Text = utlMsg.AddColon(String.Format(strUnit, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2")))
+        lblGST.Text = utlMsg.AddColon(String.Format(strFmt, mobjBusiness.GSTName, Format(mobjTransaction.GSTRate, "P2")))
+        lblPST.Text = utlMsg.AddColon(String.Format(strFmt, mobjBusiness.PSTName, Format(mobjTransaction.PSTRate, "P2")))
         txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers("-").Replace(vbCrLf, " · ")
 
         txtInvoiceGreeting.Text = mobjPreferences.InvoiceGreeting
