@@ -64,7 +64,7 @@ Friend Class rptInvoice05
     End Sub
     Private Sub MapToReport()
         Dim Pattern As String = "{0} ({1})"
-        Dim Text As String
+        Dim strPaymentMethod As String
 
         'Page Header
         Me.mobjInvoice.PhoneStack(txtContact1, Me.lblContact1, Me.txtContact2, Me.lblContact2, Me.txtContact3, Me.lblContact3)
@@ -102,17 +102,17 @@ Friend Class rptInvoice05
         End If
 
 
-        Text = String.Empty
-        If Me.mobjTransaction.IsCharge Then Text &= ", " & GetString(-701556797, "", "", "")
-        If Me.mobjTransaction.IsCash Then Text &= ", " & GetString(1503063214, "", "", "")
-        If Me.mobjTransaction.IsCheque Then Text &= ", " & GetString(-231015098, "", "", "")
-        If Me.mobjTransaction.IsCreditCard Then Text &= ", " & GetString(-477213998, "", "", "")
+        strPaymentMethod = String.Empty
+        If Me.mobjTransaction.IsCharge Then strPaymentMethod &= ", " & GetString(-701556797, "", "", "")
+        If Me.mobjTransaction.IsCash Then strPaymentMethod &= ", " & GetString(1503063214, "", "", "")
+        If Me.mobjTransaction.IsCheque Then strPaymentMethod &= ", " & GetString(-231015098, "", "", "")
+        If Me.mobjTransaction.IsCreditCard Then strPaymentMethod &= ", " & GetString(-477213998, "", "", "")
 
-        If Text <> String.Empty Then
+        If strPaymentMethod <> String.Empty Then
             ' Each payment flag appends ", " and a name, so Substring(2) drops the leading
-            ' separator. For example, ", Cash, Cheque" becomes "Cash, Cheque". An empty Text means
+            ' separator. For example, ", Cash, Cheque" becomes "Cash, Cheque". An empty strPaymentMethod means
             ' no flags were set and leaves the line blank.
-            Me.txtPaidBy.Text = GetStringAddColon(-1484444626, "") & " " & Text.Substring(2)
+            Me.txtPaidBy.Text = GetStringAddColon(-1484444626, "") & " " & strPaymentMethod.Substring(2)
         Else
             Me.txtPaidBy.Text = String.Empty
         End If
