@@ -82,7 +82,7 @@ Friend Class frmAccountSelectMulti
 
     Private Sub GridFill()
 
-        Dim coo As clsGXAccounts
+        Dim objAccount As clsGXAccounts
         Dim intRow As Integer
 
         Me.flxGrid.Styles.Add("Bolded").BackColor = Color.GhostWhite
@@ -93,26 +93,26 @@ Friend Class frmAccountSelectMulti
         Me.flxGrid.AllowMerging = C1.Win.C1FlexGrid.AllowMergingEnum.Free
 
         'Now fill the grid in preparation for data
-        For Each coo In mlstAccounts
+        For Each objAccount In mlstAccounts
             Me.flxGrid.agxAddRow()
             intRow = Me.flxGrid.agxLastRow
-            Me.flxGrid(intRow, menmCols.intAcctNo) = coo.AccountID
-            Me.flxGrid(intRow, menmCols.intClassCode) = coo.ClassCode
-            If coo.ClassCode = "S" Then
+            Me.flxGrid(intRow, menmCols.intAcctNo) = objAccount.AccountID
+            Me.flxGrid(intRow, menmCols.intClassCode) = objAccount.ClassCode
+            If objAccount.ClassCode = "S" Then
                 ' Sub number prefix, e.g. sub 3 "Feed" shows as "3. Feed"; a sub number of 0 shows
                 ' the description alone.
-                Me.flxGrid(intRow, menmCols.intDescription) = CStr(IIf(coo.AccountNumberSub = 0, "", coo.AccountNumberSub.ToString & ". ")) & coo.Description
-            ElseIf coo.ClassCode = "H" Or coo.ClassCode = "T" Then
+                Me.flxGrid(intRow, menmCols.intDescription) = CStr(IIf(objAccount.AccountNumberSub = 0, "", objAccount.AccountNumberSub.ToString & ". ")) & objAccount.Description
+            ElseIf objAccount.ClassCode = "H" Or objAccount.ClassCode = "T" Then
                 Me.flxGrid.Rows(intRow).AllowMerging = True
-                Me.flxGrid(intRow, menmCols.intDescription) = coo.Description
+                Me.flxGrid(intRow, menmCols.intDescription) = objAccount.Description
             Else
-                Me.flxGrid(intRow, menmCols.intAcctNoText) = coo.AccountNumberBase
-                Me.flxGrid(intRow, menmCols.intDescription) = coo.Description
+                Me.flxGrid(intRow, menmCols.intAcctNoText) = objAccount.AccountNumberBase
+                Me.flxGrid(intRow, menmCols.intDescription) = objAccount.Description
             End If
             ' Only P, D and S rows get a checkbox. Every other class gets 0 and the shaded style,
             ' so it cannot be selected.
-            If coo.ClassCode = "P" Or coo.ClassCode = "D" Or coo.ClassCode = "S" Then
-                If mlstAccountsSelected.Exists(Function(x) x.AccountID = coo.AccountID) Then
+            If objAccount.ClassCode = "P" Or objAccount.ClassCode = "D" Or objAccount.ClassCode = "S" Then
+                If mlstAccountsSelected.Exists(Function(x) x.AccountID = objAccount.AccountID) Then
                     Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.Checked)
                     ' An explicit row is passed because the cursor does not move while rows are
                     ' filled. At this point only subs already added are seen, which is enough
@@ -122,7 +122,7 @@ Friend Class frmAccountSelectMulti
                         UpdatePrimary(Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected), intRow)
                     End If
                 Else
-                    If mlstAccountsDisabled IsNot Nothing AndAlso mlstAccountsDisabled.Exists(Function(x) x.AccountID = coo.AccountID) Then
+                    If mlstAccountsDisabled IsNot Nothing AndAlso mlstAccountsDisabled.Exists(Function(x) x.AccountID = objAccount.AccountID) Then
                         Me.flxGrid.SetCellCheck(intRow, menmCols.intSelected, C1.Win.C1FlexGrid.CheckEnum.None)
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intSelected, Me.flxGrid.Styles("Disabled"))
                         Me.flxGrid.SetCellStyle(intRow, menmCols.intAcctNoText, Me.flxGrid.Styles("Disabled"))
@@ -142,8 +142,8 @@ Friend Class frmAccountSelectMulti
         For intRow = Me.flxGrid.agxFirstRow To Me.flxGrid.agxLastRow
             ' Grid row index is used directly as the mlstAccounts index, so each row must stay at
             ' the same position as its account in the list.
-            coo = mlstAccounts(intRow)
-            If coo.ClassCode = "P" Then
+            objAccount = mlstAccounts(intRow)
+            If objAccount.ClassCode = "P" Then
                 Dim blnSelectableItemExists As Boolean = False
                 ' Sub-accounts ("S") must directly follow their primary, and the scan stops at the
                 ' first non-S row. A primary with no sub rows is therefore disabled too.
@@ -318,7 +318,7 @@ Friend Class frmAccountSelectMulti
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOk.Click
 
-        Dim coo As clsGXAccounts
+        Dim objAccount As clsGXAccounts
         Dim intRow As Integer
 
         ' This is the caller's list object, filled in place. Cancel skips this handler and leaves
@@ -328,9 +328,9 @@ Friend Class frmAccountSelectMulti
 
         For intRow = Me.flxGrid.agxFirstRow To Me.flxGrid.agxLastRow
             ' Relies on the same row-to-list alignment as GridFill: row i must still be account i.
-            coo = mlstAccounts(intRow)
+            objAccount = mlstAccounts(intRow)
             If Me.flxGrid.GetCellCheck(intRow, menmCols.intSelected) = C1.Win.C1FlexGrid.CheckEnum.Checked Then
-                mlstAccountsSelected.Add(coo)
+                mlstAccountsSelected.Add(objAccount)
             End If
         Next
 
