@@ -52,18 +52,18 @@ Friend Class frmCCAScheduleRptDlg
             If optMaximum.Checked Then mthd = "M" Else mthd = "U"
             Dim lst = utlRptLinq.GetReportData_CCASchedule(cboYear.AEValue, optStandard.Checked)
             If optStandard.Checked = False Then
-                Dim ays As List(Of String) = New List(Of String)
+                Dim lstReversedIDs As List(Of String) = New List(Of String)
                 For Each deprec As clsLinqCCADepreciation In lst
                     Dim asset = mgrGXCapitalAssets.GetByCCAScheduleID(deprec.CCAScheduleID)
                     Dim state As Int64 = mgrGXCapitalAssets.GetState(asset?.CapitalAssetID)
                     ' Only for Class 10.1, schedules whose capital asset is in the Reversed state
                     ' are dropped from the report.
                     If state = mgrGXStatic.genmCapitalAssetState.Reversed _
-                    Then ays.Add(deprec.CCAScheduleID)
+                    Then lstReversedIDs.Add(deprec.CCAScheduleID)
                 Next
                 ' IDs are gathered first and removed afterwards because the list cannot change
                 ' inside its own For Each.
-                lst.RemoveAll(Function(x) ays.Contains(x.CCAScheduleID))
+                lst.RemoveAll(Function(x) lstReversedIDs.Contains(x.CCAScheduleID))
             End If
 
             If lst Is Nothing OrElse lst.Count = 0 Then
