@@ -148,10 +148,10 @@ Partial Class rptGSTReturnF
     ''' header is formatted, not set through a property.
     ''' </summary>
     Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader.Format
-        Dim xxx As clsGXBusinessInformation
-        xxx = mgrGXBusinessInformation.Settings
-        lblGstRegNo.Text = xxx.GSTRegistrationNumber
-        lblCompanyInfo1.Text = xxx.CompanyName
+        Dim businessInfo As clsGXBusinessInformation
+        businessInfo = mgrGXBusinessInformation.Settings
+        lblGstRegNo.Text = businessInfo.GSTRegistrationNumber
+        lblCompanyInfo1.Text = businessInfo.CompanyName
     End Sub
 
     ''' <summary>
