@@ -137,11 +137,11 @@ Friend Class frmGXStatementPrint
         ' Persists across calls and holds the end date of the last load. Customers and balances
         ' are only refetched when the end date changes, so changing only the start date keeps the
         ' loaded lists.
-        Static stregctl_dteLastFromDate As Date = glbConstants.cndtEmptyDate
+        Static dteLastToDate As Date = glbConstants.cndtEmptyDate
 
-        If stregctl_dteLastFromDate <> Me.ctlDateRange.agxDateTo Then
+        If dteLastToDate <> Me.ctlDateRange.agxDateTo Then
 
-            stregctl_dteLastFromDate = Me.ctlDateRange.agxDateTo
+            dteLastToDate = Me.ctlDateRange.agxDateTo
 
             Me.mlstStatementQueue.Clear()
             Me.mdicBalances.Clear()
