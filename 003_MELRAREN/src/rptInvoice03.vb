@@ -171,14 +171,14 @@ Friend Class rptInvoice03
         ' Static keeps this flag for the life of the report instance, so the shading alternates
         ' across every row, starting with a coloured one, and does not restart at a new
         ' transaction group.
-        Static Flag As Boolean = True
+        Static blnAlt As Boolean = True
 
-        If Flag Then
+        If blnAlt Then
             Detail.BackColor = Color.FromArgb(mobjPreferences.InvoiceColour)
         Else
             Detail.BackColor = Color.Transparent
         End If
 
-        Flag = Not Flag
+        blnAlt = Not blnAlt
     End Sub
 End Class

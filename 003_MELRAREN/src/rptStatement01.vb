@@ -96,14 +96,14 @@ Friend Class rptStatement01
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         ' Static keeps its value between rows of this report instance, so the first detail row
         ' gets the grey shading and each row after it switches.
-        Static all As Boolean = True
+        Static blnAlt As Boolean = True
 
-        If all Then
+        If blnAlt Then
             Detail.BackColor = Color.Gainsboro
         Else
             Detail.BackColor = Color.Transparent
         End If
-        all = Not all
+        blnAlt = Not blnAlt
     End Sub
 
 End Class
