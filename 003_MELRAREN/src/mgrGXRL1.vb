@@ -524,8 +524,8 @@ Friend Class mgrGXRL1
             Dim dicQPP = GetQPPPerEmployee(lstPayroll, intYear)
             Dim objManualAdjustments = prvGXEmployeeManualAdjustmentsRL1.GetByKey(objEmployee.EmployeeID, intYear)
 
-            Dim blnBoxOCode = GetBoxOCode(lstPayroll)
-            Dim objManualOptionalBoxes = blnBoxOCode.objManualBoxes
+            Dim objBoxOCode = GetBoxOCode(lstPayroll)
+            Dim objManualOptionalBoxes = objBoxOCode.objManualBoxes
             If objManualOptionalBoxes Is Nothing Then
                 objManualOptionalBoxes = New clsOptionalBoxes ' Uses value in the clsLinqRL1 Box getter.
             End If
@@ -641,7 +641,7 @@ Friend Class mgrGXRL1
                         .BoxM = GetBoxPayBen(lstPayroll, "M")
                         .BoxN = GetBoxDeductions(lstPayroll, "N")
                         .BoxO = GetBoxPayBen(lstPayroll, "O")
-                        .BoxOCode = blnBoxOCode.apbStr
+                        .BoxOCode = objBoxOCode.strCode
                         .BoxP = GetBoxPayBen(lstPayroll, "P")
                         .BoxQ = GetBoxPayBen(lstPayroll, "Q")
                         .BoxR = GetBoxPayBen(lstPayroll, "R", "R-1")
@@ -2426,7 +2426,7 @@ Friend Class mgrGXRL1
     ''' plus the code. Example: codes X1 with 100 and X2 with 50 give "RZ", "RZ-X1" = 100 and
     ''' "RZ-X2" = 50.
     ''' </summary>
-    Private Function GetBoxOCode(lstPayrollBalances As List(Of clsLinqPayrollBalance)) As (apbStr As String, objManualBoxes As clsOptionalBoxes)
+    Private Function GetBoxOCode(lstPayrollBalances As List(Of clsLinqPayrollBalance)) As (strCode As String, objManualBoxes As clsOptionalBoxes)
 
         ' First 2 lines of code specifically to not duplicate data that belongs in other boxes
         If GetBoxPayBen(lstPayrollBalances, "O").GetValueOrDefault = 0 Then
