@@ -99,12 +99,12 @@ Friend Class clsGXCashflowSection
     ''' The three flags arrive in Header, Detail, Total order. All three are Boolean, so a call
     ''' with two of them swapped still compiles.
     ''' </summary>
-    Public Sub New(ByVal strID As String, ByVal strHeader As Boolean, ByVal strDetail As Boolean, ByVal strTotal As Boolean, ByVal strDbCr As String, ByVal strDefAccountType As String, ByVal intIndent As Integer, _
+    Public Sub New(ByVal strID As String, ByVal blnHeader As Boolean, ByVal blnDetail As Boolean, ByVal blnTotal As Boolean, ByVal strDbCr As String, ByVal strDefAccountType As String, ByVal intIndent As Integer, _
                    ByVal strTextEnglish As String, ByVal strTextFrench As String)
         MyBase.New(strID, strTextEnglish, strTextFrench)
-        mblnHeader = strHeader
-        mblnDetail = strDetail
-        mblnTotal = strTotal
+        mblnHeader = blnHeader
+        mblnDetail = blnDetail
+        mblnTotal = blnTotal
         mstrDbCr = strDbCr
         mstrDefAccountType = strDefAccountType
         mintIndent = intIndent
