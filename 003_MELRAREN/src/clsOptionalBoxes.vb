@@ -92,11 +92,11 @@ Public Class clsOptionalBoxes
     ''' throws.
     ''' </summary>
     Public Function Union(lst As IEnumerable(Of (strBoxNo As String, decBoxValue As Decimal))) As clsOptionalBoxes
-        Dim lngLst As New clsOptionalBoxes(Me)
+        Dim objBoxes As New clsOptionalBoxes(Me)
 
-        lngLst.AddRange(lst)
+        objBoxes.AddRange(lst)
 
-        Return lngLst
+        Return objBoxes
     End Function
 
     Public Function HasValueForBox(strBoxNo As String) As Boolean
