@@ -71,8 +71,8 @@ Friend Class utlControlCmn
             Case mgrGXStatic.genmAccountSearchType.UserPostableBankAndCreditCard
                 lst = mgrGXAccounts.GetActivePostableBankAndCreditCard()
                 ' One balance lookup per account, so n accounts cost n calls.
-                For Each lstAccount As clsGXAccounts In lst
-                    lstAccount.AccountBalance = mgrGXBalances.GetBankAccountBalance(lstAccount.AccountID)
+                For Each objAccount As clsGXAccounts In lst
+                    objAccount.AccountBalance = mgrGXBalances.GetBankAccountBalance(objAccount.AccountID)
                 Next
             ' These empty cases return Nothing without the message that Case Else shows.
             Case mgrGXStatic.genmAccountSearchType.IncomeExpense
