@@ -118,8 +118,8 @@ Friend Class mgrGXBudget
     ''' the Catch turns into False. The full-year balance query runs outside the Try.
     ''' </summary>
     Private Shared Function CopyToYearActual(strFiscalYearIDTo As String, dicBudget As Generic.Dictionary(Of String, clsGXBudget)) As Boolean
-        Dim dteLastYear As clsGXFiscalYears = mgrGXFiscalYears.GetPreviousFiscalYear(mgrGXFiscalYears.GetFiscalYears(strFiscalYearIDTo))
-        Dim dicFullYearBalances As Generic.Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalancesBudget(dteLastYear.GetRangeForYear())
+        Dim objLastYear As clsGXFiscalYears = mgrGXFiscalYears.GetPreviousFiscalYear(mgrGXFiscalYears.GetFiscalYears(strFiscalYearIDTo))
+        Dim dicFullYearBalances As Generic.Dictionary(Of String, clsGXAccountBalance) = mgrGXBalances.GetAccountBalancesBudget(objLastYear.GetRangeForYear())
         Dim dicPeriodBalances As New Generic.Dictionary(Of Integer, Generic.Dictionary(Of String, clsGXAccountBalance))
         Try
             Using t As clsDbTransaction = Connection.CreateTransaction()
@@ -143,7 +143,7 @@ Friend Class mgrGXBudget
                         Case Else
                             objBudget.Yearly = 0
                             'loop through the final year balances
-                            For Each dteRange As GARDENIA.AEDateRange In dteLastYear.GetPeriodList
+                            For Each dteRange As GARDENIA.AEDateRange In objLastYear.GetPeriodList
                                 'set the dictionary if not already filled
                                 If (Not dicPeriodBalances.ContainsKey(dteRange.RangeID)) Then dicPeriodBalances(dteRange.RangeID) = mgrGXBalances.GetAccountBalancesBudget(dteRange)
 
