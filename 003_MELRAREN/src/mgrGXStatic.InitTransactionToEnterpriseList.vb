@@ -12,57 +12,57 @@ Partial Friend Class mgrGXStatic
         ' that kept a reference to the earlier list still holds the old entries, because the
         ' dictionary now points at a different List.
         If mdicSLists.ContainsKey(genmSStatic.TransactionDetailType) Then mdicSLists.Remove(genmSStatic.TransactionDetailType)
-        Dim lresolt As New List(Of AEListItemString)
+        Dim lresult As New List(Of AEListItemString)
         ' The list is registered before it is filled, so readers of the dictionary see the entries
         ' added below through the same reference. If a constructor below throws, the key stays
         ' mapped to a partly filled list. Here a later call rebuilds it, but in the initializers
         ' guarded by ContainsKey a later call leaves the partial list in place.
-        mdicSLists.Add(genmSStatic.TransactionDetailType, lresolt)
+        mdicSLists.Add(genmSStatic.TransactionDetailType, lresult)
         ' Every code in the first argument is unique across this list. Each letter in the sixth
         ' argument ("B", "WDRP", "WDP", "WD", "W") is also a code in the TransactionType list.
         ' Short codes are unique only within one language. "PR" is the English short code for PST
         ' Collected but the French one for Receivable Payment, and "RP" is English for Receivable
         ' Payment but French for Personal Draw, so a short code must be read with its language.
-        lresolt.Add(New clsGXTransactionDetailType("O", "Opening Balance", "Solde d'ouverture", "OB", "SO", "", "", genmContactType.None, ""))
-        lresolt.Add(New clsGXTransactionDetailType("B", "Bank", "Banque", "BK", "BQ", "B", "B", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("3", "Credit Card", "Carte de crédit", "CC", "CC", "B", "R", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("E", "Expense", "Dépenses", "EX", "DP", "WDRP", "E", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("I", "Income", "Revenus", "IN", "RV", "WDRP", "I", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("V", "Inventory", "Stocks", "IV", "ST", "", "V", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("C", "Capital Asset Purchase", "Achat d’une immobilisation", "C+", "I+", "WDP", "C", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("F", "Capital Asset Sale", "Vente d’une immobilisation", "C-", "I-", "WDRP", "C", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("A", "Asset Purchase", "Achat d'actif", "A+", "A+", "WDP", "A", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("K", "Asset Sale", "Vente d'actif ", "A-", "A-", "WDRP", "A", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("O", "Opening Balance", "Solde d'ouverture", "OB", "SO", "", "", genmContactType.None, ""))
+        lresult.Add(New clsGXTransactionDetailType("B", "Bank", "Banque", "BK", "BQ", "B", "B", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("3", "Credit Card", "Carte de crédit", "CC", "CC", "B", "R", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("E", "Expense", "Dépenses", "EX", "DP", "WDRP", "E", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("I", "Income", "Revenus", "IN", "RV", "WDRP", "I", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("V", "Inventory", "Stocks", "IV", "ST", "", "V", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("C", "Capital Asset Purchase", "Achat d’une immobilisation", "C+", "I+", "WDP", "C", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("F", "Capital Asset Sale", "Vente d’une immobilisation", "C-", "I-", "WDRP", "C", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("A", "Asset Purchase", "Achat d'actif", "A+", "A+", "WDP", "A", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("K", "Asset Sale", "Vente d'actif ", "A-", "A-", "WDRP", "A", genmContactType.None, "C"))
         ' Receivable entries (G, H) carry genmContactType.Customer and payable entries (X, Y)
         ' carry genmContactType.Supplier. These four are the only entries here with a contact type
         ' other than None. Charges have an empty sixth argument, while payments allow "WD".
-        lresolt.Add(New clsGXTransactionDetailType("G", "Receivable Charge", "Montant à recevoir", "RC", "MR", "", "", genmContactType.Customer, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("H", "Receivable Payment", "Paiement à recevoir", "RP", "PR", "WD", "", genmContactType.Customer, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("X", "Payable Charge", "Montant à payer ", "PC", "MP", "", "", genmContactType.Supplier, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("Y", "Payable Payment", "Paiement exigible ", "PP", "PE", "WD", "", genmContactType.Supplier, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("1", "Credit Card Payment", "Paiement du solde d’une carte de crédit", "CP", "CP", "WD", "R", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("2", "Credit Card Advance", "Avance de fonds sur carte de crédit", "CA", "CA", "WD", "R", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("G", "Receivable Charge", "Montant à recevoir", "RC", "MR", "", "", genmContactType.Customer, "D"))
+        lresult.Add(New clsGXTransactionDetailType("H", "Receivable Payment", "Paiement à recevoir", "RP", "PR", "WD", "", genmContactType.Customer, "C"))
+        lresult.Add(New clsGXTransactionDetailType("X", "Payable Charge", "Montant à payer ", "PC", "MP", "", "", genmContactType.Supplier, "C"))
+        lresult.Add(New clsGXTransactionDetailType("Y", "Payable Payment", "Paiement exigible ", "PP", "PE", "WD", "", genmContactType.Supplier, "D"))
+        lresult.Add(New clsGXTransactionDetailType("1", "Credit Card Payment", "Paiement du solde d’une carte de crédit", "CP", "CP", "WD", "R", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("2", "Credit Card Advance", "Avance de fonds sur carte de crédit", "CA", "CA", "WD", "R", genmContactType.None, "C"))
         ' French text for Create Credit and Apply Credit comes from utlMsg.GetString at build time
         ' rather than from a literal.
-        lresolt.Add(New clsGXTransactionDetailType("4", "Create Credit", utlMsg.GetString(194790488, "", "", ""), "CN+", "NC+", "W", "", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("5", "Apply Credit", utlMsg.GetString(1294517436, "", "", ""), "CN-", "NC-", "W", "", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("N", "Loan Payment", "Paiement de prêt", "L-", "P-", "WDRP", "N", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("L", "Loan Addition", "Acquisition de prêt", "L+", "P+", "WDP", "N", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("M", "Debt Addition", "Acquisition de dette", "D+", "D+", "WDRP", "L", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("W", "Debt Payment", "Paiement de dette", "D-", "D-", "WDP", "L", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("D", "Personal Draw", "Retrait personnel ", "PD", "RP", "WDRP", "D", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("S", "Personal Advance", "Avance personnelle", "PA", "AP", "WDRP", "P", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("Q", "Equity", "Capitaux propres", "EQ", "CE", "WD", "Q", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("4", "Create Credit", utlMsg.GetString(194790488, "", "", ""), "CN+", "NC+", "W", "", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("5", "Apply Credit", utlMsg.GetString(1294517436, "", "", ""), "CN-", "NC-", "W", "", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("N", "Loan Payment", "Paiement de prêt", "L-", "P-", "WDRP", "N", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("L", "Loan Addition", "Acquisition de prêt", "L+", "P+", "WDP", "N", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("M", "Debt Addition", "Acquisition de dette", "D+", "D+", "WDRP", "L", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("W", "Debt Payment", "Paiement de dette", "D-", "D-", "WDP", "L", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("D", "Personal Draw", "Retrait personnel ", "PD", "RP", "WDRP", "D", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("S", "Personal Advance", "Avance personnelle", "PA", "AP", "WDRP", "P", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("Q", "Equity", "Capitaux propres", "EQ", "CE", "WD", "Q", genmContactType.None, "C"))
         ' The tax labels are passed through StTax when the list is built, so they reflect whatever
         ' StTax returns at that moment; a later change shows up only after this initializer runs
         ' again. Paid entries (T, P) use "A" and "D", while collected entries (U, Z) use "L" and
         ' "C".
-        lresolt.Add(New clsGXTransactionDetailType("T", StTax("|GST| Paid"), StTax("|GST| versée"), "GP", "TV", "", "A", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("U", StTax("|GST| Collected"), StTax("|GST| recouvrée"), "GC", "TR", "", "L", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("P", StTax("|PST| Paid"), StTax("|PST| versée"), "PS", "PS", "", "A", genmContactType.None, "D"))
-        lresolt.Add(New clsGXTransactionDetailType("Z", StTax("|PST| Collected"), StTax("|PST| recouvrée"), "PR", "VR", "", "L", genmContactType.None, "C"))
-        lresolt.Add(New clsGXTransactionDetailType("J", "General Journal", "Journal général", "GJ", "JG", "", "", genmContactType.None, ""))
-        lresolt.Add(New clsGXTransactionDetailType("R", "Retained Earnings", "Bénéfices non répartis", "RE", "BN", "", "", genmContactType.None, ""))
+        lresult.Add(New clsGXTransactionDetailType("T", StTax("|GST| Paid"), StTax("|GST| versée"), "GP", "TV", "", "A", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("U", StTax("|GST| Collected"), StTax("|GST| recouvrée"), "GC", "TR", "", "L", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("P", StTax("|PST| Paid"), StTax("|PST| versée"), "PS", "PS", "", "A", genmContactType.None, "D"))
+        lresult.Add(New clsGXTransactionDetailType("Z", StTax("|PST| Collected"), StTax("|PST| recouvrée"), "PR", "VR", "", "L", genmContactType.None, "C"))
+        lresult.Add(New clsGXTransactionDetailType("J", "General Journal", "Journal général", "GJ", "JG", "", "", genmContactType.None, ""))
+        lresult.Add(New clsGXTransactionDetailType("R", "Retained Earnings", "Bénéfices non répartis", "RE", "BN", "", "", genmContactType.None, ""))
     End Sub
 
     Private Shared Sub InitTransactionEditType()
