@@ -1044,9 +1044,9 @@ Friend Class mgrGXRL1
         ' Optional boxes
         For intBox = 1 To 4
             If obj.BoxOptional.Count >= intBox Then
-                Dim boxable = obj.BoxOptional.ElementAtOrDefault(intBox - 1)
-                sbData.Append_X(5, boxable.strBoxNo)
-                sbData.Append99(13, boxable.decBoxValue)
+                Dim objBox = obj.BoxOptional.ElementAtOrDefault(intBox - 1)
+                sbData.Append_X(5, objBox.strBoxNo)
+                sbData.Append99(13, objBox.decBoxValue)
             Else
                 sbData.Append_X(5, String.Empty)
                 sbData.Append_X(15, String.Empty)
