@@ -147,7 +147,7 @@ Friend Class frmInventoryDetailPos : Inherits frmBase
         End If
     End Sub
 
-    Private Sub btnancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

@@ -787,7 +787,7 @@ Friend Class frmGXBankReconcilliation
     End Sub
 
 
-    Private Sub cagxFlxMain_MouseMove(sender As Object, e As MouseEventArgs) Handles flxMain.MouseMove
+    Private Sub agxFlxMain_MouseMove(sender As Object, e As MouseEventArgs) Handles flxMain.MouseMove
         Try
             Dim objHitInfo As C1.Win.C1FlexGrid.HitTestInfo = flxMain.HitTest(e.X, e.Y)
             If objHitInfo.Type = C1.Win.C1FlexGrid.HitTestTypeEnum.Cell Then
