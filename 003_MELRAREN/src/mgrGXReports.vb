@@ -1169,8 +1169,8 @@ Friend Class mgrGXReports
         Dim decRatioSum As Decimal = 0
         ' Ratios are summed so each label can show its slice's share. Labels are made only for
         ' nonzero slices, so when every ratio is zero no division takes place.
-        For Each foo In mlstEMSummary
-            decRatioSum += foo.Ratio
+        For Each objSummary In mlstEMSummary
+            decRatioSum += objSummary.Ratio
         Next
         If decRatioSum = 0 Then
             ctl.Header.Visible = False
@@ -1478,8 +1478,8 @@ Friend Class mgrGXReports
             Dim decDenominator As Decimal = 0
             Dim decRatio As Decimal = 0
             ' Each item is cast to clsGXFinancialRatio, so the static list must hold that type.
-            For Each foo As clsGXFinancialRatio In lstRatios
-                Select Case foo.ID
+            For Each objRatio As clsGXFinancialRatio In lstRatios
+                Select Case objRatio.ID
                     Case 1
                         'acidTestRatio
                         decNumerator = decCashEquivalent
@@ -1519,22 +1519,22 @@ Friend Class mgrGXReports
                 ' The first year creates the entry, which fixes its GridHeader and TotalYears at
                 ' that point. Later years go through MapBalancesToFinancialRatio with intCount as
                 ' the year slot.
-                If dicRatios.ContainsKey(foo.ID) Then
-                    clsLinqBenchmarking_FR.MapBalancesToFinancialRatio(intCount, foo.ID, dicRatios, decDenominator, decNumerator, decRatio)
+                If dicRatios.ContainsKey(objRatio.ID) Then
+                    clsLinqBenchmarking_FR.MapBalancesToFinancialRatio(intCount, objRatio.ID, dicRatios, decDenominator, decNumerator, decRatio)
                 Else
                     blbBenchmarkingFR = New clsLinqBenchmarking_FR
-                    blbBenchmarkingFR.RatioID = foo.ID
-                    blbBenchmarkingFR.RatioName = foo.Text
-                    blbBenchmarkingFR.RatioCategory = foo.Category
-                    blbBenchmarkingFR.RatioDescription = foo.Help
-                    blbBenchmarkingFR.DenominatorDescription = foo.Denominator
-                    blbBenchmarkingFR.NumeratorDescription = foo.Numerator
+                    blbBenchmarkingFR.RatioID = objRatio.ID
+                    blbBenchmarkingFR.RatioName = objRatio.Text
+                    blbBenchmarkingFR.RatioCategory = objRatio.Category
+                    blbBenchmarkingFR.RatioDescription = objRatio.Help
+                    blbBenchmarkingFR.DenominatorDescription = objRatio.Denominator
+                    blbBenchmarkingFR.NumeratorDescription = objRatio.Numerator
                     blbBenchmarkingFR.Denominator = decDenominator
                     blbBenchmarkingFR.Numerator = decNumerator
                     blbBenchmarkingFR.Ratio = decRatio
                     blbBenchmarkingFR.GridHeader = strGridHeader
                     blbBenchmarkingFR.TotalYears = maxYears
-                    dicRatios.Add(foo.ID, blbBenchmarkingFR)
+                    dicRatios.Add(objRatio.ID, blbBenchmarkingFR)
                 End If
             Next
 
@@ -1851,8 +1851,8 @@ Friend Class mgrGXReports
         'check if 0 ratio for all
         Dim intC As Integer
         Dim decRatioSum As Decimal = 0
-        For Each foo In mlstCOPSummary
-            decRatioSum += foo.Expense
+        For Each objSummary In mlstCOPSummary
+            decRatioSum += objSummary.Expense
         Next
         If decRatioSum = 0 Then
             ctl.Header.Visible = False
