@@ -1381,7 +1381,7 @@ Friend Class mgrGXReports
         Dim strAssets As String = String.Empty
 
         Dim dicRatios As New Dictionary(Of Integer, clsLinqBenchmarking_FR)
-        Dim blbBenchmarkingFR As New clsLinqBenchmarking_FR
+        Dim objFRSummary As New clsLinqBenchmarking_FR
         Dim intCount As Integer = 0
         Dim dicBalancesCurrent As New Dictionary(Of String, clsGXAccountBalance)
         Dim dicBalancesMinus1 As New Dictionary(Of String, clsGXAccountBalance)
@@ -1522,19 +1522,19 @@ Friend Class mgrGXReports
                 If dicRatios.ContainsKey(objRatio.ID) Then
                     clsLinqBenchmarking_FR.MapBalancesToFinancialRatio(intCount, objRatio.ID, dicRatios, decDenominator, decNumerator, decRatio)
                 Else
-                    blbBenchmarkingFR = New clsLinqBenchmarking_FR
-                    blbBenchmarkingFR.RatioID = objRatio.ID
-                    blbBenchmarkingFR.RatioName = objRatio.Text
-                    blbBenchmarkingFR.RatioCategory = objRatio.Category
-                    blbBenchmarkingFR.RatioDescription = objRatio.Help
-                    blbBenchmarkingFR.DenominatorDescription = objRatio.Denominator
-                    blbBenchmarkingFR.NumeratorDescription = objRatio.Numerator
-                    blbBenchmarkingFR.Denominator = decDenominator
-                    blbBenchmarkingFR.Numerator = decNumerator
-                    blbBenchmarkingFR.Ratio = decRatio
-                    blbBenchmarkingFR.GridHeader = strGridHeader
-                    blbBenchmarkingFR.TotalYears = maxYears
-                    dicRatios.Add(objRatio.ID, blbBenchmarkingFR)
+                    objFRSummary = New clsLinqBenchmarking_FR
+                    objFRSummary.RatioID = objRatio.ID
+                    objFRSummary.RatioName = objRatio.Text
+                    objFRSummary.RatioCategory = objRatio.Category
+                    objFRSummary.RatioDescription = objRatio.Help
+                    objFRSummary.DenominatorDescription = objRatio.Denominator
+                    objFRSummary.NumeratorDescription = objRatio.Numerator
+                    objFRSummary.Denominator = decDenominator
+                    objFRSummary.Numerator = decNumerator
+                    objFRSummary.Ratio = decRatio
+                    objFRSummary.GridHeader = strGridHeader
+                    objFRSummary.TotalYears = maxYears
+                    dicRatios.Add(objRatio.ID, objFRSummary)
                 End If
             Next
 
