@@ -333,20 +333,20 @@ Friend Class mgrGXRL1
 
         ' GetData advances the slip counters on mobjRL1Settings in memory only; nothing is stored
         ' until Save.
-        Dim blnNoException = GetData(lstEmployees, lstAllPayroll, dicEmployeeRL1Numbers, intYear, strSlipCode, blnXML, blnIsInTestMode)
+        Dim objData = GetData(lstEmployees, lstAllPayroll, dicEmployeeRL1Numbers, intYear, strSlipCode, blnXML, blnIsInTestMode)
 
-        If blnNoException.objRL1 Is Nothing OrElse blnNoException.rl1Summary Is Nothing Then Return (False, Nothing)
+        If objData.objRL1 Is Nothing OrElse objData.rl1Summary Is Nothing Then Return (False, Nothing)
 
         ' Save runs before the export. The slip numbers and counters advanced by GetData are
         ' therefore committed even if writing the XML fails afterwards.
         If Save(dicEmployeeRL1Numbers) = False Then Return (False, Nothing)
 
-        If ExportXML(blnNoException.objRL1, intYear, strSlipCode, blnXML, fncGetXMLFolderPath, blnIsInTestMode) = False Then Return (False, Nothing)
+        If ExportXML(objData.objRL1, intYear, strSlipCode, blnXML, fncGetXMLFolderPath, blnIsInTestMode) = False Then Return (False, Nothing)
 
         ' ExportXML advances the file counter, which is stored here.
         If blnXML AndAlso Save() = False Then Return (False, Nothing)
 
-        Dim objDoc = RenderReport(blnNoException.objRL1, blnNoException.rl1Summary, lstEmployeeIDs, intYear, blnSlip, blnSummary)
+        Dim objDoc = RenderReport(objData.objRL1, objData.rl1Summary, lstEmployeeIDs, intYear, blnSlip, blnSummary)
 
         ' Create Document
         Return (True, objDoc)
