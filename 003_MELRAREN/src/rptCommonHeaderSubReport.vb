@@ -153,9 +153,9 @@ Friend Class rptCommonHeaderSubReport
 
             Dim astrDataSource As New List(Of clsLinqStringList)
 
-            For Each strString As clsLinqStringList In value
-                If strString.Line <> String.Empty Then
-                    astrDataSource.Add(strString)
+            For Each objLine As clsLinqStringList In value
+                If objLine.Line <> String.Empty Then
+                    astrDataSource.Add(objLine)
                 End If
             Next
 
