@@ -93,8 +93,8 @@ Friend Class mgrGXContacts
         lstObj.Sort()
         Return lstObj
     End Function
-    Public Shared Function GetContact(ByVal intContactID As String) As clsGXContacts
-        Return prvGXContacts.GetByKey(intContactID)
+    Public Shared Function GetContact(ByVal strContactID As String) As clsGXContacts
+        Return prvGXContacts.GetByKey(strContactID)
     End Function
 	Public Shared Function GetContactGeneralDisplayName(ByVal strContactID As String) As String
         Dim objContact As clsGXContacts = prvGXContacts.GetByKey(strContactID)
