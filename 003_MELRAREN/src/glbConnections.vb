@@ -30,8 +30,8 @@ Class glbConnections
     End Property
 
     Public Shared WriteOnly Property SetLog() As Boolean
-        Set(ByVal intValue As Boolean)
-            mblnLog = intValue
+        Set(ByVal blnValue As Boolean)
+            mblnLog = blnValue
         End Set
     End Property
 
