@@ -128,14 +128,14 @@ Friend Class frmAnalystAppGetData
   Private Function DoImport() As Boolean
 
     Dim strSource = String.Empty
-    Dim strECADData As List(Of String)
+    Dim lstECADData As List(Of String)
 
     Dim status = AgExpert.Cloud.GetTransactions(txtUserID.Text.Trim, txtPassword.Text.Trim, strSource)
     If status = Net.HttpStatusCode.OK Then
       ' The downloaded payload goes to the importer as a one-item list.
-      strECADData = New List(Of String)
-      strECADData.Add(strSource)
-      utlCloud.SaveDownload(txtUserID.Text.Trim, strECADData)
+      lstECADData = New List(Of String)
+      lstECADData.Add(strSource)
+      utlCloud.SaveDownload(txtUserID.Text.Trim, lstECADData)
     ElseIf status = Net.HttpStatusCode.NoContent Then
       glbError.SetErrorWithHelpUrl(utlMsgBase.AnalystAppImport.NoDataUploadedEver, mgrGXStatic.genmCeresLinks.MobileSync)
       Return False
@@ -150,7 +150,7 @@ Friend Class frmAnalystAppGetData
     ' Cleared here so any error shown after a failed import comes from the import, not an earlier
     ' call.
     glbError.ClearError()
-    If mobjImport.DoImport(strECADData) = False Then Return False
+    If mobjImport.DoImport(lstECADData) = False Then Return False
 
     utlMsg.ShowInformation(utlMsgBase.AnalystAppImport.ImportResults, mobjImport.ImportCount)
 
