@@ -432,18 +432,18 @@ Friend Class prvGXReportFilterEnterprises
     ''' </summary>
     Public Shared Function GetEnterpriseNumberListByFilterId(ByVal intFilterId As mgrGXStatic.genmEnterpriseListType) As List(Of String)
 
-        Dim strEnterprises As List(Of String)
+        Dim lstEnterprises As List(Of String)
         Dim clsReportFilterEnterprises As clsGXReportFilterEnterprises
 
-        strEnterprises = New List(Of String)
+        lstEnterprises = New List(Of String)
 
         ' The enum value is concatenated straight into the criteria and compared to the integer
         ' ReportFilter column.
         For Each clsReportFilterEnterprises In GetList("ReportFilter = " & intFilterId, "EnterpriseID")
-            strEnterprises.Add(clsReportFilterEnterprises.EnterpriseID)
+            lstEnterprises.Add(clsReportFilterEnterprises.EnterpriseID)
         Next
 
-        Return strEnterprises
+        Return lstEnterprises
 
     End Function
 
