@@ -236,13 +236,13 @@ Partial Class rptGeneralLedger
         If txtQuantity.AsDecimal(0) <> 0 Then
             ' A quantity outside the account's default column is negated before it is summed. For
             ' example, with default "C", a debit row with quantity 5 adds -5.
-            Dim lngQty As Decimal = txtQuantity.AsDecimal(0)
+            Dim decQty As Decimal = txtQuantity.AsDecimal(0)
             'The quantity is in the default column, leave it as is.
             If strDefaultColumn = "C" Then
                 'If the column has been swapped then invert the sign
-                If mtxtColumn.AsString <> "C" Then txtQuantity.Value = -lngQty
+                If mtxtColumn.AsString <> "C" Then txtQuantity.Value = -decQty
             ElseIf mtxtColumn.AsString <> "D" Then
-                txtQuantity.Value = -lngQty
+                txtQuantity.Value = -decQty
             End If
             mdecQuantityTotal += txtQuantity.AsDecimal(0)
             ' A missing unit prints blank.
