@@ -1056,21 +1056,21 @@ Friend Class mgrGXTransactions
 
         'determine what the "value" of the transaction any cash type amount, depending on type of transaction.
         Dim decHeaderAmount = objTransHdr.Amount
-        Dim intHeaderAmount As Decimal 'positive amount making up balance
-        Dim intHeaderAmounNeg As Decimal 'negative amount making up balance.
+        Dim decHeaderAmountPos As Decimal 'positive amount making up balance
+        Dim decHeaderAmountNeg As Decimal 'negative amount making up balance.
         Select Case objTransHdr.TransactionType
             Case "W"
-                intHeaderAmounNeg = decHeaderAmount
+                decHeaderAmountNeg = decHeaderAmount
             Case "D"
-                intHeaderAmount = decHeaderAmount
+                decHeaderAmountPos = decHeaderAmount
             Case "I"
-                intHeaderAmount = decHeaderAmount
+                decHeaderAmountPos = decHeaderAmount
             Case "B"
-                intHeaderAmounNeg = decHeaderAmount
+                decHeaderAmountNeg = decHeaderAmount
             Case "P"
-                intHeaderAmounNeg = decHeaderAmount
+                decHeaderAmountNeg = decHeaderAmount
             Case "R"
-                intHeaderAmount = decHeaderAmount
+                decHeaderAmountPos = decHeaderAmount
         End Select
 
         'calc the totals per type balance.
@@ -1098,15 +1098,15 @@ Friend Class mgrGXTransactions
             End If
             'Are we adding to the debits
             If (bolIsADebitAccount And Not bolIsNegativeValue) Or (Not bolIsADebitAccount And bolIsNegativeValue) Then
-                intHeaderAmount += decTotValue
+                decHeaderAmountPos += decTotValue
             Else
-                intHeaderAmounNeg += decTotValue
+                decHeaderAmountNeg += decTotValue
             End If
 
         Next objDetail
 
         'What is the difference between the two buckets.
-        Return intHeaderAmount - intHeaderAmounNeg
+        Return decHeaderAmountPos - decHeaderAmountNeg
     End Function
 
     Public Shared Function GetReferenceHistoryList(strTransactionType As String) As List(Of String)
