@@ -34,7 +34,7 @@ Class clsLinqAdvancedInventory
 	''' <summary>
 	''' Holds text, so any sum stored here must be parsed before arithmetic or numeric sorting.
 	''' </summary>
-	Protected mdecInvTransSum As String
+	Protected mstrInvTransSum As String
 	Protected mdecInvGradeSum As Decimal
 
 	Public Property AccountID As String
@@ -174,10 +174,10 @@ Class clsLinqAdvancedInventory
 
 	Public Property InvTransSum As String
 		Get
-			Return mdecInvTransSum
+			Return mstrInvTransSum
 		End Get
 		Set(value As String)
-			mdecInvTransSum = value
+			mstrInvTransSum = value
 		End Set
 	End Property
 

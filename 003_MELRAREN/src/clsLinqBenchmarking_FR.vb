@@ -1,5 +1,5 @@
 Public Class clsLinqBenchmarking_FR
-    Private mstrRatioID As Integer
+    Private mintRatioID As Integer
     Private mstrRatioName As String
     Private mstrRatioCategory As String
     Private mstrRatioDescription As String
@@ -111,10 +111,10 @@ Public Class clsLinqBenchmarking_FR
     'standard properties-----------------------------------------------------------------------------------------------------------------
     Public Property RatioID As Integer
         Get
-            Return mstrRatioID
+            Return mintRatioID
         End Get
         Set(value As Integer)
-            mstrRatioID = value
+            mintRatioID = value
         End Set
     End Property
 

@@ -155,13 +155,13 @@ Friend Class clsLinqInvoice
     ''' Although the field name differs, the type here is String, and the property reads and writes
     ''' a String.
     ''' </summary>
-    Private mintDetailRowType As String
+    Private mstrDetailRowType As String
     Public Property DetailRowType() As String
         Get
-            Return mintDetailRowType
+            Return mstrDetailRowType
         End Get
         Set(ByVal value As String)
-            mintDetailRowType = value
+            mstrDetailRowType = value
         End Set
     End Property
 

@@ -16,9 +16,9 @@ Friend Class clsLinqT1163
 	''' <summary>
 	''' CompareTo ignores SortOrder, so ordering by SortOrder needs a separate comparison.
 	''' </summary>
-	Protected mdecSortOrder As Integer
+	Protected mintSortOrder As Integer
 	Protected mstrLineName As String
-	Protected mstrLineCode As Integer
+	Protected mintLineCode As Integer
 	Protected mstrAccountType As String
 	Protected mstrReportSection As String
     Protected mgenAccountCategory as genmAccountCategory
@@ -97,10 +97,10 @@ Friend Class clsLinqT1163
 
     Public Property SortOrder() As Integer
         Get
-            Return mdecSortOrder
+            Return mintSortOrder
         End Get
         Set(ByVal value As Integer)
-            mdecSortOrder = value
+            mintSortOrder = value
         End Set
     End Property
 
@@ -115,10 +115,10 @@ Friend Class clsLinqT1163
 
     Public Property LineCode() As Integer
         Get
-            Return mstrLineCode
+            Return mintLineCode
         End Get
         Set(ByVal value As Integer)
-            mstrLineCode = value
+            mintLineCode = value
         End Set
     End Property
 
