@@ -79,36 +79,36 @@ Partial Friend Class CostOfProductionReport
 
             ' Holds the calendar year in which the current fiscal year ends, so each older column
             ' is that year minus its offset.
-            Dim dtmFiscalEnd As Integer = mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearEnd.Year
+            Dim intFiscalEndYear As Integer = mgrGXFiscalYears.GetCurrentFiscalYear().FiscalYearEnd.Year
 
             ' A column shows only when Years reaches back to it; with Years = 3 the headings show
             ' the fiscal end, -1 and -2, and hide -3 and -4. Years of 1 or less leaves only the
             ' current column.
             If mintYears > 4 Then
-                txtYearMinus4.Text = CStr(dtmFiscalEnd - 4)
+                txtYearMinus4.Text = CStr(intFiscalEndYear - 4)
             Else
                 txtYearMinus4.Visible = False
             End If
 
             If mintYears > 3 Then
-                txtYearMinus3.Text = CStr(dtmFiscalEnd - 3)
+                txtYearMinus3.Text = CStr(intFiscalEndYear - 3)
             Else
                 txtYearMinus3.Visible = False
             End If
 
             If mintYears > 2 Then
-                txtYearMinus2.Text = CStr(dtmFiscalEnd - 2)
+                txtYearMinus2.Text = CStr(intFiscalEndYear - 2)
             Else
                 txtYearMinus2.Visible = False
             End If
 
             If mintYears > 1 Then
-                txtYearMinus1.Text = CStr(dtmFiscalEnd - 1)
+                txtYearMinus1.Text = CStr(intFiscalEndYear - 1)
             Else
                 txtYearMinus1.Visible = False
             End If
 
-            txtYear.Text = CStr(dtmFiscalEnd)
+            txtYear.Text = CStr(intFiscalEndYear)
         Else
             txtYear.Text = utlMsg.GetString(1503063552) & "/" & mstrQuantityLabel
             txtYearMinus1.Visible = False

@@ -308,20 +308,20 @@ Friend Class frmAnalystAppImport
     ''' </summary>
     Private Function LaunchTransaction(ByVal blnAsRecPay As Boolean) As Boolean
 
-        Dim lngAppTran As String
+        Dim strAppTran As String
         Dim intRow As Integer
         Dim objTransaction As clsGXTransactions
 
         intRow = flxMain.Row
         'find App transaction associated with this row
-        lngAppTran = flxMain.Item(intRow, menmCols.RowId)
+        strAppTran = flxMain.Item(intRow, menmCols.RowId)
 
         'launch transaction screen with these details and when return successfully, 
         'move image, etc. 
         Dim objPack As mgrGXTransactionPack = mgrGXAppTransactions.CreateTransaction(mdicTransactions(flxMain.Item(intRow, menmCols.AppTransactionId)), blnAsRecPay)
         Dim dlgT As New frmTransactionEdit
         dlgT.AEDialog = True
-        dlgT.InitializeFormAnalystApp(objPack, lngAppTran, inpReceiptImage.Image)
+        dlgT.InitializeFormAnalystApp(objPack, strAppTran, inpReceiptImage.Image)
         If dlgT.ShowDialog = DialogResult.OK Then
             ' The saved transaction is reloaded by id to get its audit number for the Link column.
             objTransaction = mgrGXTransactions.GetByKey(dlgT.TransactionId)

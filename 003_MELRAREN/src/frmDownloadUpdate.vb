@@ -49,7 +49,7 @@ Friend Class frmDownloadUpdate
 
     Private Function GetFileSize() As Decimal
         Dim strLength As String = "0"
-        Dim intLength As Decimal = 0
+        Dim decLength As Decimal = 0
 
         Try
             Dim objWebRequest As HttpWebRequest = DirectCast(HttpWebRequest.Create(mstrDownloadURI), HttpWebRequest)
@@ -67,8 +67,8 @@ Friend Class frmDownloadUpdate
 
             objWebResponce.Close()
             ' Round to two decimals
-            Decimal.TryParse(strLength, intLength)
-            Return Math.Round(((intLength / 1024) / 1024), 2)
+            Decimal.TryParse(strLength, decLength)
+            Return Math.Round(((decLength / 1024) / 1024), 2)
         Catch
             Return 0
         End Try

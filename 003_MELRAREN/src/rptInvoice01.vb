@@ -26,11 +26,11 @@ Partial Class rptInvoice01
     End Sub
 
     Private Sub SetColorControls()
-        Dim lngInvoiceColour As System.Drawing.Color
+        Dim objColour As System.Drawing.Color
 
         ' The stored integer is packed ARGB, so a zero alpha byte makes the line invisible.
-        lngInvoiceColour = System.Drawing.Color.FromArgb(mobjPreferences.InvoiceColour)
-        Me.linColour.LineColor = lngInvoiceColour
+        objColour = System.Drawing.Color.FromArgb(mobjPreferences.InvoiceColour)
+        Me.linColour.LineColor = objColour
     End Sub
 
     Private Sub SetPages()
