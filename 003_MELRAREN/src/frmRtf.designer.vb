@@ -24,7 +24,7 @@
         Me.ButtonBar1 = New NorvoZo.ButtonBar()
         Me.RulerBar1 = New NorvoZo.RulerBar()
         Me.rtfTextEdit = New NorvoZo.TextControl()
-        Me.btkOK = New GARDENIA.AEButton()
+        Me.btnOK = New GARDENIA.AEButton()
         Me.btnCancel = New GARDENIA.AEButton()
         Me.SuspendLayout()
         '
@@ -56,14 +56,14 @@
         Me.rtfTextEdit.TabIndex = 2
         Me.rtfTextEdit.Text = ""
         '
-        'btkOK
+        'btnOK
         '
-        Me.btkOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btkOK.Location = New System.Drawing.Point(416, 331)
-        Me.btkOK.Name = "btkOK"
-        Me.btkOK.Size = New System.Drawing.Size(75, 23)
-        Me.btkOK.TabIndex = 3
-        Me.btkOK.Text = "!!&OK"
+        Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnOK.Location = New System.Drawing.Point(416, 331)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(75, 23)
+        Me.btnOK.TabIndex = 3
+        Me.btnOK.Text = "!!&OK"
         '
         'btnCancel
         '
@@ -82,7 +82,7 @@
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(584, 362)
         Me.Controls.Add(Me.btnCancel)
-        Me.Controls.Add(Me.btkOK)
+        Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.rtfTextEdit)
         Me.Controls.Add(Me.RulerBar1)
         Me.Controls.Add(Me.ButtonBar1)
@@ -98,7 +98,7 @@
 
 
     Friend WithEvents btnCancel As GARDENIA.AEButton
-    Friend WithEvents btkOK As GARDENIA.AEButton
+    Friend WithEvents btnOK As GARDENIA.AEButton
     Friend WithEvents rtfTextEdit As NorvoZo.TextControl
     Friend WithEvents ButtonBar1 As NorvoZo.ButtonBar
     Friend WithEvents RulerBar1 As NorvoZo.RulerBar

@@ -51,7 +51,7 @@ Friend NotInheritable Class frmRtf
 
     Private Sub SetGuiStrings()
         Me.Text = utlMsg.GetString(-738576317, "", "", "")
-        Me.btkOK.Text = utlMsg.GetString(1882883125, "", "", "")
+        Me.btnOK.Text = utlMsg.GetString(1882883125, "", "", "")
         Me.btnCancel.Text = utlMsg.GetString(-227292745, "", "", "")
     End Sub
 
@@ -73,7 +73,7 @@ Friend NotInheritable Class frmRtf
 
     End Sub
 
-    Private Sub btkOK_Click(sender As System.Object, e As System.EventArgs) Handles btkOK.Click
+    Private Sub btkOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
