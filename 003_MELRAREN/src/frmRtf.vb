@@ -73,7 +73,7 @@ Friend NotInheritable Class frmRtf
 
     End Sub
 
-    Private Sub btkOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
