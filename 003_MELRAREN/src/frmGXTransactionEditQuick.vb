@@ -321,14 +321,11 @@ Partial Friend Class frmGXTransactionEditQuick
     End Function
 
     Private Sub CalculateTotals()
-        Const cintDebitCol As Integer = menmCols.Debit
-        Const cintCreditCol As Integer = menmCols.Credit
-
         Dim decDebitTotal As Decimal
         Dim decCreditTotal As Decimal
         For intLoop As Integer = 1 To cflxMain.Rows.Count - 1
-            decDebitTotal += CDec(cflxMain(intLoop, cintDebitCol))
-            decCreditTotal += CDec(cflxMain(intLoop, cintCreditCol))
+            decDebitTotal += CDec(cflxMain(intLoop, menmCols.Debit))
+            decCreditTotal += CDec(cflxMain(intLoop, menmCols.Credit))
         Next
         lblDebitTotal.Text = Format(decDebitTotal, "N")
         lblCreditTotal.Text = Format(decCreditTotal, "N")
