@@ -34,8 +34,8 @@ Partial Public Class AEImport
 
             Select Case intRemitType
                 Case genmPayrollRemittanceType.CRA
-                    ' Each branch supplies the SourceDeduction codes for its remittance type and
-                    ' then the closing brackets. Here "))" ends both the IN list and the
+                    ' Each deduction branch supplies the SourceDeduction codes for its remittance
+                    ' type and then the closing brackets. Here "))" ends both the IN list and the
                     ' Deductions subquery.
                     strReturn = strReturn & DbString("C") & ", "
                     strReturn = strReturn & DbString("E") & ", "
@@ -44,6 +44,9 @@ Partial Public Class AEImport
                     strReturn = strReturn & DbString("A")
                     strReturn = strReturn & "))"
                 Case genmPayrollRemittanceType.WCB
+                    ' A WCB remittance holds WCB pay types and benefits, not deductions, so it
+                    ' takes the WCB filter, with strTag holding the province.
+                    strReturn = GetWCBRemitWhere(strTag, dtmFrom, dtmTo, blnRemitted)
                 Case genmPayrollRemittanceType.Quebec
                     strReturn = strReturn & DbString("D") & ", "
                     strReturn = strReturn & DbString("G") & ", "
@@ -500,6 +503,7 @@ Partial Public Class AEImport
                     strReturn = strReturn & DbString("A")
                     strReturn = strReturn & "))"
                 Case cneRemitType.iWCB
+                    strReturn = GetWCBRemitWhere(strTag, dtmFrom, dtmTo, blnRemitted)
                 Case cneRemitType.iQuebec
                     strReturn = strReturn & DbString("D") & ", "
                     strReturn = strReturn & DbString("G") & ", "
