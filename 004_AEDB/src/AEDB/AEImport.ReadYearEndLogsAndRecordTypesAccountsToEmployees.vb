@@ -63,9 +63,8 @@ Partial Public Class AEImport
 
 
         ''' <summary>
-        ''' Every row is added under the same key "0". Hashtable.Add throws ArgumentException on a
-        ''' repeated key, so the query must return at most one row. A single row is then fetched
-        ''' with the key "0".
+        ''' Each row is keyed by its position, "0" for the first, since a log row carries no key of
+        ''' its own. A single row is then fetched with the key "0".
         ''' </summary>
         Public Shared Function GetHashTable(ByVal sWhere As String, ByVal sOrderBy As String) As Hashtable
             Dim rdr As OleDbDataReader, hsh As New Hashtable
@@ -75,7 +74,7 @@ Partial Public Class AEImport
             Try
                 Do While rdr.Read
                     obj = MapToObject(rdr)
-                    hsh.Add("0", obj)
+                    hsh.Add(CStr(hsh.Count), obj)
                 Loop
             Finally
                 rdr.Close()
