@@ -55,6 +55,7 @@ Friend Class frmEagleExport
     Private Sub SetInfoLabel(strMessage As String, strUrl As String)
         ' An empty URL leaves any |URL| placeholder in the text as it is; otherwise every
         ' occurrence is replaced.
+        strMessage = strMessage.Replace("|EMAIL|", mstrEmail)
         If strUrl.Length > 0 Then
             strMessage = strMessage.Replace("|URL|", "<href=" & strUrl & ">" & strUrl & "</href>")
         End If
