@@ -163,10 +163,10 @@ Partial Friend Class frmPicker
                 ' The form and grid get wider by this amount, and OK and Cancel move right by the
                 ' same amount so they stay at the right edge. Add stays on the left.
                 intWidthChange = 100
-            Case menmPickerType.T2042CodeIncome
+            Case menmPickerType.T2042CodeIncome, menmPickerType.T2042CodeExpense
                 Me.Text = utlMsg.GetString(1840176419, "", "", "")
                 mstrCaption = utlMsg.GetString(1086102863, "", "", "")
-                i = mgrGXT2042Codes.GetListBuiltInByAccountType("I")
+                i = mgrGXT2042Codes.GetListBuiltInByAccountType(If(mintPickerType = menmPickerType.T2042CodeExpense, "E", "I"))
                 intWidthChange = 100
         End Select
         mlstItems = i.Select(Function(x) x.AEToListItem()).ToList

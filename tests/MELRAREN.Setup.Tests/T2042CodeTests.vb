@@ -47,4 +47,22 @@ Public Class T2042CodeTests
         End Using
     End Sub
 
+    ''' <summary>The picker of T2042 expense codes lists the built-in expense codes and returns the one picked.</summary>
+    <Fact>
+    Public Sub ExpenseCodePickerReturnsTheCodePicked()
+        Using objFile As New NewDataFile
+            Dim strCode As String = mgrGXT2042Codes.GetListBuiltInByAccountType("E").First().Code.ToString
+            Using frm As New frmPicker
+                Assert.True(frm.InitializeForm(frmPicker.menmPickerType.T2042CodeExpense, False, False))
+                Dim dlgResult As DialogResult = ShowAndClose(frm, Function() frm.ShowDialog(),
+                                                             Sub()
+                                                                 frm.grdPicker.AESelectItem(strCode)
+                                                                 frm.btnOk.PerformClick()
+                                                             End Sub)
+                Assert.Equal(DialogResult.OK, dlgResult)
+                Assert.Equal(strCode, frm.SelectedID)
+            End Using
+        End Using
+    End Sub
+
 End Class
