@@ -190,9 +190,9 @@ Friend Class prvTransactionCommoditiesBalance
         Dim dict As New Dictionary(Of String, clsTransactionCommoditiesBalance)
         While dr.Read
             obj = MapToObject(dr)
-            ' Keys must be unique: Dictionary.Add throws ArgumentException if a
-            ' TransactionDetailID is read a second time.
-            dict.Add(obj.TransactionDetailID, obj)
+            ' A line carrying several commodities comes back once per commodity; the last one read
+            ' is kept, as GetExpenseByKey keeps it.
+            dict(obj.TransactionDetailID) = obj
         End While
         dr.Close()
         Return dict

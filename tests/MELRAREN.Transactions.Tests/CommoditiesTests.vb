@@ -36,6 +36,12 @@ Public Class CommoditiesTests
             Assert.Equal(0D, mgrGXCommoditiesProduction.GetCommodityQuantity(objWheat.CommodityID, 2024))
             Assert.Equal({2025}, mgrGXCommodities.GetCropYearsAsListItems().Select(Function(x) x.ID).ToArray())
 
+            ' A line carrying rows for two commodities is still read, once.
+            Dim objBarley As New clsGXCommodities With {.Description = "Barley", .QuantityLabel = "bu"}
+            Assert.True(mgrGXCommodities.InsertCommodity(objBarley), glbError.ErrorMessage)
+            prvGXTransactionCommoditiesProduction.Insert(New clsGXTransactionCommoditiesProduction With {.TransactionDetailID = objLine.TransactionDetailID, .CommodityID = objBarley.CommodityID, .CropYear = 2025, .Quantity = objLine.Quantity})
+            Assert.Equal(objLine.TransactionDetailID, mgrGXCommoditiesProduction.GetBalanceDictionaryByTransactionID(objProcess.GetHeader.TransactionID).Keys.Single())
+
             ' A commodity with quantities recorded cannot be deleted.
             Assert.False(mgrGXCommodities.DeleteCommodity(objWheat.CommodityID))
             Assert.Equal(utlMsgBase.DatagenNew.UsedByAnotherTable, glbError.ErrorCode)
