@@ -190,9 +190,9 @@ Friend Class frmT1163RptDlg
     End Function
 
     Private Function Calc9936(ByVal lstDataSum As List(Of clsLinqT1163)) As Decimal
-        ' Only the first distinct balance among existing 9936 rows is kept. With no such row it is
-        ' 0, so the result is then just the depreciation total for the chosen rate.
-        Dim decDeprExpense = (From x In lstDataSum Where x.LineCode = 9936 Select x.Balance).Distinct().FirstOrDefault()
+        ' The balances of all existing 9936 rows are added. With no such row it is 0, so the
+        ' result is then just the depreciation total for the chosen rate.
+        Dim decDeprExpense = (From x In lstDataSum Where x.LineCode = 9936 Select x.Balance).Sum()
         Return decDeprExpense + utlRptLinq.GetDepreciationExpenseTotal(GetRate(), mobjFiscalYear.FiscalYearID)
     End Function
 

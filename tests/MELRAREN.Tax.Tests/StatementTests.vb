@@ -95,6 +95,20 @@ Public Class StatementTests
     End Sub
 
     ''' <summary>
+    ''' Fuel and interest, 250 each, both coded to the capital cost allowance code 9936: its line
+    ''' carries both, 500.
+    ''' </summary>
+    <Fact>
+    Public Sub T1163AddsEveryAccountOnTheCCALine()
+        Code(506000, 9764, 9936)
+        Code(513000, 9764, 9936)
+        Record("W", #5/1/2025#, 513000, 250D)
+        Using dlg As New frmT1163RptDlg
+            Assert.Equal(500D, dlg.GetReportData(CurrentYear, True).Single(Function(l) l.LineCode = 9936).Balance)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The starter chart's other income and expense accounts have no T2042 line or T1163 code:
     ''' the dialogs' account checks name them (and would ask before going on).
     ''' </summary>
