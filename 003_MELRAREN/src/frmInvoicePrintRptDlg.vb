@@ -204,8 +204,10 @@ Friend Class frmInvoicePrintRptDlg
             sTransactionComments = mobjTransaction.ExternalNotes
 
         Else
-            '  -- No comment from transaction so use the dialog's comments.
+            '  -- No comment from transaction so use the dialog's comments. The reports print the
+            ' transaction's external notes, so the comments go there.
             sTransactionComments = msComments
+            mobjTransaction.ExternalNotes = sTransactionComments
 
         End If
 

@@ -116,7 +116,7 @@ Public Class PrintQueueTests
     ''' <summary>
     ''' A point-of-sale invoice of 2 x 50.00 custom work with 5.00 GST is queued; its invoice
     ''' (frmGXInvoicePrint's GetInvoice, on the template the preferences choose) prints the
-    ''' 105.00 total.
+    ''' 105.00 total; comments given to the dialog print on an invoice that has no notes.
     ''' </summary>
     <Fact>
     Public Sub QueuedInvoice_PrintsItsTotal()
@@ -135,6 +135,8 @@ Public Class PrintQueueTests
             Dim strPaper As String = String.Join(vbLf, dlg.GetDocument().Pages.Cast(Of Object).Select(Function(p) p.ToString()))
             Assert.Contains("Custom work", strPaper)
             Assert.EndsWith(vbLf & "$5.00" & vbLf & "$105.00", strPaper)
+            dlg.Comments = "Thank you"
+            Assert.Contains("Thank you", String.Join(vbLf, dlg.GetDocument().Pages.Cast(Of Object).Select(Function(p) p.ToString())))
         End Using
     End Sub
 
