@@ -203,6 +203,7 @@ Partial Friend Class rptIncomeExpense5Year
             ' depreciation; otherwise it is zeroed and hidden.
             lblNetAfterDepStr.Text = utlMsg.GetString(utlMsgBase.Reports.RptNetIncDep2, "", "", "")
             txtNetAfterDep5.Value = (mdecSubIncome5 - mdecSubExpense5) - mdecDepExp
+            txtNetAfterDep5.Visible = True
         Else
             lblNetAfterDepStr.Text = ""
             txtNetAfterDep5.Value = 0D
@@ -247,39 +248,62 @@ Partial Friend Class rptIncomeExpense5Year
 		' is 330.
 		txtNet5.Value = (mdecSubIncome5 - mdecSubExpense5) - mdecDepExp + mdecOptInvAdj(0) + mdecMandInvAdj(0)
 
-		' Zero amounts are hidden so unused adjustment rows print blank.
+		' Zero amounts are hidden so unused adjustment rows print blank, and shown again when a
+		' rerun has them.
 		If CDec(txtDepExp5.Value) = 0 Then
 			txtDepExp5.Visible = False
+		Else
+			txtDepExp5.Visible = True
 		End If
 		If CDec(txtOptInvAdj1.Value) = 0 Then
 			txtOptInvAdj1.Visible = False
+		Else
+			txtOptInvAdj1.Visible = True
 		End If
 		If CDec(txtOptInvAdj2.Value) = 0 Then
 			txtOptInvAdj2.Visible = False
+		Else
+			txtOptInvAdj2.Visible = True
 		End If
 		If CDec(txtOptInvAdj3.Value) = 0 Then
 			txtOptInvAdj3.Visible = False
+		Else
+			txtOptInvAdj3.Visible = True
 		End If
 		If CDec(txtOptInvAdj4.Value) = 0 Then
 			txtOptInvAdj4.Visible = False
+		Else
+			txtOptInvAdj4.Visible = True
 		End If
 		If CDec(txtOptInvAdj5.Value) = 0 Then
 			txtOptInvAdj5.Visible = False
+		Else
+			txtOptInvAdj5.Visible = True
 		End If
 		If CDec(txtMandInvAdj1.Value) = 0 Then
 			txtMandInvAdj1.Visible = False
+		Else
+			txtMandInvAdj1.Visible = True
 		End If
 		If CDec(txtMandInvAdj2.Value) = 0 Then
 			txtMandInvAdj2.Visible = False
+		Else
+			txtMandInvAdj2.Visible = True
 		End If
 		If CDec(txtMandInvAdj3.Value) = 0 Then
 			txtMandInvAdj3.Visible = False
+		Else
+			txtMandInvAdj3.Visible = True
 		End If
 		If CDec(txtMandInvAdj4.Value) = 0 Then
 			txtMandInvAdj4.Visible = False
+		Else
+			txtMandInvAdj4.Visible = True
 		End If
 		If CDec(txtMandInvAdj5.Value) = 0 Then
 			txtMandInvAdj5.Visible = False
+		Else
+			txtMandInvAdj5.Visible = True
 		End If
 	End Sub
 
