@@ -47,8 +47,8 @@ Friend Class rptStatement01
         ' Each line break becomes " - ", so "A" & vbNewLine & "B" prints as "A - B" on one line.
         txtGSTPSTRegistration.Text = mobjInvoice.GetInvoiceTaxRegistrationNumbers("-").Replace(vbNewLine, " - ")
 
-        txtMessage1.Text = mobjPreferences.StatementMessage
-        txtMessage2And3.Text = mobjPreferences.StatementMessage
+        mobjInvoice.SetStatementMessageLine1(txtMessage1)
+        mobjInvoice.SetStatementMessageLine2and3(txtMessage2And3)
     End Sub
 
     Private Sub SetDataFields()

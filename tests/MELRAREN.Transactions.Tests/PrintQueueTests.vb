@@ -114,6 +114,24 @@ Public Class PrintQueueTests
     End Sub
 
     ''' <summary>
+    ''' The statement message as Preferences saves it, three lines of 78 characters each ended by
+    ''' a line break: the first statement layout prints the first line in its top box and the
+    ''' second and third in the box below it.
+    ''' </summary>
+    <Fact>
+    Public Sub StatementLayoutOnePrintsEachMessageLineOnce()
+        Using objFile As New NewDataFile
+            Dim objPrefs As clsGXPreferences = mgrGXPreferences.Settings
+            objPrefs.StatementMessage = String.Concat({"Thank you", "Due in 30 days", "Call us"}.Select(Function(s) s.PadRight(78) & vbCrLf))
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPrefs), glbError.ErrorMessage)
+            Dim rpt As New rptStatement01 With {.DataSource = New List(Of clsLinqStatement)}
+            rpt.Run()
+            Dim strPaper As String = String.Join(vbLf, rpt.Document.Pages.Cast(Of Object).Select(Function(p) p.ToString()))
+            Assert.Contains("Thank you" & vbLf & "Due in 30 days" & vbCrLf & "Call us", strPaper)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A point-of-sale invoice of 2 x 50.00 custom work with 5.00 GST is queued; its invoice
     ''' (frmGXInvoicePrint's GetInvoice, on the template the preferences choose) prints the
     ''' 105.00 total; comments given to the dialog print on an invoice that has no notes.
