@@ -21,7 +21,7 @@ Partial Class utlRptLinq
         ' AccountType descending, then section, then line.
         Return (From b In balances Join t In lstT1163s On b.AccountID Equals t.AccountID
             Order By t.AccountType Descending, t.ReportSection, t.LineCode
-            Select New clsLinqT1163 With {.Description = t.Description, .LineCode = t.LineCode, .AccountType = t.AccountType, .ReportSection = t.ReportSection, .Balance = b.Balance, .AccountCategory = b.AccountCategory}).ToList
+            Select New clsLinqT1163 With {.Description = t.Description, .LineCode = t.LineCode, .AccountType = t.AccountType, .ReportSection = t.ReportSection, .Balance = b.GetBalance(isCash), .AccountCategory = b.AccountCategory}).ToList
     End Function
 
     Friend Shared Function SumT1163List(lstData As List(Of clsLinqT1163)) As List(Of clsLinqT1163)

@@ -24,7 +24,7 @@ Partial Friend Class utlRptLinq
         Return (From b In lst
                 Join t In lst2 On b.AccountID Equals t.AccountID
                 Select New clsLinqT2042 With {
-             .Balance = b.Balance * If(t.AccountNumber >= 600000 And t.AccountNumber <= 799999, -1, 1),
+             .Balance = b.GetBalance(isCash) * If(t.AccountNumber >= 600000 And t.AccountNumber <= 799999, -1, 1),
             .AccountID = t.AccountID,
             .AccountNumber = t.AccountNumber,
             .Description = t.Description,

@@ -12,14 +12,15 @@ Friend Module Books
 
     ''' <summary>
     ''' A deposit (D, income line I) or cheque (W, expense line E, or C for a capital asset) on
-    ''' the bank with its taxes.
+    ''' the bank with its taxes, or a contact's bill (P) or charge (R).
     ''' </summary>
     Public Sub Record(ByVal strType As String, ByVal dtmDate As Date, ByVal intAccount As Integer, ByVal decAmount As Decimal,
                       Optional ByVal decGST As Decimal = 0D, Optional ByVal decPST As Decimal = 0D,
-                      Optional ByVal strCapitalAssetID As String = Nothing, Optional ByVal strDetailType As String = Nothing)
+                      Optional ByVal strCapitalAssetID As String = Nothing, Optional ByVal strDetailType As String = Nothing, Optional ByVal strContactID As String = Nothing)
         Dim objProcess As New mgrGXTransactionsProcess
         Assert.True(objProcess.ProcessTransaction(
             New clsGXMemorizedTransactions With {.TransactionType = strType, .ScreenEnteredWith = "EN", .BankAccountID = Account(101000).AccountID,
+                                                 .ContactID = strContactID,
                                                  .TransactionDate = dtmDate, .Description = "Line", .Amount = decAmount + decGST + decPST},
             New List(Of clsGXMemorizedTransactionDetails) From {New clsGXMemorizedTransactionDetails With {.SortOrder = 1,
                 .TransactionDetailType = If(strDetailType, If(strType = "D", "I", "E")), .AccountID = Account(intAccount).AccountID, .Description = "Line",

@@ -72,6 +72,38 @@ Public Class StatementTests
     End Sub
 
     ''' <summary>
+    ''' A 60.00 fuel bill still unpaid at year end is an expense on the accrual basis alone: the
+    ''' T2042 and T1163 fuel lines are 250 on cash (the dialogs' default) and 310 on accrual.
+    ''' </summary>
+    <Fact>
+    Public Sub StatementsLeaveAnUnpaidBillOutOnCash()
+        Dim objSupplier As New clsGXContacts With {.CompanyName = "Fuel Co", .ChequeDisplayName = "Fuel Co", .IsActiveSupplier = True, .Language = "E"}
+        Assert.True(mgrGXContacts.InsertContact(objSupplier), glbError.ErrorMessage)
+        Record("P", #5/1/2025#, 506000, 60D, strContactID:=objSupplier.ContactID)
+        CodeOtherAccountsForT2042()
+        Using dlg As New frmT2042RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Assert.Contains("9764" & vbLf & "250", PaperText(dlg))
+            dlg.optAccrual.Checked = True
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Assert.Contains("9764" & vbLf & "310", PaperText(dlg))
+        End Using
+        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT1163()
+            obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9896))
+            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+        Next
+        Using dlg As New frmT1163RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Assert.Contains("9764" & vbLf & "250", PaperText(dlg))
+            dlg.optAccrual.Checked = True
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Assert.Contains("9764" & vbLf & "310", PaperText(dlg))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' T1163 from its dialog, once every income and expense account has its code: the sale and
     ''' the fuel under their AgriStability codes, gross income 1,000, expenses 250, net 750.
     ''' </summary>
