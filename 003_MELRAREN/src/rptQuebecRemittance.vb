@@ -78,6 +78,9 @@ Partial Class rptQuebecRemittance
 		' tax + 500 QPP + 100 QPIP + 200 HSF gives 1,800.
 		Me.txtPaymentTotal.Value = Me.txtIncomeTaxTotal.AsDecimal() + Me.txtQPPTotal.AsDecimal() + Me.txtQPIPTotal.AsDecimal() + Me.txtHSF.AsDecimal()
 		Me.lblBusinessLabel.Text = mgrGXBusinessInformation.Settings.AddressLabelRemit
+		' The header prints before the rows of later pages are formatted, so every cheque's employee
+		' ID is added from the data source first.
+		msetEmployees.UnionWith(DirectCast(Me.DataSource, IEnumerable(Of clsGXPayCheques)).Select(Function(c) c.EmployeeID))
 		Me.lblNumEmployees.Text = msetEmployees.Count.ToString
 	End Sub
 

@@ -54,7 +54,7 @@ Friend Class rptRemittance
     Private WithEvents txtReportDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents rtfFooter As GrapeCity.ActiveReports.SectionReportModel.RichTextBox
     ''' <summary>
-    ''' Distinct employee IDs collected in FetchData. Its Count is the employee figure shown in the
+    ''' Distinct employee IDs of the report's cheques. Its Count is the employee figure shown in the
     ''' report header.
     ''' </summary>
     Private msetEmployees As New HashSet(Of String)
@@ -812,11 +812,12 @@ Friend Class rptRemittance
     End Property
 
     ''' <summary>
-    ''' Fills the employee count when the header prints. The figure is however many distinct IDs
-    ''' FetchData has added to the set by the time this event fires.
+    ''' Fills the employee count when the header prints. The header prints before the rows of
+    ''' later pages are fetched, so every cheque's employee ID is added from the data source first.
     ''' </summary>
     Private Sub ReportHeader_Format2(sender As Object, e As EventArgs) Handles ReportHeader.BeforePrint
         lblBusinessLabel.Text = mgrGXBusinessInformation.Settings().AddressLabelRemit()
+        msetEmployees.UnionWith(DirectCast(DataSource, IEnumerable(Of clsGXPayCheques)).Select(Function(c) c.EmployeeID))
         lblNumEmployees.Text = CStr(msetEmployees.Count)
     End Sub
     Private Sub RemittanceReport_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData

@@ -65,6 +65,23 @@ Public Class RemittanceTests
     End Sub
 
     ''' <summary>
+    ''' A detailed remittance whose cheques run onto a second page counts the employee paid there
+    ''' too: 40 cheques of one employee, then one of another, give 2 employees in the header.
+    ''' </summary>
+    <Fact>
+    Public Sub RemittanceDetailCountsTheEmployeesOfEveryPage()
+        Using objFile As New PayrollFile(2000D)
+            Dim lst = Enumerable.Range(1, 41).Select(Function(i) New clsGXPayChequeWithRemittance(New clsGXPayCheques With {.EmployeeID = If(i <= 40, "A", "B"), .ChequeDate = New Date(2025, 3, 1), .ChequeNumber = CStr(i)}) With {.EmployeeName = If(i <= 40, "Adams", "Baker"), .GrossPay = 100D}).ToList()
+            Dim rptRegular As New rptRemittance With {.ShowDetail = True, .DataSource = lst}
+            rptRegular.Run()
+            Assert.Contains("4,100.00" & vbLf & "2" & vbLf, rptRegular.Document.Pages(0).ToString())   ' gross pay, employees
+            Dim rptQuebec As New rptQuebecRemittance With {.ShowDetail = True, .DataSource = lst}
+            rptQuebec.Run()
+            Assert.Contains("Payment" & vbLf & "2" & vbLf, rptQuebec.Document.Pages(0).ToString())
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The WCB remittance prices each unremitted cheque's wages at the employee's WCB rate, and
     ''' recording it remits the period.
     ''' </summary>
