@@ -164,8 +164,8 @@ Friend Class frmT2042RptDlg
 
     ''' <summary>
     ''' Adds the user's own 9936 balance to the depreciation total for the chosen rate. With no user
-    ''' 9936 row the user part is 0. With several rows only the first distinct balance is used, not
-    ''' their sum. Example: a user balance of 500 and depreciation of 1,200 give 1,700.
+    ''' 9936 row the user part is 0. With several rows their balances are added. Example: a user
+    ''' balance of 500 and depreciation of 1,200 give 1,700.
     ''' </summary>
     Private Function Calc9936(ByVal lstData As List(Of clsLinqT2042)) As Decimal
         Dim dec3860 As Decimal = 0
@@ -174,7 +174,7 @@ Friend Class frmT2042RptDlg
         'get user data value for 9936
         dec3860 = (From a As clsLinqT2042 In lstData
                    Where a.T2042Code = "9936"
-                   Select a.Balance).Distinct.FirstOrDefault
+                   Select a.Balance).Sum
 
         'build depreciation line
 

@@ -128,15 +128,21 @@ Public Class StatementTests
 
     ''' <summary>
     ''' Fuel and interest, 250 each, both coded to the capital cost allowance code 9936: its line
-    ''' carries both, 500.
+    ''' carries both, 500, on T1163 and on T2042.
     ''' </summary>
     <Fact>
-    Public Sub T1163AddsEveryAccountOnTheCCALine()
-        Code(506000, 9764, 9936)
-        Code(513000, 9764, 9936)
+    Public Sub StatementsAddEveryAccountOnTheCCALine()
+        Code(506000, 9936, 9936)
+        Code(513000, 9936, 9936)
         Record("W", #5/1/2025#, 513000, 250D)
         Using dlg As New frmT1163RptDlg
             Assert.Equal(500D, dlg.GetReportData(CurrentYear, True).Single(Function(l) l.LineCode = 9936).Balance)
+        End Using
+        CodeOtherAccountsForT2042()
+        Using dlg As New frmT2042RptDlg
+            Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
+            Assert.True(dlg.Generate(), glbError.ErrorMessage)
+            Assert.Contains("9936" & vbLf & "500", PaperText(dlg))
         End Using
     End Sub
 
