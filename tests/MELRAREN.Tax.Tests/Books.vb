@@ -38,6 +38,15 @@ Friend Module Books
         Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT2042())
     End Sub
 
+    ''' <summary>Every uncoded income and expense account gets the T1163 code for other income or expenses.</summary>
+    Public Sub CodeOtherAccountsForT1163()
+        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT1163()
+            obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9896))
+            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
+        Next
+        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT1163())
+    End Sub
+
     ''' <summary>The texts of a document's pages, one a line.</summary>
     Public Function PaperText(ByVal doc As GrapeCity.ActiveReports.Document.SectionDocument) As String
         Return String.Join(vbLf, doc.Pages.Cast(Of Object).Select(Function(p) p.ToString()))

@@ -89,10 +89,7 @@ Public Class StatementTests
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
             Assert.Contains("9764" & vbLf & "310", PaperText(dlg))
         End Using
-        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT1163()
-            obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9896))
-            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
-        Next
+        CodeOtherAccountsForT1163()
         Using dlg As New frmT1163RptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
@@ -109,11 +106,7 @@ Public Class StatementTests
     ''' </summary>
     <Fact>
     Public Sub T1163TotalsTheIncomeAndExpensesByCode()
-        For Each obj As clsGXAccounts In prvGXAccounts.GetAccountListByNoT1163()
-            obj.T1163CodeID = prvGXT1163Codes.GetIDFromStaticByCodeAndInsert(If(obj.TypeCode = "I", 9600, 9896))
-            Assert.True(mgrGXAccounts.UpdateAccount(obj), glbError.ErrorMessage)
-        Next
-        Assert.True(mgrGXAccounts.CheckAccountsIncomeExpenseNoT1163())
+        CodeOtherAccountsForT1163()
         Using dlg As New frmT1163RptDlg
             Assert.True(dlg.InitializeForm(), glbError.ErrorMessage)
             Assert.True(dlg.Generate(), glbError.ErrorMessage)
