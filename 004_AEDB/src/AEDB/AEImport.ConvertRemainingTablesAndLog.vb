@@ -149,7 +149,7 @@ Partial Public Class AEImport
             'Group by commodity.  There seems to be 5 commodities that got split into 2 this year.
             'This is most likely due to reoganizing in Manitoba.  Grains that were previously grouped together, ie: Barley with Beans
             'have now been split out.  In 2010 Canarrrygrass was added (not split out) and in 2011 Mustard was added (not split out).
-            Dim dctCommodities As New Dictionary(Of String, Decimal)
+            Dim dctCommodities As New Dictionary(Of String, clsGXAgriStabilityAcresPlanted)
             For Each objOldOf As iclsCAISCrop In alAllObjects
                 ' A zero-acre row is skipped entirely, even when other rows share its commodity.
                 If objOldOf.Acres = 0 Then
@@ -169,6 +169,13 @@ Partial Public Class AEImport
 
                     Else
                         objNewOf = MapAgriStabilityAcresPlanted(objOldOf)
+                        ' A later row for a remembered commodity takes over the stored row's RowID
+                        ' and key, so that the one-row-per-commodity check accepts it and the
+                        ' Update below rewrites that row.
+                        If dctCommodities.ContainsKey(objNewOf.AgriStabilityCommodityID) Then
+                            objNewOf.RowID = dctCommodities.Item(objNewOf.AgriStabilityCommodityID).RowID
+                            objNewOf.AgriStabilityAcresPlantedID = dctCommodities.Item(objNewOf.AgriStabilityCommodityID).AgriStabilityAcresPlantedID
+                        End If
                         If objNewOf.IsValidForInsert = False Then
                             mstrErrID = objOldOf.GroupingId.ToString
                             Return False
@@ -178,9 +185,9 @@ Partial Public Class AEImport
                             ' record. For example, 100 acres then 50 acres give 150.
                             If dctCommodities.ContainsKey(objNewOf.AgriStabilityCommodityID) = False Then
                                 prvGXAgriStabilityAcresPlanted.Insert(objNewOf)
-                                dctCommodities.Add(objNewOf.AgriStabilityCommodityID, objNewOf.Acres)
+                                dctCommodities.Add(objNewOf.AgriStabilityCommodityID, objNewOf)
                             Else
-                                Dim decAcres As Decimal = dctCommodities.Item(objNewOf.AgriStabilityCommodityID)
+                                Dim decAcres As Decimal = dctCommodities.Item(objNewOf.AgriStabilityCommodityID).Acres
                                 objNewOf.Acres = objNewOf.Acres + decAcres
 
                                 If objNewOf.IsValidForUpdate = False Then
@@ -188,7 +195,7 @@ Partial Public Class AEImport
                                     Return False
                                 Else
                                     prvGXAgriStabilityAcresPlanted.Update(objNewOf)
-                                    dctCommodities.Item(objNewOf.AgriStabilityCommodityID) = objNewOf.Acres
+                                    dctCommodities.Item(objNewOf.AgriStabilityCommodityID) = objNewOf
                                 End If
                             End If
                         End If
