@@ -17,6 +17,16 @@ Public Class ImportFilterTests
             Dim strWhere As String = CStr(objMethod.Invoke(objDetails, New Object() {intType, #1/1/2024#, #3/31/2024#, "AB", True}))
             Assert.True(strWhere.Count(Function(c) c = "("c) = strWhere.Count(Function(c) c = ")"c), intType.ToString() & ": " & strWhere)
         Next
+
+        ' The records' copy of the filter, which GetRemitDates sends, takes the form settings' type.
+        Dim typRecords As Type = GetType(AEImport).GetNestedType("iprvRecords", BindingFlags.NonPublic)
+        objMethod = typRecords.GetMethod("GetRemitWhere", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing,
+            {GetType(glbConstants.cneRemitType), GetType(Date), GetType(Date), GetType(String), GetType(Boolean)}, Nothing)
+        Dim objRecords As Object = Activator.CreateInstance(typRecords, True)
+        For Each intType As glbConstants.cneRemitType In [Enum].GetValues(GetType(glbConstants.cneRemitType))
+            Dim strWhere As String = CStr(objMethod.Invoke(objRecords, New Object() {intType, #1/1/2024#, #3/31/2024#, "AB", True}))
+            Assert.True(strWhere.Count(Function(c) c = "("c) = strWhere.Count(Function(c) c = ")"c), intType.ToString() & ": " & strWhere)
+        Next
     End Sub
 
 End Class
