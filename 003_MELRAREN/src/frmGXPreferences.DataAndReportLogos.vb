@@ -617,10 +617,12 @@ Partial Friend Class frmGXPreferences
 
 	Private Sub btnReportLogoLeftClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReportLogoLeftClear.Click
 		SetLogo(picReportLogoLeft, Nothing)
+		mobjDirtyHelper.IsDirty = True
 	End Sub
 
 	Private Sub btnReportLogoRightClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReportLogoRightClear.Click
 		SetLogo(picReportLogoRight, Nothing)
+		mobjDirtyHelper.IsDirty = True
 	End Sub
 
 	''' <summary>

@@ -109,4 +109,37 @@ Public Class PreferenceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Preferences with the invoice and both report logos saved: a logo's Clear, then closing the
+    ''' screen, asks to save (answered Yes), and the logo is saved cleared; the others stay.
+    ''' </summary>
+    <Theory>
+    <InlineData("Invoice")>
+    <InlineData("Left")>
+    <InlineData("Right")>
+    Public Sub LogoClearedThenClosed_AsksToSave_AndSavesItCleared(ByVal strLogo As String)
+        Using objFile As New NewDataFile, bmp As New Bitmap(4, 4)
+            Dim objPref As clsGXPreferences = mgrGXPreferences.Settings.Clone()
+            objPref.InvoiceLogo = utlCmn.GetByteArrayAsJpegFromImage(bmp)
+            objPref.ReportLogoLeft = objPref.InvoiceLogo
+            objPref.ReportLogoRight = objPref.InvoiceLogo
+            objPref.ShowPOS = True      ' the Invoices page shows with point of sale
+            Assert.True(mgrGXPreferences.UpdatePreferences(objPref), CStr(glbError.ErrorCode))
+            Using frm As New frmGXPreferences, objAnswer As New MessageAnswer(DialogResult.Yes)
+                Assert.True(frm.InitializeForm(), CStr(glbError.ErrorCode))
+                frm.Show()
+                Application.DoEvents()
+                Dim dicClear As New Dictionary(Of String, GARDENIA.AEButtonWithIcon) From {{"Invoice", frm.btnInvoiceLogoClear}, {"Left", frm.btnReportLogoLeftClear}, {"Right", frm.btnReportLogoRightClear}}
+                frm.tabMain.SelectedTabPage = dicClear(strLogo).Parent
+                Application.DoEvents()
+                dicClear(strLogo).PerformClick()
+                frm.Close()
+                Assert.Equal(1, objAnswer.Count)
+            End Using
+            With mgrGXPreferences.Settings
+                Assert.Equal({strLogo <> "Invoice", strLogo <> "Left", strLogo <> "Right"}, {.InvoiceLogo IsNot Nothing, .ReportLogoLeft IsNot Nothing, .ReportLogoRight IsNot Nothing})
+            End With
+        End Using
+    End Sub
+
 End Class
