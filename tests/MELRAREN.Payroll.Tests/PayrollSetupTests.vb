@@ -196,6 +196,20 @@ Public Class PayrollSetupTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The TD1 indexing step keeps a province's factor and amount apart: a factor typed while the
+    ''' amount is already 0 leaves it 0, and an amount typed next clears the factor again.
+    ''' </summary>
+    <Fact>
+    Public Sub TD1FactorThenAmount_TheAmountClearsTheFactor()
+        Using objFile As New PayrollFile(2000D), frm As New frmPayrollWizard
+            Assert.True(frm.InitializeForm(), PayrollFile.Why())
+            frm.ctxtBC_F.Value = 1.02D
+            frm.ctxtBC_A.Value = 500D
+            Assert.Equal((0D, 500D), (CDec(frm.ctxtBC_F.Value), CDec(frm.ctxtBC_A.Value)))
+        End Using
+    End Sub
+
     ''' <summary>A SIN with a letter typed in it fails the check.</summary>
     <Fact>
     Public Sub SinWithALetterFailsTheCheck()
