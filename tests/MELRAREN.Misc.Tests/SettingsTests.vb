@@ -56,6 +56,25 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
+    ''' With no PST rate (the new file is in Alberta), the editor opened on a saved toolbar holding
+    ''' the PST return button (11), which its palette hides, shows the others in its slots without it.
+    ''' </summary>
+    <Fact>
+    Public Sub ToolbarEditorLeavesOutThePSTButtonWithoutAPSTRate()
+        Dim strButtons As String = prxFinance.ToolbarButtons
+        Try
+            Assert.Equal(0D, mgrGXBusinessInformation.Settings.PSTRate)
+            prxFinance.ToolbarButtons = "6,11,1"
+            Using frm As New frmToolBarEdit With {.imgToolBar = New frmMainMenu().imgMain}
+                GetType(frmToolBarEdit).GetMethod("ToolBarEdit_Load", mcintPrivate).Invoke(frm, {frm, EventArgs.Empty})
+                Assert.Equal({6, 1, Nothing}, {frm.lblDropInto0.Tag, frm.lblDropInto1.Tag, frm.lblDropInto2.Tag})
+            End Using
+        Finally
+            prxFinance.ToolbarButtons = strButtons
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The VellaRia model utlExportEagle.Export serializes and posts (the server cannot be had:
     ''' the XML it would send is checked): the business and each year's account balances.
     ''' </summary>
