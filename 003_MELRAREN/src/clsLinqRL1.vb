@@ -43,6 +43,7 @@ Class clsLinqRL1
         BoxO
         BoxOCode
         BoxP
+        BoxQ
         BoxR
         BoxS
         BoxT

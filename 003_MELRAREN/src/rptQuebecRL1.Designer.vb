@@ -923,6 +923,7 @@ Friend Class rptQuebecRL1
         utlReport.SetField(Me.txtBoxT1, clsLinqRL1.menmCols.BoxT, "")
         utlReport.SetField(Me.txtBoxO1, clsLinqRL1.menmCols.BoxO, "")
         utlReport.SetField(Me.txtBoxP1, clsLinqRL1.menmCols.BoxP, "")
+        utlReport.SetField(Me.txtBoxQ1, clsLinqRL1.menmCols.BoxQ, "")
         utlReport.SetField(Me.txtBoxV1, clsLinqRL1.menmCols.BoxV, "")
         utlReport.SetField(Me.txtBoxW1, clsLinqRL1.menmCols.BoxW, "")
         utlReport.SetField(Me.txtBoxR1, clsLinqRL1.menmCols.BoxR, "")

@@ -101,6 +101,7 @@ Partial Class rptQuebecRL1Pg2
         utlReport.SetField(txtBoxT1, clsLinqRL1.menmCols.BoxT, "")
         utlReport.SetField(txtBoxO1, clsLinqRL1.menmCols.BoxO, "")
         utlReport.SetField(txtBoxP1, clsLinqRL1.menmCols.BoxP, "")
+        utlReport.SetField(txtBoxQ1, clsLinqRL1.menmCols.BoxQ, "")
         utlReport.SetField(txtBoxV1, clsLinqRL1.menmCols.BoxV, "")
         utlReport.SetField(txtBoxW1, clsLinqRL1.menmCols.BoxW, "")
         utlReport.SetField(txtBoxR1, clsLinqRL1.menmCols.BoxR, "")

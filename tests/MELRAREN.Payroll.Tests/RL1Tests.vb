@@ -48,4 +48,28 @@ Public Class RL1Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The older RL-1 slip layouts (rptQuebecRL1 and its page-2 and barcode forms) print box Q, the
+    ''' deferred salary, as they print the other boxes.
+    ''' </summary>
+    <Fact>
+    Public Sub OlderRL1SlipLayoutsPrintBoxQ()
+        Using objFile As New NewDataFile
+            Dim lst As New List(Of SlipWithBarcodeText) From {New SlipWithBarcodeText With {.SlipCode = "R", .RL1Number = "123456789", .RL1NumberOld = "", .RL1NumberXML = "",
+                .EmployeeID = "E1", .EmployeePostalCode = "J0A 1A0", .EmployerPostalCode = "J0A 1A0", .BoxA = 4000D, .BoxQ = 1234.56D}}
+            For Each rpt As GrapeCity.ActiveReports.SectionReport In {New rptQuebecRL1 With {.DataSource = lst}, New rptQuebecRL1Pg2 With {.DataSource = lst}, New rptQuebecRL1T With {.DataSource = lst}}
+                rpt.Run()
+                Dim str As String = rpt.Document.Pages(0).ToString()
+                Assert.Contains("4,000   00", str)
+                Assert.Contains("1,234   56", str)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>A slip with the barcode text that the older layouts bind (QRCodeText).</summary>
+    Private Class SlipWithBarcodeText
+        Inherits clsLinqRL1
+        Public Property QRCodeText As String = "RL1"
+    End Class
+
 End Class
