@@ -951,7 +951,7 @@ Partial Friend Class agxXtraGridRptView
                     strCaption = col.Caption
                     ' A group with no children leaves the value empty and shows only the caption.
                     If Me.GetChildRowCount(intRowHandle) > 0 Then
-                        strValue = CStr(Me.GetRowCellValue(Me.GetChildRowHandle(intRowHandle, 0), col))
+                        strValue = Convert.ToString(Me.GetRowCellValue(Me.GetChildRowHandle(intRowHandle, 0), col))
                     End If
                     blnGotSequence = True
                     Exit For

@@ -49,4 +49,32 @@ Public Class ConsoleReportTests
         Assert.Contains("5060-00" & vbLf & "Fuel", PaperText(dlg))
     End Sub
 
+    ''' <summary>
+    ''' The transaction journal grid grouped on the GST remittance prints its group rows when the first
+    ''' entry of a group has no remittance number (a list that leaves the number unset).
+    ''' </summary>
+    <Fact>
+    Public Sub TransactionGridGroupedOnGstRemittancePrintsEntriesWithoutANumber()
+        Dim objFilter As New clsReportTransactionFilter
+        objFilter.FilterByDate(#1/1/2025#, #12/31/2025#)
+        Dim lst As List(Of clsLinqTransaction) = utlRptLinq.GetReportData_Transaction(objFilter, True)
+        lst.ForEach(Sub(t) t.GSTRemittanceNo = Nothing)
+        Using frm As frmReportGrid2 = utlRptGrids.FillGridTransactions(lst)
+            Dim flx As agxXtraGridRptView = CType(frm.flxReportControl.MainView, agxXtraGridRptView)
+            flx.agxGroupOn(flx.Columns.Cast(Of agxXtraGridRptView.ReportColumn)().First(Function(c) c.FieldName = "GSTRemittanceNo"))
+            Using tmr As New Timer With {.Interval = 50}
+                AddHandler tmr.Tick, Sub()
+                                         For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
+                                             frmPreview.Refresh()   ' the pages are shown, then the toolbar's Print is pressed
+                                             Dim bar = frmPreview.Controls.OfType(Of ToolBar)().First()
+                                             GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                             frmPreview.Close()
+                                         Next
+                                     End Sub
+                tmr.Start()
+                Assert.Contains("1,000.00", PrintedPdf.TextOf(Sub() flx.agxPrint()))
+            End Using
+        End Using
+    End Sub
+
 End Class
