@@ -27,18 +27,7 @@ Public Class AccountListTests
         Assert.True(dlg.InitializeForm())
         Assert.True(dlg.GenerateGrid(), glbError.ErrorMessage)
         Dim frm As frmReportGrid2 = GetType(agxReportViewer).GetProperty("mfrmReportGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg.ReportViewer)
-        Using tmr As New Timer With {.Interval = 50}
-            AddHandler tmr.Tick, Sub()
-                                     For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
-                                         frmPreview.Refresh()   ' the pages are shown, then the toolbar's Print is pressed
-                                         Dim bar = frmPreview.Controls.OfType(Of ToolBar)().First()
-                                         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
-                                         frmPreview.Close()
-                                     Next
-                                 End Sub
-            tmr.Start()
-            Assert.Contains("Machinery Repairs", PrintedPdf.TextOf(Sub() CType(frm.flxReportControl.MainView, agxXtraGridRptView).agxPrint()))
-        End Using
+        Assert.Contains("Machinery Repairs", PrintedPdf.TextOfPreviewPrint(Sub() CType(frm.flxReportControl.MainView, agxXtraGridRptView).agxPrint()))
     End Sub
 
 End Class

@@ -62,18 +62,7 @@ Public Class ConsoleReportTests
         Using frm As frmReportGrid2 = utlRptGrids.FillGridTransactions(lst)
             Dim flx As agxXtraGridRptView = CType(frm.flxReportControl.MainView, agxXtraGridRptView)
             flx.agxGroupOn(flx.Columns.Cast(Of agxXtraGridRptView.ReportColumn)().First(Function(c) c.FieldName = "GSTRemittanceNo"))
-            Using tmr As New Timer With {.Interval = 50}
-                AddHandler tmr.Tick, Sub()
-                                         For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
-                                             frmPreview.Refresh()   ' the pages are shown, then the toolbar's Print is pressed
-                                             Dim bar = frmPreview.Controls.OfType(Of ToolBar)().First()
-                                             GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
-                                             frmPreview.Close()
-                                         Next
-                                     End Sub
-                tmr.Start()
-                Assert.Contains("1,000.00", PrintedPdf.TextOf(Sub() flx.agxPrint()))
-            End Using
+            Assert.Contains("1,000.00", PrintedPdf.TextOfPreviewPrint(Sub() flx.agxPrint()))
         End Using
     End Sub
 

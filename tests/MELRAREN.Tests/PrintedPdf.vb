@@ -25,4 +25,20 @@ Public Module PrintedPdf
         Return "(no PDF written in " & strFolder & ")"
     End Function
 
+    ''' <summary>TextOf a print that first shows the printer's pages in a print preview: once shown, the preview's Print is pressed.</summary>
+    Public Function TextOfPreviewPrint(ByVal subPrint As Action) As String
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmPreview In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(f) f.Visible).ToList()
+                                         frmPreview.Refresh()
+                                         Dim bar = frmPreview.Controls.OfType(Of ToolBar)().First()
+                                         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                         frmPreview.Close()
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Return TextOf(subPrint)
+        End Using
+    End Function
+
 End Module
