@@ -11,7 +11,6 @@ Friend Class rptStatement01
 #Region "Declarations"
     Private mobjInvoice As utlInvoice
     Private mobjBusiness As clsGXBusinessInformation = mgrGXBusinessInformation.Settings
-    Private mobjPreferences As clsGXPreferences = mgrGXPreferences.Settings
     Private mobjTransaction As clsGXTransactions
     Private mtxtGST As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private mtxtPST As GrapeCity.ActiveReports.SectionReportModel.TextBox
